@@ -1,0 +1,52 @@
+Partial Class ctlFacturasEvento
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents picImage As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents PanelControl8 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents slueViewAlmacen As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtPorDto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtImporte As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkLote As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents seTarifa As DevExpress.XtraEditors.SpinEdit
+    Public WithEvents txtReferencia As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtDescripcion As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtCantidad As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPrecio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdCancelAlta As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOK As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl19 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TabPaneInfo As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabPrecios As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents GridHisto As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridHistoView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridHistoBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents tnpAñadir As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents cmdF7Ref As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdAnotacion As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdAddPack As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbTecnicos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbAddTransporte As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents GrupoDiasAlq As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents chkAplicarCoef As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents dtInicio As DevExpress.XtraEditors.DateEdit
+    Public WithEvents txtDiasAlq As DevExpress.XtraEditors.TextEdit
+    Public WithEvents dtFin As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents slueCoeficientes As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueCoeficientesView As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents chkGastosGenerales As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelGrupos As DevExpress.XtraEditors.PanelControl
+    Public WithEvents txtGrupoRef As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkMantener As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents txtSubGrupoRef As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueSubGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSubGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdGruposDoc As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblInfoDtos As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl20 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents NavigationFramePie As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents NavigationPage3 As DevExpress.XtraBars.Navigation.NavigationPage
+End Class

@@ -1,0 +1,33 @@
+Imports DevExpress.XtraBars.FluentDesignSystem
+Imports DevExpress.XtraBars.ToolbarForm
+Imports System.Xml
+
+Module CommonBAS
+
+    Private Const abc = "02346789ABDEFGHKLMNOPQRSTVWXY"
+    Public m_connConexiones As String = "\Conexiones.xml"
+
+    Public Function GenerateID(Optional ByVal sPrefix As String = "DAT", Optional ByVal vDataSeed As String = "4") As String
+        Dim cod As String
+        Dim cod3 As Single
+        Dim cod1 As Single
+        cod1 = 0
+Repetir:
+        Randomize()
+        cod3 = Int(Rnd() * 45 + 1)
+        ' Positions 30 to 45 lie past the 29-character alphabet, where Mid returns an empty string
+        ' and the round adds no letter.
+        cod = vDataSeed & Mid(abc, CInt(cod3), 1)
+        vDataSeed = cod & CStr(Int(Rnd() * 23 + 6))
+
+        cod1 = cod1 + 1
+        ' Runs five rounds in all.
+        If cod1 <= 4 Then GoTo Repetir
+        If sPrefix <> Nothing Then
+            vDataSeed = Left(UCase(sPrefix), 3) + vDataSeed
+        End If
+        Return vDataSeed
+    End Function
+
+
+End Module

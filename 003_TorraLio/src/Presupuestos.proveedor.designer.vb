@@ -1,0 +1,51 @@
+Partial Class frmPresupuestosProve
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents gridDetallesView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents gridDetallesBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelBuscar As DevExpress.XtraEditors.PanelControl
+    Public WithEvents scBuscarDetalles As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents aceDetalles As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents nbDuplicarLineas As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdImportarLineas As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdDescuentos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents TabResumenIva As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Public WithEvents txtTotalRe As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnRecalcularIva As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkMonoIva As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents slueTipoIva As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewTipoIva As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cboRegiIva As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents CtlResumenIva1 As ctlResumenIva
+    Friend WithEvents TabContrato As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Public WithEvents dtFContratoFirmado As DevExpress.XtraEditors.DateEdit
+    Public WithEvents memGenerales As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents memEspeciales As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents memAdicionales As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents lblEstadoContrato As DevExpress.XtraEditors.LabelControl
+    Public WithEvents memExtraordiarias As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents cboEstadoContrato As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents TabCabecera As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabDocumento As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl6 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelReferencia As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents btnActuFechas As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents lblColorTipoEvento As DevExpress.XtraEditors.LabelControl
+    Public WithEvents lblEstado As DevExpress.XtraEditors.LabelControl
+    Public WithEvents dtFechaInicio As DevExpress.XtraEditors.DateEdit
+    Public WithEvents txtNumero As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tnpAlquiler As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents lblAlquiler As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents deFRecogida As DevExpress.XtraEditors.DateEdit
+    Public WithEvents dtFechaDesmontaje As DevExpress.XtraEditors.DateEdit
+    Public WithEvents txtAño As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtDiasValidez As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueSerie As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSerie As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents memNotasInfo As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents dtFechaDevol As DevExpress.XtraEditors.DateEdit
+    Public WithEvents dtFechaMontaje As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents nbInfoPendientes As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents slueEvento As DevExpress.XtraEditors.SearchLookUpEdit
+End Class

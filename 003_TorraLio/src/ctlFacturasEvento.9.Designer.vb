@@ -1,0 +1,49 @@
+Partial Class ctlFacturasEvento
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents TileNavPane2 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents cmdRegAnterior As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbInfo As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdRegSiguiente As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents tnpBotonera As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents aceBuscar As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton3 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbAdjuntos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbConversa As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbIncidencias As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbCrm As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents PanelCabecera As DevExpress.XtraEditors.PanelControl
+    Public WithEvents chkContabilizada As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ddOpciones As DevExpress.XtraEditors.DropDownButton
+    Friend WithEvents cboMesNcobro As DevExpress.XtraEditors.ComboBoxEdit
+    Private WithEvents txtDiasCobro2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdIrPresu As DevExpress.XtraEditors.SimpleButton
+    Private WithEvents txtDiasCobro1 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtNumPresu As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtOrdenRep As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PanelControl6 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents CtlBarraMtoGestion1 As ctlBarraMtoGestion
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BehaviorManager1 As DevExpress.Utils.Behaviors.BehaviorManager
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents nbCambioEmpresa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbDuplicarDoc As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCambiarSerie As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbActuNomCliente As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdFicha As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbInformes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbVinculos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdActuCondiciones As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents DDGridDetallesView As DevExpress.Utils.DragDrop.DragDropEvents
+    Friend WithEvents nbCerrar As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+End Class

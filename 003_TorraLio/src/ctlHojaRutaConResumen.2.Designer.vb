@@ -1,0 +1,65 @@
+Partial Class ctlHojaRutaConResumen
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents txtIncidencias As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtRefProxima As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents txtCdCliente As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtIdEvento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtObservacionesEvento As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtNombre As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtVehiculos As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents LabelControl18 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents txtNumHojaRuta As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PanelAltas As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtHoraFin As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents txtHoraInicio As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl26 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents txtOperario As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueOperarios As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewOperarios As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueTecnicos As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewTecnicos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdAceptarOper As DevExpress.XtraEditors.SimpleButton
+    Private WithEvents txtObservaciones As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents aceInformes As DevExpress.XtraBars.Navigation.AccordionControlElement
+    Friend WithEvents aceEmail As DevExpress.XtraBars.Navigation.AccordionControlElement
+    Friend WithEvents GridTecnicosBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents txtDomicilio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkDiaTrabajo As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents AccordionControl1 As DevExpress.XtraBars.Navigation.AccordionControl
+    Friend WithEvents aceContenedor As DevExpress.XtraBars.Navigation.AccordionContentContainer
+    Friend WithEvents PanelDias As DevExpress.XtraEditors.PanelControl
+    Private WithEvents lstDiaEvento As DevExpress.XtraEditors.CheckedListBoxControl
+    Friend WithEvents dtFechaTrabajo As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents aceEtapa As DevExpress.XtraBars.Navigation.AccordionControlElement
+    Friend WithEvents aceOpciones As DevExpress.XtraBars.Navigation.AccordionControlElement
+    Friend WithEvents GridTecnicos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridTecnicoslView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents PanelDatos As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl29 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDuracion As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodPos As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDescriEvento As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtPoblacion As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtFinEvento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtEvento As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtProvincia As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblConfi1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtContacto1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPruebaSonido As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblConfi2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtTel1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblConfi3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtLlegadaLugar As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblConfi4 As DevExpress.XtraEditors.LabelControl
+
+End Class

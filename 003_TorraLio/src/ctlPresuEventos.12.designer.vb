@@ -1,0 +1,54 @@
+Partial Class ctlPresuEventos
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents GridHistoBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents slueViewAlmacen As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents tnpAñadir As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents cmdF7Ref As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdAnotacion As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdAddPack As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbTecnicos As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents NavigationPage4 As DevExpress.XtraBars.Navigation.NavigationPage
+    Public WithEvents txtIVAesp As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtREesp As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtBIesp As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtImpoTRANSesp As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtImpoPEResp As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtImpoMATesp As DevExpress.XtraEditors.TextEdit
+    Public WithEvents chkUtilPREesp As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl63 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdBaseImpDto As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents chkDtoPorImp As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents PanelBeneficio As DevExpress.XtraEditors.PanelControl
+    Public WithEvents txtTotalCosteCA As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtTotalBeneCA As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdVerResumen As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents NavigationPage17 As DevExpress.XtraBars.Navigation.NavigationPage
+    Public WithEvents chkTachado As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents chkSubrayado As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents chkItalica As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents chkNegrita As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ColorFondo As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents cmdGuardarFuente As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ColorFuente As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents feFuenteLinea As DevExpress.XtraEditors.FontEdit
+    Friend WithEvents seTamaño As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents BehaviorManager1 As DevExpress.Utils.Behaviors.BehaviorManager
+    Friend WithEvents gridDetallesBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents DDGridDetallesView As DevExpress.Utils.DragDrop.DragDropEvents
+    Friend WithEvents gridDetalles As DevExpress.XtraGrid.GridControl
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents tnpBotonera As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents aceBuscar As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton3 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbFirma As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbAdjuntos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbConversa As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbIncidencias As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbCrm As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbCrearVariosPed As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdFacturarDoc As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdCrearFacDePresu As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,56 @@
+Partial Class ctlPresuEventos
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Public WithEvents txtImporteTotal As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtImpBruto As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtTotalIva As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtPortes As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtPorDtoComerial As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtBaseImponible As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtDtoMaterial As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtImpDtoComercial As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents NavigationPage3 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents NavigationFramePie As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents CtlResumenIva1 As ctlResumenIva
+    Public WithEvents dtFechaInicio As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents slueViewFormaPago As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueViewTransportistaRec As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueViewRepresentante As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueBancoCobroView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueViewDomicilio As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueViewIdBanco As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueViewTransportista As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents TabContrato As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Public WithEvents dtFContratoFirmado As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents memRepreLegal As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents memGenerales As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents memEspeciales As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents memAdicionales As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents lblEstadoContrato As DevExpress.XtraEditors.LabelControl
+    Public WithEvents memExtraordiarias As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents cboEstadoContrato As DevExpress.XtraEditors.ComboBoxEdit
+    Private WithEvents sluePreparadoPorView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PanelCabecera As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents TabCabecera As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabDocumento As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl6 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelReferencia As DevExpress.XtraEditors.PanelControl
+    Public WithEvents lblEstado As DevExpress.XtraEditors.LabelControl
+    Public WithEvents txtIdEvento As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtNumero As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tnpAlquiler As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents lblAlquiler As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents dtFechaAux As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents ddOpciones As DevExpress.XtraEditors.DropDownButton
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents cmdFicha As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbCambioEmpresa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCambiarSerie As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbDuplicarDoc As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbVersiones As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbActuNomCliente As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdAnularPendientes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbInformes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbVinculos As DevExpress.XtraBars.BarButtonItem
+End Class

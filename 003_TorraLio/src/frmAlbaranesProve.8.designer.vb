@@ -1,0 +1,51 @@
+Partial Class frmAlbaranesProve
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents gridDetallesView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents gridDetallesBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelBuscar As DevExpress.XtraEditors.PanelControl
+    Public WithEvents scBuscarDetalles As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents aceDetalles As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents nbDuplicarLineas As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdImportarLineas As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents TabResumenIva As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Public WithEvents txtTotalRe As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnRecalcularIva As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkMonoIva As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents slueTipoIva As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewTipoIva As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cboRegiIva As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents CtlResumenIva1 As ctlResumenIva
+    Friend WithEvents cmdComprobarDispo As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TabCabecera As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabDocumento As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl6 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelReferencia As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnActuFechas As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents lblColorTipoEvento As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents slueNombre As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewNombre As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents dtFechaInicio As DevExpress.XtraEditors.DateEdit
+    Public WithEvents txtNumero As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tnpAlquiler As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents lblAlquiler As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents deFRecogida As DevExpress.XtraEditors.DateEdit
+    Public WithEvents dtFechaDesmontaje As DevExpress.XtraEditors.DateEdit
+    Public WithEvents txtAño As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueSerie As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSerie As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents memNotasInfo As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents dtFechaDevol As DevExpress.XtraEditors.DateEdit
+    Public WithEvents dtFechaMontaje As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents nbInfoPendientes As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents slueEvento As DevExpress.XtraEditors.SearchLookUpEdit
+    Private WithEvents slueEventoView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents dtFecha As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents memNotas As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents deFDevolucion As DevExpress.XtraEditors.DateEdit
+    Public WithEvents txtIdEvento As DevExpress.XtraEditors.TextEdit
+    Public WithEvents memObservaciones As DevExpress.XtraEditors.MemoEdit
+End Class

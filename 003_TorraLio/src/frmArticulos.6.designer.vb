@@ -1,0 +1,53 @@
+Partial Class frmArticulos
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents slueSubGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSubGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents slueEvento As DevExpress.XtraEditors.SearchLookUpEdit
+    Private WithEvents slueEventoView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents dtFechaAlta As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtFechaActu As DevExpress.XtraEditors.DateEdit
+    Public WithEvents txtRefFabricante As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TileNavPane2 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents cmdRegAnterior As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton15 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdRegSiguiente As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents TileNavCategory2 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents TileNavCategory4 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents txtRutaImagen As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtStockReal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PanelCabecera As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents TabCabecera As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabArticulo As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents slueFamilias As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFamilias As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents lblUltimaRef As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents slueSubFamilias As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSubFamilias As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents picImage As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tnpBotonera As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents aceBuscar As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbAdjuntos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbConversa As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbIncidencias As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents TabMovimientos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents TabRentabilidad As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents CtlMovimientos1 As ctlMovimientos
+    Friend WithEvents CtlRentabilidad1 As ctlRentabilidad
+    Friend WithEvents TabImagenes As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents CtlGaleriaImagenes1 As ctlGaleriaImagenes
+    Friend WithEvents TabVisor As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents picImagenZoom As DevExpress.XtraEditors.PictureEdit
+    Public WithEvents txtDescripcion As DevExpress.XtraEditors.TextEdit
+    Public WithEvents lblColorTipoEvento As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents NavigationFrame1 As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents NavigationPage1 As DevExpress.XtraBars.Navigation.NavigationPage
+End Class

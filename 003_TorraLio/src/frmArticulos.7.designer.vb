@@ -1,0 +1,57 @@
+Partial Class frmArticulos
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents NavigationPage2 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents CtlBuscarArticulos1 As ctlBuscarArticulos
+    Friend WithEvents HtmlContentControl5 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelOtrosDatos As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents chkNoAplicarCoef As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCompraVenta As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBloqOrdenCarga As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkGenerico As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkInactivo As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkNoPasarOrdenCarga As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkObsoleto As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkNoDispo As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCoefUno As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkSinDto As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkConsumibles As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkRevision As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkConfirCantLaser As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkSubAlquiler As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents txtPVP As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtTarifa4 As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtPVPUlt As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtTarifa1Ult As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtTarifa4Ult As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtTarifa1 As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtTarifa2Ult As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtTarifa3 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtTarifa2 As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtTarifa3Ult As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtTarifaCoste As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtDtoTarifaCoste As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtCoste As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdLote As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkLote As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkPack As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkIncluirPreLote As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkIncluirPreArtiLote As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents slueLotes As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueLotesView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents chkIncluirTodosPreLote As DevExpress.XtraEditors.CheckEdit
+    Private WithEvents txtMinimoVenta As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueAlmacen As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewAlmacen As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueAlias As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewAlias As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents memNotas As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents sluePartEstad As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewPartEstad As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents memCT As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents memInfoInteres As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents memEspecificaciones As DevExpress.XtraEditors.MemoEdit
+    Private WithEvents cbrCtaVentas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents memCodigoQR As DevExpress.XtraEditors.MemoEdit
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmAvisosAlquilerNEW
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
+    Friend WithEvents grdAuxiliar As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdAuxiliarView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand13 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents memNotas As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents memNotasInfo As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SchedulerControl1 As DevExpress.XtraScheduler.SchedulerControl
+    Friend WithEvents SchedulerStorage1 As DevExpress.XtraScheduler.SchedulerStorage
+    Friend WithEvents NavigationFrame1 As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents NavigationPage1 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents NavigationPage2 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents PanelControl9 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents SearchControl1 As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents PanelReferencia As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblInfoPresu As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents hccPresupuestos As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents hccOrdenCargaLeidaTotal As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents hccAvisos As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents lblInfoAvisos As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents hccOrdenCargaLeidaParcial As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents hccOrdenCargaSinLeer As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblInfoOrdenCargaSinLeer As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents hccDevoluciones As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents hccRecogidas As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents hccEntregas As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents hccFechaDevol As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents lblInfoFechaDevol As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblInfoEntregas As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblInfoRecogidas As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblInfoDevoluciones As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblInfoOrdenCargaLeidaParcial As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblInfoOrdenCargaLeidaTotal As DevExpress.XtraEditors.LabelControl
+    Private WithEvents grdEventos As DevExpress.XtraGrid.GridControl
+    Private WithEvents grdEventosView As DevExpress.XtraGrid.Views.Tile.TileView
+    Friend WithEvents colNumDocumento As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents colnumID As DevExpress.XtraGrid.Columns.TileViewColumn
+End Class

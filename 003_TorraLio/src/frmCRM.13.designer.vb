@@ -1,0 +1,50 @@
+Partial Class frmCRM
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents TabPane As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabDatos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents TabSubAlquiler As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents TabHojaRuta As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents TabGastos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents cmdGuardar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtLugar As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents dtFechaFin As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtSolicitadoPor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents picFoto As DevExpress.XtraEditors.PictureEdit
+    Public WithEvents slueCliente As DevExpress.XtraEditors.SearchLookUpEdit
+    Public WithEvents slueViewNombre As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdWhasap2 As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents slueEtapa As DevExpress.XtraEditors.SearchLookUpEdit
+    Private WithEvents slueEtapaView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtEmail As DevExpress.XtraEditors.TextEdit
+    Public WithEvents slueTipoEvento As DevExpress.XtraEditors.SearchLookUpEdit
+    Private WithEvents slueTipoEventoView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtNombreEvento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdWhasap1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblInfoTipoIvaDistinto As DevExpress.XtraEditors.LabelControl
+    Public WithEvents slueEspacio As DevExpress.XtraEditors.SearchLookUpEdit
+    Private WithEvents slueEspacioView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents dtFechaInicio As DevExpress.XtraEditors.DateEdit
+    Public WithEvents slueUsuario As DevExpress.XtraEditors.SearchLookUpEdit
+    Private WithEvents slueUsuarioView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtTelfono1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTelfono2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdAceptaGasto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents GridGastos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridGastosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridGastosBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents cmdVerOtrosPagosOper As DevExpress.XtraEditors.SimpleButton
+    Private WithEvents lblOtrosPagosOper As DevExpress.XtraEditors.TextEdit
+    Private WithEvents lblComision As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdIrpfTc1 As DevExpress.XtraEditors.SimpleButton
+    Private WithEvents lblResumenGastosTotal As DevExpress.XtraEditors.TextEdit
+    Private WithEvents lblResumenGastosIrpfTc1 As DevExpress.XtraEditors.TextEdit
+    Private WithEvents lblResumenGastosDietas As DevExpress.XtraEditors.TextEdit
+    Private WithEvents lblResumenGastosVehiculos As DevExpress.XtraEditors.TextEdit
+    Private WithEvents lblResumenGastosCompras As DevExpress.XtraEditors.TextEdit
+    Private WithEvents lblResumenGastosDietasPSA As DevExpress.XtraEditors.TextEdit
+    Private WithEvents lblResumenGastosPersonalSA As DevExpress.XtraEditors.TextEdit
+    Private WithEvents lblResumenGastosOperarios As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtPorComision As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdCalcuComi As DevExpress.XtraEditors.SimpleButton
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmCRM
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents HtmlContentControl4 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents CtlCheckList1 As ctlCheckList
+    Friend WithEvents HtmlContentControl5 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl6 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelResumenGastos As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl8 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelBeneficio As DevExpress.XtraEditors.PanelControl
+    Public WithEvents PanelGastos As DevExpress.XtraEditors.PanelControl
+    Public WithEvents PanelDocumentos As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CtlGastosOperarios1 As ctlGastosOperarios
+    Private WithEvents lblImpTotal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BehaviorManager1 As DevExpress.Utils.Behaviors.BehaviorManager
+    Friend WithEvents DDHorarios As DevExpress.Utils.DragDrop.DragDropEvents
+    Friend WithEvents CtlSubAlquilar1 As ctlSubAlquilar
+    Friend WithEvents openFileDialog1 As FolderBrowserDialog
+    Public WithEvents PanelOtrosDatos As DevExpress.XtraEditors.PanelControl
+    Public WithEvents PanelNotasProd As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents memNotasProduccion As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents PanelDomi As DevExpress.XtraEditors.PanelControl
+    Public WithEvents slueDomiEnvio As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewDomicilio As DevExpress.XtraGrid.Views.Grid.GridView
+    Private WithEvents txtInfoDomicilio As DevExpress.XtraEditors.TextEdit
+    Public WithEvents PanelCodSer As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtCodServicio As DevExpress.XtraEditors.TextEdit
+    Public WithEvents PanelPax As DevExpress.XtraEditors.PanelControl
+    Public WithEvents txtPax As DevExpress.XtraEditors.TextEdit
+    Public WithEvents PanelCeremonia As DevExpress.XtraEditors.PanelControl
+    Public WithEvents chkCeremonia As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents PanelDJProv As DevExpress.XtraEditors.PanelControl
+    Public WithEvents txtDJProvi As DevExpress.XtraEditors.TextEdit
+    Public WithEvents PanelDJPrin As DevExpress.XtraEditors.PanelControl
+    Public WithEvents txtDisckJokey As DevExpress.XtraEditors.TextEdit
+    Public WithEvents PanelWP As DevExpress.XtraEditors.PanelControl
+    Public WithEvents slueWP As DevExpress.XtraEditors.SearchLookUpEdit
+    Public WithEvents slueWPView As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents PanelNoche As DevExpress.XtraEditors.PanelControl
+    Public WithEvents chkNoche As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents PanelDia As DevExpress.XtraEditors.PanelControl
+    Public WithEvents chkDia As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents PanelCliente As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelEvento As DevExpress.XtraEditors.PanelControl
+    Public WithEvents lblNumEvento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PanelObserva As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelLocaliza As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelConverssa As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents lblEvento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+End Class

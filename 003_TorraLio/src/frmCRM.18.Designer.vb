@@ -1,0 +1,49 @@
+Partial Class frmCRM
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents grdPdfEventoView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdPdfEventoBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents cmdAceptarAdjunto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents tnpBarra As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents nbAbrirPDF As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents txtNotasAdjunto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblFechaCreado As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grdAdjuntosPDF As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdAdjuntosPDFView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdAdjuntosPDFBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents NavigationPage12 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents PanelMaterialHR As DevExpress.XtraEditors.PanelControl
+    Public WithEvents sluePediPendientes As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents sluePediPendientesView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdAñadirPedido As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents grdMaterial As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdDetalles As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand2 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Public WithEvents grdMatPedidoView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdMatPedidoViewBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TabPane1 As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabResumenGastos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents TabGastosDirectos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents HtmlContentControl12 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl20 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl18 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl21 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl19 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl22 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl23 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl24 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl7 As DevExpress.XtraEditors.HtmlContentControl
+    Private WithEvents lblResumenGastosVarios As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents DetallesPedView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents DetallesPedBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridViewPedV As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents DetallesAlbView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridViewAlbV As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridAlbaranesBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents DetallesFacView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridViewFacV As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand4 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents DetallesPrePView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmCRM
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GridViewPreC As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand6 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents DetallesPedPView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridViewPedC As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand9 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents DetallesAlbPView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridViewAlbC As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand12 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents DetallesFacPView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridViewFacC As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridPedidosBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents DetallesAlbBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridBand8 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridBand11 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridBand3 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridBand5 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridBand14 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridBand7 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Public WithEvents chkIncluirDetalles As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl11 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelReferencia As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents HtmlContentControl16 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl17 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl14 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents HtmlContentControl15 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents ChartControl1 As DevExpress.XtraCharts.ChartControl
+    Public WithEvents PanelControl9 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents scBuscarPersonal As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents HtmlContentControl10 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelControl10 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents SearchControl1 As DevExpress.XtraEditors.SearchControl
+    Private WithEvents ArcScaleRangeBarComponent1 As DevExpress.XtraGauges.Win.Gauges.Circular.ArcScaleRangeBarComponent
+    Private WithEvents txtPorBeneficio As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtBeneficio As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtPendPago As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents CtlAsignarOperariosCRM1 As ctlAsignarOperariosCRM
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblInfoBeneficio As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents DetallesPreView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand1 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridViewPreV As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand10 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelControl13 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl13 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents cmdHorarios As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents HtmlContentControl25 As DevExpress.XtraEditors.HtmlContentControl
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmCRM
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmdContactos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents HtmlContentControl26 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents cmdTransporte As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents HtmlContentControl27 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents cmdEmpresasExt As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents HtmlContentControl28 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents cmdAlojamiento As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents HtmlContentControl29 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents cmdCamerinos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents HtmlContentControl30 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents cmdMaterial As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelControl14 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl31 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents cmdImprimirHR As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents HtmlContentControl32 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents cmdArchivosPDF As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents HtmlContentControl33 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents aceExporDocuTecnicos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelImprimirHR As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl34 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents cmdAsignarOper As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents HtmlContentControl35 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents cmdInfoHR As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents HtmlContentControl36 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents cmdGuardarHR As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblProyecto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents HtmlContentControl37 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents PanelRejillasHR As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl39 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents PanelFramHR As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents NavigationFrame2 As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents NavigationPage3 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents NavigationPage14 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents cmdSalirAsignarOper As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents RadioGroup1 As DevExpress.XtraEditors.RadioGroup
+    Friend WithEvents TextEdit1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdIncidencias As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CtlPedidosEvento1 As ctlPedidosEvento
+    Friend WithEvents TabOperarios As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents TabCobrosACuenta As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Public WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents NavigationPage15 As DevExpress.XtraBars.Navigation.NavigationPage
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmClientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents DxValidationProvider1 As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
+    Friend WithEvents NavigationMAIN As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents NavigationPage1 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents CtlBusquedas1 As ctlBusquedas
+    Friend WithEvents NavigationPage2 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TabMAIN As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabInfo As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents TabMovimientos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents CtlMovimientos1 As ctlMovimientos
+    Friend WithEvents TabDocumentos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents CtlDocumentosII1 As ctlDocumentosII
+    Friend WithEvents TabTesoreria As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents CtlVencimientosII1 As ctlVencimientosII
+    Friend WithEvents TabContratos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents CtlContratos1 As ctlContratos
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents tnpBotonera As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents aceBuscar As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbAdjuntos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbConversa As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbIncidencias As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents TileNavPane2 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents cmdRegAnterior As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton15 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdRegSiguiente As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents HtmlContentControl3 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelDescuentos As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents txtGastosGen2 As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtDtoComercial As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtGastosGen1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkDtoFamilia As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkGastosGen As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkDtoSubFamilia As DevExpress.XtraEditors.CheckEdit
+    Private WithEvents txtDtoPP As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkCondiEspPre As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkConEspDes As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents HtmlContentControl2 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelFormatos As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents slueFormatoPre As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormatoPre As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueFormatoPed As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormatoPed As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueFormatoFac As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormatoFac As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueFormatoAlb As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormatoAlb As DevExpress.XtraGrid.Views.Grid.GridView
+End Class

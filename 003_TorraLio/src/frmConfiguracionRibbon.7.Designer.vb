@@ -1,0 +1,4 @@
+Partial Class frmConfiguracionRibbon
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmControlVehiculos
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents PanelControl13 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl6 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelReferencia As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents picFoto As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents NavigationMAIN As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents NavigationPage1 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents CtlBusquedas1 As ctlBusquedas
+    Friend WithEvents NavigationPage2 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents TabMAIN As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabRevisiones As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents scRevisiones As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents TabCompras As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents scDocu As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl54 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tnpBotonera As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents aceBuscar As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbAdjuntos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbConversa As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbIncidencias As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents TileNavPane2 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents cmdRegAnterior As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton15 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdRegSiguiente As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents nbInformes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+    Public WithEvents CtlBarraMto As ctlBarraMtoGestion
+    Friend WithEvents TileNavCategory5 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents DxValidationProvider1 As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
+    Friend WithEvents TileNavCategory2 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Public WithEvents grdRevisiones As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdRevisionesView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdRevisionesBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Private WithEvents txtKMS As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtpFecRevi As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents cmdCancelRevi As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdOKRevision As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtCambio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents GridVtosPro As DevExpress.XtraGrid.GridControl
+End Class

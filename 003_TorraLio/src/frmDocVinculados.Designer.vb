@@ -1,0 +1,52 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class frmDocVinculados
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmDocVinculados))
+        Me.CtlDocumentosVinculos = New ctlDocumentosII()
+        Me.SuspendLayout()
+        '
+        'CtlDocumentosVinculos
+        '
+        Me.CtlDocumentosVinculos.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CtlDocumentosVinculos.Location = New System.Drawing.Point(0, 0)
+        Me.CtlDocumentosVinculos.Name = "CtlDocumentosVinculos"
+        Me.CtlDocumentosVinculos.Size = New System.Drawing.Size(1908, 1036)
+        Me.CtlDocumentosVinculos.TabIndex = 1
+        '
+        'frmDocVinculados
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1908, 1036)
+        Me.Controls.Add(Me.CtlDocumentosVinculos)
+        Me.FormBorderEffect = DevExpress.XtraEditors.FormBorderEffect.Shadow
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmDocVinculados"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "DOCUMENTOS VINCULADOS"
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents CtlDocumentosVinculos As ctlDocumentosII
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmGestionCajas
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtIdCaja As DevExpress.XtraEditors.TextEdit
+    Private WithEvents lblCtaCaja As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueCajas As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewCajas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents dtFecha As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtTotCobros As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTotPagos As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grdMovimientos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdDocumentosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand8 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents grdAsientosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand1 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents grdMovimientosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdAuxilliarBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents slueSerieES As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSerieES As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdConceptos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdConceptosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand4 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents txtConceptoPre As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cboFormaPago1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtConcepGasto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNumDocGasto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDescriCtaGastos As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdCancelaDoc As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents slueSerie As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSerie As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdCobroPago As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtConcepto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cboFormaPago As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents slueCtaGastos As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueCtaGastosView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdAceptarConcepto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdAcepGasto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdCancelGasto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelCobroPago As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents slueCtaDoc As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueCtaDocView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents fecVtoDoc As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents fecEmisionDoc As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtNumDoc As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl7 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents TabTalon As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblInfo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtImpGasto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents HtmlContentControl6 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelReferencia As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+End Class

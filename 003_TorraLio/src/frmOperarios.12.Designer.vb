@@ -1,0 +1,55 @@
+Partial Class frmOperarios
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmdNuevaRevision As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtDescriRevisiones As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtpFecRevisiones As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents cmdOKmedica As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdCancelmedica As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TabEventos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents GridEventos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridEventosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridEvventosBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents ctlGridEventos As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents TabRevisiones As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents TabHistoLaboral As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents grdLaboral As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdLaboralView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand3 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelControl4 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents ctlgrdLaboral As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents txtModelo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdOKLaboral As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdCancelLaboral As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cboTipoContrato As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtDescriTrabajo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtpInicio As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtTipoTrabajo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtpFin As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents TabCursos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents grdCursos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdCursosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdCursosBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelControl7 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents ctlgrdCursos As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents txtAsistentesCurso As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtpFecHastaLaboral As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtpFecLaboral As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents cmdOKCursos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtDescriLaboral As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdCancelarCursos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TabCitasCalen As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents grdCitas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdCitasView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdCitasBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelControl10 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents ctlgrdCitas As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents cmdNuevaCita As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TabLlamamientos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents PanelControl9 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents ctlgrdLlamamientos As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents lblInstrucciones As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdAdjuntarLlamamiento As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TabMuestras As DevExpress.XtraBars.Navigation.TabNavigationPage
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmOperarios
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents grdMuestras As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdMuestrasView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdMuestrasBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelControl8 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents dtFechaMuestra As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents slueAlmacen As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewAlmacen As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtCantidad As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueRefView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdCancelarMuestra As DevExpress.XtraEditors.SimpleButton
+    Private WithEvents txtDescripcion As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdAceptarMuestra As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TabNominas As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents grdNominas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdNominasView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdNominasBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents ctlgrdNominas As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents TabApp As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents pcClaveAdmi As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl140 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents tnpBotonera As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents aceBuscar As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbAdjuntos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbConversa As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbIncidencias As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents TileNavPane2 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents cmdRegAnterior As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton15 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdRegSiguiente As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TileNavCategory5 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents TabMAIN As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents NavigationMAIN As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents NavigationPage1 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents NavigationPage2 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents CtlBusquedas1 As ctlBusquedas
+    Friend WithEvents HtmlContentControl6 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelReferencia As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl1 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelInfo As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl54 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents DropDownButton1 As DevExpress.XtraEditors.DropDownButton
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmPedidosProve
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents TileNavPane2 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents cmdRegAnterior As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbInfo As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdRegSiguiente As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbDuplicarDoc As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCambiarSerie As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbActuNomCliente As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdAnularPendientes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PanelCabecera As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents nbCambioEmpresa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdFicha As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbInformes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents nbVinculos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdActuCondiciones As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents DDGridDetallesView As DevExpress.Utils.DragDrop.DragDropEvents
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl6 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents CtlBarraMtoGestion1 As ctlBarraMtoGestion
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tnpBotonera As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents aceBuscar As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton3 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbAdjuntos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbConversa As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbIncidencias As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbCrm As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton11 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdFacturarDoc As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents TileNavCategory6 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents TileNavCategory7 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents TileNavCategory8 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents TileNavCategory9 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents TileNavCategory10 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents TileNavCategory11 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents ddOpciones As DevExpress.XtraEditors.DropDownButton
+    Friend WithEvents TabPaneInfo As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabDispo As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents CtlDisponibilidad1 As ctlDisponibilidad
+    Friend WithEvents lblStock As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblInfoNoControlDisp As DevExpress.XtraEditors.LabelControl
+End Class

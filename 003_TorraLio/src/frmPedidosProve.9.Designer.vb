@@ -1,0 +1,54 @@
+Partial Class frmPedidosProve
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Public WithEvents chkAlquiler As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents txtCodigo As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtInfoDomicilio As DevExpress.XtraEditors.TextEdit
+    Public WithEvents slueDomiEnvio As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewDomicilio As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents slueIdBanco As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewIdBanco As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TabArticulos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents PanelControl4 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HtmlContentControl2 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelAltaRef As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents picImage As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents PanelControl8 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents slueViewAlmacen As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtPorDto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtImporte As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkLote As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents txtReferencia As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtDescripcion As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtCantidad As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPrecio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdCancelAlta As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOK As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tnpAñadir As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents cmdF7Ref As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdAnotacion As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents GrupoDiasAlq As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents chkAplicarCoef As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents dtInicio As DevExpress.XtraEditors.DateEdit
+    Public WithEvents txtDiasAlq As DevExpress.XtraEditors.TextEdit
+    Public WithEvents dtFin As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents slueCoeficientes As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueCoeficientesView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PanelGrupos As DevExpress.XtraEditors.PanelControl
+    Public WithEvents txtGrupoRef As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkMantener As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents txtSubGrupoRef As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueSubGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSubGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdGruposDoc As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblInfoDtos As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TabPaneMedio As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabDetalles As DevExpress.XtraBars.Navigation.TabNavigationPage
+End Class

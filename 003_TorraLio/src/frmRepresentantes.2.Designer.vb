@@ -1,0 +1,54 @@
+Partial Class frmRepresentantes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents CtlMovimientos1 As ctlMovimientos
+    Friend WithEvents CtlDocumentosII1 As ctlDocumentosII
+    Friend WithEvents TabDocumentos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents TabTesoreria As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents CtlVencimientosII1 As ctlVencimientosII
+    Friend WithEvents CtlRentabilidad1 As ctlRentabilidad
+    Friend WithEvents PanelControl6 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents CtlBarraMto As ctlBarraMtoGestion
+    Friend WithEvents HtmlContentControl6 As DevExpress.XtraEditors.HtmlContentControl
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents nbInformes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents NavigationMAIN As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents NavigationPage1 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents CtlBusquedas1 As ctlBusquedas
+    Friend WithEvents NavigationPage2 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents TabMAIN As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents TabMovimientos As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents TabRentabilidad As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl54 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tnpBotonera As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents aceBuscar As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbAdjuntos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbConversa As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbIncidencias As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbEvaluacion As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbSaldoPend As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents TileNavPane2 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents cmdRegAnterior As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton15 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdRegSiguiente As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TileNavCategory2 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents DxValidationProvider1 As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
+    Friend WithEvents TabMuestras As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents grdMuestras As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdMuestrasView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdMuestrasBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents dtFechaMuestra As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents memNotasMuestra As DevExpress.XtraEditors.MemoEdit
+    Private WithEvents txtRefFabricante As DevExpress.XtraEditors.TextEdit
+End Class

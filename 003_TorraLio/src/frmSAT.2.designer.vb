@@ -1,0 +1,56 @@
+Partial Class frmSAT
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents TabReparaciones As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdRegSiguiente As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton15 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdRegAnterior As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents TileNavPane2 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents TileNavCategory2 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents LabelControl54 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents nbIncidencias As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbConversa As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbAdjuntos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents aceBuscar As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents tnpBotonera As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents TabImagenes As DevExpress.XtraBars.Navigation.TabNavigationPage
+    Friend WithEvents TabMAIN As DevExpress.XtraBars.Navigation.TabPane
+    Friend WithEvents NavigationMAIN As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents NavigationPage1 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents CtlBusquedas1 As ctlBusquedas
+    Friend WithEvents NavigationPage2 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents PanelControl6 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents CtlBarraMto As ctlBarraMtoGestion
+    Friend WithEvents HtmlContentControl6 As DevExpress.XtraEditors.HtmlContentControl
+    Public WithEvents PanelReferencia As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents picFoto As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents memDiagnostico As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents memTrabajo As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents slueAlmacen As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewAlmacen As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents lblEstado As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents memObservaciones As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtCdPro As DevExpress.XtraEditors.TextEdit
+    Public WithEvents cboEstado As DevExpress.XtraEditors.ComboBoxEdit
+    Private WithEvents txtRealizadoPor As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtNumero As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueSerie As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSerie As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtDescripcion As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueEan As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueEanView As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents txtAño As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtFecha As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtNumSerie As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtFechaDevol As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents slueRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueRefView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents dtFechaFin As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents grdReparaciones As DevExpress.XtraGrid.GridControl
+End Class
