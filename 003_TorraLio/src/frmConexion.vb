@@ -72,7 +72,7 @@ Public Class frmConexion
             CargaUsuarios()
         Else
             Application.DoEvents()
-            If File.Exists(sRutaExeRendaLin & "\Conexiones.xml") = True Then
+            If File.Exists(sRutaExeGESinPRO & "\Conexiones.xml") = True Then
                 CargaDatosConexiones()
                 Application.DoEvents()
                 Call CargaDatosXML()
@@ -110,7 +110,7 @@ Public Class frmConexion
     End Sub
 
     Private Sub CargaDatosConexiones()
-        Dim sRuta As String = sRutaExeRendaLin & "\Conexiones.xml"
+        Dim sRuta As String = sRutaExeGESinPRO & "\Conexiones.xml"
         Dim xmlConDoc As New System.Xml.XmlDocument
         Dim xmlConNode As XmlNode
         Dim xmlItemNode As XmlNode
@@ -590,7 +590,7 @@ Public Class frmConexion
         End If
 
         sqlIni.NombrePC = "NombrePC"
-        sqlIni.RutaExeRendaLin = sRutaExeRendaLin
+        sqlIni.RutaExeGESinPRO = sRutaExeGESinPRO
         sqlIni.UltimaConexion = txtBaseDatos.Text
         CrearXMLconexion()
 
@@ -601,8 +601,8 @@ Public Class frmConexion
     End Sub
     Private Function CargaDatosXML() As Boolean
         Try
-            If File.Exists(sRutaExeRendaLin & "\UltimoInicio.xml") = True Then
-                Dim sRuta As String = sRutaExeRendaLin & "\UltimoInicio.xml"
+            If File.Exists(sRutaExeGESinPRO & "\UltimoInicio.xml") = True Then
+                Dim sRuta As String = sRutaExeGESinPRO & "\UltimoInicio.xml"
                 Dim xmlDoc As New System.Xml.XmlDocument
                 Dim xmlNode As XmlNode
 
@@ -612,7 +612,7 @@ Public Class frmConexion
                 sqlIni.IdUsuario = xmlNode("IdUsuario").InnerText
                 sqlIni.NombreUsuario = xmlNode("NombreUsuario").InnerText
                 sqlIni.NombreEmpresa = xmlNode("NombreEmpresa").InnerText
-                sqlIni.RutaExeRendaLin = xmlNode("RutaExeRendaLin").InnerText
+                sqlIni.RutaExeGESinPRO = xmlNode("RutaExeGESinPRO").InnerText
                 sqlIni.UltimaConexion = xmlNode("UConexion").InnerText
                 sqlIni.NombrePC = xmlNode("NombrePC").InnerText
                 sqlIni.Server = xmlNode("Server").InnerText
@@ -666,7 +666,7 @@ Public Class frmConexion
     End Function
 
     Private Sub BuscaCon(ByVal sId As String)
-        Dim sRuta As String = sRutaExeRendaLin & "\Conexiones.xml"
+        Dim sRuta As String = sRutaExeGESinPRO & "\Conexiones.xml"
         Dim xmlConDoc As New System.Xml.XmlDocument
         Dim xmlConNode As XmlNode
         Dim xmlItemNode As XmlNode

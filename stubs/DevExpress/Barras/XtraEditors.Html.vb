@@ -1,0 +1,90 @@
+' Stand-in for DevExpress: the HTML members of DevExpress.XtraEditors.HtmlContentControl and DirectXForm (their base classes are in Editores).
+' The template's texts are drawn; an id the code asks for and the template lacks is added empty, so styles set on it are kept.
+Imports DevExpress.Utils.Html
+
+Namespace DevExpress.XtraEditors
+
+    Partial Public Class HtmlContentControl
+        Private _htmlTemplate As HtmlTemplate
+        Private _raiz As DxHtmlElement
+        Private _dataContext As Object
+
+        Public Property HtmlImages As Object
+        Public ReadOnly Property Appearance As New Utils.AppearanceObject
+
+        Public ReadOnly Property HtmlTemplate As HtmlTemplate
+            Get
+                If _htmlTemplate Is Nothing Then
+                    _htmlTemplate = New HtmlTemplate With {.AlCambiar = Sub()
+                                                                          _raiz = Nothing
+                                                                          Invalidate()
+                                                                      End Sub}
+                    AddHandler Paint, Sub(sender, e) Raiz.Pintar(e.Graphics, ClientRectangle, Font, _dataContext)
+                End If
+                Return _htmlTemplate
+            End Get
+        End Property
+
+        Public Property DataContext As Object
+            Get
+                Return _dataContext
+            End Get
+            Set(value As Object)
+                _dataContext = value
+                Invalidate()
+            End Set
+        End Property
+
+        Private ReadOnly Property Raiz As DxHtmlElement
+            Get
+                If _raiz Is Nothing Then _raiz = DxHtmlElement.Analizar(HtmlTemplate.Template)
+                Return _raiz
+            End Get
+        End Property
+
+        Public Function FindElementById(id As String) As DxHtmlElement
+            Dim elemento As DxHtmlElement = Raiz.FindElementById(id)
+            If elemento Is Nothing Then
+                elemento = New DxHtmlElement With {.Id = id, .TagName = "div", .ParentElement = Raiz}
+                Raiz.Children.Add(elemento)
+            End If
+            Invalidate()
+            Return elemento
+        End Function
+    End Class
+
+    Partial Public Class DirectXForm
+        Private _htmlTemplate As HtmlTemplate
+        Private ReadOnly _botonera As New FlowLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True}
+
+        ''' <summary>Se lanza al pulsar uno de los elementos con id de la plantilla.</summary>
+        Public Event HtmlElementMouseClick As DxHtmlElementMouseEventHandler
+
+        Public Property HtmlImages As Object
+
+        Public ReadOnly Property HtmlTemplate As HtmlTemplate
+            Get
+                If _htmlTemplate Is Nothing Then _htmlTemplate = New HtmlTemplate With {.AlCambiar = AddressOf MostrarPlantilla}
+                Return _htmlTemplate
+            End Get
+        End Property
+
+        ''' <summary>Cada elemento con id de la plantilla se muestra como un botón con su texto.</summary>
+        Private Sub MostrarPlantilla()
+            _botonera.Controls.Clear()
+            Dim pendientes As New Stack(Of DxHtmlElement)({DxHtmlElement.Analizar(_htmlTemplate.Template)})
+            Do While pendientes.Count > 0
+                Dim elemento As DxHtmlElement = pendientes.Pop()
+                For Each hijo As DxHtmlElement In Enumerable.Reverse(elemento.Children)
+                    pendientes.Push(hijo)
+                Next
+                If elemento.Id = "" Then Continue Do
+                Dim boton As New Button With {.Text = If(elemento.InnerText.Trim() = "", elemento.Id, elemento.InnerText.Trim()), .AutoSize = True}
+                AddHandler boton.Click, Sub() RaiseEvent HtmlElementMouseClick(Me, New DxHtmlElementMouseEventArgs(elemento, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+                _botonera.Controls.Add(boton)
+            Loop
+            If _botonera.Parent Is Nothing Then Controls.Add(_botonera)
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,17 @@
+' Stand-in for DevExpress: the types of DevExpress.XtraEditors.Events that the program uses.
+Namespace DevExpress.XtraEditors.Events
+
+    ''' <summary>The context menu an editor is about to show.</summary>
+    Public Class PopupMenuShowingEventArgs
+        Inherits System.ComponentModel.CancelEventArgs
+        Public Sub New(menu As Object, point As Point)
+            Me.Menu = menu
+            Me.Point = point
+        End Sub
+        Public ReadOnly Property Menu As Object
+        Public ReadOnly Property Point As Point
+    End Class
+
+    Public Delegate Sub PopupMenuShowingEventHandler(sender As Object, e As PopupMenuShowingEventArgs)
+
+End Namespace

@@ -1,0 +1,920 @@
+' Stand-in for DevExpress: the types of DevExpress.XtraEditors that the program uses
+' (forms, panels, labels, buttons, lists, message box). Data editors: XtraEditors.Editores.vb and XtraEditors.Popups.vb.
+Imports System.ComponentModel
+Imports DevExpress.Utils
+Imports DevExpress.XtraEditors.Controls
+
+Namespace DevExpress.XtraEditors
+
+    ''' <summary>What a SearchControl filters (GridControl implements it): the text typed in the search box.</summary>
+    Public Interface ISearchControlClient
+        Sub ApplyFindFilter(filterText As String)
+    End Interface
+
+    Public Enum FilterEditorViewMode
+        Visual
+        VisualAndText
+        Text
+        Table
+    End Enum
+
+    Public Enum FindMode
+        [Default]
+        Always
+        FindClick
+    End Enum
+
+    Public Enum FormBorderEffect
+        [Default]
+        [None]
+        Shadow
+        Glow
+    End Enum
+
+    Public Enum HotTrackSelectMode
+        SelectItemOnHotTrack = 0
+        SelectItemOnHotTrackEx = 1
+        SelectItemOnClick = 2
+    End Enum
+
+    Public Enum ImageAlignToText
+        [None]
+        LeftTop
+        LeftCenter
+        LeftBottom
+        RightTop
+        RightCenter
+        RightBottom
+        TopLeft
+        TopCenter
+        TopRight
+        BottomLeft
+        BottomCenter
+        BottomRight
+    End Enum
+
+    Public Enum ImageLocation
+        [Default] = 0
+        TopLeft = 1
+        MiddleCenter = 2
+        TopCenter = 3
+        TopRight = 4
+        MiddleLeft = 5
+        MiddleRight = 6
+        BottomLeft = 7
+        BottomCenter = 8
+        BottomRight = 9
+        AfterText = 10
+    End Enum
+
+    Public Enum LabelAutoSizeMode
+        [None] = 0
+        Horizontal = 1
+        Vertical = 2
+        UseFont = 3
+    End Enum
+
+    Public Enum LabelLineOrientation
+        [Default]
+        Horizontal
+        Vertical
+    End Enum
+
+    Public Enum LineLocation
+        [Default] = 0
+        Near = 1
+        [Center] = 2
+        Far = 3
+        [Top] = 4
+        [Bottom] = 5
+        [Left] = 6
+        [Right] = 7
+    End Enum
+
+    Public Enum NavigatorButtonsTextLocation
+        [None]
+        Center
+        [End]
+        Begin
+    End Enum
+
+    ''' <summary>How a drop-down closed.</summary>
+    Public Enum PopupCloseMode
+        Normal
+        Cancel
+        Immediate
+        ButtonClick
+        CloseUpKey
+    End Enum
+
+    Public Enum RadioGroupItemsLayout
+        [Default] = 0
+        Columns = 1
+        Flow = 2
+    End Enum
+
+    Public Enum RadioItemHorzAlignment
+        [Default]
+        Near
+        Center
+        Far
+    End Enum
+
+    Public Enum RadioItemVertAlignment
+        [Top] = 0
+        [Center] = 1
+        [Bottom] = 2
+    End Enum
+
+    Public Enum SplitFixedPanel
+        [None]
+        Panel1
+        Panel2
+    End Enum
+
+    Public Enum SplitPanelVisibility
+        Both
+        Panel1
+        Panel2
+    End Enum
+
+    Public Enum TileControlHitTest
+        [None]
+        Item
+        Group
+    End Enum
+
+    Public Enum TileControlScrollMode
+        [Default]
+        ScrollInactiveGroupsPartially
+    End Enum
+
+    Public Enum TileItemCheckMode
+        [None]
+        [Single]
+        Multiple
+    End Enum
+
+    Public Enum TileItemContentAlignment
+        [Default]
+        TopLeft
+        TopCenter
+        TopRight
+        MiddleLeft
+        MiddleCenter
+        MiddleRight
+        BottomLeft
+        BottomCenter
+        BottomRight
+    End Enum
+
+    Public Enum TileItemImageScaleMode
+        [Default]
+        NoScale
+        Squeeze
+        Stretch
+        ZoomInside
+        ZoomOutside
+    End Enum
+
+    Public Enum TileItemSize
+        [Default]
+        Small
+        Medium
+        Wide
+        Large
+    End Enum
+
+    ' ---- forms and containers ----
+
+    ''' <summary>Scaling helper of a form (no scaling here).</summary>
+    Public Class ScaleDPIHelper
+        Public Function ScaleHorizontal(value As Integer) As Integer
+            Return value
+        End Function
+        Public Function ScaleSize(value As Size) As Size
+            Return value
+        End Function
+    End Class
+
+    Public Class FormIconOptions
+        Public Property Icon As Icon
+        Public Property Image As Image
+        Public Property SvgImage As Svg.SvgImage
+    End Class
+
+    ''' <summary>A DevExpress form: a Windows Forms Form.</summary>
+    Public Class XtraForm
+        Inherits Form
+
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property FormBorderEffect As FormBorderEffect
+        Public Property ActiveGlowColor As Color
+        Public ReadOnly Property IconOptions As New FormIconOptions
+        Public ReadOnly Property ScaleDPI As New ScaleDPIHelper
+        Public ReadOnly Property LookAndFeel As DevExpress.LookAndFeel.UserLookAndFeel
+            Get
+                Return DevExpress.LookAndFeel.UserLookAndFeel.Default
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>A DevExpress user control: a Windows Forms UserControl.</summary>
+    Public Class XtraUserControl
+        Inherits UserControl
+
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+
+        Public ReadOnly Property Appearance As New AppearanceObject
+    End Class
+
+    ''' <summary>A panel that scrolls its content.</summary>
+    Public Class XtraScrollableControl
+        Inherits Panel
+        Implements ISupportInitialize
+
+        Public Sub New()
+            AutoScroll = True
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>A DevExpress panel: a Panel whose BorderStyle is a DevExpress border style.</summary>
+    Public Class PanelControl
+        Inherits Panel
+        Implements ISupportInitialize
+
+        Private _borderStyle As BorderStyles = BorderStyles.Default
+
+        Public Sub New()
+            MyBase.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property InvertTouchScroll As DefaultBoolean = DefaultBoolean.Default
+
+        Public Shadows Property BorderStyle As BorderStyles
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyles)
+                _borderStyle = value
+                MyBase.BorderStyle = If(value = BorderStyles.NoBorder, System.Windows.Forms.BorderStyle.None, System.Windows.Forms.BorderStyle.FixedSingle)
+            End Set
+        End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+
+    Public Class SplitGroupPanel
+        Inherits Panel
+        Implements ISupportInitialize
+        Public Property MinSize As Integer
+        Public Property ShowCaption As Boolean
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>Two panels with a splitter: Panel1 on the left (or top), Panel2 filling the rest.</summary>
+    Public Class SplitContainerControl
+        Inherits Control
+        Implements ISupportInitialize
+
+        Private ReadOnly _splitter As New Splitter
+        Private _horizontal As Boolean = True
+        Private _visibility As SplitPanelVisibility = SplitPanelVisibility.Both
+        Private _position As Integer = 100
+
+        Public Sub New()
+            Panel1 = New SplitGroupPanel With {.Text = "Panel1"}
+            Panel2 = New SplitGroupPanel With {.Text = "Panel2", .Dock = DockStyle.Fill}
+            Controls.Add(Panel2)
+            Controls.Add(_splitter)
+            Controls.Add(Panel1)
+            AddHandler _splitter.SplitterMoved, Sub(s, e) _position = If(_horizontal, Panel1.Width, Panel1.Height)
+            ApplyLayout()
+        End Sub
+
+        Public ReadOnly Property Panel1 As SplitGroupPanel
+        Public ReadOnly Property Panel2 As SplitGroupPanel
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property FixedPanel As SplitFixedPanel = SplitFixedPanel.Panel1
+
+        Public Property Horizontal As Boolean
+            Get
+                Return _horizontal
+            End Get
+            Set(value As Boolean)
+                _horizontal = value
+                ApplyLayout()
+            End Set
+        End Property
+
+        Public Property PanelVisibility As SplitPanelVisibility
+            Get
+                Return _visibility
+            End Get
+            Set(value As SplitPanelVisibility)
+                _visibility = value
+                ApplyLayout()
+            End Set
+        End Property
+
+        Public Property SplitterPosition As Integer
+            Get
+                Return _position
+            End Get
+            Set(value As Integer)
+                _position = Math.Max(0, value)
+                ApplyLayout()
+            End Set
+        End Property
+
+        Private Sub ApplyLayout()
+            If Panel1 Is Nothing Then Return
+            SuspendLayout()
+            Panel1.Dock = If(_horizontal, DockStyle.Left, DockStyle.Top)
+            _splitter.Dock = Panel1.Dock
+            If _horizontal Then Panel1.Width = _position Else Panel1.Height = _position
+            Select Case _visibility
+                Case SplitPanelVisibility.Panel1
+                    Panel1.Dock = DockStyle.Fill
+                    Panel1.Visible = True
+                    Panel2.Visible = False
+                    _splitter.Visible = False
+                Case SplitPanelVisibility.Panel2
+                    Panel1.Visible = False
+                    Panel2.Visible = True
+                    _splitter.Visible = False
+                Case Else
+                    Panel1.Visible = True
+                    Panel2.Visible = True
+                    _splitter.Visible = True
+            End Select
+            ResumeLayout()
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            ApplyLayout()
+        End Sub
+    End Class
+
+    ' ---- labels and buttons ----
+
+    Public Class LabelControlImageOptions
+        Inherits ImageOptions
+        Public Property Alignment As ContentAlignment = ContentAlignment.MiddleCenter
+    End Class
+
+    ''' <summary>A DevExpress label: a Label with an AppearanceObject and DevExpress border styles.</summary>
+    Public Class LabelControl
+        Inherits Label
+
+        Private _borderStyle As BorderStyles = BorderStyles.Default
+        Private _autoSizeMode As LabelAutoSizeMode = LabelAutoSizeMode.Horizontal
+
+        Public Sub New()
+            AutoSize = True
+            AddHandler Appearance.Changed, AddressOf Appearance_Changed
+        End Sub
+
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public ReadOnly Property ImageOptions As New LabelControlImageOptions
+        Public Property ImageAlignToText As ImageAlignToText
+        Public Property LineVisible As Boolean
+        Public Property LineLocation As LineLocation
+        Public Property LineOrientation As LabelLineOrientation
+
+        Private Sub Appearance_Changed(sender As Object, e As EventArgs)
+            Appearance.ApplyTo(Me)
+            Select Case Appearance.TextOptions.HAlignment
+                Case HorzAlignment.Center : TextAlign = ContentAlignment.MiddleCenter
+                Case HorzAlignment.Far : TextAlign = ContentAlignment.MiddleRight
+            End Select
+        End Sub
+
+        Public Property AutoSizeMode As LabelAutoSizeMode
+            Get
+                Return _autoSizeMode
+            End Get
+            Set(value As LabelAutoSizeMode)
+                _autoSizeMode = value
+                AutoSize = (value = LabelAutoSizeMode.Horizontal)
+            End Set
+        End Property
+
+        Public Shadows Property BorderStyle As BorderStyles
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyles)
+                _borderStyle = value
+                MyBase.BorderStyle = If(value = BorderStyles.Simple OrElse value = BorderStyles.Flat OrElse value = BorderStyles.Style3D,
+                                        System.Windows.Forms.BorderStyle.FixedSingle, System.Windows.Forms.BorderStyle.None)
+            End Set
+        End Property
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            Appearance_Changed(Me, EventArgs.Empty)
+        End Sub
+    End Class
+
+    Public Class SimpleButtonImageOptions
+        Inherits ImageOptions
+        Public Property Location As ImageLocation
+        Public Property ImageToTextAlignment As ImageAlignToText
+    End Class
+
+    ''' <summary>A DevExpress button: a Button with appearances and image options.</summary>
+    Public Class SimpleButton
+        Inherits Button
+
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public ReadOnly Property AppearanceHovered As New AppearanceObject
+        Public ReadOnly Property AppearancePressed As New AppearanceObject
+        Public ReadOnly Property AppearanceDisabled As New AppearanceObject
+        Public ReadOnly Property ImageOptions As New SimpleButtonImageOptions
+        Public Property PaintStyle As PaintStyles
+        Public Property ShowFocusRectangle As DefaultBoolean = DefaultBoolean.Default
+        Public Property ButtonStyle As BorderStyles
+        Public Property ToolTip As String = ""
+        Public Property ToolTipTitle As String = ""
+        Public Property SuperTip As SuperToolTip
+    End Class
+
+    ''' <summary>A button that shows a drop-down (a PopupMenu) under it.</summary>
+    Public Class DropDownButton
+        Inherits SimpleButton
+
+        ''' <summary>The menu shown (an object with ShowPopup(Point)).</summary>
+        Public Property DropDownControl As Object
+
+        Public Sub ShowDropDown()
+            If DropDownControl Is Nothing Then Return
+            Dim pt As Point = PointToScreen(New Point(0, Height))
+            Try
+                DropDownControl.ShowPopup(pt)
+            Catch ex As MissingMemberException
+                Dim cms As ContextMenuStrip = TryCast(DropDownControl, ContextMenuStrip)
+                If cms IsNot Nothing Then cms.Show(pt)
+            End Try
+        End Sub
+
+    End Class
+
+    ''' <summary>Shows a bar code's text (no bar code is drawn).</summary>
+    Public Class BarCodeControl
+        Inherits Control
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property AutoModule As Boolean
+        Public Property BorderStyle As BorderStyles
+        Public Property ShowText As Boolean = True
+        Public Property Symbology As Object
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If ShowText Then TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.Bottom)
+        End Sub
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            Invalidate()
+        End Sub
+    End Class
+
+    ' ---- lists ----
+
+    Public Class ListBoxHtmlElementMouseEventArgs
+        Inherits EventArgs
+        Public Sub New(index As Integer, item As Object, elementId As String, bounds As Rectangle, element As DevExpress.Utils.Html.DxHtmlElement)
+            Me.Index = index
+            Me.Item = item
+            Me.ElementId = If(elementId, "")
+            Me.Bounds = bounds
+            Me.HtmlElement = element
+        End Sub
+        Public ReadOnly Property Index As Integer
+        Public ReadOnly Property Item As Object
+        Public ReadOnly Property ElementId As String
+        Public ReadOnly Property Bounds As Rectangle
+        Public ReadOnly Property HtmlElement As DevExpress.Utils.Html.DxHtmlElement
+    End Class
+
+    Public Delegate Sub ListBoxHtmlElementMouseEventHandler(sender As Object, e As ListBoxHtmlElementMouseEventArgs)
+
+    Public Class CustomizeTemplatedItemEventArgs
+        Inherits EventArgs
+        Public Sub New(index As Integer, value As Object, element As DevExpress.Utils.Html.DxHtmlElement)
+            Me.Index = index
+            Me.Value = value
+            HtmlElement = element
+        End Sub
+        Public ReadOnly Property Index As Integer
+        Public ReadOnly Property Value As Object
+        Public ReadOnly Property HtmlElement As DevExpress.Utils.Html.DxHtmlElement
+    End Class
+
+    Public Delegate Sub CustomizeTemplatedItemEventHandler(sender As Object, e As CustomizeTemplatedItemEventArgs)
+
+    ''' <summary>A DevExpress list box: a ListBox; HTML item templates are kept, the items show as text.</summary>
+    Public Class ListBoxControl
+        Inherits ListBox
+        Implements ISupportInitialize
+
+        Private _borderStyle As BorderStyles = BorderStyles.Default
+
+        Public Sub New()
+            IntegralHeight = False
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property HtmlImages As Object
+        Public ReadOnly Property HtmlTemplates As New HtmlTemplateCollection
+        Public Property HotTrackSelectMode As HotTrackSelectMode
+
+        Public Event HtmlElementMouseClick As ListBoxHtmlElementMouseEventHandler
+        Public Event CustomizeItem As CustomizeTemplatedItemEventHandler
+
+        Public ReadOnly Property ItemCount As Integer
+            Get
+                Return Items.Count
+            End Get
+        End Property
+
+        Public Shadows Property BorderStyle As BorderStyles
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyles)
+                _borderStyle = value
+                MyBase.BorderStyle = If(value = BorderStyles.NoBorder, System.Windows.Forms.BorderStyle.None, System.Windows.Forms.BorderStyle.FixedSingle)
+            End Set
+        End Property
+
+
+        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
+            MyBase.OnMouseClick(e)
+            Dim i As Integer = IndexFromPoint(e.Location)
+            If i >= 0 AndAlso HtmlTemplates.Count > 0 Then
+                RaiseEvent HtmlElementMouseClick(Me, New ListBoxHtmlElementMouseEventArgs(i, Items(i), "", GetItemRectangle(i), Nothing))
+            End If
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class HtmlTemplateCollection
+        Inherits ObjectModel.Collection(Of DevExpress.Utils.Html.HtmlTemplate)
+        Public Sub AddRange(templates As DevExpress.Utils.Html.HtmlTemplate())
+            If templates Is Nothing Then Return
+            For Each t As DevExpress.Utils.Html.HtmlTemplate In templates
+                Add(t)
+            Next
+        End Sub
+    End Class
+
+    ''' <summary>A list of check boxes over Items (CheckedListBoxItem with CheckState).</summary>
+    Public Class CheckedListBoxControl
+        Inherits CheckedListBox
+        Implements ISupportInitialize
+
+        Private _borderStyle As BorderStyles = BorderStyles.Default
+        Private _syncing As Boolean
+
+        Public Sub New()
+            IntegralHeight = False
+            CheckOnClick = True
+            AddHandler Items.CollectionChanged, AddressOf Items_Changed
+        End Sub
+
+        Public Shadows ReadOnly Property Items As New CheckedListBoxItemCollection
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property HotTrackSelectMode As HotTrackSelectMode
+
+        Public ReadOnly Property ItemCount As Integer
+            Get
+                Return Items.Count
+            End Get
+        End Property
+
+        Public Shadows Property BorderStyle As BorderStyles
+            Get
+                Return _borderStyle
+            End Get
+            Set(value As BorderStyles)
+                _borderStyle = value
+                MyBase.BorderStyle = If(value = BorderStyles.NoBorder, System.Windows.Forms.BorderStyle.None, System.Windows.Forms.BorderStyle.FixedSingle)
+            End Set
+        End Property
+
+        ''' <summary>The shown list follows Items (texts and check states).</summary>
+        Private Sub Items_Changed(sender As Object, e As EventArgs)
+            If _syncing Then Return
+            _syncing = True
+            Try
+                BeginUpdate()
+                MyBase.Items.Clear()
+                For Each it As CheckedListBoxItem In Items
+                    MyBase.Items.Add(it, it.CheckState)
+                Next
+                EndUpdate()
+            Finally
+                _syncing = False
+            End Try
+        End Sub
+
+        Protected Overrides Sub OnItemCheck(ice As ItemCheckEventArgs)
+            MyBase.OnItemCheck(ice)
+            If _syncing OrElse ice.Index < 0 OrElse ice.Index >= Items.Count Then Return
+            _syncing = True
+            Items(ice.Index).CheckState = ice.NewValue
+            _syncing = False
+        End Sub
+
+        Public Shadows Sub SetItemChecked(index As Integer, value As Boolean)
+            If index >= 0 AndAlso index < Items.Count Then Items(index).CheckState = If(value, CheckState.Checked, CheckState.Unchecked)
+        End Sub
+
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ' ---- tiles ----
+
+    Public Class TileItemImageOptions
+        Inherits ImageOptions
+        Public Property ImageAlignment As TileItemContentAlignment
+        Public Property ImageScaleMode As TileItemImageScaleMode
+    End Class
+
+    Public Class TileItemElement
+        Public Property Text As String = ""
+        Public ReadOnly Property ImageOptions As New TileItemImageOptions
+        Public ReadOnly Property Appearance As New StateAppearances
+        Public Property TextAlignment As TileItemContentAlignment
+    End Class
+
+    Public Class TileItemEventArgs
+        Inherits EventArgs
+        Public Sub New(item As TileItem)
+            Me.Item = item
+        End Sub
+        Public ReadOnly Property Item As TileItem
+    End Class
+
+    Public Delegate Sub TileItemClickEventHandler(sender As Object, e As TileItemEventArgs)
+
+    ''' <summary>A tile: a button in its TileControl; a click raises ItemClick.</summary>
+    Public Class TileItem
+        Inherits Component
+        Public Property Name As String = ""
+        Public Property Id As Integer
+        Public Property ItemSize As TileItemSize
+        Public Property Visible As Boolean = True
+        Public Property Tag As Object
+        Public Property Text As String
+            Get
+                Return If(Elements.Count > 0, Elements(0).Text, "")
+            End Get
+            Set(value As String)
+                If Elements.Count = 0 Then Elements.Add(New TileItemElement)
+                Elements(0).Text = value
+            End Set
+        End Property
+        Public ReadOnly Property AppearanceItem As New StateAppearances
+        Public ReadOnly Property Elements As New List(Of TileItemElement)
+        Public Event ItemClick As TileItemClickEventHandler
+        Public Sub PerformItemClick()
+            RaiseEvent ItemClick(Me, New TileItemEventArgs(Me))
+        End Sub
+    End Class
+
+    Public Class TileGroup
+        Inherits Component
+        Public Property Name As String = ""
+        Public Property Text As String = ""
+        Public ReadOnly Property Items As New List(Of TileItem)
+    End Class
+
+    Public Class TileGroupHighlightingAppearance
+        Public Property MaskColor As Color
+        Public Property HoveredMaskColor As Color
+    End Class
+
+    ''' <summary>Tiles in groups, shown as a flow of buttons.</summary>
+    Public Class TileControl
+        Inherits FlowLayoutPanel
+        Implements ISupportInitialize
+
+        Public Sub New()
+            AutoScroll = True
+        End Sub
+
+        Public ReadOnly Property Groups As New List(Of TileGroup)
+        Public ReadOnly Property AppearanceGroupHighlighting As New TileGroupHighlightingAppearance
+        Public Property ItemCheckMode As TileItemCheckMode
+        Public Property MaxId As Integer
+        Public Property SelectionColor As Color
+        Public Property ShowGroupText As Boolean
+        Public Property ScrollMode As TileControlScrollMode
+
+        ''' <summary>Makes one button per visible tile.</summary>
+        Public Sub RefreshTiles()
+            SuspendLayout()
+            Controls.Clear()
+            For Each g As TileGroup In Groups
+                For Each it As TileItem In g.Items
+                    If Not it.Visible Then Continue For
+                    Dim item As TileItem = it
+                    Dim b As New Button With {.Text = item.Text, .Size = New Size(If(item.ItemSize = TileItemSize.Wide OrElse item.ItemSize = TileItemSize.Large, 250, 120), 120)}
+                    AddHandler b.Click, Sub(s, e) item.PerformItemClick()
+                    Controls.Add(b)
+                Next
+            Next
+            ResumeLayout()
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            RefreshTiles()
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            RefreshTiles()
+        End Sub
+    End Class
+
+    ' ---- HTML-based controls: their members are in the bars stand-in (Barras/) ----
+
+    ''' <summary>A control drawn from an HTML/CSS template.</summary>
+    Partial Public Class HtmlContentControl
+        Inherits Panel
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>A form drawn from an HTML/CSS template.</summary>
+    Partial Public Class DirectXForm
+        Inherits XtraForm
+    End Class
+
+    ''' <summary>A pop-up drawn from an HTML template, shown over a rectangle.</summary>
+    Public Class HtmlContentPopup
+        Inherits Component
+        Implements ISupportInitialize
+
+        Private _form As Form
+
+        Public Sub New()
+        End Sub
+        Public Sub New(container As IContainer)
+            If container IsNot Nothing Then container.Add(Me)
+        End Sub
+
+        Public ReadOnly Property HtmlTemplate As New DevExpress.Utils.Html.HtmlTemplate
+        Public Property HtmlImages As Object
+        Public Property HideOnElementClick As DefaultBoolean = DefaultBoolean.Default
+        Public Property DataContext As Object
+
+        ''' <summary>Shows the template (with DataContext) in a small window over bounds.</summary>
+        Public Sub Show(owner As Control, bounds As Rectangle)
+            Hide()
+            Dim content As Object = New HtmlContentControl()
+            Try
+                content.HtmlTemplate.Assign(HtmlTemplate)
+                content.HtmlImages = HtmlImages
+                content.DataContext = DataContext
+            Catch ex As Exception
+            End Try
+            Dim c As Control = DirectCast(content, Control)
+            c.Dock = DockStyle.Fill
+            _form = New PopupHostForm With {.Bounds = bounds}
+            _form.Controls.Add(c)
+            AddHandler _form.Deactivate, Sub(s, e) Hide()
+            If HideOnElementClick <> DefaultBoolean.False Then AddHandler c.Click, Sub(s, e) Hide()
+            _form.Show(If(owner IsNot Nothing, owner.FindForm(), Nothing))
+        End Sub
+
+        Public Sub Hide()
+            If _form IsNot Nothing Then
+                Dim f As Form = _form
+                _form = Nothing
+                f.Close()
+                f.Dispose()
+            End If
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ' ---- dialogs ----
+
+    ''' <summary>DevExpress message boxes: the Windows Forms MessageBox.</summary>
+    Public NotInheritable Class XtraMessageBox
+        Private Sub New()
+        End Sub
+        Public Shared Function Show(text As String) As DialogResult
+            Return MessageBox.Show(text)
+        End Function
+        Public Shared Function Show(text As String, caption As String) As DialogResult
+            Return MessageBox.Show(text, caption)
+        End Function
+        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
+            Return MessageBox.Show(text, caption, buttons)
+        End Function
+        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
+            Return MessageBox.Show(text, caption, buttons, icon)
+        End Function
+        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
+            Return MessageBox.Show(text, caption, buttons, icon, defaultButton)
+        End Function
+        Public Shared Function Show(owner As IWin32Window, text As String) As DialogResult
+            Return MessageBox.Show(owner, text)
+        End Function
+        Public Shared Function Show(owner As IWin32Window, text As String, caption As String) As DialogResult
+            Return MessageBox.Show(owner, text, caption)
+        End Function
+        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
+            Return MessageBox.Show(owner, text, caption, buttons)
+        End Function
+        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
+            Return MessageBox.Show(owner, text, caption, buttons, icon)
+        End Function
+        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
+            Return MessageBox.Show(owner, text, caption, buttons, icon, defaultButton)
+        End Function
+    End Class
+
+    ''' <summary>The DevExpress open-file dialog: the Windows Forms one.</summary>
+    Public Class XtraOpenFileDialog
+        Inherits Component
+
+        Public Sub New()
+        End Sub
+        Public Sub New(container As IContainer)
+            If container IsNot Nothing Then container.Add(Me)
+        End Sub
+
+        Public Property FileName As String = ""
+        Public Property Filter As String = ""
+        Public Property Title As String = ""
+        Public Property InitialDirectory As String = ""
+        Public Property Multiselect As Boolean
+        Public Property FileNames As String() = New String() {}
+
+        Public Function ShowDialog() As DialogResult
+            Return ShowDialog(Nothing)
+        End Function
+
+        Public Function ShowDialog(owner As IWin32Window) As DialogResult
+            Using dlg As New OpenFileDialog With {.FileName = FileName, .Filter = Filter, .Title = Title,
+                                                  .InitialDirectory = InitialDirectory, .Multiselect = Multiselect}
+                Dim r As DialogResult = If(owner Is Nothing, dlg.ShowDialog(), dlg.ShowDialog(owner))
+                If r = DialogResult.OK Then
+                    FileName = dlg.FileName
+                    FileNames = dlg.FileNames
+                End If
+                Return r
+            End Using
+        End Function
+    End Class
+
+End Namespace

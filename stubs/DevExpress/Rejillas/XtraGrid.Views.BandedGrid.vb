@@ -1,0 +1,175 @@
+' Stand-in for DevExpress: the types of DevExpress.XtraGrid.Views.BandedGrid that the program uses (the view with column bands).
+Imports System.ComponentModel
+Imports DevExpress.Utils
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Views.Grid
+
+Namespace DevExpress.XtraGrid.Views.BandedGrid
+
+    ''' <summary>Vista en tabla con bandas: las columnas de una banda oculta no se muestran.</summary>
+    Public Class BandedGridView
+        Inherits GridView
+
+        Public ReadOnly Property Bands As New GridBandCollection(Me)
+
+        Public Shadows ReadOnly Property Columns As BandedGridColumnCollection
+            Get
+                Return DirectCast(MyBase.Columns, BandedGridColumnCollection)
+            End Get
+        End Property
+
+        Friend Overrides Function CrearColumnas() As GridColumnCollection
+            Return New BandedGridColumnCollection(Me)
+        End Function
+
+        Friend Overrides Function CrearColumna() As GridColumn
+            Return New BandedGridColumn
+        End Function
+
+        Friend Overrides Function EsMostrable(c As GridColumn) As Boolean
+            Dim b = TryCast(c, BandedGridColumn)?.OwnerBand
+            Return c.Visible AndAlso (b Is Nothing OrElse b.Visible)
+        End Function
+    End Class
+
+    ''' <summary>Las columnas de una vista con bandas, que son columnas de banda.</summary>
+    Public Class BandedGridColumnCollection
+        Inherits GridColumnCollection
+
+        Friend Sub New(vista As BandedGridView)
+            MyBase.New(vista)
+        End Sub
+
+        Default Public Overloads ReadOnly Property Item(fieldName As String) As BandedGridColumn
+            Get
+                Return TryCast(ColumnByFieldName(fieldName), BandedGridColumn)
+            End Get
+        End Property
+
+        Default Public Overloads ReadOnly Property Item(index As Integer) As BandedGridColumn
+            Get
+                Return TryCast(MyBase.Item(index), BandedGridColumn)
+            End Get
+        End Property
+    End Class
+
+    Public Class BandedGridColumn
+        Inherits GridColumn
+        Private _ownerBand As GridBand
+
+        ''' <summary>La banda de la columna; asignarla la mete en sus columnas.</summary>
+        Public Property OwnerBand As GridBand
+            Get
+                Return _ownerBand
+            End Get
+            Set(value As GridBand)
+                If value Is _ownerBand Then Return
+                _ownerBand?.Columns.Remove(Me)
+                If value IsNot Nothing AndAlso Not value.Columns.Contains(Me) Then value.Columns.Add(Me) Else _ownerBand = value
+            End Set
+        End Property
+
+        Friend Sub PonerBanda(b As GridBand)
+            _ownerBand = b
+            View?.Invalidar()
+        End Sub
+
+        Public Property ColVIndex As Integer
+            Get
+                Return VisibleIndex
+            End Get
+            Set(value As Integer)
+                VisibleIndex = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>Banda de columnas: título, orden y visibilidad; sus columnas van con ella.</summary>
+    Public Class GridBand
+        Inherits Component
+        Private _visible As Boolean = True
+
+        Public Property Name As String = ""
+        Public Property Caption As String = ""
+        Public Property VisibleIndex As Integer
+        Public Property Width As Integer
+        Public Property Fixed As FixedStyle
+        Public Property View As BandedGridView
+        Public ReadOnly Property AppearanceHeader As New AppearanceObject
+        Public ReadOnly Property Columns As New BandColumnCollection(Me)
+
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(value As Boolean)
+                _visible = value
+                View?.Invalidar()
+            End Set
+        End Property
+    End Class
+
+    Public Class BandColumnCollection
+        Inherits System.Collections.ObjectModel.Collection(Of BandedGridColumn)
+        Private ReadOnly oBanda As GridBand
+
+        Friend Sub New(banda As GridBand)
+            oBanda = banda
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As BandedGridColumn)
+            If item.OwnerBand IsNot Nothing AndAlso item.OwnerBand IsNot oBanda Then item.OwnerBand.Columns.Remove(item)
+            MyBase.InsertItem(index, item)
+            item.PonerBanda(oBanda)
+            If oBanda.View IsNot Nothing AndAlso Not oBanda.View.Columns.Contains(item) Then oBanda.View.Columns.Add(item)
+        End Sub
+
+        Protected Overrides Sub RemoveItem(index As Integer)
+            Me(index).PonerBanda(Nothing)
+            MyBase.RemoveItem(index)
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            For Each c In Me
+                c.PonerBanda(Nothing)
+            Next
+            MyBase.ClearItems()
+        End Sub
+    End Class
+
+    Public Class GridBandCollection
+        Inherits System.Collections.ObjectModel.Collection(Of GridBand)
+        Private ReadOnly oVista As BandedGridView
+
+        Friend Sub New(vista As BandedGridView)
+            oVista = vista
+        End Sub
+
+        Default Public Overloads ReadOnly Property Item(name As String) As GridBand
+            Get
+                Return Me.FirstOrDefault(Function(b) b.Name = name OrElse b.Caption = name)
+            End Get
+        End Property
+
+        Public Sub AddRange(bands As GridBand())
+            For Each b In bands
+                Add(b)
+            Next
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As GridBand)
+            MyBase.InsertItem(index, item)
+            item.View = oVista
+            For Each c In item.Columns
+                If Not oVista.Columns.Contains(c) Then oVista.Columns.Add(c)
+            Next
+            oVista.Invalidar()
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            oVista.Invalidar()
+        End Sub
+    End Class
+
+End Namespace

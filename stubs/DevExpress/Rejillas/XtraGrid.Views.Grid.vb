@@ -1,0 +1,355 @@
+' Stand-in for DevExpress: the types of DevExpress.XtraGrid.Views.Grid that the program uses (the table view and its events).
+Imports System.ComponentModel
+Imports DevExpress.Utils
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Views.Base
+Imports DevExpress.XtraGrid.Views.Grid.ViewInfo
+
+Namespace DevExpress.XtraGrid.Views.Grid
+
+    Public Enum DrawFocusRectStyle
+        RowFocus
+        RowFullFocus
+        CellFocus
+        [None]
+    End Enum
+
+    Public Enum GridMultiSelectMode
+        CellSelect
+    End Enum
+
+    Public Enum GroupFooterShowMode
+        VisibleAlways
+        Hidden
+    End Enum
+
+    <Flags>
+    Public Enum ScrollStyleFlags
+        [None] = 0
+        LiveVertScroll = 1
+        LiveHorzScroll = 2
+    End Enum
+
+    Public Class GridOptionsView
+        Inherits ColumnViewOptionsView
+        Private _showFooter As Boolean
+        Private _showColumnHeaders As Boolean = True
+
+        Public Property ShowFooter As Boolean
+            Get
+                Return _showFooter
+            End Get
+            Set(value As Boolean)
+                _showFooter = value
+                Vista?.Invalidar(False)
+            End Set
+        End Property
+
+        Public Property ShowColumnHeaders As Boolean
+            Get
+                Return _showColumnHeaders
+            End Get
+            Set(value As Boolean)
+                _showColumnHeaders = value
+                Vista?.Invalidar()
+            End Set
+        End Property
+
+        Public Property ShowGroupPanel As Boolean = True
+        Public Property ShowAutoFilterRow As Boolean
+        Public Property ShowBands As Boolean = True
+        Public Property ShowIndicator As Boolean = True
+        Public Property ShowDetailButtons As Boolean = True
+        Public Property ShowPreview As Boolean
+        Public Property ShowGroupExpandCollapseButtons As Boolean = True
+        Public Property ShowFilterPanelMode As ShowFilterPanelMode
+        Public Property ShowErrorPanel As DefaultBoolean = DefaultBoolean.Default
+        Public Property ShowHorizontalLines As DefaultBoolean = DefaultBoolean.Default
+        Public Property ShowVerticalLines As DefaultBoolean = DefaultBoolean.Default
+        Public Property ShowPreviewRowLines As DefaultBoolean = DefaultBoolean.Default
+        Public Property ColumnHeaderAutoHeight As DefaultBoolean = DefaultBoolean.Default
+        Public Property ColumnAutoWidth As Boolean = True
+        Public Property RowAutoHeight As Boolean
+        Public Property AllowCellMerge As Boolean
+        Public Property EnableAppearanceOddRow As Boolean
+        Public Property AnimationType As GridAnimationType
+        Public Property GroupFooterShowMode As GroupFooterShowMode
+    End Class
+
+    Public Class GridOptionsSelection
+        Friend Vista As ColumnView
+        Private _multiSelect As Boolean
+
+        Public Property MultiSelect As Boolean
+            Get
+                Return _multiSelect
+            End Get
+            Set(value As Boolean)
+                _multiSelect = value
+                Vista?.Invalidar()
+            End Set
+        End Property
+
+        Public Property MultiSelectMode As GridMultiSelectMode
+        Public Property EnableAppearanceFocusedCell As Boolean = True
+    End Class
+
+    Public Class GridOptionsEditForm
+        Public Property FormCaptionFormat As String = ""
+    End Class
+
+    Public Class GridOptionsClipboard
+        Public Property AllowCopy As DefaultBoolean = DefaultBoolean.Default
+        Public Property AllowExcelFormat As DefaultBoolean = DefaultBoolean.Default
+        Public Property CopyColumnHeaders As DefaultBoolean = DefaultBoolean.Default
+    End Class
+
+    Public Class GridOptionsCustomization
+        Public Property AllowFilter As Boolean = True
+        Public Property AllowSort As Boolean = True
+    End Class
+
+    Public Class GridOptionsNavigation
+        Public Property AutoMoveRowFocus As Boolean = True
+    End Class
+
+    ''' <summary>Vista en tabla: filas y columnas en el DataGridView del GridControl.</summary>
+    Public Class GridView
+        Inherits ColumnView
+
+        Public Property FocusRectStyle As DrawFocusRectStyle
+        Public Property ScrollStyle As ScrollStyleFlags
+        Public Property HorzScrollVisibility As ScrollVisibility
+        Public Property VertScrollVisibility As ScrollVisibility
+        Public Property GroupFooterShowMode As GroupFooterShowMode
+        Public Property PreviewFieldName As String = ""
+        Public ReadOnly Property GroupSummary As DevExpress.XtraGrid.GridSummaryItemCollection
+        Public ReadOnly Property OptionsEditForm As New GridOptionsEditForm
+        Public ReadOnly Property OptionsClipboard As New GridOptionsClipboard
+        Public ReadOnly Property OptionsCustomization As New GridOptionsCustomization
+        Public ReadOnly Property OptionsNavigation As New GridOptionsNavigation
+
+        Public Event RowClick(sender As Object, e As RowClickEventArgs)
+        Public Event RowCellClick(sender As Object, e As RowCellClickEventArgs)
+        Public Event RowCellStyle(sender As Object, e As RowCellStyleEventArgs)
+        Public Event RowStyle(sender As Object, e As RowStyleEventArgs)
+        Public Event PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs)
+        Public Event CustomRowCellEdit(sender As Object, e As CustomRowCellEditEventArgs)
+        Public Event CustomSummaryCalculate(sender As Object, e As DevExpress.Data.CustomSummaryEventArgs)
+        Public Event MasterRowExpanded(sender As Object, e As CustomMasterRowEventArgs)
+        Public Event MasterRowCollapsed(sender As Object, e As CustomMasterRowEventArgs)
+        Public Event CustomDrawCell(sender As Object, e As RowCellCustomDrawEventArgs)
+        Public Event CustomDrawColumnHeader(sender As Object, e As ColumnHeaderCustomDrawEventArgs)
+        Public Event CustomDrawFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs)
+        Public Event CustomDrawRowFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs)
+        Public Event CustomDrawGroupRow(sender As Object, e As RowObjectCustomDrawEventArgs)
+        Public Event CustomDrawRowPreview(sender As Object, e As RowObjectCustomDrawEventArgs)
+        Public Event CalcPreviewText(sender As Object, e As CalcPreviewTextEventArgs)
+
+        Public Sub New()
+            GroupSummary = New DevExpress.XtraGrid.GridSummaryItemCollection(Nothing, Me)
+        End Sub
+
+        ''' <summary>Sin agrupar no hay grupos que abrir o cerrar.</summary>
+        Public Sub ExpandAllGroups()
+        End Sub
+
+        Public Sub CollapseAllGroups()
+        End Sub
+
+        Public ReadOnly Property GroupCount As Integer
+            Get
+                Return Columns.Where(Function(c) c.GroupIndex >= 0).Count()
+            End Get
+        End Property
+
+        Public Sub ClearGrouping()
+            For Each c In Columns
+                c.GroupIndex = -1
+            Next
+        End Sub
+
+        Public Function GetGroupRowDisplayText(rowHandle As Integer) As String
+            Return ""
+        End Function
+
+        Public Function GetGroupRowValue(rowHandle As Integer, Optional column As GridColumn = Nothing) As Object
+            Return Nothing
+        End Function
+
+        ''' <summary>Los detalles (maestro-detalle) no se muestran.</summary>
+        Public Sub ExpandMasterRow(rowHandle As Integer, Optional relationIndex As Integer = 0)
+        End Sub
+
+        Public Function GetDetailView(rowHandle As Integer, relationIndex As Integer) As BaseView
+            Return Nothing
+        End Function
+
+        Public Sub CollapseAllDetails()
+        End Sub
+
+        Public Sub ZoomView()
+        End Sub
+
+        Public Sub NormalView()
+        End Sub
+
+        Public Sub BestFitColumns()
+            oRejilla?.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
+        End Sub
+
+        ''' <summary>Qué hay en un punto del GridControl: fila, columna o cabecera.</summary>
+        Public Function CalcHitInfo(pt As Point) As GridHitInfo
+            Dim hi As New GridHitInfo With {.RowHandle = DevExpress.XtraGrid.GridControl.InvalidRowHandle, .HitTest = GridHitTest.None}
+            If oRejilla Is Nothing Then Return hi
+            Dim ht = oRejilla.HitTest(pt.X, pt.Y)
+            Dim c As GridColumn = Nothing
+            If ht.ColumnIndex >= 0 Then dColumnas.TryGetValue(oRejilla.Columns(ht.ColumnIndex), c)
+            hi.Column = c
+            Select Case ht.Type
+                Case DataGridViewHitTestType.Cell
+                    hi.RowHandle = ht.RowIndex
+                    hi.HitTest = GridHitTest.RowCell
+                Case DataGridViewHitTestType.RowHeader
+                    hi.RowHandle = ht.RowIndex
+                    hi.HitTest = GridHitTest.RowIndicator
+                Case DataGridViewHitTestType.ColumnHeader
+                    hi.HitTest = GridHitTest.Column
+                Case Else
+                    hi.HitTest = GridHitTest.EmptyRow
+            End Select
+            Return hi
+        End Function
+
+        Friend Overrides Sub AplicarEstilo(h As Integer, c As GridColumn, valor As Object, estilo As DataGridViewCellStyle)
+            Dim oApariencia As New AppearanceObject
+            RaiseEvent RowStyle(Me, New RowStyleEventArgs(h, oApariencia))
+            RaiseEvent RowCellStyle(Me, New RowCellStyleEventArgs(h, c, valor, oApariencia))
+            If Not oApariencia.BackColor.IsEmpty Then estilo.BackColor = oApariencia.BackColor
+            If Not oApariencia.ForeColor.IsEmpty Then estilo.ForeColor = oApariencia.ForeColor
+            If oApariencia.Font IsNot AppearanceObject.DefaultFont OrElse oApariencia.FontStyleDelta <> FontStyle.Regular Then
+                Dim f = If(oApariencia.Font IsNot AppearanceObject.DefaultFont, oApariencia.Font, If(estilo.Font, oRejilla.Font))
+                estilo.Font = New Font(f, f.Style Or oApariencia.FontStyleDelta)
+            End If
+        End Sub
+
+        Friend Overrides Sub AlPulsarCelda(h As Integer, c As GridColumn, e As MouseEventArgs, Optional bDoble As Boolean = False)
+            If Not bDoble Then RaiseEvent RowCellClick(Me, New RowCellClickEventArgs(h, c, e))
+            RaiseEvent RowClick(Me, New RowClickEventArgs(h, e, If(bDoble, 2, 1)))
+        End Sub
+
+        Friend Overrides Sub AlPedirMenu(punto As Point)
+            Dim e As New PopupMenuShowingEventArgs(CalcHitInfo(punto), punto)
+            RaiseEvent PopupMenuShowing(Me, e)
+            If e.Allow AndAlso e.Menu.Items.Any(Function(i) i.Visible) Then e.Menu.ShowPopup(GridControl, punto)
+        End Sub
+
+        Friend Overrides Sub LanzarTotal(e As DevExpress.Data.CustomSummaryEventArgs)
+            RaiseEvent CustomSummaryCalculate(Me, e)
+        End Sub
+    End Class
+
+    Public Class RowClickEventArgs
+        Inherits MouseEventArgs
+        Public ReadOnly Property RowHandle As Integer
+
+        Public Sub New(rowHandle As Integer, e As MouseEventArgs, clicks As Integer)
+            MyBase.New(e.Button, clicks, e.X, e.Y, e.Delta)
+            Me.RowHandle = rowHandle
+        End Sub
+    End Class
+
+    Public Class RowCellClickEventArgs
+        Inherits MouseEventArgs
+        Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Column As GridColumn
+
+        Public Sub New(rowHandle As Integer, column As GridColumn, e As MouseEventArgs)
+            MyBase.New(e.Button, e.Clicks, e.X, e.Y, e.Delta)
+            Me.RowHandle = rowHandle
+            Me.Column = column
+        End Sub
+    End Class
+
+    Public Class RowCellStyleEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Column As GridColumn
+        Public ReadOnly Property CellValue As Object
+        Public ReadOnly Property Appearance As AppearanceObject
+
+        Public Sub New(rowHandle As Integer, column As GridColumn, cellValue As Object, appearance As AppearanceObject)
+            Me.RowHandle = rowHandle
+            Me.Column = column
+            Me.CellValue = cellValue
+            Me.Appearance = appearance
+        End Sub
+    End Class
+
+    Public Class RowStyleEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property RowHandle As Integer
+        Public ReadOnly Property Appearance As AppearanceObject
+
+        Public Sub New(rowHandle As Integer, appearance As AppearanceObject)
+            Me.RowHandle = rowHandle
+            Me.Appearance = appearance
+        End Sub
+    End Class
+
+    ''' <summary>Antes de abrir el menú contextual de la rejilla: el programa añade órdenes o lo impide.</summary>
+    Public Class PopupMenuShowingEventArgs
+        Inherits EventArgs
+        Public ReadOnly Property HitInfo As GridHitInfo
+        Public ReadOnly Property Point As Point
+        Public ReadOnly Property Menu As New DevExpress.Utils.Menu.DXPopupMenu
+        Public Property Allow As Boolean = True
+
+        Public Sub New(hitInfo As GridHitInfo, point As Point)
+            Me.HitInfo = hitInfo
+            Me.Point = point
+        End Sub
+    End Class
+
+    Public Class CustomRowCellEditEventArgs
+        Inherits EventArgs
+        Public Property RowHandle As Integer
+        Public Property Column As GridColumn
+        Public Property RepositoryItem As DevExpress.XtraEditors.Repository.RepositoryItem
+    End Class
+
+    Public Class CustomMasterRowEventArgs
+        Inherits EventArgs
+        Public Property RowHandle As Integer
+        Public Property RelationIndex As Integer
+    End Class
+
+    Public Class CalcPreviewTextEventArgs
+        Inherits EventArgs
+        Public Property RowHandle As Integer
+        Public Property PreviewText As String = ""
+    End Class
+
+    ''' <summary>Dibujo propio de una cabecera (no se lanza).</summary>
+    Public Class ColumnHeaderCustomDrawEventArgs
+        Inherits EventArgs
+        Public Property Appearance As New AppearanceObject
+        Public Property Bounds As Rectangle
+        Public Property Cache As DevExpress.Utils.Drawing.GraphicsCache
+        Public Property Graphics As Graphics
+        Public Property Column As GridColumn
+        Public Property Handled As Boolean
+        Public Property Info As DevExpress.Utils.Drawing.HeaderObjectInfoArgs
+    End Class
+
+    Public Class FooterCellCustomDrawEventArgs
+        Inherits EventArgs
+        Public Property Appearance As New AppearanceObject
+        Public Property Bounds As Rectangle
+        Public Property Cache As DevExpress.Utils.Drawing.GraphicsCache
+        Public Property Column As GridColumn
+        Public Property Handled As Boolean
+        Public Property RowHandle As Integer
+    End Class
+
+End Namespace
