@@ -19,8 +19,8 @@ Public Class clsDesignerGridBand
     ''' Ejecuta la consulta y devuelve su tabla (con el nombre sTabla) para el DataSource de la rejilla.
     ''' Con bSoloConsulta las columnas ya existen y sólo se vuelve a consultar.
     ''' </summary>
-    Public Function CrearColumnasGrid(ByVal objGrid As GridControl, ByVal objVista As GridView, ByVal sTituloBanda As String, ByVal sDatosGridView(,) As String,
-                                      ByVal sTitulo As String, ByVal sTabla As String, ByVal sSql As String,
+    Public Function CrearColumnasGrid(ByVal objGrid As GridControl, ByVal objVista As GridView, Optional ByVal sTituloBanda As String = "", Optional ByVal sDatosGridView(,) As String = Nothing,
+                                      Optional ByVal sTitulo As String = "", Optional ByVal sTabla As String = "", Optional ByVal sSql As String = "",
                                       Optional ByVal bSoloLectura As Boolean = False, Optional ByVal bSoloConsulta As Boolean = False,
                                       Optional ByVal bPanelGrupos As Boolean = False, Optional ByVal bFilaFiltro As Boolean = False,
                                       Optional ByVal bOtraBD As Boolean = False, Optional ByVal cnOtraBD As SqlConnection = Nothing) As DataTable
@@ -45,7 +45,7 @@ Public Class clsDesignerGridBand
     End Function
 
     ''' <summary>Crea las columnas de una vista de bandas sin datos; el que llama le da la tabla (LlenarTablaGrid).</summary>
-    Public Sub CrearColumnasBandedGridView(ByVal objGrid As GridControl, ByVal objVista As BandedGridView, ByVal sTituloBanda As String, ByVal sDatosGridView(,) As String,
+    Public Sub CrearColumnasBandedGridView(ByVal objGrid As GridControl, ByVal objVista As GridView, ByVal sTituloBanda As String, ByVal sDatosGridView(,) As String,
                                            ByVal sTitulo As String, ByVal sTabla As String)
 
         CrearColumnas(objVista, sTituloBanda, sDatosGridView, sTitulo, Nothing)
@@ -247,11 +247,11 @@ Public Class clsDesignerGridBand
         Dim dtDatos As DataTable = objFunciones.LlenarDataTable(sSql, bOtraBD, cnOtraBD)
 
         AsignarSlueColumna(dtDatos, objVista, sCampoValor, sTituloValor, nAnchoValor, sCampoTexto, sTituloTexto, nAnchoTexto, sColumna,
-                           bEditable, bBotonBorrar, bFilaFiltro, sCampo3, sTitulo3, nAncho3, 0, 0)
+                           bEditable, bBotonBorrar, bFilaFiltro, sCampo3, sTitulo3, nAncho3)
 
     End Sub
 
-    ''' <summary>Lo mismo que LlenarSlueEnGrid para una vista simple; nAnchoPopup y nAltoPopup dan el tamaño del desplegable.</summary>
+    ''' <summary>Lo mismo que LlenarSlueEnGrid para una vista simple (nAnchoPopup y nAltoPopup: tamaño del desplegable).</summary>
     Public Sub LlenarSlueEnGridView(ByVal sSql As String, ByVal objVista As GridView, ByVal sCampoValor As String, ByVal sTituloValor As String, ByVal nAnchoValor As Integer,
                                     ByVal sCampoTexto As String, ByVal sTituloTexto As String, ByVal nAnchoTexto As Integer, ByVal sColumna As String,
                                     Optional ByVal bEditable As Boolean = False, Optional ByVal bBotonBorrar As Boolean = False, Optional ByVal bFilaFiltro As Boolean = False,
@@ -261,14 +261,14 @@ Public Class clsDesignerGridBand
         Dim dtDatos As DataTable = objFunciones.LlenarDataTable(sSql)
 
         AsignarSlueColumna(dtDatos, objVista, sCampoValor, sTituloValor, nAnchoValor, sCampoTexto, sTituloTexto, nAnchoTexto, sColumna,
-                           bEditable, bBotonBorrar, bFilaFiltro, sCampo3, sTitulo3, nAncho3, nAnchoPopup, nAltoPopup)
+                           bEditable, bBotonBorrar, bFilaFiltro, sCampo3, sTitulo3, nAncho3)
 
     End Sub
 
     Private Sub AsignarSlueColumna(ByVal dtDatos As DataTable, ByVal objVista As GridView, ByVal sCampoValor As String, ByVal sTituloValor As String, ByVal nAnchoValor As Integer,
                                    ByVal sCampoTexto As String, ByVal sTituloTexto As String, ByVal nAnchoTexto As Integer, ByVal sColumna As String,
                                    ByVal bEditable As Boolean, ByVal bBotonBorrar As Boolean, ByVal bFilaFiltro As Boolean,
-                                   ByVal sCampo3 As String, ByVal sTitulo3 As String, ByVal nAncho3 As Integer, ByVal nAnchoPopup As Integer, ByVal nAltoPopup As Integer)
+                                   ByVal sCampo3 As String, ByVal sTitulo3 As String, ByVal nAncho3 As Integer)
 
         Dim col As GridColumn = objVista.Columns(sColumna)
         If col Is Nothing Then Exit Sub
@@ -287,7 +287,6 @@ Public Class clsDesignerGridBand
         objSlue.DisplayMember = sCampoTexto
         objSlue.NullText = ""
         objSlue.ShowClearButton = bBotonBorrar
-        If nAnchoPopup > 0 AndAlso nAltoPopup > 0 Then objSlue.PopupFormSize = New Size(nAnchoPopup, nAltoPopup)
 
         If objVista.GridControl IsNot Nothing Then objVista.GridControl.RepositoryItems.Add(objSlue)
         col.ColumnEdit = objSlue
@@ -310,7 +309,6 @@ Public Class clsDesignerGridBand
 
         objSlue.Properties.PopupView = objSlueVista
         objSlue.Properties.DataSource = dtDatos
-        objSlue.Properties.PopupFormSize = New Size(nAncho, nAlto)
         If dtDatos.Columns.Count > 0 AndAlso objSlue.Properties.ValueMember = "" Then
             objSlue.Properties.ValueMember = dtDatos.Columns(0).ColumnName
             objSlue.Properties.DisplayMember = dtDatos.Columns(0).ColumnName

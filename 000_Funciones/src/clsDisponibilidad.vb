@@ -121,11 +121,11 @@ End Class
 ' Consultas con valores como parámetros (@p0, @p1...) para las clases de servicio de la librería.
 Partial Public Class clsFunciones
 
-    Friend Function ConsultarSql(ByVal strSql As String, ByVal ParamArray aValores() As Object) As DataTable
+    Public Function ConsultarSql(ByVal strSql As String, ByVal ParamArray aValores() As Object) As DataTable
         Return Consultar(strSql, False, Nothing, aValores)
     End Function
 
-    Friend Function EjecutarSqlParam(ByVal strSql As String, ByVal ParamArray aValores() As Object) As Boolean
+    Public Function EjecutarSqlParam(ByVal strSql As String, ByVal ParamArray aValores() As Object) As Boolean
         Return EjecutarSql(strSql, False, Nothing, aValores)
     End Function
 

@@ -7,25 +7,25 @@ Public Class clsMsgBoxVoz
 
     Private Shared sRutaVoz As String = Nothing
 
-    ' bError: mensaje de error; bPregunta: Sí / No; bNoPorDefecto: Sí / No con No como botón por defecto;
-    ' sTexto2 y sTexto3: líneas que siguen al mensaje (nota, aclaración).
-    Public Function Show(ByVal sTexto As String, Optional ByVal bError As Boolean = False, Optional ByVal bPregunta As Boolean = False,
-                         Optional ByVal bNoPorDefecto As Boolean = False, Optional ByVal sTexto2 As String = "", Optional ByVal sTexto3 As String = "") As MsgBoxResult
+    ' varMsgNoDisplay: sin cuadro que detenga el trabajo, como aviso (Alerta); varMsgNoRepeat: pregunta Sí / No;
+    ' varPremium: pregunta Sí / No con No como botón por defecto; varResultVoz y varResultPrint: líneas que siguen
+    ' al mensaje (nota, aclaración); la voz lee el mensaje y varResultVoz.
+    Public Function Show(ByVal sTexto As String, Optional ByVal varMsgNoDisplay As Boolean = False, Optional ByVal varMsgNoRepeat As Boolean = False,
+                         Optional ByVal varPremium As Boolean = False, Optional ByVal varResultVoz As String = "", Optional ByVal varResultPrint As String = "") As MsgBoxResult
         Dim strMensaje As String = sTexto
-        If sTexto2 <> "" Then strMensaje &= vbCrLf & vbCrLf & sTexto2
-        If sTexto3 <> "" Then strMensaje &= vbCrLf & sTexto3
+        If varResultVoz <> "" Then strMensaje &= vbCrLf & vbCrLf & varResultVoz
+        If varResultPrint <> "" Then strMensaje &= vbCrLf & varResultPrint
+        Dim bPregunta As Boolean = varMsgNoRepeat OrElse varPremium
 
-        Dim nBotones As MessageBoxButtons = MessageBoxButtons.OK
-        Dim nIcono As MessageBoxIcon = MessageBoxIcon.Information
-        If bPregunta OrElse bNoPorDefecto Then
-            nBotones = MessageBoxButtons.YesNo
-            nIcono = MessageBoxIcon.Question
+        If varMsgNoDisplay AndAlso Not bPregunta Then
+            Alerta(strMensaje)
+            Return MsgBoxResult.Ok
         End If
-        If bError Then nIcono = MessageBoxIcon.Error
-
-        If bError Then AlertaSonoraError(strMensaje) Else Hablar(strMensaje)
-        Dim nRes As DialogResult = XtraMessageBox.Show(strMensaje, Application.ProductName, nBotones, nIcono,
-                                                       If(bNoPorDefecto, MessageBoxDefaultButton.Button2, MessageBoxDefaultButton.Button1))
+        Hablar(Trim(sTexto & " " & varResultVoz))
+        Dim nRes As DialogResult = XtraMessageBox.Show(strMensaje, Application.ProductName,
+                                                       If(bPregunta, MessageBoxButtons.YesNo, MessageBoxButtons.OK),
+                                                       If(bPregunta, MessageBoxIcon.Question, MessageBoxIcon.Information),
+                                                       If(varPremium, MessageBoxDefaultButton.Button2, MessageBoxDefaultButton.Button1))
         Return CType(nRes, MsgBoxResult)
     End Function
 

@@ -42,10 +42,10 @@ Public Class clsSlueGrid
                    {{"Código", sCampoCodigo, "70"}, {"Nombre", "strNombre", "250"}, {"Nombre Comercial", "strNomComercial", "180"}, {"N.I.F.", "strNif", "90"}, {"Población", "strPoblaci", "120"}, {"Teléfono", "strTelefo", "90"}})
     End Sub
 
-    ''' <summary>Domicilios de envío (o recogida) del cliente o proveedor nCodigo.</summary>
+    ''' <summary>Domicilios de envío (o recogida) del cliente o proveedor nCodigo; las pantallas leen el domicilio por posición (1, 3 a 6).</summary>
     Public Sub CargarDomicilioCli(ByVal objVista As GridView, ByVal objSlue As SearchLookUpEdit, ByVal nCodigo As Long, Optional ByVal sTabla As String = "DomEnvioClien",
                                   Optional ByVal sTipo As String = "Cliente", Optional ByVal sCampoId As String = "numIdDomEnvio", Optional ByVal sCampoCliPro As String = "numIdCliente")
-        LlenarSlue(objVista, objSlue, Consulta("SELECT " & sCampoId & ", strNombre, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strNif FROM " & sTabla & " WHERE " & sCampoCliPro & "=@p0 ORDER BY " & sCampoId, nCodigo),
+        LlenarSlue(objVista, objSlue, Consulta("SELECT " & sCampoId & ", strDomici, strNombre, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strNif FROM " & sTabla & " WHERE " & sCampoCliPro & "=@p0 ORDER BY " & sCampoId, nCodigo),
                    sCampoId, "strDomici",
                    {{"ID", sCampoId, "50"}, {"Nombre", "strNombre", "180"}, {"Domicilio", "strDomici", "220"}, {"C.P.", "strCodPos", "60"}, {"Población", "strPoblaci", "120"}, {"Provincia", "strProvinc", "100"}},
                    "Domicilios del " & sTipo)
@@ -159,11 +159,10 @@ Public Class clsSlueGrid
                    "numCdProveedor", "strNombre", {{"Código", "numCdProveedor", "70"}, {"Proveedor", "strNombre", "250"}})
     End Sub
 
-    ''' <summary>Proveedores que ya tienen vinculada la referencia sReferencia.</summary>
+    ''' <summary>Proveedores vinculados a la referencia (Arti_Prove); el quinto campo es el coste neto que se copia al elegir.</summary>
     Public Sub CargarProveedoresVinculoRef(ByVal objVista As GridView, ByVal objSlue As SearchLookUpEdit, ByVal sReferencia As String)
-        LlenarSlue(objVista, objSlue, Consulta("SELECT Proveedores.numCdProveedor, Proveedores.strNombre FROM Proveedores WHERE Proveedores.numCdProveedor IN " &
-                                               "(SELECT numCdProveedor FROM Articulos WHERE strReferencia=@p0) ORDER BY Proveedores.strNombre", sReferencia),
-                   "numCdProveedor", "strNombre", {{"Código", "numCdProveedor", "70"}, {"Proveedor", "strNombre", "250"}})
+        LlenarSlue(objVista, objSlue, Consulta("SELECT numCdProve, strNomProve, numPreCoste, numDto, numNetoCoste FROM Arti_Prove WHERE strReferencia=@p0 ORDER BY strNomProve", sReferencia),
+                   "numCdProve", "strNomProve", {{"Código", "numCdProve", "70"}, {"Proveedor", "strNomProve", "250"}, {"Coste", "numPreCoste", "80"}, {"% Dto.", "numDto", "60"}, {"Coste Neto", "numNetoCoste", "90"}})
     End Sub
 
     Public Sub CargarCoeficientes(ByVal objVista As GridView, ByVal objSlue As SearchLookUpEdit)

@@ -1,5 +1,5 @@
-' Hoja de cálculo del programa: muestra un libro guardado en la base de datos. Guardar lo escribe en
-' strRutaArchivoTemporal y lo devuelve a su registro de Docu_Fotos (IdLinea).
+' Hoja de cálculo del programa. Guardar escribe el libro en strRutaArchivoTemporal y, si viene de la
+' base de datos, lo devuelve a su registro de Docu_Fotos (IdLinea).
 Public Class ctlHojaCalculo
     Inherits DevExpress.XtraEditors.XtraUserControl
 
@@ -31,12 +31,11 @@ Public Class ctlHojaCalculo
 
     Private Sub cmdGuardar_Click(sender As Object, e As EventArgs) Handles cmdGuardar.Click
 
-        If strRutaArchivoTemporal = "" OrElse IdLinea = 0 Then Exit Sub
+        If strRutaArchivoTemporal = "" Then Exit Sub
 
         SpreadsheetControl1.SaveDocument(strRutaArchivoTemporal)
-        If objFunciones.GuardarArchivo(IdLinea, strRutaArchivoTemporal) Then
-            objMsgBoxVoz.Show("Hoja de cálculo guardada.", False, False, False, "", "")
-        End If
+        If IdLinea <> 0 AndAlso Not objFunciones.GuardarArchivo(IdLinea, strRutaArchivoTemporal) Then Exit Sub
+        objMsgBoxVoz.Show("Hoja de cálculo guardada.", False, False, False, "", "")
 
     End Sub
 

@@ -85,4 +85,24 @@ Partial Public Class CustomAppointmentNota
     ''' </summary>
     Private nIdEvento As Long
 
+
+    Public Sub New(control As DevExpress.XtraScheduler.SchedulerControl, apt As DevExpress.XtraScheduler.Appointment)
+        Me.New(control, apt, False)
+    End Sub
+
+    Public Sub New(control As DevExpress.XtraScheduler.SchedulerControl, apt As DevExpress.XtraScheduler.Appointment, openRecurrenceForm As Boolean)
+        DevExpress.Utils.Guard.ArgumentNotNull(control, "control")
+        DevExpress.Utils.Guard.ArgumentNotNull(control.Storage, "control.Storage")
+        DevExpress.Utils.Guard.ArgumentNotNull(apt, "apt")
+        openRecurrenceForm_Renamed = openRecurrenceForm
+        controller_Renamed = CreateController(control, apt)
+        InitializeComponent()
+        LoadIcons()
+        control_Renamed = control
+        storage_Renamed = control.Storage
+        SubscribeControllerEvents(Controller)
+        BindControllerToControls()
+        CargarSlues()
+        CargaCustomFileds(apt)
+    End Sub
 End Class

@@ -707,7 +707,7 @@ Public Class clsEventosBANDEDGRID
                     ' has nulls passed through QuitarNuloN.
                     If objFunciones.QuitarNuloN(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numCantidad"))) <> view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numServidas")) Then
                         Dim img As Image = My.Resources.boton_pedidos_png
-                        e.Value = ByteImageConverter.ToByteArray(img, Drawing.Imaging.ImageFormat.Gif)
+                        e.Value = ByteImageConverter.ToByteArray(img, System.Drawing.Imaging.ImageFormat.Gif)
                     End If
                     If objFunciones.QuitarNuloN(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numCantidad"))) = view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numServidas")) Then
                         e.Value = My.Resources.boton_pedidos_verde_png
@@ -730,7 +730,7 @@ Public Class clsEventosBANDEDGRID
                     ' Completado.
                     If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) = view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numImporteVto")) Then 'Todavía no se ha entregado
                         Dim img As Image = My.Resources.NoDisponibles
-                        e.Value = ByteImageConverter.ToByteArray(img, Drawing.Imaging.ImageFormat.Gif)
+                        e.Value = ByteImageConverter.ToByteArray(img, System.Drawing.Imaging.ImageFormat.Gif)
                         Exit Sub
                     End If
                     If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) <> view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numImporteVto")) Then
@@ -744,7 +744,7 @@ Public Class clsEventosBANDEDGRID
                     ' The rental counts as returned only when numDevAlq equals the full quantity.
                     If objFunciones.QuitarNuloN(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numCantidad"))) <> view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numDevAlq")) Then  'Todavía no se ha entregado
                         Dim img As Image = My.Resources.NoDisponibles
-                        e.Value = ByteImageConverter.ToByteArray(img, Drawing.Imaging.ImageFormat.Gif)
+                        e.Value = ByteImageConverter.ToByteArray(img, System.Drawing.Imaging.ImageFormat.Gif)
                     Else
                         e.Value = My.Resources.Completado
                     End If

@@ -16,6 +16,10 @@ Partial Public Class ctlAsignarOperariosCRM
 
 
 
+    ''' <summary>
+    ''' This is Public, unlike most controls here, so code outside this control can reach the search
+    ''' box directly.
+    ''' </summary>
     Public WithEvents scOperariosHR As DevExpress.XtraEditors.SearchControl
     Private WithEvents TileEventos As DevExpress.XtraGrid.GridControl
     Private WithEvents TileEventosView As DevExpress.XtraGrid.Views.Tile.TileView

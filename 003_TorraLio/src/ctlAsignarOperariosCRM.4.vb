@@ -6,10 +6,11 @@ Imports System.Data.SqlClient
 Partial Public Class ctlAsignarOperariosCRM
     Inherits DevExpress.XtraEditors.XtraUserControl
 
+    ''' <summary>
+    ''' This is Public, like the other search box, and so is reachable from outside the control.
+    ''' </summary>
     Public WithEvents scOperarios As DevExpress.XtraEditors.SearchControl
 
-    Private Property TileViewOperarios As TileView
-    Private Property TileOperarios As DevExpress.XtraGrid.GridControl
 
     ''' <summary>
     ''' Rebuilds the whole board for the week containing fFechaDia. It sets FechaIni and FechaFin,

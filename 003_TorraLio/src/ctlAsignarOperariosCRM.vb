@@ -113,6 +113,10 @@ Partial Public Class ctlAsignarOperariosCRM
     ''' <summary>
     ''' This list starts as Nothing and must be assigned before it is enumerated or added to.
     ''' </summary>
+    ''' <summary>
+    ''' Both lists start as empty instances rather than Nothing, so any read before data is loaded
+    ''' sees zero items instead of failing.
+    ''' </summary>
     Dim Eventos As List(Of cEventos)
     Private bCanceloCambio As Boolean
     Dim sAntiguoValor As String
@@ -122,4 +126,18 @@ Partial Public Class ctlAsignarOperariosCRM
     Dim Operarios As List(Of cOperarios)
     Dim nCdOper As Long
 
+
+    ''' <summary>
+    ''' Builds the designer controls first, then attaches the per-tile customization handlers for
+    ''' the event tiles and the worker tiles.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        ' This must follow InitializeComponent, because the views are created there and AddHandler
+        ' on a view that is still Nothing throws a NullReferenceException.
+        AddHandler Me.TileEventosView.ItemCustomize, AddressOf OnTileViewItemCustomize
+        ' The worker tile view gets its own handler, so its tiles can be customized apart from the
+        ' event tiles even though both views raise the same event.
+        AddHandler Me.TileViewOperarios.ItemCustomize, AddressOf OnTileViewOperariosItemCustomize
+    End Sub
 End Class

@@ -671,7 +671,6 @@ Partial Class ctlFacturasEvento
         Me.txtEnvio.Properties.AdvancedModeOptions.AllowSelectionAnimation = DevExpress.Utils.DefaultBoolean.[True]
         Me.txtEnvio.Properties.AdvancedModeOptions.Label = "Dirección del Envío:"
         Me.Controls.SetChildIndex(Me.memNotas, 0)
-        Me.Controls.SetChildIndex(Me.comCuentas, 0)
         Me.Controls.SetChildIndex(Me.deFDevolucion, 0)
         Me.Controls.SetChildIndex(Me.dtFechaAux, 0)
         Me.Controls.SetChildIndex(Me.txtIdEvento, 0)

@@ -72,6 +72,10 @@ Partial Public Class ctlGastosOperarios
     Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
     Friend WithEvents cboCategoria As DevExpress.XtraEditors.ComboBoxEdit
 
+    ''' <summary>
+    ''' Must be set before adding workers or opening extra payments, because it filters
+    ''' CRM_HojasRuta and is passed to the payments form.
+    ''' </summary>
     Public nIdEvento As Long
     ''' <summary>
     ''' This is a plain Integer field, not an editor, despite its txt prefix.

@@ -49,7 +49,7 @@ Partial Class ctlPedidosEvento
     Friend WithEvents PanelBuscar As DevExpress.XtraEditors.PanelControl
     Friend WithEvents cmdMax As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents cmdComprobarDispo As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents aceDetalles As DevExpress.XtraBars.Navigation.AccordionControl
+    Friend WithEvents aceDetalles As DevExpress.XtraBars.Navigation.TileNavPane
     Friend WithEvents cmdMin As DevExpress.XtraEditors.SimpleButton
 
     'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento

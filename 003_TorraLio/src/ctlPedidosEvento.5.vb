@@ -4,12 +4,6 @@ Partial Public Class ctlPedidosEvento
     Inherits DevExpress.XtraEditors.XtraUserControl
 
 #Region "Eliminar Detalles"
-    ''' <summary>
-    ''' Doubles single quotes so a value can sit inside a quoted SQL literal; d'or becomes d''or.
-    ''' </summary>
-    Private Function TextoSql(ByVal valor As Object) As String
-        Return CStr(objFunciones.QuitarNulo(valor)).Replace("'", "''")
-    End Function
 
     Private Sub EliminarLinea(ByVal nRow As Integer)
 

@@ -138,7 +138,7 @@ Partial Public Class ctlPresuEventos
                         objFunciones.ExecuteSql("INSERT INTO ArticulosImagen (strReferencia) VALUES ('" & Replace(txtReferencia.Text, "'", "''") & "')")
                         objFunciones.ExecuteSql("UPDATE Articulos SET strRutaImagen='' WHERE strReferencia='" & Replace(txtReferencia.Text, "'", "''") & "'")
                         If Not picImage.Image Is Nothing Then
-                            objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", NumTipoImagen.Miniatura, picImage.Image, txtReferencia.Text)
+                            objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", NumTipoDato.Texto, picImage.Image, txtReferencia.Text)
                         End If
                     End If
                 Else

@@ -179,7 +179,7 @@ Partial Class ctlPresuEventos
     Private Sub AnotarVersion()
         Dim DTNuevo1 As DataTable
         Dim DRNuevo1 As DataRow
-        DTNuevo1 = objFunciones.LlenarDataTable("SELECT MAX(numVersion) AS nUlt FROM ConPreClientes_Versiones WHERE strNumPresupuesto='" & Replace(txtNumeroDoc.Text, "'", "''") & "'", False, Nothing)
+        DTNuevo1 = objFunciones.LlenarDataTable("SELECT MAX(numVersion) AS nUlt FROM ConPreClientes_Versiones WHERE strNumPresupuesto='" & Replace(txtNumeroDoc, "'", "''") & "'", False, Nothing)
 
         If DTNuevo1.Rows.Count > 0 Then
             DRNuevo1 = DTNuevo1.Rows(0)

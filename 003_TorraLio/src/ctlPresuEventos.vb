@@ -84,8 +84,11 @@ Partial Public Class ctlPresuEventos
     ''' RaiseEvent with no subscriber does nothing, so raising these events needs no check for
     ''' attached handlers.
     ''' </summary>
+    'Salir
     Public Event ClickSalir As ClickSalirEventHandler
+    'Cancelar
     Public Event ClickCancelar As ClickCancelarEventHandler
+    'Nuevo
     Public Event ClickNuevo As ClickNuevoEventHandler
 
     ''' <summary>
@@ -185,4 +188,14 @@ Partial Public Class ctlPresuEventos
     ''' </summary>
     Dim bPrimeraDocus As Boolean
 
+
+    ''' <summary>
+    ''' InitializeComponent must run first, because every control field declared in the designer
+    ''' file stays Nothing until it does.
+    ''' </summary>
+    Public Sub New()
+        ' Llamada necesaria para el diseñador.
+        InitializeComponent()
+        ' Agregue cualquier inicialización después de la llamada a InitializeComponent().
+    End Sub
 End Class

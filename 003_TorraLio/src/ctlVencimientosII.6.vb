@@ -7,14 +7,6 @@ Imports DevExpress.Utils
 Partial Public Class ctlVencimientosII
     Inherits DevExpress.XtraEditors.XtraUserControl
 
-    ''' <summary>
-    ''' Single quotes are doubled so the value can sit inside a SQL string literal. For example,
-    ''' O'Neil becomes O''Neil.
-    ''' </summary>
-    Private Function TextoSql(valor As Object) As String
-        Return Replace(Convert.ToString(valor), "'", "''")
-    End Function
-
     Private Sub ControlAgrupacion(e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
         Dim np, i As Integer
         Dim bol As Boolean

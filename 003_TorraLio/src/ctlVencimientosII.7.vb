@@ -69,9 +69,9 @@ Partial Public Class ctlVencimientosII
 
                 sCampos &= ",strDescripcion"
                 If sTablaVtos = "VtosProveedores" Then
-                    sNombreEvento = objFunciones.Vinculo("FacProveedores", "strObserva", "strNumFactura", Left(sNumRecibo, 11), NumTipoDato.G_CADENA, NumTipoDato.G_CADENA)
+                    sNombreEvento = objFunciones.Vinculo("FacProveedores", "strObserva", "strNumFactura", Strings.Left(sNumRecibo, 11), NumTipoDato.G_CADENA, NumTipoDato.G_CADENA)
                 Else
-                    sNombreEvento = objFunciones.Vinculo("FacClientes", "strObserva", "strNumFactura", Left(sNumRecibo, 11), NumTipoDato.G_CADENA, NumTipoDato.G_CADENA)
+                    sNombreEvento = objFunciones.Vinculo("FacClientes", "strObserva", "strNumFactura", Strings.Left(sNumRecibo, 11), NumTipoDato.G_CADENA, NumTipoDato.G_CADENA)
                 End If
                 sDatos &= ",'IMPORTE: " & nImportePend & "€ (Recibo Nº " & sNumRecibo & vbNewLine & "Evento:" & vbNewLine & sNombreEvento & " '"
                 sCampos &= ",bTodoDiaCalendario"
@@ -193,7 +193,7 @@ Partial Public Class ctlVencimientosII
             frmPrincipal.IniciaBarraProgreso(DtVencimientos.Rows.Count, "Analizando Vencimientos...")
             If IsDBNull(DrVencimientos.Item("fecFechaVto")) = False Then
                 sMSG = ""
-                sMSG = objFunciones.Vinculo(sTablaFac, "memNotas", "strNumFactura", Left(DrVencimientos.Item("strNumRecibo"), 11), NumTipoDato.G_CADENA, NumTipoDato.G_CADENA)
+                sMSG = objFunciones.Vinculo(sTablaFac, "memNotas", "strNumFactura", Strings.Left(DrVencimientos.Item("strNumRecibo"), 11), NumTipoDato.G_CADENA, NumTipoDato.G_CADENA)
                 nDiasDif = DateDiff(DateInterval.Day, DrVencimientos.Item("fecFechaVto"), Now)
                 Select Case nDiasDif
                     Case Is < 0 ' Faltan Dias a la FechaVto
@@ -260,15 +260,15 @@ Partial Public Class ctlVencimientosII
     Private Sub GridVtosViewT_RowCellStyle(sender As Object, e As RowCellStyleEventArgs) Handles GridVtosViewT.RowCellStyle
         Dim View As BandedGridView = TryCast(sender, BandedGridView)
         If e.Column.FieldName = "strControl" Then
-            If Left(objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strControl")), 6) = "FALTAN" Then
+            If Strings.Left(objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strControl")), 6) = "FALTAN" Then
                 e.Appearance.BackColor = Color.White
                 e.Appearance.ForeColor = Color.Green
             End If
-            If Left(objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strControl")), 5) = "PASAN" Then
+            If Strings.Left(objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strControl")), 5) = "PASAN" Then
                 e.Appearance.BackColor = Color.White
                 e.Appearance.ForeColor = Color.Red
             End If
-            If Left(objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strControl")), 3) = "HOY" Then
+            If Strings.Left(objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strControl")), 3) = "HOY" Then
                 e.Appearance.BackColor = Color.White
                 e.Appearance.BackColor = Color.Gold
             End If

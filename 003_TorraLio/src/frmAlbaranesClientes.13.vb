@@ -46,7 +46,7 @@ Partial Public Class frmAlbaranesClientes
                         ' gives year "2024" and number 123. The boxes are filled only in query
                         ' mode.
                         txtAño.EditValue = Mid(txtNumeroDoc, 2, 4)
-                        txtNumero.EditValue = CInt(Right(txtNumeroDoc, 6))
+                        txtNumero.EditValue = CInt(Strings.Right(txtNumeroDoc, 6))
                     End If
 
                     memObservaciones.Text = objFunciones.QuitarNulo(.Item("strObserva"))
@@ -145,7 +145,7 @@ Partial Public Class frmAlbaranesClientes
                     chkPortesPagados = objFunciones.QuitarNuloN(.Item("bolPortesPagados"))
                     txtIdEvento.EditValue = objFunciones.QuitarNuloN(.Item("numIdEvento"))
                     seTarifa.EditValue = objFunciones.QuitarNuloN(.Item("numTarifa"))
-                    slueSerie.EditValue = Left(txtNumeroDoc, 1)  'caso 28/08/2024
+                    slueSerie.EditValue = Strings.Left(txtNumeroDoc, 1)  'caso 28/08/2024
 
                     Dim det As DataRowView
 
@@ -176,7 +176,7 @@ Partial Public Class frmAlbaranesClientes
                     cboRegiIva.Text = objFunciones.QuitarNulo(.Item("strRegiIva"))
                     txtComiRepre.EditValue = objFunciones.QuitarNuloN(.Item("numComiRepre"))
                     chkDtoPorImp.Checked = objFunciones.QuitarNuloN(.Item("bDtoPorImp"))
-                    slueSerie.EditValue = Left(txtNumeroDoc, 1)
+                    slueSerie.EditValue = Strings.Left(txtNumeroDoc, 1)
                     ' Runs after the series is set from the document number, since the series is
                     ' passed in.
                     ControlCheckAlquiler(slueSerie.EditValue)

@@ -96,7 +96,7 @@ Partial Public Class frmAlbaranesClientes
 
         objSlueGrid.CargarCliPro(slueViewNombre, slueNombre, "Clientes", "numCdCliente", False)
 
-        strNombre = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", txtCodigo.EditValue, TipoDatoNumerico, TipoDatoTexto, "", False, Nothing)
+        strNombre = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
         strNombre = Replace(strNombre, "'", "''")
         sCadena = "UPDATE AlbClientes SET strNomCliente='" & strNombre & "' WHERE numCdCliente=" & txtCodigo.EditValue
         objFunciones.ExecuteSql(sCadena, False, Nothing)
@@ -154,21 +154,21 @@ Partial Public Class frmAlbaranesClientes
         Select Case cboRegiIva.Text
             Case "General"
                 If chkMonoIva.Checked = False Then
-                    nTo = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", TipoDatoTexto, TipoDatoNumerico, "", False, Nothing)
+                    nTo = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nTo = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, TipoDatoNumerico, TipoDatoNumerico, "", False, Nothing)
+                    nTo = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 End If
 
-                nIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTo, TipoDatoNumerico, TipoDatoNumerico, "", False, Nothing)
+                nIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTo, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Recargo"
                 If chkMonoIva.Checked = False Then
-                    nTo = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", TipoDatoTexto, TipoDatoNumerico, "", False, Nothing)
+                    nTo = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nTo = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, TipoDatoTexto, TipoDatoNumerico, "", False, Nothing)
+                    nTo = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 End If
 
-                nIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTo, TipoDatoNumerico, TipoDatoNumerico, "", False, Nothing)
-                nRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTo, TipoDatoNumerico, TipoDatoNumerico, "", False, Nothing)
+                nIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTo, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                nRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTo, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Exento"
                 nIVA = 0
                 nRE = 0
@@ -279,19 +279,19 @@ Partial Public Class frmAlbaranesClientes
             Select Case cboRegiIva.Text
                 Case "General"
                     If chkMonoIva.Checked = False Then
-                        nTo = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", TipoDatoTexto, TipoDatoNumerico, "", False, Nothing)
+                        nTo = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                     Else
-                        nTo = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, TipoDatoNumerico, TipoDatoNumerico, "", False, Nothing)
+                        nTo = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                     End If
-                    nIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTo, TipoDatoNumerico, TipoDatoNumerico, "", False, Nothing)
+                    nIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTo, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 Case "Recargo"
                     If chkMonoIva.Checked = False Then
-                        nTo = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", TipoDatoTexto, TipoDatoNumerico, "", False, Nothing)
+                        nTo = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                     Else
-                        nTo = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, TipoDatoTexto, TipoDatoNumerico, "", False, Nothing)
+                        nTo = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                     End If
-                    nIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTo, TipoDatoNumerico, TipoDatoNumerico, "", False, Nothing)
-                    nRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTo, TipoDatoNumerico, TipoDatoNumerico, "", False, Nothing)
+                    nIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTo, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                    nRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTo, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 Case "Exento"
                     nIVA = 0
                     nRE = 0

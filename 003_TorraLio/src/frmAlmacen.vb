@@ -147,7 +147,7 @@ Partial Public Class frmAlmacen
         Dim frmDispo As New frmDisponibilidadMultiAlmacen
         ' The focused reference and the dialog's own default date range are passed in before
         ' ShowDialog, so the analysis is ready when it opens.
-        frmDispo.AnalizarDisponibilidadReferencia(grdArtiView.GetRowCellValue(grdArtiView.FocusedRowHandle, "strReferencia"), frmDispo.dtInicio.EditValue, frmDispo.dtFin.EditValue)
+        frmDispo.AnalizarDisponibilidadReferencia(grdArtiView.GetRowCellValue(grdArtiView.FocusedRowHandle, "strReferencia"), frmDispo.dtInicio.EditValue, frmDispo.dtFin.EditValue, 0)
         frmDispo.ShowDialog()
     End Sub
 

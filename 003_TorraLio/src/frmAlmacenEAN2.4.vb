@@ -9,8 +9,6 @@ Imports DevExpress.XtraGrid.Views.Grid
 Partial Public Class frmAlmacenEAN2
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public Declare Ansi Function SetDefaultPrinter Lib "winspool.drv" Alias "SetDefaultPrinterA" (ByVal pszPrinter As String) As Boolean
-
     Private Sub rgOpciones_SelectedIndexChanged(sender As Object, e As EventArgs) Handles rgOpciones.SelectedIndexChanged
         scBuscar.Text = ""
         If sTablaAlma = "" Then sTablaAlma = "Almacen1"

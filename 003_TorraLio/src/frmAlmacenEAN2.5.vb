@@ -33,7 +33,7 @@ Partial Public Class frmAlmacenEAN2
         ' Gold framed gradient headers mark columns the user can edit. They appear only when both
         ' the column and the view allow editing.
         If e.Column.OptionsColumn.AllowEdit And grdEanView.OptionsBehavior.Editable Then
-            e.Column.AppearanceHeader.GradientMode = Drawing.Drawing2D.LinearGradientMode.Vertical
+            e.Column.AppearanceHeader.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
 
             Dim r As Rectangle = e.Bounds
             ControlPaint.DrawBorder(e.Graphics, e.Bounds, Color.Gold, ButtonBorderStyle.Solid)

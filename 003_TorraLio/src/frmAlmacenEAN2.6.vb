@@ -19,6 +19,45 @@ Partial Public Class frmAlmacenEAN2
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>
+    ''' Recalcula los contadores de todas las referencias del almacén elegido en slueAlmacen,
+    ''' una a una con ActualizarRef.
+    ''' </summary>
+    Public Sub Actualizar()
+        Dim dtRefs As DataTable = objFunciones.LlenarDataTable("SELECT IdArticulo FROM " & sTablaAlma, False, Nothing)
+        For Each drRef As DataRow In dtRefs.Rows
+            ActualizarRef(objFunciones.QuitarNulo(drRef("IdArticulo")))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Rellena y devuelve dtEans (las columnas de grdEanView) con los códigos de barras del
+    ''' almacén elegido. Alquilados, En Revisión y Evento salen de sus órdenes de carga aún fuera.
+    ''' </summary>
+    Private Function EANS() As DataTable
+        Dim strSql As String = "SELECT Articulos_Ean.*, OC.numSalidas, OC.numEnRevision, OC.strObserva FROM Articulos_Ean " &
+                 "LEFT OUTER JOIN (SELECT OrdenesCargaEAN.strEan, SUM(OrdenesCargaEAN.numSalidas) AS numSalidas, SUM(OrdenesCargaEAN.numEnRevision) AS numEnRevision, MAX(PedClientes.strObserva) AS strObserva " &
+                 "FROM OrdenesCargaEAN INNER JOIN PedClientes ON OrdenesCargaEAN.strNumPedido = PedClientes.strNumPedido " &
+                 "WHERE OrdenesCargaEAN.numSalidas > 0 AND OrdenesCargaEAN.numCdAlmacen = @numCdAlmacen GROUP BY OrdenesCargaEAN.strEan) OC ON Articulos_Ean.strEan = OC.strEan " &
+                 "WHERE Articulos_Ean.numCdAlmacen = @numCdAlmacen ORDER BY Articulos_Ean.strReferencia, Articulos_Ean.strEan"
+        Dim dtDatos As New DataTable()
+        Using cmdEans As New SqlClient.SqlCommand(strSql, Conexion)
+            cmdEans.Parameters.AddWithValue("@numCdAlmacen", objFunciones.QuitarNuloN(slueAlmacen.EditValue))
+            Using daEans As New SqlClient.SqlDataAdapter(cmdEans)
+                daEans.Fill(dtDatos)
+            End Using
+        End Using
+        dtEans.Clear()
+        For Each dRow As DataRow In dtDatos.Rows
+            Dim drEan As DataRow = dtEans.NewRow()
+            For Each dcEan As DataColumn In dtEans.Columns
+                If dtDatos.Columns.Contains(dcEan.ColumnName) AndAlso Not IsDBNull(dRow(dcEan.ColumnName)) Then drEan(dcEan.ColumnName) = dRow(dcEan.ColumnName)
+            Next
+            dtEans.Rows.Add(drEan)
+        Next
+        Return dtEans
+    End Function
+
+    ''' <summary>
     ''' Recalculates one article's counters for the warehouse selected in slueAlmacen. It works on
     ''' both sTablaAlma and the Articulos_Ean rows. The steps run in a fixed order: reset, stock,
     ''' rentals, pending returns, repairs, availability, then per-EAN stock.

@@ -27,7 +27,7 @@ Partial Public Class frmArticulos
 	Public WithEvents PanelTarifas As DevExpress.XtraEditors.PanelControl
 	Public WithEvents PanelLote As DevExpress.XtraEditors.PanelControl
 	Public WithEvents txtReferencia As DevExpress.XtraEditors.TextEdit
-	Public WithEvents CtlBarraMtoArticulos1 As Funciones.ctlBarraMtoGestion
+	Public WithEvents CtlBarraMtoArticulos1 As Controles.ctlBarraMtoGestion
 	Public WithEvents PanelRef As DevExpress.XtraEditors.PanelControl
 
 	''' <summary>

@@ -18,12 +18,6 @@ Partial Public Class frmAvisosAlquilerNEW
 
 #Region "Variables Locales"
 
-    ''' <summary>
-    ''' The ANSI entry point changes the current user's Windows default printer, which other
-    ''' applications also use. It returns False on failure.
-    ''' </summary>
-    Public Declare Function SetDefaultPrinter Lib "winspool.drv" Alias "SetDefaultPrinterA" (ByVal pszPrinter As String) As Boolean
-
 #End Region
 
 #Region "Funciones Generales"
@@ -393,7 +387,7 @@ Partial Public Class frmAvisosAlquilerNEW
             Dim NumAlbaran As String = grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "strNumDocumento")
             ' Looks up the order linked to the delivery note, ignoring empty order numbers. An
             ' empty result stops with a message.
-            Dim NumPedidoOCEAN As String = objFunciones.Vinculo("ConAlbClientes", "sNumPedido", "strNumAlbaran", NumAlbaran, TiposDatos.String, TiposDatos.String, " AND sNumPedido<>''")
+            Dim NumPedidoOCEAN As String = objFunciones.Vinculo("ConAlbClientes", "sNumPedido", "strNumAlbaran", NumAlbaran, NumTipoDato.Texto, NumTipoDato.Texto, " AND sNumPedido<>''")
             If NumPedidoOCEAN = "" Then
                 objMsgBoxVoz.Show("No se ha encontrado el Albarán", False, False, False)
                 Return
@@ -404,6 +398,16 @@ Partial Public Class frmAvisosAlquilerNEW
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Imprime sin vista previa el albarán de venta pedido en ControlAlquiler, en la impresora de
+    ''' albaranes del usuario.
+    ''' </summary>
+    Private Sub ImprimirAlbaran(ByVal sNumAlbaran As String)
+        Impresora("AlbClientes")
+        objInformes.VistaPrevia("AlbClientes", sNumAlbaran, objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", sNumAlbaran, NumTipoDato.Texto, NumTipoDato.Numerico),
+                                "strNumAlbaran", objFunciones.Vinculo("AlbClientes", "bolAlquiler", "strNumAlbaran", sNumAlbaran, NumTipoDato.Texto, NumTipoDato.Booleano), "", True)
     End Sub
 
     ''' <summary>

@@ -117,7 +117,7 @@ Partial Class frmBancos
         Me.txtEntidad = New DevExpress.XtraEditors.TextEdit()
         Me.txtSucursal = New DevExpress.XtraEditors.TextEdit()
         Me.txtnId = New DevExpress.XtraEditors.TextEdit()
-        Me.CtlBarraMto = New Funciones.ctlBarraMtoGestion()
+        Me.CtlBarraMto = New Controles.ctlBarraMtoGestion()
         Me.PanelControl5 = New DevExpress.XtraEditors.PanelControl()
         Me.LabelControl54 = New DevExpress.XtraEditors.LabelControl()
         Me.TileNavPane1 = New DevExpress.XtraBars.Navigation.TileNavPane()
@@ -1152,7 +1152,7 @@ Partial Class frmBancos
     Friend WithEvents NavButton2 As DevExpress.XtraBars.Navigation.NavButton
     Friend WithEvents nbAsignar As DevExpress.XtraBars.Navigation.NavButton
     Public WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
-    Public WithEvents CtlBarraMto As Funciones.ctlBarraMtoGestion
+    Public WithEvents CtlBarraMto As Controles.ctlBarraMtoGestion
     Friend WithEvents HtmlContentControl6 As DevExpress.XtraEditors.HtmlContentControl
     Public WithEvents PanelBanco As DevExpress.XtraEditors.PanelControl
     Private WithEvents txtDomicilio As DevExpress.XtraEditors.TextEdit

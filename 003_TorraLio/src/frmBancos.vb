@@ -237,13 +237,13 @@ Public Class frmBancos
         ' fields. The 10-digit account is split as 2+4+4 so each group has four characters.
         ' Example: entity 2100, branch 0418, DC 45 and account 0200051332 give the prefix followed
         ' by " 2100 0418 4502 0005 1332".
-        sResul = sResul & " " & txtEntidad.Text & " " & txtSucursal.Text & " " & txtDc.Text & Left(txtCuenta.Text, 2) & " " & Left(Right(txtCuenta.Text, 8), 4) & " " & Right(txtCuenta.Text, 4)
+        sResul = sResul & " " & txtEntidad.Text & " " & txtSucursal.Text & " " & txtDc.Text & Strings.Left(txtCuenta.Text, 2) & " " & Strings.Left(Strings.Right(txtCuenta.Text, 8), 4) & " " & Strings.Right(txtCuenta.Text, 4)
         txtIban.Text = sResul
 
         ' Keeps the first 20 characters and appends eight asterisks. With a four-character prefix
         ' those 20 characters end after "4502 ", so the last eight digits are hidden. This rule
         ' must match the UPDATE run by the asterisks button.
-        txtCtaAsteriscos.Text = Left(sResul, 20) & "********"
+        txtCtaAsteriscos.Text = Strings.Left(sResul, 20) & "********"
 
 
         Dim bResul As Boolean

@@ -545,7 +545,7 @@ Partial Public Class frmCRM
             'Pasamos el color de evento también
             CtlPresuEventos1.slueEvento.EditValue = slueTipoEvento.EditValue
             Dim nColorEvento As Integer = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueTipoEvento.EditValue, Funciones.NumTipoDato.NumEntero, Funciones.NumTipoDato.NumEntero, "", False, Nothing)
-            CtlPresuEventos1.lblColorTipoEvento.BackColor = Drawing.Color.FromArgb(nColorEvento)
+            CtlPresuEventos1.lblColorTipoEvento.BackColor = System.Drawing.Color.FromArgb(nColorEvento)
             CtlPresuEventos1.slueSerie.Enabled = True
 
 

@@ -3,7 +3,7 @@ Partial Class frmCRM
 
     Friend WithEvents memObservaciones As DevExpress.XtraEditors.MemoEdit
     Friend WithEvents LabelControl19 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents memAnotaciones As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents memAnotaciones As ctlRichText
     Friend WithEvents TabAdjuntarArchivos As DevExpress.XtraBars.Navigation.TabNavigationPage
     Friend WithEvents grdCarpetas As DevExpress.XtraGrid.GridControl
     Friend WithEvents grdCarpetasView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView

@@ -100,7 +100,7 @@ Partial Public Class frmCRM
 
                 'Segunda tabla del DataSet (Detalles)
                 'Si se utiliza el DataGrid, este Grid dentro de la Ficha y no es el npresupuesto
-                sDatosGrid = MovimientosGrid("Factura", "strNumFactura")
+                sDatosGrid = MovimientosGrid("Factura", "strNumFactura", "numPrecio")
                 objDesignerGridBand.CrearColumnasBandedGridView(GridFacturas, DetallesFacView, "Referencias", sDatosGrid.sDatosGridView, "ARTICULOS", "ConFacClientes")
 
                 ' The join on FacClientes limits the lines to invoices linked to this event. Each
@@ -177,7 +177,7 @@ Partial Public Class frmCRM
             frmPresupuestosProve.MdiParent = frmPrincipal
             frmPresupuestosProve.Show()
             frmPresupuestosProve.NavigationMAIN.SelectedPageIndex = 1  'Detalle
-            frmPresupuestosProve.AutoAltas("")
+            frmPresupuestosProve.AutoAltas("", 0)
             frmPresupuestosProve.dtFecha.EditValue = Now
             frmPresupuestosProve.dtFechaInicio.EditValue = dtFechaInicio.EditValue
             frmPresupuestosProve.dtFechaDevol.EditValue = dtFechaFin.EditValue
@@ -368,7 +368,7 @@ Partial Public Class frmCRM
             frmPedidosProve.MdiParent = frmPrincipal
             frmPedidosProve.Show()
             frmPedidosProve.NavigationMAIN.SelectedPageIndex = 1  'Detalle
-            frmPedidosProve.AutoAltas("")
+            frmPedidosProve.AutoAltas("", 0)
             frmPedidosProve.dtFecha.EditValue = Now
             frmPedidosProve.dtFechaInicio.EditValue = dtFechaInicio.EditValue
             frmPedidosProve.dtFechaDevol.EditValue = dtFechaFin.EditValue

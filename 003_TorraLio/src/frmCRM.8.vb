@@ -240,7 +240,7 @@ Partial Public Class frmCRM
             frmAlbaranesProve.NavigationMAIN.SelectedPageIndex = 1
 
             'Creamos un Nuevo cliente
-            frmAlbaranesProve.AutoAltas()
+            frmAlbaranesProve.AutoAltas("", 0)
 
             'Almacenar fecha hora sistema como fecha de pedido proveedores
             frmAlbaranesProve.dtFecha.EditValue = Now()
@@ -493,7 +493,7 @@ Partial Public Class frmCRM
             frmFacturasProve.NavigationMAIN.SelectedPageIndex = 1
 
             'Creamos un Nuevo cliente
-            frmFacturasProve.AutoAltas()
+            frmFacturasProve.AutoAltas("", 0)
 
             'Almacenar fecha hora sistema como fecha de pedido proveedores
             frmFacturasProve.dtFecha.EditValue = Now()

@@ -419,4 +419,55 @@ Partial Public Class frmCRM
         Call Guardar()
     End Sub
 
+    Private Sub CargarPlantillaControles()
+        Dim strSql = $"SELECT numID, nCdTipoEvento, bEventoDia, bEventoNoche, bWP, bDJPrincipal, bDJProvisional, bPax, bCeremonia, bCodServcio, bNotasProduccion, bDomicilio, bOrigen, bBackOffice FROM CRM_Plantillas_TipoEvento WHERE nCdTipoEvento={objFunciones.QuitarNuloN(slueTipoEvento.EditValue)}"
+        Dim dt As DataTable = objFunciones.LlenarDataTable(strSql, False, Nothing)
+        PanelOtrosDatos.Visible = True
+        ' Without a template row for the type, every optional editor is hidden.
+        If dt.Rows.Count > 0 Then
+            ' Only the first template row for the type is used.
+            With dt.Rows(0)
+                MostrarPanel(PanelDia, chkDia, CBool(.Item("bEventoDia")))
+                MostrarPanel(PanelNoche, chkNoche, CBool(.Item("bEventoNoche")))
+                MostrarPanel(PanelWP, slueWP, CBool(.Item("bWP")))
+                MostrarPanel(PanelDJPrin, txtDisckJokey, CBool(.Item("bDJPrincipal")))
+                MostrarPanel(PanelDJProv, txtDJProvi, CBool(.Item("bDJProvisional")))
+                MostrarPanel(PanelPax, txtPax, CBool(.Item("bPax")))
+                MostrarPanel(PanelCeremonia, chkCeremonia, CBool(.Item("bCeremonia")))
+                MostrarPanel(PanelCodSer, txtCodServicio, CBool(.Item("bCodServcio")))
+                MostrarPanel(PanelDomi, txtInfoDomicilio, CBool(.Item("bDomicilio")))
+                MostrarPanel(PanelOrigen, slueOrigen, CBool(.Item("bOrigen")))
+                MostrarPanel(PanelBackOffice, slueBackOffice, CBool(.Item("bBackOffice")))
+                MostrarPanel(PanelNotasProd, memNotasProduccion, CBool(.Item("bNotasProduccion")))
+            End With
+        Else
+            chkDia.Visible = False
+            chkNoche.Visible = False
+            slueWP.Visible = False
+            txtDisckJokey.Visible = False
+            txtDJProvi.Visible = False
+            txtPax.Visible = False
+            chkCeremonia.Visible = False
+            txtCodServicio.Visible = False
+            slueOrigen.Visible = False
+            slueBackOffice.Visible = False
+            PanelDomi.Visible = False
+            memNotasProduccion.Visible = False
+        End If
+        dt.Clear()
+    End Sub
+
+    ''' <summary>
+    ''' The panel and its editor are toggled together, and the z-order follows the same choice.
+    ''' </summary>
+    Private Sub MostrarPanel(panel As DevExpress.XtraEditors.PanelControl, control As DevExpress.XtraEditors.BaseEdit, mostrar As Boolean)
+        panel.Visible = mostrar
+        control.Visible = mostrar
+        If mostrar Then
+            panel.BringToFront()
+        Else
+            panel.SendToBack()
+        End If
+    End Sub
+
 End Class

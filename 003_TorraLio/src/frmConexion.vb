@@ -181,7 +181,7 @@ Public Class frmConexion
                                          .Usuario = dr.Item("strUsuario"),
                                          .sClave = dr("strClave"),
                                          .Departamento = objFunciones.QuitarNulo(dr.Item("strDepartamento")),
-                                         .Photo = objFunciones.Vinculo("ConfiguracionUsuarios", "imgFoto", "numIdUsuario", dr("numIdUsuario"), SQL_, Imagen, "", False),
+                                         .Photo = objFunciones.Vinculo("ConfiguracionUsuarios", "imgFoto", "numIdUsuario", dr("numIdUsuario"), NumTipoDato.Numerico, NumTipoDato.Imagen, "", False),
                                          .bConectado = dr.Item("bolConectado"),
                                          .Email = objFunciones.QuitarNulo(dr.Item("strEmail")),
                                          .Ordenador = objFunciones.QuitarNulo(dr.Item("strOrdenador"))
@@ -199,7 +199,7 @@ Public Class frmConexion
             Next
         End If
 
-        objConfiguracion.struConfiUsuarios.IdiomaSeleccionado = objFunciones.Vinculo("ConfiguracionUsuarios", "strIdioma", "numIdUsuario", sqlIni.IdUsuario, SQL_, String_, "", False)
+        objConfiguracion.struConfiUsuarios.IdiomaSeleccionado = objFunciones.Vinculo("ConfiguracionUsuarios", "strIdioma", "numIdUsuario", sqlIni.IdUsuario, NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
         listBoxControl.DataSource = users
         listBoxControl.Refresh()
 
@@ -233,9 +233,9 @@ Public Class frmConexion
 
         If e.ElementId = "status" Then
             Dim dato As Boolean
-            dato = objFunciones.Vinculo("ConfiguracionUsuarios", "bolConectado", "numIdUsuario", users.Item(e.Index).idUsuario, SQL_, Simple, "", False)
+            dato = objFunciones.Vinculo("ConfiguracionUsuarios", "bolConectado", "numIdUsuario", users.Item(e.Index).idUsuario, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False)
             Dim sClave As String
-            sClave = objFunciones.Vinculo("ConfiguracionUsuarios", "strClave", "numIdUsuario", users.Item(e.Index).idUsuario, SQL_, String_, "", False)
+            sClave = objFunciones.Vinculo("ConfiguracionUsuarios", "strClave", "numIdUsuario", users.Item(e.Index).idUsuario, NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
             If dato = True Then
                 Dim resp As MsgBoxResult
                 resp = objMsgBoxVoz.Show("¿Desea Liberar el Usuario?", False, True, False, "", "")
@@ -271,21 +271,21 @@ Public Class frmConexion
             If e.ElementId <> "" Then
                 If users.Item(e.Index).idUsuario = e.ElementId Then
 
-                    pePhoto.Image = objFunciones.Vinculo("ConfiguracionUsuarios", "imgFoto", "numIdUsuario", e.ElementId, SQL_, Imagen, "", False)
+                    pePhoto.Image = objFunciones.Vinculo("ConfiguracionUsuarios", "imgFoto", "numIdUsuario", e.ElementId, NumTipoDato.Numerico, NumTipoDato.Imagen, "", False)
 
                     If IsNothing(pePhoto.Image) Then
                         pePhoto.Image = My.Resources.sinfoto
                     End If
 
-                    lblCategoria.Text = objFunciones.Vinculo("ConfiguracionUsuarios", "strCategoria", "numIdUsuario", e.ElementId, SQL_, String_, "", False)
-                    lblDepartamento.Text = objFunciones.Vinculo("ConfiguracionUsuarios", "strDepartamento", "numIdUsuario", e.ElementId, SQL_, String_, "", False)
+                    lblCategoria.Text = objFunciones.Vinculo("ConfiguracionUsuarios", "strCategoria", "numIdUsuario", e.ElementId, NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
+                    lblDepartamento.Text = objFunciones.Vinculo("ConfiguracionUsuarios", "strDepartamento", "numIdUsuario", e.ElementId, NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
 
                     Dim nCodAlma As Integer
 
-                    nCodAlma = objFunciones.Vinculo("ConfiguracionUsuarios", "numAlmaPredetV", "numIdUsuario", e.ElementId, SQL_, Integer_, "", False)
+                    nCodAlma = objFunciones.Vinculo("ConfiguracionUsuarios", "numAlmaPredetV", "numIdUsuario", e.ElementId, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False)
 
                     If nCodAlma > 0 Then
-                        lblDelegación.Text = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", nCodAlma, SQL_, String_, "", False)
+                        lblDelegación.Text = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", nCodAlma, NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
                     Else
                         lblDelegación.Visible = False
                         lblInfoDelegacion.Visible = False
@@ -319,7 +319,7 @@ Public Class frmConexion
             objFunciones.NombreEmpresa = sqlIni.NombreEmpresa
 
             ' comprobamos si está ya conectado
-            bExito = objFunciones.Vinculo("ConfiguracionUsuarios", "bolConectado", "numIdUsuario", users.Item(nIndice).idUsuario, SQL_, Simple, "", False)
+            bExito = objFunciones.Vinculo("ConfiguracionUsuarios", "bolConectado", "numIdUsuario", users.Item(nIndice).idUsuario, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False)
 
             If users.Item(nIndice).bConectado = True Then
                 objMsgBoxVoz.Show("El usuario ya está conectado.")
@@ -369,12 +369,12 @@ Public Class frmConexion
             Application.DoEvents()
 
             If objConfiguracion.struConfiGeneral.bMultiAlmacen = True Then
-                sDelegacion = "    Delegación: " & objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", objConfiguracion.struConfiUsuarios.AlmaPredetV, SQL_, String_, "", False)
+                sDelegacion = "    Delegación: " & objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", objConfiguracion.struConfiUsuarios.AlmaPredetV, NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
             End If
             frmPrincipal.bbiCambioConexion.Caption = "Versión: " & Obtener_Version(Application.StartupPath & "\TorraLio.exe") &
                  "    Usuario: " & sqlIni.NombreUsuario & " (" & lblDepartamento.Text & ")" & "    Empresa: " & objConfiguracion.struConfiGeneral.NombreEmpresa & sDelegacion
 
-            bBloq = objFunciones.Vinculo("ConfiguracionUsuarios", "bBlocSalidasAlma", "numIdUsuario", objFunciones.UsuarioNum, SQL_, String_, "", False)
+            bBloq = objFunciones.Vinculo("ConfiguracionUsuarios", "bBlocSalidasAlma", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
 
             If bBloq = True Then
                 Dim frm As New frmBloqueoAlmacen
@@ -583,7 +583,7 @@ Public Class frmConexion
         sqlIni.NombreUsuario = users(nIndiceUser).Usuario
         sqlIni.sClave = users(nIndiceUser).sClave
         sqlIni.NombreEmpresa = cboEmpresa.Text
-        lblNombreEmpresa.Text = UCase(objFunciones.Vinculo("ConfiguracionGeneral", "sNombreEmpresa", "id", "1", SQL_, String_, "", False))
+        lblNombreEmpresa.Text = UCase(objFunciones.Vinculo("ConfiguracionGeneral", "sNombreEmpresa", "id", "1", NumTipoDato.Numerico, NumTipoDato.Texto, "", False))
 
         If lblNombreEmpresa.Text = "" Then
             lblNombreEmpresa.Text = "..."
@@ -623,30 +623,30 @@ Public Class frmConexion
                 txtBaseDatos.Text = sqlIni.UltimaConexion
 
                 ' Photo
-                pePhoto.Image = objFunciones.Vinculo("ConfiguracionUsuarios", "imgFoto", "numIdUsuario", sqlIni.IdUsuario, SQL_, Imagen, "", False)
+                pePhoto.Image = objFunciones.Vinculo("ConfiguracionUsuarios", "imgFoto", "numIdUsuario", sqlIni.IdUsuario, NumTipoDato.Numerico, NumTipoDato.Imagen, "", False)
                 If IsNothing(pePhoto.Image) Then
                     pePhoto.Image = My.Resources.sinfoto
                 End If
-                lblCategoria.Text = objFunciones.Vinculo("ConfiguracionUsuarios", "strCategoria", "numIdUsuario", sqlIni.IdUsuario, SQL_, String_, "", False)
+                lblCategoria.Text = objFunciones.Vinculo("ConfiguracionUsuarios", "strCategoria", "numIdUsuario", sqlIni.IdUsuario, NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
 
                 Dim nCodAlma As Integer
 
-                nCodAlma = objFunciones.Vinculo("ConfiguracionUsuarios", "numAlmaPredetV", "numIdUsuario", sqlIni.IdUsuario, SQL_, Integer_, "", False)
+                nCodAlma = objFunciones.Vinculo("ConfiguracionUsuarios", "numAlmaPredetV", "numIdUsuario", sqlIni.IdUsuario, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False)
 
                 If nCodAlma > 0 Then
-                    lblDelegación.Text = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", nCodAlma, SQL_, String_, "", False)
+                    lblDelegación.Text = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", nCodAlma, NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
                 Else
                     lblDelegación.Visible = False
                     lblInfoDelegacion.Visible = False
                 End If
 
-                lblDepartamento.Text = objFunciones.Vinculo("ConfiguracionUsuarios", "strDepartamento", "numIdUsuario", sqlIni.IdUsuario, SQL_, String_, "", False)
+                lblDepartamento.Text = objFunciones.Vinculo("ConfiguracionUsuarios", "strDepartamento", "numIdUsuario", sqlIni.IdUsuario, NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
 
                 objFunciones.UsuarioNum = sqlIni.IdUsuario
 
                 CargaSkin()
 
-                lblNombreEmpresa.Text = UCase(objFunciones.Vinculo("ConfiguracionGeneral", "sNombreEmpresa", "id", "1", SQL_, String_, "", False))
+                lblNombreEmpresa.Text = UCase(objFunciones.Vinculo("ConfiguracionGeneral", "sNombreEmpresa", "id", "1", NumTipoDato.Numerico, NumTipoDato.Texto, "", False))
 
                 If lblNombreEmpresa.Text = "" Then
                     lblNombreEmpresa.Text = "..."
@@ -686,7 +686,7 @@ Public Class frmConexion
                     .Password = xmlItemNode("Password").InnerText
                     txtBaseDatos.Text = .DbName
                     SqlDbCargaUsuarios(sqlIni)
-                    lblNombreEmpresa.Text = UCase(objFunciones.Vinculo("ConfiguracionGeneral", "sNombreEmpresa", "id", "1", SQL_, String_, "", False))
+                    lblNombreEmpresa.Text = UCase(objFunciones.Vinculo("ConfiguracionGeneral", "sNombreEmpresa", "id", "1", NumTipoDato.Numerico, NumTipoDato.Texto, "", False))
                     If lblNombreEmpresa.Text = "" Then
                         lblNombreEmpresa.Text = "..."
                     End If
@@ -708,7 +708,7 @@ Public Class frmConexion
             objFunciones.Conexion(Conexion, sqlDb.ConnectionString)
             Application.DoEvents()
 
-            sVersion = objFunciones.Vinculo("ConfiguracionGeneral", "strVersionBD", "Id", "1", SQL_, String_, "", False)
+            sVersion = objFunciones.Vinculo("ConfiguracionGeneral", "strVersionBD", "Id", "1", NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
 
             If sVersion <> "0.0.9.5" Then
                 Application.DoEvents()

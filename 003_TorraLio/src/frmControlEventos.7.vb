@@ -217,10 +217,10 @@ Partial Public Class frmControlEventos
         End If
 
         sSql = "SELECT * FROM ConPreClientes WHERE strNumPresupuesto='" & sNumPres & "'"
-        RecalcularPrecios(sSql, "strNumPresupuesto", "nIdConPreCliente", sNumPres, "ConPreClientes")
+        RecalcularPrecios(sSql, "strNumPresupuesto", "nIdConPreCliente", sNumPres, "ConPreClientes", True, "numPrecio")
 
         Dim ctlResumenIva1 As New ctlResumenIva
-        ctlResumenIva1.CalcularResumenIva("numTotalPresupuesto", "Pre Ven", sNumPres, "PreClientes", "ConPreClientes", "strNumPresupuesto")
+        ctlResumenIva1.CalcularResumenIva("numTotalPresupuesto", "Pre Ven", sNumPres, "PreClientes", "ConPreClientes", "strNumPresupuesto", 0, False, 0, 0, 0, 0, True, "numPrecio", 0, 0, 0, False, 0)
 
     End Sub
 #End Region

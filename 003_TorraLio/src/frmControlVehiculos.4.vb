@@ -8,8 +8,6 @@ Imports Google.Apis.Calendar.v3.Data
 Partial Public Class frmControlVehiculos
 	Inherits DevExpress.XtraEditors.XtraForm
 
-	Dim lSql$
-	Dim sTabla$
 
 	Private Sub Revisiones()
 		Dim lSql$

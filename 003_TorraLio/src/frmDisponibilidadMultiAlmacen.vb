@@ -26,7 +26,7 @@ Public Class frmDisponibilidadMultiAlmacen
         End If
         ' This reads the flag from ConfigurationGeneral row Id 1 of the selected database. When it
         ' is True, AnalizarDisponibilidad leaves quoted units out of availability.
-        bNoCalcuPresuDispoActual = objFunciones.Vinculo("ConfiguracionGeneral", "bNoCalcuPresuDispoActual", "Id", 1, , gnTypeBoolean, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
+        bNoCalcuPresuDispoActual = objFunciones.Vinculo("ConfiguracionGeneral", "bNoCalcuPresuDispoActual", "Id", 1, , NumTipoDato.Booleano, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
         CtlDispoInfoDocus1.Visible = False
         ' Temporary rows are keyed by user number, so this clears only the current user's previous
         ' results in the selected database.
@@ -91,7 +91,7 @@ Public Class frmDisponibilidadMultiAlmacen
                 {"ALMACEN", "sNombreAlma12", "40", "Texto"}, {" ", "imgNoDisponibles12", "25", "Object"}, {"Dispo.", "nCtdDisAlma12", "40", "Entero"}, {"Stock", "nStockAlma12", "40", "Entero"}, {"Presupuestadas", "nPresupuestadas12", "40", "Entero"}, {"Pedidas", "nPedidas12", "40", "Entero"}, {"Alquiladas", "nAlquiladas12", "40", "Entero"}, {"Pedidas Prov.", "nPedidasProv12", "40", "Entero"}, {"Alq. Prov.", "nAlquiladasProv12", "40", "Entero"}, {"S.A.T.", "nSat12", "40", "Entero"}, {"Perdido", "nPerdidas12", "40", "Entero"}}
 
 
-        Dim strDescri As String = objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sRef, vbText, vbText, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
+        Dim strDescri As String = objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Texto, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
         grdDisponibilidad.DataSource = objDesignerGridBand.CrearColumnasGrid(grdDisponibilidad, grdDisponibilidadView, "DISPONIBILIDAD DE LA REFERENCIA", sDisenyoGrid.sDatosGridView, sRef & " - " & strDescri, "DispoMultiAlmacenes_tmp", sSql, , bPrimeraVez, , , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
         grdDisponibilidadView.OptionsView.ShowViewCaption = False
         grdDisponibilidadView.OptionsView.ShowFilterPanelMode = ShowFilterPanelMode.Never
@@ -298,9 +298,9 @@ Public Class frmDisponibilidadMultiAlmacen
                     dtControlDispo = objFunciones.LlenarDataTable(sSql, CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
                     If dtControlDispo.Rows.Count > 0 Then
                         drControlDispo = dtControlDispo.Rows(0)
-                        nStock = objFunciones.Vinculo("Almacen" & drControlDispo("nIdAlmacen"), "numStock", "IdArticulo", sRef, vbText, vbNumber, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
-                        nRpre = objFunciones.Vinculo("Almacen" & drControlDispo("nIdAlmacen"), "nReparaciones", "IdArticulo", sRef, vbText, vbNumber, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
-                        nAgen = objFunciones.Vinculo("Almacen" & drControlDispo("nIdAlmacen"), "nAgendaPend", "IdArticulo", sRef, vbText, vbNumber, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
+                        nStock = objFunciones.Vinculo("Almacen" & drControlDispo("nIdAlmacen"), "numStock", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
+                        nRpre = objFunciones.Vinculo("Almacen" & drControlDispo("nIdAlmacen"), "nReparaciones", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
+                        nAgen = objFunciones.Vinculo("Almacen" & drControlDispo("nIdAlmacen"), "nAgendaPend", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
                         If Not bNoCalcuPresuDispoActual Then
                             ' Availability for one warehouse and day is stock, minus repairs,
                             ' pending agenda, quoted, ordered, rented and the caller's quantity,
@@ -319,9 +319,9 @@ Public Class frmDisponibilidadMultiAlmacen
                         ' "Perdido" column shows pending agenda.
                         InsertarInfoDispoAlma(drControlDispo("fecFecha"), sRef, nStock, nDisponibles, drControlDispo("nIdAlmacen"), dr("strNomAlmacen"), nRpre, nAgen, drControlDispo("nPre"), drControlDispo("nPed"), drControlDispo("nAlq"), drControlDispo("nPedProv"), drControlDispo("nAlqProv"))
                     Else
-                        nStock = objFunciones.Vinculo("Almacen" & nCodigoAlmacen, "numStock", "IdArticulo", sRef, vbText, vbNumber, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
-                        nRpre = objFunciones.Vinculo("Almacen" & nCodigoAlmacen, "nReparaciones", "IdArticulo", sRef, vbText, vbNumber, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
-                        nAgen = objFunciones.Vinculo("Almacen" & nCodigoAlmacen, "nAgendaPend", "IdArticulo", sRef, vbText, vbNumber, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
+                        nStock = objFunciones.Vinculo("Almacen" & nCodigoAlmacen, "numStock", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
+                        nRpre = objFunciones.Vinculo("Almacen" & nCodigoAlmacen, "nReparaciones", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
+                        nAgen = objFunciones.Vinculo("Almacen" & nCodigoAlmacen, "nAgendaPend", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
                         ' A day with no ControlDisponibles rows for this warehouse counts no
                         ' movements, so availability is stock - repairs - agenda - quantity, and
                         ' the movement columns are written as 0.
@@ -544,9 +544,9 @@ Public Class frmDisponibilidadMultiAlmacen
             If Not IsDate(dtFin.EditValue) Then dtFin.EditValue = Now
 
             If sRef <> "" Then
-                picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", sRef, vbText, vbImage)
+                picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Imagen)
                 picImage.Visible = True
-                lblDescri.Text = objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sRef, vbText, vbText)
+                lblDescri.Text = objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Texto)
                 AnalizarDisponibilidad(sRef, dtInicio.EditValue, dtFin.EditValue, nCantidad)
             End If
         End If
@@ -560,7 +560,7 @@ Public Class frmDisponibilidadMultiAlmacen
         sRef = slueRefView.GetFocusedRowCellValue("strReferencia")
         Dim b As Boolean = FaltanDatos()
         If b = False Then Exit Sub
-        picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", sRef, vbText, vbImage)
+        picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Imagen)
         picImage.Visible = True
         lblDescri.Text = objFunciones.QuitarNulo(slueRefView.GetFocusedRowCellValue("strDescripcion"))
         slueRef.EditValue = sRef
@@ -608,7 +608,7 @@ Public Class frmDisponibilidadMultiAlmacen
     ''' </summary>
     Private Sub CtlConexionBDs1_CambioConexion() Handles CtlConexionBDs1.CambioConexion
         objSlueGrid.CargarReferencias(slueRefView, slueRef, CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
-        bNoCalcuPresuDispoActual = objFunciones.Vinculo("ConfiguracionGeneral", "bNoCalcuPresuDispoActual", "Id", 1, , gnTypeBoolean, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
+        bNoCalcuPresuDispoActual = objFunciones.Vinculo("ConfiguracionGeneral", "bNoCalcuPresuDispoActual", "Id", 1, , NumTipoDato.Booleano, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
         CtlDispoInfoDocus1.Visible = False
         objFunciones.ExecuteSql("DELETE FROM DispoMultiAlmacenes_tmp WHERE nIdUsuario=" & objFunciones.UsuarioNum, CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
         objSlueGrid.CargarReferencias(slueRefView, slueRef, CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)

@@ -276,7 +276,7 @@ Public Class frmDtoPrecioEspecial
     End Sub
     Private Sub cmdIncidencias_Click(sender As Object, e As EventArgs) Handles cmdIncidencias.Click
 
-        MostrarIncidenciasDoc(numCodigo, "DESCUENTOS ESPECIALES" & sTipo & numCodigo)
+        MostrarIncidenciasDoc(numCodigo, "DESCUENTOS ESPECIALES" & sTipo & numCodigo, "Incidencias           Descuentos Especiales " & numCodigo)
     End Sub
 
 

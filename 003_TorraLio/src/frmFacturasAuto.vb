@@ -175,11 +175,11 @@ Public Class frmFacturasAuto
 
         'Ahora calculamos los precios que queden pendientes
         sSQL = "SELECT * FROM ConFacClientes WHERE strNumFactura='" & sNFactura & "'"
-        RecalcularPrecios(sSQL, "strNumFactura", "nIdConFacCliente", sNFactura, "ConFacClientes", True)
+        RecalcularPrecios(sSQL, "strNumFactura", "nIdConFacCliente", sNFactura, "ConFacClientes", True, "numPrecio")
 
         'Calcular Total Factura
         Dim objResumenIva1 As New ctlResumenIva
-        objResumenIva1.CalcularResumenIva("numTotalFactura", "Fac Ven", sNFactura, "FacClientes", "ConFacClientes", "strNumFactura")
+        objResumenIva1.CalcularResumenIva("numTotalFactura", "Fac Ven", sNFactura, "FacClientes", "ConFacClientes", "strNumFactura", 0, False, 0, 0, 0, 0, True, "numPrecio", 0, 0, 0, False, 0)
 
         sSQL = "UPDATE FacClientes SET numImpBruto=" & objFunciones.PuntosXComas(objResumenIva1.TotalBruto) _
              & ", numTotalImporte=" & objFunciones.PuntosXComas(objResumenIva1.BaseImponible) _

@@ -26,7 +26,7 @@ Partial Public Class frmFacturasProve
                 ' This must run before the ConFacProveedores delete below, because it reads the
                 ' invoice lines from that table to give delivery-note quantities back.
                 AlmacenYDocsVinculados()
-                For dr = 0 To Me.gridDetallesView.RowCount - 1
+                For dr As Integer = 0 To Me.gridDetallesView.RowCount - 1
                     Dim bCompraVenta As Boolean
                     bCompraVenta = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", Me.gridDetallesView.GetRowCellValue(dr, "strReferencia"), Funciones.NumTipoDato.EsTexto,
                                                         Funciones.NumTipoDato.Resultado, "")
@@ -197,7 +197,7 @@ Partial Public Class frmFacturasProve
                 ' Delivery-note quantities are given back while the lines still exist in
                 ' ConFacProveedores, which is deleted further down.
                 AlmacenYDocsVinculados()
-                For dr = 0 To Me.gridDetallesView.RowCount - 1
+                For dr As Integer = 0 To Me.gridDetallesView.RowCount - 1
                     ' The log text is built from the grid rows before anything is deleted, so it
                     ' lists every line as it was.
                     strComposicionInforme &= "   " & objFunciones.QuitarNulo(Me.gridDetallesView.GetRowCellValue(dr, "strReferencia")) & " " &

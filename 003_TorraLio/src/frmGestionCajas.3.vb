@@ -272,7 +272,7 @@ Partial Public Class frmGestionCajas
         Me.grdConceptosView.Columns("numId").Visible = False
     End Sub
 
-    Private Sub CargarCrearCaja(bNoMovimientos As Boolean)
+    Private Sub CargarCrearCaja(Optional bNoMovimientos As Boolean = False)
         Dim strTexto As String
 
         ' With no caja text, nothing changes and nNumeroCaja keeps the previously loaded caja.

@@ -21,7 +21,7 @@ Partial Public Class frmGestionCajas
         Dim sCtaDebe, sCtaHaber, sDescrip As String
         Dim dtCajaMovi As DataTable
 
-        If Clave = "" Then Clave = Left(sNumDoc, 1)
+        If Clave = "" Then Clave = Strings.Left(sNumDoc, 1)
 
         nAsiento = objFunciones.ContadorPorMaximo("XDiario", "ASIEN")
         AsientoCobroRecibo = nAsiento
@@ -42,7 +42,7 @@ Partial Public Class frmGestionCajas
                 Else
                     sCtaDebe = slueCtaDoc.Text
                 End If
-                sCtaHaber = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sCtaDebe, NumTipoDato.Texto, Alcance.FilasNegocio, "", False)
+                sCtaHaber = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sCtaDebe, NumTipoDato.Texto, NumTipoDato.Texto, "", False)
                 sDescrip = drCajaMovi("strFormaPago") & " (" & drCajaMovi("strNombre") & ")"
                 objFunciones.insertaLineaAsi(numImporte, numHaber, sFecha, nAsiento, sNumDoc, sCtaDebe, sDescrip, sCtaHaber, "CajaMovi", Clave)
             End If
@@ -52,7 +52,7 @@ Partial Public Class frmGestionCajas
 
             If numHaber <> 0 Then
                 sCtaDebe = sCtaContableCliPro
-                sCtaHaber = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sCtaDebe, NumTipoDato.Texto, Alcance.FilasNegocio, "", False)
+                sCtaHaber = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sCtaDebe, NumTipoDato.Texto, NumTipoDato.Texto, "", False)
                 sDescrip = sNumDoc & "Cobro " & drCajaMovi("strFormaPago") & fecVtoDoc.EditValue & " " & " (" & drCajaMovi("strNombre") & ")"
                 objFunciones.insertaLineaAsi(numImporte, numHaber, sFecha, nAsiento, sNumDoc, sCtaDebe, sDescrip, sCtaHaber, "CajaMovi", Clave)
             End If
@@ -84,7 +84,7 @@ Partial Public Class frmGestionCajas
 
         dtCajaMovi = objFunciones.LlenarDataTable(sSqlCajaMovi, False, Nothing)
 
-        sNumFactura = objFunciones.Vinculo("FacProveedores", "strSuDocumento", "strNumFactura", Left(sNumDoc, 11), NumTipoDato.Texto, Alcance.FilasNegocio, "", False)
+        sNumFactura = objFunciones.Vinculo("FacProveedores", "strSuDocumento", "strNumFactura", Strings.Left(sNumDoc, 11), NumTipoDato.Texto, NumTipoDato.Texto, "", False)
 
         If dtCajaMovi.Rows.Count > 0 Then
             drCajaMovi = dtCajaMovi.Rows(0)
@@ -98,9 +98,9 @@ Partial Public Class frmGestionCajas
                 Else
                     sCtaDebe = slueCtaDoc.Text
                 End If
-                sCtaHaber = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sCtaDebe, NumTipoDato.Texto, Alcance.FilasNegocio, "", False)
+                sCtaHaber = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sCtaDebe, NumTipoDato.Texto, NumTipoDato.Texto, "", False)
                 sDescrip = sNumFactura & " - " & drCajaMovi("strFormaPago") & " (" & drCajaMovi("strNombre") & ")"
-                objFunciones.insertaLineaAsi(numHaber, numImporte, sFecha, nAsiento, sNumFactura, sCtaDebe, sDescrip, sCtaHaber, "CajaMovi", Left(sNumDoc, 1))
+                objFunciones.insertaLineaAsi(numHaber, numImporte, sFecha, nAsiento, sNumFactura, sCtaDebe, sDescrip, sCtaHaber, "CajaMovi", Strings.Left(sNumDoc, 1))
             End If
 
             numImporte = 0
@@ -108,9 +108,9 @@ Partial Public Class frmGestionCajas
 
             If numHaber <> 0 Then
                 sCtaDebe = sCtaContableCliPro
-                sCtaHaber = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sCtaDebe, NumTipoDato.Texto, Alcance.FilasNegocio, "", False)
+                sCtaHaber = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sCtaDebe, NumTipoDato.Texto, NumTipoDato.Texto, "", False)
                 sDescrip = sNumFactura & " Pago " & drCajaMovi("strFormaPago") & " " & fecVtoDoc.EditValue & " " & "(" & drCajaMovi("strNombre") & ")"
-                objFunciones.insertaLineaAsi(numHaber, numImporte, sFecha, nAsiento, sNumFactura, sCtaDebe, sDescrip, sCtaHaber, "CajaMovi", Left(sNumDoc, 1))
+                objFunciones.insertaLineaAsi(numHaber, numImporte, sFecha, nAsiento, sNumFactura, sCtaDebe, sDescrip, sCtaHaber, "CajaMovi", Strings.Left(sNumDoc, 1))
             End If
 
 
@@ -118,15 +118,11 @@ Partial Public Class frmGestionCajas
 
     End Function
 
-    Private Function TextoSql(valor As Object) As String
-        Return CStr(objFunciones.QuitarNulo(valor)).Replace("'", "''")
-    End Function
-
     Private Sub CobrarPagarConDocumento()
         If nNumeroCaja = 0 Then Exit Sub
 
         'Validar número duplicado
-        Dim sNumeroBD As String = objFunciones.Vinculo("Caja_Docu", "strNumTalon", "strNumTalon", txtNumDoc.Text, NumTipoDato.Texto, Alcance.FilasNegocio, "", False)
+        Dim sNumeroBD As String = objFunciones.Vinculo("Caja_Docu", "strNumTalon", "strNumTalon", txtNumDoc.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False)
         If sNumeroBD <> "" Then
             Dim msg As MsgBoxResult = objMsgBoxVoz.Show("El número de documento ya existe. ¿Desea continuar?", False, True, False, "", "")
             If msg = MsgBoxResult.Yes Then

@@ -148,14 +148,6 @@ Partial Public Class frmGestionCajas
     End Sub
 
     ''' <summary>
-    ''' Doubles single quotes so text fits inside a quoted SQL literal, so it's becomes it''s.
-    ''' Convert.ToString turns Nothing into "".
-    ''' </summary>
-    Private Function TextoSql(ByVal valor As Object) As String
-        Return Convert.ToString(valor).Replace("'", "''")
-    End Function
-
-    ''' <summary>
     ''' When the account lookup closes, the focused row's strTitulo fills the description and focus
     ''' moves to the document number.
     ''' </summary>

@@ -23,8 +23,17 @@ Partial Public Class frmMain
     Friend WithEvents cmdTodoMoviDocs As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem9 As DevExpress.XtraBars.BarButtonItem
     Public WithEvents ToastNotificationsManager1 As DevExpress.XtraBars.ToastNotifications.ToastNotificationsManager
+    ''' <summary>
+    ''' A tray icon stays drawn until Visible is set to False or the icon is disposed. If the
+    ''' process ends without either, Windows leaves a stale icon in the tray until the mouse passes
+    ''' over it.
+    ''' </summary>
     Public WithEvents NotifyIcon1 As NotifyIcon
     Friend WithEvents bbiOrignenes As DevExpress.XtraBars.BarButtonItem
+    ''' <summary>
+    ''' A standard Windows Forms ComboBox, not a DevExpress editor, so skin changes from the ribbon
+    ''' do not restyle it.
+    ''' </summary>
     Friend WithEvents cboSelCalendarios As ComboBox
     Friend WithEvents btnFactuSinVtos As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnUnirPdf As DevExpress.XtraBars.BarButtonItem
@@ -36,6 +45,7 @@ Partial Public Class frmMain
         objFunciones.IgualaObj(objConfiguracion, Me)
         objInformes.IgualaObj(objConfiguracion, objFunciones, Me, Conexion)
         objSuite.IgualaObj(objConfiguracion, objFunciones, Me, Conexion)
+        objControles.IgualaObj(objConfiguracion, objFunciones, Me, Conexion)
 
         objGoogleCalendario.cboCalendarioSeleccionado = cboSelCalendarios
         SplashScreenManager.CloseForm()

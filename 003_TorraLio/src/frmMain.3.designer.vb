@@ -1,6 +1,12 @@
 Partial Class frmMain
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
+    ''' <summary>
+    ''' The Windows Forms designer rewrites these declarations, so a hand edit here is lost the next
+    ''' time the form is saved in the designer. WithEvents lets Handles clauses bind to these
+    ''' fields. Assigning a new object to one of them moves those handlers from the old object to
+    ''' the new one.
+    ''' </summary>
     Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
     Friend WithEvents btnClientes As DevExpress.XtraBars.BarButtonItem

@@ -17,9 +17,18 @@ Partial Class frmMain
     Friend WithEvents btnHojaCalculo As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnProcesadorTexto As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnControlDepositos As DevExpress.XtraBars.BarButtonItem
+    ''' <summary>
+    ''' Shows a single document filling the area with no tab headers, so while it is active the user
+    ''' cannot switch between open documents from the view itself.
+    ''' </summary>
     Friend WithEvents NoDocumentsView1 As DevExpress.XtraBars.Docking2010.Views.NoDocuments.NoDocumentsView
     Private WithEvents tabbedView As DevExpress.XtraBars.Docking2010.Views.Tabbed.TabbedView
     Friend WithEvents bbiCambioConexion As DevExpress.XtraBars.BarButtonItem
+    ''' <summary>
+    ''' This item draws its EditValue through RepositoryItemProgressBar1. The bar measures the value
+    ''' against the repository item's Minimum and Maximum, which are 0 and 100 unless changed, so an
+    ''' EditValue of 25 fills a quarter of the bar.
+    ''' </summary>
     Friend WithEvents BarraProgresoMain As DevExpress.XtraBars.BarEditItem
     Friend WithEvents RepositoryItemProgressBar1 As DevExpress.XtraEditors.Repository.RepositoryItemProgressBar
     Friend WithEvents btnCambioTarifas As DevExpress.XtraBars.BarButtonItem

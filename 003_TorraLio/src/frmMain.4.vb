@@ -11,8 +11,16 @@ Imports DevExpress.XtraScheduler
 Partial Public Class frmMain
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
+    ''' <summary>
+    ''' Dim at class level declares a Private field. It starts False and keeps its value between
+    ''' calls until something resets it.
+    ''' </summary>
     Private bCancelar As Boolean
 
+    ''' <summary>
+    ''' Starts False. A plain Boolean gives no visibility or ordering guarantee between threads, so
+    ''' it is a dependable guard only for code that reads and writes it on the UI thread.
+    ''' </summary>
     Private _IsOperationInProgress As Boolean
 
     Private Sub btnResumenGastosEventos_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnResumenGastosEventos.ItemClick

@@ -17,6 +17,10 @@ Partial Class frmMain
     Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiAvisos As DevExpress.XtraBars.BarButtonItem
+    ''' <summary>
+    ''' Windows Forms timer: Tick runs on the UI thread, so handlers may touch controls directly. A
+    ''' slow handler freezes the window, and later ticks queue behind it instead of overlapping it.
+    ''' </summary>
     Friend WithEvents TimerGC As System.Windows.Forms.Timer
     Friend WithEvents bbiInfoVersion As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents RibbonPageGroup10 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
@@ -50,5 +54,9 @@ Partial Class frmMain
     Friend WithEvents cmdActuualizar As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnImprimirAuto As DevExpress.XtraBars.BarButtonItem
     Public WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    ''' <summary>
+    ''' Skin gallery items apply the chosen skin or palette to the application-wide default look and
+    ''' feel. Every open form changes, not only this one.
+    ''' </summary>
     Friend WithEvents SkinPaletteRibbonGalleryBarItem1 As DevExpress.XtraBars.SkinPaletteRibbonGalleryBarItem
 End Class

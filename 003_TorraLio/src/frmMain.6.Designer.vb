@@ -40,6 +40,11 @@ Partial Class frmMain
     Friend WithEvents nbFusionarPreCli As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnInventario As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnConfigUsu As DevExpress.XtraBars.BarButtonItem
+    ''' <summary>
+    ''' The DocumentManager shows its documents through one View at a time, so tabbedView and
+    ''' NoDocumentsView1 cannot both be active. Whichever is assigned to View decides how open
+    ''' documents are presented.
+    ''' </summary>
     Public WithEvents documentManager As DevExpress.XtraBars.Docking2010.DocumentManager
     Friend WithEvents btnTraspasoEntreAlm As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnCerrarVentanas As DevExpress.XtraBars.BarButtonItem

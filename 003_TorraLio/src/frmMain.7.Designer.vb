@@ -14,6 +14,10 @@ Partial Class frmMain
     Friend WithEvents BarSubItem3 As DevExpress.XtraBars.BarSubItem
     Friend WithEvents btnCierreGastosMes As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnEstrategiaComercial As DevExpress.XtraBars.BarButtonItem
+    ''' <summary>
+    ''' This repository item comes from the Ribbon.Internal namespace. Types there are not meant as
+    ''' stable public API, so expect member changes when DevExpress is updated.
+    ''' </summary>
     Friend WithEvents RepositoryItemRibbonSearchEdit1 As DevExpress.XtraBars.Ribbon.Internal.RepositoryItemRibbonSearchEdit
     Friend WithEvents btnEventosPOrdiasOper As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnCalenGeral As DevExpress.XtraBars.BarButtonItem
@@ -32,10 +36,18 @@ Partial Class frmMain
     Friend WithEvents bbSkinNegro As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiValoresDefecto As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiContadores As DevExpress.XtraBars.BarButtonItem
+    ''' <summary>
+    ''' Same pairing as BarraProgresoMain, here with RepositoryItemProgressBar2 and its own Minimum
+    ''' and Maximum.
+    ''' </summary>
     Friend WithEvents BarEditItem1 As DevExpress.XtraBars.BarEditItem
     Friend WithEvents RepositoryItemProgressBar2 As DevExpress.XtraEditors.Repository.RepositoryItemProgressBar
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents PictureEdit1 As DevExpress.XtraEditors.PictureEdit
+    ''' <summary>
+    ''' Same UI-thread timer kind as TimerGC. The two tick handlers run one after the other on the
+    ''' message loop, never at the same time.
+    ''' </summary>
     Friend WithEvents TimerMemoria As System.Windows.Forms.Timer
     Friend WithEvents bbFaltasMatPedidos As DevExpress.XtraBars.BarButtonItem
     Public WithEvents DocNovedades As DevExpress.XtraRichEdit.RichEditControl

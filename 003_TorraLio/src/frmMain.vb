@@ -564,4 +564,29 @@ Partial Public Class frmMain
 #End Region
 
 
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' Public, so other forms can read or set it. It starts False until assigned.
+    ''' </summary>
+    Public bRibonNoVisible As Boolean
+    ''' <summary>
+    ''' Controls on this form belong to the UI thread. Code running on this thread must go through
+    ''' Invoke or BeginInvoke before touching any of them. The field stays Nothing until a thread is
+    ''' assigned, so check it before calling IsAlive or Join. A thread left as a foreground thread
+    ''' keeps the process running after this form closes unless IsBackground is set.
+    ''' </summary>
+    Dim trdFTP As System.Threading.Thread
+    Private nTiempoMensajeGPS As Long
+
+    ''' <summary>
+    ''' Win32 call that sets the working set limits of a process. Passing -1 for both sizes asks
+    ''' Windows to trim the working set. That only pages memory out: it frees no managed objects,
+    ''' and pages touched again are faulted back in. It returns zero on failure and throws nothing,
+    ''' so a caller that ignores the result never learns the call failed. Ansi only affects string
+    ''' marshalling, and none of these parameters are strings.
+    ''' </summary>
+    Private Declare Ansi Function SetProcessWorkingSetSize Lib "kernel32.dll" (ByVal process As IntPtr, ByVal minimumWorkingSetSize As Integer, ByVal maximumWorkingSetSize As Integer) As Integer
 End Class

@@ -318,12 +318,4 @@ Partial Public Class frmOrdenCargaEANEntrada
 
     End Sub
 
-    ''' <summary>
-    ''' Doubles single quotes so the value can sit inside a quoted SQL literal. Nothing becomes an
-    ''' empty string through Convert.ToString.
-    ''' </summary>
-    Private Function TextoSql(ByVal valor As Object) As String
-        Return Convert.ToString(valor).Replace("'", "''")
-    End Function
-
 End Class

@@ -5,13 +5,6 @@ Partial Public Class frmOrdenCargaEANSalida
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Funciones y Procedimientos"
-    ''' <summary>
-    ''' Doubles single quotes so the value can sit inside a SQL string literal built by
-    ''' concatenation.
-    ''' </summary>
-    Private Function TextoSql(valor As Object) As String
-        Return Replace(Convert.ToString(valor), "'", "''")
-    End Function
 
     ''' <summary>
     ''' Undoes one load-order line. A line with reads only loses its barcode, and the order keeps

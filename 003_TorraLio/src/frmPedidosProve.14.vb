@@ -447,7 +447,7 @@ Partial Public Class frmPedidosProve
             End If
         End If
 
-        AceptarLinea()
+        AceptarLinea(False)
         btnOK.Enabled = True
         txtReferencia.Focus()
     End Sub

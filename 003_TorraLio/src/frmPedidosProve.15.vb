@@ -41,7 +41,7 @@ Partial Public Class frmPedidosProve
             Exit Sub
         End If
 
-        For dr = 0 To gridDetallesView.RowCount
+        For dr As Integer = 0 To gridDetallesView.RowCount
 
             ' Any line with a served quantity above zero blocks the change.
             If CInt(gridDetallesView.GetRowCellValue(dr, "numServidas")) > 0 Then

@@ -259,7 +259,7 @@ Partial Public Class frmPedidosProve
 
         ' The rental check runs on the series taken from the document number before the series is
         ' forced to "A". This means chkAlquiler is not set from series "A".
-        slueSerie.EditValue = Left(txtNumeroDoc, 1)
+        slueSerie.EditValue = Strings.Left(txtNumeroDoc, 1)
         ControlCheckAlquiler(slueSerie.EditValue)
         slueSerie.EditValue = "A"
 

@@ -63,7 +63,7 @@ Partial Public Class frmPresupuestosProve
                 ' and the last six the counter, so "X" + year + "000042" gives 42. CInt fails if
                 ' those six are not digits.
                 txtAño.EditValue = Mid(txtNumeroDoc, 2, 4)
-                txtNumero.EditValue = CInt(Right(txtNumeroDoc, 6))
+                txtNumero.EditValue = CInt(Strings.Right(txtNumeroDoc, 6))
             End If
 
             memObservaciones.Text = objFunciones.QuitarNulo(drArti.Item("strObserva"))
@@ -130,7 +130,7 @@ Partial Public Class frmPresupuestosProve
             chkPortesPagados = objFunciones.QuitarNuloN(drArti.Item("bolPortesPagados"))
             txtIdEvento.EditValue = objFunciones.QuitarNuloN(drArti.Item("numIdEvento"))
             ' The series is the first character of the document number.
-            slueSerie.EditValue = Left(txtNumeroDoc, 1)
+            slueSerie.EditValue = Strings.Left(txtNumeroDoc, 1)
             Dim rowData = slueIdBanco.Properties.GetRowByKeyValue(slueIdBanco.EditValue)
             If rowData Is Nothing Then
                 txtInfoBanco.Text = ""
@@ -155,7 +155,7 @@ Partial Public Class frmPresupuestosProve
 
             cboEstadoContrato.Text = objFunciones.QuitarNulo(drArti.Item("strEstadoContrato"))
 
-            slueSerie.EditValue = Left(txtNumeroDoc, 1)
+            slueSerie.EditValue = Strings.Left(txtNumeroDoc, 1)
             ' The series lookup overwrites the bolAlquiler value loaded from the quote, so the
             ' rental flag shown always follows SeriesPro, and the series must be set first.
             ControlCheckAlquiler(slueSerie.EditValue)

@@ -47,7 +47,7 @@ Partial Public Class frmPresupuestosProve
     Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents NavigationMAIN As DevExpress.XtraBars.Navigation.NavigationFrame
     Friend WithEvents NavigationPage1 As DevExpress.XtraBars.Navigation.NavigationPage
-    Friend WithEvents CtlBusquedasDoc1 As Funciones.ctlBusquedasDoc
+    Friend WithEvents CtlBusquedasDoc1 As ctlBusquedasDoc
     Friend WithEvents NavigationPage2 As DevExpress.XtraBars.Navigation.NavigationPage
     Friend WithEvents memRepreLegal As DevExpress.XtraEditors.MemoEdit
 

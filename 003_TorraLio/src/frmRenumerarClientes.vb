@@ -141,7 +141,7 @@ Public Class frmRenumerarClientes
 
         Dim strSQL As String
         strSQL = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe)" &
-            " VALUES ('" & nCtaNueva & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Left(Codigo, 2) & "')"
+            " VALUES ('" & nCtaNueva & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Strings.Left(Codigo, 2) & "')"
         objFunciones.ExecuteSql(strSQL)
     End Sub
 

@@ -243,7 +243,7 @@ Partial Public Class frmRepresentantes
     Private Sub grdMuestrasView_KeyDown(sender As Object, e As KeyEventArgs) Handles grdMuestrasView.KeyDown
         ' Manejar el evento de presionar una tecla
         Dim r As MsgBoxResult
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = System.Windows.Forms.Keys.Delete Then
             r = objMsgBoxVoz.Show("¿Desea Eliminar la Muestra Entregada al Representante?", , True)
             ' Any answer other than Yes leaves the row in place.
             If r <> MsgBoxResult.Yes Then

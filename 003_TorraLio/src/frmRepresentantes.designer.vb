@@ -74,7 +74,7 @@ Partial Class frmRepresentantes
         Me.CtlVencimientosII1 = New ctlVencimientosII()
         Me.CtlRentabilidad1 = New ctlRentabilidad()
         Me.PanelControl6 = New DevExpress.XtraEditors.PanelControl()
-        Me.CtlBarraMto = New Funciones.ctlBarraMtoGestion()
+        Me.CtlBarraMto = New Controles.ctlBarraMtoGestion()
         Me.HtmlContentControl6 = New DevExpress.XtraEditors.HtmlContentControl()
         Me.PanelReferencia = New DevExpress.XtraEditors.PanelControl()
         Me.txtInfoBanco = New DevExpress.XtraEditors.TextEdit()

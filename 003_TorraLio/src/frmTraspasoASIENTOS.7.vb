@@ -104,13 +104,13 @@ Partial Public Class frmTraspasoAsientos
                 If sTabla = "FacClientes" Then
                     ' Accounts starting with "47" are looked up in the TiposIva VAT account
                     ' columns. All other accounts are looked up in the sales or purchase columns.
-                    If Left(CStr(drAsiento.Item("SUBCTA")), 2) = "47" Then
+                    If Strings.Left(CStr(drAsiento.Item("SUBCTA")), 2) = "47" Then
                         sIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaIvaVentas", drAsiento.Item("SUBCTA"))
                     Else
                         sIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaVentas", drAsiento.Item("SUBCTA"))
                     End If
                 Else
-                    If Left(CStr(drAsiento.Item("SUBCTA")), 2) = "47" Then
+                    If Strings.Left(CStr(drAsiento.Item("SUBCTA")), 2) = "47" Then
                         sIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaIvaCompras", drAsiento.Item("SUBCTA"))
                     Else
                         sIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaCompras", drAsiento.Item("SUBCTA"))
@@ -119,7 +119,7 @@ Partial Public Class frmTraspasoAsientos
                 ' On accounts starting with "47", a 0% rate becomes "." and on other accounts it
                 ' becomes "1", the same code as 21%. Any other rate adds no character, which
                 ' shifts the trailing fields one place left.
-                If Left(CStr(drAsiento.Item("SUBCTA")), 2) = "47" Then
+                If Strings.Left(CStr(drAsiento.Item("SUBCTA")), 2) = "47" Then
                     Select Case sIva
                         Case 21
                             strLinea += "1"

@@ -71,7 +71,7 @@ Partial Module modActuBD
         End Try
     End Sub
 
-    Private Sub AñadirCampoTexto(sTabla As String, sNombreCampo As String, sTamaño As String, sUpdate As Boolean, sValor As String, sTipoCampo As String, Optional ByVal bNONulo As Boolean = False) 'añade un campo texto a la tabla que se le pase como parámetro
+    Private Sub AñadirCampoTexto(sTabla As String, sNombreCampo As String, sTamaño As String, Optional sUpdate As Boolean = False, Optional sValor As String = "", Optional sTipoCampo As String = Nothing, Optional ByVal bNONulo As Boolean = False) 'añade un campo texto a la tabla que se le pase como parámetro
         If objFunciones.existeCampo(sTabla, sNombreCampo) = True Then Exit Sub
         Try
             Dim sSQL As String

@@ -47,7 +47,7 @@ Module modHojaRuta
                 tbDatosSubList = objFunciones.LlenarDataTable(sSql)
                 If tbDatosSubList.Rows.Count > 0 Then
                     For Each drDatosSubLista In tbDatosSubList.Rows
-                        nDia = Day(drDatosSubLista("fecFechaDia"))
+                        nDia = DateAndTime.Day(drDatosSubLista("fecFechaDia"))
                         nMes = Month(drDatosSubLista("fecFechaDia"))
                         nAno = Year(drDatosSubLista("fecFechaDia"))
                         ' The day number selects the column. Day 17 of month 3 clears

@@ -42,10 +42,10 @@ Module modInicio
     Public objFunciones As New clsFunciones()
     Public objBloqueos As New clsBloqueosvr()
     Public objDesignerGridBand As New clsDesignerGridBand()
-    Public objActuGridControl As New clsActualizaGridControl()
     Public objControlcambios As New clsControlCambios()
     Public objSuite As New clsSuite()
     Public objInformes As New clsInformes()
+    Public objControles As New Controles.clsControles()
     Public objSlueGrid As New clsSlueGrid()
     Public objMsgBoxVoz As New clsMsgBoxVoz()
     Public objConfiguracion As New Configuraciones()
@@ -298,7 +298,7 @@ Module modInicio
         Dim frmEfactura As New frmEF_Efactura()
         ' Looks up the numID of the BancosRemesas row whose strIBAN matches. With an empty
         ' sBancoRemesa, nIdBancoRemesa keeps the form's default value.
-        If sBancoRemesa <> "" Then frmEfactura.nIdBancoRemesa = objFunciones.Vinculo("BancosRemesas", "numID", "strIBAN", sBancoRemesa, gRegistroTexto, gRegistroNumerico, "", False, Nothing)
+        If sBancoRemesa <> "" Then frmEfactura.nIdBancoRemesa = objFunciones.Vinculo("BancosRemesas", "numID", "strIBAN", sBancoRemesa, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         frmEfactura.sNumDocumento = sNumDoc
         frmEfactura.numCdCliente = nCdCliente
         frmEfactura.nIdDomicilio = nIdDomi
@@ -510,7 +510,7 @@ Module modInicio
             Try
                 ' The background image is read from the row with Id 1. Any failure is ignored and
                 ' the current background image stays.
-                frmPrincipal.BackgroundImage = objFunciones.Vinculo("ConfiguracionGeneral", "imgFoto", "Id", "1", gRegistroNumerico, gRegistroBinario, "", False, Nothing)
+                frmPrincipal.BackgroundImage = objFunciones.Vinculo("ConfiguracionGeneral", "imgFoto", "Id", "1", NumTipoDato.Numerico, NumTipoDato.Imagen, "", False, Nothing)
             Catch ex As Exception
 
             End Try

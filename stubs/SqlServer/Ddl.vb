@@ -158,6 +158,9 @@ Partial Public Class Motor
             If c.Tipo = "bit" Then
                 sets.Add(Q(c.Nombre) & " = tsql_bit(" & Q(c.Nombre) & ")")
                 conds.Add("(" & Q(c.Nombre) & " IS NOT NULL AND " & Q(c.Nombre) & " NOT IN (0, 1))")
+            ElseIf Array.IndexOf({"int", "bigint", "smallint", "tinyint", "money", "real", "float"}, c.Tipo) >= 0 OrElse c.Tipo.StartsWith("decimal") OrElse c.Tipo.StartsWith("numeric") Then
+                sets.Add(Q(c.Nombre) & " = tsql_numero(" & Q(c.Nombre) & ")") ' '' es 0, como en SQL Server
+                conds.Add("typeof(" & Q(c.Nombre) & ") = 'text'")
             ElseIf Esquema.EsFecha(c.Tipo) Then
                 sets.Add(Q(c.Nombre) & " = tsql_fecha(" & Q(c.Nombre) & ")")
                 conds.Add("(" & Q(c.Nombre) & " IS NOT NULL AND NOT " & Q(c.Nombre) & " GLOB '[0-9][0-9][0-9][0-9]-[0-9][0-9]-[0-9][0-9] [0-9][0-9]:[0-9][0-9]:[0-9][0-9]*')")
@@ -225,12 +228,12 @@ Partial Public Class Motor
                 Dim bReconstruir = False
                 For Each d In Partes(resto, 0, resto.Count)
                     If d(0).Up = "COLUMN" Then d.RemoveAt(0)
-                    If d(0).Up = "CONSTRAINT" AndAlso d.Count > 2 AndAlso d(2).Up = "DEFAULT" Then
-                        Dim f = d.FindIndex(Function(t) t.Up = "FOR")
+                    If d(0).Up = "DEFAULT" OrElse (d(0).Up = "CONSTRAINT" AndAlso d.Count > 2 AndAlso d(2).Up = "DEFAULT") Then
+                        Dim f = d.FindIndex(Function(t) t.Up = "FOR"), a = d.FindIndex(Function(t) t.Up = "DEFAULT") + 1
                         Dim c = def.Col(d(f + 1).Texto)
                         If c Is Nothing Then Throw New ErrorSql(1752, "Column '" & d(f + 1).Texto & "' in table '" & def.Nombre & "' is invalid for creating a default constraint.")
                         If c.DefExpr IsNot Nothing Then Throw New ErrorSql(1781, "Column already has a DEFAULT bound to it.")
-                        c.DefNombre = d(1).Texto : c.DefExpr = d.GetRange(3, f - 3) : bReconstruir = True
+                        c.DefNombre = If(a = 1, "DF__" & def.Nombre & "__" & c.Nombre, d(1).Texto) : c.DefExpr = d.GetRange(a, f - a) : bReconstruir = True
                     ElseIf d(0).Up = "CONSTRAINT" OrElse d(0).Es("PRIMARY", "UNIQUE", "FOREIGN", "CHECK") Then
                         Dim k = d.FindIndex(Function(t) t.Up = "PRIMARY")
                         If k < 0 Then Continue For

@@ -17,6 +17,7 @@ Public Module FuncionesTsql
         If TypeOf v Is DateTime Then Return CDate(v)
         If TypeOf v Is Long OrElse TypeOf v Is Double Then Return New DateTime(1900, 1, 1).AddDays(CDbl(v))
         Dim s = CStr(v).Trim()
+        If s = "" Then Return New DateTime(1900, 1, 1) ' '' es 1900-01-01, como en SQL Server
         Dim f As DateTime
         If DateTime.TryParseExact(s, FormatosFecha, Inv, DateTimeStyles.AllowWhiteSpaces, f) Then Return f
         If DateTime.TryParseExact(s, {"H:mm", "H:mm:ss", "H:mm:ss.FFF"}, Inv, DateTimeStyles.None, f) Then Return New DateTime(1900, 1, 1).Add(f.TimeOfDay)
@@ -47,7 +48,7 @@ Public Module FuncionesTsql
     End Function
 
     ''' <summary>Clave de comparación de Modern_Spanish_CI_AI: sin mayúsculas, sin acentos (la ñ aparte) ni espacios finales.</summary>
-    Public Function Plegar(s As String) As String
+    Public Function Plegar(s As String, Optional bOrden As Boolean = True) As String
         Dim sb As New StringBuilder(s.Length)
         For Each c In s.TrimEnd(" "c).ToUpperInvariant()
             Select Case c
@@ -57,7 +58,7 @@ Public Module FuncionesTsql
                 Case "Ó"c, "Ò"c, "Ô"c, "Ö"c, "Õ"c : sb.Append("O"c)
                 Case "Ú"c, "Ù"c, "Û"c, "Ü"c : sb.Append("U"c)
                 Case "Ç"c : sb.Append("C"c)
-                Case "Ñ"c : sb.Append("N~")
+                Case "Ñ"c : sb.Append(If(bOrden, "N~", "Ñ")) ' para ordenar, la ñ va entre la n y la o
                 Case Else : sb.Append(c)
             End Select
         Next
@@ -68,7 +69,7 @@ Public Module FuncionesTsql
 
     Public Function Como(patron As Object, valor As Object) As Object
         If patron Is Nothing OrElse valor Is Nothing OrElse TypeOf patron Is DBNull OrElse TypeOf valor Is DBNull Then Return Nothing
-        Dim re = CacheLike.GetOrAdd(Plegar(Convert.ToString(patron, Inv)), Function(p)
+        Dim re = CacheLike.GetOrAdd(Plegar(Convert.ToString(patron, Inv), False), Function(p)
                                                                                 Dim sb As New StringBuilder("^")
                                                                                 Dim i = 0
                                                                                 While i < p.Length
@@ -89,7 +90,7 @@ Public Module FuncionesTsql
                                                                                 End While
                                                                                 Return New Regex(sb.Append("$").ToString(), RegexOptions.Singleline)
                                                                             End Function)
-        Return If(re.IsMatch(Plegar(Convert.ToString(valor, Inv))), 1L, 0L)
+        Return If(re.IsMatch(Plegar(Convert.ToString(valor, Inv), False)), 1L, 0L)
     End Function
 
     Private Function Parte(s As Object) As String
@@ -262,12 +263,13 @@ Public Module FuncionesTsql
         cn.CreateFunction(Of Object, Object)("year", Function(v) DatePart("yyyy", v))
         cn.CreateFunction(Of Object, Object)("month", Function(v) DatePart("mm", v))
         cn.CreateFunction(Of Object, Object)("day", Function(v) DatePart("dd", v))
-        cn.CreateFunction(Of Object, Object)("isdate", Function(v) If(v IsNot Nothing AndAlso Not TypeOf v Is DBNull AndAlso TypeOf v Is String AndAlso LeerFecha(v).HasValue, 1L, 0L))
+        cn.CreateFunction(Of Object, Object)("isdate", Function(v) If(TypeOf v Is String AndAlso CStr(v).Trim() <> "" AndAlso LeerFecha(v).HasValue, 1L, 0L))
         cn.CreateFunction(Of Object, Object)("isnumeric", Function(v) If(Numero(v).HasValue, 1L, 0L))
         cn.CreateFunction(Of Object, Object, Object)("tsql_convert", Function(t, v) Convertir(t, v, Nothing))
         cn.CreateFunction(Of Object, Object, Object, Object)("tsql_convert", AddressOf Convertir)
         cn.CreateFunction(Of Object, Object)("tsql_fecha", Function(v) IsoONulo(LeerFecha(v)))
-        cn.CreateFunction(Of Object, Object)("tsql_bit", Function(v) If(Numero(v).HasValue, If(Numero(v).Value <> 0, 1L, 0L), Nothing))
+        cn.CreateFunction(Of Object, Object)("tsql_numero", Function(v) If(TypeOf v Is String AndAlso CStr(v).Trim() = "", 0L, If(Numero(v).HasValue, CObj(Numero(v).Value), v)))
+        cn.CreateFunction(Of Object, Object)("tsql_bit", Function(v) If(Numero(v).HasValue, If(Numero(v).Value <> 0, 1L, 0L), If(TypeOf v Is String AndAlso CStr(v).Trim() = "", CObj(0L), Nothing)))
         cn.CreateFunction(Of Object, Object)("len", Function(v) If(Cadena(v) Is Nothing, Nothing, CObj(CLng(Cadena(v).TrimEnd(" "c).Length))))
         cn.CreateFunction(Of Object, Object)("datalength", Function(v) If(v Is Nothing OrElse TypeOf v Is DBNull, Nothing, CObj(CLng(If(TypeOf v Is Byte(), CType(v, Byte()).Length, Cadena(v).Length * 2)))))
         cn.CreateFunction(Of Object, Object, Object)("tsql_left", Function(v, n) If(Cadena(v) Is Nothing, Nothing, Cadena(v).Substring(0, Math.Max(0, Math.Min(CInt(Numero(n)), Cadena(v).Length)))))
@@ -277,7 +279,7 @@ Public Module FuncionesTsql
                                                                       Dim k = Math.Max(0, Math.Min(CInt(Numero(n)), s.Length))
                                                                       Return s.Substring(s.Length - k)
                                                                   End Function)
-        cn.CreateFunction(Of Object, Object, Object)("charindex", Function(a, b) If(Cadena(a) Is Nothing OrElse Cadena(b) Is Nothing, Nothing, CObj(CLng(Plegar(Cadena(b)).IndexOf(Plegar(Cadena(a)), StringComparison.Ordinal) + 1))))
+        cn.CreateFunction(Of Object, Object, Object)("charindex", Function(a, b) If(Cadena(a) Is Nothing OrElse Cadena(b) Is Nothing, Nothing, CObj(CLng(Plegar(Cadena(b), False).IndexOf(Plegar(Cadena(a), False), StringComparison.Ordinal) + 1))))
         cn.CreateFunction(Of Object, Object, Object, Object)("charindex", Function(a, b, c)
                                                                               If Cadena(a) Is Nothing OrElse Cadena(b) Is Nothing Then Return Nothing
                                                                               Dim k = Math.Max(0, CInt(Numero(c)) - 1)

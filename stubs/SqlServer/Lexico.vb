@@ -155,10 +155,15 @@ Public Module Lexico
         End If
         Dim k = t.Up
         Dim bTodo = k = "CREATE" AndAlso i + 1 < l.Count AndAlso l(i + 1).Es("PROCEDURE", "PROC", "FUNCTION", "TRIGGER", "VIEW")
-        Dim par = 0
+        Dim par = 0, casos = 0
         nd.Toks.Add(t) : i += 1
         While i < l.Count
             Dim x = l(i)
+            If x.Up = "CASE" Then casos += 1
+            If casos > 0 AndAlso (x.Up = "ELSE" OrElse x.Up = "END") Then
+                If x.Up = "END" Then casos -= 1
+                nd.Toks.Add(x) : i += 1 : Continue While
+            End If
             If Not bTodo AndAlso par = 0 Then
                 If x.Texto = ";" Then Exit While
                 If x.Tipo = "I"c AndAlso Corta(k, x.Up, l(i - 1).Up, If(i + 1 < l.Count, l(i + 1).Up, "")) Then Exit While

@@ -17,6 +17,8 @@ Partial Public Class Motor
     Public cn As SqliteConnection
     Public bEnTransaccion As Boolean
     Public bSinCuenta As Boolean
+    Public bSoloFormato As Boolean ' SET FMTONLY ON: sólo las columnas, sin filas ni cambios
+    Public bInfoClave As Boolean ' SET NO_BROWSETABLE ON: FillSchema y SqlCommandBuilder piden tabla y clave de cada columna
     Public Salida As Action(Of Resultado)
     Private objEsquema As Esquema, numVersion As Integer = -1
 
@@ -152,6 +154,7 @@ CREATE TEMP VIEW sysdatabases AS SELECT * FROM sys_databases;"
                 Next
                 Return Consulta(Traducir(l, Esq(), params), params)
             Case "INSERT", "UPDATE", "DELETE"
+                If bSoloFormato Then Return Cuenta(0)
                 l = New List(Of Tok)(l)
                 If k = "INSERT" AndAlso k2 <> "INTO" Then l.Insert(1, New Tok("I"c, "INTO"))
                 If k = "DELETE" AndAlso k2 <> "FROM" Then l.Insert(1, New Tok("I"c, "FROM"))
@@ -195,11 +198,12 @@ CREATE TEMP VIEW sysdatabases AS SELECT * FROM sys_databases;"
                 End Select
                 Return Cuenta(-1)
             Case "USE"
-                Dim sAnterior = Base
                 Abrir(l(1).Texto)
                 Return New Resultado With {.NuevaBase = Base}
             Case "SET"
                 If k2 = "NOCOUNT" Then bSinCuenta = l(2).Up = "ON"
+                If k2 = "NO_BROWSETABLE" Then bInfoClave = l(2).Up = "ON"
+                If k2 = "FMTONLY" Then bSoloFormato = l(2).Up = "ON"
                 Return Cuenta(-1)
             Case "BEGIN", "COMMIT", "ROLLBACK"
                 If k = "BEGIN" AndAlso Not {"TRAN", "TRANSACTION"}.Contains(k2) Then Return Cuenta(-1) ' BEGIN DIALOG / CONVERSATION de Service Broker
@@ -231,7 +235,7 @@ CREATE TEMP VIEW sysdatabases AS SELECT * FROM sys_databases;"
     Public Function Transaccion(c As Char) As Resultado
         Select Case c
             Case "B"c
-                If Not bEnTransaccion Then Lanzar("BEGIN") : bEnTransaccion = True
+                If Not bEnTransaccion Then Lanzar("BEGIN IMMEDIATE") : bEnTransaccion = True
             Case "C"c
                 If Not bEnTransaccion Then Throw New ErrorSql(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
                 Lanzar("COMMIT") : bEnTransaccion = False
@@ -291,8 +295,8 @@ CREATE TEMP VIEW sysdatabases AS SELECT * FROM sys_databases;"
                     If sNombre.Contains("("c) OrElse sNombre = "" OrElse Not (Char.IsLetter(sNombre(0)) OrElse sNombre(0) = "_"c) Then sNombre = "" ' expresión sin alias
                     r.Columnas.Add(New Columna(sNombre, TipoTds(s)))
                 Next
-                If r.Columnas.Any(Function(c) c.Tipo = "decimal") Then Escalas(rd, r.Columnas)
-                While rd.Read()
+                If bInfoClave OrElse r.Columnas.Any(Function(c) c.Tipo = "decimal") Then Escalas(rd, r.Columnas)
+                While Not bSoloFormato AndAlso rd.Read()
                     Dim v(rd.FieldCount - 1) As Object
                     rd.GetValues(v)
                     r.Filas.Add(v)
@@ -312,8 +316,9 @@ CREATE TEMP VIEW sysdatabases AS SELECT * FROM sys_databases;"
     Private Sub Escalas(rd As SqliteDataReader, cols As List(Of Columna))
         Dim t = rd.GetSchemaTable()
         For i = 0 To cols.Count - 1
-            If cols(i).Tipo <> "decimal" Then Continue For
             Dim sTabla = TryCast(t.Rows(i)("BaseTableName"), String), sCol = TryCast(t.Rows(i)("BaseColumnName"), String)
+            If sTabla IsNot Nothing AndAlso sCol IsNot Nothing Then cols(i).Tabla = sTabla : cols(i).ColBase = sCol : cols(i).EsClave = Equals(t.Rows(i)("IsKey"), True) : cols(i).NoNulo = Equals(t.Rows(i)("AllowDBNull"), False)
+            If cols(i).Tipo <> "decimal" Then Continue For
             Dim sTipo = If(sTabla Is Nothing OrElse Not Esq().Tablas.ContainsKey(sTabla), Nothing, Esq().Tipo(sCol, {sTabla}))
             Dim m = If(sTipo Is Nothing, Nothing, Text.RegularExpressions.Regex.Match(sTipo, "\((\d+)\s*,\s*(\d+)\)"))
             If m IsNot Nothing AndAlso m.Success Then cols(i).Precision = CByte(m.Groups(1).Value) : cols(i).Escala = CByte(m.Groups(2).Value)

@@ -27,6 +27,7 @@ Public Module Notificaciones
     Public Sub Cambio(m As Motor, l As List(Of Tok))
         Dim k = l.FindIndex(1, Function(t) t.EsNombre() AndAlso Not t.Es("INTO", "FROM", "TOP"))
         If k < 0 Then Return
+        While k + 2 < l.Count AndAlso l(k + 1).Texto = "." : k += 2 : End While
         Dim sTabla = l(k).Texto
         SyncLock Colas
             For Each s In Suscripciones.Where(Function(x) x.Base.Equals(m.Base, StringComparison.OrdinalIgnoreCase) AndAlso x.Tablas.Contains(sTabla)).ToList()

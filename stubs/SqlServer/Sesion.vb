@@ -6,7 +6,7 @@ Public Class Sesion
     Private ReadOnly objMotor As New Motor()
     Private resp As Respuesta
     Private bRpc As Boolean
-    Private pendiente As Integer() ' token, estado y filas del último DONE, que lleva MORE si algo le sigue
+    Private pendiente As Integer() ' token, estado, filas y orden del último DONE, que lleva MORE si algo le sigue
     Private sBaseLogin As String = "master"
     Private Shared numTransacciones As Long
     Private bytTransaccion As Byte() = New Byte(7) {}
@@ -42,6 +42,8 @@ Public Class Sesion
             Loop
         Catch ex As IO.IOException
         Catch ex As ObjectDisposedException
+        Catch ex As Exception
+            Console.Error.WriteLine("Conexión cerrada por un fallo: " & ex.ToString())
         Finally
             objMotor.Cerrar()
         End Try
@@ -96,7 +98,7 @@ Public Class Sesion
 
     Private Sub Reiniciar()
         If objMotor.bEnTransaccion Then objMotor.Transaccion("R"c)
-        objMotor.bSinCuenta = False
+        objMotor.bSinCuenta = False : objMotor.bInfoClave = False : objMotor.bSoloFormato = False
         If Not objMotor.Base.Equals(sBaseLogin, StringComparison.OrdinalIgnoreCase) Then objMotor.Abrir(sBaseLogin)
         resp.EnvCambio(18, "", "")
     End Sub
@@ -163,6 +165,7 @@ Public Class Sesion
         End Select
         If r.Columnas IsNot Nothing Then
             resp.Metadatos(r.Columnas)
+            If objMotor.bInfoClave Then resp.InfoClave(r.Columnas)
             For Each f In r.Filas : resp.Fila(r.Columnas, f) : Next
             r.Cuenta = r.Filas.Count
         End If

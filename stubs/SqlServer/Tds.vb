@@ -8,6 +8,7 @@ Public Class Columna
     Public Tipo As String
     Public Precision As Byte = 38
     Public Escala As Byte = 0
+    Public Tabla As String, ColBase As String, EsClave As Boolean, NoNulo As Boolean ' para FillSchema / SqlCommandBuilder (NO_BROWSETABLE)
     Public Sub New(sNombre As String, sTipo As String, Optional nEscala As Integer = 0)
         Nombre = sNombre : Tipo = sTipo : Escala = CByte(nEscala)
     End Sub
@@ -163,7 +164,9 @@ Public Class Respuesta
     Public Sub Metadatos(cols As List(Of Columna))
         B(&H81) : U16(cols.Count)
         For Each c In cols
-            I32(0) : U16(9) ' usertype, flags: nullable y actualizable
+            I32(0) : U16(If(c.NoNulo, 8, 9)) ' usertype, flags: nullable y actualizable
+            Dim numFijo = Fijo(c)
+            If numFijo <> 0 Then B(numFijo) : BVarchar(c.Nombre) : Continue For
             Select Case c.Tipo
                 Case "int" : B(&H26, 4)
                 Case "bigint" : B(&H26, 8)
@@ -178,7 +181,6 @@ Public Class Respuesta
                 Case "smalldatetime" : B(&H6F, 4)
                 Case "date" : B(&H28)
                 Case "guid" : B(&H24, 16)
-                Case "varbinary" : B(&HA5) : U16(8000)
                 Case "varbinarymax" : B(&HA5) : U16(&HFFFF)
                 Case "nvarcharmax" : B(&HE7) : U16(&HFFFF) : B(Cotejo)
                 Case "xml" : B(&HF1, 0)
@@ -188,12 +190,42 @@ Public Class Respuesta
         Next
     End Sub
 
+    ''' <summary>Tipo de longitud fija con que SQL Server describe una columna NOT NULL (sus valores van sin byte de longitud); 0 si no lo hay.</summary>
+    Private Shared Function Fijo(c As Columna) As Byte
+        If Not c.NoNulo Then Return 0
+        Dim i = Array.IndexOf({"int", "bigint", "smallint", "tinyint", "bit", "float", "real", "money", "datetime", "smalldatetime"}, c.Tipo)
+        Return If(i < 0, CByte(0), {&H38, &H7F, &H34, &H30, &H32, &H3E, &H3B, &H3C, &H3D, &H3A}(i))
+    End Function
+
+    ''' <summary>TABNAME y COLINFO: tabla de origen, nombre base y clave de cada columna.</summary>
+    Public Sub InfoClave(cols As List(Of Columna))
+        Dim tablas = cols.Where(Function(c) c.Tabla IsNot Nothing).Select(Function(c) c.Tabla).Distinct(StringComparer.OrdinalIgnoreCase).ToList()
+        ConLargo(&HA4, Sub(r)
+                           For Each t In tablas : r.B(1) : r.UsVarchar(t) : Next
+                       End Sub)
+        ConLargo(&HA5, Sub(r)
+                           For i = 0 To cols.Count - 1
+                               Dim c = cols(i)
+                               Dim k = tablas.FindIndex(Function(t) t.Equals(c.Tabla, StringComparison.OrdinalIgnoreCase)) + 1
+                               Dim bOtro = k > 0 AndAlso Not c.ColBase.Equals(c.Nombre, StringComparison.Ordinal)
+                               r.B(CByte(i + 1), CByte(k), CByte(If(k = 0, 4, 0) Or If(c.EsClave, 8, 0) Or If(bOtro, &H20, 0)))
+                               If bOtro Then r.BVarchar(c.ColBase)
+                           Next
+                       End Sub)
+    End Sub
+
     ''' <summary>ROW: cada valor ya convertido al tipo CLR de su columna (o DBNull).</summary>
     Public Sub Fila(cols As List(Of Columna), valores As Object())
         B(&HD1)
         For i = 0 To cols.Count - 1
             Dim v = valores(i)
             Dim bNulo = v Is Nothing OrElse TypeOf v Is DBNull
+            If Fijo(cols(i)) <> 0 Then
+                Dim r As New Respuesta()
+                r.Fila({cols(i).Nombre}.Select(Function(n) New Columna(n, cols(i).Tipo)).ToList(), {If(bNulo, Valor0(cols(i).Tipo), v)})
+                B(r.ms.ToArray().Skip(2).ToArray()) ' sin el token ni el byte de longitud
+                Continue For
+            End If
             Select Case cols(i).Tipo
                 Case "int" : If bNulo Then B(0) Else B(4) : w.Write(CInt(v))
                 Case "bigint" : If bNulo Then B(0) Else B(8) : w.Write(CLng(v))
@@ -239,8 +271,6 @@ Public Class Respuesta
                         B(3, CByte(n And 255), CByte((n >> 8) And 255), CByte(n >> 16))
                     End If
                 Case "guid" : If bNulo Then B(0) Else B(16) : B(CType(v, Guid).ToByteArray())
-                Case "varbinary"
-                    If bNulo Then U16(&HFFFF) Else U16(CType(v, Byte()).Length) : B(CType(v, Byte()))
                 Case "varbinarymax" : Plp(If(bNulo, Nothing, CType(v, Byte())))
                 Case "nvarcharmax", "xml" : Plp(If(bNulo, Nothing, Encoding.Unicode.GetBytes(CStr(v))))
                 Case Else
@@ -248,6 +278,10 @@ Public Class Respuesta
             End Select
         Next
     End Sub
+
+    Private Shared Function Valor0(sTipo As String) As Object
+        Return If(sTipo.Contains("date"), CObj(New DateTime(1900, 1, 1)), If(sTipo = "bit", CObj(False), 0))
+    End Function
 
     Private Sub Plp(d As Byte())
         If d Is Nothing Then w.Write(-1L) : Return

@@ -44,6 +44,7 @@ End Class
 Public Module Traductor
     Private ReadOnly Catalogo As String() = {"TABLES", "COLUMNS", "OBJECTS", "DATABASES", "SYSOBJECTS", "SYSCOLUMNS", "SYSDATABASES", "KEY_COLUMN_USAGE",
         "TABLE_CONSTRAINTS", "INDEXES", "SERVICE_QUEUES", "SERVICES", "DATABASE_PRINCIPALS", "VIEWS", "SCHEMATA"}
+    Private ReadOnly PatronIsoCorta As New Text.RegularExpressions.Regex("^\d{4}-\d{2}-\d{2}([ T]\d{1,2}:\d{2}(:\d{2})?)?$")
     Private ReadOnly FuncTexto As String() = {"TSQL_LEFT", "TSQL_RIGHT", "SUBSTR", "SUBSTRING", "REPLACE", "UPPER", "LOWER", "LTRIM", "RTRIM", "TRIM",
         "DATENAME", "SPACE", "REPLICATE", "NEWID"}
 
@@ -120,6 +121,8 @@ Public Module Traductor
             End If
             If t.Tipo <> "I"c Then Continue For
             If t.Up = "CURRENT_TIMESTAMP" Then l(i) = New Tok("I"c, "getdate()") : Continue For
+            If t.Up = "COLLATE" AndAlso i + 1 < l.Count Then l(i + 1) = New Tok("I"c, "TSQL") : Continue For
+            If t.Up = "WITH" AndAlso bLlamada AndAlso i + 2 < l.Count AndAlso l(i + 2).Es("NOLOCK", "ROWLOCK", "UPDLOCK", "READUNCOMMITTED", "HOLDLOCK") Then l.RemoveRange(i, Cierre(l, i + 1) - i + 1) : Continue For
             If Not bLlamada Then Continue For
             Select Case t.Up
                 Case "ISNULL" : l(i) = New Tok("I"c, "ifnull")
@@ -233,7 +236,7 @@ Public Module Traductor
         For i = 0 To l.Count - 1
             Dim t = l(i)
             If t.Tipo <> "S"c Then Continue For
-            Dim bDmy = PatronDmy.IsMatch(t.Texto), bHora = PatronHora.IsMatch(t.Texto)
+            Dim bDmy = PatronDmy.IsMatch(t.Texto), bHora = PatronHora.IsMatch(t.Texto) OrElse PatronIsoCorta.IsMatch(t.Texto)
             If Not bDmy AndAlso Not bHora Then Continue For
             Dim otro As Tok = Nothing
             If i > 0 AndAlso l(i - 1).Tipo = "O"c AndAlso comparadores.Contains(l(i - 1).Texto) AndAlso i > 1 Then

@@ -142,6 +142,7 @@ Public Module Errores
         If m.Success Then Return New ErrorSql(207, "Invalid column name '" & m.Groups(2).Value & "'.")
         If s.Contains("UNIQUE constraint failed") Then Return New ErrorSql(2627, "Violation of PRIMARY KEY constraint. Cannot insert duplicate key. (" & s & ")")
         If s.Contains("NOT NULL constraint failed") Then Return New ErrorSql(515, "Cannot insert the value NULL into column. (" & s & ")")
+        If s.StartsWith("Must add values for the following parameters") Then Return New ErrorSql(137, "Must declare the scalar variable """ & s.Substring(s.IndexOf(":"c) + 1).Trim().Split(","c)(0) & """.")
         If s.Contains("syntax error") Then Return New ErrorSql(102, "Incorrect syntax. (" & s & ")")
         Return New ErrorSql(50000, If(TypeOf ex Is SqliteException, s, ex.GetType().Name & ": " & s & ex.StackTrace))
     End Function

@@ -4218,7 +4218,7 @@ CREATE TABLE [dbo].[Inciden] (
 	[fecFecha] [datetime] NULL,
 	[nNumDocumento] [nvarchar](255) NULL,
 	[sHora] [nvarchar](255) NULL,
-	[strDatos] [nvarchar](255) NULL,
+	[strDatos] [nvarchar](max) NULL,
 	[strTipoDocumento] [nvarchar](255) NULL,
 	[strUsuario] [nvarchar](255) NULL
 )

@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress: the types of DevExpress.Utils.Html that the program uses (HTML templates and the elements found in them by id).
 ' A template is read into a tree of elements (tag, id, text); styles set from code are kept and used when the text is drawn.
+' An id that the template lacks (its resources are blank placeholders) is added empty when asked for.
 Imports System.Text.RegularExpressions
 Imports DevExpress.Utils.Html.Internal
 
@@ -98,10 +99,20 @@ Namespace DevExpress.Utils.Html
             End Set
         End Property
 
+        ''' <summary>El elemento con ese id; si la plantilla no lo tiene (falta la plantilla), se añade vacío para que guarde lo que se le fije.</summary>
         Public Function FindElementById(id As String) As DxHtmlElement
+            Dim elemento As DxHtmlElement = Buscar(id)
+            If elemento Is Nothing Then
+                elemento = New DxHtmlElement With {.Id = id, .TagName = "div", .ParentElement = Me}
+                Children.Add(elemento)
+            End If
+            Return elemento
+        End Function
+
+        Private Function Buscar(id As String) As DxHtmlElement
             For Each hijo As DxHtmlElement In Children
                 If String.Equals(hijo.Id, id, StringComparison.OrdinalIgnoreCase) Then Return hijo
-                Dim encontrado As DxHtmlElement = hijo.FindElementById(id)
+                Dim encontrado As DxHtmlElement = hijo.Buscar(id)
                 If encontrado IsNot Nothing Then Return encontrado
             Next
             Return Nothing

@@ -111,7 +111,9 @@ Namespace DevExpress.XtraBars.Ribbon
             For i As Integer = 0 To visibles.Count - 1
                 Dim pagina As RibbonPage = visibles(i)
                 Dim boton As New ToolStripButton(pagina.Text) With {.Checked = pagina Is _selectedPage}
-                AddHandler boton.Click, Sub() SelectedPage = pagina
+                AddHandler boton.Click, Sub()
+                                            If pagina Is _selectedPage Then Minimized = Not _minimized Else SelectedPage = pagina
+                                        End Sub
                 _pestañas.Items.Insert(i, boton)
             Next
             Dim links As New List(Of BarItemLink)
@@ -295,9 +297,16 @@ Namespace DevExpress.XtraBars.Ribbon
             For Each item As GalleryItem In Gallery.Groups.SelectMany(Function(g) g.Items)
                 Dim casilla As New CheckBox With {.Appearance = Appearance.Button, .Image = item.ImageOptions.Image, .Text = item.Caption, .Checked = item.Checked,
                     .Size = If(Gallery.ItemSize.IsEmpty, New Size(120, 120), Gallery.ItemSize), .TextImageRelation = TextImageRelation.ImageAboveText}
-                AddHandler casilla.CheckedChanged, Sub() item.Checked = casilla.Checked
+                AddHandler casilla.CheckedChanged, Sub()
+                                                      item.Checked = casilla.Checked
+                                                      If Not casilla.Checked OrElse Gallery.ItemCheckMode <> DevExpress.XtraBars.Ribbon.Gallery.ItemCheckMode.SingleCheck Then Return
+                                                      For Each otra As CheckBox In _lista.Controls.OfType(Of CheckBox)().Where(Function(c) c IsNot casilla)
+                                                          otra.Checked = False
+                                                      Next
+                                                  End Sub
                 _lista.Controls.Add(casilla)
             Next
+            _lista.BringToFront()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

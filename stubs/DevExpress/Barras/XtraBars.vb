@@ -104,7 +104,6 @@ Namespace DevExpress.XtraBars
         Public Property Alignment As BarItemLinkAlignment
         Public Property ImageToTextAlignment As BarItemImageToTextAlignment
         Public Property SuperTip As SuperToolTip
-        Friend Property Manager As BarManager
         Friend Property Ribbon As Ribbon.RibbonControl
         Public ReadOnly Property ItemAppearance As New StateAppearances
         Public ReadOnly Property ItemInMenuAppearance As New StateAppearances
@@ -362,11 +361,9 @@ Namespace DevExpress.XtraBars
         End Sub
         Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, caption As String, beginGroup As Boolean, visible As Boolean, mostrar As Boolean, width As Integer, imagen As Object, paintStyle As BarItemPaintStyle, keyTip As String, dropDownKeyTip As String)
             Me.New(item, beginGroup)
-            Me.PaintStyle = paintStyle
         End Sub
         Public Property Item As BarItem
         Public Property BeginGroup As Boolean
-        Public Property PaintStyle As BarItemPaintStyle
     End Class
 
     Public Class OptionsBar
@@ -432,10 +429,8 @@ Namespace DevExpress.XtraBars
         Implements ISupportInitialize, Utils.Menu.IDXMenuManager
 
         Public Sub New()
-            Items.AlAñadir = Sub(i) i.Manager = Me
         End Sub
         Public Sub New(container As IContainer)
-            Me.New()
             container?.Add(Me)
         End Sub
 

@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress: the HTML members of DevExpress.XtraEditors.HtmlContentControl and DirectXForm (their base classes are in Editores).
-' The template's texts are drawn; an id the code asks for and the template lacks is added empty, so styles set on it are kept.
+' The template's texts are drawn; element ids found in it raise the form's click event.
 Imports DevExpress.Utils.Html
 
 Namespace DevExpress.XtraEditors
@@ -43,13 +43,8 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Function FindElementById(id As String) As DxHtmlElement
-            Dim elemento As DxHtmlElement = Raiz.FindElementById(id)
-            If elemento Is Nothing Then
-                elemento = New DxHtmlElement With {.Id = id, .TagName = "div", .ParentElement = Raiz}
-                Raiz.Children.Add(elemento)
-            End If
             Invalidate()
-            Return elemento
+            Return Raiz.FindElementById(id)
         End Function
     End Class
 

@@ -1,22 +1,15 @@
-' Stand-in for DevExpress: the types of DevExpress.Data.Filtering that the program uses.
-' A criteria tree (properties, values, functions, groups) that can be printed and evaluated
-' against a row, plus the registry of custom functions (the accent-insensitive search registers one).
+' Stand-in for DevExpress: the types of DevExpress.Data.Filtering that the program uses (a criteria tree that prints and evaluates rows, and the registry of custom functions).
 Imports System.Collections.ObjectModel
 Imports System.Globalization
 
 Namespace DevExpress.Data.Filtering
 
     Public Enum FilterCondition
-        [Default]
         Contains
         StartsWith
-        [Like]
-        [Equals]
     End Enum
 
     Public Enum FindPanelParserKind
-        [Default] = 0
-        Mixed = 1
         [And] = 2
         [Or] = 3
         Exact = 4
@@ -24,7 +17,6 @@ Namespace DevExpress.Data.Filtering
     End Enum
 
     Public Enum FunctionOperatorType
-        [None]
         [Custom]
         Contains
         StartsWith
@@ -52,30 +44,11 @@ Namespace DevExpress.Data.Filtering
         [Like]
     End Enum
 
-    Public Enum FunctionCategory
-        DateTime
-        Logical
-        Math
-        Text
-        All
-    End Enum
-
     ''' <summary>A function that criteria can call by name (registered with CriteriaOperator.RegisterCustomFunction).</summary>
     Public Interface ICustomFunctionOperator
         ReadOnly Property Name As String
         Function Evaluate(ParamArray operands As Object()) As Object
         Function ResultType(ParamArray operands As Type()) As Type
-    End Interface
-
-    ''' <summary>A custom function that also describes its operands (for filter editors).</summary>
-    Public Interface ICustomFunctionOperatorBrowsable
-        Inherits ICustomFunctionOperator
-        ReadOnly Property MinOperandCount As Integer
-        ReadOnly Property MaxOperandCount As Integer
-        Function IsValidOperandCount(count As Integer) As Boolean
-        Function IsValidOperandType(operandIndex As Integer, operandCount As Integer, type As Type) As Boolean
-        ReadOnly Property Category As FunctionCategory
-        ReadOnly Property Description As String
     End Interface
 
     Public Class CriteriaOperatorCollection

@@ -1,5 +1,4 @@
-' Stand-in for DevExpress: the types of DevExpress.Data.Helpers that the program uses.
-' The find-panel text parser: words, quoted phrases and "field:value" prefixes.
+' Stand-in for DevExpress: the types of DevExpress.Data.Helpers that the program uses (the find-panel text parser).
 Namespace DevExpress.Data.Helpers
 
     ''' <summary>One searched value, with the column it is limited to ("" for all columns).</summary>

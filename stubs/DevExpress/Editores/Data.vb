@@ -2,7 +2,6 @@
 Namespace DevExpress.Data
 
     Public Enum ColumnSortOrder
-        [None] = 0
         Ascending = 1
         Descending = 2
     End Enum
@@ -15,12 +14,9 @@ Namespace DevExpress.Data
 
     Public Enum SummaryItemType
         Sum = 0
-        Min = 1
-        Max = 2
         Count = 3
         Average = 4
         [Custom] = 5
-        [None] = 6
     End Enum
 
     Public Enum UnboundColumnType

@@ -5,25 +5,14 @@ Namespace DevExpress.Drawing
     Public Enum DXFontStyle
         Regular = 0
         Bold = 1
-        Italic = 2
-        Underline = 4
-        Strikeout = 8
     End Enum
 
     Public Enum DXGraphicsUnit
-        World = 0
-        Display = 1
-        Pixel = 2
         Point = 3
-        Inch = 4
-        Document = 5
-        Millimeter = 6
     End Enum
 
     Public Enum DXStringAlignment
         Near
-        Center
-        Far
     End Enum
 
     Public Class DXFontAdditionalProperty

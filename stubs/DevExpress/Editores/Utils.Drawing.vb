@@ -1,5 +1,4 @@
-' Stand-in for DevExpress: the types of DevExpress.Utils.Drawing that the program uses.
-' Custom-draw helpers: a GraphicsCache wraps the Graphics the stand-in paints with.
+' Stand-in for DevExpress: the types of DevExpress.Utils.Drawing that the program uses (custom-draw helpers over a Graphics).
 Imports System.Drawing.Drawing2D
 
 Namespace DevExpress.Utils.Drawing

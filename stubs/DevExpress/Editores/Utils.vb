@@ -1,5 +1,4 @@
-' Stand-in for DevExpress: the types of DevExpress.Utils that the program uses.
-' Appearance, images and tooltips only store what the designers and the code give them.
+' Stand-in for DevExpress: the types of DevExpress.Utils that the program uses (appearance, images and tooltips are stored only).
 Imports System.ComponentModel
 Imports System.Collections.ObjectModel
 Imports System.Drawing.Drawing2D
@@ -36,7 +35,6 @@ Namespace DevExpress.Utils
     End Enum
 
     Public Enum WordWrap
-        [Default] = 0
         Wrap = 1
         NoWrap = 2
     End Enum
@@ -58,7 +56,6 @@ Namespace DevExpress.Utils
     End Enum
 
     Public Enum ToolTipIconType
-        [None]
         [Error]
     End Enum
 
@@ -237,7 +234,6 @@ Namespace DevExpress.Utils
         Public Property SvgImageColorizationMode As SvgImageColorizationMode
         Public ReadOnly Property ImageUri As New DxImageUri
         Public Property AllowGlyphSkinning As DefaultBoolean = DefaultBoolean.Default
-        Public Property ImageIndex As Integer = -1
     End Class
 
     Public Class ToolTipItemImageOptions
@@ -328,7 +324,6 @@ Namespace DevExpress.Utils
         End Sub
         Public Property ImageSize As Size = New Size(16, 16)
         Public Property ImageStream As ImageCollectionStreamer
-        Public ReadOnly Property Images As New List(Of Image)
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
@@ -405,7 +400,7 @@ Namespace DevExpress.Utils
 
     Public Delegate Sub ToolTipControllerGetActiveObjectInfoEventHandler(sender As Object, e As ToolTipControllerGetActiveObjectInfoEventArgs)
 
-    ''' <summary>Gives controls their tooltips; asks the code through GetActiveObjectInfo.</summary>
+    ''' <summary>The tooltips of controls (stored only: GetActiveObjectInfo is never raised).</summary>
     Public Class ToolTipController
         Inherits Component
         Implements ISupportInitialize
@@ -414,13 +409,6 @@ Namespace DevExpress.Utils
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
         Public Event GetActiveObjectInfo As ToolTipControllerGetActiveObjectInfoEventHandler
-
-        ''' <summary>Asks the handlers what to show for a point of a control.</summary>
-        Public Function RequestInfo(control As Control, position As Point) As ToolTipControlInfo
-            Dim e As New ToolTipControllerGetActiveObjectInfoEventArgs(control, position)
-            RaiseEvent GetActiveObjectInfo(Me, e)
-            Return e.Info
-        End Function
     End Class
 
     ''' <summary>Argument checks, as DevExpress code calls them.</summary>

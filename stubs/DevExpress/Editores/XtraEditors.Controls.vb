@@ -1,5 +1,4 @@
-' Stand-in for DevExpress: the types of DevExpress.XtraEditors.Controls that the program uses.
-' Editor buttons, item collections and the arguments of the editors' events.
+' Stand-in for DevExpress: the types of DevExpress.XtraEditors.Controls that the program uses (editor buttons, item collections, event arguments).
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports DevExpress.Utils
@@ -11,10 +10,8 @@ Namespace DevExpress.XtraEditors.Controls
         NoBorder = 1
         Simple = 2
         Flat = 3
-        HotFlat = 4
         UltraFlat = 5
         Style3D = 6
-        Office2003 = 7
     End Enum
 
     Public Enum ButtonPredefines
@@ -28,8 +25,6 @@ Namespace DevExpress.XtraEditors.Controls
         OK = 6
         Plus = 7
         Minus = 8
-        Undo = 9
-        Redo = 10
         Delete = 11
         Ellipsis = 12
         Combo = 13
@@ -42,7 +37,6 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Enum CameraMenuItemVisibility
         [Auto] = 0
-        Always = 1
         Disabled = 2
     End Enum
 
@@ -64,18 +58,15 @@ Namespace DevExpress.XtraEditors.Controls
     End Enum
 
     Public Enum CheckStyles
-        Standard = 0
         Style1 = 1
         Style3 = 3
     End Enum
 
     Public Enum EditValueChangedFiringMode
         [Default]
-        Buffered
     End Enum
 
     Public Enum PaintStyles
-        [Default]
         Light
     End Enum
 
@@ -100,16 +91,12 @@ Namespace DevExpress.XtraEditors.Controls
     End Enum
 
     Public Enum PictureStoreMode
-        [Default]
-        [Object]
         Image
-        ByteArray
     End Enum
 
     Public Enum ShowDropDown
         Never
         SingleClick
-        DoubleClick
     End Enum
 
     Public Enum TextEditStyles
@@ -139,9 +126,7 @@ Namespace DevExpress.XtraEditors.Controls
             Me.Width = width
             _enabled = enabled
             _visible = visible
-            Me.IsLeft = isLeft
             If imageOptions IsNot Nothing Then Me.ImageOptions = imageOptions
-            Me.Shortcut = shortcut
             Me.ToolTip = toolTip
             Me.Tag = tag
             Me.SuperTip = superTip
@@ -156,11 +141,9 @@ Namespace DevExpress.XtraEditors.Controls
         Public Property Kind As ButtonPredefines
         Public Property Caption As String = ""
         Public Property Width As Integer = -1
-        Public Property IsLeft As Boolean
         Public Property Tag As Object
         Public Property ToolTip As String = ""
         Public Property SuperTip As SuperToolTip
-        Public Property Shortcut As KeyShortcut
         Public Property ImageOptions As New EditorButtonImageOptions
 
         Public Property Visible As Boolean
@@ -294,25 +277,10 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Delegate Sub CloseUpEventHandler(sender As Object, e As CloseUpEventArgs)
 
-    Public Enum ExceptionMode
-        DisplayError
-        ThrowException
-        NoAction
-        Ignore
-    End Enum
-
     Public Class InvalidValueExceptionEventArgs
         Inherits EventArgs
-        Public Sub New(errorText As String, value As Object)
-            Me.ErrorText = errorText
-            Me.Value = value
-        End Sub
         Public Property ErrorText As String
-        Public ReadOnly Property Value As Object
-        Public Property ExceptionMode As ExceptionMode
     End Class
-
-    Public Delegate Sub InvalidValueExceptionEventHandler(sender As Object, e As InvalidValueExceptionEventArgs)
 
     ''' <summary>Items of a ComboBoxEdit.</summary>
     Public Class ComboBoxItemCollection
@@ -363,15 +331,9 @@ Namespace DevExpress.XtraEditors.Controls
         End Sub
         Public Sub New(description As String, value As Object, imageIndex As Integer)
             Me.New(description, value)
-            Me.ImageIndex = imageIndex
-        End Sub
-        Public Sub New(description As String, imageIndex As Integer)
-            Me.New(description, CObj(description))
-            Me.ImageIndex = imageIndex
         End Sub
         Public Property Description As String = ""
         Public Property Value As Object
-        Public Property ImageIndex As Integer = -1
         Public Overrides Function ToString() As String
             Return Description
         End Function

@@ -1,5 +1,4 @@
-' Stand-in for DevExpress: the data editors of DevExpress.XtraEditors (BaseEdit and the text-based editors).
-' An editor is a Control hosting a Windows Forms control; EditValue is the value, Text what it shows.
+' Stand-in for DevExpress: the data editors of DevExpress.XtraEditors (a Control hosting a Windows Forms control; EditValue is the value, Text what it shows).
 Imports System.ComponentModel
 Imports System.Globalization
 Imports DevExpress.Utils
@@ -25,7 +24,16 @@ Namespace DevExpress.XtraEditors
             _properties = CreateRepositoryItem()
             _properties.OwnerEdit = Me
             AddHandler _properties.Appearance.Changed, Sub(s, e) OnPropertiesChanged()
-            TabStop = True
+            ' The inner control takes the focus and the tab stops; the editor forwards Focus() and Select() to it.
+            SetStyle(ControlStyles.Selectable, False)
+        End Sub
+
+        Protected Overrides Sub [Select](directed As Boolean, forward As Boolean)
+            If _inner IsNot Nothing AndAlso _inner.CanSelect Then
+                _inner.Select()
+            Else
+                MyBase.Select(directed, forward)
+            End If
         End Sub
 
         Protected Overridable Function CreateRepositoryItem() As RepositoryItem
@@ -42,13 +50,6 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Properties As RepositoryItem
             Get
                 Return _properties
-            End Get
-        End Property
-
-        ''' <summary>The DevExpress name of the editor.</summary>
-        Public Overridable ReadOnly Property EditorTypeName As String
-            Get
-                Return _properties.EditorTypeName
             End Get
         End Property
 
@@ -124,19 +125,8 @@ Namespace DevExpress.XtraEditors
 
         Protected Overridable Sub OnEditValueChanged()
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
-            OnDataBindingsWrite()
         End Sub
 
-        Private Sub OnDataBindingsWrite()
-            For Each b As Binding In DataBindings
-                If b.PropertyName = "EditValue" Then
-                    Try
-                        b.WriteValue()
-                    Catch ex As Exception
-                    End Try
-                End If
-            Next
-        End Sub
 
         ''' <summary>Shows EditValue in the inner control.</summary>
         Protected Overridable Sub UpdateDisplay()
@@ -183,6 +173,11 @@ Namespace DevExpress.XtraEditors
         End Sub
 
 
+        Protected Overrides Sub OnBackColorChanged(e As EventArgs)
+            MyBase.OnBackColorChanged(e)
+            If TypeOf _inner Is TextBoxBase AndAlso BackColor.A = 255 Then _inner.BackColor = BackColor
+        End Sub
+
         ' ---- focus and events of the inner control, raised as the editor's own ----
 
         Protected Overrides Sub OnGotFocus(e As EventArgs)
@@ -219,7 +214,8 @@ Namespace DevExpress.XtraEditors
             If e.KeyCode = Keys.Enter AndAlso EnterMoveNextControl AndAlso Not e.Control AndAlso Not e.Alt AndAlso Not IsMultiline() Then
                 e.Handled = True
                 e.SuppressKeyPress = True
-                If Parent IsNot Nothing Then Parent.SelectNextControl(Me, Not e.Shift, True, True, True)
+                Dim root As Control = If(FindForm(), CType(Parent, Control))
+                If root IsNot Nothing Then root.SelectNextControl(DirectCast(sender, Control), Not e.Shift, True, True, True)
             End If
         End Sub
 
@@ -341,8 +337,6 @@ Namespace DevExpress.XtraEditors
             Dim p As RepositoryItemTextEdit = Properties
             _box.ReadOnly = p.ReadOnly
             If p.PasswordChar <> Nothing Then _box.PasswordChar = p.PasswordChar
-            _box.CharacterCasing = p.CharacterCasing
-            If p.MaxLength > 0 Then _box.MaxLength = p.MaxLength
             _box.BorderStyle = If(BorderStyle = BorderStyles.NoBorder OrElse p.BorderStyle = BorderStyles.NoBorder,
                                   System.Windows.Forms.BorderStyle.None, System.Windows.Forms.BorderStyle.FixedSingle)
             If p.Appearance.HasFont Then _box.Font = p.Appearance.Font
@@ -666,11 +660,6 @@ Namespace DevExpress.XtraEditors
                 Return DirectCast(MyBase.Properties, RepositoryItemHyperLinkEdit)
             End Get
         End Property
-        Public Event OpenLink As EventHandler
-        Protected Overrides Sub OnDoubleClick(e As EventArgs)
-            MyBase.OnDoubleClick(e)
-            RaiseEvent OpenLink(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     ''' <summary>A check box: EditValue is Boolean (or ValueChecked/ValueUnchecked), Checked follows it.</summary>
@@ -698,7 +687,6 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Event CheckedChanged As EventHandler
-        Public Event CheckStateChanged As EventHandler
 
         Public Property Checked As Boolean
             Get
@@ -727,37 +715,26 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        ''' <summary>Maps what the code stores (Boolean, 0/1, "True", DBNull) to the checked/unchecked values.</summary>
+        ''' <summary>What the code stores (Boolean, 0/1, "True", DBNull) as a Boolean; Nothing (grayed) only with AllowGrayed.</summary>
         Private Function NormalizeValue(value As Object) As Object
-            Dim p As RepositoryItemCheckEdit = Properties
-            If value Is Nothing OrElse TypeOf value Is DBNull Then Return If(p.AllowGrayed, p.ValueGrayed, p.ValueUnchecked)
-            If Object.Equals(value, p.ValueChecked) OrElse Object.Equals(value, p.ValueUnchecked) Then Return value
-            Dim b As Boolean
+            If value Is Nothing OrElse TypeOf value Is DBNull Then Return If(Properties.AllowGrayed, Nothing, CObj(False))
+            If TypeOf value Is Boolean Then Return value
             Try
                 If TypeOf value Is String Then
                     Dim s As String = CStr(value).Trim()
-                    b = s = "1" OrElse s.Equals("true", StringComparison.OrdinalIgnoreCase) OrElse s = "-1" OrElse s.Equals("s", StringComparison.OrdinalIgnoreCase)
-                Else
-                    b = Convert.ToBoolean(value)
+                    Return s = "1" OrElse s = "-1" OrElse s.Equals("true", StringComparison.OrdinalIgnoreCase)
                 End If
+                Return Convert.ToBoolean(value)
             Catch ex As Exception
-                b = False
+                Return False
             End Try
-            Return If(b, p.ValueChecked, p.ValueUnchecked)
         End Function
 
         Protected Overrides Sub UpdateDisplay()
             If _check Is Nothing Then Return
-            Dim p As RepositoryItemCheckEdit = Properties
             Dim v As Object = MyBase.EditValue
-            Dim st As CheckState
-            If Object.Equals(v, p.ValueChecked) Then
-                st = CheckState.Checked
-            ElseIf Object.Equals(v, p.ValueUnchecked) Then
-                st = CheckState.Unchecked
-            Else
-                st = If(p.AllowGrayed, CheckState.Indeterminate, CheckState.Unchecked)
-            End If
+            Dim st As CheckState = If(v Is Nothing, If(Properties.AllowGrayed, CheckState.Indeterminate, CheckState.Unchecked),
+                                      If(CBool(v), CheckState.Checked, CheckState.Unchecked))
             If _check.CheckState <> st Then
                 Updating = True
                 Try
@@ -765,18 +742,13 @@ Namespace DevExpress.XtraEditors
                 Finally
                     Updating = False
                 End Try
-                RaiseEvent CheckStateChanged(Me, EventArgs.Empty)
                 RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             End If
         End Sub
 
         Private Sub Check_CheckStateChanged(sender As Object, e As EventArgs)
             If Updating Then Return
-            Dim p As RepositoryItemCheckEdit = Properties
-            Dim v As Object = If(_check.CheckState = CheckState.Checked, p.ValueChecked,
-                                 If(_check.CheckState = CheckState.Unchecked, p.ValueUnchecked, p.ValueGrayed))
-            SetEditValue(v, False)
-            RaiseEvent CheckStateChanged(Me, EventArgs.Empty)
+            SetEditValue(If(_check.CheckState = CheckState.Indeterminate, Nothing, CObj(_check.CheckState = CheckState.Checked)), False)
             RaiseEvent CheckedChanged(Me, EventArgs.Empty)
         End Sub
 

@@ -4,12 +4,10 @@ Namespace DevExpress.XtraEditors.Events
     ''' <summary>The context menu an editor is about to show.</summary>
     Public Class PopupMenuShowingEventArgs
         Inherits System.ComponentModel.CancelEventArgs
-        Public Sub New(menu As Object, point As Point)
+        Public Sub New(menu As Object)
             Me.Menu = menu
-            Me.Point = point
         End Sub
         Public ReadOnly Property Menu As Object
-        Public ReadOnly Property Point As Point
     End Class
 
     Public Delegate Sub PopupMenuShowingEventHandler(sender As Object, e As PopupMenuShowingEventArgs)

@@ -2,13 +2,9 @@
 Namespace DevExpress.XtraEditors.Mask
 
     Public Enum MaskType
-        [None] = 0
         DateTime = 1
         DateTimeAdvancingCaret = 2
         Numeric = 3
-        RegEx = 4
-        Regular = 5
-        Simple = 6
     End Enum
 
     ''' <summary>The legacy mask of a text editor (Properties.Mask).</summary>

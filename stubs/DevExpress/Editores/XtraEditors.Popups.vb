@@ -1,5 +1,4 @@
-' Stand-in for DevExpress: the editors of DevExpress.XtraEditors that open a drop-down
-' (combo boxes, dates, lookups). The drop-down is a borderless form under the editor.
+' Stand-in for DevExpress: the editors of DevExpress.XtraEditors that open a drop-down (combo boxes, dates, lookups), shown as a borderless form under the editor.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -43,7 +42,6 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Event Popup As EventHandler
-        Public Event QueryPopUp As CancelEventHandler
         Public Event QueryCloseUp As CancelEventHandler
         Public Event CloseUp As CloseUpEventHandler
         Public Event Closed As ClosedEventHandler
@@ -69,8 +67,7 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Protected Overridable Function GetPopupSize() As Size
-            Dim p As Size = Properties.PopupFormSize
-            Return New Size(Math.Max(Width, If(p.Width > 0, p.Width, 200)), If(p.Height > 0, p.Height, 200))
+            Return New Size(Math.Max(Width, 200), 200)
         End Function
 
         Protected ReadOnly Property PopupContent As Control
@@ -81,9 +78,6 @@ Namespace DevExpress.XtraEditors
 
         Public Overridable Sub ShowPopup()
             If IsPopupOpen OrElse Not Enabled OrElse Not Visible OrElse [ReadOnly] Then Return
-            Dim q As New CancelEventArgs()
-            RaiseEvent QueryPopUp(Me, q)
-            If q.Cancel Then Return
             If _content Is Nothing Then
                 _content = CreatePopupContent()
                 If _content Is Nothing Then Return
@@ -102,7 +96,8 @@ Namespace DevExpress.XtraEditors
             If pt.Y + size.Height > area.Bottom Then pt.Y = Math.Max(area.Top, PointToScreen(Point.Empty).Y - size.Height)
             If pt.X + size.Width > area.Right Then pt.X = Math.Max(area.Left, area.Right - size.Width)
             _host.Bounds = New Rectangle(pt, size)
-            Dim owner As Form = FindForm()
+            ' The owner of a pop-up window must be a top-level form (not an MDI child).
+            Dim owner As Form = TryCast(TopLevelControl, Form)
             If owner IsNot Nothing AndAlso _host.Owner IsNot owner Then _host.Owner = owner
             _host.Show()
             _host.Activate()
@@ -133,11 +128,10 @@ Namespace DevExpress.XtraEditors
                 Dim ce As New CloseUpEventArgs(If(accept, GetPopupValue(), EditValue), accept, mode)
                 RaiseEvent CloseUp(Me, ce)
                 _host.Hide()
-                Dim owner As Form = FindForm()
+                Dim owner As Form = TryCast(TopLevelControl, Form)
                 If owner IsNot Nothing AndAlso owner.Visible Then owner.Activate()
                 If ce.AcceptValue Then EditValue = ce.Value
                 RaiseEvent Closed(Me, New ClosedEventArgs(mode))
-                If InnerControl IsNot Nothing AndAlso InnerControl.CanFocus AndAlso ContainsFocus = False AndAlso (owner Is Nothing OrElse owner.ActiveControl Is Me OrElse owner.ActiveControl Is Nothing) Then InnerControl.Focus()
             Finally
                 _closing = False
             End Try
@@ -290,7 +284,7 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overrides Function GetPopupSize() As Size
-            Dim rows As Integer = Math.Max(1, Math.Min(Properties.Items.Count, Math.Max(Properties.DropDownRows, 7)))
+            Dim rows As Integer = Math.Max(1, Math.Min(Properties.Items.Count, 7))
             Return New Size(Math.Max(Width, 120), rows * (Font.Height + 3) + 4)
         End Function
 
@@ -561,8 +555,8 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overrides Function GetPopupSize() As Size
-            Dim cal As MonthCalendar = DirectCast(PopupContent, MonthCalendar)
-            Return New Size(cal.PreferredSize.Width + 2, cal.PreferredSize.Height + 2)
+            Dim sz As Size = DirectCast(PopupContent, MonthCalendar).SingleMonthSize
+            Return If(sz.Width > 0 AndAlso sz.Height > 0, New Size(sz.Width + 4, sz.Height + 4), New Size(240, 180))
         End Function
 
         Protected Overrides Function GetPopupValue() As Object
@@ -741,8 +735,7 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Protected Overrides Function GetPopupSize() As Size
-            Dim p As Size = Properties.PopupFormSize
-            Return New Size(Math.Max(Width, If(p.Width > 0, p.Width, 350)), If(p.Height > 0, p.Height, 250))
+            Return New Size(Math.Max(Width, 350), 250)
         End Function
     End Class
 
@@ -987,8 +980,7 @@ Namespace DevExpress.XtraEditors
             ApplyFilter()
         End Sub
 
-        ''' <summary>Filters the client with the current text now.</summary>
-        Public Sub ApplyFilter()
+        Private Sub ApplyFilter()
             If Client IsNot Nothing Then Client.ApplyFindFilter(Text)
         End Sub
 

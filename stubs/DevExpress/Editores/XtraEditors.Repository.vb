@@ -1,5 +1,4 @@
-' Stand-in for DevExpress: the types of DevExpress.XtraEditors.Repository that the program uses.
-' A RepositoryItem holds an editor's settings (its Properties); editors read them back.
+' Stand-in for DevExpress: the types of DevExpress.XtraEditors.Repository that the program uses (an editor's settings, its Properties).
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -7,9 +6,6 @@ Imports DevExpress.XtraEditors.Controls
 Namespace DevExpress.XtraEditors.Repository
 
     Public Enum CalendarView
-        [Default] = 0
-        Classic = 1
-        Vista = 2
         ClassicNew = 3
         TouchUI = 4
         Fluent = 5
@@ -46,12 +42,10 @@ Namespace DevExpress.XtraEditors.Repository
     End Enum
 
     Public Enum TimeEditStyle
-        SpinButtons
         TouchUI
     End Enum
 
     Public Enum ZoomingOperationMode
-        [Default]
         MouseWheel
     End Enum
 
@@ -78,10 +72,17 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property Tag As Object
         Public Property TabIndex As Integer
 
-        ''' <summary>The DevExpress name of the editor (the code compares it as a string).</summary>
-        Public Overridable ReadOnly Property EditorTypeName As String
+        ''' <summary>The DevExpress name of the editor (the code compares it as a string): the class name without "RepositoryItem".</summary>
+        Public ReadOnly Property EditorTypeName As String
             Get
-                Return "BaseEdit"
+                Dim n As String = Me.GetType().Name
+                If n.StartsWith("RepositoryItem") Then n = n.Substring(14)
+                Select Case n
+                    Case "", "Base" : Return "BaseEdit"
+                    Case "ComboBox", "ImageComboBox" : Return n & "Edit"
+                    Case "ProgressBar", "ZoomTrackBar" : Return n & "Control"
+                End Select
+                Return n
             End Get
         End Property
 
@@ -125,11 +126,6 @@ Namespace DevExpress.XtraEditors.Repository
             Return DisplayFormat.GetDisplayText(editValue)
         End Function
 
-        ''' <summary>A new editor of the kind these settings describe, sharing them.</summary>
-        Public Overridable Function CreateEditor() As BaseEdit
-            Return New TextEdit()
-        End Function
-
         Public Overridable Sub Assign(item As RepositoryItem)
             If item Is Nothing Then Return
             _readOnly = item._readOnly
@@ -147,15 +143,6 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemTextEdit
         Inherits RepositoryItem
 
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "TextEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New TextEdit()
-        End Function
-
         Public ReadOnly Property Mask As New Mask.MaskProperties
         Public ReadOnly Property MaskSettings As New DevExpress.Data.Mask.Internal.MaskSettings(Of Mask.MaskType)
         Public ReadOnly Property AdvancedModeOptions As New AdvancedModeOptions
@@ -164,8 +151,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property ValidateOnEnterKey As Boolean
         Public Property PasswordChar As Char
         Public Property NullValuePrompt As String = ""
-        Public Property CharacterCasing As CharacterCasing = CharacterCasing.Normal
-        Public Property MaxLength As Integer
 
         ''' <summary>Numeric (MaskManagerType NumericMaskManager or MaskType.Numeric), date or plain text.</summary>
         Public ReadOnly Property IsNumericMask As Boolean
@@ -202,14 +187,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemMemoEdit
         Inherits RepositoryItemTextEdit
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "MemoEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New MemoEdit()
-        End Function
         Public Property ScrollBars As ScrollBars = ScrollBars.Vertical
         Public Property WordWrap As Boolean = True
     End Class
@@ -227,14 +204,6 @@ Namespace DevExpress.XtraEditors.Repository
                 Return ButtonPredefines.Ellipsis
             End Get
         End Property
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "ButtonEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New ButtonEdit()
-        End Function
         Public ReadOnly Property Buttons As New EditorButtonCollection
         Public Property TextEditStyle As TextEditStyles = TextEditStyles.Standard
         Public Event ButtonClick As ButtonPressedEventHandler
@@ -257,7 +226,6 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
         Public Property ShowDropDown As ShowDropDown = ShowDropDown.SingleClick
         Public Property ImmediatePopup As Boolean
-        Public Property PopupFormSize As Size
         Public Event Popup As EventHandler
         Friend Sub RaisePopup(sender As Object, e As EventArgs)
             RaiseEvent Popup(sender, e)
@@ -266,29 +234,12 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemComboBox
         Inherits RepositoryItemPopupBase
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "ComboBoxEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New ComboBoxEdit()
-        End Function
         Public ReadOnly Property Items As New ComboBoxItemCollection
         Public Property AutoComplete As Boolean = True
-        Public Property DropDownRows As Integer = 7
     End Class
 
     Public Class RepositoryItemImageComboBox
         Inherits RepositoryItemPopupBase
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "ImageComboBoxEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New ImageComboBoxEdit()
-        End Function
         Public ReadOnly Property Items As New ImageComboBoxItemCollection
         Public Property LargeImages As Object
         Public Overrides Function GetDisplayText(editValue As Object) As String
@@ -301,14 +252,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemCheckedComboBoxEdit
         Inherits RepositoryItemPopupBase
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "CheckedComboBoxEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New CheckedComboBoxEdit()
-        End Function
         Public ReadOnly Property Items As New CheckedListBoxItemCollection
         Public Property SeparatorChar As Char = ","c
         Public Property DataSource As Object
@@ -324,14 +267,6 @@ Namespace DevExpress.XtraEditors.Repository
             EditFormat.FormatType = FormatType.DateTime
             EditFormat.FormatString = "d"
         End Sub
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "DateEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New DateEdit()
-        End Function
         Public ReadOnly Property CalendarTimeProperties As New RepositoryItemTimeEdit
         Public Property CalendarView As CalendarView
         Public Property VistaDisplayMode As DefaultBoolean = DefaultBoolean.Default
@@ -366,14 +301,6 @@ Namespace DevExpress.XtraEditors.Repository
                 Return ButtonPredefines.Default
             End Get
         End Property
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "TimeEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New TimeEdit()
-        End Function
         Public Property TimeEditStyle As TimeEditStyle
         Public Property EditMask As String
             Get
@@ -404,14 +331,6 @@ Namespace DevExpress.XtraEditors.Repository
                 Return ButtonPredefines.Default
             End Get
         End Property
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "SpinEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New SpinEdit()
-        End Function
         Public Property MinValue As Decimal
         Public Property MaxValue As Decimal
         Public Property Increment As Decimal = 1D
@@ -420,27 +339,11 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemColorEdit
         Inherits RepositoryItemPopupBase
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "ColorEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New ColorEdit()
-        End Function
         Public Property ShowCustomColors As Boolean = True
     End Class
 
     Public Class RepositoryItemFontEdit
         Inherits RepositoryItemComboBox
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "FontEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New FontEdit()
-        End Function
     End Class
 
     Public Class RepositoryItemHyperLinkEdit
@@ -450,14 +353,6 @@ Namespace DevExpress.XtraEditors.Repository
                 Return ButtonPredefines.Default
             End Get
         End Property
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "HyperLinkEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New HyperLinkEdit()
-        End Function
     End Class
 
     Public Class RepositoryItemSearchControl
@@ -467,14 +362,6 @@ Namespace DevExpress.XtraEditors.Repository
                 Return ButtonPredefines.Default
             End Get
         End Property
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "SearchControl"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New SearchControl()
-        End Function
         Public Property Client As ISearchControlClient
         Public Property FindDelay As Integer = 1000
         Public Property ShowSearchButton As Boolean = True
@@ -607,14 +494,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemLookUpEdit
         Inherits RepositoryItemLookUpEditBase
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "LookUpEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New LookUpEdit()
-        End Function
     End Class
 
     ''' <summary>Lookups whose drop-down is a grid view (PopupView).</summary>
@@ -633,26 +512,10 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemGridLookUpEdit
         Inherits RepositoryItemGridLookUpEditBase
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "GridLookUpEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New GridLookUpEdit()
-        End Function
     End Class
 
     Public Class RepositoryItemSearchLookUpEdit
         Inherits RepositoryItemGridLookUpEditBase
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "SearchLookUpEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New SearchLookUpEdit()
-        End Function
     End Class
 
     Public Class CheckBoxOptions
@@ -665,15 +528,6 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemCheckEdit
         Inherits RepositoryItem
         Private _caption As String = ""
-
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "CheckEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New CheckEdit()
-        End Function
         Public Property Caption As String
             Get
                 Return _caption
@@ -695,14 +549,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemRadioGroup
         Inherits RepositoryItem
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "RadioGroup"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New RadioGroup()
-        End Function
         Public ReadOnly Property Items As New RadioGroupItemCollection
         Public Property Columns As Integer
         Public Property ColumnIndent As Integer
@@ -726,14 +572,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemPictureEdit
         Inherits RepositoryItem
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "PictureEdit"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New PictureEdit()
-        End Function
         Public Property SizeMode As PictureSizeMode
         Public Property ShowCameraMenuItem As CameraMenuItemVisibility
         Public Property ShowMenu As Boolean = True
@@ -757,14 +595,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemProgressBar
         Inherits RepositoryItem
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "ProgressBarControl"
-            End Get
-        End Property
-        Public Overrides Function CreateEditor() As BaseEdit
-            Return New ProgressBarControl()
-        End Function
         Public Property Minimum As Integer
         Public Property Maximum As Integer = 100
         Public Property [Step] As Integer = 10
@@ -774,11 +604,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemRatingControl
         Inherits RepositoryItem
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "RatingControl"
-            End Get
-        End Property
         Public Property ItemCount As Integer = 5
         Public Property ItemIndent As Integer
         Public Property TextToRatingIndent As Integer
@@ -787,11 +612,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemZoomTrackBar
         Inherits RepositoryItem
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "ZoomTrackBarControl"
-            End Get
-        End Property
         Public Property Minimum As Integer
         Public Property Maximum As Integer = 10
     End Class
@@ -799,11 +619,6 @@ Namespace DevExpress.XtraEditors.Repository
     ''' <summary>A sparkline cell editor; the chart is not drawn.</summary>
     Public Class RepositoryItemSparklineEdit
         Inherits RepositoryItem
-        Public Overrides ReadOnly Property EditorTypeName As String
-            Get
-                Return "SparklineEdit"
-            End Get
-        End Property
         Public Property View As DevExpress.Sparkline.SparklineViewBase
     End Class
 

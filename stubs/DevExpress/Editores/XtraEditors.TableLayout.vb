@@ -1,15 +1,8 @@
 ' Stand-in for DevExpress: the types of DevExpress.XtraEditors.TableLayout that the program uses (tile layouts).
 Namespace DevExpress.XtraEditors.TableLayout
 
-    Public Enum TableDefinitionLengthType
-        [Default]
-        Pixel
-        Star
-    End Enum
-
     Public Class TableDefinitionLength
         Public Property Value As Double
-        Public Property Type As TableDefinitionLengthType
     End Class
 
     Public Class TableColumnDefinition

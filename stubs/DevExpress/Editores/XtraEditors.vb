@@ -1,5 +1,4 @@
-' Stand-in for DevExpress: the types of DevExpress.XtraEditors that the program uses
-' (forms, panels, labels, buttons, lists, message box). Data editors: XtraEditors.Editores.vb and XtraEditors.Popups.vb.
+' Stand-in for DevExpress: the types of DevExpress.XtraEditors that the program uses (forms, panels, labels, buttons, lists, message box; data editors are in XtraEditors.Editores.vb and XtraEditors.Popups.vb).
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -12,58 +11,38 @@ Namespace DevExpress.XtraEditors
     End Interface
 
     Public Enum FilterEditorViewMode
-        Visual
         VisualAndText
-        Text
         Table
     End Enum
 
     Public Enum FindMode
-        [Default]
         Always
-        FindClick
     End Enum
 
     Public Enum FormBorderEffect
-        [Default]
         [None]
         Shadow
         Glow
     End Enum
 
     Public Enum HotTrackSelectMode
-        SelectItemOnHotTrack = 0
         SelectItemOnHotTrackEx = 1
-        SelectItemOnClick = 2
     End Enum
 
     Public Enum ImageAlignToText
-        [None]
-        LeftTop
         LeftCenter
-        LeftBottom
         RightTop
         RightCenter
-        RightBottom
-        TopLeft
         TopCenter
-        TopRight
-        BottomLeft
-        BottomCenter
-        BottomRight
     End Enum
 
     Public Enum ImageLocation
-        [Default] = 0
         TopLeft = 1
         MiddleCenter = 2
         TopCenter = 3
         TopRight = 4
         MiddleLeft = 5
         MiddleRight = 6
-        BottomLeft = 7
-        BottomCenter = 8
-        BottomRight = 9
         AfterText = 10
     End Enum
 
@@ -75,27 +54,21 @@ Namespace DevExpress.XtraEditors
     End Enum
 
     Public Enum LabelLineOrientation
-        [Default]
         Horizontal
         Vertical
     End Enum
 
     Public Enum LineLocation
-        [Default] = 0
         Near = 1
         [Center] = 2
         Far = 3
         [Top] = 4
         [Bottom] = 5
-        [Left] = 6
         [Right] = 7
     End Enum
 
     Public Enum NavigatorButtonsTextLocation
         [None]
-        Center
-        [End]
-        Begin
     End Enum
 
     ''' <summary>How a drop-down closed.</summary>
@@ -108,28 +81,22 @@ Namespace DevExpress.XtraEditors
     End Enum
 
     Public Enum RadioGroupItemsLayout
-        [Default] = 0
         Columns = 1
         Flow = 2
     End Enum
 
     Public Enum RadioItemHorzAlignment
-        [Default]
         Near
-        Center
-        Far
     End Enum
 
     Public Enum RadioItemVertAlignment
         [Top] = 0
         [Center] = 1
-        [Bottom] = 2
     End Enum
 
     Public Enum SplitFixedPanel
         [None]
         Panel1
-        Panel2
     End Enum
 
     Public Enum SplitPanelVisibility
@@ -139,48 +106,27 @@ Namespace DevExpress.XtraEditors
     End Enum
 
     Public Enum TileControlHitTest
-        [None]
         Item
-        Group
     End Enum
 
     Public Enum TileControlScrollMode
-        [Default]
         ScrollInactiveGroupsPartially
     End Enum
 
     Public Enum TileItemCheckMode
-        [None]
         [Single]
-        Multiple
     End Enum
 
     Public Enum TileItemContentAlignment
-        [Default]
-        TopLeft
-        TopCenter
-        TopRight
-        MiddleLeft
         MiddleCenter
-        MiddleRight
-        BottomLeft
-        BottomCenter
-        BottomRight
     End Enum
 
     Public Enum TileItemImageScaleMode
-        [Default]
-        NoScale
         Squeeze
-        Stretch
         ZoomInside
-        ZoomOutside
     End Enum
 
     Public Enum TileItemSize
-        [Default]
-        Small
-        Medium
         Wide
         Large
     End Enum
@@ -827,7 +773,7 @@ Namespace DevExpress.XtraEditors
             _form.Controls.Add(c)
             AddHandler _form.Deactivate, Sub(s, e) Hide()
             If HideOnElementClick <> DefaultBoolean.False Then AddHandler c.Click, Sub(s, e) Hide()
-            _form.Show(If(owner IsNot Nothing, owner.FindForm(), Nothing))
+            _form.Show(If(owner IsNot Nothing, TryCast(owner.TopLevelControl, Form), Nothing))
         End Sub
 
         Public Sub Hide()
@@ -895,23 +841,15 @@ Namespace DevExpress.XtraEditors
 
         Public Property FileName As String = ""
         Public Property Filter As String = ""
-        Public Property Title As String = ""
-        Public Property InitialDirectory As String = ""
-        Public Property Multiselect As Boolean
-        Public Property FileNames As String() = New String() {}
 
         Public Function ShowDialog() As DialogResult
             Return ShowDialog(Nothing)
         End Function
 
         Public Function ShowDialog(owner As IWin32Window) As DialogResult
-            Using dlg As New OpenFileDialog With {.FileName = FileName, .Filter = Filter, .Title = Title,
-                                                  .InitialDirectory = InitialDirectory, .Multiselect = Multiselect}
+            Using dlg As New OpenFileDialog With {.FileName = FileName, .Filter = Filter}
                 Dim r As DialogResult = If(owner Is Nothing, dlg.ShowDialog(), dlg.ShowDialog(owner))
-                If r = DialogResult.OK Then
-                    FileName = dlg.FileName
-                    FileNames = dlg.FileNames
-                End If
+                If r = DialogResult.OK Then FileName = dlg.FileName
                 Return r
             End Using
         End Function

@@ -1,5 +1,4 @@
-' Stand-in for DevExpress: the types of DevExpress.XtraLayout that the program uses.
-' A LayoutControl shows its root group's caption (a click raises the group's Click) over the items' controls.
+' Stand-in for DevExpress: the types of DevExpress.XtraLayout that the program uses (the root group's caption over the items' controls; a click on it raises the group's Click).
 Imports System.ComponentModel
 
 Namespace DevExpress.XtraLayout

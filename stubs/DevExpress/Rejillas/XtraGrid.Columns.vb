@@ -48,15 +48,15 @@ Namespace DevExpress.XtraGrid.Columns
         Private _fieldName As String = ""
         Private _caption As String
         Private _width As Integer = 75
+        Private _groupIndex As Integer = -1
         Private _sortOrder As ColumnSortOrder
         Friend nIndiceVisible As Integer = -1
         Friend bOrdenada As Boolean
         Friend nOrdenIndice As Integer
 
         Public Property Name As String = ""
-        Public Property View As ColumnView
+        Private _view As ColumnView
         Public Property UnboundType As UnboundColumnType = UnboundColumnType.Bound
-        Public Property GroupIndex As Integer = -1
         Public Property SortMode As ColumnSortMode
         Public Property ColumnEdit As DevExpress.XtraEditors.Repository.RepositoryItem
         Public ReadOnly Property DisplayFormat As New FormatInfo
@@ -70,6 +70,15 @@ Namespace DevExpress.XtraGrid.Columns
         Public Sub New()
             Summary = New GridSummaryItemCollection(Me, Nothing)
         End Sub
+
+        Public Property View As ColumnView
+            Get
+                Return _view
+            End Get
+            Friend Set(value As ColumnView)
+                _view = value
+            End Set
+        End Property
 
         Public Property FieldName As String
             Get
@@ -88,6 +97,17 @@ Namespace DevExpress.XtraGrid.Columns
             Set(value As String)
                 _caption = value
                 View?.Invalidar()
+            End Set
+        End Property
+
+        ''' <summary>Agrupar solo ordena por la columna: los grupos no se dibujan.</summary>
+        Public Property GroupIndex As Integer
+            Get
+                Return _groupIndex
+            End Get
+            Set(value As Integer)
+                _groupIndex = value
+                View?.AplicarFiltro()
             End Set
         End Property
 
@@ -172,10 +192,6 @@ Namespace DevExpress.XtraGrid.Columns
         Public Sub UnGroup()
             GroupIndex = -1
         End Sub
-
-        Public Overrides Function ToString() As String
-            Return Caption
-        End Function
     End Class
 
     Public Class TileViewColumn

@@ -94,7 +94,7 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
         Public Property VisibleIndex As Integer
         Public Property Width As Integer
         Public Property Fixed As FixedStyle
-        Public Property View As BandedGridView
+        Friend View As BandedGridView
         Public ReadOnly Property AppearanceHeader As New AppearanceObject
         Public ReadOnly Property Columns As New BandColumnCollection(Me)
 

@@ -167,6 +167,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _findFilterText As String = ""
         Friend ReadOnly FiltrosColumna As New Dictionary(Of GridColumn, String)
         Private nFoco As Integer = DevExpress.XtraGrid.GridControl.InvalidRowHandle
+        Private oFilaFoco As Object
+        Private bPendienteFoco As Boolean
         Private oColumnaFoco As GridColumn
         Private ReadOnly lSeleccion As New List(Of Integer)
         Private nFilaSuperior As Integer
@@ -259,9 +261,25 @@ Namespace DevExpress.XtraGrid.Views.Base
         ''' <summary>Filas añadidas o borradas en la tabla: el foco sigue dentro y el DataGridView se pone al día después.</summary>
         Private Sub AlCambiarLista(sender As Object, e As ListChangedEventArgs)
             If bSincronizando Then Return
-            AjustarFoco(False, True)
+            Dim h = If(e.ListChangedType = ListChangedType.ItemChanged, -1, IndiceDe(oFilaFoco))
+            If h >= 0 Then
+                bPendienteFoco = oRejilla IsNot Nothing
+                CambiarFoco(h, True)
+            Else
+                AjustarFoco(False, True)
+            End If
             Invalidar(False)
         End Sub
+
+        ''' <summary>La posición de una fila entre las visibles, o -1.</summary>
+        Private Function IndiceDe(fila As Object) As Integer
+            If fila Is Nothing Then Return -1
+            Dim dr = TryCast(fila, DataRowView)?.Row
+            For i = 0 To RowCount - 1
+                If If(dr Is Nothing, oLista(i) Is fila, TryCast(oLista(i), DataRowView)?.Row Is dr) Then Return i
+            Next
+            Return -1
+        End Function
 
         Private Sub AjustarFoco(bSiempre As Boolean, Optional bDesdeLista As Boolean = False)
             Dim h = If(RowCount = 0, DevExpress.XtraGrid.GridControl.InvalidRowHandle, Math.Max(0, Math.Min(nFoco, RowCount - 1)))
@@ -282,9 +300,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             Next
             Dim sBuscar = FiltroBusqueda()
             If sBuscar <> "" Then lPartes.Add(sBuscar)
-            Dim lOrden = Columns.Where(Function(c) c.bOrdenada AndAlso oVistaDatos.Table.Columns.Contains(c.FieldName)).OrderBy(Function(c) c.nOrdenIndice).
-                Select(Function(c) "[" & c.FieldName & "]" & If(c.SortOrder = ColumnSortOrder.Descending, " DESC", " ASC")).ToList()
-            Dim filaFoco = TryCast(GetRow(nFoco), DataRowView)?.Row
+            Dim lEnTabla = Columns.Where(Function(c) oVistaDatos.Table.Columns.Contains(c.FieldName))
+            Dim lOrden = lEnTabla.Where(Function(c) c.GroupIndex >= 0).OrderBy(Function(c) c.GroupIndex).
+                Concat(lEnTabla.Where(Function(c) c.bOrdenada AndAlso c.GroupIndex < 0).OrderBy(Function(c) c.nOrdenIndice)).
+                Select(Function(c) "[" & c.FieldName & "]" & If(c.bOrdenada AndAlso c.SortOrder = ColumnSortOrder.Descending, " DESC", " ASC")).ToList()
+            Dim filaFoco = GetRow(nFoco)
             bSincronizando = True
             Try
                 oVistaDatos.RowFilter = String.Join(" AND ", lPartes)
@@ -294,10 +314,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Finally
                 bSincronizando = False
             End Try
-            Dim h = -1
-            For i = 0 To If(filaFoco Is Nothing, -1, oVistaDatos.Count - 1)
-                If oVistaDatos(i).Row Is filaFoco Then h = i : Exit For
-            Next
+            Dim h = IndiceDe(filaFoco)
             If h >= 0 Then
                 CambiarFoco(h)
             Else
@@ -314,11 +331,36 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim lCampos = VisibleColumns.Select(Function(c) c.FieldName).Where(Function(f) oVistaDatos.Table.Columns.Contains(f) AndAlso oVistaDatos.Table.Columns(f).DataType IsNot GetType(Byte())).ToList()
             If lCampos.Count = 0 Then Return ""
             Dim aPalabras = If(OptionsFind.ParserKind = DevExpress.Data.Filtering.FindPanelParserKind.Exact, {sTexto}, sTexto.Split({" "c}, StringSplitOptions.RemoveEmptyEntries))
-            Dim lCondiciones = aPalabras.Select(Function(p)
-                                                    Dim sPatron = "'*" & EscaparLike(p) & "*'"
-                                                    Return "(" & String.Join(" OR ", lCampos.Select(Function(f) "CONVERT([" & f.Replace("]", "\]") & "], 'System.String') LIKE " & sPatron)) & ")"
-                                                End Function)
+            Dim lCondiciones = aPalabras.Select(Function(p) "(" & String.Join(" OR ", From f In lCampos From v In Variantes(p)
+                                                                                       Select "CONVERT([" & f.Replace("]", "\]") & "], 'System.String') LIKE '*" & EscaparLike(v) & "*'") & ")")
             Return "(" & String.Join(If(OptionsFind.ParserKind = DevExpress.Data.Filtering.FindPanelParserKind.Or, " OR ", " AND "), lCondiciones) & ")"
+        End Function
+
+        ''' <summary>
+        ''' La palabra sin tildes y con una tilde (o ñ, ü) en cada letra posible: LIKE ya no distingue mayúsculas,
+        ''' y así tampoco distingue tildes en las palabras, que llevan una como mucho.
+        ''' </summary>
+        Private Shared Function Variantes(sPalabra As String) As List(Of String)
+            Dim sBase = New String(sPalabra.Normalize(System.Text.NormalizationForm.FormD).Where(Function(ch) Globalization.CharUnicodeInfo.GetUnicodeCategory(ch) <> Globalization.UnicodeCategory.NonSpacingMark).ToArray())
+            Dim lVariantes As New List(Of String) From {sBase}
+            For i = 0 To sBase.Length - 1
+                For Each ch In ConTilde(Char.ToLowerInvariant(sBase(i)))
+                    lVariantes.Add(sBase.Substring(0, i) & ch & sBase.Substring(i + 1))
+                Next
+            Next
+            Return lVariantes
+        End Function
+
+        Private Shared Function ConTilde(ch As Char) As String
+            Select Case ch
+                Case "a"c : Return "á"
+                Case "e"c : Return "é"
+                Case "i"c : Return "í"
+                Case "o"c : Return "ó"
+                Case "u"c : Return "úü"
+                Case "n"c : Return "ñ"
+                Case Else : Return ""
+            End Select
         End Function
 
         Private Shared Function EscaparLike(s As String) As String
@@ -630,11 +672,13 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend Sub CambiarFoco(h As Integer, Optional bDesdeRejilla As Boolean = False)
             Dim nAnterior = nFoco
             nFoco = h
+            oFilaFoco = GetRow(h)
             If Not bDesdeRejilla Then SincronizarFoco()
             If nAnterior <> h Then LanzarCambioFoco()
         End Sub
 
         Private Sub LanzarCambioFoco()
+            oFilaFoco = GetRow(nFoco)
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(nFoco))
             RaiseEvent FocusedRowObjectChanged(Me, New FocusedRowObjectChangedEventArgs(nFoco, GetRow(nFoco)))
         End Sub
@@ -842,7 +886,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 #Region "DataGridView"
 
         ''' <summary>Rehace las columnas del DataGridView con las visibles de la vista y lo enlaza a las filas.</summary>
-        Friend Sub Mostrar(g As DataGridView, pie As Label, bColumnas As Boolean)
+        Friend Sub Mostrar(g As DataGridView, pie As Label, titulo As Label, bColumnas As Boolean)
             If oRejilla IsNot g Then Conectar(g)
             If bColumnas Then
                 bSincronizando = True
@@ -874,7 +918,10 @@ Namespace DevExpress.XtraGrid.Views.Base
                 End Try
                 SincronizarFoco()
             End If
+            bPendienteFoco = False
             If Not bColumnas Then SincronizarFoco()
+            titulo.Visible = OptionsView.ShowViewCaption AndAlso ViewCaption <> ""
+            titulo.Text = ViewCaption
             Dim lTotales = Columns.Where(AddressOf EsMostrable).SelectMany(Function(c) c.Summary.Select(Function(s) c.Caption & ": " & s.GetDisplayText(s.SummaryValue))).ToList()
             pie.Visible = OptionsView.ShowFooter AndAlso lTotales.Count > 0
             pie.Text = String.Join("    ", lTotales)
@@ -884,8 +931,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return c.Visible
         End Function
 
-        Private Function EsPrincipal() As Boolean
-            Return GridControl IsNot Nothing AndAlso GridControl.MainView Is Me AndAlso Not bSincronizando
+        Private Function EsPrincipal(g As DataGridView) As Boolean
+            Return g Is oRejilla AndAlso GridControl IsNot Nothing AndAlso GridControl.MainView Is Me AndAlso Not bSincronizando
         End Function
 
         Private Function ColumnaDe(nColumna As Integer) As GridColumn
@@ -898,18 +945,21 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private Sub Conectar(g As DataGridView)
             oRejilla = g
             AddHandler g.CurrentCellChanged, Sub(s, e)
-                                                 If Not EsPrincipal() OrElse g.CurrentCell Is Nothing Then Return
+                                                 If Not EsPrincipal(g) OrElse g.CurrentCell Is Nothing Then Return
                                                  CambiarColumnaFoco(ColumnaDe(g.CurrentCell.ColumnIndex))
                                                  Dim h = g.CurrentCell.RowIndex
-                                                 If h = nFoco Then Return
+                                                 If h = nFoco OrElse bPendienteFoco Then Return
                                                  nFoco = h
                                                  If Not OptionsSelection.MultiSelect Then lSeleccion.Clear()
                                                  LanzarCambioFoco()
                                              End Sub
-            AddHandler g.SelectionChanged, Sub(s, e) If EsPrincipal() Then TomarSeleccionRejilla()
-            AddHandler g.DataBindingComplete, Sub(s, e) If GridControl?.MainView Is Me Then SincronizarFoco()
+            AddHandler g.SelectionChanged, Sub(s, e) If EsPrincipal(g) Then TomarSeleccionRejilla()
+            AddHandler g.DataBindingComplete, Sub(s, e)
+                                                  bPendienteFoco = False
+                                                  If g Is oRejilla AndAlso GridControl?.MainView Is Me Then SincronizarFoco()
+                                              End Sub
             AddHandler g.CellFormatting, Sub(s, e)
-                                             If GridControl?.MainView IsNot Me OrElse e.RowIndex < 0 Then Return
+                                             If g IsNot oRejilla OrElse GridControl?.MainView IsNot Me OrElse e.RowIndex < 0 Then Return
                                              Dim c = ColumnaDe(e.ColumnIndex)
                                              If c Is Nothing Then Return
                                              If EsNoEnlazada(c) Then e.Value = GetRowCellValue(e.RowIndex, c)
@@ -921,7 +971,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                                          End Sub
             AddHandler g.CellBeginEdit, Sub(s, e)
                                             Dim c = ColumnaDe(e.ColumnIndex)
-                                            If Not EsPrincipal() OrElse c Is Nothing Then Return
+                                            If Not EsPrincipal(g) OrElse c Is Nothing Then Return
                                             If Not Editable OrElse Not c.OptionsColumn.AllowEdit OrElse c.OptionsColumn.ReadOnly Then
                                                 e.Cancel = True
                                                 Return
@@ -931,36 +981,47 @@ Namespace DevExpress.XtraGrid.Views.Base
                                             e.Cancel = ce.Cancel
                                         End Sub
             AddHandler g.CurrentCellDirtyStateChanged, Sub(s, e)
-                                                           If Not EsPrincipal() OrElse Not g.IsCurrentCellDirty OrElse TypeOf g.CurrentCell IsNot DataGridViewCheckBoxCell Then Return
+                                                           If Not EsPrincipal(g) OrElse Not g.IsCurrentCellDirty OrElse TypeOf g.CurrentCell IsNot DataGridViewCheckBoxCell Then Return
                                                            LanzarValorCambiado(g.CurrentCell.RowIndex, ColumnaDe(g.CurrentCell.ColumnIndex), g.CurrentCell.EditedFormattedValue, True)
                                                            g.CommitEdit(DataGridViewDataErrorContexts.Commit)
                                                        End Sub
             AddHandler g.CellValidating, Sub(s, e)
-                                             If EsPrincipal() AndAlso g.IsCurrentCellDirty AndAlso TypeOf g.CurrentCell IsNot DataGridViewCheckBoxCell Then LanzarValorCambiado(e.RowIndex, ColumnaDe(e.ColumnIndex), e.FormattedValue, True)
+                                             If EsPrincipal(g) AndAlso g.IsCurrentCellDirty AndAlso TypeOf g.CurrentCell IsNot DataGridViewCheckBoxCell Then LanzarValorCambiado(e.RowIndex, ColumnaDe(e.ColumnIndex), e.FormattedValue, True)
                                          End Sub
             AddHandler g.CellValueChanged, Sub(s, e)
                                                Dim c = ColumnaDe(e.ColumnIndex)
-                                               If Not EsPrincipal() OrElse e.RowIndex < 0 OrElse c Is Nothing Then Return
+                                               If Not EsPrincipal(g) OrElse e.RowIndex < 0 OrElse c Is Nothing Then Return
                                                Dim v = g.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
                                                If EsNoEnlazada(c) Then ValorNoEnlazado(c, GetDataSourceRowIndex(e.RowIndex), GetRow(e.RowIndex), v, False)
                                                LanzarValorCambiado(e.RowIndex, c, v)
                                            End Sub
             AddHandler g.DataError, Sub(s, e) e.ThrowException = False
             AddHandler g.CellMouseClick, Sub(s, e)
-                                             If Not EsPrincipal() OrElse e.RowIndex < 0 Then Return
+                                             If Not EsPrincipal(g) OrElse e.RowIndex < 0 Then Return
                                              Dim c = ColumnaDe(e.ColumnIndex)
-                                             AlPulsarCelda(e.RowIndex, c, e)
+                                             AlPulsarCelda(e.RowIndex, c, EnRejilla(e.Button, e.Clicks))
                                              If e.Button = MouseButtons.Left AndAlso Editable AndAlso c IsNot Nothing AndAlso c.OptionsColumn.AllowEdit AndAlso g.CurrentCell IsNot Nothing Then g.BeginEdit(True)
                                          End Sub
-            AddHandler g.CellMouseDoubleClick, Sub(s, e) If EsPrincipal() AndAlso e.RowIndex >= 0 Then AlPulsarCelda(e.RowIndex, ColumnaDe(e.ColumnIndex), e, True)
-            AddHandler g.MouseUp, Sub(s, e) If EsPrincipal() AndAlso e.Button = MouseButtons.Right Then AlPedirMenu(e.Location)
-            AddHandler g.KeyDown, Sub(s, e) If EsPrincipal() Then LanzarTecla(e)
-            AddHandler g.DoubleClick, Sub(s, e) If EsPrincipal() Then LanzarDobleClic(e)
-            AddHandler g.Click, Sub(s, e) If EsPrincipal() Then LanzarClic(e)
-            AddHandler g.MouseDown, Sub(s, e) If EsPrincipal() Then LanzarRatonAbajo(e)
-            AddHandler g.Enter, Sub(s, e) If EsPrincipal() Then LanzarFoco(True)
-            AddHandler g.Leave, Sub(s, e) If EsPrincipal() Then LanzarFoco(False)
+            AddHandler g.CellMouseDoubleClick, Sub(s, e) If EsPrincipal(g) AndAlso e.RowIndex >= 0 Then AlPulsarCelda(e.RowIndex, ColumnaDe(e.ColumnIndex), EnRejilla(e.Button, 2), True)
+            AddHandler g.MouseUp, Sub(s, e) If EsPrincipal(g) AndAlso e.Button = MouseButtons.Right Then AlPedirMenu(EnRejilla(e.Button, 1).Location)
+            AddHandler g.KeyDown, Sub(s, e) If EsPrincipal(g) Then LanzarTecla(e)
+            AddHandler g.DoubleClick, Sub(s, e) If EsPrincipal(g) Then LanzarDobleClic(e)
+            AddHandler g.Click, Sub(s, e) If EsPrincipal(g) Then LanzarClic(e)
+            AddHandler g.MouseDown, Sub(s, e) If EsPrincipal(g) Then LanzarRatonAbajo(EnRejilla(e.Button, e.Clicks))
+            AddHandler g.Enter, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(True)
+            AddHandler g.Leave, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(False)
         End Sub
+
+        ''' <summary>El ratón en coordenadas del GridControl, como las dan los eventos de la vista.</summary>
+        Private Function EnRejilla(boton As MouseButtons, nClics As Integer) As MouseEventArgs
+            Dim p = oRejilla.PointToClient(Control.MousePosition)
+            Return New MouseEventArgs(boton, nClics, p.X + oRejilla.Left, p.Y + oRejilla.Top, 0)
+        End Function
+
+        ''' <summary>Qué hay del DataGridView en un punto del GridControl.</summary>
+        Friend Function PruebaPunto(pt As Point) As DataGridView.HitTestInfo
+            Return oRejilla.HitTest(pt.X - oRejilla.Left, pt.Y - oRejilla.Top)
+        End Function
 
         Friend Overridable Sub AplicarEstilo(h As Integer, c As GridColumn, valor As Object, estilo As DataGridViewCellStyle)
         End Sub

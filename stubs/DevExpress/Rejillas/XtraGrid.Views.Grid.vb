@@ -202,7 +202,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Function CalcHitInfo(pt As Point) As GridHitInfo
             Dim hi As New GridHitInfo With {.RowHandle = DevExpress.XtraGrid.GridControl.InvalidRowHandle, .HitTest = GridHitTest.None}
             If oRejilla Is Nothing Then Return hi
-            Dim ht = oRejilla.HitTest(pt.X, pt.Y)
+            Dim ht = PruebaPunto(pt)
             Dim c As GridColumn = Nothing
             If ht.ColumnIndex >= 0 Then dColumnas.TryGetValue(oRejilla.Columns(ht.ColumnIndex), c)
             hi.Column = c

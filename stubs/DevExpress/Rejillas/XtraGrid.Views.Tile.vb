@@ -79,7 +79,7 @@ Namespace DevExpress.XtraGrid.Views.Tile
         Public Function CalcHitInfo(pt As Point) As ViewInfo.TileViewHitInfo
             Dim hi As New ViewInfo.TileViewHitInfo With {.RowHandle = DevExpress.XtraGrid.GridControl.InvalidRowHandle}
             If oRejilla Is Nothing Then Return hi
-            Dim ht = oRejilla.HitTest(pt.X, pt.Y)
+            Dim ht = PruebaPunto(pt)
             If ht.RowIndex >= 0 Then
                 hi.RowHandle = ht.RowIndex
                 hi.HitTest = DevExpress.XtraEditors.TileControlHitTest.Item

@@ -21,6 +21,7 @@ Namespace DevExpress.XtraGrid
 
         Friend ReadOnly Rejilla As New DataGridView
         Friend ReadOnly Pie As New Label
+        Friend ReadOnly Titulo As New Label With {.Dock = DockStyle.Top, .Visible = False, .TextAlign = ContentAlignment.MiddleCenter}
         Private _dataSource As Object
         Private _mainView As BaseView
         Private nActualizando As Integer
@@ -52,6 +53,7 @@ Namespace DevExpress.XtraGrid
             Pie.AutoEllipsis = True
             Controls.Add(Rejilla)
             Controls.Add(Pie)
+            Controls.Add(Titulo)
             AddHandler Rejilla.KeyDown, Sub(s, e) OnKeyDown(e)
             AddHandler Rejilla.DoubleClick, Sub(s, e) OnDoubleClick(e)
         End Sub
@@ -164,7 +166,7 @@ Namespace DevExpress.XtraGrid
             bPendiente = False
             bPendienteColumnas = False
             Dim v = TryCast(_mainView, ColumnView)
-            If v IsNot Nothing Then v.Mostrar(Rejilla, Pie, bColumnas)
+            If v IsNot Nothing Then v.Mostrar(Rejilla, Pie, Titulo, bColumnas)
         End Sub
 
     End Class

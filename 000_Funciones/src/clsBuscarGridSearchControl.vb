@@ -2,7 +2,7 @@
 ''' Ties one grid to up to four search controls. All of them share the same two handlers, and the
 ''' Tag set here is how button 6 knows which box to empty.
 ''' </summary>
-Public Class clsBuscarGrid
+Public Class clsBuscarGridSearchControl
 
     Private objGridControl As DevExpress.XtraGrid.GridControl
     Private objGridControlView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
@@ -22,7 +22,13 @@ Public Class clsBuscarGrid
     ''' </summary>
     Private frmForm As String
 
-    Public Sub InicializaControlBuscar(ByVal objGridControl1 As DevExpress.XtraGrid.GridControl, ByVal objGridControlView1 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, ByVal frmFormulario As String, ByVal SearchControl As DevExpress.XtraEditors.SearchControl, Optional ByVal bGuardarRejilla As Boolean = False)
+    ' Fichero de paso entre la rejilla y la base de datos al guardar o cargar su configuración.
+    Private ReadOnly sRutaXml As String = IO.Path.Combine(IO.Path.GetTempPath(), "miXml.xml")
+
+    ' Opens the exported sheet (button 2).
+    Private Shared ReadOnly objSuite As New clsSuite()
+
+    Public Sub VincularControlBuscar(ByVal objGridControl1 As DevExpress.XtraGrid.GridControl, ByVal objGridControlView1 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, ByVal frmFormulario As String, ByVal SearchControl As DevExpress.XtraEditors.SearchControl, Optional ByVal bGuardarRejilla As Boolean = False)
 
         Dim c As Integer
 
@@ -59,7 +65,7 @@ Public Class clsBuscarGrid
 
     End Sub
 
-    Public Sub InicializaControlBuscar(ByVal objGridControl1 As DevExpress.XtraGrid.GridControl, ByVal objGridControlView1 As DevExpress.XtraGrid.Views.Grid.GridView, ByVal frmFormulario As String, ByVal SearchControl As DevExpress.XtraEditors.SearchControl, Optional ByVal bGuardarRejilla As Boolean = False)
+    Public Sub VincularControlBuscar(ByVal objGridControl1 As DevExpress.XtraGrid.GridControl, ByVal objGridControlView1 As DevExpress.XtraGrid.Views.Grid.GridView, ByVal frmFormulario As String, ByVal SearchControl As DevExpress.XtraEditors.SearchControl, Optional ByVal bGuardarRejilla As Boolean = False)
 
         Dim c As Integer
 
@@ -91,6 +97,19 @@ Public Class clsBuscarGrid
         Next
 
     End Sub
+    ''' <summary>
+    ''' Applies the stored column layout to the grid and view given to VincularControlBuscar.
+    ''' </summary>
+    Public Sub CargarConfiguracionColumnasGrid()
+
+        If objGridControlView IsNot Nothing Then
+            CargaConfiguracionPosicionColGrid(objGridControl, objGridControlView)
+        ElseIf objGridView IsNot Nothing Then
+            CargaConfiguracionPosicionColGrid(objGridControl, objGridView)
+        End If
+
+    End Sub
+
     Public Sub InicializaControlBuscar2(ByVal objGridControl1 As DevExpress.XtraGrid.GridControl, ByVal objGridControlView1 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, ByVal frmFormulario As String, ByVal SearchControl As DevExpress.XtraEditors.SearchControl, Optional ByVal bGuardarRejilla As Boolean = False)
 
         objGridControl = objGridControl1
@@ -211,8 +230,8 @@ Public Class clsBuscarGrid
                 options.ShowTotalSummaries = DevExpress.Utils.DefaultBoolean.False
                 options.SheetName = "Hoja 1"
                 ' A fixed file name, so every export overwrites the previous one.
-                objGridControl.ExportToXlsx(objConfiguracion.struConfiUsuarios.RutaPDF & "\excel.xlsx", options)
-                objSuite.ArchivoHojaCalculoGPS(objConfiguracion.struConfiUsuarios.RutaPDF & "\excel.xlsx")
+                objGridControl.ExportToXlsx(IO.Path.Combine(objConfiguracion.struConfiUsuarios.RutaPDF, "excel.xlsx"), options)
+                objSuite.ArchivoHojaCalculoGPS(IO.Path.Combine(objConfiguracion.struConfiUsuarios.RutaPDF, "excel.xlsx"))
 
             Case 3
                 ' Only an explicit No stops here; any other answer goes on to save.
@@ -224,9 +243,9 @@ Public Class clsBuscarGrid
                 'Borramos la configuración en la base de datos.
                 objFunciones.ExecuteSql("DELETE FROM ConfiUsu_ColumnasGrid WHERE sNombreGrid='" & objGridControl.Name & "' AND sNombreGridView='" & objGridControlView.Name & "' AND sNombreVentana='" & frmForm & "' AND nCdUsuario=" & objFunciones.UsuarioNum)
 
-                ' This writes the layout to the same fixed temp file that GuardarFicheroXML reads
-                ' back next, so these two steps must stay in this order and C:\temp must exist.
-                objGridControlView.SaveLayoutToXml("C:\temp\miXml.xml")
+                ' This writes the layout to the temp file that GuardarFicheroXML reads back next,
+                ' so these two steps must stay in this order.
+                objGridControlView.SaveLayoutToXml(sRutaXml)
 
                 'Grabamos el XML en la base de datos.
                 GuardarFicheroXML(objGridControl.Name, objGridControlView.Name)
@@ -299,15 +318,13 @@ Public Class clsBuscarGrid
             objRow = dtDatos.Rows(0)
 
             'Volcamos el XML a un Fichero Temporal
-            Using sw As System.IO.StreamWriter = New System.IO.StreamWriter("c:\Temp\miXml.xml")
-                ' c:\Temp and C:\temp name the same folder on Windows, so this is the file
-                ' RestoreLayoutFromXml reads.
+            Using sw As System.IO.StreamWriter = New System.IO.StreamWriter(sRutaXml)
                 sw.WriteLine(objRow("sLayoutGrid"))
             End Using
 
             ' Columns must exist before the saved layout is applied to them.
             objGridControl.ForceInitialize()
-            objGridControlView.RestoreLayoutFromXml("c:\temp\miXml.xml")
+            objGridControlView.RestoreLayoutFromXml(sRutaXml)
 
         Else
 
@@ -344,7 +361,7 @@ Public Class clsBuscarGrid
 
             ' This runs even when no per-column rows were found, so the grid's own layout is
             ' stored on the first load.
-            objGridControlView.SaveLayoutToXml("C:\temp\miXml.xml")
+            objGridControlView.SaveLayoutToXml(sRutaXml)
 
             'Grabamos el XML en la base de datos.
             GuardarFicheroXML(objGridControl.Name, objGridControlView.Name)
@@ -371,12 +388,12 @@ Public Class clsBuscarGrid
             objRow = dtDatos.Rows(0)
 
             'Volcamos el XML a un Fichero Temporal
-            Using sw As System.IO.StreamWriter = New System.IO.StreamWriter("c:\Temp\miXml.xml")
+            Using sw As System.IO.StreamWriter = New System.IO.StreamWriter(sRutaXml)
                 sw.WriteLine(objRow("sLayoutGrid"))
             End Using
 
             objGridControl.ForceInitialize()
-            objGridControlView.RestoreLayoutFromXml("c:\temp\miXml.xml")
+            objGridControlView.RestoreLayoutFromXml(sRutaXml)
 
         Else
 
@@ -409,7 +426,7 @@ Public Class clsBuscarGrid
 
             End If
 
-            objGridControlView.SaveLayoutToXml("C:\temp\miXml.xml")
+            objGridControlView.SaveLayoutToXml(sRutaXml)
 
             'Grabamos el XML en la base de datos.
             GuardarFicheroXML(objGridControl.Name, objGridControlView.Name)
@@ -420,7 +437,7 @@ Public Class clsBuscarGrid
 
     ''' <summary>
     ''' Keeps one row per window, grid, view and user by deleting before inserting. It reads
-    ''' C:\temp\miXml.xml, so the caller must have written the layout there first.
+    ''' the temp layout file, so the caller must have written the layout there first.
     ''' </summary>
     Private Sub GuardarFicheroXML(ByVal objGridControlName As String, ByVal objGridControlViewName As String)
 
@@ -447,7 +464,7 @@ Public Class clsBuscarGrid
         valores_campos = valores_campos & "," & objFunciones.UsuarioNum
 
         ' This reads exactly what SaveLayoutToXml wrote just before the call.
-        Using fic As System.IO.StreamReader = New System.IO.StreamReader("C:\temp\miXml.xml")
+        Using fic As System.IO.StreamReader = New System.IO.StreamReader(sRutaXml)
             Xml = fic.ReadToEnd
             fic.Close()
         End Using

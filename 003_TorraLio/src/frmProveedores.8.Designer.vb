@@ -1,4 +1,3 @@
-Namespace TorraLio
 Partial Class frmProveedores
     Inherits DevExpress.XtraEditors.XtraForm
 
@@ -550,4 +549,3 @@ Partial Class frmProveedores
     End Sub
 
 End Class
-End Namespace
