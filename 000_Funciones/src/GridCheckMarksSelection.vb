@@ -1,6 +1,7 @@
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Base
 Imports DevExpress.XtraGrid.Views.Grid
+Imports DevExpress.XtraGrid.Views.BandedGrid
 Imports DevExpress.XtraGrid.Views.Grid.ViewInfo
 Imports DevExpress.XtraEditors.Repository
 
@@ -27,6 +28,11 @@ Public Class GridCheckMarksSelection
         colSeleccion.UnboundType = DevExpress.Data.UnboundColumnType.Boolean
         colSeleccion.ColumnEdit = New RepositoryItemCheckEdit()
         colSeleccion.OptionsColumn.AllowEdit = False
+        ' En una vista de bandas la columna va en la primera banda.
+        Dim objVistaBandas As BandedGridView = TryCast(objVista, BandedGridView)
+        If objVistaBandas IsNot Nothing AndAlso objVistaBandas.Bands.Count > 0 AndAlso TypeOf colSeleccion Is BandedGridColumn AndAlso CType(colSeleccion, BandedGridColumn).OwnerBand Is Nothing Then
+            objVistaBandas.Bands(0).Columns.Add(CType(colSeleccion, BandedGridColumn))
+        End If
         colSeleccion.VisibleIndex = 0
 
     End Sub

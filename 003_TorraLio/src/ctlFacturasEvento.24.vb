@@ -17,7 +17,7 @@ Partial Public Class ctlFacturasEvento
     End Sub
 
     Public Async Function EnviarFacturaAsync() As Task
-        Dim url As String = "https://api.verifacti.com/verifactu/create"
+        Dim url As String = My.Settings.UrlApiVeriFactu & "create"
         ' Control de R.E.
         Dim bolREExiste As Boolean = (Convert.ToDecimal(Me.CtlResumenIva1.txtTotalRE.EditValue) <> 0)
         ' "F2" follows the current culture, which may use a comma as the decimal mark. The JSON
@@ -155,7 +155,7 @@ Partial Public Class ctlFacturasEvento
     End Function
 
     Public Async Function ConsultarEstadoPorUUIDAsync(uuid As String) As Task
-        Dim url As String = $"https://api.verifacti.com/verifactu/status?uuid={uuid}"
+        Dim url As String = My.Settings.UrlApiVeriFactu & $"status?uuid={uuid}"
         Using client As New HttpClient()
             client.DefaultRequestHeaders.Authorization = New Net.Http.Headers.AuthenticationHeaderValue("Bearer", memApiVeriFactu)
             Dim response = Await client.GetAsync(url)

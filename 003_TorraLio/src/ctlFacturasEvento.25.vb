@@ -36,7 +36,7 @@ Partial Public Class ctlFacturasEvento
     Public Async Function ConsultarEstadoFacturaAsync(serie As String, numero As String, fecha_expedicion As Date) As Task(Of Boolean)
 
         Dim retorno As Boolean
-        Dim url As String = "https://api.verifacti.com/verifactu/status"
+        Dim url As String = My.Settings.UrlApiVeriFactu & "status"
         ' The date goes out as dd-MM-yyyy, so day 5 of month 3 of year Y is sent as "05-03-Y".
         ' serie and numero are placed between quotes exactly as given.
         Dim jsonPayload As String = "{
@@ -113,7 +113,7 @@ Partial Public Class ctlFacturasEvento
 
     Public Async Function ListarFacturasEsteAnyoAsync() As Task
 
-        Dim url As String = "https://api.verifacti.com/verifactu/list"
+        Dim url As String = My.Settings.UrlApiVeriFactu & "list"
         ' The range covers the whole current year by the local clock: year Y gives 01-01-Y to
         ' 31-12-Y.
         Dim anyoActual As Integer = DateTime.Now.Year

@@ -187,7 +187,7 @@ Partial Public Class frmArticulos
         Dim httpClient As New HttpClient()
         httpClient.DefaultRequestHeaders.Add("Authorization", "Bearer " & apiKey)
 
-        Dim apiEndpoint As String = "https://api.openai.com/v1/chat/completions"
+        Dim apiEndpoint As String = My.Settings.UrlApiOpenAI & "chat/completions"
 
         ' Añadir el nuevo input del usuario al historial de la conversación
         conversationHistory.Add(New JObject(

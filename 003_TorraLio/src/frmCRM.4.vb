@@ -125,6 +125,45 @@ Partial Public Class frmCRM
         CargarControlPagos()
     End Sub
 
+    ''' <summary>
+    ''' Carga la página elegida de TabPane para el evento abierto, como ControlNavigationHR hace con
+    ''' las páginas de la hoja de ruta. El orden es el de TabPane.Pages.
+    ''' </summary>
+    Private Sub ControlTabPane()
+        Select Case TabPane.SelectedPageIndex
+            Case 0 'Información General
+                CargarConversaciones()
+            Case 1 'Documentos Vinculados
+                CargarDocumentosEvento()
+            Case 2 'Gastos
+                CargarControlGastos()
+            Case 3 'Hojas de Ruta
+                CargarProyectos()
+            Case 4 'SubAlquilar Material
+                CtlSubAlquilar1.nIdEvento = nIdEvento
+                CtlSubAlquilar1.sNombreEvento = txtNombreEvento.Text
+                CtlSubAlquilar1.nCdTipoEvento = objFunciones.QuitarNuloN(slueTipoEvento.EditValue)
+                CtlSubAlquilar1.InicializaCtl()
+            Case 5 'Cronograma
+                CtlSelectorEventos1.FechaIni = dtFechaInicio.EditValue
+                CtlSelectorEventos1.FechaFin = dtFechaFin.EditValue
+                CtlSelectorEventos1.sEvento = txtNombreEvento.Text
+                CtlSelectorEventos1.InicializarCtl()
+            Case 6 'Operarios
+                CtlGastosOperarios1.nIdEvento = nIdEvento
+                CtlGastosOperarios1.sNombreEvento = txtNombreEvento.Text
+                CtlGastosOperarios1.InicializaCTL()
+                CtlGastosOperarios1.CargarOperariosEvento()
+            Case 7 'Cobros a Cuenta
+                CargarControlPagos()
+            Case 8 'Archivos Adjuntos
+                CargarAdjuntos()
+                CargarCarpetas()
+            Case 9 'Fotos Evento
+                CargarImagenes()
+        End Select
+    End Sub
+
     Private Sub TabPane_Click(sender As Object, e As EventArgs) Handles TabPane.Click
         ControlTabPane()
     End Sub

@@ -118,7 +118,7 @@ Public Class frmIA
         client.DefaultRequestHeaders.Add("Authorization", "Bearer " & apiKey)
 
         ' URL del endpoint de la API de OpenAI para completaciones de chat
-        Dim url As String = "https://api.openai.com/v1/chat/completions"
+        Dim url As String = My.Settings.UrlApiOpenAI & "chat/completions"
 
         ' Agregar el nuevo mensaje del usuario al historial
         conversationHistory.Add(New JObject(New JProperty("role", "user"), New JProperty("content", texto)))
@@ -189,7 +189,7 @@ Public Class frmIA
         Dim client As New HttpClient()
         client.DefaultRequestHeaders.Add("Authorization", "Bearer " & apiKey)
 
-        Dim url As String = "https://api.openai.com/v1/images/generations"
+        Dim url As String = My.Settings.UrlApiOpenAI & "images/generations"
         ' This asks for one 1024x1024 image, and the reply's data[0].url is returned.
         Dim json As New JObject(
             New JProperty("prompt", prompt),

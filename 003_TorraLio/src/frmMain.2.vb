@@ -145,7 +145,7 @@ Partial Public Class frmMain
         Dim objBarraMemoria As RepositoryItemProgressBar
 
         Try
-            DescargarArchivo("ftp://actualizaciones%40actualizaciones.example@actualizaciones.example/ActualizacionGP4/VersionGP4.ini", "actualizaciones@actualizaciones.example", "<FTP_PASSWORD>", "C:\Temp")
+            DescargarArchivo("ftp://actualizaciones%40actualizaciones.example@" & My.Settings.ServidorFTPActualizaciones & "/ActualizacionGP4/VersionGP4.ini", "actualizaciones@actualizaciones.example", "<FTP_PASSWORD>", "C:\Temp")
 
         Catch generatedExceptionName As System.Exception
 

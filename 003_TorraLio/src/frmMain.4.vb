@@ -566,9 +566,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdControlHorario_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdControlHorario.ItemClick
-        frmControlHorarioNew.MdiParent = Me
-        frmControlHorarioNew.Show()
-        frmControlHorarioNew.Focus()
+        frmFicharNew.MdiParent = Me
+        frmFicharNew.Show()
+        frmFicharNew.Focus()
     End Sub
 
     Private Sub bbBarraMenus_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbBarraMenus.ItemClick

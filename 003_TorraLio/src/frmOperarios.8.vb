@@ -347,9 +347,9 @@ Partial Public Class frmOperarios
 
     Private Sub bbControlHorario_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbControlHorario.ItemClick
 
-        frmControlHorarioNew.MdiParent = frmPrincipal
-        frmControlHorarioNew.Show()
-        frmControlHorarioNew.Focus()
+        frmFicharNew.MdiParent = frmPrincipal
+        frmFicharNew.Show()
+        frmFicharNew.Focus()
 
     End Sub
 

@@ -11,7 +11,7 @@ Module modFTP
         Dim strLicFTP As String
         Dim strCifUsu As String
 
-        DescargarArchivo("ftp://usuario%40actualizaciones.example@actualizaciones.example/ActualizacionGP4/AccesosGP4.ini",
+        DescargarArchivo("ftp://usuario%40actualizaciones.example@" & My.Settings.ServidorFTPActualizaciones & "/ActualizacionGP4/AccesosGP4.ini",
                          "usuario@actualizaciones.example", "FTP_PASSWORD_PLACEHOLDER", "C:\Temp")
         objConfiguracion.struConfiGeneral.sLicencia = "NO"
         strCifUsu = objFunciones.Vinculo("ConfiguracionGeneral", "sCifEmp", "id", "1", Funciones.NumTipoDato.Alfanumerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
@@ -58,7 +58,7 @@ Module modFTP
             strNombreFic = "InstalableGP4.exe"
         End If
 
-        strFtpDir = "ftp://usuario%40actualizaciones.example@actualizaciones.example/ActualizacionGP4/" & strNombreFic
+        strFtpDir = "ftp://usuario%40actualizaciones.example@" & My.Settings.ServidorFTPActualizaciones & "/ActualizacionGP4/" & strNombreFic
 
         request = DirectCast(WebRequest.Create(strFtpDir), FtpWebRequest)
         request.Credentials = New NetworkCredential("usuario@actualizaciones.example", "FTP_PASSWORD_PLACEHOLDER")
@@ -109,7 +109,7 @@ Module modFTP
         strFicheroload = "C:\Temp\NovedadesGP4.docx"
         strNombreFic = "NovedadesGP4.docx"
 
-        strFtpDir = "ftp://usuario%40actualizaciones.example@actualizaciones.example/ActualizacionGP4/" & strNombreFic
+        strFtpDir = "ftp://usuario%40actualizaciones.example@" & My.Settings.ServidorFTPActualizaciones & "/ActualizacionGP4/" & strNombreFic
 
         request = DirectCast(WebRequest.Create(strFtpDir), FtpWebRequest)
         request.Credentials = New NetworkCredential("usuario@actualizaciones.example", "FTP_PASSWORD_PLACEHOLDER")

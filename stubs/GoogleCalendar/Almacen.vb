@@ -12,21 +12,21 @@ Namespace Google.Apis.Calendar.v3
         Private Shared ReadOnly bloqueo As New Object
         Private Shared ReadOnly ajustes As New JsonSerializerSettings With {.NullValueHandling = NullValueHandling.Ignore, .Formatting = Formatting.Indented}
         Private ReadOnly direccion As String
-        Private ReadOnly raiz As String
+        Private ReadOnly sRaiz As String
 
         Public Sub New(baseUri As String)
             direccion = baseUri
             Dim uri As Uri = Nothing
             If Uri.TryCreate(baseUri, UriKind.Absolute, uri) AndAlso uri.IsFile Then
-                raiz = uri.LocalPath
+                sRaiz = uri.LocalPath
             ElseIf Path.IsPathRooted(baseUri) Then
-                raiz = baseUri
+                sRaiz = baseUri
             End If
         End Sub
 
         Private Function Raiz() As String
-            If raiz Is Nothing Then Throw New Http.HttpRequestException("No se puede conectar con " & direccion)
-            Return raiz
+            If sRaiz Is Nothing Then Throw New System.Net.Http.HttpRequestException("No se puede conectar con " & direccion)
+            Return sRaiz
         End Function
 
         Private Shared Function Fallo(codigo As HttpStatusCode, mensaje As String) As GoogleApiException

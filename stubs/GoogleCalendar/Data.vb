@@ -44,7 +44,7 @@ Namespace Google.Apis.Calendar.v3.Data
 
         Public Class RemindersData
             <JsonProperty("useDefault")> Public Property UseDefault As Boolean?
-            <JsonProperty("overrides")> Public Property Overrides As IList(Of EventReminder)
+            <JsonProperty("overrides")> Public Property [Overrides] As IList(Of EventReminder)
         End Class
     End Class
 

@@ -373,6 +373,7 @@ Namespace GoogleCalendarExample
                     Dim initializer As BaseClientService.Initializer = New BaseClientService.Initializer()
                     initializer.HttpClientInitializer = userCredential
                     initializer.ApplicationName = ApplicationName
+                    initializer.BaseUri = My.Settings.UrlApiGoogleCalendar
                     CalendarService1 = (New CalendarService(initializer))
                 End If
             Catch ex As Exception

@@ -207,8 +207,8 @@ Public Class clsGestionCalendarioGoogle
           ' if listing fails.
           isConnected = True
           'Crear servicio calendario
-          CalendarService = New Google.Apis.Calendar.v3.CalendarService(New Google.Apis.Services.BaseClientService.Initializer() With {.HttpClientInitializer = credential, .ApplicationName = ApplicationName})
-          CalendarService1 = New Google.Apis.Calendar.v3.CalendarService(New Google.Apis.Services.BaseClientService.Initializer() With {.HttpClientInitializer = credential, .ApplicationName = ApplicationName})
+          CalendarService = New Google.Apis.Calendar.v3.CalendarService(New Google.Apis.Services.BaseClientService.Initializer() With {.HttpClientInitializer = credential, .ApplicationName = ApplicationName, .BaseUri = My.Settings.UrlApiGoogleCalendar})
+          CalendarService1 = New Google.Apis.Calendar.v3.CalendarService(New Google.Apis.Services.BaseClientService.Initializer() With {.HttpClientInitializer = credential, .ApplicationName = ApplicationName, .BaseUri = My.Settings.UrlApiGoogleCalendar})
           ' Lista de IDs de calendarios
           Dim listRequest As Google.Apis.Calendar.v3.CalendarListResource.ListRequest = CalendarService.CalendarList.List()
           Dim SCL As Google.Apis.Calendar.v3.Data.CalendarList = listRequest.Execute()

@@ -16,6 +16,36 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        ' Direcciones de los servicios externos. Por defecto, las que usa el programa; el archivo de configuración del
+        ' programa (TorraLio.exe.config) puede llevarlas a otro servidor.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("https://www.googleapis.com/calendar/v3/")>
+        Public ReadOnly Property UrlApiGoogleCalendar() As String
+            Get
+                Return CType(Me("UrlApiGoogleCalendar"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("https://api.openai.com/v1/")>
+        Public ReadOnly Property UrlApiOpenAI() As String
+            Get
+                Return CType(Me("UrlApiOpenAI"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("https://api.verifacti.com/verifactu/")>
+        Public ReadOnly Property UrlApiVeriFactu() As String
+            Get
+                Return CType(Me("UrlApiVeriFactu"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("actualizaciones.example")>
+        Public ReadOnly Property ServidorFTPActualizaciones() As String
+            Get
+                Return CType(Me("ServidorFTPActualizaciones"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 

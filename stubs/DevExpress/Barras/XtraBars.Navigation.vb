@@ -156,16 +156,23 @@ Namespace DevExpress.XtraBars.Navigation
 
     Public Class TileNavElement
         Inherits NavElement
-        Private _tile As TileBarItem
+        Private _tile As TileNavTile
 
         Public ReadOnly Property DropDownOptions As New TileNavElementDropDownOptions
 
-        Public ReadOnly Property Tile As TileBarItem
+        ''' <summary>La casilla del elemento (los diseñadores la tratan también como TileNavElement).</summary>
+        Public ReadOnly Property Tile As TileNavTile
             Get
-                If _tile Is Nothing Then _tile = New TileBarItem()
+                If _tile Is Nothing Then _tile = New TileNavTile()
                 Return _tile
             End Get
         End Property
+    End Class
+
+    Public Class TileNavTile
+        Inherits TileNavElement
+        Public Property AllowGlyphSkinning As DefaultBoolean
+        Public ReadOnly Property Elements As New List(Of XtraEditors.TileItemElement)
     End Class
 
     Public Class TileNavItem
@@ -177,13 +184,57 @@ Namespace DevExpress.XtraBars.Navigation
         Public ReadOnly Property Items As New Coleccion(Of TileNavItem)
     End Class
 
-    ''' <summary>La casilla que representa un elemento; guarda su contenido.</summary>
+    ''' <summary>Una casilla de un TileBar; el usuario la marca al pulsarla.</summary>
     Public Class TileBarItem
-        Inherits TileNavElement
-        Public Property ItemSize As TileBarItemSize
-        Public Property AllowGlyphSkinning As DefaultBoolean
-        Public ReadOnly Property AppearanceItem As New StateAppearances
-        Public ReadOnly Property Elements As New List(Of XtraEditors.TileItemElement)
+        Inherits XtraEditors.TileItem
+        Public Shadows Property ItemSize As TileBarItemSize
+        Public Property Checked As Boolean
+    End Class
+
+    Public Class TileBarGroup
+        Inherits Component
+        Public Property Name As String = ""
+        Public ReadOnly Property Items As New Coleccion(Of TileBarItem)
+    End Class
+
+    ''' <summary>Fila de casillas: cada una es un botón que se marca y lanza ItemClick.</summary>
+    Public Class TileBar
+        Inherits FlowLayoutPanel
+        Implements ISupportInitialize
+
+        Public Event ItemClick As XtraEditors.TileItemClickEventHandler
+
+        Public Sub New()
+            AutoScroll = True
+            Groups.AlAñadir = Sub(g) g.Items.AlCambiar = AddressOf Mostrar
+            Groups.AlCambiar = AddressOf Mostrar
+        End Sub
+
+        Public ReadOnly Property Groups As New Coleccion(Of TileBarGroup)
+        Public Property ItemCheckMode As XtraEditors.TileItemCheckMode
+
+        Private Sub Mostrar()
+            Controls.Clear()
+            For Each item As TileBarItem In Groups.SelectMany(Function(g) g.Items).Where(Function(i) i.Visible)
+                Dim casilla As New CheckBox With {.Appearance = Appearance.Button, .Text = item.Text, .Checked = item.Checked, .AutoSize = True,
+                    .BackColor = item.AppearanceItem.Normal.BackColor, .ForeColor = item.AppearanceItem.Normal.ForeColor}
+                AddHandler casilla.Click, Sub()
+                                              For Each otra As TileBarItem In Groups.SelectMany(Function(g) g.Items)
+                                                  otra.Checked = otra Is item
+                                              Next
+                                              For Each otra As CheckBox In Controls.OfType(Of CheckBox)()
+                                                  otra.Checked = otra Is casilla
+                                              Next
+                                              RaiseEvent ItemClick(Me, New XtraEditors.TileItemEventArgs(item))
+                                          End Sub
+                Controls.Add(casilla)
+            Next
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
     ''' <summary>Barra de botones de un formulario; cada NavButton es un botón que lanza ElementClick.</summary>
@@ -196,6 +247,7 @@ Namespace DevExpress.XtraBars.Navigation
             GripStyle = ToolStripGripStyle.Hidden
             Dock = DockStyle.None
             AutoSize = False
+            LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow
             Buttons.AlAñadir = AddressOf AñadirBoton
         End Sub
 

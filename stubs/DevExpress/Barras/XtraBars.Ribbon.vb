@@ -260,9 +260,18 @@ Namespace DevExpress.XtraBars.Ribbon
         Public ReadOnly Property Items As New Coleccion(Of GalleryItem)
     End Class
 
+    Public Class GalleryAppearance
+        Public ReadOnly Property ItemCaptionAppearance As New StateAppearances
+        Public ReadOnly Property ItemDescriptionAppearance As New StateAppearances
+    End Class
+
     ''' <summary>Lo que guarda una galería: grupos de imágenes y cómo se ven.</summary>
     Public Class BaseGallery
         Public ReadOnly Property Groups As New Coleccion(Of GalleryItemGroup)
+        Public ReadOnly Property Appearance As New GalleryAppearance
+        Public Property ItemImageLocation As Locations
+        Public Property ItemImagePadding As Skins.SkinPaddingEdges
+        Public Property ItemTextPadding As Skins.SkinPaddingEdges
         Public Property AllowFilter As Boolean = True
         Public Property AllowHoverImages As Boolean
         Public Property ColumnCount As Integer
