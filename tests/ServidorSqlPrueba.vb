@@ -3,6 +3,9 @@ Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
 
+' Las clases de Funciones usan un objFunciones global (CreaFunciones): cada clase de pruebas lo apunta a su base, así que no corren a la vez.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Arranca el sustituto de SQL Server en un puerto libre con una base nueva creada con el esquema que se entrega.
 Public Class ServidorSqlPrueba
     Implements IDisposable

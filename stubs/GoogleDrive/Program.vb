@@ -137,7 +137,7 @@ Module Program
     End Function
 
     Private Sub GuardarMeta(meta As JsonObject)
-        File.WriteAllText(FicheroMeta(meta("id").GetValue(Of String)()), meta.ToJsonString(New Text.Json.JsonSerializerOptions With {.WriteIndented = True}))
+        File.WriteAllText(FicheroMeta(meta("id").GetValue(Of String)()), meta.ToJsonString(New Text.Json.JsonSerializerOptions With {.WriteIndented = True, .Encoder = Text.Encodings.Web.JavaScriptEncoder.UnsafeRelaxedJsonEscaping}))
     End Sub
 
     Private Function Ahora() As String

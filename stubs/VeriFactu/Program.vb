@@ -163,7 +163,7 @@ Module Program
         f("fecha_registro") = sAhora
         f("url") = $"http://{sServidor}/verifactu/ver?uuid={sUuid}"
         f("qr") = Convert.ToBase64String(PngByteQRCodeHelper.GetQRCode(f("url").ToString(), QRCodeGenerator.ECCLevel.M, 4))
-        File.WriteAllText(Path.Combine(sCarpeta, sUuid & ".json"), f.ToJsonString(New Text.Json.JsonSerializerOptions With {.WriteIndented = True}))
+        File.WriteAllText(Path.Combine(sCarpeta, sUuid & ".json"), f.ToJsonString(New Text.Json.JsonSerializerOptions With {.WriteIndented = True, .Encoder = Text.Encodings.Web.JavaScriptEncoder.UnsafeRelaxedJsonEscaping}))
         Responder(res, 200, New JsonObject From {{"estado", "Correcta"}, {"uuid", sUuid}, {"url", f("url").ToString()}, {"qr", f("qr").ToString()}})
     End Sub
 

@@ -151,6 +151,15 @@ Namespace DevExpress.Utils.Html
             Next
         End Function
 
+        ''' <summary>El fondo que el código fijó al elemento más interior que lo tiene, o Empty.</summary>
+        Friend Function FondoDestacado() As Color
+            For Each elemento As DxHtmlElement In Visibles()
+                If elemento.Style.BackColor.IsEmpty Then Continue For
+                If Not elemento.Visibles().Any(Function(h) Not h.Style.BackColor.IsEmpty) Then Return elemento.Style.BackColor
+            Next
+            Return Color.Empty
+        End Function
+
         ''' <summary>El texto con cada ${Campo} tomado de los datos del control (el primero, si es una lista).</summary>
         Friend Shared Function Resolver(texto As String, datos As Object) As String
             If datos Is Nothing OrElse Not texto.Contains("${") Then Return texto

@@ -19,6 +19,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views
         End Sub
 
         Public Property Style As DockingViewStyle
+        Public ReadOnly Property Appearance As New Utils.AppearanceObject
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -78,7 +78,18 @@ Namespace DevExpress.XtraBars.Navigation
         Public ReadOnly Property AppearanceDisabled As New AppearanceObject
         Public ReadOnly Property AppearanceHovered As New AppearanceObject
         Public ReadOnly Property AppearanceSelected As New AppearanceObject
-        Public ReadOnly Property ImageOptions As New ImageOptions
+        Private _imagenes As ImageOptions
+
+        Public ReadOnly Property ImageOptions As ImageOptions
+            Get
+                If _imagenes Is Nothing Then _imagenes = CrearImagenes()
+                Return _imagenes
+            End Get
+        End Property
+
+        Friend Overridable Function CrearImagenes() As ImageOptions
+            Return New ImageOptions
+        End Function
 
         Public Property Caption As String
             Get
@@ -137,6 +148,12 @@ Namespace DevExpress.XtraBars.Navigation
         End Sub
     End Class
 
+    ''' <summary>The image of a NavButton and its side of the caption; stored only.</summary>
+    Public Class NavButtonImageOptions
+        Inherits ImageOptions
+        Public Property Alignment As NavButtonAlignment
+    End Class
+
     Public Class NavButton
         Inherits NavElement
 
@@ -144,6 +161,16 @@ Namespace DevExpress.XtraBars.Navigation
 
         Public Property Alignment As NavButtonAlignment
         Public Property Padding As Padding
+
+        Public Shadows ReadOnly Property ImageOptions As NavButtonImageOptions
+            Get
+                Return CType(MyBase.ImageOptions, NavButtonImageOptions)
+            End Get
+        End Property
+
+        Friend Overrides Function CrearImagenes() As ImageOptions
+            Return New NavButtonImageOptions
+        End Function
 
         Friend Overrides Sub Pulsar()
             RaiseEvent ElementClick(Me, New NavElementEventArgs())

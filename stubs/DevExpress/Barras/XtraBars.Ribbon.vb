@@ -63,6 +63,10 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property MaxItemId As Integer
         Public Property StatusBar As RibbonStatusBar
         Public Property ShowApplicationButton As DefaultBoolean
+
+        ''' <summary>Closes the application menu; the stand-in opens none.</summary>
+        Public Sub HideApplicationButtonContentControl()
+        End Sub
         Public Property ShowDisplayOptionsMenuButton As DefaultBoolean
         Public Property ShowItemCaptionsInQAT As Boolean
         Public Property ShowToolbarCustomizeItem As Boolean

@@ -244,6 +244,7 @@ Namespace DevExpress.XtraGauges.Win
         Implements ISupportInitialize
 
         Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             Gauges = New GaugeCollection(Me)
         End Sub
 

@@ -82,7 +82,7 @@ Namespace DevExpress.Utils.Drawing
 
     ''' <summary>The image of a column header.</summary>
     Public Class HeaderObjectImageOptions
-        Inherits ImageOptions
+        Inherits ImageCollectionImageOptions
         Public Property Alignment As StringAlignment = StringAlignment.Near
     End Class
 

@@ -635,12 +635,24 @@ Namespace DevExpress.XtraEditors.Repository
         Public Sub New()
             MyBase.New(ButtonPredefines.Search)
         End Sub
+        Public Sub New(caption As String, width As Integer, enabled As Boolean, visible As Boolean, imageOptions As EditorButtonImageOptions,
+                       isLeft As Boolean, shortcut As KeyShortcut, appearance As AppearanceObject, toolTip As String, tag As Object,
+                       superTip As SuperToolTip, enableImageTransparency As Boolean)
+            MyBase.New(ButtonPredefines.Search, caption, width, enabled, visible, isLeft, imageOptions, shortcut, appearance, Nothing, Nothing, Nothing,
+                       toolTip, tag, superTip, ToolTipAnchor.Default)
+        End Sub
     End Class
 
     Public Class MRUButton
         Inherits EditorButton
         Public Sub New()
             MyBase.New(ButtonPredefines.DropDown)
+        End Sub
+        Public Sub New(caption As String, width As Integer, enabled As Boolean, visible As Boolean, imageOptions As EditorButtonImageOptions,
+                       isLeft As Boolean, shortcut As KeyShortcut, appearance As AppearanceObject, toolTip As String, tag As Object,
+                       superTip As SuperToolTip, enableImageTransparency As Boolean)
+            MyBase.New(ButtonPredefines.DropDown, caption, width, enabled, visible, isLeft, imageOptions, shortcut, appearance, Nothing, Nothing, Nothing,
+                       toolTip, tag, superTip, ToolTipAnchor.Default)
         End Sub
     End Class
 

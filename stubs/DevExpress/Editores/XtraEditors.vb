@@ -494,11 +494,38 @@ Namespace DevExpress.XtraEditors
 
         Public Sub New()
             IntegralHeight = False
+            DrawMode = DrawMode.OwnerDrawFixed
             AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
         End Sub
 
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property HtmlImages As Object
+
+        ''' <summary>The elements of an item, read from the first template.</summary>
+        Private Function Plantilla() As DevExpress.Utils.Html.DxHtmlElement
+            Return DevExpress.Utils.Html.DxHtmlElement.Analizar(If(HtmlTemplates.Count > 0, HtmlTemplates(0).Template, ""))
+        End Function
+
+        ''' <summary>An item shows its template's texts (with the item's fields) after CustomizeItem, or its plain text.</summary>
+        Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
+            If e.Index < 0 OrElse e.Index >= Items.Count Then Return
+            e.DrawBackground()
+            Dim item As Object = Items(e.Index)
+            Dim elemento = Plantilla()
+            If HtmlTemplates.Count > 0 Then RaiseEvent CustomizeItem(Me, New CustomizeTemplatedItemEventArgs(e.Index, item, elemento))
+            If elemento.InnerText.Trim() <> "" Then
+                elemento.Pintar(e.Graphics, e.Bounds, e.Font, item)
+            Else
+                TextRenderer.DrawText(e.Graphics, GetItemText(item), e.Font, e.Bounds, e.ForeColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
+            End If
+            Dim fondo As Color = elemento.FondoDestacado()
+            If Not fondo.IsEmpty Then
+                Using pincel As New SolidBrush(fondo)
+                    e.Graphics.FillEllipse(pincel, e.Bounds.Right - 16, e.Bounds.Top + 4, 10, 10)
+                End Using
+            End If
+            e.DrawFocusRectangle()
+        End Sub
         Public ReadOnly Property HtmlTemplates As New HtmlTemplateCollection
         Public Property HotTrackSelectMode As HotTrackSelectMode
 
@@ -526,7 +553,7 @@ Namespace DevExpress.XtraEditors
             MyBase.OnMouseClick(e)
             Dim i As Integer = IndexFromPoint(e.Location)
             If i >= 0 AndAlso HtmlTemplates.Count > 0 Then
-                RaiseEvent HtmlElementMouseClick(Me, New ListBoxHtmlElementMouseEventArgs(i, Items(i), "", GetItemRectangle(i), Nothing))
+                RaiseEvent HtmlElementMouseClick(Me, New ListBoxHtmlElementMouseEventArgs(i, Items(i), "", GetItemRectangle(i), Plantilla()))
             End If
         End Sub
 

@@ -64,7 +64,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public ReadOnly Property OptionsFilter As New OptionsColumnFilter
         Public ReadOnly Property AppearanceCell As New AppearanceObject
         Public ReadOnly Property AppearanceHeader As New AppearanceObject
-        Public ReadOnly Property ImageOptions As New ImageOptions
+        Public ReadOnly Property ImageOptions As New DevExpress.Utils.Drawing.HeaderObjectImageOptions
         Public ReadOnly Property Summary As GridSummaryItemCollection
 
         Public Sub New()

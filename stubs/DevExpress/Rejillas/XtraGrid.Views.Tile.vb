@@ -87,6 +87,14 @@ Namespace DevExpress.XtraGrid.Views.Tile
             Return hi
         End Function
 
+        ''' <summary>Each tile gets its elements from the template for ItemCustomize; the colour the code gives them shades the row.</summary>
+        Friend Overrides Sub AplicarEstilo(h As Integer, c As GridColumn, valor As Object, estilo As DataGridViewCellStyle)
+            Dim elemento = DevExpress.Utils.Html.DxHtmlElement.Analizar(TileHtmlTemplate.Template)
+            RaiseEvent ItemCustomize(Me, New TileViewItemCustomizeEventArgs With {.RowHandle = h, .Item = New TileViewItem(h, Convert.ToString(valor)), .HtmlElement = elemento})
+            Dim fondo As Color = elemento.FondoDestacado()
+            If Not fondo.IsEmpty Then estilo.BackColor = fondo
+        End Sub
+
         Friend Overrides Sub AlPulsarCelda(h As Integer, c As GridColumn, e As MouseEventArgs, Optional bDoble As Boolean = False)
             Dim ea As New TileViewItemClickEventArgs(New TileViewItem(h, Convert.ToString(GetRowCellValue(h, c))))
             If bDoble Then
@@ -121,7 +129,7 @@ Namespace DevExpress.XtraGrid.Views.Tile
         End Sub
     End Class
 
-    ''' <summary>Retoque de una ficha antes de pintarla (no se lanza: las fichas se ven como lista).</summary>
+    ''' <summary>Retoque de una ficha antes de pintarla, con los elementos de su plantilla.</summary>
     Public Class TileViewItemCustomizeEventArgs
         Inherits EventArgs
         Public Property RowHandle As Integer
