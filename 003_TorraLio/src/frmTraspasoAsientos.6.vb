@@ -259,4 +259,27 @@ Partial Class frmTraspasoAsientos
             fs.Write(bytes, 0, bytes.Length)
         Next
     End Sub
+
+    ''' <summary>
+    ''' Writes the subaccount line of the customer or supplier whose account AsientoCC6 left in sCuenta.
+    ''' </summary>
+    Private Sub CtaCC6(ss As FileStream, sTabla As String)
+        Dim tDatos As New DataTable
+        Using da As New SqlClient.SqlDataAdapter("SELECT * FROM " & sTabla & " WHERE strCtaContable=@p0", Conexion)
+            da.SelectCommand.Parameters.AddWithValue("@p0", objFunciones.QuitarNulo(sCuenta))
+            da.Fill(tDatos)
+        End Using
+        For Each rw As DataRow In tDatos.Rows
+            Dim sLinea As String = objFunciones.AsignarLongitudCadena(sCuenta, 12, False, False)
+            sLinea &= objFunciones.AsignarLongitudCadena(rw.Item("strNombre"), 40, False, False)
+            sLinea &= objFunciones.AsignarLongitudCadena(rw.Item("strNif"), 15, False, False)
+            sLinea &= objFunciones.AsignarLongitudCadena(rw.Item("strDomici"), 35, False, False)
+            sLinea &= objFunciones.AsignarLongitudCadena(rw.Item("strPoblaci"), 25, False, False)
+            sLinea &= objFunciones.AsignarLongitudCadena(rw.Item("strProvinc"), 20, False, False)
+            sLinea &= objFunciones.AsignarLongitudCadena(rw.Item("strCodPos"), 5, False, False)
+            sLinea &= "E"
+            Dim bytes() As Byte = (New UTF8Encoding(True)).GetBytes(sLinea + vbNewLine)
+            ss.Write(bytes, 0, bytes.Length)
+        Next
+    End Sub
 End Class

@@ -4048,6 +4048,7 @@ CREATE TABLE [dbo].[Familias] (
 GO
 CREATE TABLE [dbo].[FE_CentrosAdmin] (
 	[numId] [int] NOT NULL,
+	[numCdCliente] [int] NULL,
 	[strCodPos] [nvarchar](255) NULL,
 	[strDomici] [nvarchar](255) NULL,
 	[strNombre] [nvarchar](255) NULL,
