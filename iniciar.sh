@@ -1,14 +1,15 @@
 #!/bin/bash
 # Starts the program as its users do, with what it needs on this machine: the SQL Server stand-in with
-# the shipped database (created on first start), Xvfb when no display is set, and TorraLio.exe under Mono.
+# the shipped database (created on first start), the update FTP server, Xvfb when no display is set, and
+# TorraLio.exe under Mono.
 set -euo pipefail
 cd "$(dirname "$0")"
 export DEBIAN_FRONTEND=noninteractive MONO_IOMAP=all
-PAQUETES="mono-complete xvfb xauth"
+PAQUETES="mono-complete xvfb xauth python3-pyftpdlib"
 FALTAN=$(for p in $PAQUETES; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 [ -z "$FALTAN" ] || { apt-get update -qq && apt-get install -y -qq $FALTAN >/dev/null; }
 [ -f 003_TorraLio/src/bin/Debug/net48/TorraLio.exe ] || dotnet build TorraLio.slnx -v q -nologo
-DATOS=${TORRALIO_DATOS:-$HOME/.torralio/datos}
+DATOS=$(realpath -m "${TORRALIO_DATOS:-$HOME/.torralio/datos}")
 SERVIDOR=stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll
 if [ ! -d "$DATOS" ]; then
   mkdir -p "$DATOS"
@@ -16,10 +17,28 @@ if [ ! -d "$DATOS" ]; then
 fi
 dotnet $SERVIDOR 14330 --data "$DATOS" > "$DATOS/../sqlserver.log" 2>&1 &
 trap 'kill $(jobs -p) 2>/dev/null' EXIT
-sleep 2
 cd 003_TorraLio/src/bin/Debug/net48
+# The update check reads VersionGP4.ini by FTP with the user the code sends; holding this exe's version, the
+# program goes on to the login (TORRALIO_VERSION_FTP=another version shows the update panel instead).
+# C:\Temp is where it lands (relative to the program folder under Mono).
+FTP=$(dirname "$DATOS")/ftp
+mkdir -p "$FTP/ActualizacionGP4" C:/Temp
+echo "${TORRALIO_VERSION_FTP:-$(monodis --assembly TorraLio.exe | awk '/^Version:/{print $2}')}" > "$FTP/ActualizacionGP4/VersionGP4.ini"
+sed -i 's#>actualizaciones.example<#>127.0.0.1:2121<#' TorraLio.exe.config
+# The update download (modFTP) logs in as another user than the version check, so the server knows both.
+/usr/bin/python3 - "$FTP" > "$FTP/../ftp.log" 2>&1 <<'PY' &
+import sys
+from pyftpdlib.authorizers import DummyAuthorizer
+from pyftpdlib.handlers import FTPHandler
+from pyftpdlib.servers import FTPServer
+FTPHandler.authorizer = DummyAuthorizer()
+FTPHandler.authorizer.add_user('actualizaciones@actualizaciones.example', '<FTP_PASSWORD>', sys.argv[1])
+FTPHandler.authorizer.add_user('usuario@actualizaciones.example', 'FTP_PASSWORD_PLACEHOLDER', sys.argv[1])
+FTPServer(('127.0.0.1', 2121), FTPHandler).serve_forever()
+PY
+sleep 2
 if [ -z "${DISPLAY:-}" ]; then
-  xvfb-run -a -s "-screen 0 1600x900x24" mono TorraLio.exe
+  xvfb-run -a -s "-screen 0 1920x1080x24" mono TorraLio.exe
 else
   mono TorraLio.exe
 fi

@@ -163,7 +163,7 @@ Partial Public Class ctlPresuEventos
     ''' </summary>
     Dim chkPortesPagados As Boolean
     Public bNoCerrar As Boolean
-    Dim clsControlscBuscar As Funciones.clsBuscarGridSearchControl
+    Dim clsControlscBuscar As New Funciones.clsBuscarGridSearchControl
     Dim bModificaciones As Boolean
     Dim bNoPasar As Boolean
     ''' <summary>

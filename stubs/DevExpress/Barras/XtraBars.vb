@@ -273,7 +273,7 @@ Namespace DevExpress.XtraBars
     End Class
 
     ''' <summary>Elemento con un submenú formado por sus enlaces.</summary>
-    Public Class BarSubItem
+    Public Class BarLinkContainerItem
         Inherits BarItem
 
         Public Sub New()
@@ -302,8 +302,8 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property HeaderItemAppearance As New AppearanceObject
     End Class
 
-    Public Class BarLinkContainerItem
-        Inherits BarSubItem
+    Public Class BarSubItem
+        Inherits BarLinkContainerItem
     End Class
 
     Public Class BarButtonGroup

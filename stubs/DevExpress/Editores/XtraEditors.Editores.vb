@@ -26,6 +26,8 @@ Namespace DevExpress.XtraEditors
             AddHandler _properties.Appearance.Changed, Sub(s, e) OnPropertiesChanged()
             ' The inner control takes the focus and the tab stops; the editor forwards Focus() and Select() to it.
             SetStyle(ControlStyles.Selectable, False)
+            ' The code sets BackColor = Transparent on editors; the inner box then keeps its own colour.
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
         End Sub
 
         Protected Overrides Sub [Select](directed As Boolean, forward As Boolean)
@@ -123,8 +125,15 @@ Namespace DevExpress.XtraEditors
             Return a.Equals(b)
         End Function
 
+        ''' <summary>True while the designer initialises the editor's Properties: no change events then.</summary>
+        Protected ReadOnly Property Iniciando As Boolean
+            Get
+                Return _properties IsNot Nothing AndAlso _properties.nIniciando > 0
+            End Get
+        End Property
+
         Protected Overridable Sub OnEditValueChanged()
-            RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+            If Not Iniciando Then RaiseEvent EditValueChanged(Me, EventArgs.Empty)
         End Sub
 
 
@@ -175,7 +184,9 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnBackColorChanged(e As EventArgs)
             MyBase.OnBackColorChanged(e)
-            If TypeOf _inner Is TextBoxBase AndAlso BackColor.A = 255 Then _inner.BackColor = BackColor
+            If TypeOf _inner Is TextBoxBase Then
+                If BackColor.A = 255 Then _inner.BackColor = BackColor Else _inner.ResetBackColor()
+            End If
         End Sub
 
         ' ---- focus and events of the inner control, raised as the editor's own ----
@@ -742,7 +753,7 @@ Namespace DevExpress.XtraEditors
                 Finally
                     Updating = False
                 End Try
-                RaiseEvent CheckedChanged(Me, EventArgs.Empty)
+                If Not Iniciando Then RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             End If
         End Sub
 
@@ -863,7 +874,7 @@ Namespace DevExpress.XtraEditors
                 _selectedIndex = value
                 SetEditValue(If(value >= 0, Properties.Items(value).Value, Nothing), False)
                 ShowSelection()
-                RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
+                If Not Iniciando Then RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -892,7 +903,7 @@ Namespace DevExpress.XtraEditors
             If idx <> _selectedIndex Then
                 _selectedIndex = idx
                 ShowSelection()
-                RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
+                If Not Iniciando Then RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             End If
         End Sub
 

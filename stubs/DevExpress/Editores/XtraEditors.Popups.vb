@@ -238,9 +238,9 @@ Namespace DevExpress.XtraEditors
             Dim i As Integer = SelectedIndex
             If i <> _lastIndex Then
                 _lastIndex = i
-                RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
+                If Not Iniciando Then RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             End If
-            RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
+            If Not Iniciando Then RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
         End Sub
 
         Public Overrides Function GetDisplayText() As String
@@ -350,7 +350,7 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnEditValueChanged()
             MyBase.OnEditValueChanged()
-            RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
+            If Not Iniciando Then RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
         End Sub
 
         Public Overrides Function GetDisplayText() As String

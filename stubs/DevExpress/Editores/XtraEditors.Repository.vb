@@ -134,9 +134,14 @@ Namespace DevExpress.XtraEditors.Repository
             DisplayFormat.FormatString = item.DisplayFormat.FormatString
         End Sub
 
+        ''' <summary>Between BeginInit and EndInit (the designer's InitializeComponent) the editor raises no change events.</summary>
+        Friend nIniciando As Integer
+
         Public Overridable Sub BeginInit() Implements ISupportInitialize.BeginInit
+            nIniciando += 1
         End Sub
         Public Overridable Sub EndInit() Implements ISupportInitialize.EndInit
+            If nIniciando > 0 Then nIniciando -= 1
         End Sub
     End Class
 

@@ -395,6 +395,12 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A DevExpress button: a Button with appearances and image options.</summary>
     Public Class SimpleButton
         Inherits Button
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Public Sub New()
             AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)

@@ -132,6 +132,16 @@ Namespace DevExpress.XtraGrid.Columns
         End Property
 
         ''' <summary>Posición entre las columnas visibles; -1 la oculta.</summary>
+        ''' <summary>The position of a banded column within its band; the views read it as VisibleIndex.</summary>
+        Public Property ColVIndex As Integer
+            Get
+                Return VisibleIndex
+            End Get
+            Set(value As Integer)
+                VisibleIndex = value
+            End Set
+        End Property
+
         Public Property VisibleIndex As Integer
             Get
                 If View Is Nothing OrElse nIndiceVisible < 0 Then Return nIndiceVisible

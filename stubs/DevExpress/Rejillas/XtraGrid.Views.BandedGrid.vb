@@ -12,12 +12,8 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
 
         Public ReadOnly Property Bands As New GridBandCollection(Me)
 
-        Public Shadows ReadOnly Property Columns As BandedGridColumnCollection
-            Get
-                Return DirectCast(MyBase.Columns, BandedGridColumnCollection)
-            End Get
-        End Property
-
+        ''' <summary>Columns stays the base property, typed GridColumnCollection (a second Columns
+        ''' would stop late-bound calls such as objVista.Columns("x") under Mono); it holds banded columns.</summary>
         Friend Overrides Function CrearColumnas() As GridColumnCollection
             Return New BandedGridColumnCollection(Me)
         End Function
@@ -74,14 +70,6 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
             View?.Invalidar()
         End Sub
 
-        Public Property ColVIndex As Integer
-            Get
-                Return VisibleIndex
-            End Get
-            Set(value As Integer)
-                VisibleIndex = value
-            End Set
-        End Property
     End Class
 
     ''' <summary>Banda de columnas: título, orden y visibilidad; sus columnas van con ella.</summary>
