@@ -5,7 +5,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 export DEBIAN_FRONTEND=noninteractive MONO_IOMAP=all
-PAQUETES="mono-complete xvfb xauth python3-pyftpdlib"
+PAQUETES="mono-complete xvfb xauth openbox python3-pyftpdlib"
 FALTAN=$(for p in $PAQUETES; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 [ -z "$FALTAN" ] || { apt-get update -qq && apt-get install -y -qq $FALTAN >/dev/null; }
 [ -f 003_TorraLio/src/bin/Debug/net48/TorraLio.exe ] || dotnet build TorraLio.slnx -v q -nologo
@@ -38,7 +38,8 @@ FTPServer(('127.0.0.1', 2121), FTPHandler).serve_forever()
 PY
 sleep 2
 if [ -z "${DISPLAY:-}" ]; then
-  xvfb-run -a -s "-screen 0 1920x1080x24" mono TorraLio.exe
+  # A window manager gives Mono what Windows does: maximized windows and the Activated event the forms use.
+  xvfb-run -a -s "-screen 0 1920x1080x24" sh -c 'openbox & mono TorraLio.exe'
 else
   mono TorraLio.exe
 fi

@@ -15,6 +15,7 @@ Public Class ProgramaPrueba
         cn.ConnectionString = CadenaConexion
         cn.Open()
         Programa.GetType("modInicio").GetField("sConexionString").SetValue(Nothing, CadenaConexion)
+        Funciones.CreaFunciones(Funciones)
         Funciones.Conexion(cn, CadenaConexion)
         If Funciones.Vinculo("ConfiguracionGeneral", "strVersionBD", "Id", "1", NumTipoDato.Numerico, NumTipoDato.Texto, "", False) <> "0.0.9.5" Then
             Invocar("modActuBD", "ActualizaBD")

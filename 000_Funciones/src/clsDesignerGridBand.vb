@@ -67,7 +67,7 @@ Public Class clsDesignerGridBand
             If Not dtDatos.Columns.Contains(sDatosGridView(i, 1)) Then dtDatos.Columns.Add(sDatosGridView(i, 1), TipoCampo(sDatosGridView(i, 3)))
         Next
 
-        If Not bSoloConsulta Then
+        If Not bSoloConsulta OrElse objVista.Columns.Count = 0 Then
             CrearColumnas(objVista, "", sDatosGridView, sTitulo, dtDatos)
             objVista.OptionsBehavior.Editable = Not bSoloLectura
             objVista.OptionsView.ShowGroupPanel = bPanelGrupos

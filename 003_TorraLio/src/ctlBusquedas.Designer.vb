@@ -138,6 +138,7 @@ Partial Class ctlBusquedas
         Me.scBuscar.Location = New System.Drawing.Point(11, 40)
         Me.scBuscar.Name = "scBuscar"
         Me.scBuscar.Properties.AutoHeight = False
+        Me.scBuscar.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Repository.ClearButton(), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph)})
         Me.scBuscar.Properties.Client = Me.grdBuscar
         Me.scBuscar.Properties.FindDelay = 100
         Me.scBuscar.Properties.NullValuePrompt = "Buscar..."

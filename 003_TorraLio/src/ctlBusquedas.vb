@@ -30,14 +30,14 @@ Public Class ctlBusquedas
     End Sub
 
     Private Sub grdBuscarView_DoubleClick(sender As Object, e As EventArgs) Handles grdBuscarView.DoubleClick
-        If grdBuscarView.OptionsBehavior.Editable = True Then Exit Sub
+        If cmdEditarRejilla.Caption <> "Activar Modo Edición Rejilla" Then Exit Sub
         CodigoFilaEnfocada()
         RaiseEvent EventoDobleClick()
     End Sub
 
     Private Sub grdBuscarView_KeyDown(sender As Object, e As KeyEventArgs) Handles grdBuscarView.KeyDown
         If e.KeyCode <> Keys.Enter Then Exit Sub
-        If grdBuscarView.OptionsBehavior.Editable = True Then
+        If cmdEditarRejilla.Caption <> "Activar Modo Edición Rejilla" Then
             objMsgBoxVoz.Show("Desactive el MODO EDICIÓN REJILLA", False, False, False, "", "")
         Else
             CodigoFilaEnfocada()

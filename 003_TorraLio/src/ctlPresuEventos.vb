@@ -111,10 +111,9 @@ Partial Public Class ctlPresuEventos
     ''' <summary>
     ''' Each cell is held by grid row handle and column. Row handles are positions in the view's
     ''' current sort, filter and grouping, so a stored cell can point at a different line after any
-    ''' of those change. The list is Nothing until it is created with New, and calling Add before
-    ''' that throws NullReferenceException.
+    ''' of those change.
     ''' </summary>
-    Private modifiedCells As List(Of DevExpress.XtraGrid.Views.Base.GridCell)
+    Private modifiedCells As New List(Of DevExpress.XtraGrid.Views.Base.GridCell)
 
     ''' <summary>
     ''' Fields declared with Dim at class level are Private. Reference-type fields start as Nothing

@@ -86,7 +86,7 @@ Public Class ctlSelectorFamSubFam
         Familias.Clear()
 
         If dt.Rows.Count > 0 Then
-            For Each dr In dt.Rows
+            For Each dr As DataRow In dt.Rows
                 Dim objFamilia As New cFamilias
                 objFamilia.strCdFamilia = objFunciones.QuitarNulo(dr("strCdFamilia"))
                 objFamilia.strDescripcion = objFunciones.QuitarNulo(dr("strDescripcion"))
@@ -203,7 +203,7 @@ Public Class ctlSelectorFamSubFam
         Me.SubFamilias.Clear()
 
         If dt.Rows.Count > 0 Then
-            For Each dr In dt.Rows
+            For Each dr As DataRow In dt.Rows
                 Dim objSubFamilias As New cSubFamilias
                 objSubFamilias.strCdSubFamilia = objFunciones.QuitarNulo(dr("strCodSubFamilia"))
                 objSubFamilias.strDescripcion = objFunciones.QuitarNulo(dr("strDescripcion"))

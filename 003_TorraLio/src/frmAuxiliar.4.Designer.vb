@@ -328,6 +328,7 @@ Partial Class frmAuxiliar
         LabelControl7.Visible = False
         txtMaxGC.EnterMoveNextControl = True
         txtMaxGC.Location = New System.Drawing.Point(202, 196)
+        txtMaxGC.EditValue = 0
         txtMaxGC.Name = "txtMaxGC"
         txtMaxGC.Properties.AccessibleName = "Importe"
         txtMaxGC.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
@@ -346,6 +347,7 @@ Partial Class frmAuxiliar
         LabelControl8.Visible = False
         txtMinGC.EnterMoveNextControl = True
         txtMinGC.Location = New System.Drawing.Point(127, 196)
+        txtMinGC.EditValue = 0
         txtMinGC.Name = "txtMinGC"
         txtMinGC.Properties.AccessibleName = "Importe"
         txtMinGC.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
@@ -364,6 +366,7 @@ Partial Class frmAuxiliar
         LabelControl9.Visible = False
         txtPorGC.EnterMoveNextControl = True
         txtPorGC.Location = New System.Drawing.Point(52, 196)
+        txtPorGC.EditValue = 0
         txtPorGC.Name = "txtPorGC"
         txtPorGC.Properties.AccessibleName = "Porcentaje"
         txtPorGC.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
@@ -381,6 +384,7 @@ Partial Class frmAuxiliar
         LabelControl1.Text = "Nº Inter Vtos."
         txtInterVto.EnterMoveNextControl = True
         txtInterVto.Location = New System.Drawing.Point(165, 97)
+        txtInterVto.EditValue = 0
         txtInterVto.Name = "txtInterVto"
         txtInterVto.Properties.AccessibleName = "Entero"
         txtInterVto.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
@@ -397,6 +401,7 @@ Partial Class frmAuxiliar
         LabelControl2.Text = "Nº 1er Vto."
         txt1Vto.EnterMoveNextControl = True
         txt1Vto.Location = New System.Drawing.Point(90, 97)
+        txt1Vto.EditValue = 0
         txt1Vto.Name = "txt1Vto"
         txt1Vto.Properties.AccessibleName = "Entero"
         txt1Vto.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
@@ -413,6 +418,7 @@ Partial Class frmAuxiliar
         LabelControl3.Text = "Nº Vtos"
         txtNVto.EnterMoveNextControl = True
         txtNVto.Location = New System.Drawing.Point(16, 97)
+        txtNVto.EditValue = 0
         txtNVto.Name = "txtNVto"
         txtNVto.Properties.AccessibleName = "Entero"
         txtNVto.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)

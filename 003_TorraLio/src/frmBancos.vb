@@ -277,10 +277,9 @@ Public Class frmBancos
                 Dim sLineas As String = "ALTA BANCO" & vbCrLf & txtNombre.Text & " " & txtIban.Text
                 objControlcambios.IncidenciaDirecta(objFunciones.Usuario, sTipoDocInciden, txtnId.EditValue, sLineas)
                 objFunciones.Crear_Registro(Me, sNomTabla)
-                ' frmQueMeLlama is late bound, so the opener must expose slueIdBanco. A missing
-                ' member fails only at run time. The new bank is only preset there when the opener
-                ' has none.
-                If objFunciones.QuitarNuloN(frmQueMeLlama.slueIdBanco.EditValue) = 0 Then
+                ' frmQueMeLlama is late bound; an opener without slueIdBanco (the ribbon, frmMain) gets
+                ' nothing. The new bank is only preset there when the opener has none.
+                If frmQueMeLlama.GetType().GetProperty("slueIdBanco") IsNot Nothing AndAlso objFunciones.QuitarNuloN(frmQueMeLlama.slueIdBanco.EditValue) = 0 Then
                     frmQueMeLlama.slueIdBanco.EditValue = txtnId.EditValue
                 End If
         End Select

@@ -289,7 +289,7 @@ CREATE TEMP VIEW sysdatabases AS SELECT * FROM sys_databases;"
                     Catch
                         s = ""
                     End Try
-                    If {"INTEGER", "REAL", "TEXT", "BLOB", ""}.Contains(s) Then s = "" Else s = s.ToLowerInvariant()
+                    If {"INTEGER", "TEXT", "BLOB", ""}.Contains(s) Then s = "" Else s = If(s = "REAL", "float", s.ToLowerInvariant())
                     tipos.Add(s)
                     Dim sNombre = rd.GetName(i)
                     If sNombre.Contains("("c) OrElse sNombre = "" OrElse Not (Char.IsLetter(sNombre(0)) OrElse sNombre(0) = "_"c) Then sNombre = "" ' expresión sin alias

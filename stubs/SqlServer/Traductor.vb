@@ -54,6 +54,7 @@ Public Module Traductor
         Nombres(l, esq)
         Funciones(l)
         Top(l)
+        JoinsAnidados(l)
         Dim tablas = l.Where(Function(t) t.EsNombre() AndAlso esq.Tablas.ContainsKey(t.Texto)).Select(Function(t) t.Texto).Distinct().ToList()
         Sumas(l, esq, tablas, params)
         FechasComparadas(l, esq, tablas)
@@ -168,6 +169,28 @@ Public Module Traductor
                     End If
                     l.RemoveRange(i, f - i + 1) : l.Insert(i, New Tok("I"c, sql))
             End Select
+        Next
+    End Sub
+
+    ''' <summary>A JOIN B JOIN C ON x ON y (el ON cierra el último JOIN abierto) pasa a A JOIN (B JOIN C ON x) ON y.</summary>
+    Private Sub JoinsAnidados(l As List(Of Tok))
+        For i = l.Count - 1 To 0 Step -1
+            If l(i).Up <> "ON" Then Continue For
+            Dim p = 0, nOn = 0, bDentro = False
+            For j = i - 1 To 0 Step -1
+                If Op(l(j), ")") Then p += 1
+                If Op(l(j), "(") Then p -= 1 : If p < 0 Then Exit For
+                If p <> 0 Then Continue For
+                If l(j).Up = "ON" Then nOn += 1
+                If l(j).Up = "JOIN" Then
+                    If nOn = 0 Then
+                        If bDentro Then l.Insert(i, New Tok("O"c, ")")) : l.Insert(j + 1, New Tok("O"c, "("))
+                        Exit For
+                    End If
+                    nOn -= 1 : bDentro = True
+                End If
+                If l(j).Es("FROM", "WHERE", "SELECT") Then Exit For
+            Next
         Next
     End Sub
 

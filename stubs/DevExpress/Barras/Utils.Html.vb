@@ -83,6 +83,8 @@ Namespace DevExpress.Utils.Html
 
         Friend ReadOnly Children As New List(Of DxHtmlElement)
         Friend Texto As String = ""
+        Friend OnClick As String = ""
+        Friend Zona As Rectangle
 
         Public Property Id As String = ""
         Public Property TagName As String = ""
@@ -132,6 +134,7 @@ Namespace DevExpress.Utils.Html
                     Dim elemento As New DxHtmlElement With {.TagName = m.Groups(2).Value.ToLowerInvariant(), .ParentElement = actual}
                     For Each a As Match In _atributos.Matches(m.Groups(3).Value)
                         If a.Groups(1).Value.ToLowerInvariant() = "id" Then elemento.Id = a.Groups(3).Value & a.Groups(4).Value
+                        If a.Groups(1).Value.ToLowerInvariant() = "onclick" Then elemento.OnClick = a.Groups(3).Value & a.Groups(4).Value
                     Next
                     actual.Children.Add(elemento)
                     If m.Groups(4).Value <> "/" AndAlso Not _vacias.Contains(elemento.TagName) Then actual = elemento
@@ -168,7 +171,16 @@ Namespace DevExpress.Utils.Html
             Return Regex.Replace(texto, "\$\{([A-Za-z0-9_]+)\}", Function(m) Convert.ToString(datos.GetType().GetProperty(m.Groups(1).Value)?.GetValue(datos)))
         End Function
 
-        ''' <summary>Pinta los textos visibles uno debajo de otro, con los colores fijados desde el código.</summary>
+        ''' <summary>El elemento pulsado que tiene onclick (el suyo o el de un padre).</summary>
+        Friend Function Pulsado(punto As Point) As DxHtmlElement
+            Dim elemento As DxHtmlElement = Visibles().LastOrDefault(Function(el) el.Zona.Contains(punto))
+            Do While elemento IsNot Nothing AndAlso elemento.OnClick = ""
+                elemento = elemento.ParentElement
+            Loop
+            Return elemento
+        End Function
+
+        ''' <summary>Pinta los textos visibles uno debajo de otro, con los colores fijados desde el código; cada uno guarda su zona para los clics.</summary>
         Friend Sub Pintar(g As Graphics, zona As Rectangle, fuente As Font, datos As Object)
             Dim y As Integer = zona.Top
             For Each elemento As DxHtmlElement In Visibles()
@@ -184,6 +196,7 @@ Namespace DevExpress.Utils.Html
                     End Using
                 End If
                 TextRenderer.DrawText(g, texto, fuente, New Rectangle(zona.Left, y, zona.Width, alto), color, TextFormatFlags.WordBreak)
+                dueño.Zona = New Rectangle(zona.Left, y, zona.Width, alto)
                 y += alto
             Next
         End Sub

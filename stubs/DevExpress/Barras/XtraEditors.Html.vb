@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress: the HTML members of DevExpress.XtraEditors.HtmlContentControl and DirectXForm (their base classes are in Editores).
-' The template's texts are drawn; element ids found in it raise the form's click event.
+' The template's texts are drawn; element ids found in it raise the form's click event, and an onclick calls the container's method of that name.
 Imports DevExpress.Utils.Html
 
 Namespace DevExpress.XtraEditors
@@ -20,6 +20,7 @@ Namespace DevExpress.XtraEditors
                                                                           Invalidate()
                                                                       End Sub}
                     AddHandler Paint, Sub(sender, e) Raiz.Pintar(e.Graphics, ClientRectangle, Font, _dataContext)
+                    AddHandler MouseClick, AddressOf AlPulsar
                 End If
                 Return _htmlTemplate
             End Get
@@ -41,6 +42,20 @@ Namespace DevExpress.XtraEditors
                 Return _raiz
             End Get
         End Property
+
+        ''' <summary>Un clic en un elemento con onclick llama al método de ese nombre del contenedor que lo tiene, como hace la plantilla.</summary>
+        Private Sub AlPulsar(sender As Object, e As MouseEventArgs)
+            Dim elemento As DxHtmlElement = Raiz.Pulsado(e.Location)
+            Dim contenedor As Control = Parent
+            Do While elemento IsNot Nothing AndAlso contenedor IsNot Nothing
+                Dim metodo = contenedor.GetType().GetMethod(elemento.OnClick, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+                If metodo IsNot Nothing Then
+                    metodo.Invoke(contenedor, {Me, New DxHtmlElementMouseEventArgs(elemento, e)})
+                    Return
+                End If
+                contenedor = contenedor.Parent
+            Loop
+        End Sub
 
         Public Function FindElementById(id As String) As DxHtmlElement
             Invalidate()

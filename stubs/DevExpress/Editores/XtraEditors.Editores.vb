@@ -136,6 +136,12 @@ Namespace DevExpress.XtraEditors
             If Not Iniciando Then RaiseEvent EditValueChanged(Me, EventArgs.Empty)
         End Sub
 
+        ''' <summary>A designer that never called EndInit leaves no editor muted once it is on screen.</summary>
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If _properties IsNot Nothing Then _properties.nIniciando = 0
+        End Sub
+
 
         ''' <summary>Shows EditValue in the inner control.</summary>
         Protected Overridable Sub UpdateDisplay()
@@ -302,6 +308,17 @@ Namespace DevExpress.XtraEditors
             Get
                 Return DirectCast(MyBase.Properties, RepositoryItemTextEdit)
             End Get
+        End Property
+
+        ''' <summary>An empty text in an editor with a numeric EditFormat reads as no value (the designers store "").</summary>
+        Public Overrides Property EditValue As Object
+            Get
+                If Properties.EditFormat.FormatType = FormatType.Numeric AndAlso Object.Equals(MyBase.EditValue, "") Then Return Nothing
+                Return MyBase.EditValue
+            End Get
+            Set(value As Object)
+                MyBase.EditValue = value
+            End Set
         End Property
 
         ''' <summary>The TextBox that shows the text.</summary>

@@ -621,10 +621,10 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property Maximum As Integer = 10
     End Class
 
-    ''' <summary>A sparkline cell editor; the chart is not drawn.</summary>
+    ''' <summary>A sparkline cell editor; the chart is not drawn. It starts with a view, whose settings the code writes.</summary>
     Public Class RepositoryItemSparklineEdit
         Inherits RepositoryItem
-        Public Property View As DevExpress.Sparkline.SparklineViewBase
+        Public Property View As New DevExpress.Sparkline.SparklineViewBase
     End Class
 
     ''' <summary>The clear (x) button of a search box.</summary>

@@ -963,6 +963,11 @@ Namespace DevExpress.XtraGrid.Views.Base
                                              Dim c = ColumnaDe(e.ColumnIndex)
                                              If c Is Nothing Then Return
                                              If EsNoEnlazada(c) Then e.Value = GetRowCellValue(e.RowIndex, c)
+                                             If TypeOf g.Columns(e.ColumnIndex) Is DataGridViewImageColumn AndAlso TypeOf e.Value IsNot Image Then
+                                                 ' Una imagen guardada como bytes se dibuja; otro valor (texto, número) deja la celda en blanco.
+                                                 e.Value = If(TypeOf e.Value Is Byte() AndAlso CType(e.Value, Byte()).Length > 0, Image.FromStream(New IO.MemoryStream(CType(e.Value, Byte()))), Nothing)
+                                                 e.FormattingApplied = True
+                                             End If
                                              If (c.DisplayFormat.FormatString <> "" OrElse c.ColumnEdit IsNot Nothing) AndAlso TypeOf g.Columns(e.ColumnIndex) Is DataGridViewTextBoxColumn Then
                                                  e.Value = TextoCelda(c, e.Value)
                                                  e.FormattingApplied = True

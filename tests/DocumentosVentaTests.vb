@@ -1,0 +1,181 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+' Documentos de venta: presupuesto, pedido, albarán y factura de clientes, como los abre la cinta de Facturación.
+Public Class DocumentosVentaTests
+    Implements IClassFixture(Of ProgramaPrueba)
+
+    Private ReadOnly programa As ProgramaPrueba
+    Private Shared ReadOnly lstMensajes As New List(Of String)
+    Private Shared WithEvents tmrMensajes As New Timer With {.Interval = 100}
+    Private Const Todo As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Public Sub New(programa As ProgramaPrueba)
+        Me.programa = programa
+        If programa.Funciones.ConsultarSql("SELECT numCdCliente FROM Clientes WHERE numCdCliente=1").Rows.Count = 0 Then
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strNif, numCdFormaPago, numTipoIva, strRegiIva) VALUES (1, @p0, 'B00000001', 1, 1, 'General')", "CLIENTE UNO")
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numPVP, numCdTipoIva, numCoste) VALUES ('SILLA', @p0, 10, 1, 4), ('MESA', @p1, 50, 1, 30)", "Silla", "Mesa")
+        End If
+        ' Los documentos que se abren desde otro (AbrirPedidoVenta...) son hijos de la ventana principal, que aquí es la
+        ' ventana vacía de modInicio sin su carga (cinta, actualizaciones).
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        If Not frmP.IsMdiContainer Then
+            Dim lstEventos = CType(GetType(System.ComponentModel.Component).GetProperty("Events", Todo).GetValue(frmP), System.ComponentModel.EventHandlerList)
+            Dim oClave = GetType(Form).GetField("LoadEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+            lstEventos.RemoveHandler(oClave, lstEventos(oClave))
+            frmP.IsMdiContainer = True
+            frmP.Bounds = Screen.PrimaryScreen.Bounds
+            frmP.Show()
+        End If
+        tmrMensajes.Start()
+    End Sub
+
+    ' Contesta al primer botón (Sí / Aceptar) de cada cuadro de mensaje y guarda su texto.
+    Private Shared Sub tmrMensajes_Tick(sender As Object, e As EventArgs) Handles tmrMensajes.Tick
+        For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name.Contains("MessageBox")).ToList()
+            lstMensajes.Add(CStr(frm.GetType().GetField("msgbox_text", Todo)?.GetValue(frm)))
+            frm.Controls.OfType(Of Button).OrderBy(Function(b) b.Left).First().PerformClick()
+        Next
+    End Sub
+
+    Private Shared Function Ctl(obj As Object, sNombre As String) As Object
+        Dim t = obj.GetType()
+        While t.GetMember(sNombre, Todo Or BindingFlags.DeclaredOnly).Length = 0
+            t = t.BaseType
+        End While
+        Dim m = t.GetMember(sNombre, Todo Or BindingFlags.DeclaredOnly)(0)
+        Return If(TypeOf m Is FieldInfo, CType(m, FieldInfo).GetValue(obj), CType(m, PropertyInfo).GetValue(obj))
+    End Function
+
+    ' Un botón de barra lateral (NavButton) o de formulario, como lo pulsa el usuario.
+    Private Shared Sub Pulsar(obj As Object, sNombre As String)
+        Dim o = Ctl(obj, sNombre)
+        If TypeOf o Is Button Then o.PerformClick() Else o.GetType().GetMethod("Pulsar", Todo).Invoke(o, Nothing)
+        Application.DoEvents()
+    End Sub
+
+    ' El formulario por defecto (My.Forms) que abren los botones de paso de un documento a otro.
+    Private Shared Function FormDefecto(sNombre As String) As Form
+        Dim objForms = ProgramaPrueba.Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Return CType(objForms.GetType().GetProperty(sNombre).GetValue(objForms), Form)
+    End Function
+
+    ' Cinta Facturación > Presupuestos (Pedidos, Albaranes, Facturas), con el formulario por defecto como la cinta: Nuevo, cliente, pestaña Añadir Artículos con sus
+    ' líneas y Validar. Devuelve el control del documento.
+    Private Function NuevoDocumento(frm As Form, sControl As String, ParamArray aLineas() As String) As Object
+        frm.GetType().GetField("bCargarFicheros").SetValue(frm, True)
+        frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        frm.Show()
+        Application.DoEvents()
+        Dim ctlD = If(sControl = "", frm, Ctl(frm, sControl))
+        Pulsar(Ctl(ctlD, "CtlBusquedasDoc1"), "nbNuevo")
+        Ctl(ctlD, "TabCabecera").SelectedPageIndex = 0
+        If Not Ctl(ctlD, "slueNombre").IsPopupOpen Then Ctl(ctlD, "slueNombre").ShowPopup()
+        Ctl(ctlD, "slueViewNombre").FocusedRowHandle = 0
+        Ctl(ctlD, "slueNombre").ClosePopup()
+        Ctl(ctlD, "TabCabecera").SelectedPage = Ctl(ctlD, "TabArticulos")
+        Application.DoEvents()
+        For Each sLinea In aLineas
+            Ctl(ctlD, "txtReferencia").Text = sLinea.Split("x"c)(1)
+            ctlD.InformacionRef(sLinea.Split("x"c)(1), False)
+            Ctl(ctlD, "txtCantidad").EditValue = CDbl(sLinea.Split("x"c)(0))
+            Pulsar(ctlD, "btnOK")
+        Next
+        Pulsar(Ctl(ctlD, "CtlBarraMtoGestion1"), "aceValidar")
+        Return ctlD
+    End Function
+
+    Private Function NuevoPresupuesto(ParamArray aLineas() As String) As Object
+        Return NuevoDocumento(FormDefecto("frmPresupuestosClientes"), "CtlPresuEventos1", aLineas)
+    End Function
+
+    Private Function Fila(sSql As String, ParamArray aValores() As Object) As DataRow
+        Return programa.Funciones.ConsultarSql(sSql, aValores).Rows.Cast(Of DataRow).SingleOrDefault()
+    End Function
+
+    <Fact>
+    Public Sub PresupuestoConLineasTomaElNumeroDelContadorYCalculaBaseIvaYTotal()
+        Dim ctlP = NuevoPresupuesto("3xSILLA", "2xMESA")
+        Dim sNum As String = Ctl(ctlP, "txtNumeroDoc")
+        Dim nContador = Fila("SELECT A FROM Contadores WHERE NomTabla=@p0", "PRESUPUESTOSVENTAS" & Now.Year)(0)
+        Assert.Equal("A" & Now.Year & Format(nContador, "000000"), sNum)
+        Dim dr = Fila("SELECT numCdCliente, numTotalImporte, numTotalIva, numTotalPresupuesto, strEstado FROM PreClientes WHERE strNumPresupuesto=@p0", sNum)
+        Assert.Equal({1D, 130D, 27.3D, 157.3D}, {dr(0), dr(1), dr(2), dr(3)}.Select(Function(v) CDec(v)))
+        Assert.Equal("Pendiente", dr(4))
+        Assert.Equal(2, programa.Funciones.ConsultarSql("SELECT numImporte FROM ConPreClientes WHERE strNumPresupuesto=@p0", sNum).Rows.Count)
+        Assert.Equal("CONSULTAS", Ctl(ctlP, "CtlBarraMtoGestion1").ModoBarra)
+    End Sub
+
+    <Fact>
+    Public Sub PresupuestoSinLineasNoSeValida()
+        lstMensajes.Clear()
+        Dim nAntes = programa.Funciones.ConsultarSql("SELECT strNumPresupuesto FROM PreClientes").Rows.Count
+        Dim ctlP = NuevoPresupuesto()
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("No se puede Validar un Presupuesto sin líneas"))
+        Assert.Equal("ALTAS", Ctl(ctlP, "CtlBarraMtoGestion1").ModoBarra)
+        Assert.Equal(nAntes, programa.Funciones.ConsultarSql("SELECT strNumPresupuesto FROM PreClientes").Rows.Count)
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceCancelar")
+    End Sub
+
+    <Fact>
+    Public Sub PresupuestoPasaAPedidoAlbaranYFacturaConSusLineasYTotales()
+        Dim ctlP = NuevoPresupuesto("1xSILLA", "1xMESA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Pulsar(ctlP, "cmdFacturarDoc")
+        Dim ctlPed = Ctl(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1")
+        Dim sPedido As String = Ctl(ctlPed, "txtNumeroDoc")
+        Assert.Equal(sPresu, Fila("SELECT DISTINCT sNumPresupuesto FROM ConPedClientes WHERE strNumPedido=@p0 AND strReferencia<>'.'", sPedido)(0))
+
+        Pulsar(ctlPed, "cmdFacturarDoc")
+        Dim frmAlb = FormDefecto("frmAlbaranesClientes")
+        Dim sAlbaran As String = Ctl(frmAlb, "txtNumeroDoc")
+        Assert.Equal(sPedido, Fila("SELECT DISTINCT sNumPedido FROM ConAlbClientes WHERE strNumAlbaran=@p0 AND strReferencia<>'.'", sAlbaran)(0))
+
+        Pulsar(frmAlb, "cmdFacturarDoc")
+        Dim sFactura As String = Ctl(Ctl(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1"), "txtNumeroDoc")
+        Dim dr = Fila("SELECT numTotalImporte, numTotalIva, numTotalFactura, numCdCliente FROM FacClientes WHERE strNumFactura=@p0", sFactura)
+        Assert.Equal({60D, 12.6D, 72.6D, 1D}, {dr(0), dr(1), dr(2), dr(3)}.Select(Function(v) CDec(v)))
+        Assert.Equal({"MESA", "SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacClientes WHERE strNumFactura=@p0 AND sNumAlbaran=@p1 ORDER BY strReferencia", sFactura, sAlbaran).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+    <Fact>
+    Public Sub FacturaDirectaDeUnPresupuestoSoloUnaVez()
+        Dim ctlP = NuevoPresupuesto("2xSILLA", "1xMESA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Pulsar(ctlP, "cmdCrearFacDePresu")
+        Dim sFactura As String = Fila("SELECT strNumFactura FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0)
+        Dim dr = Fila("SELECT numTotalImporte, numTotalFactura FROM FacClientes WHERE strNumFactura=@p0 AND strNumPresupuesto=@p1", sFactura, sPresu)
+        Assert.Equal({70D, 84.7D}, {dr(0), dr(1)}.Select(Function(v) CDec(v)))
+        lstMensajes.Clear()
+        Pulsar(ctlP, "cmdCrearFacDePresu")
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("Se ha Encontrado una Factura Asociada"))
+        Assert.Single(programa.Funciones.ConsultarSql("SELECT strNumFactura FROM FacClientes WHERE strNumPresupuesto=@p0", sPresu).Rows)
+    End Sub
+
+    <Fact>
+    Public Sub PedidoNuevoConLineas()
+        Dim sNum As String = Ctl(NuevoDocumento(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1", "4xSILLA"), "txtNumeroDoc")
+        Assert.Equal(48.4D, CDec(Fila("SELECT numTotalPedido FROM PedClientes WHERE strNumPedido=@p0", sNum)(0)))
+        Assert.Equal(4D, CDec(Fila("SELECT numCantidad FROM ConPedClientes WHERE strNumPedido=@p0", sNum)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub AlbaranNuevoConLineas()
+        Dim sNum As String = Ctl(NuevoDocumento(FormDefecto("frmAlbaranesClientes"), "", "1xMESA"), "txtNumeroDoc")
+        Assert.Equal(60.5D, CDec(Fila("SELECT numTotalAlbaran FROM AlbClientes WHERE strNumAlbaran=@p0", sNum)(0)))
+        Assert.Equal("MESA", Fila("SELECT strReferencia FROM ConAlbClientes WHERE strNumAlbaran=@p0", sNum)(0))
+    End Sub
+
+    ' Al validar una factura nueva se crean su vencimiento (forma de pago CONTADO) y su asiento, que cuadra.
+    <Fact>
+    Public Sub FacturaNuevaCreaVencimientoYAsientoCuadrado()
+        Dim sNum As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "3xSILLA", "1xMESA"), "txtNumeroDoc")
+        Assert.Equal(96.8D, CDec(Fila("SELECT numTotalFactura FROM FacClientes WHERE strNumFactura=@p0", sNum)(0)))
+        Dim drVto = Fila("SELECT numImporteVto, bolPendiente, strNombre FROM VtosClientes WHERE strNumFactura=@p0", sNum)
+        Assert.Equal(96.8D, CDec(drVto(0)))
+        Assert.True(CBool(drVto(1)))
+        Assert.Equal("CLIENTE UNO", drVto(2))
+        Dim drAsiento = Fila("SELECT SUM(EURODEBE), SUM(EUROHABER) FROM XDiario WHERE sDOCUMENTO=@p0 AND TABLA='FacClientes'", sNum)
+        Assert.Equal({96.8D, 96.8D}, {CDec(drAsiento(0)), CDec(drAsiento(1))})
+    End Sub
+End Class
