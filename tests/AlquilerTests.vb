@@ -162,6 +162,8 @@ Public Class AlquilerTests
     ' J138: 'Notas Almacén': una nota de varios días guarda una por día y avisa al control de material alquilado.
     <Fact>
     Public Sub UnaNotaDeTresDiasGuardaUnaPorDiaYAvisaAlControl()
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
         Using frm As New frmNotasAlquier
             frm.Show()
             CType(Miembro(frm, "dtFechaA"), DevExpress.XtraEditors.DateEdit).EditValue = Today.AddDays(2)
@@ -169,10 +171,52 @@ Public Class AlquilerTests
             CType(Miembro(frm, "cmdAceptarNota"), Button).PerformClick()
             Assert.Equal(3, CType(Miembro(frm, "grdNotasView"), DevExpress.XtraGrid.Views.Grid.GridView).RowCount)
         End Using
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
         Dim f = programa.Funciones
         Dim dt = f.ConsultarSql("SELECT fecFecha, strUsuario FROM NotasAlquier WHERE memNotas='REVISAR FOCOS' ORDER BY fecFecha")
         Assert.Equal({Today, Today.AddDays(2)}, {CDate(dt.Rows(0)(0)), CDate(dt.Rows(2)(0))})
         Assert.Equal("Administrador", dt.Rows(0)(1))
         Assert.Equal(1, f.ConsultarSql("SELECT numId FROM ControlAlquiler WHERE sTipoDocumento='Notas Alquiler'").Rows.Count)
+    End Sub
+
+    ' J139: 'Inventario Almacén': cada código leído entra una vez en el inventario con la fecha de hoy; uno desconocido no entra.
+    <Fact>
+    Public Sub ElInventarioApuntaCadaCodigoLeidoUnaVez()
+        Using frm As New frmInvenCodBar
+            frm.Show()
+            For Each sEan In {"1000002", "1000002", "999"}
+                CType(Miembro(frm, "txtCodBarras"), Control).Text = sEan
+                Llamar(frm, "txtCodBarras_KeyDown", frm, New KeyEventArgs(Keys.Enter))
+            Next
+        End Using
+        Dim f = programa.Funciones
+        Assert.Equal({"1000002"}, f.ConsultarSql("SELECT strEan FROM InventarioCodBar WHERE numCdAlmacen=1").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Assert.Equal(Today, CDate(f.ConsultarSql("SELECT fFechaInventario FROM Articulos_Ean WHERE strEan='1000002'").Rows(0)(0)))
+    End Sub
+
+    ' J147: 'Enviar al S.A.T.' del almacén, contestando Sí, crea la orden de reparación pendiente, la cuenta en el almacén y la abre en el S.A.T.
+    <Fact>
+    Public Sub EnviarAlSatCreaLaOrdenDeReparacionYLaAbre()
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 For Each frmMsg In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name.Contains("MessageBox")).ToList()
+                                     frmMsg.DialogResult = DialogResult.Yes
+                                 Next
+                             End Sub
+        tmr.Start()
+        CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).IsMdiContainer = True ' la ventana principal, como al iniciar
+        Using frm As New frmAlmacen
+            frm.Show()
+            Dim vista = CType(Miembro(frm, "grdArtiView"), DevExpress.XtraGrid.Views.Grid.GridView)
+            vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).First(Function(i) CStr(vista.GetRowCellValue(i, "strReferencia")) = "MESA")
+            Llamar(frm, "aceSat_Click", frm, EventArgs.Empty)
+        End Using
+        tmr.Stop()
+        Dim f = programa.Funciones
+        Dim dr = f.ConsultarSql("SELECT strNumOrden, strEstado, strIdOperario FROM OrdenReparacion WHERE strReferencia='MESA'").Rows
+        Assert.Equal(1, dr.Count)
+        Assert.Equal({"Pendiente", "Administrador"}, {CStr(dr(0)(1)), CStr(dr(0)(2))})
+        Assert.Equal(1.0, CDbl(f.ConsultarSql("SELECT nReparaciones FROM Almacen1 WHERE IdArticulo='MESA'").Rows(0)(0)))
+        CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).MdiChildren.OfType(Of frmSAT)().Single().Close()
     End Sub
 End Class

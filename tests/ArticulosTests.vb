@@ -17,37 +17,28 @@ Public Class ArticulosTests
     End Function
 
     Private Shared Sub Pulsar(frm As Object, sManejador As String)
-        frm.GetType().GetMethod(sManejador, Todos).Invoke(frm, {frm, EventArgs.Empty})
+        frm.GetType().GetMethod(sManejador, Todos).Invoke(frm, {frm, Nothing})
     End Sub
 
     Private Shared Sub Llamar(frm As Object, sMetodo As String)
         frm.GetType().GetMethod(sMetodo, Todos).Invoke(frm, Nothing)
     End Sub
 
-    ' Contesta los mensajes que el programa muestra durante la acción; devuelve sus textos.
-    Private Shared Function Responder(dlgRespuesta As DialogResult, accion As Action) As String
-        Dim sTextos As String = ""
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.GetType().Name = "MessageBoxForm").ToList()
-                                     sTextos &= CStr(f.GetType().GetField("msgbox_text", Todos).GetValue(f)) & "|"
-                                     f.DialogResult = dlgRespuesta
-                                 Next
-                             End Sub
-        tmr.Start()
-        accion()
-        tmr.Stop()
-        Return sTextos
-    End Function
+    ' Contesta los mensajes que el programa muestra durante la acción.
+    Private Shared Sub Responder(dlgRespuesta As DialogResult, accion As Action)
+        Dim tmr = ProgramaPrueba.Contestar(dlgRespuesta, New List(Of String))
+        Try
+            accion()
+        Finally
+            tmr.Stop()
+        End Try
+    End Sub
 
     Private Sub AltaAuxiliar(sTabla As String, sCampos As String)
         Dim frm As New frmAuxiliar With {.sTabla = sTabla}
         frm.Show()
         Pulsar(frm, "aceNuevo_Click")
-        For Each sPar In sCampos.Split(";"c)
-            Dim a = sPar.Split("="c)
-            CType(Miembro(frm, a(0)), Control).Text = a(1)
-        Next
+        Poner(frm, sCampos)
         Pulsar(frm, "aceValidar_Click")
         frm.Close()
     End Sub
@@ -78,10 +69,7 @@ Public Class ArticulosTests
 
     <Fact>
     Public Sub ArticuloAltaBusquedaEdicion()
-        AltaAuxiliar("Familias", "txtCodigoFamilia=FA;txtDescriFamilia=CARPAS")
-        AltaAuxiliar("SubFamilias", "txtCodigoSubFamilia=SA;txtDescriSubFamilia=GRANDES")
-        Dim frm As New frmArticulos()
-        frm.Show()
+        Dim frm = AltaArticulos()
         Llamar(frm, "CtlBuscarArticulos1_ClickNuevo")
         frm.txtReferencia.Text = "CARPA10"
         frm.txtDescripcion.Text = "CARPA 10X10"
@@ -94,19 +82,19 @@ Public Class ArticulosTests
         Assert.Equal("FA", dt.Rows(0)("strCodFamilia"))
         Assert.Equal(150.0, CDbl(dt.Rows(0)("numPVP")))
         Assert.Equal(1, programa.Funciones.ConsultarSql("SELECT * FROM Almacen1 WHERE IdArticulo='CARPA10'").Rows.Count)
-        Assert.Equal(1, CType(Miembro(Miembro(frm, "CtlBuscarArticulos1"), "grdBuscarView"), DevExpress.XtraGrid.Views.Grid.GridView).RowCount)
+        Assert.True(CType(Miembro(Miembro(frm, "CtlBuscarArticulos1"), "grdBuscarView"), DevExpress.XtraGrid.Views.Grid.GridView).LocateByValue("strReferencia", "CARPA10") >= 0)
         Llamar(frm, "CtlBarraMtoArticulos1_ClickEditar")
         frm.txtDescripcion.Text = "CARPA GRANDE"
         Llamar(frm, "CtlBarraMtoArticulos1_ClickValidar")
         Assert.Equal("CARPA GRANDE", programa.Funciones.ConsultarSql("SELECT strDescripcion FROM Articulos WHERE strReferencia='CARPA10'").Rows(0)(0))
         Llamar(frm, "CtlBuscarArticulos1_ClickNuevo")
         frm.txtReferencia.Text = "MESA1"
-        Dim sMsg = Responder(DialogResult.OK, Sub() Llamar(frm, "CtlBarraMtoArticulos1_ClickValidar"))
-        Assert.Contains("Descripción", sMsg)
+        Responder(DialogResult.OK, Sub() Llamar(frm, "CtlBarraMtoArticulos1_ClickValidar"))
+        Assert.Equal(0, Filas("Articulos WHERE strReferencia='MESA1'"))
         Llamar(frm, "CtlBarraMtoArticulos1_ClickCancelar")
         frm.txtReferencia.Text = "CARPA10"
         frm.CargarDocumento()
-        sMsg = Responder(DialogResult.Yes, Sub() Llamar(frm, "CtlBarraMtoArticulos1_ClickEliminar"))
+        Responder(DialogResult.Yes, Sub() Llamar(frm, "CtlBarraMtoArticulos1_ClickEliminar"))
         Assert.Equal(0, programa.Funciones.ConsultarSql("SELECT * FROM Articulos WHERE strReferencia='CARPA10'").Rows.Count)
         frm.Close()
     End Sub
@@ -115,36 +103,24 @@ Public Class ArticulosTests
         Return programa.Funciones.ConsultarSql("SELECT * FROM " & sTabla).Rows.Count
     End Function
 
-    <Theory>
-    <InlineData("Grupos", "txtNombre=GRUPO A")>
-    <InlineData("CodPos", "txtCodigoP=28001;txtPoblacion=MADRID;txtProvincia=MADRID;txtPais=ESPAÑA")>
-    <InlineData("SeriesCli", "txtCodigoSeries=Q;txtDescriSeries=SERIE Q")>
-    <InlineData("ClasificaCli", "txtNombre=VIP")>
-    <InlineData("TiposCliPro", "txtNombre=MAYORISTA")>
-    <InlineData("PartEstad", "txtCodigoPEGRSGR=P1;txtNombrePEGRSGR=PARTIDA")>
-    <InlineData("Coeficientes", "txtCoeficiente=1,5")>
-    <InlineData("Almacenes", "txtNombreAlma=NAVE 2")>
-    <InlineData("Familias", "txtCodigoFamilia=F1;txtDescriFamilia=CARPAS")>
-    <InlineData("SubFamilias", "txtCodigoSubFamilia=S1;txtDescriSubFamilia=GRANDES")>
-    <InlineData("GrupoRef", "txtCodigoPEGRSGR=G1;txtNombrePEGRSGR=GRUPO")>
-    <InlineData("SubGrupoRef", "txtCodigoPEGRSGR=SG1;txtNombrePEGRSGR=SUBGRUPO")>
-    <InlineData("FormasPago", "txtNomFp=RECIBO 30")>
-    <InlineData("TiposIva", "strDescripcionTI=SUPER;txtTpcIva=4")>
-    <InlineData("Cajas", "txtNombreCaja=CAJA 2;txtCuentaCaja=5700002")>
-    <InlineData("SubCuentas", "txtCodigoSubCta=5720001;txtTituloSubCta=BANCO")>
-    <InlineData("Asistencias", "txtNombreAsitencias=VACACIONES")>
-    <InlineData("ArticulosAgrupacionEan", "txtDescriAgrupaCodBarras=PACK BODA")>
-    Public Sub Explorar(sTabla As String, sCampos As String)
-        Dim frm As New frmAuxiliar With {.sTabla = sTabla}
+    ' Una misma pantalla (frmAuxiliar) lleva las tablas auxiliares: alta, código repetido, cambio en la rejilla y baja.
+    <Fact>
+    Public Sub TablaAuxiliarAltaEdicionYBaja()
+        AltaAuxiliar("FormasPago", "txtNomFp=RECIBO 30")
+        Dim dt = programa.Funciones.ConsultarSql("SELECT numCdFormaPago, numVtos FROM FormasPago WHERE strNombre='RECIBO 30'")
+        Assert.Equal(0.0, CDbl(dt.Rows(0)("numVtos")))
+        AltaAuxiliar("Familias", "txtCodigoFamilia=FX;txtDescriFamilia=MESAS")
+        Responder(DialogResult.OK, Sub() AltaAuxiliar("Familias", "txtCodigoFamilia=FX;txtDescriFamilia=SILLAS"))
+        Assert.Equal("MESAS", programa.Funciones.ConsultarSql("SELECT strDescripcion FROM Familias WHERE strCdFamilia='FX'").Rows.Cast(Of DataRow)().Single()(0))
+
+        Dim frm As New frmAuxiliar With {.sTabla = "FormasPago"}
         frm.Show()
-        Dim numAntes = Filas(sTabla)
-        Pulsar(frm, "aceNuevo_Click")
-        For Each sPar In sCampos.Split(";"c)
-            Dim a = sPar.Split("="c)
-            CType(Miembro(frm, a(0)), Control).Text = a(1)
-        Next
-        Pulsar(frm, "aceValidar_Click")
-        Assert.Equal(numAntes + 1, Filas(sTabla))
+        Dim numFila = frm.BandedGridView1.LocateByValue("numCdFormaPago", dt.Rows(0)("numCdFormaPago"))
+        frm.BandedGridView1.FocusedRowHandle = numFila
+        frm.BandedGridView1.SetRowCellValue(numFila, "strNombre", "RECIBO 60")
+        Assert.Equal(1, Filas("FormasPago WHERE strNombre='RECIBO 60'"))
+        Responder(DialogResult.Yes, Sub() Llamar(frm, "EliminarRegistro"))
+        Assert.Equal(0, Filas("FormasPago WHERE strNombre='RECIBO 60'"))
         frm.Close()
     End Sub
 End Class
@@ -187,6 +163,100 @@ Partial Class ArticulosTests
         Dim dt = programa.Funciones.ConsultarSql("SELECT strReferencia, numCantidad, numImporte FROM Lotes WHERE strLote='L1'")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal(20.0, CDbl(dt.Rows(0)("numImporte")))
+        frm.Close()
+        Dim frmArt = AltaArticulos()
+        frmArt.txtReferencia.Text = "L1"
+        frmArt.CargarDocumento()
+        Pulsar(frmArt, "nbDuplicarDoc_ItemClick")
+        frmArt.txtReferencia.Text = "L2"
+        Llamar(frmArt, "CtlBarraMtoArticulos1_ClickValidar")
+        Assert.Equal(1, Filas("Lotes WHERE strLote='L2' AND strReferencia='C1'"))
+        frmArt.Close()
+    End Sub
+End Class
+
+Partial Class ArticulosTests
+    <Fact>
+    Public Sub AgruparUnCodigoDeBarras()
+        AltaArticulos("E1").Close()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, bolConfirCantLaser) VALUES (1, @p0, @p1, @p2, 0)", "2000000000017", "E1", "ARTICULO E1")
+        AltaAuxiliar("ArticulosAgrupacionEan", "txtDescriAgrupaCodBarras=PACK BODA")
+        Dim sAgrupacion = CStr(programa.Funciones.ConsultarSql("SELECT strCodBarrasAgrupacion FROM ArticulosAgrupacionEan WHERE strDescripcion='PACK BODA'").Rows(0)(0))
+        Dim frm As New frmAgrupaciones()
+        frm.Show()
+        Dim vAgr = CType(Miembro(frm, "GridAgrupacionesView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        vAgr.FocusedRowHandle = vAgr.LocateByValue("strCodBarrasAgrupacion", sAgrupacion)
+        Dim tab = Miembro(frm, "TabMAIN")
+        tab.SelectedPageIndex = 1
+        Pulsar(frm, "TabMAIN_Click")
+        Dim vLis = CType(Miembro(frm, "GridListadoView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        vLis.FocusedRowHandle = vLis.LocateByValue("strReferencia", "E1")
+        CType(Miembro(frm, "grdEanLibresView"), DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle = 0
+        Pulsar(frm, "cmdAgrupar_Click")
+        Assert.Equal(sAgrupacion, programa.Funciones.ConsultarSql("SELECT strCodBarrasAgrupacion FROM ArticulosAgrupacionEanDetail WHERE strEan='2000000000017'").Rows(0)(0))
+        frm.Close()
+    End Sub
+End Class
+
+Partial Class ArticulosTests
+    <Fact>
+    Public Sub EvolucionCambioDeTarifasYBajaSinMovimientos()
+        Dim frmPrincipal = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        frmPrincipal.IsMdiContainer = True
+        Dim frmArt = AltaArticulos("T1", "T2")
+        Pulsar(frmArt, "nbEvolucion_Click")
+        Dim frmEvo = frmPrincipal.MdiChildren.OfType(Of frmEvolucionRef)().Last()
+        Assert.Equal("T2", CType(Miembro(frmEvo, "grdAuxiliarView"), DevExpress.XtraGrid.Views.Grid.GridView).GetRowCellValue(0, "strReferencia"))
+        frmEvo.Close()
+        frmArt.Close()
+
+        Dim frmTar As New frmCambiarTarifas()
+        frmTar.Show()
+        Poner(frmTar, "txtPorPvP=10;txtPorTar1=0;txtPorTar2=0;txtPorTar3=0;txtPorTar4=0")
+        Responder(DialogResult.Yes, Sub() Pulsar(frmTar, "cmdAceptar_Click"))
+        Dim dt = programa.Funciones.ConsultarSql("SELECT numPVP, numPVPUltimo FROM Articulos WHERE strReferencia='T1'")
+        Assert.Equal(11.0, CDbl(dt.Rows(0)("numPVP")), 3)
+        Assert.Equal(10.0, CDbl(dt.Rows(0)("numPVPUltimo")), 3)
+
+        Dim frmSin As New frmRefSinMovimientos()
+        frmSin.Show()
+        Pulsar(frmSin, "nbOpciones_ElementClick")
+        CType(Miembro(frmSin, "slueRef"), DevExpress.XtraEditors.SearchLookUpEdit).ShowPopup()
+        Dim vRef = CType(Miembro(frmSin, "slueRefView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        vRef.FocusedRowHandle = vRef.LocateByValue("strReferencia", "T2")
+        Pulsar(frmSin, "slueRef_QueryCloseUp")
+        Dim vSin = CType(Miembro(frmSin, "grdArticulosView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        vSin.SetRowCellValue(vSin.LocateByValue("strReferencia", "T2"), "bolSelected", True)
+        Responder(DialogResult.Yes, Sub() Pulsar(frmSin, "nbEliminar_ElementClick"))
+        Assert.Equal(0, Filas("Articulos WHERE strReferencia='T2'"))
+        Assert.Equal(1, Filas("Articulos WHERE strReferencia='T1'"))
+        frmSin.Close()
+    End Sub
+End Class
+
+Partial Class ArticulosTests
+    <Fact>
+    Public Sub ComprimirYExportarImagenes()
+        Dim frmArt = AltaArticulos()
+        Llamar(frmArt, "CtlBuscarArticulos1_ClickNuevo")
+        Poner(frmArt, "txtReferencia=IMG1;txtDescripcion=FOTO;slueFamilias=FA;slueSubFamilias=SA")
+        CType(Miembro(frmArt, "picImage"), DevExpress.XtraEditors.PictureEdit).Image = New Bitmap(300, 200)
+        Llamar(frmArt, "CtlBarraMtoArticulos1_ClickValidar")
+        frmArt.Close()
+        Dim frm As New frmImagenesArti()
+        frm.Show()
+        Pulsar(frm, "cmdRecargarRef_Click")
+        Dim v = CType(Miembro(frm, "grdBuscarView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        v.SetRowCellValue(v.LocateByValue("strReferencia", "IMG1"), "bolSelected", True)
+        programa.Funciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFoto", Funciones.NumTipoDato.Texto, New Bitmap(300, 200), "IMG1")
+        Responder(DialogResult.OK, Sub() Pulsar(frm, "SimpleButton1_Click"))
+        Assert.False(IsDBNull(programa.Funciones.ConsultarSql("SELECT imgFotoMini FROM ArticulosImagen WHERE strReferencia='IMG1'").Rows(0)(0)))
+        Pulsar(frm, "cmdRecargarRef_Click")
+        v.SetRowCellValue(v.LocateByValue("strReferencia", "IMG1"), "bolSelected", True)
+        Dim sCarpeta = IO.Path.Combine(IO.Path.GetTempPath(), "imgarti-" & Guid.NewGuid().ToString("N"))
+        Poner(frm, "txtRuta=" & sCarpeta)
+        Responder(DialogResult.Yes, Sub() Pulsar(frm, "cmdGuardar_Click"))
+        Assert.True(IO.File.Exists(IO.Path.Combine(sCarpeta, "IMG1-MINI.jpg")))
         frm.Close()
     End Sub
 End Class

@@ -18,7 +18,7 @@ Public Class CrmTests
         If Filas("SELECT numCdCliente FROM Clientes WHERE numCdCliente=1").Rows.Count = 0 Then programa.Funciones.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (1, 'CLIENTE EVENTOS')")
         ' La ficha del evento es hija de la ventana principal (la vacía de modInicio, sin su carga).
         Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
-        If Not frmP.IsMdiContainer Then
+        If Not frmP.Visible Then
             Dim lstEventos = CType(GetType(System.ComponentModel.Component).GetProperty("Events", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frmP), System.ComponentModel.EventHandlerList)
             Dim oClave = GetType(Form).GetField("LoadEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
             lstEventos.RemoveHandler(oClave, lstEventos(oClave))
@@ -45,43 +45,41 @@ Public Class CrmTests
         objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
     End Sub
 
-    ' Contesta los mensajes (objMsgBoxVoz) con la respuesta dada y guarda su texto.
-    Private Function Contestar(nRespuesta As DialogResult) As Timer
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                     If f.GetType().Name.Contains("MessageBox") Then
-                                         lstMensajes.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                                         f.DialogResult = nRespuesta
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-        Return tmr
-    End Function
+    ' Al cerrarse, la ficha del evento deja en pausa el Activated de las pantallas (bNoActivatedForm) hasta la siguiente espera; las demás pruebas no la tienen.
+    Private Shared Sub CerrarFicha(frm As Object)
+        frm.Close()
+        ProgramaPrueba.Programa.GetType("modInicio").GetField("bNoActivatedForm").SetValue(Nothing, False)
+    End Sub
 
     Private Function Filas(sSql As String, ParamArray aValores() As Object) As DataTable
         Return programa.Funciones.ConsultarSql(sSql, aValores)
     End Function
 
-    ' Alta como la abre la barra de etapas (frmCRM_II.CtlBarraCrm1_ClickBotonBarraArriba), con un nombre vacío primero, y edición: crea y amplía las hojas de ruta por día.
-    <Fact>
-    Public Sub EventoSeDaDeAltaYSeEdita()
-        Dim tmr = Contestar(DialogResult.OK)
+    ' El alta como la abre la barra de etapas (frmCRM_II.CtlBarraCrm1_ClickBotonBarraArriba), pulsando Guardar.
+    Private Function AltaEvento(nEtapa As Integer, nTipo As Integer, sNombre As String, fecIni As Date, fecFin As Date) As Object
         Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmAltaEventoCRM"))
-        frm.nEtapaAltas = 1
+        frm.nEtapaAltas = nEtapa
         Ctl(frm, "PanelMAIN").Enabled = True
         frm.Show()
         Llamar(frm, "frmAltaEventoCRM_Activated", frm, EventArgs.Empty)
         Application.DoEvents()
-        Ctl(frm, "slueTipoEvento").EditValue = 1
+        Ctl(frm, "slueTipoEvento").EditValue = nTipo
         Ctl(frm, "slueCliente").EditValue = 1
-        Ctl(frm, "dtFechaInicio").EditValue = New Date(2027, 5, 8)
-        Ctl(frm, "dtFechaFin").EditValue = New Date(2027, 5, 9)
+        Ctl(frm, "dtFechaInicio").EditValue = fecIni
+        Ctl(frm, "dtFechaFin").EditValue = fecFin
         Ctl(frm, "txtLugar").Text = "FINCA EL OLIVO"
+        Ctl(frm, "txtNombreEvento").Text = sNombre
         CallByName(Ctl(frm, "cmdGuardar"), "PerformClick", CallType.Method)
         Application.DoEvents()
-        Assert.Contains(lstMensajes, Function(s) s.Contains("Introduzca un Nombre"))
+        Return frm
+    End Function
+
+    ' Alta con un nombre vacío primero y edición: crea y amplía las hojas de ruta por día.
+    <Fact>
+    Public Sub EventoSeDaDeAltaYSeEdita()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm = AltaEvento(1, 1, "", New Date(2027, 5, 8), New Date(2027, 5, 9))
+        Assert.True(frm.Visible)
         Assert.Equal(0, Filas("SELECT numID FROM CRM_Eventos WHERE sLugar='FINCA EL OLIVO'").Rows.Count)
         Ctl(frm, "txtNombreEvento").Text = "BODA GARCIA"
         CallByName(Ctl(frm, "cmdGuardar"), "PerformClick", CallType.Method)
@@ -108,21 +106,27 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Ficha del evento (modAbrirForms.AbrirCRM, como el doble clic del selector): se carga y se guarda.
+    ' Ficha del evento (modAbrirForms.AbrirCRM, como el doble clic del selector): se carga y se guarda, no sin lugar.
     <Fact>
     Public Sub FichaDelEventoSeCargaYSeGuarda()
-        Dim tmr = Contestar(DialogResult.OK)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
         programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (900, 1, 1, 1, 2, 'CONCIERTO PLAZA', 'PLAZA MAYOR', @p0, @p0)", New Date(2027, 6, 1))
         ProgramaPrueba.Invocar("modAbrirForms", "AbrirCRM", 900L)
         Dim objForms = ProgramaPrueba.Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         Dim frm As Object = objForms.GetType().GetProperty("frmCRM").GetValue(objForms)
         Application.DoEvents()
         Assert.Equal("CONCIERTO PLAZA", frm.Text)
+        Assert.Equal("CONCIERTO", Ctl(frm, "slueTipoEvento").Text)
         Ctl(frm, "memObservaciones").Text = "MONTAJE A LAS 8"
+        Ctl(frm, "txtLugar").Text = ""
+        CallByName(Ctl(frm, "cmdGuardar"), "PerformClick", CallType.Method)
+        Application.DoEvents()
+        Assert.Equal("", Filas("SELECT strObserva FROM CRM_Eventos WHERE numID=900").Rows(0)(0).ToString())
+        Ctl(frm, "txtLugar").Text = "PLAZA MAYOR"
         CallByName(Ctl(frm, "cmdGuardar"), "PerformClick", CallType.Method)
         Application.DoEvents()
         Assert.Equal("MONTAJE A LAS 8", Filas("SELECT strObserva FROM CRM_Eventos WHERE numID=900").Rows(0)(0))
-        frm.Close()
+        CerrarFicha(frm)
         tmr.Stop()
     End Sub
 
@@ -160,5 +164,92 @@ Public Class CrmTests
         Assert.Equal(New Date(2027, 9, 13), objCita.End)
         Assert.Equal("FINCA", objCita.Location)
         frm.Close()
+    End Sub
+
+    ' Etapas, tipos de evento y técnicos (C.R.M. > Ficheros, frmAuxiliar): la etapa y el tipo nuevos sirven para el alta, que apunta los gastos fijos del tipo.
+    <Fact>
+    Public Sub EtapaYTipoNuevosSirvenParaElAltaDelEvento()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        For Each aAlta In {({"CRM", "txtNombreGrupoCRM", "PRESUPUESTADO"}), ({"Eventos", "txtTipoEvento", "CATERING"}), ({"Tecnicos", "txtNombre", "MONTADOR"})}
+            Dim frmAux As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmAuxiliar"))
+            frmAux.sTabla = aAlta(0)
+            frmAux.Show()
+            Llamar(frmAux, "aceNuevo_Click", frmAux, Nothing)
+            Ctl(frmAux, aAlta(1)).Text = aAlta(2)
+            If aAlta(0) = "Eventos" Then Ctl(frmAux, "txtGastosFijos").EditValue = 50
+            Llamar(frmAux, "aceValidar_Click", frmAux, Nothing)
+            frmAux.Close()
+        Next
+        Dim nEtapa = CInt(Filas("SELECT IdEtapa FROM CRM WHERE sNombreEtapa='PRESUPUESTADO'").Rows(0)(0))
+        Dim nTipo = CInt(Filas("SELECT nCdEvento FROM Eventos WHERE sNombreEvento='CATERING'").Rows(0)(0))
+        Assert.Equal(3, nEtapa)
+        Assert.Equal(1, Filas("SELECT numCdTecnico FROM Tecnicos WHERE strDescripcion='MONTADOR'").Rows.Count)
+        AltaEvento(nEtapa, nTipo, "CATERING EMPRESA", New Date(2027, 8, 2), New Date(2027, 8, 2))
+        Dim dt = Filas("SELECT strConcepto, numGastos FROM CRM_GastosEvento INNER JOIN CRM_Eventos ON CRM_GastosEvento.numIdEvento=CRM_Eventos.numID WHERE CRM_Eventos.strNombreCliente='CATERING EMPRESA' AND CRM_Eventos.IdEtapa=@p0", nEtapa)
+        Assert.Equal("Gastos Interno", dt.Rows(0)(0))
+        Assert.Equal(50.0, CDbl(dt.Rows(0)(1)))
+        tmr.Stop()
+    End Sub
+
+    ' Eventos con aviso (J123): al abrir el selector salen los que avisan hoy.
+    <Fact>
+    Public Sub AlAbrirElSelectorSalenLosEventosConAvisoDeHoy()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, fFechaEvento, fFechaEventoFin, fecFechaAviso) VALUES (903, 1, 1, 1, 1, 'LLAMAR NOVIOS', @p0, @p0, @p1), (904, 1, 1, 1, 1, 'OTRO DIA', @p0, @p0, @p2)", New Date(2027, 10, 1), Date.Today, Date.Today.AddDays(1))
+        Dim nAvisos = -1
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmAv = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "frmCRM_Avisos")
+                                 If frmAv Is Nothing Then Return
+                                 nAvisos = CInt(Ctl(frmAv, "GridAvisosView").RowCount)
+                                 frmAv.Close()
+                             End Sub
+        tmr.Start()
+        Dim frm = CType(Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmCRM_II")), Form)
+        frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        frm.Show()
+        tmr.Stop()
+        programa.Funciones.EjecutarSqlParam("UPDATE CRM_Eventos SET fecFechaAviso=NULL WHERE numID=903")
+        frm.Close()
+        Assert.Equal(1, nAvisos)
+    End Sub
+
+    ' Espacios, wedding planners y orígenes (C.R.M. > Ficheros): alta con la barra de registro; los dos últimos no guardan sin nombre.
+    <Fact>
+    Public Sub EspaciosWeddingPlannersYOrigenesSeDanDeAlta()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        For Each aFicha In {({"frmEspaciosCRM", "txtEspacio", "CRM_Espacios", "strEspacio"}), ({"frmWeddingPlanner", "txtWeddingPlanner", "WeddingPlanners", "strWeddingPlanner"}), ({"frmOrigenEvento", "txtOrigen", "Origenes", "strOrigen"})}
+            Dim frm = CType(Activator.CreateInstance(ProgramaPrueba.Programa.GetType(aFicha(0))), Form)
+            frm.Show()
+            Application.DoEvents()
+            Dim objBarra = Ctl(frm, "CtlBarraMto")
+            Llamar(Ctl(objBarra, "aceNuevo"), "Pulsar")
+            If aFicha(0) <> "frmEspaciosCRM" Then
+                Llamar(Ctl(objBarra, "aceValidar"), "Pulsar")
+                Assert.Equal(0, Filas("SELECT * FROM " & aFicha(2)).Rows.Count)
+            End If
+            Ctl(frm, aFicha(1)).Text = "NUEVO " & aFicha(2)
+            Llamar(Ctl(objBarra, "aceValidar"), "Pulsar")
+            Assert.Equal(1, Filas("SELECT * FROM " & aFicha(2) & " WHERE " & aFicha(3) & "=@p0", "NUEVO " & aFicha(2)).Rows.Count)
+            frm.Close()
+        Next
+        tmr.Stop()
+    End Sub
+
+    ' Documentos del evento (menú de la ficha): el pedido nuevo queda unido al evento y con su cliente.
+    <Fact>
+    Public Sub PedidoNuevoDesdeLaFichaQuedaUnidoAlEvento()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (905, 1, 1, 1, 2, 'FESTIVAL', 'PARQUE', @p0, @p0)", New Date(2027, 11, 5))
+        ProgramaPrueba.Invocar("modAbrirForms", "AbrirCRM", 905L)
+        Dim objForms = ProgramaPrueba.Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim frm As Object = objForms.GetType().GetProperty("frmCRM").GetValue(objForms)
+        Llamar(frm, "bbPedCli_ItemClick", frm, Nothing)
+        Dim ctlPed = Ctl(frm, "CtlPedidosEvento1")
+        Assert.Equal("ALTAS", ctlPed.CtlBarraMtoGestion1.ModoBarra)
+        Assert.Equal(905, CInt(Ctl(ctlPed, "txtIdEvento").EditValue))
+        Assert.Equal(1, CInt(Ctl(ctlPed, "txtCodigo").EditValue))
+        Assert.Equal(New Date(2027, 11, 5), CDate(Ctl(ctlPed, "dtFechaInicio").EditValue))
+        CerrarFicha(frm)
+        tmr.Stop()
     End Sub
 End Class

@@ -4,10 +4,12 @@ Imports Xunit
 
 ' Documentos de venta: presupuesto, pedido, albarán y factura de clientes, como los abre la cinta de Facturación.
 Public Class DocumentosVentaTests
-    Implements IClassFixture(Of ProgramaPrueba)
+    Implements IClassFixture(Of ProgramaPrueba), IDisposable
 
     Private ReadOnly programa As ProgramaPrueba
     Private Shared ReadOnly lstMensajes As New List(Of String)
+    ' Lo que el usuario hace en cada cuadro de diálogo que se abre (por su nombre).
+    Private Shared ReadOnly dicDialogos As New Dictionary(Of String, Action(Of Form))
     Private Shared WithEvents tmrMensajes As New Timer With {.Interval = 100}
     Private Const Todo As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
@@ -16,11 +18,12 @@ Public Class DocumentosVentaTests
         If programa.Funciones.ConsultarSql("SELECT numCdCliente FROM Clientes WHERE numCdCliente=1").Rows.Count = 0 Then
             programa.Funciones.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strNif, numCdFormaPago, numTipoIva, strRegiIva) VALUES (1, @p0, 'B00000001', 1, 1, 'General')", "CLIENTE UNO")
             programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numPVP, numCdTipoIva, numCoste) VALUES ('SILLA', @p0, 10, 1, 4), ('MESA', @p1, 50, 1, 30)", "Silla", "Mesa")
+            programa.Funciones.EjecutarSqlParam("UPDATE SeriesCli SET bolAlquiler=1 WHERE sIdSerie=@p0", "E")
         End If
         ' Los documentos que se abren desde otro (AbrirPedidoVenta...) son hijos de la ventana principal, que aquí es la
         ' ventana vacía de modInicio sin su carga (cinta, actualizaciones).
         Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
-        If Not frmP.IsMdiContainer Then
+        If Not frmP.Visible Then
             Dim lstEventos = CType(GetType(System.ComponentModel.Component).GetProperty("Events", Todo).GetValue(frmP), System.ComponentModel.EventHandlerList)
             Dim oClave = GetType(Form).GetField("LoadEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
             lstEventos.RemoveHandler(oClave, lstEventos(oClave))
@@ -31,8 +34,15 @@ Public Class DocumentosVentaTests
         tmrMensajes.Start()
     End Sub
 
+    ' La ventana principal se vuelve a ocultar, como la dejan las demás pruebas.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).Hide()
+    End Sub
+
     ' Contesta al primer botón (Sí / Aceptar) de cada cuadro de mensaje y guarda su texto.
     Private Shared Sub tmrMensajes_Tick(sender As Object, e As EventArgs) Handles tmrMensajes.Tick
+        Dim frmDialogo = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso dicDialogos.ContainsKey(f.Name))
+        If frmDialogo IsNot Nothing Then dicDialogos(frmDialogo.Name)(frmDialogo)
         For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name.Contains("MessageBox")).ToList()
             lstMensajes.Add(CStr(frm.GetType().GetField("msgbox_text", Todo)?.GetValue(frm)))
             frm.Controls.OfType(Of Button).OrderBy(Function(b) b.Left).First().PerformClick()
@@ -61,8 +71,8 @@ Public Class DocumentosVentaTests
         Return CType(objForms.GetType().GetProperty(sNombre).GetValue(objForms), Form)
     End Function
 
-    ' Cinta Facturación > Presupuestos (Pedidos, Albaranes, Facturas), con el formulario por defecto como la cinta: Nuevo, cliente, pestaña Añadir Artículos con sus
-    ' líneas y Validar. Devuelve el control del documento.
+    ' Cinta Facturación > Presupuestos (Pedidos, Albaranes, Facturas) con el formulario por defecto, como la cinta:
+    ' Nuevo, cliente, pestaña Añadir Artículos con sus líneas y Validar. Devuelve el control del documento.
     Private Function NuevoDocumento(frm As Form, sControl As String, ParamArray aLineas() As String) As Object
         frm.GetType().GetField("bCargarFicheros").SetValue(frm, True)
         frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
@@ -177,5 +187,81 @@ Public Class DocumentosVentaTests
         Assert.Equal("CLIENTE UNO", drVto(2))
         Dim drAsiento = Fila("SELECT SUM(EURODEBE), SUM(EUROHABER) FROM XDiario WHERE sDOCUMENTO=@p0 AND TABLA='FacClientes'", sNum)
         Assert.Equal({96.8D, 96.8D}, {CDec(drAsiento(0)), CDec(drAsiento(1))})
+    End Sub
+    ' Relación de Facturas: una factura por parte de la base del presupuesto; lo pendiente baja y no se puede pasar.
+    <Fact>
+    Public Sub FacturaParcialDeUnPresupuestoDejaElRestoPendiente()
+        Dim ctlP = NuevoPresupuesto("2xSILLA", "1xMESA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        ctlP.CargarDocumento()
+        Ctl(ctlP, "TabPaneMedio").SelectedPage = Ctl(ctlP, "TabFacturacion")
+        Ctl(ctlP, "slueSerie1").EditValue = "E"
+        Ctl(ctlP, "dtFecha1").EditValue = Today
+        Ctl(ctlP, "txtBi1").EditValue = 30D
+        Ctl(ctlP, "txtLineaDetalle1").Text = "Primer pago"
+        Pulsar(ctlP, "cmdCrear")
+        Dim dr = Fila("SELECT strSerie, numTotalImporte, numTotalFactura FROM FacClientes WHERE strNumPresupuesto=@p0", sPresu)
+        Assert.Equal("E", dr(0))
+        Assert.Equal({30D, 36.3D}, {CDec(dr(1)), CDec(dr(2))})
+        Assert.Equal(40D, CDec(Ctl(ctlP, "lblTotPend").EditValue))
+        lstMensajes.Clear()
+        Ctl(ctlP, "txtBi1").EditValue = 50D
+        Ctl(ctlP, "txtLineaDetalle1").Text = "Segundo pago"
+        Pulsar(ctlP, "cmdCrear")
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("La Base Imponible de la Factura no puede ser mayor"))
+        Assert.Single(programa.Funciones.ConsultarSql("SELECT strNumFactura FROM FacClientes WHERE strNumPresupuesto=@p0", sPresu).Rows)
+    End Sub
+    ' Utilidades > Control Documentos Pendientes: el presupuesto nuevo sale como pendiente y sin factura hasta facturarlo.
+    <Fact>
+    Public Sub ControlDocumentosListaPresupuestosPendientesYSinFactura()
+        Dim ctlP = NuevoPresupuesto("1xSILLA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Dim frm = FormDefecto("frmControlDocumentos")
+        frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        frm.Show()
+        Ctl(frm, "slueAlmacen").EditValue = 1
+        Dim Lista = Function(sBoton As String)
+                        Pulsar(frm, sBoton)
+                        Dim vista = Ctl(frm, "grdAuxiliarView")
+                        Return Enumerable.Range(0, vista.RowCount).Select(Function(n) CStr(vista.GetRowCellValue(n, "strNumPresupuesto"))).ToList()
+                    End Function
+        Assert.Contains(sPresu, Lista("acePreCli"))
+        Assert.Contains(sPresu, Lista("acePresuSinFactura"))
+        Pulsar(ctlP, "cmdCrearFacDePresu")
+        Assert.DoesNotContain(sPresu, Lista("acePresuSinFactura"))
+    End Sub
+    ' Eliminar: un presupuesto ya pedido no se borra; otro sin pedir se borra con sus líneas.
+    <Fact>
+    Public Sub EliminarPresupuestoSoloSiNoTienePedido()
+        Dim ctlP = NuevoPresupuesto("1xMESA")
+        Dim sPresuPedido As String = Ctl(ctlP, "txtNumeroDoc")
+        Pulsar(ctlP, "cmdFacturarDoc")
+        ctlP.CargarDocumento()
+        lstMensajes.Clear()
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEliminar")
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("No se puede eliminar un presupuesto con cantidades pedidas"))
+        Assert.NotNull(Fila("SELECT strNumPresupuesto FROM PreClientes WHERE strNumPresupuesto=@p0", sPresuPedido))
+        ctlP = NuevoPresupuesto("1xMESA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEliminar")
+        Assert.Null(Fila("SELECT strNumPresupuesto FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu))
+        Assert.Empty(programa.Funciones.ConsultarSql("SELECT strNumPresupuesto FROM ConPreClientes WHERE strNumPresupuesto=@p0", sPresu).Rows)
+    End Sub
+    ' Base imponible: el descuento que lleva la base del presupuesto a la que se pide se reparte por las líneas.
+    <Fact>
+    Public Sub DescuentoParaLlegarAUnaBaseImponible()
+        Dim ctlP = NuevoPresupuesto("2xSILLA", "1xMESA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        dicDialogos("frmCalculoDtoBaseImp") = Sub(f)
+                                                  Ctl(f, "txtNuevaBI").EditValue = 56D
+                                                  Ctl(f, "cmdBaseImpDto").PerformClick()
+                                              End Sub
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEditar")
+        Dim vista = Ctl(ctlP, "gridDetallesView")
+        vista.GetType().GetMethod("AlPulsarCelda", Todo).Invoke(vista, {0, vista.Columns("strReferencia"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0), False})
+        Pulsar(ctlP, "cmdBaseImpDto")
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal({20D, 20D}, programa.Funciones.ConsultarSql("SELECT numDto FROM ConPreClientes WHERE strNumPresupuesto=@p0", sPresu).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
+        Assert.Equal(56D, CDec(Fila("SELECT numTotalImporte FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0)))
     End Sub
 End Class

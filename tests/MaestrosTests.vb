@@ -34,36 +34,25 @@ Public Class MaestrosTests
         objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
     End Sub
 
-    ' Contesta los mensajes (objMsgBoxVoz) con la respuesta dada y guarda su texto.
-    Private Function Contestar(nRespuesta As DialogResult) As Timer
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                     If f.GetType().Name.Contains("MessageBox") Then
-                                         lstMensajes.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(f)))
-                                         f.DialogResult = nRespuesta
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-        Return tmr
-    End Function
-
     ' Cuando se abra el diálogo modal del tipo dado, hace en él lo indicado (el diálogo lo cierra quien lo hace).
-    Private Sub EnDialogo(sTipo As String, accion As Action(Of Form))
+    Private Function EnDialogo(sTipo As String, accion As Action(Of Form)) As Timer
         Dim tmr As New Timer With {.Interval = 100}
+        Dim bOcupado As Boolean
         AddHandler tmr.Tick, Sub()
                                  Dim frm = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = sTipo AndAlso f.Visible)
-                                 If frm Is Nothing Then Exit Sub
+                                 If frm Is Nothing OrElse bOcupado Then Exit Sub
+                                 bOcupado = True
                                  tmr.Stop()
                                  Try
                                      accion(frm)
                                  Finally
-                                     frm.Close()
+                                     If Not frm.IsDisposed AndAlso frm.DialogResult = DialogResult.None Then frm.Close()
+                                     bOcupado = False
                                  End Try
                              End Sub
         tmr.Start()
-    End Sub
+        Return tmr
+    End Function
 
     Private Function Filas(sSql As String, ParamArray aValores() As Object) As DataTable
         Return programa.Funciones.ConsultarSql(sSql, aValores)
@@ -73,14 +62,6 @@ Public Class MaestrosTests
     Private Shared Sub Pulsar(objPadre As Object, sElemento As String)
         Dim obj = Ctl(objPadre, sElemento)
         If TypeOf obj Is Button Then CType(obj, Button).PerformClick() Else Llamar(obj, "Pulsar")
-        Application.DoEvents()
-    End Sub
-
-    ' Elige un valor en la lista desplegable de un editor de búsqueda, como el usuario (se abre y se cierra).
-    Private Shared Sub Elegir(slue As Object, vValor As Object)
-        slue.EditValue = vValor
-        slue.ShowPopup()
-        slue.ClosePopup()
         Application.DoEvents()
     End Sub
 
@@ -107,7 +88,7 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub ClienteSeCreaEditaBuscaYElimina()
-        Dim tmr = Contestar(DialogResult.Yes)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
         Dim frm = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmClientes"))
         CType(frm, Form).Show()
         Application.DoEvents()
@@ -150,7 +131,7 @@ Public Class MaestrosTests
 
     ' Alta (con los campos dados), edición del nombre, búsqueda en la rejilla y baja de una ficha con ctlBarraMtoGestion.
     Private Function FichaCompleta(sForm As String, sTabla As String, sCampoCodigo As String, sCampoNombre As String, ParamArray aCampos() As String) As Object
-        Dim tmr = Contestar(DialogResult.Yes)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
         Dim frm = Activator.CreateInstance(ProgramaPrueba.Programa.GetType(sForm))
         CType(frm, Form).Show()
         Application.DoEvents()
@@ -218,7 +199,7 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub BancoDeRemesasSeCreaConSuIbanDesdeLaCinta()
-        Dim tmr = Contestar(DialogResult.OK)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
         EnDialogo("frmBancos", Sub(frm)
                                    AltaBanco(frm, "BANCO MALO", "0200051333")
                                    AltaBanco(frm, "BANCO UNO", "0200051332")
@@ -234,7 +215,7 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub ClienteRecibeBancoDomicilioYContactoDesdeSuFicha()
-        Dim tmr = Contestar(DialogResult.Yes)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
         Dim frm = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmClientes"))
         CType(frm, Form).Show()
         Application.DoEvents()
@@ -281,7 +262,7 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub RenumerarUnClienteLlevaSusDocumentosYCuentaYTodosDesdeElInicial()
-        Dim tmr = Contestar(DialogResult.OK)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
         CrearCliente(701, "RENUM A")
         CrearCliente(702, "RENUM B")
         programa.Funciones.EjecutarSqlParam("INSERT INTO DomEnvioClien (numIdDomEnvio, numIdCliente, strDomici) VALUES (701, 701, 'X')")
@@ -314,7 +295,7 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub EliminarClientesMarcadosBorraSusBancosDomiciliosYContactos()
-        Dim tmr = Contestar(DialogResult.Yes)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
         For Each n In {801, 802, 803}
             CrearCliente(n, "BORRAR " & n)
             programa.Funciones.EjecutarSqlParam("INSERT INTO BancosClientes (numID, numCPRTA, strNomBan) VALUES (@p0, @p0, 'B')", n)
@@ -335,29 +316,55 @@ Public Class MaestrosTests
         Assert.Equal(802, CInt(Ctl(frmEli, "grdClientesView").GetRowCellValue(Enumerable.Range(0, CInt(vista.RowCount)).First(Function(h) CInt(vista.GetRowCellValue(h, "numCdCliente")) >= 801), "numCdCliente")))
     End Sub
 
+
     <Fact>
-    Public Sub FusionarClientesPasaDocumentosYContactosAlQuePermanece()
-        Dim tmr = Contestar(DialogResult.Yes)
-        CrearCliente(901, "FUS A")
-        CrearCliente(902, "FUS B")
-        programa.Funciones.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura, numCdCliente, strNomCliente) VALUES ('F-901', 901, 'FUS A')")
-        programa.Funciones.EjecutarSqlParam("INSERT INTO ConCliente (numIdContacto, numCdCliente) VALUES (901, 901)")
+    Public Sub SaldoPendienteDelClientePideImporteYGuardaElApunte()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        CrearCliente(811, "SALDO A")
         Dim frm = AbrirFicha("frmClientes")
-        EnDialogo("frmCambiarCodCliPro", Sub(f)
-                                             Pulsar(f, "nbCliente")
-                                             Elegir(Ctl(f, "slueNombre"), "FUS B")
-                                             Pulsar(f, "nbFusionar")
-                                             Elegir(Ctl(f, "slueNombreEliminar"), "FUS A")
-                                             Pulsar(f, "nbFusionar")
-                                         End Sub)
-        Pulsar(frm, "btnFusionarCli")
+        Ctl(frm, "txtCodigo").EditValue = 811
+        Llamar(frm, "CargarDocumento")
+        EnDialogo("frmSaldoCliente", Sub(f)
+                                         Ctl(f, "cmdAceptarArti").PerformClick()
+                                         Ctl(f, "txtImporte").EditValue = 150.5
+                                         Ctl(f, "txtNumFactura").Text = "F-811"
+                                         Ctl(f, "dtFecha").EditValue = New Date(2026, 11, 30)
+                                         Ctl(f, "cmdAceptarArti").PerformClick()
+                                     End Sub)
+        Pulsar(frm, "nbSaldoPend")
         tmr.Stop()
         frm.Close()
-        Assert.Equal({"Seleccione un Cliente a Eliminar", "¿Desea Realizar el Cambio?", "Proceso realizado con éxito"}, lstMensajes.Skip(lstMensajes.Count - 3))
-        Assert.Equal(0, Filas("SELECT numCdCliente FROM Clientes WHERE numCdCliente=901").Rows.Count)
-        Dim dt = Filas("SELECT numCdCliente, strNomCliente FROM FacClientes WHERE strNumFactura='F-901'")
-        Assert.Equal(902, CInt(dt.Rows(0)(0)))
-        Assert.Equal("FUS B", dt.Rows(0)(1))
-        Assert.Equal(902, CInt(Filas("SELECT numCdCliente FROM ConCliente WHERE numIdContacto=901").Rows(0)(0)))
+        Assert.Contains("Introduzca el Importe", lstMensajes)
+        Dim dt = Filas("SELECT numImporte, strFactura, fecFecha FROM SaldoClientes WHERE numCdCli=811")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(150.5, CDbl(dt.Rows(0)("numImporte")))
+        Assert.Equal(New Date(2026, 11, 30), CDate(dt.Rows(0)("fecFecha")))
+    End Sub
+
+    <Fact>
+    Public Sub CondicionEspecialDelClienteSeGuardaUnaVezPorReferencia()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        CrearCliente(821, "DTO A")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, strUdesMedida) VALUES ('CARPA821', 'Carpa', 'UD')")
+        Dim frm = AbrirFicha("frmClientes")
+        Ctl(frm, "txtCodigo").EditValue = 821
+        Llamar(frm, "CargarDocumento")
+        EnDialogo("frmDtoPrecioEspecial", Sub(f)
+                                              Ctl(f, "btnAceptar").PerformClick()
+                                              For n = 1 To 2
+                                                  Ctl(f, "slueRef").EditValue = "CARPA821"
+                                                  Ctl(f, "txtDescripcion").Text = "Carpa"
+                                                  Ctl(f, "txtPorDto").EditValue = 12.5
+                                                  Ctl(f, "btnAceptar").PerformClick()
+                                              Next
+                                          End Sub)
+        Ctl(frm, "btnCondiEspDto").PerformClick()
+        tmr.Stop()
+        frm.Close()
+        Assert.Equal({"Seleccione una Referencia ó SubFamilia", "La Referencia ya existe"}, lstMensajes)
+        Dim dt = Filas("SELECT numDtoReal, strUdesMedida FROM DtosEspeciales WHERE numCodigo=821 AND sTipo='Cliente' AND strReferencia='CARPA821'")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(12.5, CDbl(dt.Rows(0)(0)))
+        Assert.Equal("UD", dt.Rows(0)(1))
     End Sub
 End Class

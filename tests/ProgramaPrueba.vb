@@ -1,5 +1,7 @@
 Imports System.Data.SqlClient
 Imports Funciones
+Imports System.Reflection
+Imports System.Windows.Forms
 
 ' Une el programa (TorraLio.exe) a una base de pruebas como lo hace el inicio de sesión (frmConexion.SqlDbCargaUsuarios
 ' y Conectar): la conexión compartida, la actualización de la base, el usuario Administrador y la configuración general.
@@ -15,6 +17,7 @@ Public Class ProgramaPrueba
         cn.ConnectionString = CadenaConexion
         cn.Open()
         Programa.GetType("modInicio").GetField("sConexionString").SetValue(Nothing, CadenaConexion)
+        Programa.GetType("modInicio").GetField("bstart").SetValue(Nothing, False) ' las notificaciones (SqlDependency) se abren otra vez, contra esta base
         Funciones.CreaFunciones(Funciones)
         Funciones.Conexion(cn, CadenaConexion)
         If Funciones.Vinculo("ConfiguracionGeneral", "strVersionBD", "Id", "1", NumTipoDato.Numerico, NumTipoDato.Texto, "", False) <> "0.0.9.5" Then
@@ -40,5 +43,31 @@ Public Class ProgramaPrueba
 
     Public Shared Function Invocar(sModulo As String, sMetodo As String, ParamArray aArgumentos() As Object) As Object
         Return Programa.GetType(sModulo).GetMethod(sMetodo).Invoke(Nothing, aArgumentos)
+    End Function
+
+    ' Pone como frmPrincipal una ventana principal nueva con su cinta (InitializeComponent, sin mostrarla ni su carga) y
+    ' devuelve la anterior, para dejarla al acabar.
+    Public Shared Function PonerPrincipal() As Object
+        Dim campo = Programa.GetType("modInicio").GetField("frmPrincipal")
+        Dim frmAnterior = campo.GetValue(Nothing)
+        Dim frm As New frmMain("")
+        frm.GetType().GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
+        campo.SetValue(Nothing, frm)
+        Return frmAnterior
+    End Function
+
+    ' Contesta los mensajes (objMsgBoxVoz) con la respuesta dada y guarda su texto.
+    Public Shared Function Contestar(nRespuesta As DialogResult, lstMensajes As List(Of String)) As Timer
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                     If f.GetType().Name.Contains("MessageBox") Then
+                                         lstMensajes.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(f)))
+                                         f.DialogResult = nRespuesta
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+        Return tmr
     End Function
 End Class

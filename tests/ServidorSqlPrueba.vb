@@ -23,7 +23,9 @@ Public Class ServidorSqlPrueba
             p.WaitForExit()
         End Using
         Dim numPuerto = PuertoLibre()
-        proServidor = Process.Start(New ProcessStartInfo("dotnet", """" & sServidor & """ " & numPuerto & " --data """ & sCarpeta & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        proServidor = Process.Start(New ProcessStartInfo("dotnet", """" & sServidor & """ " & numPuerto & " --data """ & sCarpeta & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        proServidor.BeginOutputReadLine()
+        proServidor.BeginErrorReadLine()
         CadenaConexion = "data source=127.0.0.1," & numPuerto & ";user id=torralio;password=torralio;initial catalog=TorraLio"
         For i = 1 To 100
             Try

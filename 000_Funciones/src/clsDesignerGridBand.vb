@@ -35,6 +35,8 @@ Public Class clsDesignerGridBand
 
         If Not bSoloConsulta Then
             CrearColumnas(objVista, sTituloBanda, sDatosGridView, sTitulo, dtDatos)
+            ' Los eventos de las rejillas (clsEventosBANDEDGRID, clsEventosGRIDVIEW) leen en Tag la tabla de la vista.
+            If objVista.Tag Is Nothing Then objVista.Tag = sTabla
             objVista.OptionsBehavior.Editable = Not bSoloLectura
             objVista.OptionsView.ShowGroupPanel = bPanelGrupos
             objVista.OptionsView.ShowAutoFilterRow = bFilaFiltro

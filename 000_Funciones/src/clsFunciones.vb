@@ -411,6 +411,10 @@ Public Class clsFunciones
     ' Guarda la imagen en sCampoImagen de la fila de sTabla cuya clave es vClave (sWhere añade condiciones).
     Public Function GuardarImagen(ByVal sTabla As String, ByVal sCampoClave As String, ByVal sCampoImagen As String, ByVal nTipoDato As NumTipoDato,
                                   ByVal imgImagen As Image, ByVal vClave As Object, Optional ByVal sWhere As String = "") As Boolean
+        ' La ficha nueva (alta de artículo) aún no tiene fila de imagen: se crea con su clave.
+        If imgImagen IsNot Nothing AndAlso sWhere = "" AndAlso CInt(ConsultarSql("SELECT COUNT(*) FROM " & Campo(sTabla) & " WHERE " & Campo(sCampoClave) & "=@p0", vClave).Rows(0)(0)) = 0 Then
+            EjecutarSql("INSERT INTO " & Campo(sTabla) & " (" & Campo(sCampoClave) & ") VALUES (@p0)", False, Nothing, vClave)
+        End If
         Return EjecutarSql("UPDATE " & Campo(sTabla) & " SET " & Campo(sCampoImagen) & "=@p1 WHERE " & Campo(sCampoClave) & "=@p0 " & sWhere, False, Nothing,
                            vClave, If(imgImagen Is Nothing, CObj(DBNull.Value), ImagenABytes(imgImagen)))
     End Function
@@ -443,6 +447,7 @@ Public Class clsFunciones
 
     Public Function BytesAArchivo(ByVal bytArchivo As Object, ByVal sRuta As String) As Boolean
         If Not TypeOf bytArchivo Is Byte() Then Return False
+        If Path.DirectorySeparatorChar <> "\"c Then sRuta = sRuta.Replace("\"c, Path.DirectorySeparatorChar) ' rutas escritas con "\"
         Try
             Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(sRuta)))
             File.WriteAllBytes(sRuta, CType(bytArchivo, Byte()))

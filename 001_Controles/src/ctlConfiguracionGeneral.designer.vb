@@ -8,6 +8,7 @@ Partial Class ctlConfiguracionGeneral
     Private Sub InitializeComponent()
         Me.chkMarcaModeloGD = New DevExpress.XtraEditors.CheckEdit()
         Me.chkRendalinWeb = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkGesinproWeb = New DevExpress.XtraEditors.CheckEdit()
         Me.chkPedirNumDocCompra = New DevExpress.XtraEditors.CheckEdit()
         Me.chkConfirmarVersion = New DevExpress.XtraEditors.CheckEdit()
         Me.chkAutoCodAso = New DevExpress.XtraEditors.CheckEdit()

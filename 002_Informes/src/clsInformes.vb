@@ -112,6 +112,7 @@ Public Class clsInformes
             Using msDiseño As New MemoryStream(Encoding.UTF8.GetBytes(objFunciones.QuitarNulo(drInforme("sTodoEntero"))))
                 If msDiseño.Length > 0 Then rpt.LoadLayout(msDiseño)
             End Using
+            rpt.Name = sNombreReport ' el diseño trae su propio nombre
         Catch ex As Exception
             objMsgBoxVoz.Show("El Diseño del Informe " & sNombreReport & " no es válido", True, False, False, ex.Message, "")
             Return Nothing

@@ -299,7 +299,7 @@ Partial Public Class frmAlbaranesProve
                 Dim bControlado As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(iLinea, "strReferencia"),
                                                     Funciones.NumTipoDato.esCadena, Funciones.NumTipoDato.esLogico, "", False, Nothing)
 
-                If bControlado = True Then objFunciones.MoverAlmacenCompraVenta("ENTRADA", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(iLinea, "strReferencia")), CInt(CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(iLinea, "numCdAlmacen")))), CSng(CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(iLinea, "numCantidad")))), 0)
+                If bControlado = True Then objFunciones.MoverAlmacenCompraVenta("SALIDA", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(iLinea, "strReferencia")), CInt(CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(iLinea, "numCdAlmacen")))), CSng(CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(iLinea, "numCantidad")))), 0)
             Next iLinea
 
             ' The heading is added after the loop so it appears above the line list in the change

@@ -107,7 +107,7 @@ Partial Public Class frmCRM
         End Using
     End Sub
 
-    Private Sub frmCRM_Closed(sender As Object, e As EventArgs)
+    Private Sub frmCRM_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         bNoActivatedForm = True
         CtlSelectorEventos1.Dispose()
         CtlGaleriaImagenes1.Dispose()

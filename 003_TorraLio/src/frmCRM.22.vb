@@ -3,6 +3,26 @@ Imports DevExpress.XtraEditors.Controls
 Partial Public Class frmCRM
     Inherits DevExpress.XtraEditors.XtraForm
 
+    ''' <summary>
+    ''' Las listas de la cabecera del evento, como en el alta (frmAltaEventoCRM), antes de que CargaEvento fije sus valores.
+    ''' </summary>
+    Private Sub frmCRM_Load(sender As Object, e As EventArgs) Handles Me.Load
+        objFunciones.InicializaForm(Me, "")
+        With objSlueGrid
+            .CargarWeddingPlannerCustom(slueWPView, slueWP)
+            .CargarOrigenesCustom(slueOrigenView, slueOrigen)
+            .CargarCliPro(slueViewNombre, slueCliente, "Clientes", "numCdCliente", True)
+            .CargarEventos(slueTipoEventoView, slueTipoEvento)
+            .CargarUsuarios(slueUsuarioView, slueUsuario, "", False)
+            .CargarUsuarios(slueBackOfficeView, slueBackOffice, "", False)
+            .CargarEspaciosCustom(slueEspacioView, slueEspacio)
+            .CargarGruposCRM(slueEtapaView, slueEtapa)
+        End With
+        ' Los documentos del evento empiezan en consulta, que es lo que piden sus altas (bbPedCli, AbrirCRM).
+        CtlPresuEventos1.CtlBarraMtoGestion1.ControlModo("CONSULTAS")
+        CtlPedidosEvento1.CtlBarraMtoGestion1.ControlModo("CONSULTAS")
+    End Sub
+
     Private Sub cmdImprimirHR_Click(sender As Object, e As EventArgs) Handles cmdImprimirHR.Click
         objInformes.MuestraFormatos(slueFormatos.Text, "Hojas de Ruta CRM", " WHERE CRM_HojasRuta_Operarios.numIdEvento=" & nIdEvento, False, "")
     End Sub

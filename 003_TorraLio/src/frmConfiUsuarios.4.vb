@@ -218,7 +218,7 @@ Partial Public Class frmConfiUsuarios
             objFunciones.GuardarImagen("ConfiguracionUsuarios", "numIdUsuario", "imgFirmaPDF", 0, PicFirmaPDF.Image, objFunciones.UsuarioNum, "")
 
             objFunciones.GuardarConfiguracionUsuario()
-            Me.Close()
+            Me.form.Close()
         End If
 
     End Sub

@@ -62,7 +62,7 @@ Partial Public Class frmConfiguracionGeneral
         chkBloqAlbDispo.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bBloqAlbDispo", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
         chlNoCalcuPresuDispoActual.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bNoCalcuPresuDispoActual", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
         chkNoControlFechasDispo.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bNoControlFechasDispo", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
-        chkGesinproWeb.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bolUsarGesinproWEB", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
+        chkRendalinWeb.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bolUsarRendalinWEB", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
         chkCalgoogleTipEvento.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bolCalGoogleTipoEvento", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
 
         chkMultiAlmacen.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bMultiAlmacen", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
@@ -95,7 +95,7 @@ Partial Public Class frmConfiguracionGeneral
         chkBloqAlbDispo.Checked = objConfiguracion.struConfiGeneral.BloquearAlbDispo
         chlNoCalcuPresuDispoActual.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bNoCalcuPresuDispoActual", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
         chkNoControlFechasDispo.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bNoControlFechasDispo", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
-        chkGesinproWeb.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bolUsarGesinproWEB", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
+        chkRendalinWeb.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bolUsarRendalinWEB", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
         chkCalgoogleTipEvento.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bolCalGoogleTipoEvento", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)
 
         chkMultiAlmacen.Checked = objFunciones.Vinculo("ConfiguracionGeneral", "bMultiAlmacen", "Id", 1, NumTipoDato.Entero, NumTipoDato.Booleano, "", False, Nothing)

@@ -83,7 +83,7 @@ Partial Public Class frmConfiguracionGeneral
         frmPrincipal.BackgroundImage = picImgEmpresa.Image
 
         ' The screen closes only after every save step above has run.
-        Me.Close()
+        form.Close()
 
     End Sub
 

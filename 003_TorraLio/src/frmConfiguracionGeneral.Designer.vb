@@ -43,6 +43,7 @@ Partial Class frmConfiguracionGeneral
         Me.chkMarcaModeloGD = New DevExpress.XtraEditors.CheckEdit()
         Me.chkMultiAlmacen = New DevExpress.XtraEditors.CheckEdit()
         Me.chkRendalinWeb = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkGesinproWeb = New DevExpress.XtraEditors.CheckEdit()
         Me.chkNoCoeficientes = New DevExpress.XtraEditors.CheckEdit()
         Me.chkPermitFacSinDevol = New DevExpress.XtraEditors.CheckEdit()
         Me.chkPedirNumDocCompra = New DevExpress.XtraEditors.CheckEdit()

@@ -7,7 +7,7 @@ Imports DevExpress.XtraEditors
 Partial Public Class frmConfiguracionRibbon
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub frmConfiguracionRibbon_Load(sender As Object, e As EventArgs)
+    Private Sub frmConfiguracionRibbon_Load(sender As Object, e As EventArgs) Handles Me.Load
         objFunciones.InicializaForm(Me, "")
 
         'Cargamos configuración en tabs

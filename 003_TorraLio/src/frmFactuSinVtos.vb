@@ -105,7 +105,7 @@ Public Class frmFactuSinVtos
                 Exit Sub
             Else
                 ' Both ends are inclusive and are sent as dd/MM/yyyy text literals.
-                sOpc1 = sTabla & ".fecFecha>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND " & sTabla & ".fecFecha<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND bolRecibos = 0 "
+                sOpc1 = " WHERE " & sTabla & ".fecFecha>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND " & sTabla & ".fecFecha<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND bolRecibos = 0 "
                 sOpc3 = sOpc1
 
 

@@ -113,7 +113,7 @@ Partial Class frmGruposUsuarios
         '
         'slueUsuario
         '
-        Me.slueUsuario.EditValue = " "
+        Me.slueUsuario.EditValue = ""
         Me.slueUsuario.Location = New System.Drawing.Point(0, 0)
         Me.slueUsuario.Name = "slueUsuario"
         Me.slueUsuario.Properties.AdvancedModeOptions.Label = "Comercial / Usuario:"

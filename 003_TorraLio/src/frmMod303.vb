@@ -24,7 +24,7 @@ Partial Public Class frmMod303
 
     Private sInfo As String
     Private sCliPro As String
-    Private clsControlscBuscar As Funciones.clsBuscarGridSearchControl
+    Private clsControlscBuscar As New Funciones.clsBuscarGridSearchControl
 
     Private sFiltroSerie As String
 

@@ -456,7 +456,7 @@ Partial Public Class frmPedidosProve
     End Sub
 
     Private Sub CargarDatosVinculados()
-        objSlueGrid.CargarDomicilioCli(slueViewDomicilio, slueDomiEnvio, CLng(txtCodigo.EditValue), "DomEnvioClien", "Proveedor", "numIdDomEnvio", "numIdProve")
+        objSlueGrid.CargarDomicilioCli(slueViewDomicilio, slueDomiEnvio, CLng(txtCodigo.EditValue), "DomRecoProv", "Proveedor", "numIdDomReco", "numIdProve")
         objSlueGrid.CargarBanco(slueViewIdBanco, slueIdBanco, CLng(txtCodigo.EditValue), "Proveedor", "BancosProveedores")
         MostrarDetalles()
         MostrarTotales()

@@ -225,7 +225,12 @@ CREATE TEMP VIEW sysdatabases AS SELECT * FROM sys_databases;"
                 Return Cuenta(-1)
             Case "WAITFOR"
                 Return Notificaciones.Esperar(Me, l, params)
-            Case "DECLARE", "GRANT", "DENY", "REVOKE", "PRINT", "BACKUP", "RAISERROR", "RETURN", "SAVE", "DBCC", "CHECKPOINT", "END"
+            Case "BACKUP"
+                ' BACKUP DATABASE ... TO DISK = N'ruta': una copia del fichero de la base en esa ruta (\ como /).
+                Dim tDisco = l.FirstOrDefault(Function(t) t.Tipo = "S"c)
+                If tDisco IsNot Nothing Then Lanzar("VACUUM INTO " & New Tok("S"c, tDisco.Texto.Replace("\", "/")).ToString())
+                Return Cuenta(-1)
+            Case "DECLARE", "GRANT", "DENY", "REVOKE", "PRINT", "RAISERROR", "RETURN", "SAVE", "DBCC", "CHECKPOINT", "END"
                 Return Cuenta(-1)
             Case Else
                 Throw New ErrorSql(102, "Incorrect syntax near '" & l(0).Texto & "'.")

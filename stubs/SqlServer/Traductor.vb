@@ -44,7 +44,7 @@ End Class
 Public Module Traductor
     Private ReadOnly Catalogo As String() = {"TABLES", "COLUMNS", "OBJECTS", "DATABASES", "SYSOBJECTS", "SYSCOLUMNS", "SYSDATABASES", "KEY_COLUMN_USAGE",
         "TABLE_CONSTRAINTS", "INDEXES", "SERVICE_QUEUES", "SERVICES", "DATABASE_PRINCIPALS", "VIEWS", "SCHEMATA"}
-    Private ReadOnly PatronIsoCorta As New Text.RegularExpressions.Regex("^\d{4}-\d{2}-\d{2}([ T]\d{1,2}:\d{2}(:\d{2})?)?$")
+    Private ReadOnly PatronIsoCorta As New Text.RegularExpressions.Regex("^(\d{4}-\d{2}-\d{2}|\d{8})([ T]\d{1,2}:\d{2}(:\d{2})?)?$")
     Private ReadOnly FuncTexto As String() = {"TSQL_LEFT", "TSQL_RIGHT", "SUBSTR", "SUBSTRING", "REPLACE", "UPPER", "LOWER", "LTRIM", "RTRIM", "TRIM",
         "DATENAME", "SPACE", "REPLICATE", "NEWID"}
 
@@ -55,6 +55,7 @@ Public Module Traductor
         Funciones(l)
         Top(l)
         JoinsAnidados(l)
+        OrdenConTabla(l)
         Dim tablas = l.Where(Function(t) t.EsNombre() AndAlso esq.Tablas.ContainsKey(t.Texto)).Select(Function(t) t.Texto).Distinct().ToList()
         Sumas(l, esq, tablas, params)
         FechasComparadas(l, esq, tablas)
@@ -125,6 +126,11 @@ Public Module Traductor
             If t.Up = "COLLATE" AndAlso i + 1 < l.Count Then l(i + 1) = New Tok("I"c, "TSQL") : Continue For
             If t.Up = "WITH" AndAlso bLlamada AndAlso i + 2 < l.Count AndAlso l(i + 2).Es("NOLOCK", "ROWLOCK", "UPDLOCK", "READUNCOMMITTED", "HOLDLOCK") Then l.RemoveRange(i, Cierre(l, i + 1) - i + 1) : Continue For
             If Not bLlamada Then Continue For
+            If t.Es("YEAR", "MONTH", "DAY", "DATEPART") Then
+                ' YEAR(x) = '2026': SQL Server convierte el texto a número; SQLite no lo hace con el resultado de una función.
+                Dim f = Cierre(l, i + 1)
+                If f + 2 < l.Count AndAlso l(f + 1).Tipo = "O"c AndAlso {"=", "<>", "<", ">", "<=", ">="}.Contains(l(f + 1).Texto) AndAlso l(f + 2).Tipo = "S"c AndAlso IsNumeric(l(f + 2).Texto) Then l(f + 2) = New Tok("N"c, l(f + 2).Texto.Trim())
+            End If
             Select Case t.Up
                 Case "ISNULL" : l(i) = New Tok("I"c, "ifnull")
                 Case "LEFT", "RIGHT" : l(i) = New Tok("I"c, "tsql_" & t.Texto.ToLowerInvariant())
@@ -190,6 +196,29 @@ Public Module Traductor
                     nOn -= 1 : bDentro = True
                 End If
                 If l(j).Es("FROM", "WHERE", "SELECT") Then Exit For
+            Next
+        Next
+    End Sub
+
+    ''' <summary>ORDER BY de la consulta exterior: un nombre sin tabla que la lista del SELECT lleva con tabla toma esa tabla,
+    ''' como SQL Server lo resuelve por la columna elegida (SQLite lo da por ambiguo si está en dos tablas del FROM).</summary>
+    Private Sub OrdenConTabla(l As List(Of Tok))
+        Dim p = 0, iSelect = -1, iFrom = -1, iOrden = -1
+        For i = 0 To l.Count - 1
+            If Op(l(i), "(") Then p += 1
+            If Op(l(i), ")") Then p -= 1
+            If p <> 0 Then Continue For
+            If l(i).Up = "SELECT" Then iSelect = i : iFrom = -1
+            If l(i).Up = "FROM" AndAlso iFrom < 0 Then iFrom = i
+            If l(i).Up = "ORDER" AndAlso i + 1 < l.Count AndAlso l(i + 1).Up = "BY" Then iOrden = i + 2
+        Next
+        If iSelect < 0 OrElse iFrom < 0 OrElse iOrden < 0 Then Return
+        For i = l.Count - 1 To iOrden Step -1
+            If Not l(i).EsNombre() OrElse Op(l(i - 1), ".") OrElse (i + 1 < l.Count AndAlso Op(l(i + 1), ".")) Then Continue For
+            For j = iSelect + 3 To iFrom - 1
+                If Op(l(j - 1), ".") AndAlso l(j).EsNombre() AndAlso l(j).Texto.Equals(l(i).Texto, StringComparison.OrdinalIgnoreCase) Then
+                    l.InsertRange(i, {l(j - 2), l(j - 1)}) : Exit For
+                End If
             Next
         Next
     End Sub

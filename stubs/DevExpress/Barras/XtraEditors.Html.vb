@@ -89,6 +89,8 @@ Namespace DevExpress.XtraEditors
                     pendientes.Push(hijo)
                 Next
                 If elemento.Id = "" Then Continue Do
+                ' Una plantilla con su propio botón de cierre no lleva el de la ventana (como DirectXForm).
+                If elemento.Id = "closebutton" Then ControlBox = False
                 Dim boton As New Button With {.Text = If(elemento.InnerText.Trim() = "", elemento.Id, elemento.InnerText.Trim()), .AutoSize = True}
                 AddHandler boton.Click, Sub() RaiseEvent HtmlElementMouseClick(Me, New DxHtmlElementMouseEventArgs(elemento, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
                 _botonera.Controls.Add(boton)

@@ -310,10 +310,10 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
-        ''' <summary>An empty text in an editor with a numeric EditFormat reads as no value (the designers store "").</summary>
+        ''' <summary>An empty text in an editor with a numeric EditFormat or DisplayFormat reads as no value (the designers store "").</summary>
         Public Overrides Property EditValue As Object
             Get
-                If Properties.EditFormat.FormatType = FormatType.Numeric AndAlso Object.Equals(MyBase.EditValue, "") Then Return Nothing
+                If (Properties.EditFormat.FormatType = FormatType.Numeric OrElse Properties.DisplayFormat.FormatType = FormatType.Numeric) AndAlso Object.Equals(MyBase.EditValue, "") Then Return Nothing
                 Return MyBase.EditValue
             End Get
             Set(value As Object)

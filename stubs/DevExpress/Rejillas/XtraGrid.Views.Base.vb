@@ -219,8 +219,10 @@ Namespace DevExpress.XtraGrid.Views.Base
 
 #Region "Origen de datos"
 
+        ''' <summary>La lista enlazada, como el real: de una tabla, su DataView (la de los índices de origen).</summary>
         Public ReadOnly Property DataSource As Object
             Get
+                If oVistaDatos IsNot Nothing Then Return oVistaDatos
                 Return GridControl?.DataSource
             End Get
         End Property

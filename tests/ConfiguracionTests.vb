@@ -1,0 +1,236 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+' Configuración: perfil del usuario, grupos, configuración general, barra de menús, valores por defecto,
+' contadores, copia de seguridad e informes, abiertos como los abre frmMain.
+Public Class ConfiguracionTests
+    Implements IClassFixture(Of ProgramaPrueba)
+
+    Private ReadOnly programa As ProgramaPrueba
+    Private ReadOnly lstMensajes As New List(Of String)
+
+    Public Sub New(programa As ProgramaPrueba)
+        Me.programa = programa
+        For Each sObj In {"objInformes", "objSuite", "objControles"}
+            CallByName(ProgramaPrueba.ObjetoGlobal(sObj), "IgualaObj", CallType.Method, ProgramaPrueba.ObjetoGlobal("objConfiguracion"), programa.Funciones, Nothing, ProgramaPrueba.ObjetoGlobal("Conexion"))
+        Next
+    End Sub
+
+    Private Shared Function Ctl(objFrm As Object, sNombre As String) As Object
+        Dim t = objFrm.GetType()
+        Do While t IsNot Nothing
+            Dim p = t.GetProperty(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(objFrm)
+            Dim f = t.GetField(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(objFrm)
+            t = t.BaseType
+        Loop
+        Throw New MissingMemberException(sNombre)
+    End Function
+
+    Private Shared Sub Llamar(objFrm As Object, sMetodo As String, ParamArray aArgs() As Object)
+        objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
+        Application.DoEvents()
+    End Sub
+
+    Private Function Abrir(sForm As String) As Form
+        Dim frm = CType(Activator.CreateInstance(ProgramaPrueba.Programa.GetType(sForm)), Form)
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    Private Function Valor(sSql As String, ParamArray aValores() As Object) As Object
+        Return programa.Funciones.ConsultarSql(sSql, aValores).Rows(0)(0)
+    End Function
+
+    ' Abre la ventana como frmMain (CargarForm, modal); cuando se ve, hace en ella lo indicado. Devuelve si se cerró sola.
+    Private Shared Function Dialogo(objHost As Object, accion As Action) As Boolean
+        Dim bCerrada = True
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frm = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) TypeOf f Is DemoDirectXForm AndAlso f.Visible)
+                                 If frm Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 accion()
+                                 Application.DoEvents()
+                                 If Not frm.IsDisposed AndAlso frm.Visible Then bCerrada = False : frm.Close()
+                             End Sub
+        tmr.Start()
+        Llamar(objHost, "CargarForm")
+        Return bCerrada
+    End Function
+
+    <Fact>
+    Public Sub MiPerfilGuardaLosDatosDelUsuarioYSeCierra()
+        Dim frm = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmConfiUsuarios"))
+        Assert.True(Dialogo(frm, Sub()
+                                     Ctl(frm, "txtEmail").Text = "jefe@empresa.test"
+                                     Llamar(frm, "nbGuardar_ElementClick", Nothing, Nothing)
+                                 End Sub))
+        Assert.Equal("jefe@empresa.test", Valor("SELECT strEmail FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+    End Sub
+
+    <Fact>
+    Public Sub ConfiguracionGeneralPideLaClaveDeAdministradorYGuardaLaEmpresa()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        programa.Funciones.ExecuteSql("UPDATE ConfiguracionGeneral SET bolUsarRendalinWEB=1 WHERE Id=1")
+        Dim frm = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmConfiguracionGeneral"))
+        Dim bBloqueada = True
+        Assert.True(Dialogo(frm, Sub()
+                                     Ctl(frm, "txtClaveAdmin").Text = "9"
+                                     Llamar(frm, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                                     bBloqueada = Not Ctl(frm, "TabPane").Enabled
+                                     Ctl(frm, "txtClaveAdmin").Text = "1"
+                                     Llamar(frm, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                                     Assert.True(Ctl(frm, "TabPane").Enabled)
+                                     Ctl(frm, "txtNombreEmpresa").Text = "EMPRESA RENOMBRADA"
+                                     Llamar(frm, "nbGuardar_ElementClick", Nothing, Nothing)
+                                 End Sub))
+        tmr.Stop()
+        Assert.True(bBloqueada)
+        Assert.Equal("EMPRESA RENOMBRADA", Valor("SELECT sNombreEmpresa FROM ConfiguracionGeneral WHERE Id=1"))
+        Assert.Equal(True, CBool(Valor("SELECT bolUsarRendalinWEB FROM ConfiguracionGeneral WHERE Id=1")))
+    End Sub
+
+    ' Un diálogo modal (ShowDialog) del tipo dado: hace en él lo indicado y lo cierra si sigue abierto.
+    Private Shared Sub Modal(sTipo As String, accion As Action(Of Form))
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frm = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = sTipo AndAlso f.Visible)
+                                 If frm Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 accion(frm)
+                                 If Not frm.IsDisposed AndAlso frm.Visible Then frm.Close()
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    <Fact>
+    Public Sub GrupoDeUsuariosSeCreaYRecibeSusMiembros()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Representantes (numCdRepresentante, strNombre) VALUES (@p0, @p1)", 7, "COMERCIAL SIETE")
+        Dim frm = New frmAuxiliar With {.sTabla = "GruposUsuarios"}
+        frm.cmdUsuarios.Visible = True
+        frm.Show()
+        Application.DoEvents()
+        Llamar(frm, "aceNuevo_Click", Nothing, Nothing)
+        Ctl(frm, "txtIdGrupoUsuarioDescri").Text = "VENTAS"
+        Llamar(frm, "aceValidar_Click", Nothing, Nothing)
+        Dim nGrupo = CInt(Valor("SELECT numIdGrupo FROM GruposUsuarios WHERE strDescripcion='VENTAS'"))
+        Dim nSinUsuario = -1
+        Modal("frmGruposUsuarios", Sub(f)
+                                         Assert.Equal(nGrupo, CType(f, frmGruposUsuarios).nIdGrupoUsuario)
+                                         Llamar(f, "cmdGuardar_Click", Nothing, Nothing)
+                                         nSinUsuario = CInt(Valor("SELECT COUNT(*) FROM GruposUsuarios_Usuarios"))
+                                         Ctl(f, "slueUsuario").EditValue = 1
+                                         Ctl(f, "slueRepresentante").EditValue = 7
+                                         Llamar(f, "cmdGuardar_Click", Nothing, Nothing)
+                                     End Sub)
+        frm.cmdUsuarios.PerformClick()
+        tmr.Stop()
+        frm.Close()
+        Assert.Equal(0, nSinUsuario)
+        Assert.Equal(7, CInt(Valor("SELECT numIdComercial FROM GruposUsuarios_Usuarios WHERE numIdGrupo=@p0 AND numIdUsuario=1", nGrupo)))
+    End Sub
+
+    <Fact>
+    Public Sub BarraDeMenusOcultaBotonesYPestanasDelUsuario()
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim frmMain = ProgramaPrueba.ObjetoGlobal("frmPrincipal")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Modal("frmConfiguracionRibbon", Sub(f)
+                                              Ctl(f, "txtClaveAdmin").Text = "1"
+                                              Llamar(f, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                                              Llamar(Ctl(f, "btnClientes"), "Pulsar")
+                                              Ctl(f, "chkTabCRM").Checked = False
+                                              Llamar(f, "nbGuardar_ElementClick", Nothing, Nothing)
+                                          End Sub)
+        Using frm As New frmConfiguracionRibbon
+            frm.ShowDialog()
+        End Using
+        tmr.Stop()
+        Assert.Equal("btnClientes", Valor("SELECT strNombreBoton FROM ConfiguracionBarra WHERE numIdUsuario=1"))
+        Assert.False(CBool(Valor("SELECT bolTabCRM FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
+        Assert.Equal(DevExpress.XtraBars.BarItemVisibility.Never, Ctl(frmMain, "btnClientes").Visibility)
+        Assert.True(Ctl(frmMain, "btnProveedores").Visibility = DevExpress.XtraBars.BarItemVisibility.Always)
+        Assert.False(Ctl(frmMain, "rpCRM").Visible)
+        Dim colMarcado As Color
+        Modal("frmConfiguracionRibbon", Sub(f) colMarcado = Ctl(f, "btnClientes").ItemAppearance.Normal.ForeColor)
+        Using frm As New frmConfiguracionRibbon
+            frm.ShowDialog()
+        End Using
+        ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        Assert.Equal(Color.Red, colMarcado)
+    End Sub
+
+    <Fact>
+    Public Sub ValoresPorDefectoSeGuardanYSeVuelvenACargar()
+        Modal("frmValoresDefecto", Sub(f)
+                                         Ctl(f, "cboRegiIvaC").EditValue = "Recargo"
+                                         Ctl(f, "slueFormaPagoC").EditValue = 1
+                                         CType(Ctl(f, "btnCrearDoc"), Button).PerformClick()
+                                     End Sub)
+        Using frm As New frmValoresDefecto
+            frm.ShowDialog()
+        End Using
+        Assert.Equal("Recargo", Valor("SELECT strRegiIvaC FROM ValoresPorDefecto WHERE id=1"))
+        Assert.Equal(1, CInt(Valor("SELECT numFormaPagoC FROM ValoresPorDefecto WHERE id=1")))
+        Dim sLeido = ""
+        Modal("frmValoresDefecto", Sub(f) sLeido = Ctl(f, "cboRegiIvaC").Text)
+        Using frm As New frmValoresDefecto
+            frm.ShowDialog()
+        End Using
+        Assert.Equal("Recargo", sLeido)
+    End Sub
+
+    <Fact>
+    Public Sub ContadoresMuestranHuecosYSeActualizan()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim sAño = Now.Year.ToString()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Contadores (NomTabla, A) VALUES (@p0, 3)", "FACTURAVENTAS" & sAño)
+        For Each n In {1, 3}
+            programa.Funciones.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura) VALUES (@p0)", "A" & sAño & Format(n, "000000"))
+        Next
+        Dim lstHuecos As New List(Of String), lstSi As New List(Of String)
+        Modal("frmContadores", Sub(f)
+                                     Ctl(f, "cboTipo").Text = "FACTURA"
+                                     Assert.Equal(3, CInt(Ctl(f, "txtNumero").EditValue))
+                                     CType(Ctl(f, "cmdComprobar"), Button).PerformClick()
+                                     lstHuecos.AddRange(CType(Ctl(f, "lstHuecos"), ListBox).Items.Cast(Of Object)().Select(Function(x) CStr(x)))
+                                     lstSi.AddRange(CType(Ctl(f, "lstSi"), ListBox).Items.Cast(Of Object)().Select(Function(x) CStr(x)))
+                                     Ctl(f, "txtContador").EditValue = 9
+                                     CType(Ctl(f, "cmdActuContador"), Button).PerformClick()
+                                 End Sub)
+        Using frm As New frmContadores
+            frm.ShowDialog()
+        End Using
+        tmr.Stop()
+        Assert.Equal({"A" & sAño & "000002"}, lstHuecos)
+        Assert.Equal(2, lstSi.Count)
+        Assert.Equal(9, CInt(Valor("SELECT A FROM Contadores WHERE NomTabla=@p0", "FACTURAVENTAS" & sAño)))
+    End Sub
+
+    <Fact>
+    Public Sub InformesSeDefinenEnElGeneradorYSeEliminan()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        CallByName(ProgramaPrueba.ObjetoGlobal("objInformes"), "CargarGeneradorInfo", CallType.Method)
+        Dim frmGenerador = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text = "Generador de Informes")
+        Dim dtInformes = CType(frmGenerador.Controls.OfType(Of DataGridView)().Single().DataSource, DataTable)
+        dtInformes.Rows.Add("RPT_UNO", "PRIMERO")
+        dtInformes.Rows.Add("RPT_DOS", "SEGUNDO")
+        frmGenerador.Controls.OfType(Of ToolStrip)().Single().Items(0).PerformClick()
+        frmGenerador.Close()
+        Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM InformesNew WHERE sNombreReport IN ('RPT_UNO', 'RPT_DOS')")))
+        Modal("Form", Sub(f)
+                          Dim lst = f.Controls.OfType(Of CheckedListBox)().Single()
+                          lst.SetItemChecked(lst.Items.IndexOf("RPT_UNO"), True)
+                          f.DialogResult = DialogResult.OK
+                      End Sub)
+        CallByName(ProgramaPrueba.ObjetoGlobal("objInformes"), "EliminarInformes", CallType.Method)
+        tmr.Stop()
+        Assert.Equal("RPT_DOS", Valor("SELECT sNombreReport FROM InformesNew WHERE sNombreReport IN ('RPT_UNO', 'RPT_DOS')"))
+    End Sub
+End Class

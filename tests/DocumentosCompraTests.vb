@@ -1,0 +1,224 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+' Documentos de proveedores: presupuesto, pedido, albarán y factura de compra, como los abre la cinta de Facturación.
+Public Class DocumentosCompraTests
+    Implements IClassFixture(Of ProgramaPrueba)
+
+    Private ReadOnly programa As ProgramaPrueba
+    Private Shared ReadOnly lstMensajes As New List(Of String)
+    Private Shared sDocTraer As String
+    Private Shared WithEvents tmrMensajes As New Timer With {.Interval = 100}
+    Private Const Todo As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Public Sub New(programa As ProgramaPrueba)
+        Me.programa = programa
+        If programa.Funciones.ConsultarSql("SELECT numCdProveedor FROM Proveedores WHERE numCdProveedor=1").Rows.Count = 0 Then
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Proveedores (numCdProveedor, strNombre, strNif, numCdFormaPago, numTipoIva, strRegiIva) VALUES (1, @p0, 'B00000002', 1, 1, 'General')", "PROVEEDOR UNO")
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numPVP, numCdTipoIva, numCoste, bolCompraVenta) VALUES ('SILLA', @p0, 10, 1, 4, 1), ('MESA', @p1, 50, 1, 30, 0)", "Silla", "Mesa")
+        End If
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        If Not frmP.IsMdiContainer Then
+            Dim lstEventos = CType(GetType(System.ComponentModel.Component).GetProperty("Events", Todo).GetValue(frmP), System.ComponentModel.EventHandlerList)
+            Dim oClave = GetType(Form).GetField("LoadEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+            lstEventos.RemoveHandler(oClave, lstEventos(oClave))
+            frmP.IsMdiContainer = True
+            frmP.Bounds = Screen.PrimaryScreen.Bounds
+            frmP.Show()
+        End If
+        tmrMensajes.Start()
+    End Sub
+
+    ' Contesta al primer botón (Sí / Aceptar) de cada cuadro de mensaje y guarda su texto.
+    Private Shared Sub tmrMensajes_Tick(sender As Object, e As EventArgs) Handles tmrMensajes.Tick
+        For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name.Contains("MessageBox")).ToList()
+            lstMensajes.Add(CStr(frm.GetType().GetField("msgbox_text", Todo)?.GetValue(frm)))
+            frm.Controls.OfType(Of Button).OrderBy(Function(b) b.Left).First().PerformClick()
+        Next
+        For Each frm In Application.OpenForms.OfType(Of frmCrearDocDeDocNew).ToList()
+            Dim vista = Ctl(frm, "grdDocumentosView")
+            For i = 0 To vista.DataRowCount - 1
+                If CType(vista.GetDataRow(i), DataRow).ItemArray.Contains(sDocTraer) Then vista.SetRowCellValue(i, "bolSelected", True)
+            Next
+            CType(Ctl(frm, "cmdCrearDoc"), Button).PerformClick()
+        Next
+    End Sub
+
+    Private Shared Function Ctl(obj As Object, sNombre As String) As Object
+        Dim t = obj.GetType()
+        While t.GetMember(sNombre, Todo Or BindingFlags.DeclaredOnly).Length = 0
+            t = t.BaseType
+        End While
+        Dim m = t.GetMember(sNombre, Todo Or BindingFlags.DeclaredOnly)(0)
+        Return If(TypeOf m Is FieldInfo, CType(m, FieldInfo).GetValue(obj), CType(m, PropertyInfo).GetValue(obj))
+    End Function
+
+    Private Shared Sub Pulsar(obj As Object, sNombre As String)
+        Dim o = Ctl(obj, sNombre)
+        If TypeOf o Is Button Then o.PerformClick() Else o.GetType().GetMethod("Pulsar", Todo).Invoke(o, Nothing)
+        Application.DoEvents()
+    End Sub
+
+    ' El formulario por defecto (My.Forms) que abren la cinta y los botones de paso de un documento a otro.
+    Private Shared Function FormDefecto(sNombre As String) As Form
+        Dim objForms = ProgramaPrueba.Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Return CType(objForms.GetType().GetProperty(sNombre).GetValue(objForms), Form)
+    End Function
+
+    ' Cinta Facturación > Documentos de Proveedores: Nuevo, proveedor, pestaña de artículos con sus líneas ("3xSILLA") y Validar.
+    Private Function NuevoDocumento(sForm As String, ParamArray aLineas() As String) As Object
+        AlertasDeError().ForEach(Sub(f) f.Close())
+        Dim frm As Object = FormDefecto(sForm)
+        frm.GetType().GetField("bCargarFicheros").SetValue(frm, True)
+        frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        frm.Show()
+        Application.DoEvents()
+        Pulsar(Ctl(frm, "CtlBusquedasDoc1"), "nbNuevo")
+        Ctl(frm, "TabCabecera").SelectedPageIndex = 0
+        If Not Ctl(frm, "slueNombre").IsPopupOpen Then Ctl(frm, "slueNombre").ShowPopup()
+        Ctl(frm, "slueViewNombre").FocusedRowHandle = 0
+        Ctl(frm, "slueNombre").ClosePopup()
+        Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
+        Application.DoEvents()
+        For Each sLinea In aLineas.Where(Function(l) l <> "Incluir")
+            Ctl(frm, "txtReferencia").Text = sLinea.Split("x"c)(1)
+            frm.InformacionRef(sLinea.Split("x"c)(1))
+            Ctl(frm, "txtCantidad").EditValue = CDbl(sLinea.Split("x"c)(0))
+            Pulsar(frm, "btnOK")
+        Next
+        If aLineas.Contains("Incluir") Then Pulsar(frm, "bbDocDeDoc")
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Empty(AlertasDeError())
+        Return frm
+    End Function
+
+    ' Los avisos de error de base de datos (clsFunciones.MostrarError) que siguen abiertos.
+    Private Shared Function AlertasDeError() As List(Of Form)
+        Return Application.OpenForms.Cast(Of Form).Where(Function(f) f.Controls.OfType(Of Label).Any(Function(l) l.Text.StartsWith("Error de Base de Datos"))).ToList()
+    End Function
+
+    Private Function Fila(sSql As String, ParamArray aValores() As Object) As DataRow
+        Return programa.Funciones.ConsultarSql(sSql, aValores).Rows.Cast(Of DataRow).SingleOrDefault()
+    End Function
+
+    <Fact>
+    Public Sub PedidoNuevoConLineas()
+        Dim frm = NuevoDocumento("frmPedidosProve", "3xSILLA", "2xMESA")
+        Dim sNum As String = Ctl(frm, "txtNumeroDoc")
+        Dim dr = Fila("SELECT numCdProvedor, numTotalImporte, numTotalIva, numTotalPedido FROM PedProveedores WHERE strNumPedido=@p0", sNum)
+        Assert.Equal({1D, 72D, 15.12D, 87.12D}, {dr(0), dr(1), dr(2), dr(3)}.Select(Function(v) CDec(v)))
+        Assert.Equal(2, programa.Funciones.ConsultarSql("SELECT numImporte FROM ConPedProveedores WHERE strNumPedido=@p0", sNum).Rows.Count)
+        Assert.Equal("CONSULTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+    End Sub
+
+    <Fact>
+    Public Sub PedidoSinLineasNoSeValida()
+        lstMensajes.Clear()
+        Dim nAntes = programa.Funciones.ConsultarSql("SELECT strNumPedido FROM PedProveedores").Rows.Count
+        Dim frm = NuevoDocumento("frmPedidosProve")
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("No se puede Validar un Pedido sin líneas"))
+        Assert.Equal("ALTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+        Assert.Equal(nAntes, programa.Funciones.ConsultarSql("SELECT strNumPedido FROM PedProveedores").Rows.Count)
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
+    End Sub
+
+    ' Pedido > Crear Albarán > Crear Factura: las líneas pasan con su documento de origen, el albarán da entrada en el almacén
+    ' a los artículos de compra-venta y marca servidas las líneas del pedido.
+    <Fact>
+    Public Sub PedidoPasaAAlbaranYFacturaConEntradaEnAlmacen()
+        Dim nStock = StockSilla()
+        Dim frmPed = NuevoDocumento("frmPedidosProve", "5xSILLA", "1xMESA")
+        Dim sPedido As String = Ctl(frmPed, "txtNumeroDoc")
+        Pulsar(frmPed, "cmdFacturarDoc")
+        Dim frmAlb = FormDefecto("frmAlbaranesProve")
+        Dim sAlbaran As String = Ctl(frmAlb, "txtNumeroDoc")
+        Assert.Equal(sPedido, Fila("SELECT DISTINCT sNumPedido FROM ConAlbProveedores WHERE strNumAlbaran=@p0 AND strReferencia<>'.'", sAlbaran)(0))
+        Assert.Equal(50D, CDec(Fila("SELECT numTotalImporte FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlbaran)(0)))
+        Assert.Equal(nStock + 5D, StockSilla())
+        Assert.Equal(5D, CDec(Fila("SELECT numServidas FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia='SILLA'", sPedido)(0)))
+
+        Pulsar(frmAlb, "cmdFacturarDoc")
+        Dim sFactura As String = Ctl(FormDefecto("frmFacturasProve"), "txtNumeroDoc")
+        Dim dr = Fila("SELECT numTotalImporte, numTotalIva, numTotalFactura, numCdProvedor FROM FacProveedores WHERE strNumFactura=@p0", sFactura)
+        Assert.Equal({50D, 10.5D, 60.5D, 1D}, {dr(0), dr(1), dr(2), dr(3)}.Select(Function(v) CDec(v)))
+        Assert.Equal({"MESA", "SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacProveedores WHERE strNumFactura=@p0 AND sNumAlbaran=@p1 ORDER BY strReferencia", sFactura, sAlbaran).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Assert.Equal(nStock + 5D, StockSilla())
+        Assert.Empty(AlertasDeError())
+    End Sub
+
+    ' Eliminar un albarán que vino de un pedido le quita al almacén lo que entró y deja pendientes las líneas del pedido.
+    <Fact>
+    Public Sub AlbaranEliminadoSacaDelAlmacenYDejaPendienteElPedido()
+        Dim frmPed = NuevoDocumento("frmPedidosProve", "4xSILLA")
+        Dim sPedido As String = Ctl(frmPed, "txtNumeroDoc")
+        Pulsar(frmPed, "cmdFacturarDoc")
+        Dim frmAlb = FormDefecto("frmAlbaranesProve")
+        Dim sAlbaran As String = Ctl(frmAlb, "txtNumeroDoc")
+        Dim nStock = StockSilla()
+        Pulsar(Ctl(frmAlb, "CtlBarraMtoGestion1"), "aceEliminar")
+        Assert.Empty(programa.Funciones.ConsultarSql("SELECT strNumAlbaran FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlbaran).Rows)
+        Assert.Equal(nStock - 4D, StockSilla())
+        Assert.Equal(0D, CDec(Fila("SELECT numServidas FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia='SILLA'", sPedido)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub PresupuestoPasaAPedido()
+        Dim frmPre = NuevoDocumento("frmPresupuestosProve", "2xMESA")
+        Dim sPresu As String = Ctl(frmPre, "txtNumeroDoc")
+        Assert.Equal(72.6D, CDec(Fila("SELECT numTotalPresupuesto FROM PreProveedores WHERE strNumPresupuesto=@p0", sPresu)(0)))
+        Pulsar(frmPre, "cmdFacturarDoc")
+        Dim sPedido As String = Ctl(FormDefecto("frmPedidosProve"), "txtNumeroDoc")
+        Assert.Equal(sPresu, Fila("SELECT sNumPresupuesto FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia='MESA'", sPedido)(0))
+        Assert.Equal(72.6D, CDec(Fila("SELECT numTotalPedido FROM PedProveedores WHERE strNumPedido=@p0", sPedido)(0)))
+    End Sub
+
+    ' Al validar una factura nueva se crean su vencimiento y su asiento, que cuadra.
+    <Fact>
+    Public Sub FacturaNuevaCreaVencimientoYAsientoCuadrado()
+        Dim sNum As String = Ctl(NuevoDocumento("frmFacturasProve", "2xSILLA"), "txtNumeroDoc")
+        Assert.Equal(9.68D, CDec(Fila("SELECT numTotalFactura FROM FacProveedores WHERE strNumFactura=@p0", sNum)(0)))
+        Dim drVto = Fila("SELECT numImporteVto, bolPendiente, strNombre FROM VtosProveedores WHERE strNumFactura=@p0", sNum)
+        Assert.Equal(9.68D, CDec(drVto(0)))
+        Assert.True(CBool(drVto(1)))
+        Assert.Equal("PROVEEDOR UNO", drVto(2))
+        Dim drAsiento = Fila("SELECT SUM(EURODEBE), SUM(EUROHABER) FROM XDiario WHERE sDOCUMENTO=@p0 AND TABLA='FacProveedores'", sNum)
+        Assert.Equal({9.68D, 9.68D}, {CDec(drAsiento(0)), CDec(drAsiento(1))})
+    End Sub
+
+    ' Albarán nuevo > Incluir Pedidos: trae las líneas pendientes del pedido elegido, que quedan servidas.
+    <Fact>
+    Public Sub AlbaranIncluyeLineasDeUnPedido()
+        Dim frmPed = NuevoDocumento("frmPedidosProve", "2xMESA", "1xSILLA")
+        sDocTraer = Ctl(frmPed, "txtNumeroDoc")
+        Dim frm As Object = NuevoDocumento("frmAlbaranesProve", "Incluir")
+        Dim sAlbaran As String = Ctl(frm, "txtNumeroDoc")
+        Assert.Equal({"MESA", "SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConAlbProveedores WHERE strNumAlbaran=@p0 AND sNumPedido=@p1 ORDER BY strReferencia", sAlbaran, sDocTraer).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Assert.Equal(64D, CDec(Fila("SELECT numTotalImporte FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlbaran)(0)))
+        Assert.Empty(programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConPedProveedores WHERE strNumPedido=@p0 AND numServidas<>numCantidad AND strReferencia<>'.'", sDocTraer).Rows)
+    End Sub
+
+    ' Material de un evento (frmCRM, botón derecho en la línea): proveedor vinculado al artículo, contrato y Crear Presupuesto.
+    <Fact>
+    Public Sub PresupuestoDeCompraDesdeElMaterialDeUnEvento()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Arti_Prove (numCodigo, numCdProve, strReferencia, strNomProve, numPreCoste, numDto, numNetoCoste) VALUES (1, 1, 'SILLA', @p0, 4, 0, 3.5)", "PROVEEDOR UNO")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO ContratosPresupuestos (numID, strNombre, memGenerales) VALUES (1, @p0, @p1)", "Contrato básico", "Condiciones generales")
+        Dim frm As New frmProveVincuArti With {.sRef = "SILLA", .nIdEvento = 7, .fInicio = Today, .fFin = Today.AddDays(2), .sNombreEvento = "Boda"}
+        frm.Show()
+        For Each sSlue In {"slueProveedor/slueViewProveedor", "slueContratos/slueContratosView"}
+            Ctl(frm, sSlue.Split("/"c)(0)).ShowPopup()
+            Ctl(frm, sSlue.Split("/"c)(1)).FocusedRowHandle = 0
+            Ctl(frm, sSlue.Split("/"c)(0)).ClosePopup()
+        Next
+        Pulsar(frm, "cmdSeleccionar")
+        Dim dr = Fila("SELECT strNumPresupuesto, numCdProvedor, memGenerales, strEstadoContrato, numTotalPresupuesto FROM PreProveedores WHERE numIdEvento=7")
+        Assert.Equal({1D, 4.24D}, {CDec(dr(1)), CDec(dr(4))})
+        Assert.Equal({"Condiciones generales", "Pendiente"}, {dr(2), dr(3)})
+        Dim drLinea = Fila("SELECT strReferencia, numCoste, numDiasAlq FROM ConPreProveedores WHERE strNumPresupuesto=@p0", dr(0))
+        Assert.Equal({"SILLA", 3.5D, 3D}, {drLinea(0), CDec(drLinea(1)), CDec(drLinea(2))})
+    End Sub
+
+    Private Function StockSilla() As Decimal
+        Return CDec(If(Fila("SELECT numStock FROM Almacen1 WHERE IdArticulo='SILLA'")?(0), 0))
+    End Function
+End Class

@@ -1,0 +1,498 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+' Tesorería: vencimientos de clientes, cajas, modelos fiscales y contabilidad.
+Public Class TesoreriaTests
+    Implements IClassFixture(Of ProgramaPrueba), IDisposable
+
+    Private ReadOnly programa As ProgramaPrueba
+    Private ReadOnly lstMensajes As New List(Of String)
+    Private ReadOnly culAnterior As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    Public Sub New(programa As ProgramaPrueba)
+        Me.programa = programa
+        ' El programa corre en es-ES (Program.Main): fechas dd/MM/yyyy en el SQL que compone.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        If Filas("SELECT numCodigo FROM Cajas").Rows.Count = 0 Then
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Cajas (numCodigo, strNombre, strCtaContable) VALUES (1, 'CAJA TIENDA', '570000001')")
+            programa.Funciones.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET numCdCaja=1 WHERE numIdUsuario=1")
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strNif, strCtaContable) VALUES (801, 'TALLERES SUR', 'B11111111', '430000801'), (802, 'HOTEL NORTE', 'B22222222', '430000802')")
+            For Each o In {New Object() {"A-0001/1", 801, "TALLERES SUR", 121.0, 121.0}, New Object() {"A-0002/1", 802, "HOTEL NORTE", 242.0, 242.0}, New Object() {"A-0003/1", 801, "TALLERES SUR", 60.5, 0.0}}
+                programa.Funciones.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, numImporteVto, numPendienteVto, fecFechaVto, fecFechaFactura, strConcepto, bolPendiente, bolCobrado, numCdFormaPago) VALUES (@p0, @p0, @p1, @p2, @p3, @p4, @p5, @p5, 'FACTURA ' + @p0, @p6, @p7, 1)", o(0), o(1), o(2), o(3), o(4), New Date(2026, 3, 15), o(4) <> 0, o(4) = 0)
+            Next
+        End If
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+    End Sub
+
+    Private Shared Function Ctl(objFrm As Object, sNombre As String) As Object
+        Dim t = objFrm.GetType()
+        Do While t IsNot Nothing
+            Dim f = t.GetField(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(objFrm)
+            Dim p = t.GetProperty(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(objFrm)
+            t = t.BaseType
+        Loop
+        Throw New MissingMemberException(sNombre)
+    End Function
+
+    Private Shared Sub Llamar(objFrm As Object, sMetodo As String, ParamArray aArgs() As Object)
+        objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
+    End Sub
+
+    Private Function Filas(sSql As String, ParamArray aValores() As Object) As DataTable
+        Return programa.Funciones.ConsultarSql(sSql, aValores)
+    End Function
+
+    Private Shared Function Recibos(ctlV As Object) As List(Of String)
+        Return Enumerable.Range(0, CInt(ctlV.GridVtosViewT.RowCount)).Select(Function(i) CStr(ctlV.GridVtosViewT.GetRowCellValue(i, "strNumRecibo"))).ToList()
+    End Function
+
+    ' Tesorería Clientes (frmMain.btnTesoreria_ItemClick): todos los vencimientos y los pendientes.
+    <Fact>
+    Public Sub TesoreriaClientesMuestraVencimientos()
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmTesoreria"))
+        Dim ctlV As Object = Ctl(frm, "CtlVencimientosII1")
+        ctlV.CargarVariablesPublicas("VtosClientes", "numCdCliente", "BancosClientes", "strNomCliente", "FacClientes", "Cliente", "VtosAgruCli", "Tesorería", "Clientes", False)
+        frm.Show()
+        Application.DoEvents()
+        Assert.Contains("A-0003/1", Recibos(ctlV))
+        Llamar(ctlV, "nbPendientes_ElementClick", Nothing, Nothing)
+        Assert.DoesNotContain("A-0003/1", Recibos(ctlV))
+        Assert.Contains("A-0001/1", Recibos(ctlV))
+        Assert.Equal(CDbl(Filas("SELECT SUM(numPendienteVto) FROM VtosClientes WHERE numPendienteVto<>0 AND bolDevolucion=0").Rows(0)(0)), CDbl(CType(ctlV.GridTesoreria.DataSource, DataTable).Compute("SUM(numPendienteVto)", "")))
+        frm.Close()
+    End Sub
+
+    ' Gestión Cajas (frmMain.btnGestionCajas_ItemClick): cobro en efectivo de un recibo pendiente.
+    <Fact>
+    Public Sub CajaCobraUnRecibo()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmGestionCajas"))
+        frm.Show()
+        Llamar(frm, "frmGestionCajas_Activated", frm, EventArgs.Empty)
+        Application.DoEvents()
+        ' Pestaña Cobros (TabMAIN_Click lleva a Cobros).
+        Ctl(frm, "TabMAIN").SelectedPageIndex = 1
+        Llamar(frm, "TabMAIN_Click", frm, EventArgs.Empty)
+        Dim ctlV As Object = Ctl(frm, "CtlVencimientosII1")
+        Dim nFila = -1
+        For i = 0 To CInt(ctlV.GridVtosViewT.RowCount) - 1
+            If CStr(ctlV.GridVtosViewT.GetRowCellValue(i, "strNumRecibo")) = "A-0002/1" Then nFila = i
+        Next
+        Assert.NotEqual(-1, nFila)
+        ctlV.GridVtosViewT.FocusedRowHandle = nFila
+        ' Clic y doble clic en el icono del vencimiento (la columna imgVto, que Cobros llama colimgSeleccion).
+        Llamar(ctlV, "GridVtosViewT_RowCellClick", ctlV.GridVtosViewT, New DevExpress.XtraGrid.Views.Grid.RowCellClickEventArgs(nFila, ctlV.GridVtosViewT.Columns("imgVto"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Llamar(ctlV, "GridVtosViewT_DoubleClick", ctlV.GridVtosViewT, EventArgs.Empty)
+        CallByName(Ctl(frm, "cmdCobroPago"), "PerformClick", CallType.Method)
+        Application.DoEvents()
+        tmr.Stop()
+        Dim dt = Filas("SELECT numImporte, numEfectivo, bolCobro, numAsiento, strNumRecibo FROM CajaMovi WHERE strNumRecibo='A-0002/1'")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(242.0, CDbl(dt.Rows(0)("numImporte")))
+        Assert.Equal(242.0, CDbl(dt.Rows(0)("numEfectivo")))
+        Assert.Equal(0.0, CDbl(Filas("SELECT numPendienteVto FROM VtosClientes WHERE strNumRecibo='A-0002/1'").Rows(0)(0)))
+        Dim nAsiento = CInt(dt.Rows(0)("numAsiento"))
+        Assert.NotEqual(0, nAsiento)
+        Assert.Equal(2, Filas("SELECT ASIEN FROM XDiario WHERE ASIEN=@p0", nAsiento).Rows.Count)
+        frm.Close()
+    End Sub
+
+    ' Modelo 303 (frmMain.btn303_ItemClick): IVA repercutido menos soportado por trimestre, en el año escrito.
+    <Fact>
+    Public Sub Modelo303CalculaIvaPorTrimestre()
+        For Each o In {New Object() {"FacClientes", "V-303/1", New Date(2025, 2, 10), 1000.0, 210.0}, New Object() {"FacClientes", "V-303/2", New Date(2025, 3, 31), 500.0, 105.0}, New Object() {"FacClientes", "V-303/3", New Date(2025, 5, 4), 200.0, 42.0},
+                                  New Object() {"FacProveedores", "C-303/1", New Date(2025, 1, 20), 400.0, 84.0}, New Object() {"FacProveedores", "C-303/2", New Date(2025, 8, 1), 300.0, 63.0}}
+            programa.Funciones.EjecutarSqlParam("INSERT INTO " & CStr(o(0)) & " (strNumFactura, strSerie, fecFecha, numTotalImporte, numTotalIva, numTotalRE, numTotalFactura) VALUES (@p0, 'V', @p1, @p2, @p3, 0, @p2 + @p3)", o(1), o(2), o(3), o(4))
+        Next
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmMod303"))
+        frm.Show()
+        Application.DoEvents()
+        Assert.Equal(27, CInt(Ctl(frm, "cboSerie").Properties.Items.Count))
+        Ctl(frm, "txtAño").EditValue = 1999
+        Llamar(frm, "cbrYear_LostFocus", frm, EventArgs.Empty)
+        Assert.Equal(Now.Year, CInt(Ctl(frm, "txtAño").EditValue))
+        Ctl(frm, "txtAño").EditValue = 2025
+        Llamar(frm, "nbVentas_ElementClick", Nothing, Nothing)
+        Assert.Equal(315.0, CDbl(Ctl(frm, "txtIvaVen0").EditValue))
+        Assert.Equal(84.0, CDbl(Ctl(frm, "txtIvaCom0").EditValue))
+        Assert.Equal(231.0, CDbl(Ctl(frm, "txtPagarIva0").EditValue))
+        Assert.Equal(42.0, CDbl(Ctl(frm, "txtPagarIva1").EditValue))
+        Assert.Equal(-63.0, CDbl(Ctl(frm, "txtPagarIva2").EditValue))
+        Assert.Equal(210.0, CDbl(Ctl(frm, "txtTotalIva").EditValue))
+        Assert.Equal(3, CInt(Ctl(frm, "GridViewFacV").RowCount))
+        Llamar(frm, "nbCompras_ElementClick", Nothing, Nothing)
+        Assert.Equal(2, CInt(Ctl(frm, "GridViewFacV").RowCount))
+        frm.Close()
+    End Sub
+
+    ' Traspaso de asientos (frmMain.btnTraspasoAsi_ItemClick): sin nº de asiento avisa; seleccionados, VNVM escribe EnlaceEntrada.txt y los marca traspasados.
+    <Fact>
+    Public Sub TraspasoAsientosEscribeFicheroVNVM()
+        Dim f = programa.Funciones
+        Dim nAsiento = CLng(f.ContadorPorMaximo("XDiario", "ASIEN"))
+        f.EjecutarSqlParam("UPDATE TiposIva SET strCtaIvaVentas='477000021', strCtaVentas='700000021' WHERE numCodigo=1")
+        f.insertaLineaAsi(121, 0, Today, nAsiento, "A-0101", "430000801", "FACTURA A-0101", "TALLERES SUR", "FacClientes", "A")
+        f.insertaLineaAsi(0, 100, Today, nAsiento, "A-0101", "700000021", "FACTURA A-0101", "VENTAS", "FacClientes", "A")
+        f.insertaLineaAsi(0, 21, Today, nAsiento, "A-0101", "477000021", "FACTURA A-0101", "IVA REPERCUTIDO", "FacClientes", "A")
+        f.insertaLineaAsi(50, 0, Today, nAsiento + 1, "A-0102", "570000001", "COBRO A-0102", "CAJA", "CajaMovi", "A")
+        f.insertaLineaAsi(0, 50, Today, nAsiento + 1, "A-0102", "430000802", "COBRO A-0102", "HOTEL NORTE", "CajaMovi", "A")
+        Dim sRuta = IO.Path.Combine(IO.Path.GetTempPath(), "conta-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sRuta)
+        f.EjecutarSqlParam("UPDATE ConfiguracionGeneral SET strRutaContabilidad=@p0 WHERE Id=1", sRuta)
+        ProgramaPrueba.Invocar("modInicio", "CargarConfiguracionGeneral")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmTraspasoAsientos"))
+        frm.Show()
+        Application.DoEvents()
+        Assert.Equal(nAsiento + 1, CLng(Ctl(frm, "txtAsienHasta").EditValue))
+        Ctl(frm, "txtAsienDesde").EditValue = 0
+        Ctl(frm, "txtAsienHasta").EditValue = 0
+        Llamar(frm, "btnSeleccionar_Click", Nothing, EventArgs.Empty)
+        Assert.Contains(lstMensajes, Function(s) s.Contains("Asiento Inicial"))
+        Ctl(frm, "txtAsienDesde").EditValue = nAsiento
+        Ctl(frm, "txtAsienHasta").EditValue = nAsiento + 1
+        Llamar(frm, "btnSeleccionar_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(5, CInt(Ctl(frm, "grdAsientosView").RowCount))
+        Llamar(frm, "nbVNVM_ElementClick", Nothing, Nothing)
+        tmr.Stop()
+        frm.Close()
+        Dim aLineas = IO.File.ReadAllLines(sRuta & "\EnlaceEntrada.txt", Text.Encoding.Default)
+        Assert.Equal(8, aLineas.Length)
+        Assert.StartsWith("A", aLineas(0))
+        Assert.EndsWith(Format(Today, "dd-MM-yyyy") & "01", aLineas(0))
+        Assert.EndsWith("10", aLineas(4))
+        Assert.Equal(3, aLineas.Take(4).Count(Function(s) s.StartsWith("P")))
+        Assert.Contains("430000801", aLineas(1))
+        Assert.Equal(Chr(26), aLineas(7))
+        Assert.Equal(0, Filas("SELECT ASIEN FROM XDiario WHERE ASIEN>=@p0 AND BOLTRAS=0", nAsiento).Rows.Count)
+    End Sub
+
+    ' Introducir asientos (frmMain.btnIntroAsientos_ItemClick): líneas sin título o descuadradas no pasan; cuadrado, pasa a XDiario.
+    <Fact>
+    Public Sub AsientoManualSeValidaCuadrado()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        If Filas("SELECT strCodigo FROM SubCuentas WHERE strCodigo='629000001'").Rows.Count = 0 Then programa.Funciones.EjecutarSqlParam("INSERT INTO SubCuentas (strCodigo, strTitulo) VALUES ('629000001', 'OTROS SERVICIOS'), ('572000001', 'BANCO')")
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmAsientosManual"))
+        frm.Show()
+        Application.DoEvents()
+        Ctl(frm, "slueSerie").EditValue = "A"
+        Ctl(frm, "txtNumDoc").Text = "GASTO-7"
+        Ctl(frm, "txtConcepto").Text = "LIMPIEZA OFICINA"
+        For Each o In {New Object() {"629000001", "", 100.0, 0.0}, New Object() {"629000001", "OTROS SERVICIOS", 100.0, 0.0}, New Object() {"572000001", "BANCO", 0.0, 60.0}}
+            Ctl(frm, "slueCuenta").EditValue = o(0)
+            Ctl(frm, "txtTitulo").Text = o(1)
+            Ctl(frm, "txtImpDebe").EditValue = o(2)
+            Ctl(frm, "txtImpHaber").EditValue = o(3)
+            Llamar(frm, "cmdAceptar_Click", Nothing, EventArgs.Empty)
+        Next
+        Assert.Contains(lstMensajes, Function(s) s.Contains("Introduzca un Título"))
+        Dim nAsiento = CLng(Ctl(frm, "txtNumAsiento").EditValue)
+        Assert.Equal(2, CInt(Ctl(frm, "grdAsientosView").RowCount))
+        Llamar(frm, "cmdValidar_Click_1", Nothing, EventArgs.Empty)
+        Assert.Contains(lstMensajes, Function(s) s.Contains("Descuadrado"))
+        Assert.Equal(0, Filas("SELECT ASIEN FROM XDiario WHERE ASIEN=@p0", nAsiento).Rows.Count)
+        Ctl(frm, "slueCuenta").EditValue = "572000001"
+        Ctl(frm, "txtTitulo").Text = "BANCO"
+        Ctl(frm, "txtImpHaber").EditValue = 40.0
+        Llamar(frm, "cmdAceptar_Click", Nothing, EventArgs.Empty)
+        Llamar(frm, "cmdValidar_Click_1", Nothing, EventArgs.Empty)
+        tmr.Stop()
+        Dim dt = Filas("SELECT SUM(EURODEBE), SUM(EUROHABER), COUNT(*) FROM XDiario WHERE ASIEN=@p0 AND TABLA='Manual' AND sDOCUMENTO='GASTO-7'", nAsiento)
+        Assert.Equal(100.0, CDbl(dt.Rows(0)(0)))
+        Assert.Equal(100.0, CDbl(dt.Rows(0)(1)))
+        Assert.Equal(3, CInt(dt.Rows(0)(2)))
+        Assert.Equal(0, CInt(Ctl(frm, "grdAsientosView").RowCount))
+        frm.Close()
+    End Sub
+
+    ' Modelo 111 (frmMain.btn111_ItemClick): retenciones de I.R.P.F. de compras por trimestre; el filtro de serie excluye la serie escrita.
+    <Fact>
+    Public Sub Modelo111SumaRetencionesPorTrimestre()
+        For Each o In {New Object() {"R-111/1", "A", New Date(2024, 2, 1), 1000.0, 150.0}, New Object() {"R-111/2", "B", New Date(2024, 3, 1), 400.0, 60.0}, New Object() {"R-111/3", "A", New Date(2024, 6, 1), 200.0, 30.0}, New Object() {"R-111/4", "A", New Date(2024, 1, 9), 900.0, 0.0}}
+            programa.Funciones.EjecutarSqlParam("INSERT INTO FacProveedores (strNumFactura, strSerie, fecFecha, numTotalImporte, numImporteIrpf, numTotalIva, numTotalFactura) VALUES (@p0, @p1, @p2, @p3, @p4, 0, @p3 - @p4)", o)
+        Next
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmMod111"))
+        frm.Show()
+        Application.DoEvents()
+        Ctl(frm, "txtAño").EditValue = 2024
+        Llamar(frm, "nbFiltro_ElementClick", Nothing, Nothing)
+        Assert.Equal(210.0, CDbl(Ctl(frm, "txtIrpf0").EditValue))
+        Assert.Equal(30.0, CDbl(Ctl(frm, "txtIrpf1").EditValue))
+        Assert.Equal(1400.0, CDbl(Ctl(frm, "txtBiCom0").EditValue))
+        Assert.Equal(3, CInt(Ctl(frm, "BandedGridView1").RowCount))
+        Ctl(frm, "cboSerie").Text = "B"
+        Llamar(frm, "nbFiltro_ElementClick", Nothing, Nothing)
+        Assert.Equal(150.0, CDbl(Ctl(frm, "txtIrpf0").EditValue))
+        Assert.Equal(2, CInt(Ctl(frm, "BandedGridView1").RowCount))
+        frm.Close()
+    End Sub
+
+    ' Modelo 347 (frmMain.btn347_ItemClick): clientes con más de 3.005,06 € en el año, desglosados por trimestre.
+    <Fact>
+    Public Sub Modelo347DeclaraClientesSobreElLimite()
+        For Each o In {New Object() {"M-347/1", 801, New Date(2023, 2, 1), 2000.0}, New Object() {"M-347/2", 801, New Date(2023, 8, 1), 1200.0}, New Object() {"M-347/3", 802, New Date(2023, 5, 1), 3000.0}}
+            programa.Funciones.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura, strSerie, numCdCliente, fecFecha, numTotalFactura, bolUtilPREesp) VALUES (@p0, 'A', @p1, @p2, @p3, 0)", o)
+        Next
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmMod347"))
+        frm.Show()
+        Application.DoEvents()
+        Ctl(frm, "txtAño").EditValue = 2023
+        Llamar(frm, "nbVentas_ElementClick", Nothing, Nothing)
+        Dim dt = Filas("SELECT numCodigo, numTotal, num1Tr, num2Tr, num3Tr, strTipo FROM Modelo347")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(801, CInt(dt.Rows(0)("numCodigo")))
+        Assert.Equal(3200.0, CDbl(dt.Rows(0)("numTotal")))
+        Assert.Equal(2000.0, CDbl(dt.Rows(0)("num1Tr")))
+        Assert.Equal(1200.0, CDbl(dt.Rows(0)("num3Tr")))
+        Assert.Equal(1, CInt(Ctl(frm, "BandedGridView347").RowCount))
+        frm.Close()
+    End Sub
+
+    ' IVA de caja (frmMain.btnIvaCaja_ItemClick): cobros de caja del periodo con el IVA que contienen; exento a cero; fechas al revés avisan.
+    <Fact>
+    Public Sub IvaCajaDeLosCobrosDelPeriodo()
+        For Each o In {New Object() {"I-0001", 121.0, 21.0, "General", 9001}, New Object() {"I-0002", 50.0, 0.0, "Exento", 9002}}
+            programa.Funciones.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura, numCdCliente, strNomCliente, fecFecha, numTotalImporte, numTotalIva, numTotalFactura, strRegiIva) VALUES (@p0, 801, 'TALLERES SUR', @p5, @p1 - @p2, @p2, @p1, @p3)", o(0), o(1), o(2), o(3), o(4), New Date(2022, 4, 1))
+            programa.Funciones.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, numImporteVto, bolCobrado) VALUES (@p0, @p0, 801, @p1, 1)", o(0), o(1))
+            programa.Funciones.EjecutarSqlParam("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, strNumRecibo, fecFechaCaja, fecFechaDoc, numImporte, bolCobro, strFormaPago) VALUES (@p0, 1, 1, @p1, @p2, @p2, @p3, 1, 'Efectivo')", o(4), o(0), New Date(2022, 4, 20), o(1))
+        Next
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmIvaCaja"))
+        frm.Show()
+        Application.DoEvents()
+        Ctl(frm, "slueCajas").EditValue = 1
+        Ctl(frm, "chkTodasCajas").Checked = True
+        Ctl(frm, "dtDeFecha").EditValue = New Date(2022, 4, 30)
+        Ctl(frm, "dtAFecha").EditValue = New Date(2022, 4, 1)
+        Llamar(frm, "nbVentas_ElementClick", Nothing, Nothing)
+        Assert.Contains(lstMensajes, Function(s) s.Contains("Revise el Rango de Fechas"))
+        Ctl(frm, "dtDeFecha").EditValue = New Date(2022, 4, 1)
+        Ctl(frm, "dtAFecha").EditValue = New Date(2022, 4, 30)
+        Llamar(frm, "nbVentas_ElementClick", Nothing, Nothing)
+        tmr.Stop()
+        Dim vista = Ctl(frm, "grdMovimientosView")
+        Assert.Equal(2, CInt(vista.RowCount))
+        Dim nIva = 0.0
+        For i = 0 To 1
+            nIva += CDbl(vista.GetRowCellValue(i, "nIVA"))
+        Next
+        Assert.Equal(21.0, Math.Round(nIva, 2))
+        frm.Close()
+    End Sub
+
+    ' Remesas Clientes (frmMain.btnRemesasClientes_ItemClick): alta, añadir recibos domiciliados, validar y escribir la norma 58.
+    <Fact>
+    Public Sub RemesaClientesSeValidaYEscribeNorma58()
+        Dim f = programa.Funciones
+        f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strNif, strDomicilio, strPoblaci, strCodPos) VALUES (803, 'COMERCIAL ESTE', 'B33333333', 'CALLE MAYOR 1', 'SEVILLA', '41001')")
+        f.EjecutarSqlParam("INSERT INTO BancosClientes (numID, numCPRTA, strNomBan, strEntidad, strSucursal, strDC, strCtaBanc, strIBAN) VALUES (31, 803, 'CAJA CLIENTE', '2100', '0001', '00', '0123456789', 'ES7621000001000123456789')")
+        f.EjecutarSqlParam("INSERT INTO BancosRemesas (numID, strNomBan, strEntidad, strSucursal, strDC, strCtaBanc, strSufijo, strIBAN) VALUES (41, 'BANCO EMPRESA', '0049', '0001', '11', '1234567890', '000', 'ES1100490001111234567890')")
+        For Each o In {New Object() {"R-0001/1", 121.0}, New Object() {"R-0002/1", 60.0}}
+            f.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, numImporteVto, numPendienteVto, fecFechaVto, numCdCtaBancaria, strConcepto, bolPendiente, numIdVencimiento) VALUES (@p0, @p0, 803, 'COMERCIAL ESTE', @p1, @p1, @p2, 31, 'RECIBO ' + @p0, 1, @p3)", o(0), o(1), Today.AddDays(30), CInt(o(1)))
+        Next
+        Dim sRuta = IO.Path.Combine(IO.Path.GetTempPath(), "remesas-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sRuta)
+        f.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET sRutaPDF=@p0 WHERE numIdUsuario=1", sRuta)
+        ProgramaPrueba.Invocar("modInicio", "CargarUsuario")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmRemesasCli"))
+        frm.Show()
+        Application.DoEvents()
+        Llamar(frm, "CtlBarraMto_ClickAltas")
+        Ctl(frm, "slueIdBanco").EditValue = 41
+        Dim ctlR As Object = Ctl(frm, "CtlRemesa")
+        Llamar(ctlR, "nbVtosPevd_ElementClick", Nothing, Nothing)
+        Dim vista = ctlR.GridVtosViewT
+        For i = 0 To CInt(vista.RowCount) - 1
+            If CStr(vista.GetRowCellValue(i, "strNumRecibo")).StartsWith("R-") Then vista.SetRowCellValue(i, "bolSeleccion", True)
+        Next
+        Llamar(frm, "CtlRemesa_ClickAñadirVtosRemesa")
+        Llamar(frm, "CtlBarraMto_ClickValidar")
+        Dim sRemesa = CStr(Ctl(frm, "txtNumeroDoc").Text)
+        Dim dt = Filas("SELECT numImporteRemesa FROM RemesasCli WHERE strNumRemesa=@p0", sRemesa)
+        Assert.Equal(2, dt.Rows.Count)
+        Assert.Equal(181.0, CDbl(dt.Rows(0)(0)))
+        Assert.Equal(2, Filas("SELECT strNumRecibo FROM VtosClientes WHERE bolRemesado=1 AND numPendienteVto=0 AND numCdCliente=803").Rows.Count)
+        Llamar(frm, "nbNormasCSB_ElementClick", Nothing, Nothing)
+        Ctl(frm, "txtNombreArchivo").Text = "REMESA1"
+        Ctl(frm, "opt58").Checked = True
+        Llamar(frm, "cmdAceptar_Click", Nothing, EventArgs.Empty)
+        tmr.Stop()
+        Dim aLineas = IO.File.ReadAllLines(sRuta & "\REMESA1.dat")
+        Assert.StartsWith("5170", aLineas(0))
+        Assert.Equal(2, aLineas.Count(Function(l) l.StartsWith("5670")))
+        Assert.True(CBool(Filas("SELECT bolEscritaCSB FROM RemesasCli WHERE strNumRemesa=@p0", sRemesa).Rows(0)(0)))
+    End Sub
+
+    ' Diario contable (frmMain.btnDiario_ItemClick): asientos de facturas de proveedores, todos o sólo los pendientes de traspasar.
+    <Fact>
+    Public Sub DiarioFiltraFacturasProveedoresPendientes()
+        Dim f = programa.Funciones
+        Dim nAsiento = CLng(f.ContadorPorMaximo("XDiario", "ASIEN"))
+        f.insertaLineaAsi(0, 242, Today, nAsiento, "P-DIA-1", "400000001", "FACTURA P-DIA-1", "PROVEEDOR", "FacProveedores", "A")
+        f.insertaLineaAsi(0, 50, Today, nAsiento + 1, "P-DIA-2", "400000001", "FACTURA P-DIA-2", "PROVEEDOR", "FacProveedores", "A")
+        f.EjecutarSqlParam("UPDATE XDiario SET BOLTRAS=1 WHERE ASIEN=@p0", nAsiento + 1)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmDiario"))
+        frm.Show()
+        Application.DoEvents()
+        Dim vista = Ctl(frm, "grdAsientosView")
+        Dim Documentos = Function() Enumerable.Range(0, CInt(vista.RowCount)).Select(Function(i) CStr(vista.GetRowCellValue(i, "sDOCUMENTO"))).ToList()
+        Ctl(frm, "rgOpciones").SelectedIndex = 0
+        Llamar(frm, "aceFacC_ElementClick", Nothing, Nothing)
+        Assert.Contains("P-DIA-2", Documentos())
+        Ctl(frm, "rgOpciones").SelectedIndex = 2
+        Llamar(frm, "aceFacC_ElementClick", Nothing, Nothing)
+        Assert.Contains("P-DIA-1", Documentos())
+        Assert.DoesNotContain("P-DIA-2", Documentos())
+        frm.Close()
+    End Sub
+
+    ' Facturas sin vencimientos (frmMain.btnFactuSinVtos_ItemClick): Comprobar marca las que ya tienen; Generar crea vencimientos y asiento de la elegida.
+    <Fact>
+    Public Sub FacturaSinVencimientosLosGenera()
+        Dim f = programa.Funciones
+        For Each sFac In {"A2021000901", "A2021000902"}
+            f.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura, strSerie, numCdCliente, strNomCliente, fecFecha, numTotalImporte, numTotalIva, numTotalFactura, numCdFormaPago, numTipoIva, bolRecibos) VALUES (@p0, 'A', 801, 'TALLERES SUR', @p1, 100, 21, 121, 1, 1, 0)", sFac, New Date(2021, 3, 10))
+        Next
+        f.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, numImporteVto, numPendienteVto) VALUES ('A2021000902/1', 'A2021000902', 801, 121, 121)")
+        f.EjecutarSqlParam("INSERT INTO ResumenIva (strNumDocumento, strTipoDocumento, Base1, Iva1, ImpoIva1, TotalBase1) VALUES ('A2021000901', 'Fac Ven', 100, 21, 21, 121)")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmFactuSinVtos"))
+        frm.Show()
+        Application.DoEvents()
+        Ctl(frm, "rgOptions").SelectedIndex = 0
+        Ctl(frm, "dtDeFecha").EditValue = New Date(2021, 1, 1)
+        Ctl(frm, "dtAFecha").EditValue = New Date(2021, 12, 31)
+        Llamar(frm, "cmdComprobar_Click", Nothing, EventArgs.Empty)
+        Assert.True(CBool(Filas("SELECT bolRecibos FROM FacClientes WHERE strNumFactura='A2021000902'").Rows(0)(0)))
+        Dim vista = Ctl(frm, "CtlDocumentosII1").BandedGridView1
+        Assert.Equal(1, CInt(vista.RowCount))
+        vista.SetRowCellValue(0, "bolSelected", True)
+        Llamar(frm, "cmdGenerar_Click", Nothing, EventArgs.Empty)
+        tmr.Stop()
+        Dim dt = Filas("SELECT SUM(numImporteVto), COUNT(*) FROM VtosClientes WHERE strNumFactura='A2021000901'")
+        Assert.Equal(121.0, CDbl(dt.Rows(0)(0)))
+        Assert.True(CBool(Filas("SELECT bolRecibos FROM FacClientes WHERE strNumFactura='A2021000901'").Rows(0)(0)))
+        Assert.NotEqual(0, Filas("SELECT ASIEN FROM XDiario WHERE sDOCUMENTO='A2021000901' AND TABLA='FacClientes'").Rows.Count)
+        frm.Close()
+    End Sub
+
+    ' Reclamaciones de impagados (frmMain.btnImpagados_ItemClick): sin banco avisa; con banco, un correo por recibo vencido elegido.
+    <Fact>
+    Public Sub ReclamacionDeImpagadoLlegaPorCorreo()
+        Dim f = programa.Funciones
+        f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strEmail) VALUES (804, 'MOROSO SL', 'moroso@example.com')")
+        f.EjecutarSqlParam("INSERT INTO BancosRemesas (numID, strNomBan, strIBAN) VALUES (42, 'BANCO COBROS', 'ES9900490001111234567891')")
+        f.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, numImporteVto, numPendienteVto, fecFechaVto, bolPendiente) VALUES ('A2025000777/1', 'A2025000777', 804, 'MOROSO SL', 300, 300, @p0, 1)", Today.AddDays(-40))
+        Dim sCarpeta = IO.Path.Combine(IO.Path.GetTempPath(), "reclama-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sCarpeta)
+        Dim oyente As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        oyente.Start() : Dim nPuerto = CType(oyente.LocalEndpoint, Net.IPEndPoint).Port : oyente.Stop()
+        Dim objConfi = CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones)
+        objConfi.struConfiUsuarios.CtaEmailPred = "OUTLOOK" : objConfi.struConfiUsuarios.sSMTP = "127.0.0.1"
+        objConfi.struConfiUsuarios.nPuerto = nPuerto : objConfi.struConfiUsuarios.sCuentaEmailUsuario = "empresa@example.com"
+        Using proSmtp = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & nPuerto & " -c aiosmtpd.handlers.Mailbox " & IO.Path.Combine(sCarpeta, "buzon")) With {.UseShellExecute = False})
+            Try
+                For i = 1 To 50
+                    Try
+                        Using c As New Net.Sockets.TcpClient("127.0.0.1", nPuerto)
+                        End Using
+                        Exit For
+                    Catch When i < 50
+                        Threading.Thread.Sleep(100)
+                    End Try
+                Next
+                Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+                Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmReclamacionesImpagados"))
+                frm.Show()
+                Application.DoEvents()
+                Dim vista = Ctl(frm, "GridVtosViewT")
+                Dim nFila = Enumerable.Range(0, CInt(vista.RowCount)).Single(Function(i) CStr(vista.GetRowCellValue(i, "strNumRecibo")) = "A2025000777/1")
+                vista.SetRowCellValue(nFila, "bolSelected", True)
+                Llamar(frm, "nbEnviarEmail_Click", Nothing, EventArgs.Empty)
+                Assert.Contains(lstMensajes, Function(s) s.Contains("Seleccione una cuenta de Banco"))
+                Ctl(frm, "slueBancoCobro").EditValue = "BANCO COBROS"
+                Llamar(frm, "nbEnviarEmail_Click", Nothing, EventArgs.Empty)
+                tmr.Stop()
+                frm.Close()
+                Dim sCorreo = IO.File.ReadAllText(IO.Directory.GetFiles(IO.Path.Combine(sCarpeta, "buzon", "new")).Single())
+                Assert.Contains("moroso@example.com", sCorreo)
+                Dim sCuerpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(sCorreo.Substring(sCorreo.IndexOf(vbLf & vbLf)).Replace(vbLf, "")))
+                Assert.Contains("300 € con Fecha de vencimiento", sCuerpo)
+                Assert.Contains("Factura Nº: A2025000777 Empresa: MOROSO SL", sCuerpo)
+                Assert.Contains("BANCO COBROS", sCuerpo)
+            Finally
+                If Not proSmtp.HasExited Then proSmtp.Kill()
+            End Try
+        End Using
+    End Sub
+
+    ' Remesas Documentos (frmMain.btnRemesaPagare_ItemClick): alta, añadir pagarés cobrados por caja y validar la remesa.
+    <Fact>
+    Public Sub RemesaDePagaresSeValida()
+        Dim f = programa.Funciones
+        f.EjecutarSqlParam("INSERT INTO BancosRemesas (numID, strNomBan, strIBAN) VALUES (43, 'BANCO PAGARES', 'ES5500490001111234567892')")
+        For Each o In {New Object() {"PG-1", 500.0, 71}, New Object() {"PG-2", 250.0, 72}}
+            f.EjecutarSqlParam("INSERT INTO Caja_Docu (strNumTalon, numImporteDoc, numIDTalon, strTipo, strTipoDoc, bolPendiente, numCodigo, strNombre, fecFechaDoc, fecFechaVtoDoc, strNumRecibo) VALUES (@p0, @p1, @p2, 'Cobro', 'Pagaré', 1, 801, 'TALLERES SUR', @p3, @p4, 'A-0009/1')", o(0), o(1), o(2), Today, Today.AddDays(60))
+        Next
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmRemPagare"))
+        frm.Show()
+        Application.DoEvents()
+        Llamar(frm, "CtlBarraMto_ClickAltas")
+        Ctl(frm, "slueBanco").EditValue = 43
+        Dim vista = Ctl(frm, "grdPagaresView")
+        For i = 0 To CInt(vista.RowCount) - 1
+            If CStr(vista.GetRowCellValue(i, "strNumTalon")).StartsWith("PG-") Then vista.SetRowCellValue(i, "bolSelRemesaTEMP", True)
+        Next
+        Llamar(frm, "nbAñadirVtosRemesa_ElementClick", Nothing, Nothing)
+        Llamar(frm, "CtlBarraMto_ClickValidar")
+        tmr.Stop()
+        Dim sRemesa = CStr(Ctl(frm, "txtNumeroDoc").Text)
+        Assert.NotEqual("1", sRemesa)
+        Dim dt = Filas("SELECT numImporteRemesa, numCdCtaBancaria FROM RemCliPagare WHERE strNumRemesa=@p0", sRemesa)
+        Assert.Equal(2, dt.Rows.Count)
+        Assert.Equal(750.0, CDbl(dt.Rows(0)(0)))
+        Assert.Equal(43, CInt(dt.Rows(0)(1)))
+        Assert.Equal(2, Filas("SELECT strNumTalon FROM Caja_Docu WHERE bolRemesado=1 AND bolPendiente=0 AND strNumTalon LIKE 'PG-%'").Rows.Count)
+        frm.Close()
+    End Sub
+
+    ' Devolución de un recibo cobrado (doble clic en su icono en Tesorería Clientes, clsEventosBANDEDGRID): recibo /D pendiente y otro /G de gastos.
+    <Fact>
+    Public Sub ReciboCobradoSeDevuelveDesdeTesoreria()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, numImporteVto, numPendienteVto, fecFechaVto, fecFechaFactura, strConcepto, bolCobrado, numCdFormaPago) VALUES ('A-0004/1', 'A-0004', 802, 'HOTEL NORTE', 90, 0, @p0, @p0, 'FACTURA A-0004', 1, 1)", New Date(2026, 2, 1))
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        ' La ventana de devolución es modal: se le ponen gastos y se pulsa Devolver.
+        Dim tmrDevol As New Timer With {.Interval = 100}
+        AddHandler tmrDevol.Tick, Sub()
+                                      Dim frmD = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "frmDevolRecibo" AndAlso x.Visible)
+                                      If frmD Is Nothing Then Exit Sub
+                                      tmrDevol.Stop()
+                                      Ctl(frmD, "txtGastos").EditValue = 6.0
+                                      Llamar(frmD, "nbDevolver_ElementClick", Nothing, Nothing)
+                                  End Sub
+        tmrDevol.Start()
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmTesoreria"))
+        Dim ctlV As Object = Ctl(frm, "CtlVencimientosII1")
+        ctlV.CargarVariablesPublicas("VtosClientes", "numCdCliente", "BancosClientes", "strNomCliente", "FacClientes", "Cliente", "VtosAgruCli", "Tesorería", "Clientes", False)
+        frm.Show()
+        Application.DoEvents()
+        Dim vista = ctlV.GridVtosViewT
+        vista.FocusedRowHandle = Recibos(ctlV).IndexOf("A-0004/1")
+        vista.FocusedColumn = vista.Columns("imgVto")
+        GetType(DevExpress.XtraGrid.Views.Base.BaseView).GetMethod("LanzarDobleClic", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(vista, {EventArgs.Empty})
+        tmr.Stop()
+        frm.Close()
+        Assert.Contains(lstMensajes, Function(s) s.Contains("Devolución de este Recibo"))
+        Assert.True(CBool(Filas("SELECT bolDevolucion FROM VtosClientes WHERE strNumRecibo='A-0004/1'").Rows(0)(0)))
+        Assert.Equal(90.0, CDbl(Filas("SELECT numPendienteVto FROM VtosClientes WHERE strNumRecibo='A-0004/1/D' AND bolPendiente=1").Rows(0)(0)))
+        Assert.Equal(6.0, CDbl(Filas("SELECT numPendienteVto FROM VtosClientes WHERE strNumRecibo='A-0004/1/G'").Rows(0)(0)))
+    End Sub
+End Class
