@@ -17,6 +17,7 @@ if [ ! -d "$DATOS" ]; then
 fi
 dotnet $SERVIDOR 14330 --data "$DATOS" > "$DATOS/../sqlserver.log" 2>&1 &
 trap 'kill $(jobs -p) 2>/dev/null' EXIT
+STUBS=$PWD/stubs
 cd 003_TorraLio/src/bin/Debug/net48
 # The update check reads VersionGP4.ini by FTP with the user the code sends; holding this exe's version, the
 # program goes on to the login (TORRALIO_VERSION_FTP=another version shows the update panel instead).
@@ -36,6 +37,16 @@ FTPHandler.authorizer.add_user('actualizaciones@actualizaciones.example', '<FTP_
 FTPHandler.authorizer.add_user('usuario@actualizaciones.example', 'FTP_PASSWORD_PLACEHOLDER', sys.argv[1])
 FTPServer(('127.0.0.1', 2121), FTPHandler).serve_forever()
 PY
+# The other hosts on this machine (OpenAI, VeriFactu, Google Drive stand-ins; Google Calendar kept in a folder;
+# the stored Google sign-in), with the addresses in TorraLio.exe.config pointed at them.
+OTROS=$(dirname "$DATOS")
+dotnet $STUBS/OpenAI/bin/Debug/net10.0/OpenAI.dll 8091 > "$OTROS/openai.log" 2>&1 &
+dotnet $STUBS/VeriFactu/bin/Debug/net10.0/VeriFactu.dll 8092 "$OTROS/verifactu" > "$OTROS/verifactu.log" 2>&1 &
+dotnet $STUBS/GoogleDrive/bin/Debug/net10.0/GoogleDrive.dll 8093 "$OTROS/drive" > "$OTROS/drive.log" 2>&1 &
+dotnet $STUBS/GoogleDrive/bin/Debug/net10.0/GoogleDrive.dll credenciales . > /dev/null
+mkdir -p "$OTROS/calendario/VEHICULOS"
+sed -i -e 's#https://www.googleapis.com/drive/v3/#http://127.0.0.1:8093/drive/v3/#' -e "s#https://www.googleapis.com/calendar/v3/#file://$OTROS/calendario/#" \
+  -e 's#https://api.openai.com/v1/#http://127.0.0.1:8091/v1/#' -e 's#https://api.verifacti.com/verifactu/#http://127.0.0.1:8092/verifactu/#' TorraLio.exe.config
 sleep 2
 if [ -z "${DISPLAY:-}" ]; then
   # A window manager gives Mono what Windows does: maximized windows and the Activated event the forms use.
