@@ -28,10 +28,6 @@ Public Class AlquilerTests
         Return If(p IsNot Nothing, p.GetValue(obj), t.GetField(sNombre, flags).GetValue(obj))
     End Function
 
-    Private Shared Sub Llamar(obj As Object, sMetodo As String, ParamArray aArgs() As Object)
-        obj.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(obj, aArgs)
-    End Sub
-
     Private Sub CrearPedidoAlquiler(sNumPedido As String, ParamArray aLineas() As Object)
         Dim f = programa.Funciones
         f.EjecutarSqlParam("INSERT INTO PedClientes (strNumPedido, strNomCliente, strObserva, bolAlquiler, fecFecha) VALUES (@p0, 'CLIENTE', 'BODA', 1, @p1)", sNumPedido, Today)

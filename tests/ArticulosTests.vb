@@ -20,10 +20,6 @@ Public Class ArticulosTests
         frm.GetType().GetMethod(sManejador, Todos).Invoke(frm, {frm, Nothing})
     End Sub
 
-    Private Shared Sub Llamar(frm As Object, sMetodo As String)
-        frm.GetType().GetMethod(sMetodo, Todos).Invoke(frm, Nothing)
-    End Sub
-
     ' Contesta los mensajes que el programa muestra durante la acción.
     Private Shared Sub Responder(dlgRespuesta As DialogResult, accion As Action)
         Dim tmr = ProgramaPrueba.Contestar(dlgRespuesta, New List(Of String))

@@ -18,23 +18,10 @@ Public Class ConfiguracionTests
         Next
     End Sub
 
-    Private Shared Function Ctl(objFrm As Object, sNombre As String) As Object
-        Dim t = objFrm.GetType()
-        Do While t IsNot Nothing
-            Dim p = t.GetProperty(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(objFrm)
-            Dim f = t.GetField(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(objFrm)
-            t = t.BaseType
-        Loop
-        Throw New MissingMemberException(sNombre)
-    End Function
-
     Private Shared Sub Llamar(objFrm As Object, sMetodo As String, ParamArray aArgs() As Object)
-        objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
+        Reflejo.Llamar(objFrm, sMetodo, aArgs)
         Application.DoEvents()
     End Sub
-
     Private Function Abrir(sForm As String) As Form
         Dim frm = CType(Activator.CreateInstance(ProgramaPrueba.Programa.GetType(sForm)), Form)
         frm.Show()

@@ -49,15 +49,6 @@ Public Class DocumentosVentaTests
         Next
     End Sub
 
-    Private Shared Function Ctl(obj As Object, sNombre As String) As Object
-        Dim t = obj.GetType()
-        While t.GetMember(sNombre, Todo Or BindingFlags.DeclaredOnly).Length = 0
-            t = t.BaseType
-        End While
-        Dim m = t.GetMember(sNombre, Todo Or BindingFlags.DeclaredOnly)(0)
-        Return If(TypeOf m Is FieldInfo, CType(m, FieldInfo).GetValue(obj), CType(m, PropertyInfo).GetValue(obj))
-    End Function
-
     ' Un botón de barra lateral (NavButton) o de formulario, como lo pulsa el usuario.
     Private Shared Sub Pulsar(obj As Object, sNombre As String)
         Dim o = Ctl(obj, sNombre)

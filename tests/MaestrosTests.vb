@@ -17,23 +17,6 @@ Public Class MaestrosTests
         Next
     End Sub
 
-    ' Un control o campo de la ficha (son Friend en el programa).
-    Private Shared Function Ctl(objFrm As Object, sNombre As String) As Object
-        Dim t = objFrm.GetType()
-        Do While t IsNot Nothing
-            Dim p = t.GetProperty(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(objFrm)
-            Dim f = t.GetField(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(objFrm)
-            t = t.BaseType
-        Loop
-        Throw New MissingMemberException(sNombre)
-    End Function
-
-    Private Shared Sub Llamar(objFrm As Object, sMetodo As String, ParamArray aArgs() As Object)
-        objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
-    End Sub
-
     ' Cuando se abra el diálogo modal del tipo dado, hace en él lo indicado (el diálogo lo cierra quien lo hace).
     Private Function EnDialogo(sTipo As String, accion As Action(Of Form)) As Timer
         Dim tmr As New Timer With {.Interval = 100}

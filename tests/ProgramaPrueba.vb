@@ -71,3 +71,22 @@ Public Class ProgramaPrueba
         Return tmr
     End Function
 End Class
+
+' Controles, campos y métodos de las pantallas del programa (son Friend o Private en él).
+Public Module Reflejo
+    Public Function Ctl(objFrm As Object, sNombre As String) As Object
+        Dim t = objFrm.GetType()
+        Do While t IsNot Nothing
+            Dim p = t.GetProperty(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(objFrm)
+            Dim f = t.GetField(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(objFrm)
+            t = t.BaseType
+        Loop
+        Throw New MissingMemberException(sNombre)
+    End Function
+
+    Public Sub Llamar(objFrm As Object, sMetodo As String, ParamArray aArgs() As Object)
+        objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
+    End Sub
+End Module

@@ -22,23 +22,10 @@ Public Class SesionTests
         Assert.Equal("EMPRESA DE PRUEBAS", objConfi.struConfiGeneral.NombreEmpresa)
     End Sub
 
-    Private Shared Function Ctl(objFrm As Object, sNombre As String) As Object
-        Dim t = objFrm.GetType()
-        Do While t IsNot Nothing
-            Dim p = t.GetProperty(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(objFrm)
-            Dim f = t.GetField(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(objFrm)
-            t = t.BaseType
-        Loop
-        Throw New MissingMemberException(sNombre)
-    End Function
-
     Private Shared Sub Llamar(objFrm As Object, sMetodo As String, ParamArray aArgs() As Object)
-        objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
+        Reflejo.Llamar(objFrm, sMetodo, aArgs)
         Application.DoEvents()
     End Sub
-
     ' Abre un diálogo (DirectXForm) con la llamada dada; cuando se ve, hace en él lo indicado. Devuelve si se cerró solo.
     Private Shared Function Dialogo(abrir As Action, accion As Action(Of Form)) As Boolean
         Dim bCerrado = True

@@ -28,22 +28,6 @@ Public Class TesoreriaTests
         Threading.Thread.CurrentThread.CurrentCulture = culAnterior
     End Sub
 
-    Private Shared Function Ctl(objFrm As Object, sNombre As String) As Object
-        Dim t = objFrm.GetType()
-        Do While t IsNot Nothing
-            Dim f = t.GetField(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(objFrm)
-            Dim p = t.GetProperty(sNombre, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(objFrm)
-            t = t.BaseType
-        Loop
-        Throw New MissingMemberException(sNombre)
-    End Function
-
-    Private Shared Sub Llamar(objFrm As Object, sMetodo As String, ParamArray aArgs() As Object)
-        objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
-    End Sub
-
     Private Function Filas(sSql As String, ParamArray aValores() As Object) As DataTable
         Return programa.Funciones.ConsultarSql(sSql, aValores)
     End Function
