@@ -18,15 +18,7 @@ Public Class DocumentosCompraTests
             programa.Funciones.EjecutarSqlParam("INSERT INTO Proveedores (numCdProveedor, strNombre, strNif, numCdFormaPago, numTipoIva, strRegiIva) VALUES (1, @p0, 'B00000002', 1, 1, 'General')", "PROVEEDOR UNO")
             programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numPVP, numCdTipoIva, numCoste, bolCompraVenta) VALUES ('SILLA', @p0, 10, 1, 4, 1), ('MESA', @p1, 50, 1, 30, 0)", "Silla", "Mesa")
         End If
-        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
-        If Not frmP.IsMdiContainer Then
-            Dim lstEventos = CType(GetType(System.ComponentModel.Component).GetProperty("Events", Todo).GetValue(frmP), System.ComponentModel.EventHandlerList)
-            Dim oClave = GetType(Form).GetField("LoadEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-            lstEventos.RemoveHandler(oClave, lstEventos(oClave))
-            frmP.IsMdiContainer = True
-            frmP.Bounds = Screen.PrimaryScreen.Bounds
-            frmP.Show()
-        End If
+        MostrarPrincipal()
         tmrMensajes.Start()
     End Sub
 

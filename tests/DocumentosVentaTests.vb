@@ -20,17 +20,7 @@ Public Class DocumentosVentaTests
             programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numPVP, numCdTipoIva, numCoste) VALUES ('SILLA', @p0, 10, 1, 4), ('MESA', @p1, 50, 1, 30)", "Silla", "Mesa")
             programa.Funciones.EjecutarSqlParam("UPDATE SeriesCli SET bolAlquiler=1 WHERE sIdSerie=@p0", "E")
         End If
-        ' Los documentos que se abren desde otro (AbrirPedidoVenta...) son hijos de la ventana principal, que aquí es la
-        ' ventana vacía de modInicio sin su carga (cinta, actualizaciones).
-        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
-        If Not frmP.Visible Then
-            Dim lstEventos = CType(GetType(System.ComponentModel.Component).GetProperty("Events", Todo).GetValue(frmP), System.ComponentModel.EventHandlerList)
-            Dim oClave = GetType(Form).GetField("LoadEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-            lstEventos.RemoveHandler(oClave, lstEventos(oClave))
-            frmP.IsMdiContainer = True
-            frmP.Bounds = Screen.PrimaryScreen.Bounds
-            frmP.Show()
-        End If
+        MostrarPrincipal()
         tmrMensajes.Start()
     End Sub
 

@@ -89,4 +89,17 @@ Public Module Reflejo
     Public Sub Llamar(objFrm As Object, sMetodo As String, ParamArray aArgs() As Object)
         objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
     End Sub
+
+    ' Los documentos que se abren desde otro son hijos de la ventana principal: aquí, la ventana vacía de modInicio,
+    ' mostrada sin su carga (cinta, actualizaciones).
+    Public Sub MostrarPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        If frmP.Visible Then Exit Sub
+        Dim lstEventos = CType(GetType(System.ComponentModel.Component).GetProperty("Events", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frmP), System.ComponentModel.EventHandlerList)
+        Dim oClave = GetType(Form).GetField("LoadEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        lstEventos.RemoveHandler(oClave, lstEventos(oClave))
+        frmP.IsMdiContainer = True
+        frmP.Bounds = Screen.PrimaryScreen.Bounds
+        frmP.Show()
+    End Sub
 End Module
