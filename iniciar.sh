@@ -1,11 +1,11 @@
 #!/bin/bash
 # Starts the program as its users do, with what it needs on this machine: the SQL Server stand-in with
-# the shipped database (created on first start), the update FTP server, Xvfb when no display is set, and
-# TorraLio.exe under Mono.
+# the shipped database (created on first start), the update FTP server, the SMTP sink, the CUPS printer PDF,
+# Xvfb when no display is set, and TorraLio.exe under Mono.
 set -euo pipefail
 cd "$(dirname "$0")"
 export DEBIAN_FRONTEND=noninteractive MONO_IOMAP=all
-PAQUETES="mono-complete xvfb xauth openbox python3-pyftpdlib"
+PAQUETES="mono-complete xvfb xauth openbox python3-pyftpdlib python3-aiosmtpd cups printer-driver-cups-pdf"
 FALTAN=$(for p in $PAQUETES; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 [ -z "$FALTAN" ] || { apt-get update -qq && apt-get install -y -qq $FALTAN >/dev/null; }
 [ -f 003_TorraLio/src/bin/Debug/net48/TorraLio.exe ] || dotnet build TorraLio.slnx -v q -nologo
@@ -21,10 +21,23 @@ STUBS=$PWD/stubs
 cd 003_TorraLio/src/bin/Debug/net48
 # The update check reads VersionGP4.ini by FTP with the user the code sends; holding this exe's version, the
 # program goes on to the login (TORRALIO_VERSION_FTP=another version shows the update panel instead).
-# C:\Temp is where it lands (relative to the program folder under Mono).
 FTP=$(dirname "$DATOS")/ftp
-mkdir -p "$FTP/ActualizacionGP4" C:/Temp
+mkdir -p "$FTP/ActualizacionGP4"
+# C:\Temp, where the updates and the release notes land, is this machine's temporary folder: the user's sRutaPDF
+# (/tmp in the shipped user), where "Novedades" looks for them.
+[ -L C:/Temp ] || { rm -rf C:/Temp; mkdir -p C:; ln -s /tmp C:/Temp; }
 echo "${TORRALIO_VERSION_FTP:-$(monodis --assembly TorraLio.exe | awk '/^Version:/{print $2}')}" > "$FTP/ActualizacionGP4/VersionGP4.ini"
+# The update (ActualizacionGP4.exe, a plain file here: no Windows installer runs on this machine) and its release
+# notes (a blank NovedadesGP4.docx) for the download of frmDescargarActu.
+echo "TorraLio $(cat "$FTP/ActualizacionGP4/VersionGP4.ini")" > "$FTP/ActualizacionGP4/ActualizacionGP4.exe"
+/usr/bin/python3 - "$FTP/ActualizacionGP4/NovedadesGP4.docx" <<'PY'
+import sys, zipfile
+W = 'http://schemas.openxmlformats.org/'
+with zipfile.ZipFile(sys.argv[1], 'w') as z:
+    z.writestr('[Content_Types].xml', '<?xml version="1.0" encoding="UTF-8"?><Types xmlns="%spackage/2006/content-types"><Default Extension="rels" ContentType="application/vnd.openxmlformats-package.relationships+xml"/><Default Extension="xml" ContentType="application/xml"/><Override PartName="/word/document.xml" ContentType="application/vnd.openxmlformats-officedocument.wordprocessingml.document.main+xml"/></Types>' % W)
+    z.writestr('_rels/.rels', '<?xml version="1.0" encoding="UTF-8"?><Relationships xmlns="%spackage/2006/relationships"><Relationship Id="rId1" Type="%sofficeDocument/2006/relationships/officeDocument" Target="word/document.xml"/></Relationships>' % (W, W))
+    z.writestr('word/document.xml', '<?xml version="1.0" encoding="UTF-8"?><w:document xmlns:w="%swordprocessingml/2006/main"><w:body><w:p/></w:body></w:document>' % W)
+PY
 sed -i 's#>actualizaciones.example<#>127.0.0.1:2121<#' TorraLio.exe.config
 # The update download (modFTP) logs in as another user than the version check, so the server knows both.
 /usr/bin/python3 - "$FTP" > "$FTP/../ftp.log" 2>&1 <<'PY' &
@@ -37,6 +50,14 @@ FTPHandler.authorizer.add_user('actualizaciones@actualizaciones.example', '<FTP_
 FTPHandler.authorizer.add_user('usuario@actualizaciones.example', 'FTP_PASSWORD_PLACEHOLDER', sys.argv[1])
 FTPServer(('127.0.0.1', 2121), FTPHandler).serve_forever()
 PY
+# Printing: CUPS with the cups-pdf queue PDF (the printer named in the shipped user's settings) as the default
+# destination; each printed document comes out as a PDF file in $HOME/PDF (cups-pdf.conf, "Out").
+lpstat -r 2>/dev/null | grep -q "is running" || /usr/sbin/cupsd
+for i in $(seq 20); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.5; done
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
+lpadmin -d PDF
+# E-mail: the SMTP sink on 127.0.0.1:2525 (the shipped user's sSMTP and nPuerto) keeps each message in a Maildir.
+/usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox "$(dirname "$DATOS")/correo" > "$(dirname "$DATOS")/smtp.log" 2>&1 &
 # The other hosts on this machine (OpenAI, VeriFactu, Google Drive stand-ins; Google Calendar kept in a folder;
 # the stored Google sign-in), with the addresses in TorraLio.exe.config pointed at them.
 OTROS=$(dirname "$DATOS")

@@ -190,6 +190,280 @@ Public Class AlquilerTests
         Assert.Equal(Today, CDate(f.ConsultarSql("SELECT fFechaInventario FROM Articulos_Ean WHERE strEan='1000002'").Rows(0)(0)))
     End Sub
 
+    ' J132: 'Control Material Alquilado', sin avisos, pide las fechas (sin fecha avisa) y pone una ficha por documento pendiente;
+    ' cada 5 segundos recarga si otro puesto avisa en ControlAlquiler (aquí, una nota de almacén).
+    <Fact>
+    Public Sub ElControlDeMaterialAlquiladoMuestraUnaFichaPorDocumentoPendiente()
+        Dim f = programa.Funciones
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
+        f.ExecuteSql("DELETE FROM AvisosAlquiler")
+        CrearPedidoAlquiler("PA-AV", "MESA", 2)
+        f.EjecutarSqlParam("UPDATE PedClientes SET fecFechaSolicitud=@p0 WHERE strNumPedido='PA-AV'", Today.AddDays(1))
+        Call New clsOrdenCarga().CrearOrdenCargaEAN("PA-AV")
+        f.EjecutarSqlParam("INSERT INTO PreClientes (strNumPresupuesto, strNomCliente, strObserva, bolAlquiler, strEstado, fecFecha, fecFechaSolicitud) VALUES ('PR-AV', 'CLIENTE', 'FERIA', 1, 'Confirmado', @p0, @p0)", Today)
+        Dim lstMensajes As New List(Of String)
+        Dim tmrMsg = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmI = Application.OpenForms.OfType(Of frmIniciarAvisosAlquiler)().FirstOrDefault(Function(x) x.Visible)
+                                 If frmI Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 Llamar(frmI, "btnActuFechas_Click", frmI, EventArgs.Empty)
+                                 frmI.dtFechaInicio.EditValue = Today.AddDays(-1)
+                                 frmI.dtFechaFin.EditValue = Today.AddDays(7)
+                                 Llamar(frmI, "btnActuFechas_Click", frmI, EventArgs.Empty)
+                             End Sub
+        tmr.Start()
+        MostrarPrincipal()
+        Llamar(New frmMain(""), "btnAvisosAlquileres_ItemClick", Nothing, Nothing)
+        tmr.Stop()
+        Dim frmA = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).MdiChildren.OfType(Of frmAvisosAlquilerNEW)().Single()
+        Dim vista = CType(Miembro(frmA, "grdEventosView"), DevExpress.XtraGrid.Views.Tile.TileView)
+        Dim Fichas = Function() Enumerable.Range(0, vista.RowCount).Select(Function(i) CStr(vista.GetRowCellValue(i, "sTexto"))).ToList()
+        Assert.Contains("Presupuesto Confirmado Nº PR-AV", Fichas())
+        Assert.Contains("Salida de Material Pendiente Nº PA-AV", Fichas())
+        Assert.Equal({"1", "1"}, {CType(Miembro(frmA, "lblInfoPresu"), Control).Text, CType(Miembro(frmA, "lblInfoOrdenCargaSinLeer"), Control).Text})
+        Using frmN As New frmNotasAlquier
+            frmN.Show()
+            CType(Miembro(frmN, "memNotas"), Control).Text = "CARGAR FURGONETA"
+            CType(Miembro(frmN, "cmdAceptarNota"), Button).PerformClick()
+        End Using
+        Assert.DoesNotContain("CARGAR FURGONETA", Fichas())
+        For i = 1 To 5
+            Llamar(frmA, "Timer1_Tick", frmA, EventArgs.Empty)
+        Next
+        Assert.Contains("CARGAR FURGONETA", Fichas())
+        Assert.Equal(0, f.ConsultarSql("SELECT numId FROM ControlAlquiler").Rows.Count)
+        frmA.Close()
+        tmrMsg.Stop()
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        Assert.Contains("Introduzca la Fecha de Inicio del Evento", lstMensajes)
+    End Sub
+
+    ' J137: 'Material Perdido': devolver al almacén deja la unidad disponible; facturar pide cliente y, con él, crea la factura del
+    ' artículo y lo saca del stock; eliminar lo quita de la lista.
+    <Fact>
+    Public Sub ElMaterialPerdidoSeDevuelveSeFacturaOSeElimina()
+        Dim f = programa.Funciones
+        f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strNif, strSerieFac, strRegiIva) VALUES (901, 'PERDIDAS SL', 'B90100000', 'A', 'General')")
+        f.ExecuteSql("UPDATE Articulos SET numTarifa1=25, numCdTipoIva=1 WHERE strReferencia='MESA'")
+        f.ExecuteSql("UPDATE Almacen1 SET nAgendaPend=1 WHERE IdArticulo IN ('SILLA', 'MESA')")
+        For Each o In {New Object() {"SILLA", "1000001", 901}, New Object() {"MESA", "", 901}, New Object() {"CABLE", "", 0}}
+            f.EjecutarSqlParam("INSERT INTO AgendaPendienteDev (Id, fecPrevistaDevo, strNumAlbaran, numCdCliente, strNombre, strReferencia, strDescripcion, strEan, numCantidad, numCdAlmacen) " &
+                               "VALUES (@p0, @p1, 'AV-PER', @p2, 'PERDIDAS SL', @p3, @p3, @p4, 1, 1)", f.ContadorPorMaximo("AgendaPendienteDev", "Id"), Today, o(2), o(0), o(1))
+        Next
+        Dim Almacen = Function(sRef As String, sCampo As String) CDbl(f.ConsultarSql("SELECT " & sCampo & " FROM Almacen1 WHERE IdArticulo=@p0", sRef).Rows(0)(0))
+        Dim nDispoSilla = Almacen("SILLA", "nDisponibleEans"), nStockMesa = Almacen("MESA", "numStock")
+        Dim lstMensajes As New List(Of String)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        MostrarPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        Llamar(frmP, "cmdAgendPend_ItemClick", Nothing, Nothing)
+        Dim frmA = frmP.MdiChildren.OfType(Of frmAgendaDev)().Single()
+        Dim vista = CType(Miembro(frmA, "grdAgendaDevView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        For Each o In {({"SILLA", "nbDevolverAlma_ElementClick"}), ({"CABLE", "nbFacturar_ElementClick"}), ({"MESA", "nbFacturar_ElementClick"}), ({"CABLE", "nbEliminar_ElementClick"})}
+            vista.FocusedRowHandle = vista.LocateByValue("strReferencia", o(0))
+            Llamar(frmA, o(1), Nothing, Nothing)
+        Next
+        Assert.Equal(0, vista.RowCount)
+        tmr.Stop()
+        frmA.Close()
+        frmP.MdiChildren.OfType(Of frmFacturasClientes)().Single().Close()
+        Assert.Contains("No se ha Encontrado el Cliente", lstMensajes)
+        Assert.Equal({nDispoSilla + 1, 0.0, nStockMesa - 1, 0.0}, {Almacen("SILLA", "nDisponibleEans"), Almacen("SILLA", "nAgendaPend"), Almacen("MESA", "numStock"), Almacen("MESA", "nAgendaPend")})
+        Assert.Equal({"MESA"}, f.ConsultarSql("SELECT strReferencia FROM AgendaPendienteDev WHERE strNumAlbaran='AV-PER'").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Dim dr = f.ConsultarSql("SELECT c.strNumFactura, c.numCdCliente, l.strReferencia, l.numPrecio FROM FacClientes c INNER JOIN ConFacClientes l ON l.strNumFactura=c.strNumFactura WHERE c.strNomCliente='PERDIDAS SL'").Rows
+        Assert.Equal(1, dr.Count)
+        Assert.Equal({"901", "MESA", "25"}, {CStr(dr(0)(1)), CStr(dr(0)(2)), CStr(CDbl(dr(0)(3)))})
+    End Sub
+
+    ' J148: 'S.A.T. Clientes': alta de la reparación (sin nº de serie avisa), y Facturar crea la factura del cliente con el importe
+    ' y las líneas del trabajo, y la deja anotada en la orden.
+    <Fact>
+    Public Sub LaReparacionDeUnClienteSeGuardaYSeFactura()
+        Dim f = programa.Funciones
+        f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strNif, strRegiIva, numTipoIva, numTarifa, bolMonoIva) VALUES (902, 'REPARA SL', 'B90200000', 'General', 1, 1, 0)")
+        Dim lstMensajes As New List(Of String)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        MostrarPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        Llamar(frmP, "btnSatClientes_ItemClick", Nothing, Nothing)
+        Dim frm = frmP.MdiChildren.OfType(Of frmSATclientes)().Single()
+        Llamar(frm, "CtlBarraMto_ClickAltas")
+        Dim vCli = CType(Miembro(frm, "slueViewNombre"), DevExpress.XtraGrid.Views.Grid.GridView)
+        vCli.FocusedRowHandle = vCli.LocateByValue("numCdCliente", 902)
+        frm.slueNombre.ClosePopup()
+        CType(Miembro(frm, "txtArticulo"), Control).Text = "AMPLIFICADOR"
+        frm.txtMarca.Text = "ACME"
+        CType(Miembro(frm, "memDiagnostico"), Control).Text = "CAMBIO DE FUSIBLE"
+        frm.txtImporteRepa.EditValue = 60
+        Llamar(frm, "CtlBarraMto_ClickValidar")
+        CType(Miembro(frm, "txtNumSerie"), Control).Text = "SN-77"
+        Llamar(frm, "CtlBarraMto_ClickValidar")
+        Dim sOrden = CType(Miembro(frm, "txtNumeroDoc"), Control).Text
+        Llamar(frm, "sbFacturar_Click", frm, EventArgs.Empty)
+        tmr.Stop()
+        frm.Close()
+        Assert.Contains("Introduzca el Número de Serie", lstMensajes)
+        Dim sFactura = CStr(f.ConsultarSql("SELECT strNumFactura FROM SAT_Clientes WHERE strNumOrdenCli=@p0 AND numCdCliente=902 AND strNumSerie='SN-77'", sOrden).Rows(0)(0))
+        Dim dr = f.ConsultarSql("SELECT numCdCliente, numTotalImporte, strNumOrden FROM FacClientes WHERE strNumFactura=@p0", sFactura).Rows(0)
+        Assert.Equal({"902", "60", sOrden}, {CStr(dr(0)), CStr(CDbl(dr(1))), CStr(dr(2))})
+        Assert.Equal({"CAMBIO DE FUSIBLE", "Marca: ACME - Modelo: ", "Nº de Serie: SN-77"}, f.ConsultarSql("SELECT strDescripcion FROM ConFacClientes WHERE strNumFactura=@p0 AND strDescripcion<>'' ORDER BY nNumLineaDocumento", sFactura).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+
+    ' J146: 'Activar Bloqueo Salidas Almacén': sin contraseña no bloquea; con ella, cada código leído con nombre y lugar queda apuntado
+    ' (los de confirmar cantidad, con la cantidad escrita) y la ventana solo se cierra con la contraseña.
+    <Fact>
+    Public Sub ElBloqueoDeAlmacenApuntaLasSalidasHastaLaContraseña()
+        Dim f = programa.Funciones
+        f.EjecutarSqlParam("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, numStock, numCdAlmacen, bolConfirCantLaser) VALUES (@p0, '2000001', 'CABLE', 'CABLE', 50, 1, 1)", f.ContadorPorMaximo("Articulos_Ean", "numID"))
+        f.ExecuteSql("UPDATE ConfiguracionUsuarios SET sClaveBlocSalidasAlma='' WHERE numIdUsuario=1")
+        Dim lstMensajes As New List(Of String)
+        Dim tmrMsg = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Llamar(New frmMain(""), "btnBloqueoAlmacen_ItemClick", Nothing, Nothing)
+        Assert.Contains("Para Utilizar esta Opción debe establecer una Contraseña en la Configuración de Usuarios", lstMensajes)
+        f.ExecuteSql("UPDATE ConfiguracionUsuarios SET sClaveBlocSalidasAlma='4321' WHERE numIdUsuario=1")
+        Dim bBloqueado As Boolean, bAbiertaTrasCerrar As Boolean
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmB = Application.OpenForms.OfType(Of frmBloqueoAlmacen)().FirstOrDefault(Function(x) x.Visible)
+                                 If frmB Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 bBloqueado = CBool(f.ConsultarSql("SELECT bBlocSalidasAlma FROM ConfiguracionUsuarios WHERE numIdUsuario=1").Rows(0)(0))
+                                 Dim Intro = Sub(sControl As String, sTexto As String)
+                                                 CType(Miembro(frmB, sControl), Control).Text = sTexto
+                                                 Llamar(frmB, sControl & "_KeyDown", frmB, New KeyEventArgs(Keys.Enter))
+                                             End Sub
+                                 Intro("txtCodBarras", "1000002")
+                                 frmB.txtNombre.Text = "PEPE"
+                                 frmB.txtLugar.Text = "FERIA"
+                                 Intro("txtCodBarras", "1000002")
+                                 Intro("txtCodBarras", "2000001")
+                                 Intro("txtCantidad", "20")
+                                 frmB.Close()
+                                 Intro("txtDesbloqueo", "1111")
+                                 bAbiertaTrasCerrar = frmB.Visible
+                                 Intro("txtDesbloqueo", "4321")
+                             End Sub
+        tmr.Start()
+        Llamar(New frmMain(""), "btnBloqueoAlmacen_ItemClick", Nothing, Nothing)
+        tmr.Stop()
+        tmrMsg.Stop()
+        Assert.True(bBloqueado)
+        Assert.True(bAbiertaTrasCerrar)
+        Assert.Contains("Introduzca un Nombre", lstMensajes)
+        Assert.False(CBool(f.ConsultarSql("SELECT bBlocSalidasAlma FROM ConfiguracionUsuarios WHERE numIdUsuario=1").Rows(0)(0)))
+        Dim dt = f.ConsultarSql("SELECT strEan, sRef, nCanti, strNombre, sLugar FROM ArtiBloqueoAlmacen ORDER BY strEan")
+        Assert.Equal({"1000002|SILLA|1|PEPE|FERIA", "2000001|CABLE|20|PEPE|FERIA"}, dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(o) CStr(o)))))
+    End Sub
+
+    ' J145: 'Reclamación de Artículos sin Devolver': sin elegir avisa; elegido el albarán con material fuera, un correo al cliente con
+    ' el texto de reclamaciones del usuario y las unidades que faltan de su albarán de alquiler.
+    <Fact>
+    Public Sub LaReclamacionDeMaterialSinDevolverLlegaPorCorreo()
+        Dim f = programa.Funciones
+        f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strEmail) VALUES (903, 'FIESTAS SL', 'fiestas@example.com')")
+        f.EjecutarSqlParam("INSERT INTO AlbClientes (strNumAlbaran, numCdCliente, strNomCliente, bolAlquiler, fecFecha, fecFechaEntrega) VALUES ('AV-REC', 903, 'FIESTAS SL', 1, @p0, @p0)", Today.AddDays(-3))
+        For Each o In {New Object() {"SILLA", 3, 1}, New Object() {"MESA", 2, 2}}
+            f.EjecutarSqlParam("INSERT INTO ConAlbClientes (nIdConAlbCliente, strNumAlbaran, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numDevAlq) VALUES (@p0, 'AV-REC', @p1, @p1, 1, @p2, @p3)",
+                               f.ContadorPorMaximo("ConAlbClientes", "nIdConAlbCliente"), o(0), o(1), o(2))
+        Next
+        f.ExecuteSql("UPDATE ConfiguracionUsuarios SET memReclamaciones='Les recordamos que tienen pendiente:' WHERE numIdUsuario=1")
+        Dim sCarpeta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "reclama-alq-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim oyente As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        oyente.Start() : Dim nPuerto = CType(oyente.LocalEndpoint, Net.IPEndPoint).Port : oyente.Stop()
+        Dim objConfi = CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones)
+        objConfi.struConfiUsuarios.CtaEmailPred = "OUTLOOK" : objConfi.struConfiUsuarios.sSMTP = "127.0.0.1"
+        objConfi.struConfiUsuarios.nPuerto = nPuerto : objConfi.struConfiUsuarios.sCuentaEmailUsuario = "almacen@example.com"
+        Using proSmtp = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & nPuerto & " -c aiosmtpd.handlers.Mailbox " & IO.Path.Combine(sCarpeta, "buzon")) With {.UseShellExecute = False})
+            Try
+                For i = 1 To 50
+                    Try
+                        Using c As New Net.Sockets.TcpClient("127.0.0.1", nPuerto)
+                        End Using
+                        Exit For
+                    Catch When i < 50
+                        Threading.Thread.Sleep(100)
+                    End Try
+                Next
+                Dim lstMensajes As New List(Of String)
+                Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+                MostrarPrincipal()
+                Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+                Llamar(frmP, "nbReclamacionesAlq_ItemClick", Nothing, Nothing)
+                Dim frm = frmP.MdiChildren.OfType(Of frmReclamacionesAlquiler)().Single()
+                Llamar(frm, "nbEnviar_ElementClick", Nothing, Nothing)
+                Dim vista = CType(Miembro(frm, "grdDocumentosView"), DevExpress.XtraGrid.Views.Grid.GridView)
+                vista.SetRowCellValue(vista.LocateByValue("strNumAlbaran", "AV-REC"), "bolSelected", True)
+                Llamar(frm, "nbEnviar_ElementClick", Nothing, Nothing)
+                tmr.Stop()
+                frm.Close()
+                Assert.Contains("Seleccione uno o Varios Clientes", lstMensajes)
+                Dim sCorreo = IO.File.ReadAllText(IO.Directory.GetFiles(IO.Path.Combine(sCarpeta, "buzon", "new")).Single())
+                Assert.Contains("fiestas@example.com", sCorreo)
+                Dim sCuerpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(sCorreo.Substring(sCorreo.IndexOf(vbLf & vbLf)).Replace(vbLf, "")))
+                Assert.StartsWith("Les recordamos que tienen pendiente:" & vbCrLf & vbCrLf & "2 - SILLA" & vbCrLf & "Departamento Logística", sCuerpo)
+            Finally
+                If Not proSmtp.HasExited Then proSmtp.Kill()
+            End Try
+        End Using
+    End Sub
+
+    ' J133: 'Control de Eventos' > Nuevo Evento: sin lugar avisa; completo, CREAR EVENTO da el evento del C.R.M. y su pedido para el
+    ' cliente con el material leído en su orden de carga.
+    <Fact>
+    Public Sub UnEventoNuevoCreaElEventoYSuPedido()
+        Dim f = programa.Funciones
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main: fechas dd/MM/yyyy en el SQL
+        f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strSeriePed, strRegiIva, numTipoIva) VALUES (904, 'NOVIOS GARCIA', 'A', 'General', 1)")
+        f.EjecutarSqlParam("INSERT INTO Eventos (nCdEvento, sNombreEvento) VALUES (7, 'BODA')")
+        f.EjecutarSqlParam("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion) VALUES (3, 3, 'CONFIRMADO', 1)")
+        Dim objGoogle = ProgramaPrueba.ObjetoGlobal("objGoogleCalendario") ' la ficha del evento usa el calendario elegido en la ventana principal
+        If objGoogle.cboCalendarioSeleccionado Is Nothing Then objGoogle.cboCalendarioSeleccionado = New ComboBox
+        f.EjecutarSqlParam("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, numStock, numCdAlmacen, bolConfirCantLaser) VALUES (@p0, '3000001', 'MESA', 'MESA', 1, 1, 0)", f.ContadorPorMaximo("Articulos_Ean", "numID"))
+        Dim lstMensajes As New List(Of String)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        ' Crear el evento abre (modal) la orden de carga de su pedido: se lee una mesa y se cierra.
+        Dim tmrOrden As New Timer With {.Interval = 100}
+        AddHandler tmrOrden.Tick, Sub()
+                                      Dim frmO = Application.OpenForms.OfType(Of frmOrdenCargaEANSalida)().FirstOrDefault(Function(x) x.Visible)
+                                      If frmO Is Nothing Then Exit Sub
+                                      tmrOrden.Stop()
+                                      CType(Miembro(frmO, "txtCodBarras"), Control).Text = "3000001"
+                                      Llamar(frmO, "txtCodBarras_KeyDown", frmO, New KeyEventArgs(Keys.Enter))
+                                      frmO.Close()
+                                  End Sub
+        tmrOrden.Start()
+        MostrarPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        Llamar(frmP, "btnEventosActivos_ItemClick", Nothing, Nothing)
+        Dim frm = frmP.MdiChildren.OfType(Of frmControlEventos)().Single()
+        Llamar(frm, "btnNuevoEvento_Click", frm, EventArgs.Empty)
+        Dim vCli = CType(Miembro(frm, "slueViewNombre"), DevExpress.XtraGrid.Views.Grid.GridView)
+        vCli.FocusedRowHandle = vCli.LocateByValue("numCdCliente", 904)
+        frm.slueNombre.ClosePopup()
+        frm.slueEvento.EditValue = 7
+        frm.slueGrupos.EditValue = 3
+        CType(Miembro(frm, "txtNombre"), Control).Text = "BODA GARCIA"
+        Llamar(frm, "cmdCrear_Click", frm, EventArgs.Empty)
+        CType(Miembro(frm, "txtLugar"), Control).Text = "FINCA EL OLIVO"
+        Llamar(frm, "cmdCrear_Click", frm, EventArgs.Empty)
+        tmr.Stop()
+        tmrOrden.Stop()
+        frm.Close()
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        frmP.MdiChildren.OfType(Of frmCRM)().Single().Close()
+        ProgramaPrueba.Programa.GetType("modInicio").GetField("bNoActivatedForm").SetValue(Nothing, False)
+        Assert.Contains("Introduzca un Lugar", lstMensajes)
+        Dim dr = f.ConsultarSql("SELECT numID, nCdCliente, nCdEvento, IdEtapa, sLugar FROM CRM_Eventos WHERE strNombreCliente='BODA GARCIA'").Rows
+        Assert.Equal(1, dr.Count)
+        Assert.Equal({"904", "7", "3", "FINCA EL OLIVO"}, {CStr(dr(0)(1)), CStr(dr(0)(2)), CStr(dr(0)(3)), CStr(dr(0)(4))})
+        Assert.Equal({"NOVIOS GARCIA|904|MESA"}, f.ConsultarSql("SELECT c.strNomCliente, c.numCdCliente, l.strReferencia FROM PedClientes c INNER JOIN OrdenesCargaEAN l ON l.strNumPedido=c.strNumPedido " &
+                                                                  "WHERE c.numIdEvento=@p0 AND c.strObserva='BODA GARCIA'", dr(0)(0)).Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1) & "|" & r(2)))
+    End Sub
+
     ' J147: 'Enviar al S.A.T.' del almacén, contestando Sí, crea la orden de reparación pendiente, la cuenta en el almacén y la abre en el S.A.T.
     <Fact>
     Public Sub EnviarAlSatCreaLaOrdenDeReparacionYLaAbre()

@@ -256,3 +256,104 @@ Partial Class ArticulosTests
         frm.Close()
     End Sub
 End Class
+
+Partial Class ArticulosTests
+    ' J44: Evolución de la ficha del artículo: las compras y ventas del artículo en su almacén, por fecha.
+    <Fact>
+    Public Sub EvolucionMuestraLasComprasYVentasDelArticulo()
+        MostrarPrincipal()
+        Dim frmArt = AltaArticulos("EV1", "EV2")
+        With programa.Funciones
+            .EjecutarSqlParam("INSERT INTO AlbProveedores (strNumAlbaran, fecFecha, strNomProve) VALUES ('AP-EV', @p0, 'PROV EVOLUCION')", New Date(2026, 3, 1))
+            .EjecutarSqlParam("INSERT INTO ConAlbProveedores (strNumAlbaran, strReferencia, numCdAlmacen, numCantidad, numCoste, numDto, numImporte) VALUES ('AP-EV', 'EV1', 1, 5, 10, 0, 50)")
+            .EjecutarSqlParam("INSERT INTO AlbClientes (strNumAlbaran, fecFecha, strNomCliente) VALUES ('AV-EV', @p0, 'CLIENTE EVOLUCION')", New Date(2026, 4, 1))
+            .EjecutarSqlParam("INSERT INTO ConAlbClientes (strNumAlbaran, strReferencia, numCdAlmacen, numCantidad, numPrecio, numDto, numImporte) VALUES ('AV-EV', 'EV1', 1, 2, 30, 0, 60), ('AV-EV', 'EV2', 1, 1, 30, 0, 30)")
+        End With
+        frmArt.txtReferencia.Text = "EV1"
+        frmArt.CargarDocumento()
+        Pulsar(frmArt, "nbEvolucion_Click")
+        Dim frmEvo = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).MdiChildren.OfType(Of frmEvolucionRef)().Last()
+        Dim v = CType(Miembro(frmEvo, "grdEvolucionView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        Assert.Equal(2, v.RowCount)
+        Assert.Equal({"ALBARÁN COMPRA", "PROV EVOLUCION", "5"}, {v.GetRowCellValue(0, "strTipoMov"), v.GetRowCellValue(0, "strNombre"), CStr(v.GetRowCellValue(0, "numCantidad"))})
+        Assert.Equal({"ALBARÁN VENTA", "CLIENTE EVOLUCION", "2"}, {v.GetRowCellValue(1, "strTipoMov"), v.GetRowCellValue(1, "strNombre"), CStr(v.GetRowCellValue(1, "numCantidad"))})
+        frmEvo.Close()
+        frmArt.Close()
+    End Sub
+
+    ' J46: Herramientas > Eliminar Artículos sin Comprobar Movimientos de la búsqueda de artículos: sin fecha avisa; con ella marca los que
+    ' no se movieron desde esa fecha (con la barra de progreso de la ventana principal) y borra los elegidos.
+    <Fact>
+    Public Sub BajaDeArticulosSinMovimientosDesdeUnaFecha()
+        Dim campo = ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal")
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Try
+            Dim frmP = CType(campo.GetValue(Nothing), Form)
+            MostrarPrincipal()
+            Dim frmArt = AltaArticulos("SM1", "SM2", "SM3")
+            programa.Funciones.EjecutarSqlParam("INSERT INTO AlbClientes (strNumAlbaran, fecFecha) VALUES ('AV-SM1', @p0), ('AV-SM2', @p1)", New Date(2026, 6, 1), New Date(2025, 6, 1))
+            programa.Funciones.EjecutarSqlParam("INSERT INTO ConAlbClientes (strNumAlbaran, strReferencia, numCdAlmacen, numCantidad) VALUES ('AV-SM1', 'SM1', 1, 1), ('AV-SM2', 'SM2', 1, 1)")
+            Llamar(Miembro(frmArt, "CtlBuscarArticulos1"), "nbEliminarREf_ItemClick", Nothing, Nothing)
+            Dim frmSin = frmP.MdiChildren.OfType(Of frmRefSinMovimientos)().Last()
+            Dim lstMensajes As New List(Of String)
+            Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+            Miembro(frmSin, "dtFecha").EditValue = Nothing
+            Miembro(frmSin, "chkAlbV").Checked = True
+            Pulsar(frmSin, "cmdActuFechaMovi_Click")
+            Miembro(frmSin, "dtFecha").EditValue = New Date(2026, 1, 1)
+            Pulsar(frmSin, "cmdActuFechaMovi_Click")
+            Dim vSin = CType(Miembro(frmSin, "grdArticulosView"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Assert.True(vSin.LocateByValue("strReferencia", "SM1") < 0)
+            Assert.True(vSin.LocateByValue("strReferencia", "SM3") >= 0)
+            vSin.SetRowCellValue(vSin.LocateByValue("strReferencia", "SM2"), "bolSelected", True)
+            Pulsar(frmSin, "nbEliminar_ElementClick")
+            tmr.Stop()
+            frmSin.Close()
+            frmArt.Close()
+            Assert.Contains("Seleccione una Fecha", lstMensajes)
+            Assert.Equal(0, Filas("Articulos WHERE strReferencia='SM2'"))
+            Assert.Equal(2, Filas("Articulos WHERE strReferencia IN ('SM1', 'SM3')"))
+            Assert.Equal(1, Filas("ConAlbClientes WHERE strReferencia='(*)SM2'"))
+        Finally
+            CType(campo.GetValue(Nothing), Form).Hide()
+            campo.SetValue(Nothing, frmAnterior)
+        End Try
+    End Sub
+
+    ' J52-J68: cada tabla auxiliar desde su botón de la cinta (frmMain): Nuevo, sus datos, Validar.
+    <Theory>
+    <InlineData("btnGrupos_ItemClick", "Grupos WHERE strNombre='GRUPO BODAS'", "txtNombre=GRUPO BODAS")>
+    <InlineData("btnCodPostal_ItemClick", "CodPos WHERE strCodigo='46001' AND strPoblaci='VALENCIA'", "txtCodigoP=46001;txtPoblacion=VALENCIA;txtProvincia=VALENCIA;txtPais=ESPAÑA")>
+    <InlineData("btnSeriesFac_ItemClick", "SeriesCli WHERE sIdSerie='R' AND strDescripcion='RECTIFICATIVAS'", "txtCodigoSeries=R;txtDescriSeries=RECTIFICATIVAS")>
+    <InlineData("btnClasificacion_ItemClick", "ClasificaCli WHERE strNombre='VIP'", "txtNombre=VIP")>
+    <InlineData("btnTiposClientes_ItemClick", "TiposCliPro WHERE strNombre='AYUNTAMIENTO'", "txtNombre=AYUNTAMIENTO")>
+    <InlineData("btnPartEstad_ItemClick", "PartEstad WHERE strCdPartEstad='P1' AND strDescripcion='SONIDO'", "txtCodigoPEGRSGR=P1;txtNombrePEGRSGR=SONIDO")>
+    <InlineData("btnCoef_ItemClick", "Coeficientes WHERE numCoef=1.75", "txtCoeficiente=1.75")>
+    <InlineData("btnAlmacenes_ItemClick", "Almacenes WHERE strNomAlmacen='NAVE NORTE'", "txtNombreAlma=NAVE NORTE")>
+    <InlineData("btnFamSubFam_ItemClick", "Familias WHERE strCdFamilia='FL' AND strDescripcion='LUCES'", "txtCodigoFamilia=FL;txtDescriFamilia=LUCES")>
+    <InlineData("btnSubFamilias_ItemClick", "SubFamilias WHERE strCdSubFamilia='SL' AND strDescripcion='LED'", "txtCodigoSubFamilia=SL;txtDescriSubFamilia=LED")>
+    <InlineData("btnGruposRef_ItemClick", "GrupoRef WHERE strCdGrupoRef='GR1' AND strDescripcion='ESCENARIO'", "txtCodigoPEGRSGR=GR1;txtNombrePEGRSGR=ESCENARIO")>
+    <InlineData("btnSubGruposRef_ItemClick", "SubGrupoRef WHERE strCdSubGrupoRef='SG1' AND strDescripcion='TARIMAS'", "txtCodigoPEGRSGR=SG1;txtNombrePEGRSGR=TARIMAS")>
+    <InlineData("btnFormasPago_ItemClick", "FormasPago WHERE strNombre='TRANSFERENCIA 60'", "txtNomFp=TRANSFERENCIA 60")>
+    <InlineData("btnTiposIva_ItemClick", "TiposIva WHERE strDescripcion='SUPERREDUCIDO' AND numTpcIva=4", "strDescripcionTI=SUPERREDUCIDO;txtTpcIva=4")>
+    <InlineData("btnCajas_ItemClick", "Cajas WHERE strNombre='CAJA FERIA' AND strCtaContable='57000002'", "txtNombreCaja=CAJA FERIA;txtCuentaCaja=57000002")>
+    <InlineData("btnCtasContables_ItemClick", "SubCuentas WHERE strCodigo='62900001' AND strTitulo='OTROS GASTOS'", "txtCodigoSubCta=62900001;txtTituloSubCta=OTROS GASTOS")>
+    <InlineData("btnConcepVaca_ItemClick", "Asistencias WHERE sNombre='VACACIONES VERANO'", "txtNombreAsitencias=VACACIONES VERANO")>
+    Public Sub TablaAuxiliarDesdeSuBotonDeLaCinta(sBoton As String, sFilas As String, sCampos As String)
+        Dim frmP As New frmMain("")
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frm = Application.OpenForms.OfType(Of frmAuxiliar)().FirstOrDefault(Function(f) f.Visible)
+                                 If frm Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 Pulsar(frm, "aceNuevo_Click")
+                                 Poner(frm, sCampos)
+                                 Pulsar(frm, "aceValidar_Click")
+                                 frm.Close()
+                             End Sub
+        tmr.Start()
+        Responder(DialogResult.OK, Sub() Llamar(frmP, sBoton, Nothing, Nothing))
+        tmr.Stop()
+        Assert.Equal(1, Filas(sFilas))
+    End Sub
+End Class

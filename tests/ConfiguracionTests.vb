@@ -34,7 +34,7 @@ Public Class ConfiguracionTests
     End Function
 
     ' Abre la ventana como frmMain (CargarForm, modal); cuando se ve, hace en ella lo indicado. Devuelve si se cerró sola.
-    Private Shared Function Dialogo(objHost As Object, accion As Action) As Boolean
+    Private Shared Function Dialogo(objHost As Object, accion As Action, Optional sMostrar As String = "CargarForm") As Boolean
         Dim bCerrada = True
         Dim tmr As New Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
@@ -46,7 +46,8 @@ Public Class ConfiguracionTests
                                  If Not frm.IsDisposed AndAlso frm.Visible Then bCerrada = False : frm.Close()
                              End Sub
         tmr.Start()
-        Llamar(objHost, "CargarForm")
+        Llamar(objHost, sMostrar)
+        tmr.Stop()
         Return bCerrada
     End Function
 
@@ -198,6 +199,39 @@ Public Class ConfiguracionTests
         Assert.Equal({"A" & sAño & "000002"}, lstHuecos)
         Assert.Equal(2, lstSi.Count)
         Assert.Equal(9, CInt(Valor("SELECT A FROM Contadores WHERE NomTabla=@p0", "FACTURAVENTAS" & sAño)))
+    End Sub
+
+    <Fact>
+    Public Sub CopiaDeSeguridadPideLaClaveYDejaLaCopiaComprimidaEnElServidor()
+        Dim campo = ProgramaPrueba.Programa.GetType("modInicio").GetField("sqlIni")
+        Dim objIni = CType(campo.GetValue(Nothing), SqlDbConfi)
+        objIni.DbName = "TorraLio"
+        campo.SetValue(Nothing, objIni)
+        ' La copia va a \\<servidor>\Temp\CopiaGPS, que aquí (MONO_IOMAP y el servidor SQL de pruebas) es /<servidor>/Temp/CopiaGPS.
+        Dim sServidor = "/" & New SqlClient.SqlConnectionStringBuilder(programa.CadenaConexion).DataSource
+        Dim sZip = sServidor & "/Temp/CopiaGPS/TorraLio" & Now.ToString("ddMMyyyy") & ".zip"
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm As New frmCopiaSeguridad
+        Dim bBloqueada = False
+        Assert.True(Dialogo(frm, Sub()
+                                     Ctl(frm, "txtClaveAdmin").Text = "9"
+                                     Llamar(frm, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                                     bBloqueada = Ctl(frm, "pcClaveAdmi").Visible
+                                     Ctl(frm, "txtClaveAdmin").Text = "1"
+                                     Llamar(frm, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                                     Assert.False(Ctl(frm, "pcClaveAdmi").Visible)
+                                     CType(Ctl(frm, "cmdCopiar"), Button).PerformClick()
+                                 End Sub, "DoShow"))
+        tmr.Stop()
+        Dim lstEntradas As List(Of String) = Nothing
+        If IO.File.Exists(sZip) Then
+            Using zip = IO.Compression.ZipFile.OpenRead(sZip)
+                lstEntradas = zip.Entries.Select(Function(x) x.Name).ToList()
+            End Using
+        End If
+        If IO.Directory.Exists(sServidor) Then IO.Directory.Delete(sServidor, True)
+        Assert.True(bBloqueada)
+        Assert.Equal({"TorraLio" & Now.ToString("ddMMyyyy") & ".bak"}, lstEntradas)
     End Sub
 
     <Fact>

@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
@@ -7,15 +8,20 @@ Public Class CrmTests
     Implements IClassFixture(Of ProgramaPrueba)
 
     Private ReadOnly programa As ProgramaPrueba
-    Private ReadOnly lstMensajes As New List(Of String)
+    Private Shared ReadOnly lstMensajes As New List(Of String) ' de todos los Contestar: el de una prueba que falla sigue contestando
 
     Public Sub New(programa As ProgramaPrueba)
         Me.programa = programa
+        lstMensajes.Clear()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
         If Filas("SELECT IdEtapa FROM CRM").Rows.Count = 0 Then
             programa.Funciones.EjecutarSqlParam("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, nColor1, nColorTexto) VALUES (1, 1, 'CONTACTO', 1, -16744448, -1), (2, 2, 'CONFIRMADO', 2, -16776961, -1)")
             programa.Funciones.EjecutarSqlParam("INSERT INTO Eventos (nCdEvento, sNombreEvento) VALUES (1, 'BODA'), (2, 'CONCIERTO')")
         End If
         If Filas("SELECT numCdCliente FROM Clientes WHERE numCdCliente=1").Rows.Count = 0 Then programa.Funciones.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (1, 'CLIENTE EVENTOS')")
+        ' El calendario de Google elegido es el desplegable de la ventana principal (frmMain.New lo une).
+        Dim objGoogle = ProgramaPrueba.ObjetoGlobal("objGoogleCalendario")
+        If objGoogle.cboCalendarioSeleccionado Is Nothing Then objGoogle.cboCalendarioSeleccionado = New ComboBox
         ' La ficha del evento es hija de la ventana principal (la vacía de modInicio, sin su carga).
         Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
         If Not frmP.Visible Then
@@ -37,6 +43,104 @@ Public Class CrmTests
     Private Function Filas(sSql As String, ParamArray aValores() As Object) As DataTable
         Return programa.Funciones.ConsultarSql(sSql, aValores)
     End Function
+
+    ' La ficha del evento como la abre modAbrirForms.AbrirCRM (doble clic en el selector).
+    Private Shared Function AbrirFicha(nId As Long) As Object
+        ProgramaPrueba.Invocar("modAbrirForms", "AbrirCRM", nId)
+        Dim objForms = ProgramaPrueba.Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Application.DoEvents()
+        Return objForms.GetType().GetProperty("frmCRM").GetValue(objForms)
+    End Function
+
+    ' Pulsa la pestaña nPagina de la ficha (TabPane_Click la carga).
+    Private Shared Sub IrAPestaña(frm As Object, nPagina As Integer)
+        Dim tab = CType(Ctl(frm, "TabPane"), Control)
+        Dim sTitulo As String = CObj(tab).Pages(nPagina).Caption
+        tab.Controls.OfType(Of ToolStrip)().First().Items.Cast(Of ToolStripItem)().First(Function(b) b.Text = sTitulo).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ' Pulsa un botón de la ficha después de ir a las pestañas (TabPane) que lo contienen, como el usuario.
+    Private Shared Sub PulsarEnFicha(frm As Object, sBoton As String)
+        Dim btn = CType(Ctl(frm, sBoton), Button)
+        Dim c As Control = btn
+        Do While c IsNot Nothing
+            If TypeOf c Is DevExpress.XtraBars.Navigation.NavigationPageBase AndAlso TypeOf c.Parent Is DevExpress.XtraBars.Navigation.NavigationFrame Then
+                CType(c.Parent, DevExpress.XtraBars.Navigation.NavigationFrame).SelectedPage = CType(c, DevExpress.XtraBars.Navigation.NavigationPageBase)
+            End If
+            c = c.Parent
+        Loop
+        Application.DoEvents()
+        btn.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ' Las pantallas de la cinta: el botón de frmMain (sBoton_ItemClick) abre la ventana por defecto (My.Forms) como hija de la principal.
+    Private Shared Function AbrirPantalla(sForm As String, Optional sBoton As String = "") As Object
+        Dim frm As Form
+        If sBoton = "" Then
+            frm = CType(Activator.CreateInstance(ProgramaPrueba.Programa.GetType(sForm)), Form)
+            frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+            frm.Show()
+        Else
+            Llamar(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), sBoton & "_ItemClick", Nothing, Nothing)
+            Dim objForms = ProgramaPrueba.Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+            frm = CType(objForms.GetType().GetProperty(sForm).GetValue(objForms), Form)
+        End If
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ' Hace accion con el diálogo sForm cuando se abre (ShowDialog) y lo cierra.
+    Private Shared Function AlAbrir(sForm As String, accion As Action(Of Object)) As Timer
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = sForm AndAlso x.Visible)
+                                 If f Is Nothing Then Return
+                                 tmr.Stop()
+                                 Try
+                                     accion(f)
+                                 Finally
+                                     f.Close()
+                                 End Try
+                             End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
+    ' Elige sRuta en el diálogo de archivo o de carpeta (el de Mono: CommonDialog.DialogForm) que se abra, como el usuario.
+    Private Shared Function ElegirEnDialogo(sRuta As String) As Timer
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                                 If f Is Nothing Then Return
+                                 tmr.Stop()
+                                 Dim dlg = f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
+                                 If TypeOf dlg Is FolderBrowserDialog Then
+                                     CType(dlg, FolderBrowserDialog).SelectedPath = sRuta
+                                     f.DialogResult = DialogResult.OK
+                                 Else
+                                     CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dlg), ComboBox).Text = sRuta
+                                     CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dlg), Button).PerformClick()
+                                 End If
+                             End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
+    ' Evento con dos operarios que trabajan su primer día (hoja de ruta, gastos del día y dietas).
+    Private Sub EventoConOperarios(nId As Long, sNombre As String, fecDia As Date)
+        With programa.Funciones
+            .EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (@p0, 1, 1, 1, 2, @p1, 'AUDITORIO', @p2, @p3)", nId, sNombre, fecDia, fecDia.AddDays(1))
+            If Filas("SELECT numCodigo FROM Operarios WHERE numCodigo=1").Rows.Count = 0 Then .EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre, strApellidos) VALUES (1, 'ANA', 'RUIZ'), (2, 'LUIS', 'GIL')")
+            .EjecutarSqlParam("INSERT INTO CRM_Eventos_Info (numID, numIdEvento, numIdProyecto, sDescriProyecto) VALUES (@p0, @p0, 1, 'MONTAJE')", nId)
+            .EjecutarSqlParam("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento, bDiaTrabajo) VALUES (@p0, @p1, @p2, 1)", "HR" & nId, nId, fecDia)
+            For nOper = 1 To 2
+                .EjecutarSqlParam("INSERT INTO CRM_HojasRuta_Operarios (numId, strNumHojaRuta, numIdEvento, numIdProyecto, numCdOperario, strNomOperario, fecFechaDia, numImporteDia, numDietas, numOtrosPagos) VALUES (@p0, @p1, @p2, 1, @p3, @p4, @p5, @p6, 10, 0)", nId * 10 + nOper, "HR" & nId, nId, nOper, If(nOper = 1, "ANA", "LUIS"), fecDia, 100 * nOper)
+                .EjecutarSqlParam("INSERT INTO CRM_GastosEvento (numID, numIdEvento, numIdHROperario, numCdOperario, strNumHojaRuta, fDiaEvento, strConcepto, numGastos, numDietas, numImporteIRPF, numImporteTC1, numTotalNomina, numTotIrpfTc1, bolPagado) VALUES (@p0, @p1, @p0, @p2, @p3, @p4, 'TECNICO', @p5, 10, 0, 0, @p5, 0, 0)", nId * 10 + nOper, nId, nOper, "HR" & nId, fecDia, 100 * nOper)
+            Next
+        End With
+    End Sub
 
     ' El alta como la abre la barra de etapas (frmCRM_II.CtlBarraCrm1_ClickBotonBarraArriba), pulsando Guardar.
     Private Function AltaEvento(nEtapa As Integer, nTipo As Integer, sNombre As String, fecIni As Date, fecFin As Date) As Object
@@ -234,5 +338,385 @@ Public Class CrmTests
         Assert.Equal(New Date(2027, 11, 5), CDate(Ctl(ctlPed, "dtFechaInicio").EditValue))
         CerrarFicha(frm)
         tmr.Stop()
+    End Sub
+
+    ' Vincular Documentos, Vincular Carpetas y Archivos PDF de la ficha (J111): el pedido del cliente pasa al evento con su albarán; la carpeta y el PDF quedan guardados.
+    <Fact>
+    Public Sub DocumentoYArchivoSeVinculanAlEvento()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (910, 1, 1, 1, 1, 'BODA LOPEZ', 'FINCA', @p0, @p0)", New Date(2027, 4, 3))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO PedClientes (strNumPedido, numCdCliente, strNomCliente, numIdEvento, fecFecha, numTotalImporte) VALUES ('PV910', 1, 'CLIENTE EVENTOS', 0, @p0, 100), ('PV911', 1, 'CLIENTE EVENTOS', 0, @p0, 50)", New Date(2027, 3, 1))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO AlbClientes (strNumAlbaran, numCdCliente, numIdEvento) VALUES ('AV910', 1, 0)")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO ConAlbClientes (nIdConAlbCliente, strNumAlbaran, sNumPedido, strReferencia) VALUES (9100, 'AV910', 'PV910', 'SILLA')")
+        Dim frm = AbrirFicha(910)
+        PulsarEnFicha(frm, "cmdInfoVincular")
+        Ctl(frm, "cboTipoDoc").Text = "Pedido"
+        PulsarEnFicha(frm, "cmdVincularDoc")
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("Debe Seleccionar un Documento"))
+        Ctl(frm, "slueDocPendientes").EditValue = "PV910"
+        PulsarEnFicha(frm, "cmdVincularDoc")
+        Assert.Equal({910, 910, 0}, Filas("SELECT numIdEvento FROM AlbClientes WHERE strNumAlbaran='AV910' UNION ALL SELECT numIdEvento FROM PedClientes WHERE strNumPedido IN ('PV910', 'PV911') ORDER BY 1 DESC").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
+
+        ElegirEnDialogo("/srv/eventos/boda-lopez")
+        PulsarEnFicha(frm, "cmdVincularCarpetas")
+        Assert.Equal("/srv/eventos/boda-lopez", Filas("SELECT strRutaCarpeta FROM CRM_CarpetasVinculadas WHERE numIdEvento=910").Rows(0)(0))
+
+        Dim sPdf = Path.Combine(Path.GetTempPath(), "plano910.pdf")
+        File.WriteAllBytes(sPdf, {37, 80, 68, 70})
+        PulsarEnFicha(frm, "cmdArchivosPDF")
+        ElegirEnDialogo(sPdf)
+        Llamar(Ctl(frm, "nbAbrirPDF"), "Pulsar")
+        Ctl(frm, "txtNotasAdjunto").Text = "PLANO DEL SALON"
+        PulsarEnFicha(frm, "cmdAceptarAdjunto")
+        File.Delete(sPdf)
+        Dim drAdjunto = Filas("SELECT memFichero, strObservaciones, strExt FROM CRM_Eventos_Adjuntos WHERE numIdEvento=910").Rows(0)
+        Assert.Equal({"4", "PLANO DEL SALON", ".pdf"}, {CStr(CType(drAdjunto(0), Byte()).Length), CStr(drAdjunto(1)), CStr(drAdjunto(2))})
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
+    ' SubAlquilar Material (J112): la línea que falta recibe su proveedor al soltarlo en ella y Crear Pedidos hace el pedido de compra del evento.
+    <Fact>
+    Public Sub MaterialQueFaltaSeSubalquilaConUnPedidoDeCompra()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        With programa.Funciones
+            .EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (911, 1, 1, 1, 1, 'GALA', 'TEATRO', @p0, @p1)", New Date(2027, 3, 10), New Date(2027, 3, 11))
+            If Filas("SELECT numCdProveedor FROM Proveedores WHERE numCdProveedor=1").Rows.Count = 0 Then .EjecutarSqlParam("INSERT INTO Proveedores (numCdProveedor, strNombre, strSeriePed, numTipoIva, strRegiIva) VALUES (1, 'ALQUILERES SUR', 'A', 1, 'General')")
+            .EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numCdAlmacen, numCdTipoIva) VALUES ('FOCO911', 'FOCO LED', 1, 1)")
+            .EjecutarSqlParam("INSERT INTO Almacen1 (IdArticulo, numStock) VALUES ('FOCO911', 2)")
+            .EjecutarSqlParam("INSERT INTO PedClientes (strNumPedido, numCdCliente, numIdEvento) VALUES ('PV912', 1, 911)")
+            .EjecutarSqlParam("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCantidad, numServidas, numCdAlmacen, fecFechaInicio, fecFechaFin, sDispo, nCdProveTmp) VALUES (9120, 'PV912', 'FOCO911', 'FOCO LED', 6, 0, 1, @p0, @p1, 'NO', 0)", New Date(2027, 3, 10), New Date(2027, 3, 11))
+            .EjecutarSqlParam("INSERT INTO ControlDisponibles (numID, strNumPedido, strReferencia, strDescripcion, nIdLinPedido, numPedidas, nIdAlmacen, sDispo, fecFecha) VALUES (9121, 'PV912', 'FOCO911', 'FOCO LED', 9120, 6, 1, 'NO', @p0), (9122, 'PV912', 'FOCO911', 'FOCO LED', 9120, 6, 1, 'NO', @p1)", New Date(2027, 3, 10), New Date(2027, 3, 11))
+        End With
+        Dim frm = AbrirFicha(911)
+        IrAPestaña(frm, 4)
+        Dim ctlSub = Ctl(frm, "CtlSubAlquilar1")
+        Dim vista = Ctl(ctlSub, "grdArticulosView")
+        Assert.Equal(1, CInt(vista.RowCount))
+        vista.SetRowCellValue(0, "bolSelected", True)
+        CType(Ctl(ctlSub, "cmdCrearPedidos"), Button).PerformClick()
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("Debe Asignar un Proveedor"))
+
+        Dim tiles = Ctl(ctlSub, "TileViewProveedores")
+        tiles.FocusedRowHandle = 0
+        Llamar(ctlSub, "TileViewProveedores_ItemPress", tiles, Nothing)
+        Dim dgv = CType(Ctl(ctlSub, "grdFaltas"), Control).Controls.OfType(Of DataGridView)().First()
+        Dim rCelda = dgv.GetCellDisplayRectangle(1, 0, False)
+        Dim ptSoltar = dgv.PointToScreen(New Drawing.Point(rCelda.X + 2, rCelda.Y + 2))
+        Llamar(ctlSub, "DDArticulo_DragDrop", Nothing, New DevExpress.Utils.DragDrop.DragDropEventArgs With {.Location = ptSoltar})
+        Assert.Equal(1, CInt(Filas("SELECT nCdProveTmp FROM ConPedClientes WHERE nIdConPedCliente=9120").Rows(0)(0)))
+        vista = Ctl(ctlSub, "grdArticulosView")
+        vista.SetRowCellValue(0, "bolSelected", True)
+        CType(Ctl(ctlSub, "cmdCrearPedidos"), Button).PerformClick()
+        Dim dr = Filas("SELECT strNumPedido, numCdProvedor, strObserva FROM PedProveedores WHERE numIdEvento=911").Rows(0)
+        Assert.Equal({"1", "GALA"}, {CStr(dr(1)), CStr(dr(2))})
+        Dim drLinea = Filas("SELECT strReferencia, numCantidad, numDiasAlq FROM ConPedProveedores WHERE strNumPedido=@p0", dr(0)).Rows(0)
+        Assert.Equal({"FOCO911", "2", "2"}, {CStr(drLinea(0)), CStr(CInt(drLinea(1))), CStr(CInt(drLinea(2)))}) ' PEDIR: el stock (2) frente a lo que no falta de otros pedidos
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
+    ' DOCUMENTACION OPERARIOS (J113): un .zip con una carpeta por operario y sus documentos.
+    <Fact>
+    Public Sub DocumentacionDeLosOperariosSeExportaEnUnZip()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        EventoConOperarios(913, "FERIA913", New Date(2027, 2, 1))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Revisiones (numId, strRevision) VALUES (1, 'DNI'), (2, 'PRL')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios_Revisiones (numID, numCdOperario, numIdRevision, bArchivo, memArchivo, strExt, bolNoEnviarCRM) VALUES (1, 1, 1, 1, @p0, '.pdf', 0), (2, 1, 2, 1, @p0, '.pdf', 1), (3, 2, 2, 1, @p0, '.pdf', 0)", New Byte() {1, 2, 3})
+        Dim sCarpeta = Path.Combine(Path.GetTempPath(), "torralio-zip-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(sCarpeta)
+        Dim sDirAnterior = Environment.CurrentDirectory
+        Environment.CurrentDirectory = sCarpeta
+        Dim frm = AbrirFicha(913)
+        ElegirEnDialogo(sCarpeta)
+        PulsarEnFicha(frm, "aceExporDocuTecnicos")
+        Environment.CurrentDirectory = sDirAnterior
+        Using zip = IO.Compression.ZipFile.OpenRead(Path.Combine(sCarpeta, "FERIA913.zip"))
+            Assert.Equal({"ANA/DNI.pdf", "LUIS/PRL.pdf"}, zip.Entries.Select(Function(z) z.FullName.Replace("\", "/")).Where(Function(n) n.EndsWith(".pdf")).OrderBy(Function(n) n))
+        End Using
+        Assert.Contains("Archivo Comprimido creado con Éxito", lstMensajes)
+        Directory.Delete(sCarpeta, True)
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
+    ' I.R.P.F + TC1 de la ficha (J114): la nómina de cada operario suma al día lo que se apunta de IRPF y TC1.
+    <Fact>
+    Public Sub IrpfYTc1SeSumanALaNominaDelOperario()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        EventoConOperarios(914, "CONGRESO", New Date(2027, 2, 5))
+        Dim frm = AbrirFicha(914)
+        Dim nFilas = -1
+        AlAbrir("frmIrpfTc1", Sub(f)
+                                  Dim vista = Ctl(f, "grdNominasView")
+                                  nFilas = vista.RowCount
+                                  Dim h = Enumerable.Range(0, nFilas).First(Function(i) CInt(vista.GetRowCellValue(i, "numCdOperario")) = 2)
+                                  vista.SetRowCellValue(h, "numImporteIRPF", 30)
+                                  vista.SetRowCellValue(h, "numImporteTC1", 12.5)
+                              End Sub)
+        PulsarEnFicha(frm, "cmdIrpfTc1")
+        Assert.Equal(2, nFilas)
+        Dim dr = Filas("SELECT numTotalNomina, numTotIrpfTc1 FROM CRM_GastosEvento WHERE numIdEvento=914 AND numCdOperario=2").Rows(0)
+        Assert.Equal({242.5, 42.5}, {CDbl(dr(0)), CDbl(dr(1))})
+        Assert.Equal(100.0, CDbl(Filas("SELECT numTotalNomina FROM CRM_GastosEvento WHERE numIdEvento=914 AND numCdOperario=1").Rows(0)(0)))
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
+    ' Grupos de pagos de operarios (J115): desde la pestaña Operarios se añade un pago (no sin importe), que pasa a Otros Pagos y se ve en Consultar.
+    <Fact>
+    Public Sub PagoDeGrupoSeAnadeAlOperarioYSeConsulta()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        EventoConOperarios(915, "MITIN", New Date(2027, 2, 8))
+        If Filas("SELECT numCdGrupo FROM GruposPagosHR").Rows.Count = 0 Then programa.Funciones.EjecutarSqlParam("INSERT INTO GruposPagosHR (numCdGrupo, strDescripcion) VALUES (1, 'TRANSPORTE'), (2, 'HOTEL')")
+        Dim frm = AbrirFicha(915)
+        IrAPestaña(frm, 6)
+        Dim ctlOper = Ctl(frm, "CtlGastosOperarios1")
+        Dim vista = Ctl(ctlOper, "GridTecnicoslView")
+        vista.FocusedRowHandle = Enumerable.Range(0, vista.DataRowCount).First(Function(i) CInt(vista.GetRowCellValue(i, "numCdOperario")) = 1)
+        AlAbrir("frmGruposPagosOperHR", Sub(f)
+                                            Ctl(f, "slueGrupos").ShowPopup()
+                                            Ctl(f, "slueGruposView").FocusedRowHandle = 1
+                                            Ctl(f, "slueGrupos").ClosePopup()
+                                            CType(Ctl(f, "cmdAceptar"), Button).PerformClick()
+                                            Ctl(f, "txtImporte").EditValue = 45
+                                            CType(Ctl(f, "cmdAceptar"), Button).PerformClick()
+                                        End Sub)
+        Llamar(ctlOper, "BarButtonItem2_ItemClick", Nothing, Nothing)
+        Assert.Contains("Introduzca un Importe", lstMensajes)
+        Dim dr = Filas("SELECT strGrupoGasto, numImporte, numCdOperario, strNumHojaRuta FROM CRM_GrupoPagos_Operarios WHERE numIdEvento=915").Rows(0)
+        Assert.Equal({"HOTEL", "45", "1", "HR915"}, {CStr(dr(0)), CStr(CDbl(dr(1))), CStr(dr(2)), CStr(dr(3))})
+        Assert.Equal(45.0, CDbl(Filas("SELECT numOtrosPagos FROM CRM_HojasRuta_Operarios WHERE numIdEvento=915 AND numCdOperario=1").Rows(0)(0)))
+        Dim sPendiente = ""
+        AlAbrir("frmGruposPagosOperHR_Visor", Sub(f) sPendiente = Ctl(f, "nbPendiente").Caption)
+        PulsarEnFicha(frm, "cmdVerOtrosPagosOper")
+        Assert.Equal("Pendiente: 45 €", sPendiente)
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
+    ' Antigua Hojas de Ruta (J116): no sin fecha de inicio; crea la hoja de cada día del evento y Guardar HR graba su cabecera.
+    <Fact>
+    Public Sub HojasDeRutaAntiguasSeCreanYSeGuardan()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (916, 1, 1, 1, 2, 'CONCIERTO916', 'ESTADIO', @p0, @p1)", New Date(2027, 1, 20), New Date(2027, 1, 21))
+        Dim frm = AbrirFicha(916)
+        Dim fecInicio = Ctl(frm, "dtFechaInicio").EditValue
+        Ctl(frm, "dtFechaInicio").EditValue = Nothing
+        Llamar(frm, "cmdHojaRuta_Click", frm, EventArgs.Empty)
+        Assert.Contains("No se Pueden crear Hojas de Ruta SIN la Fecha de Inicio", lstMensajes)
+        Ctl(frm, "dtFechaInicio").EditValue = fecInicio
+        AlAbrir("frmHojaRutaCRM", Sub(f)
+                                      Dim ctlHR = Ctl(f, "CtlHojaRutaConResumen1")
+                                      Ctl(ctlHR, "lstDiaEvento").SelectedIndex = 0
+                                      Llamar(ctlHR, "lstDiaEvento_Click", Nothing, EventArgs.Empty)
+                                      Ctl(ctlHR, "txtIncidencias").Text = "FALTA ESCENARIO"
+                                      Llamar(Ctl(ctlHR, "nbGuardarHR"), "Pulsar")
+                                  End Sub)
+        Llamar(frm, "cmdHojaRuta_Click", frm, EventArgs.Empty)
+        Dim dt = Filas("SELECT fecDiaEvento, memIncidencias, strEvento FROM CRM_HojasRuta WHERE nIdEvento=916 ORDER BY fecDiaEvento")
+        Assert.Equal(2, dt.Rows.Count)
+        Assert.Equal({"FALTA ESCENARIO", "CONCIERTO916"}, {CStr(dt.Rows(0)(1)), CStr(dt.Rows(0)(2))})
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
+    ' Importar Eventos Excel (J118): cada fila con tipo de evento pasa al CRM; la que no lo tiene queda marcada en la hoja.
+    <Fact>
+    Public Sub EventosSeImportanDesdeLaHojaExcel()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm = AbrirPantalla("frmImportarCRM_II", "btnImportarCRM")
+        Dim ctlImp = Ctl(frm, "CtlImportarExelCRM1")
+        Dim hoja = Ctl(ctlImp, "SpreadsheetControl1").ActiveWorksheet
+        Dim aFilas = {({"BODA MARTA", "1", "BODA", "FINCA ROSAS", "12/06/2027", "N", "SI", "600111222", "marta@localhost", "120", "MESA PRESIDENCIAL"}),
+                      ({"CENA EMPRESA", "", "", "HOTEL SOL", "13/06/2027", "D", "NO", "", "", "", ""}),
+                      ({"CONCIERTO PLAYA", "7", "CONCIERTO", "PLAYA", "14/06/2027", "N", "NO", "", "", "2000", ""})}
+        For f = 0 To aFilas.Length - 1
+            For c = 0 To 10
+                If aFilas(f)(c) <> "" Then hoja.Cells(f + 1, c).Value = aFilas(f)(c)
+            Next
+        Next
+        CType(Ctl(ctlImp, "cmdImportar"), Button).PerformClick()
+        Dim dt = Filas("SELECT strNombreCliente, nCdEvento, numIdUsuario, numPax, bolCeremonia, fFechaEvento FROM CRM_Eventos WHERE sLugar IN ('FINCA ROSAS', 'HOTEL SOL', 'PLAYA') ORDER BY strNombreCliente")
+        Assert.Equal({"BODA MARTA", "CONCIERTO PLAYA"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Assert.Equal({1, 1, 120}, {CInt(dt.Rows(0)(1)), CInt(dt.Rows(0)(2)), CInt(dt.Rows(0)(3))})
+        Assert.True(CBool(dt.Rows(0)(4)))
+        Assert.Equal({2, 1, 2000}, {CInt(dt.Rows(1)(1)), CInt(dt.Rows(1)(2)), CInt(dt.Rows(1)(3))})
+        Assert.Equal(New Date(2027, 6, 12), CDate(dt.Rows(0)(5)))
+        Assert.Equal({"Importado", "No existe tipo de evento", "Importado"}, {1, 2, 3}.Select(Function(f) CStr(hoja.Cells(f, 11).DisplayText)))
+        CType(Ctl(ctlImp, "cmdImportar"), Button).PerformClick()
+        Assert.Equal(2, Filas("SELECT numID FROM CRM_Eventos WHERE sLugar IN ('FINCA ROSAS', 'HOTEL SOL', 'PLAYA')").Rows.Count)
+        frm.Close()
+        tmr.Stop()
+    End Sub
+
+    ' Material Presupuestado por Eventos (J119): cada día de cada línea de presupuesto confirmado de un evento dentro de las fechas.
+    <Fact>
+    Public Sub MaterialPresupuestadoSeListaPorDiaYEvento()
+        With programa.Funciones
+            .EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (919, 1, 1, 1, 1, 'BODA919', 'JARDIN', @p0, @p1)", New Date(2027, 1, 30), New Date(2027, 2, 2))
+            .EjecutarSqlParam("INSERT INTO PreClientes (strNumPresupuesto, numCdCliente, strNomCliente, numIdEvento, strEstado) VALUES ('PR919', 1, 'CLIENTE EVENTOS', 919, 'Confirmado'), ('PR920', 1, 'CLIENTE EVENTOS', 919, 'Pendiente')")
+            .EjecutarSqlParam("INSERT INTO ConPreClientes (nIdConPreCliente, strNumPresupuesto, strReferencia, strDescripcion, numCantidad, fecFechaInicio, fecFechaFin, strLote) VALUES (9190, 'PR919', 'SILLA', 'SILLA', 80, @p0, @p1, ''), (9191, 'PR920', 'MESA', 'MESA', 8, @p0, @p1, '')", New Date(2027, 2, 1), New Date(2027, 2, 3))
+        End With
+        Dim frm = AbrirPantalla("frmEventosPorRef", "BtnEventosRef")
+        Ctl(frm, "dtFecha").EditValue = New Date(2027, 2, 1)
+        Ctl(frm, "dtFechaFin").EditValue = New Date(2027, 2, 2)
+        CType(Ctl(frm, "btnFiltrar"), Button).PerformClick()
+        Dim dt = CType(Ctl(frm, "grdAuxiliar").DataSource, DataTable)
+        Assert.Equal({New Date(2027, 2, 1), New Date(2027, 2, 2)}, dt.Rows.Cast(Of DataRow).Select(Function(r) CDate(r("fecFecha"))))
+        Assert.All(dt.Rows.Cast(Of DataRow), Sub(r) Assert.Equal({"PR919", "BODA919", "80"}, {CStr(r("strNumPresupuesto")), CStr(r("strNombreCliente")), CStr(r("numCantidad"))}))
+        frm.Close()
+    End Sub
+
+    ' Eventos por Días (Operarios) (J120): los días trabajados de cada operario entre las fechas; no con las fechas al revés.
+    <Fact>
+    Public Sub DiasTrabajadosPorOperarioEntreFechas()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        EventoConOperarios(920, "FERIA920", New Date(2026, 11, 3))
+        EventoConOperarios(921, "FERIA921", New Date(2026, 12, 3))
+        Dim frm = AbrirPantalla("frmEventosPorDiasOperarios", "btnEventosPOrdiasOper")
+        Ctl(frm, "dtDeFecha").EditValue = New Date(2026, 11, 30)
+        Ctl(frm, "dtAFecha").EditValue = New Date(2026, 11, 1)
+        CType(Ctl(frm, "btnFiltrar"), Button).PerformClick()
+        Assert.Contains("La Fecha Inicial no puede ser Mayor a la fecha Final", lstMensajes)
+        Ctl(frm, "dtDeFecha").EditValue = New Date(2026, 11, 1)
+        Ctl(frm, "dtAFecha").EditValue = New Date(2026, 11, 30)
+        CType(Ctl(frm, "btnFiltrar"), Button).PerformClick()
+        Dim dt = CType(Ctl(frm, "GridEventos").DataSource, DataTable)
+        Assert.Equal({"ANA RUIZ/100", "LUIS GIL/200"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r("sNombreOperario") & "/" & CDbl(r("numGastos"))).OrderBy(Function(s) s))
+        Assert.All(dt.Rows.Cast(Of DataRow), Sub(r) Assert.Equal("FERIA920", r("strNombreCliente")))
+        frm.Close()
+        tmr.Stop()
+    End Sub
+
+    ' Pagos Operarios Eventos (J121): Actualizar pone lo de cada operario en su día del mes elegido, con su total, y las dietas aparte.
+    <Fact>
+    Public Sub PagosDeOperariosPorDiaDelMes()
+        EventoConOperarios(922, "FERIA922", New Date(2026, 10, 7))
+        Dim frm = AbrirPantalla("frmPagosOperarios", "btnNominaServAlqCRM")
+        Ctl(frm, "seAño").EditValue = 2026
+        Ctl(frm, "cboMes").SelectedIndex = 9
+        Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
+        Dim vista = Ctl(frm, "grdNominaView")
+        Dim lstFilas = Enumerable.Range(0, vista.DataRowCount).Select(Function(i) CType(vista.GetDataRow(i), DataRow)).Where(Function(r) CInt(r("numMes")) = 10).ToList()
+        Assert.Equal({"1/100/100", "2/200/200"}, lstFilas.Select(Function(r) r("numCdOperario") & "/" & CDbl(r("numDia7")) & "/" & CDbl(r("numTotal"))).OrderBy(Function(s) s))
+        Dim vistaDietas = Ctl(Ctl(frm, "CtlNominaServAlqCRM1"), "grdNominaView")
+        Assert.Equal(2, CInt(vistaDietas.RowCount))
+        Assert.Equal(10.0, CDbl(vistaDietas.GetRowCellValue(0, "numDia7")))
+        Assert.Equal("Ocultar Dietas", Ctl(frm, "nbDietas").Caption)
+        frm.Close()
+    End Sub
+
+    ' Resumen Gastos Eventos (J122): Asignar Comisiones pone la del comercial a los eventos sin ella y el resumen da gastos, beneficio y comisión.
+    <Fact>
+    Public Sub ResumenDeGastosConComisionDelComercial()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim fecDia = New Date(Today.Year, Today.Month, 1)
+        EventoConOperarios(923, "FERIA923", fecDia)
+        With programa.Funciones
+            .EjecutarSqlParam("INSERT INTO PreClientes (strNumPresupuesto, numCdCliente, numIdEvento, strEstado, numTotalImporte) VALUES ('PR923', 1, 923, 'Confirmado', 1000)")
+            .EjecutarSqlParam("INSERT INTO FacProveedores (strNumFactura, numCdProvedor, numIdEvento, numTotalImporte) VALUES ('FP923', 1, 923, 300)")
+            .EjecutarSqlParam("INSERT INTO CRM_GastosEvento (numID, numIdEvento, numCdOperario, strConcepto, numGastos, numDietas) VALUES (9239, 923, 0, 'Gastos Interno', 50, 0)")
+            .EjecutarSqlParam("INSERT INTO Representantes (numCdRepresentante, strNombre, numCdUsuario, numPorComision) VALUES (1, 'COMERCIAL', 1, 10)")
+        End With
+        Dim frm = AbrirPantalla("frmResumenGastosEventos", "btnResumenGastosEventos")
+        Ctl(frm, "dtDeFecha").EditValue = Nothing
+        CType(Ctl(frm, "cmdAsignaComision"), Button).PerformClick()
+        Assert.Contains("Introduzca la Fecha de Inicio", lstMensajes)
+        Ctl(frm, "dtDeFecha").EditValue = fecDia
+        CType(Ctl(frm, "cmdAsignaComision"), Button).PerformClick()
+        Dim dr = Filas("SELECT numGastosPersonal, numOtrosGastos, numCompras, numImporteTotal, numBeneficio, numComision FROM CRM_ResumenGastosEventos WHERE numIDEvento=923").Rows(0)
+        Assert.Equal({320.0, 50.0, 300.0, 1000.0, 330.0, 33.0}, dr.ItemArray.Select(Function(v) CDbl(v)))
+        Assert.Equal(1, CInt(Ctl(frm, "BandedGridView").RowCount))
+        frm.Close()
+        tmr.Stop()
+    End Sub
+
+    ' Vista Gantt (J130, sin llamador en el programa): una barra por evento del usuario desde su primer día hasta el final del último.
+    <Fact>
+    Public Sub VistaGanttMuestraLosEventosDelUsuario()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (930, 1, 1, 1, 1, 'GANTT UNO', 'SALA', @p0, @p1), (931, 2, 2, 1, 1, 'GANTT OTRO', 'SALA', @p0, @p1)", Today.AddDays(3), Today.AddDays(4))
+        Dim frm = AbrirPantalla("frmVistaGantt")
+        Dim dt = CType(Ctl(frm, "GanttControl1").DataSource, DataTable)
+        Dim dr = dt.Rows.Cast(Of DataRow).Single(Function(r) r("Evento").ToString().StartsWith("GANTT"))
+        Assert.Equal({"GANTT UNO (SALA)", Today.AddDays(5).ToString("d")}, {CStr(dr("Evento")), CDate(dr("fFechaEventoFin")).ToString("d")})
+        frm.Close()
+    End Sub
+
+    ' Presupuesto del evento abierto en la ficha (como la rejilla de documentos): Crear descripciones con IA las pide al servicio de OpenAI (UrlApiOpenAI) y Aceptar las guarda en sus líneas.
+    <Fact>
+    Public Sub PresupuestoDelEventoRecibeDescripcionesDeLaIA()
+        Dim oyente As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        oyente.Start() : Dim nPuerto = CType(oyente.LocalEndpoint, Net.IPEndPoint).Port : oyente.Stop()
+        Using proIA = Process.Start(New ProcessStartInfo("dotnet", """" & Path.Combine(ServidorSqlPrueba.RaizRepositorio, "stubs", "OpenAI", "bin", "Debug", "net10.0", "OpenAI.dll") & """ " & nPuerto) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            proIA.StandardOutput.ReadLine()
+            CType(ProgramaPrueba.Programa.GetType("My.MySettings").GetProperty("Default").GetValue(Nothing), System.Configuration.ApplicationSettingsBase)("UrlApiOpenAI") = "http://127.0.0.1:" & nPuerto & "/v1/"
+            programa.Funciones.EjecutarSqlParam("UPDATE ConfiguracionGeneral SET memClaveApiOpenIA='clave-local' WHERE Id=1")
+            PresupuestoDelEvento(940)
+            Dim frm = AbrirFicha(940)
+            Dim ctlPre = Ctl(frm, "CtlPresuEventos1")
+            ctlPre.GetType().GetField("txtNumeroDoc").SetValue(ctlPre, "A2027000940")
+            ctlPre.CargarDocumento()
+            Dim lstPropuestas As New List(Of String)
+            AlAbrir("frmIADescripciones", Sub(f)
+                                              CType(Ctl(f, "cmdGenerar"), Button).PerformClick()
+                                              Dim dt = CType(Ctl(f, "grdLineas").DataSource, DataTable)
+                                              Dim tFin = Date.Now.AddSeconds(20)
+                                              Do While dt.Rows.Cast(Of DataRow).Any(Function(r) CStr(r("strReferencia")) <> "." AndAlso IsDBNull(r("strDescripcionIA"))) AndAlso Date.Now < tFin
+                                                  Application.DoEvents()
+                                              Loop
+                                              lstPropuestas.AddRange(dt.Rows.Cast(Of DataRow).Select(Function(r) r("strDescripcionIA").ToString()))
+                                              CType(Ctl(f, "cmdAceptar"), Button).PerformClick()
+                                          End Sub)
+            Llamar(ctlPre, "SimpleButton1_Click", Nothing, EventArgs.Empty)
+            proIA.Kill()
+            Assert.Equal(3, lstPropuestas.Count)
+            Assert.Equal("", lstPropuestas(1))
+            Dim dt2 = Filas("SELECT strDescripcion FROM ConPreClientes WHERE strNumPresupuesto='A2027000940' ORDER BY nNumLineaDocumento")
+            Assert.Equal({lstPropuestas(0), "NOTA", lstPropuestas(2)}, dt2.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+            Assert.Contains("Silla plegable", lstPropuestas(0))
+            CerrarFicha(frm)
+        End Using
+    End Sub
+
+    ' Firma del presupuesto del evento (botón Firma con la firma digital del usuario): lo dibujado en MainWindow queda en PreClientes.picFirma.
+    <Fact>
+    Public Sub PresupuestoDelEventoSeFirma()
+        programa.Funciones.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET bUsarFirmaDig=1 WHERE numIdUsuario=1")
+        ProgramaPrueba.Invocar("modInicio", "CargarUsuario")
+        Try
+            PresupuestoDelEvento(941)
+            Dim frm = AbrirFicha(941)
+            Dim ctlPre = Ctl(frm, "CtlPresuEventos1")
+            ctlPre.GetType().GetField("txtNumeroDoc").SetValue(ctlPre, "A2027000941")
+            ctlPre.CargarDocumento()
+            Dim sTitulo = ""
+            AlAbrir("MainWindow", Sub(f)
+                                      sTitulo = f.Text
+                                      Dim pic = Ctl(Ctl(f, "CtlFirmar1"), "PicFirma")
+                                      Llamar(pic, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+                                      Llamar(pic, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 60, 40, 0))
+                                      Llamar(pic, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 60, 40, 0))
+                                      CType(Ctl(f, "cmdAceptar"), Button).PerformClick()
+                                  End Sub)
+            Llamar(Ctl(ctlPre, "nbFirma"), "Pulsar")
+            Assert.Equal("Firma Presupuesto Venta Nº A2027000941", sTitulo)
+            Using bmp As New Drawing.Bitmap(New MemoryStream(CType(Filas("SELECT picFirma FROM PreClientes WHERE strNumPresupuesto='A2027000941'").Rows(0)(0), Byte())))
+                Assert.Contains(Enumerable.Range(0, bmp.Width).SelectMany(Function(x) Enumerable.Range(0, bmp.Height).Select(Function(y) bmp.GetPixel(x, y).GetBrightness())), Function(b) b < 0.5)
+            End Using
+            CerrarFicha(frm)
+        Finally
+            programa.Funciones.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET bUsarFirmaDig=0 WHERE numIdUsuario=1")
+            ProgramaPrueba.Invocar("modInicio", "CargarUsuario")
+        End Try
+    End Sub
+
+    ' Evento nId con el presupuesto A2027000<nId>: dos artículos y una línea de nota (".").
+    Private Sub PresupuestoDelEvento(nId As Long)
+        With programa.Funciones
+            .EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (@p0, 1, 1, 1, 1, 'BODA PRESUPUESTO', 'FINCA', @p1, @p1)", nId, New Date(2027, 5, 20))
+            .EjecutarSqlParam("INSERT INTO PreClientes (strNumPresupuesto, numCdCliente, strNomCliente, numIdEvento, fecFecha, strEstado, strSerie) VALUES (@p0, 1, 'CLIENTE EVENTOS', @p1, @p2, 'Pendiente', 'A')", "A2027000" & nId, nId, New Date(2027, 4, 1))
+            .EjecutarSqlParam("INSERT INTO ConPreClientes (nIdConPreCliente, strNumPresupuesto, nNumLineaDocumento, strReferencia, strDescripcion, numCantidad) VALUES (@p0, @p1, 1, 'SILLA', 'Silla plegable', 100), (@p0 + 1, @p1, 2, '.', 'NOTA', 0), (@p0 + 2, @p1, 3, 'MESA', 'Mesa redonda', 10)", nId * 10, "A2027000" & nId)
+        End With
     End Sub
 End Class

@@ -1,16 +1,17 @@
 Imports System.Data.SqlClient
 Imports Funciones
+Imports System.Windows.Forms
 Imports Xunit
 
-' Disponibilidad del material de alquiler que reservan las líneas de los documentos (clsDisponibilidad).
+' Disponibilidad del material de alquiler que reservan las líneas de los documentos (clsDisponibilidad) y las pantallas que la consultan.
 Public Class DisponibilidadTests
-    Implements IClassFixture(Of ServidorSqlPrueba)
+    Implements IClassFixture(Of ProgramaPrueba)
 
     Private ReadOnly objF As New clsFunciones()
     Private ReadOnly objD As New clsDisponibilidad()
     Private ReadOnly fec1 As New Date(2027, 3, 1), fec3 As New Date(2027, 3, 3), fec4 As New Date(2027, 3, 4)
 
-    Public Sub New(servidor As ServidorSqlPrueba)
+    Public Sub New(servidor As ProgramaPrueba)
         objF.CreaFunciones(objF)
         objF.Conexion(New SqlConnection(servidor.CadenaConexion), servidor.CadenaConexion)
     End Sub
@@ -56,5 +57,90 @@ Public Class DisponibilidadTests
         objD.EliminarDisponibilidad("Pedido", "MESA-2")
         Assert.Equal(0, objF.ConsultarSql("SELECT numID FROM ControlDisponibles WHERE strNumPedido='MESA-2'").Rows.Count)
         Assert.Equal("SI", Dispo("MESA", fec3))
+    End Sub
+
+    ' Dos pedidos de alquiler con cabecera (evento BODA) que el día 3 piden 6 de un stock de 5, y la pantalla que abre la cinta.
+    Private Function FaltaEnPedidos(sRef As String, sBoton As String) As Form
+        objF.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES (@p0, @p0)", sRef)
+        ReservarDosPedidos(sRef)
+        For Each o In {New Object() {sRef & "-1", fec1, fec3}, New Object() {sRef & "-2", fec3, fec4}}
+            objF.EjecutarSqlParam("INSERT INTO PedClientes (strNumPedido, strNomCliente, strObserva, bolAlquiler, fecFecha, fecFechaSolicitud, fecFechaEntrega) VALUES (@p0, 'CLIENTE', 'BODA', 1, @p1, @p1, @p2)", o)
+        Next
+        MostrarPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        Llamar(frmP, sBoton, Nothing, Nothing)
+        Application.DoEvents()
+        Return frmP.ActiveMdiChild
+    End Function
+
+    Private Shared Function Columna(vista As Object, sCampo As String) As List(Of String)
+        Return Enumerable.Range(0, CInt(vista.RowCount)).Select(Function(i) CStr(vista.GetRowCellValue(i, sCampo))).Where(Function(s) s <> "").ToList()
+    End Function
+
+    ' J142: 'Disponibilidad de Material': con las fechas al revés avisa; elegida la referencia, una fila por día con stock, pedidas y
+    ' disponibles del almacén; al pulsar el día que falta, el panel lista sus pedidos.
+    <Fact>
+    Public Sub LaDisponibilidadDeUnaReferenciaDaUnaFilaPorDia()
+        Dim lstMensajes As New List(Of String)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm = CType(FaltaEnPedidos("FOCO", "btnDisponibilidad_ItemClick"), frmDisponibilidadMultiAlmacen)
+        frm.dtFin.EditValue = fec1
+        frm.dtInicio.EditValue = fec4
+        frm.slueRef.ShowPopup()
+        Dim vRef = frm.slueRefView
+        vRef.FocusedRowHandle = Enumerable.Range(0, vRef.RowCount).First(Function(i) CStr(vRef.GetRowCellValue(i, "strReferencia")) = "FOCO")
+        frm.slueRef.ClosePopup()
+        frm.dtInicio.EditValue = fec1
+        frm.dtFin.EditValue = fec4
+        Llamar(frm, "cmdFiltrar_Click", frm, EventArgs.Empty)
+        Dim vista = CType(Ctl(frm, "grdDisponibilidadView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        Assert.Equal(4, vista.RowCount)
+        Dim nDia3 = Enumerable.Range(0, 4).Single(Function(i) CDate(vista.GetRowCellValue(i, "fecFechaDia")) = fec3)
+        Assert.Equal({5.0, 6.0, -1.0}, {"nStockAlma1", "nPedidas1", "nCtdDisAlma1"}.Select(Function(c) CDbl(vista.GetRowCellValue(nDia3, c))))
+        Assert.Equal(2.0, CDbl(vista.GetRowCellValue(Enumerable.Range(0, 4).Single(Function(i) CDate(vista.GetRowCellValue(i, "fecFechaDia")) = fec1), "nCtdDisAlma1")))
+        vista.FocusedRowHandle = nDia3
+        Llamar(frm, "grdDisponibilidadView_RowClick", vista, Nothing)
+        Assert.Equal({"FOCO-1", "FOCO-2"}, Columna(Ctl(Ctl(frm, "CtlDispoInfoDocus1"), "GridPedidosView"), "strNumPedido").OrderBy(Function(s) s))
+        tmr.Stop()
+        frm.Close()
+        Assert.Contains("La Fecha de Inicio NO Puede ser Mayor que la Fecha Fin", lstMensajes)
+    End Sub
+
+    ' J143: 'Faltas de Material en Eventos': de pedidos, las líneas del día que falta agrupadas por evento; pulsada una, sus pedidos del día.
+    <Fact>
+    Public Sub LasFaltasEnEventosListanLosPedidosDelDiaQueFalta()
+        Dim frm = FaltaEnPedidos("ATRIL", "btnFaltasDispo_ItemClick")
+        Dim vista = Ctl(frm, "GridDetallesView")
+        Assert.DoesNotContain("ATRIL-1", Columna(vista, "strNumPedido"))
+        Ctl(frm, "chkPedidos").Checked = True
+        Dim lstPedidos = Columna(vista, "strNumPedido").Where(Function(s) s.StartsWith("ATRIL")).ToList()
+        Assert.Equal({"ATRIL-1", "ATRIL-2"}, lstPedidos.OrderBy(Function(s) s))
+        vista.FocusedRowHandle = vista.LocateByValue("strNumPedido", "ATRIL-2")
+        Llamar(frm, "GridDetallesView_RowClick", vista, Nothing)
+        Assert.Equal(2, Columna(Ctl(Ctl(frm, "CtlDispoInfoDocus1"), "GridPedidosView"), "strNumPedido").Count)
+        frm.Close()
+    End Sub
+
+    ' J144: 'Faltas de Material en Pedidos': fechas al revés avisan; filtrado, una fila por referencia y mes con lo pedido cada día, y
+    ' al pulsar un día los pedidos que lo piden.
+    <Fact>
+    Public Sub LasFaltasEnPedidosSumanLoPedidoPorDia()
+        Dim lstMensajes As New List(Of String)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm = FaltaEnPedidos("PODIO", "bbFaltasMatPedidos_ItemClick")
+        Ctl(frm, "dtDeFecha").EditValue = fec4
+        Ctl(frm, "dtAFecha").EditValue = fec1
+        Llamar(frm, "btnFiltrar_Click", frm, EventArgs.Empty)
+        Ctl(frm, "dtDeFecha").EditValue = fec1
+        Ctl(frm, "dtAFecha").EditValue = fec4
+        Llamar(frm, "btnFiltrar_Click", frm, EventArgs.Empty)
+        Dim vista = Ctl(frm, "grdResumenRefView")
+        Dim nFila = CInt(vista.LocateByValue("strReferencia", "PODIO"))
+        Assert.Equal({5.0, 3.0, 6.0, 3.0}, {"numStock", "numDia1", "numDia3", "numDia4"}.Select(Function(c) CDbl(vista.GetRowCellValue(nFila, c))))
+        Llamar(frm, "grdResumenRefView_RowCellClick", vista, New DevExpress.XtraGrid.Views.Grid.RowCellClickEventArgs(nFila, vista.Columns("numDia3"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Assert.Equal({"PODIO-1", "PODIO-2"}, Columna(Ctl(frm, "grdInfoPedidosView"), "strNumPedido"))
+        tmr.Stop()
+        frm.Close()
+        Assert.Contains("La Fecha de Inicio no puede ser Mayor a la Fecha Devolución", lstMensajes)
     End Sub
 End Class

@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Globalization
 Imports System.Threading
+Imports System.Windows.Forms
 Imports Funciones
 Imports Xunit
 
@@ -76,5 +77,62 @@ Public Class FuncionesTests
         Dim dtAlmacen = objF.ConsultarSql("SELECT numStock, numAlquiladasVen FROM Almacen1 WHERE IdArticulo='FOCO'")
         Assert.Equal(10.0, CDbl(dtAlmacen.Rows(0)("numStock")))
         Assert.Equal(3.0, CDbl(dtAlmacen.Rows(0)("numAlquiladasVen")))
+    End Sub
+
+    ' Panel de búsqueda de un maestro (ctlBusquedas) con sus columnas de diseño y su buscador, como lo abren las pantallas.
+    Private Function AbrirBusqueda(objBuscar As clsBuscarGridSearchControl) As Object
+        Dim objCtl As New ctlBusquedas()
+        Dim dt = New clsDesignerGridBand().CrearColumnasGrid(Ctl(objCtl, "grdBuscar"), Ctl(objCtl, "grdBuscarView"), "Clientes",
+                                                            {{"Código", "numCdCliente", "100", "Entero"}, {"Nombre", "strNombre", "300", "Texto"}, {"E-mail", "strEmail", "150", "Texto"}},
+                                                            "LISTADO DE CLIENTES", "Clientes", "SELECT * FROM Clientes ORDER BY numCdCliente")
+        Ctl(objCtl, "grdBuscar").DataSource = dt
+        objBuscar.VincularControlBuscar(Ctl(objCtl, "grdBuscar"), Ctl(objCtl, "grdBuscarView"), "frmClientes", Ctl(objCtl, "scBuscar"), True)
+        Return objCtl
+    End Function
+
+    ' La rejilla de un usuario: la primera vez toma sus columnas de ConfiUsu_ColumnasGrid y guarda la disposición; lo que
+    ' cambia y guarda (botón 3 del buscador) vuelve al abrirla otra vez.
+    <Fact>
+    Public Sub DisposicionDeColumnasDelUsuarioVuelveAlReabrir()
+        objF.UsuarioNum = 7
+        objF.ExecuteSql("INSERT INTO ConfiUsu_ColumnasGrid (sNombreGrid, sNombreGridView, sNombreVentana, nCdUsuario, sNombreColumna, nPosicion, nAncho, bVisible) VALUES " &
+                        "('grdBuscar', 'grdBuscarView', 'frmClientes', 7, 'colstrNombre', 0, 250, 1), ('grdBuscar', 'grdBuscarView', 'frmClientes', 7, 'colnumCdCliente', 1, 80, 1)")
+        Dim objBuscar As New clsBuscarGridSearchControl()
+        Dim objCtl = AbrirBusqueda(objBuscar)
+        objBuscar.CargarConfiguracionColumnasGrid()
+        Dim vista = Ctl(objCtl, "grdBuscarView")
+        Assert.Equal({"strNombre", "numCdCliente"}, CType(vista.VisibleColumns, IEnumerable(Of DevExpress.XtraGrid.Columns.GridColumn)).Select(Function(c) c.FieldName).ToArray())
+        Assert.Equal(250, vista.Columns("strNombre").Width)
+
+        vista.Columns("strEmail").VisibleIndex = 2
+        vista.Columns("strEmail").Width = 200
+        Dim lstMensajes As New List(Of String)
+        Using tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+            Ctl(objCtl, "scBuscar").PerformClick(Ctl(objCtl, "scBuscar").Properties.Buttons(3))
+        End Using
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM ConfiUsu_ColumnasGrid WHERE nCdUsuario=7")))
+
+        Dim objOtra As New clsBuscarGridSearchControl()
+        Dim objCtlOtro = AbrirBusqueda(objOtra)
+        objOtra.CargarConfiguracionColumnasGrid()
+        vista = Ctl(objCtlOtro, "grdBuscarView")
+        Assert.Equal({"strNombre", "numCdCliente", "strEmail"}, CType(vista.VisibleColumns, IEnumerable(Of DevExpress.XtraGrid.Columns.GridColumn)).Select(Function(c) c.FieldName).ToArray())
+        Assert.Equal(200, vista.Columns("strEmail").Width)
+    End Sub
+
+    ' El buscador de las rejillas no distingue acentos con la función que registra el programa (RemoveDiacritics).
+    <Fact>
+    Public Sub BuscarSinAcentosConLaFuncionDelPrograma()
+        DevExpress.Data.Filtering.CriteriaOperator.RegisterCustomFunction(New RemoveDiacriticsFunction())
+        objF.ExecuteSql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (31, 'Camión Grúa'), (32, 'Carretilla')")
+        Dim objCtl = AbrirBusqueda(New clsBuscarGridSearchControl())
+        Dim vista = Ctl(objCtl, "grdBuscarView")
+        Ctl(objCtl, "scBuscar").Text = "camion grua"
+        Dim dLimite = Now.AddSeconds(3)
+        Do While vista.RowCount > 1 AndAlso Now < dLimite
+            Application.DoEvents()
+        Loop
+        Assert.Equal(1, vista.RowCount)
+        Assert.Equal("Camión Grúa", vista.GetRowCellValue(0, "strNombre"))
     End Sub
 End Class

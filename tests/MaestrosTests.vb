@@ -351,3 +351,309 @@ Public Class MaestrosTests
         Assert.Equal("UD", dt.Rows(0)(1))
     End Sub
 End Class
+
+Partial Class MaestrosTests
+    ' J30: Herramientas > Fusionar de la ficha de clientes: sin el cliente a eliminar avisa; con los dos, sus datos pasan al que queda.
+    <Fact>
+    Public Sub FusionarClientesPasaSusDatosAlQuePermaneceYBorraElOtro()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        CrearCliente(831, "FUSION QUEDA")
+        CrearCliente(832, "FUSION SE VA")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO ConCliente (numIdContacto, numCdCliente, strNombre) VALUES (832, 832, 'PEPE')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO FacClientes (numCdCliente, strNomCliente) VALUES (832, 'FUSION SE VA')")
+        Dim frm = AbrirFicha("frmClientes")
+        EnDialogo("frmCambiarCodCliPro", Sub(f)
+                                             Pulsar(f, "nbCliente")
+                                             Ctl(f, "slueNombre").ShowPopup()
+                                             Ctl(f, "slueNombre").ClosePopup()
+                                             Ctl(f, "slueNombre").EditValue = "FUSION QUEDA"
+                                             Pulsar(f, "nbFusionar")
+                                             Ctl(f, "slueNombreEliminar").ClosePopup()
+                                             Ctl(f, "slueNombreEliminar").EditValue = "FUSION SE VA"
+                                             Pulsar(f, "nbFusionar")
+                                         End Sub)
+        Pulsar(frm, "btnFusionarCli")
+        tmr.Stop()
+        frm.Close()
+        Assert.Contains("Seleccione un Cliente a Eliminar", lstMensajes)
+        Assert.Equal(0, Filas("SELECT numCdCliente FROM Clientes WHERE numCdCliente=832").Rows.Count)
+        Assert.Equal("PEPE", Filas("SELECT strNombre FROM ConCliente WHERE numCdCliente=831").Rows(0)(0))
+        Assert.Equal("FUSION QUEDA", Filas("SELECT strNomCliente FROM FacClientes WHERE numCdCliente=831").Rows(0)(0))
+    End Sub
+End Class
+
+Partial Class MaestrosTests
+    ' Corre la acción con la cuenta de correo del usuario en el buzón SMTP de esta máquina (aiosmtpd) y devuelve los correos que llegan.
+    Private Shared Function Correos(accion As Action) As String()
+        Dim sBuzon = IO.Path.Combine(IO.Path.GetTempPath(), "buzon-" & Guid.NewGuid().ToString("N"))
+        Dim oyente As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        oyente.Start() : Dim nPuerto = CType(oyente.LocalEndpoint, Net.IPEndPoint).Port : oyente.Stop()
+        With CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones).struConfiUsuarios
+            .CtaEmailPred = "OUTLOOK" : .sSMTP = "127.0.0.1" : .nPuerto = nPuerto : .sCuentaEmailUsuario = "empresa@example.com" : .sContraseña = ""
+        End With
+        Using proSmtp = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & nPuerto & " -c aiosmtpd.handlers.Mailbox " & sBuzon) With {.UseShellExecute = False})
+            Try
+                For i = 1 To 50
+                    Try
+                        Using c As New Net.Sockets.TcpClient("127.0.0.1", nPuerto)
+                        End Using
+                        Exit For
+                    Catch When i < 50
+                        Threading.Thread.Sleep(100)
+                    End Try
+                Next
+                accion()
+            Finally
+                proSmtp.Kill()
+            End Try
+        End Using
+        Return IO.Directory.GetFiles(IO.Path.Combine(sBuzon, "new")).Select(Function(f) IO.File.ReadAllText(f)).ToArray()
+    End Function
+
+    Private Shared Function HijaDePrincipal(sTipo As String) As Form
+        Return CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).MdiChildren.Last(Function(f) f.GetType().Name = sTipo)
+    End Function
+
+    Private Shared Function FilaDe(vista As Object, sCampo As String, vValor As Object) As Integer
+        Return Enumerable.Range(0, CInt(vista.RowCount)).First(Function(h) CStr(vista.GetRowCellValue(h, sCampo)) = CStr(vValor))
+    End Function
+
+    ' J31: Herramientas > Verificación de los Datos Fiscales: el e-mail cambiado en la rejilla pasa a la ficha y cada cliente marcado con e-mail recibe sus datos.
+    <Fact>
+    Public Sub VerificacionDeDatosFiscalesEnviaSusDatosACadaClienteMarcado()
+        MostrarPrincipal()
+        CrearCliente(841, "VERIFICA UNO")
+        CrearCliente(842, "VERIFICA DOS")
+        CrearCliente(843, "VERIFICA SIN CORREO")
+        programa.Funciones.EjecutarSqlParam("UPDATE Clientes SET strEmail='uno@example.com', strDomici='C/ UNO 1' WHERE numCdCliente=841")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm = AbrirFicha("frmClientes")
+        Pulsar(frm, "btnVerificacion")
+        Dim frmVer = HijaDePrincipal("frmVerificacionDatosFiscales")
+        Dim vista = Ctl(frmVer, "grdAuxiliarView")
+        vista.SetRowCellValue(FilaDe(vista, "numCdCliente", 842), "strEmail", "dos@example.com")
+        For Each n In {841, 842, 843}
+            vista.SetRowCellValue(FilaDe(vista, "numCdCliente", n), "bolSelected", True)
+        Next
+        Dim aCorreos = Correos(Sub() Llamar(frmVer, "nbEnviarEmail_Click", Nothing, EventArgs.Empty))
+        tmr.Stop()
+        frmVer.Close()
+        frm.Close()
+        Assert.Equal("dos@example.com", Filas("SELECT strEmail FROM Clientes WHERE numCdCliente=842").Rows(0)(0))
+        Assert.Equal(2, aCorreos.Length)
+        Dim sUno = aCorreos.Single(Function(c) c.Contains("To: uno@example.com"))
+        Dim sCuerpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(sUno.Substring(sUno.IndexOf(vbLf & vbLf)).Replace(vbLf, "")))
+        Assert.Contains("Nombre: VERIFICA UNO", sCuerpo)
+        Assert.Contains("Domicilio: C/ UNO 1", sCuerpo)
+    End Sub
+
+    ' J32: botón Auto Facturación de la ficha (visible para la empresa que lo usa): cada cliente marcado con artículos sin facturar recibe su factura.
+    <Fact>
+    Public Sub AutoFacturacionCreaUnaFacturaPorClienteConSusArticulos()
+        MostrarPrincipal()
+        Dim objConfi = CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones)
+        Dim sCif = objConfi.struConfiGeneral.CifEmp
+        objConfi.struConfiGeneral.CifEmp = "00000000T"
+        For Each n In {851, 852}
+            CrearCliente(n, "AUTOFAC " & n)
+            programa.Funciones.EjecutarSqlParam("UPDATE Clientes SET strTipoFacturacion='Mensual', numCdFormaPago=1 WHERE numCdCliente=@p0", n)
+            programa.Funciones.EjecutarSqlParam("INSERT INTO ClientesArticulos (numID, numCdCliente, strReferencia, strDescripcion, numPrecio, numCdAlmacen, bolAnual, bFacturada) VALUES (@p0, @p1, 'TPV', 'Alquiler TPV', @p2, 1, 0, 0)", n, n, n - 800)
+        Next
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm = AbrirFicha("frmClientes")
+        objConfi.struConfiGeneral.CifEmp = sCif
+        Ctl(frm, "cmdautoFac").PerformClick()
+        Dim frmAuto = HijaDePrincipal("frmFacturasAuto")
+        Ctl(frmAuto, "slueDeCliente").EditValue = "AUTOFAC 851"
+        Ctl(frmAuto, "btnFiltrar").PerformClick()
+        Ctl(frmAuto, "slueDeCliente").EditValue = Nothing
+        Ctl(frmAuto, "btnFiltrar").PerformClick()
+        Dim vista = Ctl(frmAuto, "grdFacturasView")
+        For Each n In {851, 852}
+            vista.SetRowCellValue(FilaDe(vista, "numCdCliente", n), "bolSelected", True)
+        Next
+        Ctl(frmAuto, "btnFacturar").PerformClick()
+        tmr.Stop()
+        frm.Close()
+        Assert.Contains("Seleccione un Código Final", lstMensajes)
+        Assert.True(frmAuto.IsDisposed)
+        For Each n In {851, 852}
+            Dim dt = Filas("SELECT strNumFactura, numTotalImporte FROM FacClientes WHERE numCdCliente=@p0", n)
+            Assert.Equal(1, dt.Rows.Count)
+            Assert.Equal(CDbl(n - 800), CDbl(dt.Rows(0)("numTotalImporte")), 2)
+            Assert.Equal("TPV", Filas("SELECT strReferencia FROM ConFacClientes WHERE strNumFactura=@p0", dt.Rows(0)(0)).Rows(0)(0))
+        Next
+    End Sub
+End Class
+
+Partial Class MaestrosTests
+    Private Sub CrearProveedor(nCodigo As Integer, sNombre As String)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Proveedores (numCdProveedor, strNombre, strNif, strCtaContable, bolAcreedor) VALUES (@p0, @p1, @p2, @p3, 0)", nCodigo, sNombre, "B" & nCodigo, "40" & nCodigo.ToString("00000000"))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO DomRecoProv (numIdDomReco, numIdProve, strNombre, strDomici, strCodPos, strPoblaci, strProvinc) VALUES (@p0, @p0, @p1, 'POLIGONO ' + @p2, '28500', 'ARGANDA', 'MADRID')", nCodigo, sNombre, CStr(nCodigo))
+    End Sub
+
+    Private Function FichaProveedor(nCodigo As Integer) As Form
+        Dim frm = AbrirFicha("frmProveedores")
+        Ctl(frm, "txtCodigo").EditValue = nCodigo
+        Llamar(frm, "CargarDocumento")
+        Return frm
+    End Function
+
+    ' J30 (proveedores): Herramientas > Fusionar de la ficha de proveedores.
+    <Fact>
+    Public Sub FusionarProveedoresPasaSusDocumentosYBorraElOtro()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        CrearProveedor(861, "PROV QUEDA")
+        CrearProveedor(862, "PROV SE VA")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO FacProveedores (numCdProvedor, strNomProve, strNumFactura) VALUES (862, 'PROV SE VA', 'FP862')")
+        Dim frm = AbrirFicha("frmProveedores")
+        EnDialogo("frmCambiarCodCliPro", Sub(f)
+                                             Pulsar(f, "nbProveedor")
+                                             Ctl(f, "slueNombreEliminar").EditValue = "PROV SE VA"
+                                             Ctl(f, "slueNombre").EditValue = "PROV QUEDA"
+                                             Ctl(f, "slueNombre").ShowPopup()
+                                             Ctl(f, "slueNombre").ClosePopup()
+                                             Pulsar(f, "nbFusionar")
+                                         End Sub)
+        Pulsar(frm, "btnFusionarCli")
+        tmr.Stop()
+        frm.Close()
+        Assert.Equal(0, Filas("SELECT numCdProveedor FROM Proveedores WHERE numCdProveedor=862").Rows.Count)
+        Assert.Equal(2, Filas("SELECT numIdDomReco FROM DomRecoProv WHERE numIdProve=861").Rows.Count)
+        Assert.Equal("PROV QUEDA", Filas("SELECT strNomProve FROM FacProveedores WHERE strNumFactura='FP862' AND numCdProvedor=861").Rows(0)(0))
+    End Sub
+
+    ' J34: Herramientas > Renumerar (un proveedor) y Eliminar Proveedores de la ficha de proveedores.
+    <Fact>
+    Public Sub RenumerarUnProveedorYEliminarLosMarcados()
+        MostrarPrincipal()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        For Each n In {871, 872, 873}
+            CrearProveedor(n, "PROV " & n)
+        Next
+        Dim frm = AbrirFicha("frmProveedores")
+        EnDialogo("RenumerarProveedores", Sub(f)
+                                              Ctl(f, "TabPane").SelectedPageIndex = 1
+                                              Ctl(f, "slueDeProveedor").EditValue = "PROV 871"
+                                              Ctl(f, "txtCodigoNuevo").EditValue = 0
+                                              Pulsar(f, "nbRenumerar")
+                                              Ctl(f, "txtCodigoNuevo").EditValue = 971
+                                              Pulsar(f, "nbRenumerar")
+                                          End Sub)
+        Pulsar(frm, "btnRenumerarCli")
+        Assert.Contains("Introduzca el Código Nuevo", lstMensajes)
+        Dim nDigitos = CInt(CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones).struConfiGeneral.DigitosConta)
+        Assert.Equal("40" & "971".PadLeft(nDigitos - 2, "0"c), Filas("SELECT strCtaContable FROM Proveedores WHERE numCdProveedor=971").Rows(0)(0))
+        Assert.Equal(971, CInt(Filas("SELECT numIdProve FROM DomRecoProv WHERE numIdDomReco=871").Rows(0)(0)))
+
+        Pulsar(frm, "btnEliminarCli")
+        Dim frmEli = HijaDePrincipal("frmEliminarProveedores")
+        Dim vista = Ctl(frmEli, "grdProveedoresView")
+        For Each n In {971, 873}
+            vista.SetRowCellValue(FilaDe(vista, "numCdProveedor", n), "bolSelected", True)
+        Next
+        Pulsar(frmEli, "nbEliminar")
+        tmr.Stop()
+        frmEli.Close()
+        frm.Close()
+        Assert.Equal({872}, Filas("SELECT numCdProveedor FROM Proveedores WHERE numCdProveedor IN (971, 872, 873)").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))))
+        Assert.Equal({872}, Filas("SELECT numIdProve FROM DomRecoProv WHERE numIdProve IN (971, 872, 873)").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))))
+    End Sub
+
+    ' J35: marcas del proveedor desde su ficha (sin marca avisa) y el listado de marcas de todos los proveedores (botón Marcas).
+    <Fact>
+    Public Sub MarcasDelProveedorSeAñadenYSeListan()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        CrearProveedor(881, "PROV MARCAS")
+        Dim frm = FichaProveedor(881)
+        Ctl(frm, "cmdAceptarMarca").PerformClick()
+        For Each sMarca In {"ACME", "ZETA"}
+            Ctl(frm, "txtMarca").Text = sMarca
+            Ctl(frm, "txtSector").Text = "SONIDO"
+            Ctl(frm, "cmdAceptarMarca").PerformClick()
+        Next
+        Dim lstMarcas As New List(Of String)
+        EnDialogo("frmMarcasProve", Sub(f)
+                                        Dim v = Ctl(f, "grdMarcasView")
+                                        For h = 0 To CInt(v.RowCount) - 1
+                                            If CInt(v.GetRowCellValue(h, "numCdProveedor")) = 881 Then lstMarcas.Add(CStr(v.GetRowCellValue(h, "strMarca")))
+                                        Next
+                                    End Sub)
+        Ctl(frm, "cmdMarcas").PerformClick()
+        tmr.Stop()
+        frm.Close()
+        Assert.Contains("Introduzca una Marca", lstMensajes)
+        Assert.Equal({"ACME", "ZETA"}, Filas("SELECT strMarca FROM Marcas WHERE numCdProveedor=881 ORDER BY strMarca").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+        Assert.Equal({"ACME", "ZETA"}, lstMarcas)
+    End Sub
+
+    ' J36: botón de etiquetas del transportista en la ficha del proveedor: sin formato avisa; con él, una etiqueta por bulto al informe.
+    <Fact>
+    Public Sub EtiquetasDeTransporteDelProveedorVanAlInforme()
+        Dim sDiseño = "<XtraReportsLayoutSerializer PageWidth=""400"" PageHeight=""300"" Margins=""10,10,10,10""><Bands><Item1 ControlType=""DetailBand"" Name=""Detail"" HeightF=""25""><Controls>" &
+            "<Item1 ControlType=""XRLabel"" Name=""lblNombre"" LocationFloat=""0,0"" SizeF=""300,20""><ExpressionBindings><Item1 EventName=""BeforePrint"" PropertyName=""Text"" Expression=""[strNombre] + ' ' + [strDomici] + ' BULTO ' + [nBulto]"" /></ExpressionBindings></Item1>" &
+            "</Controls></Item1></Bands></XtraReportsLayoutSerializer>"
+        programa.Funciones.EjecutarSqlParam("INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEntero) VALUES ('Etiqueta Bulto', 'Etiqueta', 'Etiquetas de Transporte', 1, 'SELECT strNombre, strDomici, nBulto FROM EtiTranspo', @p0)", sDiseño)
+        CrearProveedor(891, "PROV ETIQUETAS")
+        programa.Funciones.EjecutarSqlParam("UPDATE Proveedores SET numCdDomiEnvio=891 WHERE numCdProveedor=891")
+        Dim sPdf = IO.Path.Combine(IO.Path.GetTempPath(), "Etiqueta Bulto.pdf")
+        If IO.File.Exists(sPdf) Then IO.File.Delete(sPdf)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm = FichaProveedor(891)
+        Dim slueTrans = Ctl(frm, "slueTransportista")
+        slueTrans.PerformClick(slueTrans.Properties.Buttons(1))
+        Dim frmEti = Application.OpenForms.OfType(Of Form)().Last(Function(f) f.GetType().Name = "frmEtiquetaTrans")
+        ' El domicilio de recogida se elige en su desplegable.
+        Ctl(frmEti, "slueDomiEnvio").ShowPopup()
+        Ctl(frmEti, "slueDomiEnvio").ClosePopup()
+        Ctl(frmEti, "cmdImprimir").PerformClick()
+        Ctl(frmEti, "slueFormatos").EditValue = "Etiqueta Bulto"
+        Ctl(frmEti, "txtBultos").EditValue = 2
+        Ctl(frmEti, "cmdImprimir").PerformClick()
+        tmr.Stop()
+        Dim lstVistas = Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Text = "Etiqueta Bulto").ToList()
+        lstVistas.ForEach(Sub(f) f.Close())
+        frm.Close()
+        Assert.Contains("Seleccione un Informe antes de imprimir", lstMensajes)
+        Assert.True(frmEti.IsDisposed)
+        Assert.Equal(2, lstVistas.Count)
+        Dim sContenido = Text.Encoding.Default.GetString(New iTextSharp.text.pdf.PdfReader(sPdf).GetPageContent(1))
+        Assert.Contains("PROV ETIQUETAS POLIGONO 891 BULTO 2", sContenido)
+    End Sub
+
+    ' J38: Herramientas > Llamamientos a Operarios: sin formato avisa; con él, cada operario marcado queda en Operarios_Llamamientos y recibe su PDF por correo.
+    <Fact>
+    Public Sub LlamamientosLleganACadaOperarioMarcadoConSuPdf()
+        MostrarPrincipal()
+        Dim sDiseño = "<XtraReportsLayoutSerializer PageWidth=""850"" PageHeight=""1100"" Margins=""50,50,50,50""><Bands><Item1 ControlType=""DetailBand"" Name=""Detail"" HeightF=""25""><Controls>" &
+            "<Item1 ControlType=""XRLabel"" Name=""lblNombre"" LocationFloat=""0,0"" SizeF=""400,20""><ExpressionBindings><Item1 EventName=""BeforePrint"" PropertyName=""Text"" Expression=""[strNombre]"" /></ExpressionBindings></Item1>" &
+            "</Controls></Item1></Bands></XtraReportsLayoutSerializer>"
+        programa.Funciones.EjecutarSqlParam("INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEntero) VALUES ('Llamamiento', 'Llamamiento', 'Operarios', 1, 'SELECT strNombre, strCif FROM Operarios_Llamamientos', @p0)", sDiseño)
+        For Each n In {901, 902, 903}
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre, strApellidos, strNif, strSS, strEmail) VALUES (@p0, @p1, 'PEREZ', @p2, @p2, @p3)", n, "OPERARIO" & n, "NIF" & n, "op" & n & "@example.com")
+        Next
+        Dim sRutaPdf = IO.Path.Combine(IO.Path.GetTempPath(), "llamamientos-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sRutaPdf)
+        CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones).struConfiUsuarios.RutaPDF = sRutaPdf
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm = AbrirFicha("frmOperarios")
+        Pulsar(frm, "btnLlamamientos")
+        Dim frmLla = HijaDePrincipal("frmLlamamientosOperarios")
+        Dim vista = Ctl(frmLla, "grdOperariosView")
+        For Each n In {901, 903}
+            vista.SetRowCellValue(FilaDe(vista, "numCodigo", n), "bolSelected", True)
+        Next
+        Pulsar(frmLla, "nbEnviarOutlook")
+        Ctl(frmLla, "slueFormatos").EditValue = "Llamamiento"
+        Dim aCorreos = Correos(Sub() Pulsar(frmLla, "nbEnviarOutlook"))
+        tmr.Stop()
+        frmLla.Close()
+        frm.Close()
+        Assert.Contains("Seleccione un Formato de Impresión", lstMensajes)
+        Assert.Equal({"OPERARIO901 PEREZ", "OPERARIO903 PEREZ"}, Filas("SELECT strNombre FROM Operarios_Llamamientos ORDER BY numCodigo").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+        Assert.Equal(2, aCorreos.Length)
+        Dim sCorreo = aCorreos.Single(Function(c) c.Contains("To: op903@example.com"))
+        Assert.Contains("903.pdf", sCorreo)
+        Assert.Contains("Llamamiento", sCorreo)
+    End Sub
+End Class

@@ -1,17 +1,24 @@
+Imports System.ComponentModel
 Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
 
-' Inicio de sesión: la base se pone al día y se cargan el usuario y la empresa.
+' Inicio de sesión y ventana principal: acceso, liberar un usuario, cambio de conexión, conexiones de empresas,
+' utilidades del acceso, cerrar ventanas, skins, liberar memoria y salir.
 Public Class SesionTests
-    Implements IClassFixture(Of ProgramaPrueba)
+    Implements IClassFixture(Of ProgramaPrueba), IDisposable
 
     Private ReadOnly programa As ProgramaPrueba
     Private ReadOnly lstMensajes As New List(Of String)
+    Private sCarpeta As String
 
     Public Sub New(programa As ProgramaPrueba)
         Me.programa = programa
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If sCarpeta IsNot Nothing AndAlso Directory.Exists(sCarpeta) Then Directory.Delete(sCarpeta, True)
     End Sub
 
     <Fact>
@@ -26,19 +33,26 @@ Public Class SesionTests
         Reflejo.Llamar(objFrm, sMetodo, aArgs)
         Application.DoEvents()
     End Sub
-    ' Abre un diálogo (DirectXForm) con la llamada dada; cuando se ve, hace en él lo indicado. Devuelve si se cerró solo.
+    ' Abre un diálogo (DirectXForm) con la llamada dada; cuando se ve y ha acabado su carga (Load, que cede el paso con DoEvents;
+    ' en Mono, is_loaded), hace en él lo indicado. Devuelve si se cerró solo.
+    Private Shared ReadOnly campoCargado As FieldInfo = GetType(Form).GetField("is_loaded", BindingFlags.Instance Or BindingFlags.NonPublic)
     Private Shared Function Dialogo(abrir As Action, accion As Action(Of Form)) As Boolean
         Dim bCerrado = True
         Dim tmr As New Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
-                                 Dim frm = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) TypeOf f Is DemoDirectXForm AndAlso f.Visible)
+                                 Dim frm = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) TypeOf f Is DemoDirectXForm AndAlso f.Visible AndAlso
+                                                                                                    (campoCargado Is Nothing OrElse CBool(campoCargado.GetValue(f))))
                                  If frm Is Nothing Then Exit Sub
                                  tmr.Stop()
                                  accion(frm)
                                  If Not frm.IsDisposed AndAlso frm.Visible Then bCerrado = False : frm.Close()
                              End Sub
         tmr.Start()
-        abrir()
+        Try
+            abrir()
+        Finally
+            tmr.Stop()
+        End Try
         Return bCerrado
     End Function
 
@@ -46,39 +60,294 @@ Public Class SesionTests
         Return programa.Funciones.ConsultarSql(sSql, aValores).Rows(0)(0)
     End Function
 
-    <Fact>
-    Public Sub AccesoRechazaLaClaveErroneaYEntraConLaBuena()
-        Dim sCarpeta = Path.Combine(Path.GetTempPath(), "torralio-acceso-" & Guid.NewGuid().ToString("N"))
+    ' La carpeta del programa con las conexiones (Conexiones.xml) y el último acceso (UltimoInicio.xml) en la base de pruebas.
+    Private Sub PrepararCarpeta()
+        If sCarpeta Is Nothing Then sCarpeta = Path.Combine(Path.GetTempPath(), "torralio-acceso-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(sCarpeta)
         ProgramaPrueba.Programa.GetType("modInicio").GetField("sRutaExeGESinPRO").SetValue(Nothing, sCarpeta)
         Dim sServidor = New SqlClient.SqlConnectionStringBuilder(programa.CadenaConexion).DataSource
-        Dim aFicheros = {"Conexiones.xml", "<Conexiones><Conexion><ConexionID>EMP0001</ConexionID><Empresa>EMPRESA DE PRUEBAS</Empresa><Server>" & sServidor &
-                          "</Server><UseWinAuth>False</UseWinAuth><Login>torralio</Login><Password>torralio</Password><DbName>TorraLio</DbName></Conexion></Conexiones>",
-                         "UltimoInicio.xml", "<UltimaConexion><IdUsuario>1</IdUsuario><NombreUsuario>Administrador</NombreUsuario><NombreEmpresa>EMPRESA DE PRUEBAS</NombreEmpresa>" &
-                          "<RutaExeGESinPRO></RutaExeGESinPRO><UConexion>TorraLio</UConexion><NombrePC></NombrePC><Server>" & sServidor & "</Server><UseWinAuth>False</UseWinAuth></UltimaConexion>"}
-        For i = 0 To 2 Step 2
-            ' Sin MONO_IOMAP la ruta del programa (carpeta & "\fichero") y la que lee XmlTextReader son dos: se escriben las dos.
-            File.WriteAllText(sCarpeta & "\" & aFicheros(i), aFicheros(i + 1))
-            File.WriteAllText(Path.Combine(sCarpeta, aFicheros(i)), aFicheros(i + 1))
-        Next
+        File.WriteAllText(Path.Combine(sCarpeta, "Conexiones.xml"), "<Conexiones><Conexion><ConexionID>EMP0001</ConexionID><Empresa>EMPRESA DE PRUEBAS</Empresa><Server>" & sServidor &
+                          "</Server><UseWinAuth>False</UseWinAuth><Login>torralio</Login><Password>torralio</Password><DbName>TorraLio</DbName></Conexion></Conexiones>")
+        File.WriteAllText(Path.Combine(sCarpeta, "UltimoInicio.xml"), "<UltimaConexion><IdUsuario>1</IdUsuario><NombreUsuario>Administrador</NombreUsuario><NombreEmpresa>EMPRESA DE PRUEBAS</NombreEmpresa>" &
+                          "<RutaExeGESinPRO></RutaExeGESinPRO><UConexion>TorraLio</UConexion><NombrePC></NombrePC><Server>" & sServidor & "</Server><UseWinAuth>False</UseWinAuth></UltimaConexion>")
+    End Sub
+
+    ' Con una ventana principal nueva (frmPrincipal) abre el acceso con la llamada dada y, cuando se ve, hace en él lo indicado.
+    Private Sub Acceso(abrir As Action(Of Object), accion As Action(Of Form))
+        PrepararCarpeta()
         Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Try
+            Dialogo(Sub() abrir(ProgramaPrueba.ObjetoGlobal("frmPrincipal")), accion)
+        Finally
+            tmr.Stop()
+            ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        End Try
+    End Sub
+
+    ' Escribe la clave en el acceso y pulsa Intro. La versión del pie se lee de TorraLio.exe junto al ejecutable, que aquí es
+    ' el de xunit: la entrada acaba ahí, con el usuario ya conectado.
+    Private Shared Sub Entrar(frmAcceso As Form, sClave As String)
+        Dim txt = frmAcceso.Controls.Find("txtClave", True).Single()
+        txt.Text = sClave
+        Try
+            Llamar(txt, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Catch ex As TargetInvocationException When TypeOf ex.InnerException Is FileNotFoundException
+        End Try
+    End Sub
+
+    ' El programa (TorraLio.exe, en una carpeta suya con las conexiones) arranca: una sola instancia, la ventana principal,
+    ' la versión comprobada y el acceso, que carga la empresa y sus usuarios (quedan libres los conectados en este ordenador).
+    <Fact>
+    Public Sub ProgramaArrancaHastaElAccesoConLosUsuariosDeLaEmpresa()
+        PrepararCarpeta()
+        For Each sFichero In Directory.GetFiles(Path.GetDirectoryName(ProgramaPrueba.Programa.Location))
+            If Not File.Exists(Path.Combine(sCarpeta, Path.GetFileName(sFichero))) Then File.Copy(sFichero, Path.Combine(sCarpeta, Path.GetFileName(sFichero)))
+        Next
+        Dim sExe = Path.Combine(sCarpeta, "TorraLio.exe")
+        ' Sin servidor de actualizaciones (un puerto cerrado de esta máquina), la versión se lee de C:\Temp\VersionGP4.ini.
+        File.WriteAllText(sExe & ".config", File.ReadAllText(sExe & ".config").Replace(">actualizaciones.example<", ">127.0.0.1:9<"))
+        Directory.CreateDirectory(Path.Combine(sCarpeta, "C:", "Temp"))
+        File.WriteAllText(Path.Combine(sCarpeta, "C:", "Temp", "VersionGP4.ini"), CStr(ProgramaPrueba.Invocar("modConexion", "Obtener_Version", sExe)))
+        programa.Funciones.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET bolConectado=1, strOrdenador=@p0 WHERE numIdUsuario=1", Environment.MachineName)
+        Dim bLibre = False
+        Using p = Process.Start(New ProcessStartInfo("mono", """" & sExe & """") With {.WorkingDirectory = sCarpeta, .UseShellExecute = False})
+            For i = 1 To 120
+                Threading.Thread.Sleep(1000)
+                bLibre = Not CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+                If bLibre OrElse p.HasExited Then Exit For
+            Next
+            If Not p.HasExited Then p.Kill()
+        End Using
+        Assert.True(bLibre)
+    End Sub
+
+    <Fact>
+    Public Sub AccesoRechazaLaClaveErroneaYEntraConLaBuena()
         programa.Funciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET bolConectado=0")
-        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
-        Dim frm As New frmConexion
-        Dialogo(AddressOf frm.DoShow2, Sub(f)
-                                           Ctl(frm, "txtClave").Text = "9"
-                                           Llamar(frm, "txtClave_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
-                                           Assert.False(CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
-                                           Ctl(frm, "txtClave").Text = "1"
-                                           ' La versión del pie se lee de TorraLio.exe junto al ejecutable, que aquí es el de xunit.
-                                           Try
-                                               Llamar(frm, "txtClave_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
-                                           Catch ex As TargetInvocationException When TypeOf ex.InnerException Is FileNotFoundException
-                                           End Try
-                                       End Sub)
-        tmr.Stop()
-        ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        Dim bRechazada = False
+        Acceso(Sub(frmP) Call New frmConexion().DoShow2(), Sub(f)
+                                                          Entrar(f, "9")
+                                                          bRechazada = Not CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+                                                          Entrar(f, "1")
+                                                      End Sub)
+        Assert.True(bRechazada)
         Assert.Equal("Administrador", programa.Funciones.Usuario)
         Assert.True(CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
+    End Sub
+
+    ' Contesta la petición de la clave (InputBox) con la dada.
+    Private Shared Function ContestarClave(sClave As String) As Timer
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Proceso de Desbloqueo").ToList()
+                                     f.Controls.OfType(Of TextBox)().Single().Text = sClave
+                                     f.DialogResult = DialogResult.OK
+                                 Next
+                             End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
+    <Fact>
+    Public Sub UsuarioQueSeQuedoConectadoSeLiberaConSuClaveYEntra()
+        programa.Funciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET bolConectado=1, strOrdenador='OTRO' WHERE numIdUsuario=1")
+        Dim lstOrdenador As New List(Of String)
+        Dim frm As New frmConexion
+        Acceso(Sub(frmP) frm.DoShow2(), Sub(f)
+                                            For Each sClave In {"9", "1"}
+                                                Dim tmr = ContestarClave(sClave)
+                                                ' La pulsación en el distintivo (status) del primer usuario de la lista.
+                                                Try
+                                                    Llamar(frm, "ListBoxControl_HtmlElementMouseClick", Nothing, New DevExpress.XtraEditors.ListBoxHtmlElementMouseEventArgs(0, Nothing, "status", Rectangle.Empty, Nothing))
+                                                Catch ex As TargetInvocationException When TypeOf ex.InnerException Is FileNotFoundException
+                                                End Try
+                                                tmr.Stop()
+                                                lstOrdenador.Add(CStr(Valor("SELECT strOrdenador FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
+                                            Next
+                                        End Sub)
+        Assert.Contains("Contraseña Incorrecta", lstMensajes)
+        Assert.Equal({"OTRO", Environment.MachineName}, lstOrdenador)
+        Assert.True(CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
+    End Sub
+
+    <Fact>
+    Public Sub CambioDeConexionSeNiegaConVentanasAbiertasYSiNoRecargaLaEmpresa()
+        Dim frmAbierta As New Form With {.Name = "frmClientes"}
+        frmAbierta.Show()
+        Dim bAcceso = False
+        Acceso(Sub(frmP) Llamar(frmP, "bbiCambioConexion_ItemClick", Nothing, Nothing), Sub(f) bAcceso = True)
+        frmAbierta.Close()
+        Assert.False(bAcceso)
+        Assert.Contains("Imposible cambiar de usuario o empresa. Debe cerrar todas las ventanas abiertas.", lstMensajes)
+        programa.Funciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET bolConectado=0")
+        programa.Funciones.ExecuteSql("UPDATE ConfiguracionGeneral SET bMultiAlmacen=0 WHERE Id=1")
+        Dim frmMain As Object = Nothing
+        Acceso(Sub(frmP)
+                   frmMain = frmP
+                   Llamar(frmP, "bbiCambioConexion_ItemClick", Nothing, Nothing)
+               End Sub, Sub(f) Entrar(f, "1"))
+        Assert.Equal(DevExpress.XtraBars.BarItemVisibility.Never, Ctl(frmMain, "btnAlmacenes").Visibility)
+        Assert.True(CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
+    End Sub
+
+    ' Conexiones a empresas desde las utilidades del acceso: se crea una nueva; sin nombre de empresa se avisa.
+    Private Function NuevaConexion(sBoton As String, sEmpresa As String) As Boolean
+        PrepararCarpeta()
+        Dim sServidor = New SqlClient.SqlConnectionStringBuilder(programa.CadenaConexion).DataSource
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Try
+            Return Dialogo(Sub() Llamar(New frmUtilidades, sBoton, Nothing, Nothing),
+                               Sub(f)
+                                   Dim Buscar = Function(s As String) f.Controls.Find(s, True).Single()
+                                   CType(Buscar("cmdNueva"), Button).PerformClick()
+                                   Buscar("cboEmpresas").Text = sEmpresa
+                                   Buscar("cboServer").Text = sServidor
+                                   CType(Buscar("rgSqlConnect"), DevExpress.XtraEditors.RadioGroup).EditValue = False
+                                   Buscar("teLogin").Text = "torralio"
+                                   Buscar("tePassword").Text = "torralio"
+                                   Buscar("cboBDName").Text = "TorraLio"
+                                   CType(Buscar("btnAceptar"), Button).PerformClick()
+                                   Application.DoEvents()
+                               End Sub)
+        Finally
+            tmr.Stop()
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub ConexionDeEmpresaNuevaSeGuardaEnConexiones()
+        Assert.False(NuevaConexion("cmdConexiones_Click", ""))
+        Assert.Contains("Introduzca el nombre de la Empresa", lstMensajes)
+        Assert.True(NuevaConexion("cmdConexiones_Click", "SEGUNDA EMPRESA"))
+        Dim xml = XDocument.Load(Path.Combine(sCarpeta, "Conexiones.xml"))
+        Assert.Equal({"EMPRESA DE PRUEBAS", "SEGUNDA EMPRESA"}, xml.Root.Elements("Conexion").Select(Function(x) x.Element("Empresa").Value))
+    End Sub
+
+    <Fact>
+    Public Sub ConexionDeEmpresaExternaSeGuardaEnEmpresasExternas()
+        Assert.True(NuevaConexion("cmdConecEmpExt_Click", "EMPRESA EXTERNA"))
+        Dim xml = XDocument.Load(Path.Combine(sCarpeta, "EmpresasExternas.xml"))
+        Assert.Equal("EMPRESA EXTERNA", xml.Root.Elements("Conexion").Last().Element("Empresa").Value)
+        Assert.Single(XDocument.Load(Path.Combine(sCarpeta, "Conexiones.xml")).Root.Elements("Conexion"))
+        Assert.Equal("\Conexiones.xml", ProgramaPrueba.Programa.GetType("CommonBAS").GetField("m_connConexiones").GetValue(Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub UtilidadesDelAccesoActualizanLaBase()
+        programa.Funciones.ExecuteSql("ALTER TABLE AvisosAlquiler DROP CONSTRAINT DF_AvisosAlquiler_bolEnviamos")
+        programa.Funciones.ExecuteSql("ALTER TABLE AvisosAlquiler DROP COLUMN bolEnviamos")
+        Assert.False(programa.Funciones.existeCampo("AvisosAlquiler", "bolEnviamos"))
+        Llamar(New frmUtilidades, "cmdActuBD_Click", Nothing, Nothing)
+        Assert.True(programa.Funciones.existeCampo("AvisosAlquiler", "bolEnviamos"))
+    End Sub
+
+    <Fact>
+    Public Sub CerrarTodasLasVentanasCierraLasQueTienenNombre()
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim aVentanas = {New Form With {.Name = "frmClientes"}, New Form With {.Name = "frmArticulos"}, New Form}
+        For Each f In aVentanas
+            f.Show()
+        Next
+        Llamar(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), "btnCerrarVentanas_ItemClick", Nothing, Nothing)
+        ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        Assert.Equal({True, True, False}, aVentanas.Select(Function(f) f.IsDisposed))
+        aVentanas(2).Close()
+    End Sub
+
+    <Fact>
+    Public Sub SkinSeNiegaConVentanasAbiertasYSiNoSeGuardaYCambiaElIcono()
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim frmMain = ProgramaPrueba.ObjetoGlobal("frmPrincipal")
+        programa.Funciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET sSkinGPM='Calmness' WHERE numIdUsuario=1")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frmAbierta As New Form With {.Name = "frmClientes"}
+        frmAbierta.Show()
+        Llamar(frmMain, "bbSkinNegro_ItemClick", Nothing, Nothing)
+        frmAbierta.Close()
+        Dim sSkinNegado = Valor("SELECT sSkinGPM FROM ConfiguracionUsuarios WHERE numIdUsuario=1")
+        Dim sIcono = ""
+        Try
+            Llamar(frmMain, "bbSkinNegro_ItemClick", Nothing, Nothing)
+        Catch ex As TargetInvocationException When TypeOf ex.InnerException Is FileNotFoundException
+            ' El icono se lee junto al ejecutable, que aquí es el de xunit: ha de ir con el programa (TorraLio.exe).
+            sIcono = Path.Combine(Path.GetDirectoryName(ProgramaPrueba.Programa.Location), Path.GetFileName(CType(ex.InnerException, FileNotFoundException).FileName))
+        End Try
+        tmr.Stop()
+        ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        Assert.Equal("Calmness", sSkinNegado)
+        Assert.Contains("Para Cambiar al Skin Negro antes debe de Cerrar Todas las Ventanas", lstMensajes)
+        Assert.Equal("Sharpness", Valor("SELECT sSkinGPM FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+        Assert.Equal(Color.DimGray, CType(Ctl(frmMain, "documentManager"), DevExpress.XtraBars.Docking2010.DocumentManager).View.Appearance.BackColor)
+        Assert.EndsWith("GesinproIconoB.ico", sIcono)
+        Using ico As New Icon(sIcono)
+        End Using
+    End Sub
+
+    Private Shared Function ObjetoSinUso() As WeakReference
+        Return New WeakReference(New Byte(1000000) {})
+    End Function
+
+    <Fact>
+    Public Sub LiberarMemoriaRecogeLosObjetosSinUso()
+        Dim wr = ObjetoSinUso()
+        Llamar(New frmMain(""), "BarButtonItem9_ItemClick", Nothing, Nothing)
+        Assert.False(wr.IsAlive)
+    End Sub
+
+    <Fact>
+    Public Sub SalirSeNiegaConVentanasAbiertasYSiNoBorraLosBloqueosYGuardaLaVentana()
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim frmMain = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        frmMain.Width = 1111
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Bloqueos (IdUsuario, strTabla, strRegistro) VALUES (1, @p0, @p1)", "Clientes", "1")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frmAbierta As New Form With {.Name = "frmClientes"}
+        frmAbierta.Show()
+        Dim eNegado As New CancelEventArgs
+        Llamar(frmMain, "frmMain_Closing", Nothing, eNegado)
+        frmAbierta.Close()
+        Dim nBloqueos = CInt(Valor("SELECT COUNT(*) FROM Bloqueos WHERE IdUsuario=1"))
+        Dim eSalir As New CancelEventArgs
+        Llamar(frmMain, "frmMain_Closing", Nothing, eSalir)
+        tmr.Stop()
+        ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        Assert.True(eNegado.Cancel)
+        Assert.Equal(1, nBloqueos)
+        Assert.False(eSalir.Cancel)
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM Bloqueos WHERE IdUsuario=1")))
+        Assert.Equal(1111, CInt(Valor("SELECT nWi FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM Inciden WHERE strDatos=@p0", "Finalización de Sesión de TorraLio")))
+    End Sub
+
+    ' El selector de familias de la búsqueda de artículos recorre las filas de la consulta (For Each dr As DataRow).
+    <Fact>
+    Public Sub SelectorDeFamiliasMuestraLasFamilias()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Familias (strCdFamilia, strDescripcion) VALUES (@p0, @p1), (@p2, @p3)", "F1", "LUCES", "F2", "SONIDO")
+        Dim ctlSelector As New ctlSelectorFamSubFam
+        ctlSelector.CargarFamilias()
+        Assert.Equal({"LUCES", "SONIDO"}, CType(CType(Ctl(ctlSelector, "grdFamilias"), DevExpress.XtraGrid.GridControl).DataSource, IEnumerable).Cast(Of Object)().Select(Function(x) CStr(CallByName(x, "strDescripcion", CallType.Get))))
+    End Sub
+
+    ' Tras el acceso (permisos de la cinta del administrador y cinta minimizada), la pestaña C.R.M. muestra los elementos de sus grupos.
+    <Fact>
+    Public Sub CintaMinimizadaMuestraAlAdministradorLosElementosDelCRM()
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        Try
+            ProgramaPrueba.Invocar("modConfiguracionRibbon", "ConfiguracionAccesosBarra")
+            Dim rbn = CType(Ctl(frmP, "RibbonControl1"), DevExpress.XtraBars.Ribbon.RibbonControl)
+            rbn.Minimized = True
+            Reflejo.MostrarPrincipal()
+            Dim Vistas = Function() rbn.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)())
+            Vistas().First(Function(v) v.Text = "C.R.M.").PerformClick()
+            Application.DoEvents()
+            Dim lstCRM = CType(Ctl(frmP, "rpCRM"), DevExpress.XtraBars.Ribbon.RibbonPage).Groups.SelectMany(Function(g) g.ItemLinks.Cast(Of DevExpress.XtraBars.BarItemLink)()).Select(Function(l) l.Item.Caption).ToList()
+            Assert.Equal(12, lstCRM.Count)
+            Assert.Empty(lstCRM.Except(Vistas().Where(Function(v) v.Visible).Select(Function(v) v.Text)))
+        Finally
+            frmP.Hide()
+            ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        End Try
     End Sub
 End Class

@@ -52,6 +52,29 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
+    ' J151: Tesorería Proveedores (frmMain.btnTesoreriaPro_ItemClick): los vencimientos de proveedores, sin vista de remesas; Pendientes deja los que faltan por pagar.
+    <Fact>
+    Public Sub TesoreriaProveedoresMuestraVencimientosPendientes()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (701, 'SONIDO PRO SL')")
+        For Each o In {New Object() {"P-0001/1", 300.0, 300.0}, New Object() {"P-0002/1", 150.0, 0.0}}
+            programa.Funciones.EjecutarSqlParam("INSERT INTO VtosProveedores (strNumRecibo, strNumFactura, numCdProveedor, strNombre, numImporteVto, numPendienteVto, fecFechaVto, fecFechaFactura, strConcepto, bolPendiente, bolCobrado, numCdFormaPago) " &
+                                                "VALUES (@p0, @p0, 701, 'SONIDO PRO SL', @p1, @p2, @p3, @p3, 'FACTURA ' + @p0, @p4, @p5, 1)", o(0), o(1), o(2), New Date(2026, 4, 10), o(2) <> 0, o(2) = 0)
+        Next
+        MostrarPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        Llamar(frmP, "btnTesoreriaPro_ItemClick", Nothing, Nothing)
+        Application.DoEvents()
+        Dim frm = frmP.MdiChildren.Single(Function(x) x.Text = "TESORERIA PROVEEDORES")
+        Dim ctlV As Object = Ctl(frm, "CtlVencimientosII1")
+        Assert.False(CBool(ctlV.nbRemesados.Visible))
+        Assert.Contains("P-0002/1", Recibos(ctlV))
+        Llamar(ctlV, "nbPendientes_ElementClick", Nothing, Nothing)
+        Assert.Contains("P-0001/1", Recibos(ctlV))
+        Assert.DoesNotContain("P-0002/1", Recibos(ctlV))
+        Assert.DoesNotContain("A-0001/1", Recibos(ctlV))
+        frm.Close()
+    End Sub
+
     ' Gestión Cajas (frmMain.btnGestionCajas_ItemClick): cobro en efectivo de un recibo pendiente.
     <Fact>
     Public Sub CajaCobraUnRecibo()
@@ -155,6 +178,61 @@ Public Class TesoreriaTests
         Assert.Contains("430000801", aLineas(1))
         Assert.Equal(Chr(26), aLineas(7))
         Assert.Equal(0, Filas("SELECT ASIEN FROM XDiario WHERE ASIEN>=@p0 AND BOLTRAS=0", nAsiento).Rows.Count)
+    End Sub
+
+    ' J162, CONTA PLUS: los apuntes elegidos se escriben en XDiario.dbf (dBASE IV, como lo lee CONTA PLUS) y quedan traspasados.
+    <Fact>
+    Public Sub TraspasoContaPlusEscribeXDiarioDbf()
+        Dim f = programa.Funciones
+        Dim nAsiento = CLng(f.ContadorPorMaximo("XDiario", "ASIEN"))
+        f.insertaLineaAsi(80, 0, New Date(2026, 5, 4), nAsiento, "A-0201", "430000801", "FACTURA A-0201", "TALLERES SUR", "FacClientes", "A")
+        f.insertaLineaAsi(0, 80, New Date(2026, 5, 4), nAsiento, "A-0201", "700000021", "FACTURA A-0201", "VENTAS", "FacClientes", "A")
+        Dim sRuta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "contaplus-" & Guid.NewGuid().ToString("N"))).FullName
+        f.EjecutarSqlParam("UPDATE ConfiguracionGeneral SET strRutaContabilidad=@p0 WHERE Id=1", sRuta)
+        ProgramaPrueba.Invocar("modInicio", "CargarConfiguracionGeneral")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmTraspasoAsientos"))
+        frm.Show()
+        Application.DoEvents()
+        Ctl(frm, "txtAsienDesde").EditValue = nAsiento
+        Ctl(frm, "txtAsienHasta").EditValue = nAsiento
+        Ctl(frm, "dtFechaDesde").EditValue = New Date(2026, 5, 1)
+        Ctl(frm, "dtFechaHasta").EditValue = New Date(2026, 5, 31)
+        Llamar(frm, "btnSeleccionar_Click", Nothing, EventArgs.Empty)
+        Llamar(frm, "nbAceptar_ElementClick", Nothing, Nothing)
+        tmr.Stop()
+        frm.Close()
+        Dim aDbf = IO.File.ReadAllBytes(sRuta & "\XDiario.dbf")
+        Dim nCampos = (BitConverter.ToInt16(aDbf, 8) - 33) \ 32
+        Dim aNombres = Enumerable.Range(0, nCampos).Select(Function(i) Text.Encoding.ASCII.GetString(aDbf, 32 + 32 * i, 11).TrimEnd(ChrW(0))).ToList()
+        Assert.Equal(3, CInt(aDbf(0)))
+        Assert.Equal(2, BitConverter.ToInt32(aDbf, 4))
+        Dim Valor = Function(nRegistro As Integer, sCampo As String)
+                        Dim nPos = BitConverter.ToInt16(aDbf, 8) + nRegistro * BitConverter.ToInt16(aDbf, 10) + 1
+                        For i = 0 To aNombres.IndexOf(sCampo) - 1
+                            nPos += aDbf(32 + 32 * i + 16)
+                        Next
+                        Return Text.Encoding.ASCII.GetString(aDbf, nPos, aDbf(32 + 32 * aNombres.IndexOf(sCampo) + 16)).Trim()
+                    End Function
+        Assert.Equal({"430000801", "20260504", "80.000000", "A-0201"}, {Valor(0, "SUBCTA"), Valor(0, "FECHA"), Valor(0, "EURODEBE"), Valor(0, "sDOCUMENTO")})
+        Assert.Equal(0, Filas("SELECT ASIEN FROM XDiario WHERE ASIEN=@p0 AND BOLTRAS=0", nAsiento).Rows.Count)
+    End Sub
+
+    ' J162, A3 ASESOR: sin el código de empresa A3 de la configuración general no se escribe SUENLACE.DAT.
+    <Fact>
+    Public Sub TraspasoA3SinCodigoDeEmpresaNoEscribe()
+        Dim sRuta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "a3-" & Guid.NewGuid().ToString("N"))).FullName
+        programa.Funciones.EjecutarSqlParam("UPDATE ConfiguracionGeneral SET strRutaContabilidad=@p0, strCodEmpA3='' WHERE Id=1", sRuta)
+        ProgramaPrueba.Invocar("modInicio", "CargarConfiguracionGeneral")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmTraspasoAsientos"))
+        frm.Show()
+        Application.DoEvents()
+        Llamar(frm, "nbAceptarA3Software_ElementClick", Nothing, Nothing)
+        tmr.Stop()
+        frm.Close()
+        Assert.Contains(lstMensajes, Function(s) s.Contains("Código de Empresa A3"))
+        Assert.False(IO.File.Exists(sRuta & "\SUENLACE.DAT"))
     End Sub
 
     ' Introducir asientos (frmMain.btnIntroAsientos_ItemClick): líneas sin título o descuadradas no pasan; cuadrado, pasa a XDiario.

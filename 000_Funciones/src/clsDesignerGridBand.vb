@@ -51,6 +51,8 @@ Public Class clsDesignerGridBand
                                            ByVal sTitulo As String, ByVal sTabla As String)
 
         CrearColumnas(objVista, sTituloBanda, sDatosGridView, sTitulo, Nothing)
+        ' La misma vista muestra una tabla u otra: su Tag es la de ahora (la leen sus eventos y los que la llaman).
+        objVista.Tag = sTabla
 
     End Sub
 

@@ -68,6 +68,8 @@ Partial Public Class clsFunciones
     End Function
 
     Public Function Redondear(ByVal nValor As Object, ByVal nDecimales As Integer) As Double
+        Dim rValor As Double = QuitarNuloN(nValor)
+        If Double.IsInfinity(rValor) OrElse Double.IsNaN(rValor) Then Return rValor ' un porcentaje sobre cero queda como está
         Return CDbl(RedondearDec(nValor, nDecimales))
     End Function
 

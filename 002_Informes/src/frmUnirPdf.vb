@@ -41,7 +41,8 @@ Public Class frmUnirPdf
 
         Dim Doc = New iTextSharp.text.Document()
         Dim writer As iTextSharp.text.pdf.PdfWriter
-        writer = iTextSharp.text.pdf.PdfWriter.GetInstance(Doc, New FileStream(Dest, FileMode.Create))
+        Dim fsDestino As New FileStream(Dest, FileMode.Create)
+        writer = iTextSharp.text.pdf.PdfWriter.GetInstance(Doc, fsDestino)
 
         ' Encryption has to be set before Doc.Open. The same text is both the user and owner
         ' password, only copying is allowed, and AES-128 is used. Because moves and deletions also
@@ -67,6 +68,8 @@ Public Class frmUnirPdf
         ' The document must be closed so the file is complete before the viewer loads it.
         Doc.Close()
         writer.Close()
+        ' The PDF library in use leaves the file open after writer.Close, and the next rebuild rewrites it.
+        fsDestino.Close()
         CtlVisorPDF1.PdfViewer1.CloseDocument()
         CtlVisorPDF1.PdfViewer1.LoadDocument(Dest)
 
@@ -115,7 +118,8 @@ Public Class frmUnirPdf
                 ' Unlike Recomponerdoc, this rebuild never applies the password.
                 Dim Doc = New iTextSharp.text.Document()
                 Dim writer As iTextSharp.text.pdf.PdfWriter
-                writer = iTextSharp.text.pdf.PdfWriter.GetInstance(Doc, New FileStream(Dest, FileMode.Create))
+                Dim fsDestino As New FileStream(Dest, FileMode.Create)
+                writer = iTextSharp.text.pdf.PdfWriter.GetInstance(Doc, fsDestino)
                 Doc.Open()
                 For i = 0 To lbcListapdfRuta.ItemCount - 1
                     lbcListapdfRuta.SelectedIndex = i
@@ -128,6 +132,8 @@ Public Class frmUnirPdf
                 Next
                 Doc.Close()
                 writer.Close()
+                ' The PDF library in use leaves the file open after writer.Close, and the next rebuild rewrites it.
+                fsDestino.Close()
                 CtlVisorPDF1.PdfViewer1.CloseDocument()
                 CtlVisorPDF1.PdfViewer1.LoadDocument(Dest)
                 CtlVisorPDF1.Visible = True
@@ -164,7 +170,8 @@ Public Class frmUnirPdf
                             lbcListapdfRuta.Items.Add(listaficheros(i))
                             Dim Doc = New iTextSharp.text.Document()
                             Dim writer As iTextSharp.text.pdf.PdfWriter
-                            writer = iTextSharp.text.pdf.PdfWriter.GetInstance(Doc, New FileStream(Dest, FileMode.Create))
+                            Dim fsDestino As New FileStream(Dest, FileMode.Create)
+                            writer = iTextSharp.text.pdf.PdfWriter.GetInstance(Doc, fsDestino)
                             Doc.Open()
 
                             For j = 0 To lbcListapdfRuta.ItemCount - 1
@@ -178,6 +185,8 @@ Public Class frmUnirPdf
                             Next
                             Doc.Close()
                             writer.Close()
+                            ' The PDF library in use leaves the file open after writer.Close, and the next rebuild rewrites it.
+                            fsDestino.Close()
                             CtlVisorPDF1.PdfViewer1.CloseDocument()
                             CtlVisorPDF1.PdfViewer1.LoadDocument(Dest)
                             CtlVisorPDF1.Visible = True

@@ -43,12 +43,8 @@ Partial Public Class ctlEstrategiaComercial
     ''' its range. It reads 0 until something assigns it.
     ''' </summary>
     Public sAñoElegido As Integer
-    ''' <summary>
-    ''' Both helpers are Nothing until created, and any member access before that throws
-    ''' NullReferenceException.
-    ''' </summary>
-    Private clsControlscBuscar As Funciones.clsBuscarGridSearchControl
-    Private clsControlscPresupuestos As Funciones.clsBuscarGridSearchControl
+    Private clsControlscBuscar As New Funciones.clsBuscarGridSearchControl
+    Private clsControlscPresupuestos As New Funciones.clsBuscarGridSearchControl
     ''' <summary>
     ''' Like every Boolean field in VB, these flags start as False. They keep whatever value is
     ''' assigned for as long as the control instance exists, since they are instance fields and not

@@ -127,7 +127,7 @@ Public Class frmFacturasAuto
         sValores = sValores & ",'" & Format(dtFecha.EditValue, "dd/MM/yyyy") & "'"
         sCampos = sCampos & ",strSerie"
         sValores = sValores & ",'A'"
-        sCampos = sCampos & ",numCdCliente" & struCmposDocu.sCampoCodCliProDoc
+        sCampos = sCampos & ",numCdCliente"
         sValores = sValores & "," & CStr(nNumCdCli)
         sSQL = "SELECT * FROM Clientes WHERE numCdCliente=" & nNumCdCli
         Dim dt = objFunciones.LlenarDataTable(sSQL)

@@ -45,7 +45,7 @@ Public Class frmIADescripciones
             Dim json As New JObject(New JProperty("model", "gpt-3.5-turbo"),
                 New JProperty("messages", New JArray(New JObject(New JProperty("role", "user"),
                     New JProperty("content", "Escribe una descripción comercial breve, en una sola frase, para un presupuesto del artículo: " & sDescripcion)))))
-            Dim response As HttpResponseMessage = Await client.PostAsync("https://api.openai.com/v1/chat/completions", New StringContent(json.ToString(), Encoding.UTF8, "application/json"))
+            Dim response As HttpResponseMessage = Await client.PostAsync(My.Settings.UrlApiOpenAI & "chat/completions", New StringContent(json.ToString(), Encoding.UTF8, "application/json"))
             Dim resultJson As String = Await response.Content.ReadAsStringAsync()
             If Not response.IsSuccessStatusCode Then Throw New Exception(response.ReasonPhrase & vbNewLine & resultJson)
             Return JObject.Parse(resultJson)("choices")(0)("message")("content").ToString().Trim()

@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress: the types of DevExpress.XtraBars.Ribbon that the program uses (ribbon, pages, groups, status bar, ribbon form, gallery).
-' The ribbon is a strip of page tabs over a strip with the groups of the selected page.
+' The ribbon is a strip of page tabs over a strip with the groups of the selected page (in as many rows as its width needs);
+' minimized, a tab shows its page until one of its items is clicked.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Repository
@@ -35,9 +36,10 @@ Namespace DevExpress.XtraBars.Ribbon
         Implements ISupportInitialize, Utils.Menu.IDXMenuManager
 
         Private ReadOnly _pestañas As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.Top}
-        Private ReadOnly _cinta As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.Top, .ImageScalingSize = New Size(24, 24)}
+        Private ReadOnly _cinta As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.Top, .ImageScalingSize = New Size(24, 24), .LayoutStyle = ToolStripLayoutStyle.Flow}
         Private _selectedPage As RibbonPage
         Private _minimized As Boolean
+        Private _desplegada As Boolean
         Private _iniciando As Boolean
 
         Public Event ItemClick As ItemClickEventHandler
@@ -85,6 +87,7 @@ Namespace DevExpress.XtraBars.Ribbon
             End Get
             Set(value As Boolean)
                 _minimized = value
+                _desplegada = False
                 Reconstruir()
             End Set
         End Property
@@ -103,6 +106,14 @@ Namespace DevExpress.XtraBars.Ribbon
             RaiseEvent ItemClick(Me, e)
         End Sub
 
+        ''' <summary>La página desplegada sobre una cinta minimizada se pliega antes de que actúe el elemento pulsado.</summary>
+        Friend Sub Plegar()
+            If Not _desplegada Then Return
+            _desplegada = False
+            _cinta.Visible = False
+            AjustarAlto()
+        End Sub
+
         ''' <summary>Vuelve a pintar pestañas y grupos tras cualquier cambio de páginas, grupos o visibilidad.</summary>
         Friend Sub Reconstruir()
             If _iniciando Then Return
@@ -116,7 +127,15 @@ Namespace DevExpress.XtraBars.Ribbon
                 Dim pagina As RibbonPage = visibles(i)
                 Dim boton As New ToolStripButton(pagina.Text) With {.Checked = pagina Is _selectedPage}
                 AddHandler boton.Click, Sub()
-                                            If pagina Is _selectedPage Then Minimized = Not _minimized Else SelectedPage = pagina
+                                            ' Minimizada, la pestaña despliega su página; la pestaña de la página que se ve minimiza o fija la cinta.
+                                            If _minimized AndAlso Not _desplegada Then
+                                                _desplegada = True
+                                                SelectedPage = pagina
+                                            ElseIf pagina Is _selectedPage Then
+                                                Minimized = Not _minimized
+                                            Else
+                                                SelectedPage = pagina
+                                            End If
                                         End Sub
                 _pestañas.Items.Insert(i, boton)
             Next
@@ -131,8 +150,19 @@ Namespace DevExpress.XtraBars.Ribbon
                 Next
             End If
             BarItem.Rellenar(_cinta.Items, links, False)
-            _cinta.Visible = Not _minimized
-            Height = _pestañas.PreferredSize.Height + If(_minimized, 0, _cinta.PreferredSize.Height)
+            _cinta.Visible = Not _minimized OrElse _desplegada
+            AjustarAlto()
+        End Sub
+
+        ''' <summary>Las pestañas y, si se ven, los elementos de la página en las filas que pide el ancho.</summary>
+        Private Sub AjustarAlto()
+            Dim numAlto As Integer = _pestañas.PreferredSize.Height + If(_minimized AndAlso Not _desplegada, 0, _cinta.GetPreferredSize(New Size(Width, 0)).Height)
+            If Height <> numAlto Then Height = numAlto
+        End Sub
+
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            AjustarAlto()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -142,6 +142,7 @@ Namespace DevExpress.XtraBars
         ''' <summary>Lo que pasa cuando el usuario pulsa el elemento.</summary>
         Friend Overridable Sub Pulsar()
             Dim e As New ItemClickEventArgs(Me)
+            Ribbon?.Plegar()
             RaiseEvent ItemClick(Me, e)
             Ribbon?.AvisarItemClick(e)
             Actualizar()
@@ -263,13 +264,40 @@ Namespace DevExpress.XtraBars
             End Set
         End Property
 
+        ''' <summary>Con una barra de progreso, su título: el porcentaje del valor entre Minimum y Maximum (o el valor, sin PercentView).</summary>
         Protected Overrides Function TextoVista() As String
-            Return (Caption & " " & Convert.ToString(_editValue)).Trim()
+            Dim barra = TryCast(Edit, RepositoryItemProgressBar)
+            If barra Is Nothing Then Return (Caption & " " & Convert.ToString(_editValue)).Trim()
+            If Not barra.ShowTitle Then Return Caption
+            Return (Caption & " " & If(barra.PercentView, CInt(Fraccion() * 100) & "%", CStr(CInt(Val(_editValue))))).Trim()
+        End Function
+
+        Private Function Fraccion() As Double
+            Dim barra = TryCast(Edit, RepositoryItemProgressBar)
+            If barra Is Nothing OrElse barra.Maximum <= barra.Minimum OrElse Not IsNumeric(_editValue) Then Return 0
+            Return Math.Min(1, Math.Max(0, (CDbl(_editValue) - barra.Minimum) / (barra.Maximum - barra.Minimum)))
         End Function
 
         Friend Overrides Function CrearVista(enMenu As Boolean) As ToolStripItem
-            Return Registrar(New ToolStripLabel())
+            Return Registrar(If(TypeOf Edit Is RepositoryItemProgressBar, New VistaProgreso With {.AutoSize = False, .Width = If(EditWidth > 0, EditWidth, 150)}, New ToolStripLabel()))
         End Function
+
+        Protected Overrides Sub ActualizarVista(vista As ToolStripItem)
+            MyBase.ActualizarVista(vista)
+            If TypeOf vista Is VistaProgreso Then CType(vista, VistaProgreso).Fraccion = Fraccion()
+        End Sub
+
+        ''' <summary>La barra de progreso en una barra: la parte llena y el título encima.</summary>
+        Private Class VistaProgreso
+            Inherits ToolStripLabel
+            Friend Fraccion As Double
+            Protected Overrides Sub OnPaint(e As PaintEventArgs)
+                Dim zona As New Rectangle(0, 2, Width - 1, Height - 5)
+                e.Graphics.FillRectangle(SystemBrushes.Highlight, zona.X, zona.Y, CInt(zona.Width * Fraccion), zona.Height)
+                e.Graphics.DrawRectangle(SystemPens.ControlDark, zona)
+                TextRenderer.DrawText(e.Graphics, Text, Font, zona, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+            End Sub
+        End Class
     End Class
 
     ''' <summary>Elemento con un submenú formado por sus enlaces.</summary>

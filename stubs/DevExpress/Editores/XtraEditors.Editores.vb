@@ -364,7 +364,7 @@ Namespace DevExpress.XtraEditors
             If _box Is Nothing Then Return
             Dim p As RepositoryItemTextEdit = Properties
             _box.ReadOnly = p.ReadOnly
-            If p.PasswordChar <> Nothing Then _box.PasswordChar = p.PasswordChar
+            _box.PasswordChar = p.PasswordChar
             _box.BorderStyle = If(BorderStyle = BorderStyles.NoBorder OrElse p.BorderStyle = BorderStyles.NoBorder,
                                   System.Windows.Forms.BorderStyle.None, System.Windows.Forms.BorderStyle.FixedSingle)
             If p.Appearance.HasFont Then _box.Font = p.Appearance.Font

@@ -154,7 +154,18 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property UseAdvancedMode As DefaultBoolean = DefaultBoolean.Default
         Public Property UseMaskAsDisplayFormat As Boolean
         Public Property ValidateOnEnterKey As Boolean
+        Private _passwordChar As Char
+
+        ''' <summary>The character that hides what is typed (Nothing shows it), applied to the editor when set.</summary>
         Public Property PasswordChar As Char
+            Get
+                Return _passwordChar
+            End Get
+            Set(value As Char)
+                _passwordChar = value
+                If OwnerEdit IsNot Nothing Then OwnerEdit.OnPropertiesChanged()
+            End Set
+        End Property
         Public Property NullValuePrompt As String = ""
 
         ''' <summary>Numeric (MaskManagerType NumericMaskManager or MaskType.Numeric), date or plain text.</summary>

@@ -167,6 +167,39 @@ Namespace DevExpress.XtraEditors
                 Return DevExpress.LookAndFeel.UserLookAndFeel.Default
             End Get
         End Property
+
+        ' A modal form that disposes itself in its Closed handler: Mono raises Closed inside Close, and ShowDialog waits
+        ' forever once the window is gone; as on Windows, it is hidden now (which ends ShowDialog) and disposed after.
+        Private bLiberarTrasModal As Boolean
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso Modal AndAlso IsHandleCreated Then
+                Hide()
+                If Not bLiberarTrasModal Then AddHandler Application.Idle, AddressOf LiberarTrasModal
+                bLiberarTrasModal = True
+                Return
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
+        Private Sub LiberarTrasModal(sender As Object, e As EventArgs)
+            If Modal Then Return
+            RemoveHandler Application.Idle, AddressOf LiberarTrasModal
+            Dispose()
+        End Sub
+
+        ' A form closed in its own Load: Mono still moves it after the Load (its MDI manager then fails on the window
+        ' already gone); as on Windows, the closed form stays closed.
+        Protected Overrides Sub OnLocationChanged(e As EventArgs)
+            If IsDisposed OrElse Disposing Then Return
+            MyBase.OnLocationChanged(e)
+        End Sub
+
+        ' Close on a disabled form (AbrirFrmEspereConBloqueo disables them all): Mono ignores its WM_CLOSE; as on Windows, it closes.
+        Protected Overrides Sub WndProc(ByRef m As Message)
+            If m.Msg = &H10 AndAlso Not Enabled Then Enabled = True
+            MyBase.WndProc(m)
+        End Sub
     End Class
 
     ''' <summary>A DevExpress user control: a Windows Forms UserControl.</summary>
@@ -383,6 +416,29 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
             MyBase.OnHandleCreated(e)
             Appearance_Changed(Me, EventArgs.Empty)
+            Reapilar()
+        End Sub
+
+        Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            Reapilar()
+        End Sub
+
+        Private Shared ReadOnly _apilando As New HashSet(Of Control)
+
+        ''' <summary>
+        ''' Under Mono a label's window can end up above the controls added after it (a label filling a panel as its
+        ''' background then hides them): once it is shown, its container's windows are stacked again in the order of Controls.
+        ''' </summary>
+        Private Sub Reapilar()
+            Dim contenedor As Control = Parent
+            If Not Visible OrElse Not IsHandleCreated OrElse contenedor Is Nothing OrElse Not _apilando.Add(contenedor) Then Return
+            BeginInvoke(Sub()
+                            _apilando.Remove(contenedor)
+                            For Each c As Control In contenedor.Controls.Cast(Of Control)().Reverse().ToList()
+                                c.BringToFront()
+                            Next
+                        End Sub)
         End Sub
     End Class
 
@@ -512,24 +568,38 @@ Namespace DevExpress.XtraEditors
             Return DevExpress.Utils.Html.DxHtmlElement.Analizar(If(HtmlTemplates.Count > 0, HtmlTemplates(0).Template, ""))
         End Function
 
-        ''' <summary>An item shows its template's texts (with the item's fields) after CustomizeItem, or its plain text.</summary>
+        ''' <summary>The elements drawn for each item, where a click looks for the element under the mouse.</summary>
+        Private ReadOnly _dibujados As New Dictionary(Of Integer, DevExpress.Utils.Html.DxHtmlElement)
+
+        ''' <summary>An item shows its template's texts (with the item's fields) after CustomizeItem, or its plain text; each empty element with an id is a badge at the right, in the colour the code set.</summary>
         Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
             If e.Index < 0 OrElse e.Index >= Items.Count Then Return
             e.DrawBackground()
             Dim item As Object = Items(e.Index)
             Dim elemento = Plantilla()
             If HtmlTemplates.Count > 0 Then RaiseEvent CustomizeItem(Me, New CustomizeTemplatedItemEventArgs(e.Index, item, elemento))
+            ' The elements take the item's area; those with text, the lines where they are drawn.
+            For Each el In elemento.Visibles().Where(Function(h) h.TagName <> "")
+                el.Zona = e.Bounds
+            Next
             If elemento.InnerText.Trim() <> "" Then
                 elemento.Pintar(e.Graphics, e.Bounds, e.Font, item)
             Else
                 TextRenderer.DrawText(e.Graphics, GetItemText(item), e.Font, e.Bounds, e.ForeColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
             End If
-            Dim fondo As Color = elemento.FondoDestacado()
-            If Not fondo.IsEmpty Then
-                Using pincel As New SolidBrush(fondo)
-                    e.Graphics.FillEllipse(pincel, e.Bounds.Right - 16, e.Bounds.Top + 4, 10, 10)
-                End Using
-            End If
+            Dim x As Integer = e.Bounds.Right - 16
+            For Each insignia In elemento.Visibles().Where(Function(el) el.Id <> "" AndAlso el.InnerText.Trim() = "")
+                insignia.Zona = New Rectangle(x, e.Bounds.Top + 4, 12, 12)
+                If insignia.Style.BackColor.IsEmpty Then
+                    e.Graphics.DrawEllipse(Pens.Gray, insignia.Zona)
+                Else
+                    Using pincel As New SolidBrush(insignia.Style.BackColor)
+                        e.Graphics.FillEllipse(pincel, insignia.Zona)
+                    End Using
+                End If
+                x -= 16
+            Next
+            _dibujados(e.Index) = elemento
             e.DrawFocusRectangle()
         End Sub
         Public ReadOnly Property HtmlTemplates As New HtmlTemplateCollection
@@ -544,6 +614,32 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
+        ' As on Windows, an item inserted at or before the selected one leaves the selection on the same item (Mono's list
+        ' box keeps the index instead).
+        Public Class ListBoxItemCollection
+            Inherits ListBox.ObjectCollection
+            Private ReadOnly _lista As ListBox
+            Public Sub New(owner As ListBox)
+                MyBase.New(owner)
+                _lista = owner
+            End Sub
+            Public Shadows Sub Insert(index As Integer, item As Object)
+                Dim nElegido As Integer = _lista.SelectedIndex
+                MyBase.Insert(index, item)
+                If nElegido >= 0 AndAlso index <= nElegido Then _lista.SelectedIndex = nElegido + 1
+            End Sub
+        End Class
+
+        Protected Overrides Function CreateItemCollection() As ListBox.ObjectCollection
+            Return New ListBoxItemCollection(Me)
+        End Function
+
+        Public Shadows ReadOnly Property Items As ListBoxItemCollection
+            Get
+                Return DirectCast(MyBase.Items, ListBoxItemCollection)
+            End Get
+        End Property
+
         Public Shadows Property BorderStyle As BorderStyles
             Get
                 Return _borderStyle
@@ -555,12 +651,19 @@ Namespace DevExpress.XtraEditors
         End Property
 
 
+        ''' <summary>A click on an item raises HtmlElementMouseClick with the id (fields resolved) of the element under the mouse.</summary>
         Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
             MyBase.OnMouseClick(e)
             Dim i As Integer = IndexFromPoint(e.Location)
-            If i >= 0 AndAlso HtmlTemplates.Count > 0 Then
-                RaiseEvent HtmlElementMouseClick(Me, New ListBoxHtmlElementMouseEventArgs(i, Items(i), "", GetItemRectangle(i), Plantilla()))
-            End If
+            If i < 0 OrElse HtmlTemplates.Count = 0 Then Return
+            Dim raiz As DevExpress.Utils.Html.DxHtmlElement = Nothing
+            If Not _dibujados.TryGetValue(i, raiz) Then raiz = Plantilla()
+            Dim elemento = raiz.Visibles().LastOrDefault(Function(el) el.TagName <> "" AndAlso el.Zona.Contains(e.Location))
+            Do While elemento IsNot Nothing AndAlso elemento.Id = ""
+                elemento = elemento.ParentElement
+            Loop
+            Dim sId As String = If(elemento Is Nothing, "", DevExpress.Utils.Html.DxHtmlElement.Resolver(elemento.Id, Items(i)))
+            RaiseEvent HtmlElementMouseClick(Me, New ListBoxHtmlElementMouseEventArgs(i, Items(i), sId, GetItemRectangle(i), If(elemento, raiz)))
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -326,56 +326,59 @@ Namespace DevExpress.XtraGrid.Views.Base
             Invalidar(False)
         End Sub
 
-        ''' <summary>El texto buscado como condición: cada palabra en alguna columna visible (sin distinguir mayúsculas).</summary>
+        ''' <summary>
+        ''' El texto buscado como criterio (cada palabra contenida en alguna columna visible), que el código puede cambiar en
+        ''' SubstituteFilter; se aplica en el filtro de la DataView.
+        ''' </summary>
         Private Function FiltroBusqueda() As String
-            Dim sTexto = _findFilterText.Trim()
-            If sTexto = "" Then Return ""
+            If _findFilterText.Trim() = "" Then Return ""
             Dim lCampos = VisibleColumns.Select(Function(c) c.FieldName).Where(Function(f) oVistaDatos.Table.Columns.Contains(f) AndAlso oVistaDatos.Table.Columns(f).DataType IsNot GetType(Byte())).ToList()
             If lCampos.Count = 0 Then Return ""
-            Dim aPalabras = If(OptionsFind.ParserKind = DevExpress.Data.Filtering.FindPanelParserKind.Exact, {sTexto}, sTexto.Split({" "c}, StringSplitOptions.RemoveEmptyEntries))
-            Dim lCondiciones = aPalabras.Select(Function(p) "(" & String.Join(" OR ", From f In lCampos From v In Variantes(p)
-                                                                                       Select "CONVERT([" & f.Replace("]", "\]") & "], 'System.String') LIKE '*" & EscaparLike(v) & "*'") & ")")
-            Return "(" & String.Join(If(OptionsFind.ParserKind = DevExpress.Data.Filtering.FindPanelParserKind.Or, " OR ", " AND "), lCondiciones) & ")"
+            Dim oResultado = New DevExpress.Data.Helpers.FindSearchParser().Parse(_findFilterText, lCampos, OptionsFind.ParserKind)
+            Dim e As New SubstituteFilterEventArgs(DevExpress.Data.Filtering.DxFtsContainsHelperAlt.Create(oResultado, DevExpress.Data.Filtering.FilterCondition.Contains))
+            RaiseEvent SubstituteFilter(Me, e)
+            Return If(e.Filter Is Nothing, "", "(" & FiltroDe(e.Filter) & ")")
         End Function
 
         ''' <summary>
-        ''' La palabra sin tildes y con una tilde (o ñ, ü) en cada letra posible: LIKE ya no distingue mayúsculas,
-        ''' y así tampoco distingue tildes en las palabras, que llevan una como mucho.
+        ''' Un criterio en sintaxis de RowFilter: los grupos con AND/OR, y cada comparación sobre una columna como la lista de
+        ''' los valores de esa columna que la cumplen (evaluada aquí, con las funciones registradas).
         ''' </summary>
-        Private Shared Function Variantes(sPalabra As String) As List(Of String)
-            Dim sBase = New String(sPalabra.Normalize(System.Text.NormalizationForm.FormD).Where(Function(ch) Globalization.CharUnicodeInfo.GetUnicodeCategory(ch) <> Globalization.UnicodeCategory.NonSpacingMark).ToArray())
-            Dim lVariantes As New List(Of String) From {sBase}
-            For i = 0 To sBase.Length - 1
-                For Each ch In ConTilde(Char.ToLowerInvariant(sBase(i)))
-                    lVariantes.Add(sBase.Substring(0, i) & ch & sBase.Substring(i + 1))
+        Private Function FiltroDe(oCriterio As DevExpress.Data.Filtering.CriteriaOperator) As String
+            Dim oGrupo = TryCast(oCriterio, DevExpress.Data.Filtering.GroupOperator)
+            If oGrupo IsNot Nothing Then
+                If oGrupo.Operands.Count = 0 Then Return "1=1"
+                Return String.Join(If(oGrupo.OperatorType = DevExpress.Data.Filtering.GroupOperatorType.And, " AND ", " OR "), oGrupo.Operands.Select(Function(o) "(" & FiltroDe(o) & ")"))
+            End If
+            Dim lCampos As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+            CamposDe(oCriterio, lCampos)
+            If lCampos.Count <> 1 OrElse Not oVistaDatos.Table.Columns.Contains(lCampos.First()) Then Return If(oCriterio.Fit(Function(n) Nothing), "1=1", "1=0")
+            Dim oColumna = oVistaDatos.Table.Columns(lCampos.First())
+            Dim lValores As New List(Of String)
+            Dim bNulo As Boolean
+            For Each v In oVistaDatos.Table.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).Select(Function(r) r(oColumna)).Distinct()
+                If Not oCriterio.Fit(Function(n) v) Then Continue For
+                If TypeOf v Is DBNull Then bNulo = True Else lValores.Add("'" & Convert.ToString(v, oVistaDatos.Table.Locale).Replace("'", "''") & "'")
+            Next
+            Dim sCampo = "[" & oColumna.ColumnName.Replace("]", "\]") & "]"
+            Dim lPartes As New List(Of String)
+            If lValores.Count > 0 Then lPartes.Add("CONVERT(" & sCampo & ", 'System.String') IN (" & String.Join(", ", lValores) & ")")
+            If bNulo Then lPartes.Add(sCampo & " IS NULL")
+            Return If(lPartes.Count = 0, "1=0", String.Join(" OR ", lPartes))
+        End Function
+
+        Private Shared Sub CamposDe(oCriterio As DevExpress.Data.Filtering.CriteriaOperator, lCampos As HashSet(Of String))
+            If TypeOf oCriterio Is DevExpress.Data.Filtering.OperandProperty Then lCampos.Add(CType(oCriterio, DevExpress.Data.Filtering.OperandProperty).PropertyName)
+            If TypeOf oCriterio Is DevExpress.Data.Filtering.FunctionOperator Then
+                For Each o In CType(oCriterio, DevExpress.Data.Filtering.FunctionOperator).Operands
+                    CamposDe(o, lCampos)
                 Next
-            Next
-            Return lVariantes
-        End Function
-
-        Private Shared Function ConTilde(ch As Char) As String
-            Select Case ch
-                Case "a"c : Return "á"
-                Case "e"c : Return "é"
-                Case "i"c : Return "í"
-                Case "o"c : Return "ó"
-                Case "u"c : Return "úü"
-                Case "n"c : Return "ñ"
-                Case Else : Return ""
-            End Select
-        End Function
-
-        Private Shared Function EscaparLike(s As String) As String
-            Dim sb As New System.Text.StringBuilder
-            For Each ch In s
-                Select Case ch
-                    Case "*"c, "%"c, "["c, "]"c : sb.Append("[").Append(ch).Append("]")
-                    Case "'"c : sb.Append("''")
-                    Case Else : sb.Append(ch)
-                End Select
-            Next
-            Return sb.ToString()
-        End Function
+            End If
+            If TypeOf oCriterio Is DevExpress.Data.Filtering.BinaryOperator Then
+                CamposDe(CType(oCriterio, DevExpress.Data.Filtering.BinaryOperator).LeftOperand, lCampos)
+                CamposDe(CType(oCriterio, DevExpress.Data.Filtering.BinaryOperator).RightOperand, lCampos)
+            End If
+        End Sub
 
         Public Property FindFilterText As String
             Get
