@@ -370,44 +370,25 @@ Public Class AlquilerTests
                                f.ContadorPorMaximo("ConAlbClientes", "nIdConAlbCliente"), o(0), o(1), o(2))
         Next
         f.ExecuteSql("UPDATE ConfiguracionUsuarios SET memReclamaciones='Les recordamos que tienen pendiente:' WHERE numIdUsuario=1")
-        Dim sCarpeta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "reclama-alq-" & Guid.NewGuid().ToString("N"))).FullName
-        Dim oyente As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        oyente.Start() : Dim nPuerto = CType(oyente.LocalEndpoint, Net.IPEndPoint).Port : oyente.Stop()
-        Dim objConfi = CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones)
-        objConfi.struConfiUsuarios.CtaEmailPred = "OUTLOOK" : objConfi.struConfiUsuarios.sSMTP = "127.0.0.1"
-        objConfi.struConfiUsuarios.nPuerto = nPuerto : objConfi.struConfiUsuarios.sCuentaEmailUsuario = "almacen@example.com"
-        Using proSmtp = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & nPuerto & " -c aiosmtpd.handlers.Mailbox " & IO.Path.Combine(sCarpeta, "buzon")) With {.UseShellExecute = False})
-            Try
-                For i = 1 To 50
-                    Try
-                        Using c As New Net.Sockets.TcpClient("127.0.0.1", nPuerto)
-                        End Using
-                        Exit For
-                    Catch When i < 50
-                        Threading.Thread.Sleep(100)
-                    End Try
-                Next
-                Dim lstMensajes As New List(Of String)
-                Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
-                MostrarPrincipal()
-                Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
-                Llamar(frmP, "nbReclamacionesAlq_ItemClick", Nothing, Nothing)
-                Dim frm = frmP.MdiChildren.OfType(Of frmReclamacionesAlquiler)().Single()
-                Llamar(frm, "nbEnviar_ElementClick", Nothing, Nothing)
-                Dim vista = CType(Miembro(frm, "grdDocumentosView"), DevExpress.XtraGrid.Views.Grid.GridView)
-                vista.SetRowCellValue(vista.LocateByValue("strNumAlbaran", "AV-REC"), "bolSelected", True)
-                Llamar(frm, "nbEnviar_ElementClick", Nothing, Nothing)
-                tmr.Stop()
-                frm.Close()
-                Assert.Contains("Seleccione uno o Varios Clientes", lstMensajes)
-                Dim sCorreo = IO.File.ReadAllText(IO.Directory.GetFiles(IO.Path.Combine(sCarpeta, "buzon", "new")).Single())
-                Assert.Contains("fiestas@example.com", sCorreo)
-                Dim sCuerpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(sCorreo.Substring(sCorreo.IndexOf(vbLf & vbLf)).Replace(vbLf, "")))
-                Assert.StartsWith("Les recordamos que tienen pendiente:" & vbCrLf & vbCrLf & "2 - SILLA" & vbCrLf & "Departamento Logística", sCuerpo)
-            Finally
-                If Not proSmtp.HasExited Then proSmtp.Kill()
-            End Try
-        End Using
+        Dim lstMensajes As New List(Of String)
+        Dim aCorreos = Correos(Sub()
+                                   Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+                                   MostrarPrincipal()
+                                   Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+                                   Llamar(frmP, "nbReclamacionesAlq_ItemClick", Nothing, Nothing)
+                                   Dim frm = frmP.MdiChildren.OfType(Of frmReclamacionesAlquiler)().Single()
+                                   Llamar(frm, "nbEnviar_ElementClick", Nothing, Nothing)
+                                   Dim vista = CType(Miembro(frm, "grdDocumentosView"), DevExpress.XtraGrid.Views.Grid.GridView)
+                                   vista.SetRowCellValue(vista.LocateByValue("strNumAlbaran", "AV-REC"), "bolSelected", True)
+                                   Llamar(frm, "nbEnviar_ElementClick", Nothing, Nothing)
+                                   tmr.Stop()
+                                   frm.Close()
+                               End Sub, "almacen@example.com")
+        Assert.Contains("Seleccione uno o Varios Clientes", lstMensajes)
+        Dim sCorreo = aCorreos.Single()
+        Assert.Contains("fiestas@example.com", sCorreo)
+        Dim sCuerpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(sCorreo.Substring(sCorreo.IndexOf(vbLf & vbLf)).Replace(vbLf, "")))
+        Assert.StartsWith("Les recordamos que tienen pendiente:" & vbCrLf & vbCrLf & "2 - SILLA" & vbCrLf & "Departamento Logística", sCuerpo)
     End Sub
 
     ' J133: 'Control de Eventos' > Nuevo Evento: sin lugar avisa; completo, CREAR EVENTO da el evento del C.R.M. y su pedido para el

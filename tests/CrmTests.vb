@@ -607,6 +607,26 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
+    ' Pagos Operarios Eventos (J121): en el detalle (hojas) de un operario, marcar una línea como pagada la paga (grdHojasView_CellValueChanged) y marca el día en su fila.
+    <Fact>
+    Public Sub PagarUnaLineaDesdeElDetalleDelOperario()
+        EventoConOperarios(924, "FERIA924", New Date(2026, 10, 8))
+        Dim frm = AbrirPantalla("frmPagosOperarios", "btnNominaServAlqCRM")
+        Ctl(frm, "seAño").EditValue = 2026
+        Ctl(frm, "cboMes").SelectedIndex = 9
+        Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
+        Dim vista = Ctl(frm, "grdNominaView")
+        Dim h As Integer = vista.LocateByValue("numCdOperario", 2)
+        vista.ExpandMasterRow(h, 0)
+        Dim detalle = vista.GetDetailView(h, 0)
+        detalle.FocusedRowHandle = detalle.LocateByValue("numID", 9242)
+        detalle.SetFocusedRowCellValue("bolPagado", True)
+        Assert.Equal({True, False}, Filas("SELECT bolPagado FROM CRM_GastosEvento WHERE numID IN (9241, 9242) ORDER BY numID DESC").Rows.Cast(Of DataRow).Select(Function(r) CBool(r(0))))
+        Assert.Equal(Today, CDate(Filas("SELECT fecFechaPago FROM CRM_GastosEvento WHERE numID=9242").Rows(0)(0)).Date)
+        Assert.Equal("pagado", CStr(vista.GetRowCellValue(vista.LocateByValue("numCdOperario", 2), "bolPagado8")))
+        frm.Close()
+    End Sub
+
     ' Resumen Gastos Eventos (J122): Asignar Comisiones pone la del comercial a los eventos sin ella y el resumen da gastos, beneficio y comisión.
     <Fact>
     Public Sub ResumenDeGastosConComisionDelComercial()

@@ -11,6 +11,8 @@ Public Class DocumentosVentaTests
     ' Lo que el usuario hace en cada cuadro de diálogo que se abre (por su nombre).
     Private Shared ReadOnly dicDialogos As New Dictionary(Of String, Action(Of Form))
     Private Shared WithEvents tmrMensajes As New Timer With {.Interval = 100}
+    Private Shared WithEvents tmrDialogos As New Timer With {.Interval = 100}
+    Private Shared bEnDialogo As Boolean
     Private Const Todo As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
     Public Sub New(programa As ProgramaPrueba)
@@ -18,10 +20,14 @@ Public Class DocumentosVentaTests
         If programa.Funciones.ConsultarSql("SELECT numCdCliente FROM Clientes WHERE numCdCliente=1").Rows.Count = 0 Then
             programa.Funciones.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strNif, numCdFormaPago, numTipoIva, strRegiIva) VALUES (1, @p0, 'B00000001', 1, 1, 'General')", "CLIENTE UNO")
             programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numPVP, numCdTipoIva, numCoste) VALUES ('SILLA', @p0, 10, 1, 4), ('MESA', @p1, 50, 1, 30)", "Silla", "Mesa")
-            programa.Funciones.EjecutarSqlParam("UPDATE SeriesCli SET bolAlquiler=1 WHERE sIdSerie=@p0", "E")
         End If
+        ' Como Program.Main: cultura es-ES (fechas dd/MM/yyyy en el SQL que compone el programa).
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("es-ES")
+        ' Los informes toman la configuración y la conexión del programa, como al abrirse la ventana principal.
+        CallByName(ProgramaPrueba.ObjetoGlobal("objInformes"), "IgualaObj", CallType.Method, ProgramaPrueba.ObjetoGlobal("objConfiguracion"), programa.Funciones, ProgramaPrueba.ObjetoGlobal("frmPrincipal"), ProgramaPrueba.ObjetoGlobal("Conexion"))
         MostrarPrincipal()
         tmrMensajes.Start()
+        tmrDialogos.Start()
     End Sub
 
     ' La ventana principal se vuelve a ocultar, como la dejan las demás pruebas.
@@ -29,10 +35,20 @@ Public Class DocumentosVentaTests
         CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).Hide()
     End Sub
 
+    ' En otro reloj lo que el usuario hace en los cuadros de diálogo, pues puede abrir mensajes que contesta este.
+    Private Shared Sub tmrDialogos_Tick(sender As Object, e As EventArgs) Handles tmrDialogos.Tick
+        Dim frmDialogo = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso dicDialogos.ContainsKey(f.Name))
+        If frmDialogo Is Nothing OrElse bEnDialogo Then Exit Sub
+        bEnDialogo = True
+        Try
+            dicDialogos(frmDialogo.Name)(frmDialogo)
+        Finally
+            bEnDialogo = False
+        End Try
+    End Sub
+
     ' Contesta al primer botón (Sí / Aceptar) de cada cuadro de mensaje y guarda su texto.
     Private Shared Sub tmrMensajes_Tick(sender As Object, e As EventArgs) Handles tmrMensajes.Tick
-        Dim frmDialogo = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso dicDialogos.ContainsKey(f.Name))
-        If frmDialogo IsNot Nothing Then dicDialogos(frmDialogo.Name)(frmDialogo)
         For Each frm In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name.Contains("MessageBox")).ToList()
             lstMensajes.Add(CStr(frm.GetType().GetField("msgbox_text", Todo)?.GetValue(frm)))
             frm.Controls.OfType(Of Button).OrderBy(Function(b) b.Left).First().PerformClick()
@@ -55,6 +71,16 @@ Public Class DocumentosVentaTests
     ' Cinta Facturación > Presupuestos (Pedidos, Albaranes, Facturas) con el formulario por defecto, como la cinta:
     ' Nuevo, cliente, pestaña Añadir Artículos con sus líneas y Validar. Devuelve el control del documento.
     Private Function NuevoDocumento(frm As Form, sControl As String, ParamArray aLineas() As String) As Object
+        Dim ctlD = AbrirNuevo(frm, sControl)
+        For Each sLinea In aLineas
+            AñadirLinea(ctlD, sLinea)
+        Next
+        Pulsar(Ctl(ctlD, "CtlBarraMtoGestion1"), "aceValidar")
+        Return ctlD
+    End Function
+
+    ' Nuevo y el cliente, sin validar.
+    Private Function AbrirNuevo(frm As Form, sControl As String) As Object
         frm.GetType().GetField("bCargarFicheros").SetValue(frm, True)
         frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
         frm.Show()
@@ -67,15 +93,20 @@ Public Class DocumentosVentaTests
         Ctl(ctlD, "slueNombre").ClosePopup()
         Ctl(ctlD, "TabCabecera").SelectedPage = Ctl(ctlD, "TabArticulos")
         Application.DoEvents()
-        For Each sLinea In aLineas
-            Ctl(ctlD, "txtReferencia").Text = sLinea.Split("x"c)(1)
-            ctlD.InformacionRef(sLinea.Split("x"c)(1), False)
-            Ctl(ctlD, "txtCantidad").EditValue = CDbl(sLinea.Split("x"c)(0))
-            Pulsar(ctlD, "btnOK")
-        Next
-        Pulsar(Ctl(ctlD, "CtlBarraMtoGestion1"), "aceValidar")
         Return ctlD
     End Function
+
+    ' Pestaña Añadir Artículos: "cantidadxREFERENCIA" y, si se da, la fecha de inicio de la línea.
+    Private Sub AñadirLinea(ctlD As Object, sLinea As String, Optional fecInicio As Object = Nothing)
+        Ctl(ctlD, "txtReferencia").Text = sLinea.Split("x"c)(1)
+        ctlD.InformacionRef(sLinea.Split("x"c)(1), False)
+        Ctl(ctlD, "txtCantidad").EditValue = CDbl(sLinea.Split("x"c)(0))
+        If fecInicio IsNot Nothing Then
+            Ctl(ctlD, "dtInicio").EditValue = fecInicio
+            Ctl(ctlD, "dtFin").EditValue = CDate(fecInicio).AddDays(2)
+        End If
+        Pulsar(ctlD, "btnOK")
+    End Sub
 
     Private Function NuevoPresupuesto(ParamArray aLineas() As String) As Object
         Return NuevoDocumento(FormDefecto("frmPresupuestosClientes"), "CtlPresuEventos1", aLineas)
@@ -176,13 +207,13 @@ Public Class DocumentosVentaTests
         Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
         ctlP.CargarDocumento()
         Ctl(ctlP, "TabPaneMedio").SelectedPage = Ctl(ctlP, "TabFacturacion")
-        Ctl(ctlP, "slueSerie1").EditValue = "E"
+        Ctl(ctlP, "slueSerie1").EditValue = "L"
         Ctl(ctlP, "dtFecha1").EditValue = Today
         Ctl(ctlP, "txtBi1").EditValue = 30D
         Ctl(ctlP, "txtLineaDetalle1").Text = "Primer pago"
         Pulsar(ctlP, "cmdCrear")
         Dim dr = Fila("SELECT strSerie, numTotalImporte, numTotalFactura FROM FacClientes WHERE strNumPresupuesto=@p0", sPresu)
-        Assert.Equal("E", dr(0))
+        Assert.Equal("L", dr(0))
         Assert.Equal({30D, 36.3D}, {CDec(dr(1)), CDec(dr(2))})
         Assert.Equal(40D, CDec(Ctl(ctlP, "lblTotPend").EditValue))
         lstMensajes.Clear()
@@ -244,5 +275,323 @@ Public Class DocumentosVentaTests
         Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceValidar")
         Assert.Equal({20D, 20D}, programa.Funciones.ConsultarSql("SELECT numDto FROM ConPreClientes WHERE strNumPresupuesto=@p0", sPresu).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
         Assert.Equal(56D, CDec(Fila("SELECT numTotalImporte FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0)))
+    End Sub
+
+    ' Un formulario del programa abierto por la cinta de frmMain (su manejador) como hijo de la ventana principal.
+    Private Function Cinta(sManejador As String, Optional sForm As String = "") As Form
+        Llamar(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), sManejador, Nothing, Nothing)
+        Application.DoEvents()
+        Return If(sForm = "", Nothing, FormDefecto(sForm))
+    End Function
+
+    ' Elige en la lista de un buscador la fila cuyo campo vale lo dado, como el usuario: abre, enfoca y cierra.
+    Private Shared Sub Elegir(objFrm As Object, sSlue As String, sVista As String, sCampo As String, oValor As Object)
+        Dim slue = Ctl(objFrm, sSlue), vista = Ctl(objFrm, sVista)
+        slue.ShowPopup()
+        vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).First(Function(i) Equals(vista.GetRowCellValue(i, sCampo), oValor))
+        slue.ClosePopup()
+        Application.DoEvents()
+    End Sub
+
+    ' Marca en la rejilla las filas cuyo campo vale lo dado.
+    Private Shared Sub Marcar(vista As Object, sCampo As String, oValor As Object)
+        For i = 0 To vista.RowCount - 1
+            If Equals(vista.GetRowCellValue(i, sCampo), oValor) Then vista.SetRowCellValue(i, "bolSelected", True)
+        Next
+    End Sub
+
+    ' J69: Imprimir / E-mail de una factura: su formato de InformesNew sale en PDF con su número, líneas y total.
+    <Fact>
+    Public Sub FacturaImpresaSaleEnPdfConSuNumeroYTotal()
+        Dim ctlF = NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "2xSILLA", "1xMESA")
+        Dim sNum As String = Ctl(ctlF, "txtNumeroDoc")
+        Dim sPdf = IO.Path.Combine(IO.Path.GetTempPath(), "Factura.pdf")
+        If IO.File.Exists(sPdf) Then IO.File.Delete(sPdf)
+        Pulsar(Ctl(ctlF, "CtlBarraMtoGestion1"), "aceImprimir")
+        Dim sContenido = Text.Encoding.Default.GetString(New iTextSharp.text.pdf.PdfReader(sPdf).GetPageContent(1))
+        Assert.Contains(sNum, sContenido)
+        Assert.Contains("(MESA)", sContenido)
+        Assert.Matches("\(84[.,]70\)", sContenido)
+        Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Text = "Factura")?.Close()
+    End Sub
+
+    ' J89 (Añadir Presupuestos / Añadir Albaranes) y J82 (Incluir Presupuestos): las líneas pendientes elegidas
+    ' pasan al documento nuevo y quedan servidas en el de origen; sin elegir ninguna se avisa.
+    <Fact>
+    Public Sub FacturaYPedidoNuevosTraenLineasDeOtrosDocumentos()
+        Dim sPresu As String = Ctl(NuevoPresupuesto("2xSILLA", "1xMESA"), "txtNumeroDoc")
+        Dim sAlbaran As String = Ctl(NuevoDocumento(FormDefecto("frmAlbaranesClientes"), "", "3xSILLA"), "txtNumeroDoc")
+        Dim sPresu2 As String = Ctl(NuevoPresupuesto("5xSILLA"), "txtNumeroDoc")
+        Dim sElegido = ""
+        dicDialogos("frmCrearDocDeDocNew") = Sub(f)
+                                                 If sElegido = "" Then
+                                                     Ctl(f, "cmdCrearDoc").PerformClick()
+                                                     Ctl(f, "cmdCancelar").PerformClick()
+                                                     Exit Sub
+                                                 End If
+                                                 Marcar(Ctl(f, "grdDocumentosView"), If(f.GetType().Name = "frmCrearFacDePresus" OrElse sElegido = sPresu2, "strNumPresupuesto", "strNumAlbaran"), sElegido)
+                                                 Ctl(f, "cmdCrearDoc").PerformClick()
+                                             End Sub
+        lstMensajes.Clear()
+        Dim ctlF = AbrirNuevo(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1")
+        Llamar(ctlF, "bbCrearFacDePre_ItemClick", Nothing, Nothing)
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("Seleccione las Líneas a Traer"))
+        sElegido = sPresu
+        Llamar(ctlF, "bbCrearFacDePre_ItemClick", Nothing, Nothing)
+        sElegido = sAlbaran
+        Llamar(ctlF, "bbDocDeDoc_ItemClick", Nothing, Nothing)
+        Pulsar(Ctl(ctlF, "CtlBarraMtoGestion1"), "aceValidar")
+        Dim sFactura As String = Ctl(ctlF, "txtNumeroDoc")
+        Assert.Equal({"MESA", "SILLA", "SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacClientes WHERE strNumFactura=@p0 ORDER BY strReferencia", sFactura).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Assert.Equal(100D, CDec(Fila("SELECT numTotalImporte FROM FacClientes WHERE strNumFactura=@p0", sFactura)(0)))
+        Assert.Equal(0, CInt(Fila("SELECT COUNT(*) FROM ConPreClientes WHERE strNumPresupuesto=@p0 AND numServidas<>numCantidad", sPresu)(0)))
+        Assert.Equal(0, CInt(Fila("SELECT COUNT(*) FROM ConAlbClientes WHERE strNumAlbaran=@p0 AND numServidas<>numCantidad", sAlbaran)(0)))
+
+        sElegido = sPresu2
+        Dim ctlPed = AbrirNuevo(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1")
+        Llamar(ctlPed, "bbDocDeDoc_ItemClick", Nothing, Nothing)
+        Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceValidar")
+        Dim drPed = Fila("SELECT strReferencia, numCantidad, sNumPresupuesto FROM ConPedClientes WHERE strNumPedido=@p0", CStr(Ctl(ctlPed, "txtNumeroDoc")))
+        Assert.Equal({"SILLA", "5", sPresu2}, {CStr(drPed(0)), CStr(CInt(drPed(1))), CStr(drPed(2))})
+    End Sub
+
+    ' J71: un pedido por cada fecha de inicio de las líneas del presupuesto de alquiler, con esas fechas; fuera de consultas no.
+    <Fact>
+    Public Sub PedidosAgrupandoPorFechaDeInicio()
+        Dim fec1 = Today.AddDays(10), fec2 = Today.AddDays(20)
+        Dim ctlP = AbrirNuevo(FormDefecto("frmPresupuestosClientes"), "CtlPresuEventos1")
+        Ctl(ctlP, "chkAlquiler").Checked = True
+        Ctl(ctlP, "dtFechaInicio").EditValue = fec1
+        Ctl(ctlP, "dtFechaDevol").EditValue = fec2.AddDays(2)
+        AñadirLinea(ctlP, "1xSILLA", fec1)
+        AñadirLinea(ctlP, "2xMESA", fec2)
+        AñadirLinea(ctlP, "3xSILLA", fec1)
+        lstMensajes.Clear()
+        Pulsar(ctlP, "nbCrearVariosPed")
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("Debe estar en MODO CONSULTAS"))
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceValidar")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Pulsar(ctlP, "nbCrearVariosPed")
+        Dim dt = programa.Funciones.ConsultarSql("SELECT PedClientes.fecFechaSolicitud, SUM(ConPedClientes.numCantidad) FROM PedClientes INNER JOIN ConPedClientes ON ConPedClientes.strNumPedido=PedClientes.strNumPedido WHERE ConPedClientes.sNumPresupuesto=@p0 GROUP BY PedClientes.strNumPedido, PedClientes.fecFechaSolicitud ORDER BY PedClientes.fecFechaSolicitud", sPresu)
+        Assert.True(dt.Rows.Count = 2, String.Join("|", lstMensajes) & "||" & String.Join("|", programa.Funciones.ConsultarSql("SELECT strNumPresupuesto, fecFechaInicio, numServidas FROM ConPreClientes WHERE strNumPresupuesto=@p0", sPresu).Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray))))
+        Assert.Equal({fec1, fec2}, dt.Rows.Cast(Of DataRow).Select(Function(r) CDate(r(0)).Date))
+        Assert.Equal({4D, 2D}, dt.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(1))))
+        Assert.Equal("Finalizado", Fila("SELECT strEstado FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0))
+    End Sub
+
+    ' J75: el alta y cada edición validada guardan una versión de las líneas; Versiones vuelve a la elegida.
+    <Fact>
+    Public Sub VersionesDeUnPresupuesto()
+        Dim ctlP = NuevoPresupuesto("1xSILLA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        For Each sLinea In {"1xMESA", "4xSILLA"}
+            Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEditar")
+            AñadirLinea(ctlP, sLinea)
+            Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceValidar")
+        Next
+        Assert.Equal({1, 2, 3}, programa.Funciones.ConsultarSql("SELECT COUNT(*) FROM ConPreClientes_Versiones WHERE strNumPresupuesto=@p0 GROUP BY numVersion ORDER BY numVersion", sPresu).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
+        dicDialogos("frmControlVersionesPre") = Sub(f)
+                                                    Dim vista = Ctl(f, "GridVersionesView")
+                                                    vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).First(Function(i) CInt(vista.GetRowCellValue(i, "numVersion")) = 2)
+                                                    Llamar(f, "GridVersionesView_DoubleClick", vista, EventArgs.Empty)
+                                                End Sub
+        Llamar(ctlP, "nbVersiones_ItemClick", Nothing, Nothing)
+        Assert.Equal(2, CInt(Fila("SELECT numVersion FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0)))
+        Assert.Equal({"MESA", "SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConPreClientes WHERE strNumPresupuesto=@p0 ORDER BY strReferencia", sPresu).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+
+    ' J76: Comparativa abre el presupuesto elegido en otra ventana.
+    <Fact>
+    Public Sub ComparativaAbreElPresupuestoElegido()
+        Dim ctlP = NuevoPresupuesto("1xMESA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        NuevoPresupuesto("1xSILLA")
+        dicDialogos("frmComparativaPresu") = Sub(f)
+                                                 Elegir(f, "sluePresupuesto1", "sluePresupuestosView1", "strNumPresupuesto", sPresu)
+                                                 Ctl(f, "cmdAbrir").PerformClick()
+                                             End Sub
+        Llamar(ctlP, "nbComparativaPre_ItemClick", Nothing, Nothing)
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        Assert.Contains(frmP.MdiChildren, Function(f) f.Text = "PRESUPUESTO Nº " & sPresu AndAlso CStr(Ctl(Ctl(f, "CtlPresuEventos1"), "txtNumeroDoc")) = sPresu)
+    End Sub
+
+    ' J81: Fusionar Presupuestos pasa las líneas de los marcados al que permanece y borra los otros.
+    <Fact>
+    Public Sub FusionarPresupuestos()
+        Dim sMain As String = Ctl(NuevoPresupuesto("1xMESA"), "txtNumeroDoc")
+        Dim sOtro As String = Ctl(NuevoPresupuesto("2xSILLA", "1xMESA"), "txtNumeroDoc")
+        Dim nPaso = 0
+        dicDialogos("frmFusionarPresuCli") = Sub(f)
+                                                 nPaso += 1
+                                                 If nPaso > 1 Then Exit Sub
+                                                 Elegir(f, "slueCliente", "slueClienteView", "numCdCliente", 1)
+                                                 Elegir(f, "sluePresuMain", "sluePresuMainView", "strNumPresupuesto", sMain)
+                                                 Elegir(f, "slueDocPendientes", "slueDocPendientesView", "strNumPresupuesto", sOtro)
+                                                 Ctl(f, "cmdAñadirPreCli").PerformClick()
+                                                 Ctl(f, "cmdFusionar").PerformClick()
+                                                 Marcar(Ctl(f, "grdPresupuestosView"), "strNumPresupuesto", sOtro)
+                                                 Ctl(f, "cmdFusionar").PerformClick()
+                                             End Sub
+        lstMensajes.Clear()
+        Cinta("nbFusionarPreCli_ItemClick")
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("Debe Marcar al menos un Presupuesto"))
+        Assert.Null(Fila("SELECT strNumPresupuesto FROM PreClientes WHERE strNumPresupuesto=@p0", sOtro))
+        Assert.Equal(3, CInt(Fila("SELECT COUNT(*) FROM ConPreClientes WHERE strNumPresupuesto=@p0", sMain)(0)))
+    End Sub
+
+    ' J93: Enviar Documentos por E-mail: Filtrar lista las facturas del día; sin marcar ninguna no se envía nada
+    ' (el envío de la marcada al buzón SMTP está en HostsTests).
+    <Fact>
+    Public Sub EnviarDocumentosSinMarcarNoEnviaNada()
+        Dim sFactura As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xSILLA", "1xMESA"), "txtNumeroDoc")
+        Dim frm = Cinta("btnImprimirAuto_ItemClick", "frmImprimirFacturas")
+        Ctl(frm, "btnFiltrar").PerformClick()
+        Dim vista = Ctl(frm, "grdFacturasView")
+        Assert.Contains(sFactura, Enumerable.Range(0, vista.RowCount).Select(Function(i) CStr(vista.GetRowCellValue(i, "strNumFactura"))))
+        Ctl(frm, "slueFormatoFac").EditValue = "Factura"
+        lstMensajes.Clear()
+        Llamar(frm, "nbPDFemail_ElementClick", Nothing, Nothing)
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("Seleccione al menos un documento"))
+        Assert.False(CBool(Fila("SELECT bolEnviado FROM FacClientes WHERE strNumFactura=@p0", sFactura)(0)))
+        frm.Close()
+    End Sub
+
+    ' J95: Resumen Diario: las facturas y presupuestos del día, con su número y base.
+    <Fact>
+    Public Sub ResumenDiarioListaLosDocumentosDelDia()
+        Dim sFactura As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA"), "txtNumeroDoc")
+        Dim frm = Cinta("btnInfoDia_ItemClick", "frmInfoDia")
+        Ctl(frm, "cmdOtraFecha").PerformClick()
+        lstMensajes.Clear()
+        Ctl(frm, "dtDeFecha").EditValue = Today.AddDays(1)
+        Ctl(frm, "cmdCargar").PerformClick()
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("La Fecha Inicial no puede ser Mayor"))
+        Ctl(frm, "dtDeFecha").EditValue = Today
+        Ctl(frm, "cmdCargar").PerformClick()
+        Dim dt = CType(Ctl(frm, "GridInfoDia").DataSource, DataTable)
+        Assert.Contains(dt.Rows.Cast(Of DataRow), Function(r) CStr(r("strNumero")) = sFactura AndAlso Not IsDBNull(r("numBaseImpo")) AndAlso CDec(r("numBaseImpo")) = 50D)
+        frm.Close()
+    End Sub
+
+    ' J96: Archivar Documentos marca las facturas del rango y la serie; Anular quita la marca a todas.
+    <Fact>
+    Public Sub ArchivarYDesarchivarFacturas()
+        Dim sFactura As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA"), "txtNumeroDoc")
+        Dim nPaso = 0, lstArchivada As New List(Of Boolean)
+        dicDialogos("frmArchivarDocumentos") = Sub(f)
+                                                   nPaso += 1
+                                                   If nPaso > 1 Then Exit Sub
+                                                   Ctl(f, "fecDeFecha").EditValue = Today.AddDays(-1)
+                                                   Ctl(f, "fecAFecha").EditValue = Today
+                                                   Ctl(f, "chkFacVen").Checked = True
+                                                   Ctl(f, "chkTodas").Checked = False
+                                                   Ctl(f, "cboSerie").Text = "B"
+                                                   Ctl(f, "btnAceptar").PerformClick()
+                                                   lstArchivada.Add(CBool(Fila("SELECT bolArchivado FROM FacClientes WHERE strNumFactura=@p0", sFactura)(0)))
+                                                   Ctl(f, "cboSerie").Text = "A"
+                                                   Ctl(f, "btnAceptar").PerformClick()
+                                                   lstArchivada.Add(CBool(Fila("SELECT bolArchivado FROM FacClientes WHERE strNumFactura=@p0", sFactura)(0)))
+                                                   Ctl(f, "btnNoArchivar").PerformClick()
+                                                   f.Close()
+                                               End Sub
+        Cinta("BtnArchivarDoc_ItemClick")
+        Assert.Equal({False, True}, lstArchivada)
+        Assert.False(CBool(Fila("SELECT bolArchivado FROM FacClientes WHERE strNumFactura=@p0", sFactura)(0)))
+    End Sub
+
+    ' J98: Histórico de Movimientos > Facturas Ventas: Nuevo y Guardar anotan la factura antigua con su número de registro.
+    <Fact>
+    Public Sub HistoricoDeFacturasDeVentas()
+        Dim nPaso = 0
+        dicDialogos("frmModeloRegistroFac") = Sub(f)
+                                                  nPaso += 1
+                                                  If nPaso > 1 Then Exit Sub
+                                                  For Each sNum In {"H-1", "H-2"}
+                                                      Ctl(f, "sbNuevo").PerformClick()
+                                                      Ctl(f, "txtAño").EditValue = 2019
+                                                      Ctl(f, "dtFecha").EditValue = New Date(2019, 3, 5)
+                                                      Ctl(f, "txtNumFActura").Text = sNum
+                                                      Ctl(f, "txtProveedor").Text = "CLIENTE ANTIGUO"
+                                                      Ctl(f, "txtSubTotal").EditValue = 100D
+                                                      Ctl(f, "txtIVA").EditValue = 21D
+                                                      Ctl(f, "txtTotal").EditValue = 121D
+                                                      Ctl(f, "sbGuardar").PerformClick()
+                                                  Next
+                                                  f.Close()
+                                              End Sub
+        Cinta("cmdHistoVentas_ItemClick")
+        Dim dt = programa.Funciones.ConsultarSql("SELECT strNumFactura, numRiNo, fecFecha, numTotal FROM RelacionFacturasVenta WHERE numAño=2019 ORDER BY numRiNo")
+        Assert.Equal({"H-1", "H-2"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Assert.Equal({1, 2}, dt.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(1))))
+        Assert.Equal(New Date(2019, 3, 5), CDate(dt.Rows(0)(2)))
+        Assert.Equal(121D, CDec(dt.Rows(1)(3)))
+    End Sub
+
+    ' J77: estado del contrato: el contrato nuevo se elige y sus cláusulas y el estado quedan en el presupuesto.
+    <Fact>
+    Public Sub ContratoDeUnPresupuesto()
+        Dim ctlP = NuevoPresupuesto("1xMESA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEditar")
+        dicDialogos("frmContratosPresupuestos") = Sub(f)
+                                                      Pulsar(f, "nbNuevo")
+                                                      Ctl(f, "txtNombre").Text = "CONTRATO BODA"
+                                                      Ctl(f, "memGenerales").Text = "Pago por adelantado"
+                                                      Pulsar(f, "nbAceptar")
+                                                      f.Close() ' su botón Seleccionar está oculto: se cierra la ventana
+                                                  End Sub
+        lstMensajes.Clear()
+        Dim cbo = Ctl(ctlP, "cboEstadoContrato")
+        Llamar(ctlP, "cboEstadoContrato_ButtonClick", cbo, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(cbo.Properties.Buttons(1)))
+        cbo.Text = "Firmado / Recibido"
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceValidar")
+        Dim dr = Fila("SELECT strEstadoContrato, memGenerales FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)
+        Assert.Equal({"Firmado / Recibido", "Pago por adelantado"}, {CStr(dr(0)), CStr(dr(1))})
+        Assert.Equal("Pago por adelantado", Fila("SELECT memGenerales FROM ContratosPresupuestos WHERE strNombre=@p0", "CONTRATO BODA")(0))
+    End Sub
+
+    ' J78: Resumen Costes y Beneficios: venta, coste y beneficio (venta - coste) de las líneas de los presupuestos del evento.
+    <Fact>
+    Public Sub ResumenCostesYBeneficiosDelEvento()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, strNombreCliente) VALUES (9501, @p0)", "BODA GARCIA")
+        Dim ctlP = AbrirNuevo(FormDefecto("frmPresupuestosClientes"), "CtlPresuEventos1")
+        Ctl(ctlP, "chkCalculoAvanzado").Checked = True ' el panel de beneficio, con su botón, sale con el cálculo avanzado
+        AñadirLinea(ctlP, "2xSILLA")
+        AñadirLinea(ctlP, "1xMESA")
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceValidar")
+        programa.Funciones.EjecutarSqlParam("UPDATE PreClientes SET numIdEvento=9501 WHERE strNumPresupuesto=@p0", CStr(Ctl(ctlP, "txtNumeroDoc")))
+        ctlP.CargarDocumento()
+        dicDialogos("frmResumenGastos") = Sub(f) f.Close()
+        Pulsar(ctlP, "cmdVerResumen")
+        Dim dt = programa.Funciones.ConsultarSql("SELECT strReferencia, numImporte, numSubTotal, numBeneficio, strNombreCliente FROM ResumenGastosEventoTemp WHERE numIDEvento=9501 ORDER BY strReferencia")
+        Assert.Equal({"MESA", "SILLA"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Assert.Equal({50D, 20D}, dt.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(1))))
+        Assert.Equal({0D, 0D}, dt.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(2)))) ' el coste se anota en la línea (cálculo avanzado)
+        Assert.Equal({50D, 20D}, dt.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(3))))
+        Assert.Equal("BODA GARCIA", dt.Rows(0)(4))
+    End Sub
+
+    ' J80: Hoja de Actuaciones: los datos de la actuación de una línea se guardan y pasan a la línea; sin líneas se avisa.
+    <Fact>
+    Public Sub HojaDeActuacionesDeUnaLinea()
+        lstMensajes.Clear()
+        Dim ctlP = AbrirNuevo(FormDefecto("frmPresupuestosClientes"), "CtlPresuEventos1")
+        Llamar(ctlP, "nbHojaActuaciones_ItemClick", Nothing, Nothing)
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("No se han Encontrado Actuaciones"))
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceCancelar")
+        ctlP = NuevoPresupuesto("1xSILLA", "1xMESA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        dicDialogos("frmHojaRutaActuaciones") = Sub(f)
+                                                    Dim vista = Ctl(f, "GridDetallesView")
+                                                    vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).First(Function(i) CStr(vista.GetRowCellValue(i, "strReferencia")) = "MESA")
+                                                    Ctl(f, "txtLugar").Text = "TEATRO REAL"
+                                                    Ctl(f, "txtPoblacion").Text = "MADRID"
+                                                    Ctl(f, "txtHora").Text = "20:00"
+                                                    Ctl(f, "cmdGuardar").PerformClick()
+                                                    f.Close()
+                                                End Sub
+        Llamar(ctlP, "nbHojaActuaciones_ItemClick", Nothing, Nothing)
+        Dim dr = Fila("SELECT HojaRutaActuacion.strLugar, HojaRutaActuacion.strPoblacion, ConPreClientes.cLocal, ConPreClientes.cHora FROM HojaRutaActuacion INNER JOIN ConPreClientes ON ConPreClientes.nIdConPreCliente=HojaRutaActuacion.nIdConPreCliente WHERE ConPreClientes.strNumPresupuesto=@p0", sPresu)
+        Assert.Equal({"TEATRO REAL", "MADRID", "TEATRO REAL", "20:00"}, dr.ItemArray.Select(Function(v) CStr(v)))
     End Sub
 End Class

@@ -286,6 +286,75 @@ Public Class HostsTests
         Assert.Contains("Cantidad: 40 SILLA TIFFANY", File.ReadAllText(Path.Combine(sCalendarios, "BODAS", "events", sIdNuevo & ".json")))
     End Sub
 
+    ' J117/J173: al cambiar de etapa en la ficha de alta del evento (Guardar), su entrada pasa del calendario de la etapa
+    ' anterior al de la nueva; al borrarlo en el selector (Supr), desaparece.
+    <Fact>
+    Public Sub EventoCambiaDeCalendarioConLaEtapaYSeBorraDeGoogle()
+        Dim f = programa.Funciones
+        Using p = Process.Start(New ProcessStartInfo("dotnet", Stub("GoogleDrive") & "credenciales """ & sCarpeta & """") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+        Dim sCalendarios = Path.Combine(sCarpeta, "calendario")
+        Directory.CreateDirectory(Path.Combine(sCalendarios, "CONTACTOS"))
+        Directory.CreateDirectory(Path.Combine(sCalendarios, "CONFIRMADOS"))
+        Ajuste("UrlApiGoogleCalendar", New Uri(sCalendarios & "/").AbsoluteUri)
+        Dim objCalendario = ProgramaPrueba.ObjetoGlobal("objGoogleCalendario")
+        Dim sAnterior = Environment.CurrentDirectory
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Try
+            objCalendario.cboCalendarioSeleccionado = Ctl(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), "cboSelCalendarios")
+            Environment.CurrentDirectory = sCarpeta
+            objCalendario.ConectarGoogleCalendario()
+        Finally
+            Environment.CurrentDirectory = sAnterior
+            ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        End Try
+        f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9411, 'NOVIOS LOPEZ')")
+        f.EjecutarSqlParam("INSERT INTO Eventos (nCdEvento, sNombreEvento) VALUES (9411, 'BODA CIVIL')")
+        f.EjecutarSqlParam("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, strCalendarioAsociado) VALUES (9411, 9411, 'CONTACTO 9411', 9411, 'CONTACTOS'), (9412, 9412, 'CONFIRMADO 9412', 9412, 'CONFIRMADOS')")
+        f.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin, numIdUsuario, numIdEspacio) VALUES (9411, 9411, 9411, 9411, 'BODA LOPEZ', 'FINCA', @p0, @p0, 1, 0)", Today.AddDays(40))
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        Dim fId = Function() CStr(f.ConsultarSql("SELECT strIdEventoCalendario FROM CRM_Eventos WHERE numID=9411").Rows(0)(0))
+        Dim fFichero = Function(sCal As String, sId As String) Path.Combine(sCalendarios, sCal, "events", sId & ".json")
+        MostrarPrincipal()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Try
+            ProgramaPrueba.Invocar("modElimiCrearAptGoogleCalen", "CrearEventoGoogle", 9411L)
+            Dim sIdAntes = fId()
+            Assert.True(File.Exists(fFichero("CONTACTOS", sIdAntes)))
+
+            Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmAltaEventoCRM"))
+            frm.nIdEvento = 9411L
+            frm.Show()
+            Llamar(frm, "frmAltaEventoCRM_Activated", frm, EventArgs.Empty)
+            Ctl(frm, "PanelMAIN").Enabled = True
+            Ctl(frm, "slueEtapa").EditValue = 9412
+            CallByName(Ctl(frm, "cmdGuardar"), "PerformClick", CallType.Method)
+            Application.DoEvents()
+            frm.Close()
+            Dim sIdNuevo = fId()
+            Assert.False(File.Exists(fFichero("CONTACTOS", sIdAntes)), String.Join(" | ", lstMensajes))
+            Assert.Contains("BODA LOPEZ", File.ReadAllText(fFichero("CONFIRMADOS", sIdNuevo)))
+
+            Dim frmSel = CType(Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmCRM_II")), Form)
+            frmSel.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+            frmSel.Show()
+            Application.DoEvents()
+            Llamar(frmSel, "LlenaGridGrupos", " AND CRM_Eventos.IdEtapa=9412")
+            Dim vista = Ctl(frmSel, "grdGruposView")
+            vista.FocusedRowHandle = vista.LocateByValue("numID", 9411)
+            Llamar(frmSel, "grdGruposView_KeyDown", vista, New KeyEventArgs(Keys.Delete))
+            frmSel.Close()
+            Assert.Equal(0, f.ConsultarSql("SELECT numID FROM CRM_Eventos WHERE numID=9411").Rows.Count)
+            Assert.False(File.Exists(fFichero("CONFIRMADOS", sIdNuevo)), String.Join(" | ", lstMensajes))
+        Finally
+            tmr.Stop()
+            Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+            CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).Hide()
+        End Try
+    End Sub
+
     ' J91 (factura de venta, pestaña VeriFactu, con la clave de la empresa): Enviar manda la factura al servicio, que la
     ' guarda; enviada otra vez, su estado es Correcta y no se manda de nuevo.
     <Fact>

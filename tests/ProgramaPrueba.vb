@@ -102,4 +102,31 @@ Public Module Reflejo
         frmP.Bounds = Screen.PrimaryScreen.Bounds
         frmP.Show()
     End Sub
+
+    ' Corre la acción con la cuenta de correo del usuario en el buzón SMTP de esta máquina (aiosmtpd) y devuelve los correos que llegan.
+    Public Function Correos(accion As Action, Optional sCuenta As String = "empresa@example.com") As String()
+        Dim sBuzon = IO.Path.Combine(IO.Path.GetTempPath(), "buzon-" & Guid.NewGuid().ToString("N"))
+        Dim oyente As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        oyente.Start() : Dim nPuerto = CType(oyente.LocalEndpoint, Net.IPEndPoint).Port : oyente.Stop()
+        With CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones).struConfiUsuarios
+            .CtaEmailPred = "OUTLOOK" : .sSMTP = "127.0.0.1" : .nPuerto = nPuerto : .sCuentaEmailUsuario = sCuenta : .sContraseña = ""
+        End With
+        Using proSmtp = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & nPuerto & " -c aiosmtpd.handlers.Mailbox " & sBuzon) With {.UseShellExecute = False})
+            Try
+                For i = 1 To 50
+                    Try
+                        Using c As New Net.Sockets.TcpClient("127.0.0.1", nPuerto)
+                        End Using
+                        Exit For
+                    Catch When i < 50
+                        Threading.Thread.Sleep(100)
+                    End Try
+                Next
+                accion()
+            Finally
+                proSmtp.Kill()
+            End Try
+        End Using
+        Return IO.Directory.GetFiles(IO.Path.Combine(sBuzon, "new")).Select(Function(f) IO.File.ReadAllText(f)).ToArray()
+    End Function
 End Module

@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports System.IO
-Imports System.Net.Sockets
 Imports Funciones
 Imports Xunit
 
@@ -83,32 +82,12 @@ Public Class ServiciosTests
         Directory.CreateDirectory(sCarpeta)
         Dim sPdf = Path.Combine(sCarpeta, "A2026000001.pdf")
         File.WriteAllText(sPdf, "%PDF-1.4 prueba")
-        Dim oyente As New TcpListener(Net.IPAddress.Loopback, 0)
-        oyente.Start() : Dim nPuerto = CType(oyente.LocalEndpoint, Net.IPEndPoint).Port : oyente.Stop()
-        Using proSmtp = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & nPuerto & " -c aiosmtpd.handlers.Mailbox " & Path.Combine(sCarpeta, "buzon")) With {.UseShellExecute = False})
-            Try
-                For i = 1 To 50
-                    Try
-                        Using c As New TcpClient("127.0.0.1", nPuerto)
-                        End Using
-                        Exit For
-                    Catch When i < 50
-                        Threading.Thread.Sleep(100)
-                    End Try
-                Next
-                objConfi.struConfiUsuarios.CtaEmailPred = "OUTLOOK" : objConfi.struConfiUsuarios.sSMTP = "127.0.0.1"
-                objConfi.struConfiUsuarios.nPuerto = nPuerto : objConfi.struConfiUsuarios.sCuentaEmailUsuario = "empresa@example.com"
-                Dim objCorreo As New clsEnvioEmails()
-                objCorreo.AdjuntarArchivo(sPdf)
-                Assert.True(objCorreo.EnvioEmails("cliente@example.com; otro@example.com", "Factura A2026000001", "Le adjuntamos la factura."))
-                Dim sCorreo = File.ReadAllText(Directory.GetFiles(Path.Combine(sCarpeta, "buzon", "new")).Single())
-                Assert.Contains("otro@example.com", sCorreo)
-                Assert.Contains("A2026000001.pdf", sCorreo)
-                objConfi.struConfiUsuarios.nPuerto = 1
-                Assert.False(objCorreo.EnvioEmails("cliente@example.com", "x", "y"))
-            Finally
-                If Not proSmtp.HasExited Then proSmtp.Kill()
-            End Try
-        End Using
+        Dim objCorreo As New clsEnvioEmails()
+        objCorreo.AdjuntarArchivo(sPdf)
+        Dim sCorreo = Correos(Sub() Assert.True(objCorreo.EnvioEmails("cliente@example.com; otro@example.com", "Factura A2026000001", "Le adjuntamos la factura."))).Single()
+        Assert.Contains("otro@example.com", sCorreo)
+        Assert.Contains("A2026000001.pdf", sCorreo)
+        objConfi.struConfiUsuarios.nPuerto = 1
+        Assert.False(objCorreo.EnvioEmails("cliente@example.com", "x", "y"))
     End Sub
 End Class

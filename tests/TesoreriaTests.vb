@@ -452,47 +452,27 @@ Public Class TesoreriaTests
         f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strEmail) VALUES (804, 'MOROSO SL', 'moroso@example.com')")
         f.EjecutarSqlParam("INSERT INTO BancosRemesas (numID, strNomBan, strIBAN) VALUES (42, 'BANCO COBROS', 'ES9900490001111234567891')")
         f.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, numImporteVto, numPendienteVto, fecFechaVto, bolPendiente) VALUES ('A2025000777/1', 'A2025000777', 804, 'MOROSO SL', 300, 300, @p0, 1)", Today.AddDays(-40))
-        Dim sCarpeta = IO.Path.Combine(IO.Path.GetTempPath(), "reclama-" & Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(sCarpeta)
-        Dim oyente As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        oyente.Start() : Dim nPuerto = CType(oyente.LocalEndpoint, Net.IPEndPoint).Port : oyente.Stop()
-        Dim objConfi = CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones)
-        objConfi.struConfiUsuarios.CtaEmailPred = "OUTLOOK" : objConfi.struConfiUsuarios.sSMTP = "127.0.0.1"
-        objConfi.struConfiUsuarios.nPuerto = nPuerto : objConfi.struConfiUsuarios.sCuentaEmailUsuario = "empresa@example.com"
-        Using proSmtp = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & nPuerto & " -c aiosmtpd.handlers.Mailbox " & IO.Path.Combine(sCarpeta, "buzon")) With {.UseShellExecute = False})
-            Try
-                For i = 1 To 50
-                    Try
-                        Using c As New Net.Sockets.TcpClient("127.0.0.1", nPuerto)
-                        End Using
-                        Exit For
-                    Catch When i < 50
-                        Threading.Thread.Sleep(100)
-                    End Try
-                Next
-                Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
-                Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmReclamacionesImpagados"))
-                frm.Show()
-                Application.DoEvents()
-                Dim vista = Ctl(frm, "GridVtosViewT")
-                Dim nFila = Enumerable.Range(0, CInt(vista.RowCount)).Single(Function(i) CStr(vista.GetRowCellValue(i, "strNumRecibo")) = "A2025000777/1")
-                vista.SetRowCellValue(nFila, "bolSelected", True)
-                Llamar(frm, "nbEnviarEmail_Click", Nothing, EventArgs.Empty)
-                Assert.Contains(lstMensajes, Function(s) s.Contains("Seleccione una cuenta de Banco"))
-                Ctl(frm, "slueBancoCobro").EditValue = "BANCO COBROS"
-                Llamar(frm, "nbEnviarEmail_Click", Nothing, EventArgs.Empty)
-                tmr.Stop()
-                frm.Close()
-                Dim sCorreo = IO.File.ReadAllText(IO.Directory.GetFiles(IO.Path.Combine(sCarpeta, "buzon", "new")).Single())
-                Assert.Contains("moroso@example.com", sCorreo)
-                Dim sCuerpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(sCorreo.Substring(sCorreo.IndexOf(vbLf & vbLf)).Replace(vbLf, "")))
-                Assert.Contains("300 € con Fecha de vencimiento", sCuerpo)
-                Assert.Contains("Factura Nº: A2025000777 Empresa: MOROSO SL", sCuerpo)
-                Assert.Contains("BANCO COBROS", sCuerpo)
-            Finally
-                If Not proSmtp.HasExited Then proSmtp.Kill()
-            End Try
-        End Using
+        Dim aCorreos = Correos(Sub()
+                                   Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+                                   Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmReclamacionesImpagados"))
+                                   frm.Show()
+                                   Application.DoEvents()
+                                   Dim vista = Ctl(frm, "GridVtosViewT")
+                                   Dim nFila = Enumerable.Range(0, CInt(vista.RowCount)).Single(Function(i) CStr(vista.GetRowCellValue(i, "strNumRecibo")) = "A2025000777/1")
+                                   vista.SetRowCellValue(nFila, "bolSelected", True)
+                                   Llamar(frm, "nbEnviarEmail_Click", Nothing, EventArgs.Empty)
+                                   Assert.Contains(lstMensajes, Function(s) s.Contains("Seleccione una cuenta de Banco"))
+                                   Ctl(frm, "slueBancoCobro").EditValue = "BANCO COBROS"
+                                   Llamar(frm, "nbEnviarEmail_Click", Nothing, EventArgs.Empty)
+                                   tmr.Stop()
+                                   frm.Close()
+                               End Sub)
+        Dim sCorreo = aCorreos.Single()
+        Assert.Contains("moroso@example.com", sCorreo)
+        Dim sCuerpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(sCorreo.Substring(sCorreo.IndexOf(vbLf & vbLf)).Replace(vbLf, "")))
+        Assert.Contains("300 € con Fecha de vencimiento", sCuerpo)
+        Assert.Contains("Factura Nº: A2025000777 Empresa: MOROSO SL", sCuerpo)
+        Assert.Contains("BANCO COBROS", sCuerpo)
     End Sub
 
     ' Remesas Documentos (frmMain.btnRemesaPagare_ItemClick): alta, añadir pagarés cobrados por caja y validar la remesa.

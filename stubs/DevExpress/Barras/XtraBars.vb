@@ -109,6 +109,10 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property ItemInMenuAppearance As New StateAppearances
         Public ReadOnly Property ImageOptions As New BarItemImageOptions
 
+        Public Sub New()
+            AddHandler ItemAppearance.Normal.Changed, Sub() Actualizar()
+        End Sub
+
         Public Property Caption As String
             Get
                 Return _caption
@@ -183,6 +187,7 @@ Namespace DevExpress.XtraBars
             vista.Available = _visibility <> BarItemVisibility.Never
             vista.Enabled = _enabled
             vista.ForeColor = If(ItemAppearance.Normal.ForeColor.IsEmpty, SystemColors.ControlText, ItemAppearance.Normal.ForeColor)
+            If ItemAppearance.Normal.HasFont Then vista.Font = ItemAppearance.Normal.Font
             vista.ToolTipText = Description
         End Sub
 

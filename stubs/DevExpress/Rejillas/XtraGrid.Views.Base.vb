@@ -937,7 +937,12 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Function
 
         Private Function EsPrincipal(g As DataGridView) As Boolean
-            Return g Is oRejilla AndAlso GridControl IsNot Nothing AndAlso GridControl.MainView Is Me AndAlso Not bSincronizando
+            Return g Is oRejilla AndAlso EnPantalla() AndAlso Not bSincronizando
+        End Function
+
+        ''' <summary>Si la vista se muestra: la principal de su GridControl o el detalle abierto.</summary>
+        Private Function EnPantalla() As Boolean
+            Return GridControl IsNot Nothing AndAlso (GridControl.MainView Is Me OrElse GridControl.VistaDetalle Is Me)
         End Function
 
         Private Function ColumnaDe(nColumna As Integer) As GridColumn
@@ -961,10 +966,10 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler g.SelectionChanged, Sub(s, e) If EsPrincipal(g) Then TomarSeleccionRejilla()
             AddHandler g.DataBindingComplete, Sub(s, e)
                                                   bPendienteFoco = False
-                                                  If g Is oRejilla AndAlso GridControl?.MainView Is Me Then SincronizarFoco()
+                                                  If g Is oRejilla AndAlso EnPantalla() Then SincronizarFoco()
                                               End Sub
             AddHandler g.CellFormatting, Sub(s, e)
-                                             If g IsNot oRejilla OrElse GridControl?.MainView IsNot Me OrElse e.RowIndex < 0 Then Return
+                                             If g IsNot oRejilla OrElse Not EnPantalla() OrElse e.RowIndex < 0 Then Return
                                              Dim c = ColumnaDe(e.ColumnIndex)
                                              If c Is Nothing Then Return
                                              If EsNoEnlazada(c) Then e.Value = GetRowCellValue(e.RowIndex, c)

@@ -177,15 +177,38 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return Nothing
         End Function
 
-        ''' <summary>Los detalles (maestro-detalle) no se muestran.</summary>
+        Private oDetalle As ColumnView
+        Private nFilaDetalle As Integer = DevExpress.XtraGrid.GridControl.InvalidRowHandle
+        Private nRelacionDetalle As Integer
+
+        ''' <summary>Abre el detalle de una fila maestra (uno a la vez): la vista del nivel (LevelTemplate) con las filas hijas por su relación, debajo de la rejilla.</summary>
         Public Sub ExpandMasterRow(rowHandle As Integer, Optional relationIndex As Integer = 0)
+            Dim nivel = GridControl?.LevelTree.Nodes.ElementAtOrDefault(relationIndex)
+            Dim fila = TryCast(GetRow(rowHandle), DataRowView)?.Row
+            Dim vista = TryCast(nivel?.LevelTemplate, ColumnView)
+            If fila Is Nothing OrElse vista Is Nothing OrElse Not fila.Table.ChildRelations.Contains(nivel.RelationName) Then Return
+            CollapseAllDetails()
+            Dim rel = fila.Table.ChildRelations(nivel.RelationName)
+            Dim lFiltro = rel.ChildColumns.Select(Function(c, i) "[" & c.ColumnName & "]" & If(IsDBNull(fila(rel.ParentColumns(i))), " IS NULL", "=" & New DevExpress.Data.Filtering.OperandValue(fila(rel.ParentColumns(i))).LegacyToString()))
+            vista.EnlazarDatos(New DataView(rel.ChildTable, String.Join(" AND ", lFiltro), "", DataViewRowState.CurrentRows))
+            oDetalle = vista
+            nFilaDetalle = rowHandle
+            nRelacionDetalle = relationIndex
+            GridControl.MostrarDetalle(vista)
+            RaiseEvent MasterRowExpanded(Me, New CustomMasterRowEventArgs With {.RowHandle = rowHandle, .RelationIndex = relationIndex})
         End Sub
 
         Public Function GetDetailView(rowHandle As Integer, relationIndex As Integer) As BaseView
-            Return Nothing
+            Return If(rowHandle = nFilaDetalle AndAlso relationIndex = nRelacionDetalle, oDetalle, Nothing)
         End Function
 
         Public Sub CollapseAllDetails()
+            If oDetalle Is Nothing Then Return
+            Dim e As New CustomMasterRowEventArgs With {.RowHandle = nFilaDetalle, .RelationIndex = nRelacionDetalle}
+            oDetalle = Nothing
+            nFilaDetalle = DevExpress.XtraGrid.GridControl.InvalidRowHandle
+            GridControl?.MostrarDetalle(Nothing)
+            RaiseEvent MasterRowCollapsed(Me, e)
         End Sub
 
         Public Sub ZoomView()

@@ -22,6 +22,9 @@ Namespace DevExpress.XtraGrid
         Friend ReadOnly Rejilla As New DataGridView
         Friend ReadOnly Pie As New Label
         Friend ReadOnly Titulo As New Label With {.Dock = DockStyle.Top, .Visible = False, .TextAlign = ContentAlignment.MiddleCenter}
+        Friend ReadOnly Detalle As New DataGridView With {.Dock = DockStyle.Bottom, .Visible = False, .AutoGenerateColumns = False, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersWidth = 24}
+        Private ReadOnly PieDetalle As New Label, TituloDetalle As New Label
+        Private _vistaDetalle As BaseView
         Private _dataSource As Object
         Private _mainView As BaseView
         Private nActualizando As Integer
@@ -52,10 +55,18 @@ Namespace DevExpress.XtraGrid
             Pie.Visible = False
             Pie.AutoEllipsis = True
             Controls.Add(Rejilla)
+            Controls.Add(Detalle)
             Controls.Add(Pie)
             Controls.Add(Titulo)
             AddHandler Rejilla.KeyDown, Sub(s, e) OnKeyDown(e)
             AddHandler Rejilla.DoubleClick, Sub(s, e) OnDoubleClick(e)
+            ' Pulsar el indicador de una fila abre o cierra su detalle (maestro-detalle).
+            AddHandler Rejilla.MouseClick, Sub(s, e)
+                                               Dim v = TryCast(_mainView, Views.Grid.GridView)
+                                               Dim ht = Rejilla.HitTest(e.X, e.Y)
+                                               If v Is Nothing OrElse LevelTree.Nodes.Count = 0 OrElse ht.Type <> DataGridViewHitTestType.RowHeader Then Return
+                                               If v.GetDetailView(ht.RowIndex, 0) Is Nothing Then v.ExpandMasterRow(ht.RowIndex) Else v.CollapseAllDetails()
+                                           End Sub
         End Sub
 
         Public Property DataSource As Object
@@ -64,6 +75,7 @@ Namespace DevExpress.XtraGrid
             End Get
             Set(value As Object)
                 _dataSource = value
+                TryCast(_mainView, Views.Grid.GridView)?.CollapseAllDetails()
                 Dim v = TryCast(_mainView, ColumnView)
                 If v IsNot Nothing Then v.EnlazarDatos(value)
             End Set
@@ -103,6 +115,19 @@ Namespace DevExpress.XtraGrid
         Public Sub ApplyFindFilter(filterText As String) Implements DevExpress.XtraEditors.ISearchControlClient.ApplyFindFilter
             Dim v = TryCast(_mainView, ColumnView)
             If v IsNot Nothing Then v.ApplyFindFilter(filterText)
+        End Sub
+
+        ''' <summary>La vista del detalle abierto (o Nothing): se muestra en el DataGridView de debajo.</summary>
+        Friend ReadOnly Property VistaDetalle As BaseView
+            Get
+                Return _vistaDetalle
+            End Get
+        End Property
+
+        Friend Sub MostrarDetalle(v As ColumnView)
+            _vistaDetalle = v
+            Detalle.Visible = v IsNot Nothing
+            If v Is Nothing Then Detalle.DataSource = Nothing Else v.Mostrar(Detalle, PieDetalle, TituloDetalle, True)
         End Sub
 
         Friend Sub AlRegistrarVista(v As BaseView)
