@@ -445,9 +445,16 @@ Public Class clsFunciones
         End Try
     End Function
 
+    ' Rutas escritas con "\" en una máquina que separa con "/".
+    Public Shared Function RutaLocal(ByVal sRuta As String) As String
+        sRuta = If(sRuta, "")
+        If Path.DirectorySeparatorChar <> "\"c Then sRuta = sRuta.Replace("\"c, Path.DirectorySeparatorChar)
+        Return sRuta
+    End Function
+
     Public Function BytesAArchivo(ByVal bytArchivo As Object, ByVal sRuta As String) As Boolean
         If Not TypeOf bytArchivo Is Byte() Then Return False
-        If Path.DirectorySeparatorChar <> "\"c Then sRuta = sRuta.Replace("\"c, Path.DirectorySeparatorChar) ' rutas escritas con "\"
+        sRuta = RutaLocal(sRuta)
         Try
             Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(sRuta)))
             File.WriteAllBytes(sRuta, CType(bytArchivo, Byte()))

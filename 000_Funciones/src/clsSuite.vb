@@ -16,7 +16,7 @@ Public Class clsSuite
     ' Abre sRuta (si existe) en el procesador de textos; Guardar lo escribe en sRuta o donde se elija.
     Public Sub ProcesadorTexto(ByVal frm As Form, ByVal sRuta As String, Optional ByVal bSoloLectura As Boolean = False)
         Dim ctlTexto As New ctlProcesadorTexto()
-        sRuta = RutaLocal(sRuta)
+        sRuta = clsFunciones.RutaLocal(sRuta)
         If sRuta <> "" AndAlso File.Exists(sRuta) Then ctlTexto.RichEditControl1.LoadDocument(sRuta)
         ctlTexto.RichEditControl1.ReadOnly = bSoloLectura
         Dim frmTexto As Form = Ventana(frm, If(sRuta = "", "Procesador de Textos", Path.GetFileName(sRuta)), ctlTexto)
@@ -41,7 +41,7 @@ Public Class clsSuite
 
     ' Abre en la hoja de cálculo un archivo que el programa acaba de exportar.
     Public Sub ArchivoHojaCalculoGPS(ByVal sRuta As String)
-        sRuta = RutaLocal(sRuta)
+        sRuta = clsFunciones.RutaLocal(sRuta)
         If Not File.Exists(sRuta) Then
             objMsgBoxVoz.Show("El Archivo no existe", False, False, False, sRuta, "")
             Exit Sub
@@ -61,7 +61,7 @@ Public Class clsSuite
     End Sub
 
     Public Sub CargarPDF(ByVal sRuta As String)
-        sRuta = RutaLocal(sRuta)
+        sRuta = clsFunciones.RutaLocal(sRuta)
         Dim ctlVisor As New ctlVisorPDF()
         ctlVisor.PdfViewer1.LoadDocument(sRuta)
         Ventana(frmPrincipal, Path.GetFileName(sRuta), ctlVisor)
@@ -143,7 +143,7 @@ Public Class clsSuite
     End Sub
 
     Public Sub ArchivoVisorVideos(ByVal sRuta As String, ByVal frm As Form)
-        sRuta = RutaLocal(sRuta)
+        sRuta = clsFunciones.RutaLocal(sRuta)
         If Not File.Exists(sRuta) Then
             objMsgBoxVoz.Show("El Archivo no existe en la Ruta Original", False, False, False, sRuta, "")
             Exit Sub
@@ -249,16 +249,10 @@ Public Class clsSuite
         Return ""
     End Function
 
-    ' Rutas escritas con "\" en una máquina que separa con "/".
-    Private Function RutaLocal(ByVal sRuta As String) As String
-        sRuta = If(sRuta, "")
-        If Path.DirectorySeparatorChar <> "\"c Then sRuta = sRuta.Replace("\"c, Path.DirectorySeparatorChar)
-        Return sRuta
-    End Function
 
     ' El archivo para abrir: el contenido guardado escrito en la carpeta temporal con el nombre de sRuta, o sRuta si no hay contenido.
     Private Function ArchivoTemporal(ByVal sRuta As String, ByVal bytArchivo As Object) As String
-        sRuta = RutaLocal(sRuta)
+        sRuta = clsFunciones.RutaLocal(sRuta)
         If TypeOf bytArchivo Is Byte() Then
             Dim sArchivo As String = Path.Combine(Path.GetTempPath(), Path.GetFileName(sRuta))
             If objFunciones.BytesAArchivo(bytArchivo, sArchivo) Then Return sArchivo

@@ -1,5 +1,5 @@
 ' Bloqueos de registros entre usuarios (objBloqueos). Mientras un usuario edita o elimina un registro, su fila
-' en Bloqueos (usuario, tabla, registro y fecha) impide que otro usuario lo edite o elimine a la vez.
+' en Bloqueos (usuario, tabla y registro) impide que otro usuario lo edite o elimine a la vez.
 Public Class clsBloqueosvr
 
     ' True si otro usuario tiene bloqueado el registro. Si no, el registro queda bloqueado por este usuario y devuelve False.
@@ -8,8 +8,8 @@ Public Class clsBloqueosvr
         If objFunciones.ConsultarSql("SELECT IdUsuario FROM Bloqueos WHERE strTabla=@p0 AND strRegistro=@p1 AND IdUsuario<>@p2",
                                      sTabla, sRegistro, objFunciones.UsuarioNum).Rows.Count > 0 Then Return True
         EliminaBloqueo(sTabla, sRegistro, objFunciones.UsuarioNum)
-        objFunciones.EjecutarSqlParam("INSERT INTO Bloqueos (IdUsuario, strTabla, strRegistro, fecFecha) VALUES (@p0, @p1, @p2, @p3)",
-                                      objFunciones.UsuarioNum, sTabla, sRegistro, Now)
+        objFunciones.EjecutarSqlParam("INSERT INTO Bloqueos (IdUsuario, strTabla, strRegistro) VALUES (@p0, @p1, @p2)",
+                                      objFunciones.UsuarioNum, sTabla, sRegistro)
         Return False
     End Function
 

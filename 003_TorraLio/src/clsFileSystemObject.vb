@@ -11,7 +11,7 @@ Public Class clsFileSystemObject
     ''' ("\") valen también donde el separador es "/".
     ''' </summary>
     Public Function GetFileVersion(ByVal sRuta As String) As String
-        If IO.Path.DirectorySeparatorChar = "/"c Then sRuta = sRuta.Replace("\"c, "/"c)
+        sRuta = Funciones.clsFunciones.RutaLocal(sRuta)
         If Not IO.File.Exists(sRuta) Then Throw New IO.FileNotFoundException("No se encuentra el archivo", sRuta)
         Return If(FileVersionInfo.GetVersionInfo(sRuta).FileVersion, "")
     End Function

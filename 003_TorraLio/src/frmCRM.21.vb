@@ -18,7 +18,7 @@ Partial Public Class frmCRM
     ''' </summary>
     Private Sub aceExporDocuTecnicos_Click_1(sender As Object, e As EventArgs) Handles aceExporDocuTecnicos.Click
         If objMsgBoxVoz.Show("¿Desea Generar la Documentación de los Operarios en un Fichero .zip?", False, True, False, "", "") = MsgBoxResult.Yes Then
-            My.Computer.FileSystem.CreateDirectory(RutaLocal("C:\Temp\" & txtNombreEvento.Text))
+            My.Computer.FileSystem.CreateDirectory(clsFunciones.RutaLocal("C:\Temp\" & txtNombreEvento.Text))
             ' Operators are loaded only if the grid has no data source yet. Otherwise the rows
             ' already in the grid are used as the operator list.
             If CtlGastosOperarios1.GridTecnicos.DataSource Is Nothing Then
@@ -36,14 +36,14 @@ Partial Public Class frmCRM
             ' True only if at least one file was actually written. Operators whose rows all have
             ' bArchivo false still get an empty folder, but that alone does not set the flag.
             If bOperTieneDoc = True Then
-                Dim sPathZip As String = RutaLocal("C:\Temp\" & txtNombreEvento.Text & ".zip")
+                Dim sPathZip As String = clsFunciones.RutaLocal("C:\Temp\" & txtNombreEvento.Text & ".zip")
                 ' Removes any zip of the same name left in C:\Temp. The new zip is written to the
                 ' chosen folder, not here.
                 If File.Exists(sPathZip) Then
                     File.Delete(sPathZip)
                 End If
                 If openFileDialog1.ShowDialog() = DialogResult.OK Then
-                    Dim sPathZip2 As String = RutaLocal(openFileDialog1.SelectedPath & "\" & txtNombreEvento.Text & ".zip")
+                    Dim sPathZip2 As String = clsFunciones.RutaLocal(openFileDialog1.SelectedPath & "\" & txtNombreEvento.Text & ".zip")
                     ' ZipFile.CreateFromDirectory throws if the destination file already exists,
                     ' so an earlier export of the same event is removed first.
                     If File.Exists(sPathZip2) Then
@@ -52,9 +52,9 @@ Partial Public Class frmCRM
                     ' The zip holds every operator subfolder. The folder and the zip are both
                     ' named after txtNombreEvento.Text, so the event name must be valid as a file
                     ' name.
-                    ZipFile.CreateFromDirectory(RutaLocal("C:\Temp\" & txtNombreEvento.Text), sPathZip2)
+                    ZipFile.CreateFromDirectory(clsFunciones.RutaLocal("C:\Temp\" & txtNombreEvento.Text), sPathZip2)
                     ' Removes the working folder so the next export of this event starts empty.
-                    System.IO.Directory.Delete(RutaLocal("C:\Temp\" & txtNombreEvento.Text), True)
+                    System.IO.Directory.Delete(clsFunciones.RutaLocal("C:\Temp\" & txtNombreEvento.Text), True)
                     objMsgBoxVoz.Show("Archivo Comprimido creado con Éxito", False, False, False, "", "")
                 Else
                     objMsgBoxVoz.Show("Proceso Cancelado, No se Creará el Archivo Comprimido", False, False, False, "", "")
@@ -67,11 +67,6 @@ Partial Public Class frmCRM
         End If
     End Sub
 
-    ' Rutas escritas con "\" en una máquina que separa con "/" (como clsFunciones.BytesAArchivo).
-    Private Shared Function RutaLocal(ByVal sRuta As String) As String
-        Return sRuta.Replace("\"c, Path.DirectorySeparatorChar)
-    End Function
-
     Private Sub BuscarDocumentosOper(numCdOperario As Integer, sNombreCarpeta As String)
         ' Uses the same bolNoEnviarCRM=0 filter as ExtraerDocumentosOperario. The folder is
         ' created only when that query will return rows to write.
@@ -80,7 +75,7 @@ Partial Public Class frmCRM
             If dtDocsOper.Rows.Count > 0 Then
                 ' The operator folder must exist before ExtraerDocumentosOperario writes files
                 ' into it.
-                My.Computer.FileSystem.CreateDirectory(RutaLocal("C:\Temp\" & txtNombreEvento.Text & "\" & sNombreCarpeta))
+                My.Computer.FileSystem.CreateDirectory(clsFunciones.RutaLocal("C:\Temp\" & txtNombreEvento.Text & "\" & sNombreCarpeta))
                 ExtraerDocumentosOperario(numCdOperario, sNombreCarpeta)
             End If
         End Using

@@ -838,8 +838,7 @@ GO
 CREATE TABLE [dbo].[Bloqueos] (
 	[IdUsuario] [int] NULL CONSTRAINT [DF_Bloqueos_IdUsuario] DEFAULT ((0)),
 	[strTabla] [nvarchar](100) NULL,
-	[strRegistro] [nvarchar](255) NULL,
-	[fecFecha] [datetime] NULL
+	[strRegistro] [nvarchar](255) NULL
 )
 GO
 CREATE TABLE [dbo].[Busquedas] (
