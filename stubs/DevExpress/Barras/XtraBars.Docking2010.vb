@@ -1,4 +1,5 @@
-' Stand-in for DevExpress: the types of DevExpress.XtraBars.Docking2010 that the program uses (MDI children stay ordinary MDI windows).
+' Stand-in for DevExpress: the types of DevExpress.XtraBars.Docking2010 that the program uses (MDI children are MDI windows; in a
+' tabbed view each fills the main window's client area, as a tabbed document does).
 Imports System.ComponentModel
 
 Namespace DevExpress.XtraBars.Docking2010
@@ -21,6 +22,13 @@ Namespace DevExpress.XtraBars.Docking2010
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            Dim ctlMdi As MdiClient = MdiParent?.Controls.OfType(Of MdiClient)().FirstOrDefault()
+            If ctlMdi IsNot Nothing Then AddHandler ctlMdi.ControlAdded, AddressOf AñadirDocumento
+        End Sub
+
+        ''' <summary>A form that becomes a document of a tabbed view takes the whole client area.</summary>
+        Private Sub AñadirDocumento(sender As Object, e As ControlEventArgs)
+            If TypeOf View Is Views.Tabbed.TabbedView AndAlso TypeOf e.Control Is Form Then CType(e.Control, Form).WindowState = FormWindowState.Maximized
         End Sub
     End Class
 

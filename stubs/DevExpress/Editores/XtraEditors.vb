@@ -159,6 +159,21 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property FormBorderEffect As FormBorderEffect
+
+        ' The designers' AutoScaleDimensions (6x13) are the metrics of their 8.25-point font on Windows at 96 dpi, where
+        ' a form scaled by font keeps its designed size; Mono measures the font that stands for it here (DejaVu Sans, 7x14)
+        ' and would widen every form and control by a sixth, past the screen. Here too it keeps its designed size.
+        Private _modoEscala As AutoScaleMode = AutoScaleMode.Inherit
+
+        Public Shadows Property AutoScaleMode As AutoScaleMode
+            Get
+                Return _modoEscala
+            End Get
+            Set(value As AutoScaleMode)
+                _modoEscala = value
+                MyBase.AutoScaleMode = If(value = AutoScaleMode.Font, AutoScaleMode.None, value)
+            End Set
+        End Property
         Public Property ActiveGlowColor As Color
         Public ReadOnly Property IconOptions As New FormIconOptions
         Public ReadOnly Property ScaleDPI As New ScaleDPIHelper
@@ -211,6 +226,19 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Public ReadOnly Property Appearance As New AppearanceObject
+
+        ' Scaled by font, it keeps its designed size, as XtraForm does.
+        Private _modoEscala As AutoScaleMode = AutoScaleMode.Inherit
+
+        Public Shadows Property AutoScaleMode As AutoScaleMode
+            Get
+                Return _modoEscala
+            End Get
+            Set(value As AutoScaleMode)
+                _modoEscala = value
+                MyBase.AutoScaleMode = If(value = AutoScaleMode.Font, AutoScaleMode.None, value)
+            End Set
+        End Property
     End Class
 
     ''' <summary>A panel that scrolls its content.</summary>
