@@ -123,7 +123,8 @@ Namespace DevExpress.XtraBars.Navigation
 
         Friend Overridable Sub Actualizar()
             If Vista Is Nothing Then Return
-            Vista.Text = If(_caption <> "", _caption, BarItem.TextoAyuda(SuperTip, Name, ImageOptions))
+            ' A button that shows only its image, whose art is missing here, shows its help or its name instead, to be found.
+            Vista.Text = If(_caption <> "", _caption, BarItem.TextoAyuda(SuperTip, Name, ImageOptions, ImageOptions.Dada))
             Vista.Available = _visible
             Vista.Enabled = _enabled
             Vista.Image = ImageOptions.Image

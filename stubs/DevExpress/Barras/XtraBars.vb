@@ -157,8 +157,8 @@ Namespace DevExpress.XtraBars
         End Function
 
         ''' <summary>Para los botones con imagen y sin título: el texto de su ayuda o, si no tiene, su nombre.</summary>
-        Friend Shared Function TextoAyuda(ayuda As SuperToolTip, nombre As String, imagen As ImageOptions) As String
-            If imagen.Image Is Nothing AndAlso imagen.SvgImage Is Nothing Then Return ""
+        Friend Shared Function TextoAyuda(ayuda As SuperToolTip, nombre As String, imagen As ImageOptions, Optional bImagenDada As Boolean = False) As String
+            If imagen.Image Is Nothing AndAlso imagen.SvgImage Is Nothing AndAlso Not bImagenDada Then Return ""
             Dim linea As ToolTipItem = ayuda?.Items.OfType(Of ToolTipItem)().LastOrDefault(Function(i) i.Text <> "")
             Return If(linea?.Text, nombre)
         End Function

@@ -228,8 +228,31 @@ Namespace DevExpress.Utils
 
     ''' <summary>Images of an element (raster, SVG, built-in URI). Stored only.</summary>
     Public Class ImageOptions
+        Private _image As Image
+        Private _svgImage As Svg.SvgImage
+
+        ''' <summary>The designer gave it an image (from resources whose art is missing here, it is Nothing).</summary>
+        Friend ReadOnly Property Dada As Boolean
+
         Public Property Image As Image
+            Get
+                Return _image
+            End Get
+            Set(value As Image)
+                _image = value
+                _Dada = True
+            End Set
+        End Property
+
         Public Property SvgImage As Svg.SvgImage
+            Get
+                Return _svgImage
+            End Get
+            Set(value As Svg.SvgImage)
+                _svgImage = value
+                _Dada = True
+            End Set
+        End Property
         Public Property SvgImageSize As Size
         Public Property SvgImageColorizationMode As SvgImageColorizationMode
         Public ReadOnly Property ImageUri As New DxImageUri
