@@ -103,6 +103,51 @@ Public Module Reflejo
         frmP.Show()
     End Sub
 
+    ' La ventana principal como la abre el programa (su cinta y su gestor de documentos, sin su carga), maximizada en la
+    ' pantalla de 1920x1080 de iniciar.sh: las pantallas se abren en ella con los manejadores de su cinta.
+    Public Function PrincipalMaximizada() As Form
+        ProgramaPrueba.PonerPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        Dim lstEventos = CType(GetType(System.ComponentModel.Component).GetProperty("Events", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frmP), System.ComponentModel.EventHandlerList)
+        Dim oClave = GetType(Form).GetField("LoadEvent", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        lstEventos.RemoveHandler(oClave, lstEventos(oClave))
+        frmP.Bounds = New Drawing.Rectangle(0, 0, 1920, 1080)
+        frmP.Show()
+        Application.DoEvents()
+        Return frmP
+    End Function
+
+    ' Un control (o el botón de una barra) de una pantalla abierta en la ventana principal queda en su zona visible.
+    Public Function AlAlcance(frmP As Form, oCtl As Object) As Drawing.Rectangle
+        Application.DoEvents()
+        Dim ctlMdi = frmP.Controls.OfType(Of MdiClient)().Single()
+        Dim rZona = ctlMdi.RectangleToScreen(ctlMdi.ClientRectangle)
+        Dim rCtl = If(TypeOf oCtl Is ToolStripItem, CType(oCtl, ToolStripItem).Owner.RectangleToScreen(CType(oCtl, ToolStripItem).Bounds), CType(oCtl, Control).RectangleToScreen(CType(oCtl, Control).ClientRectangle))
+        Xunit.Assert.True(rZona.Contains(rCtl), rCtl.ToString() & " fuera de " & rZona.ToString())
+        Return rCtl
+    End Function
+
+    ' Pulsa con el ratón, en su centro, un botón de una pantalla abierta en la ventana principal (un control o el botón de
+    ' una barra, ToolStripItem): comprueba que está dentro de la zona visible de la ventana y que es lo que hay en ese punto.
+    Public Sub PulsarEnPantalla(frmP As Form, oBoton As Object)
+        Dim rBoton = AlAlcance(frmP, oBoton)
+        Dim ptRaton As New Drawing.Point(rBoton.X + rBoton.Width \ 2, rBoton.Y + rBoton.Height \ 2)
+        Dim ctlEn As Control = frmP
+        Do
+            Dim ctlHijo = ctlEn.GetChildAtPoint(ctlEn.PointToClient(ptRaton), GetChildAtPointSkip.Invisible)
+            If ctlHijo Is Nothing Then Exit Do
+            ctlEn = ctlHijo
+        Loop
+        If TypeOf oBoton Is ToolStripItem Then
+            Xunit.Assert.Same(oBoton, CType(ctlEn, ToolStrip).GetItemAt(ctlEn.PointToClient(ptRaton)))
+            CType(oBoton, ToolStripItem).PerformClick()
+        Else
+            Xunit.Assert.Same(oBoton, ctlEn)
+            CType(oBoton, IButtonControl).PerformClick()
+        End If
+        Application.DoEvents()
+    End Sub
+
     ' Corre la acción con la cuenta de correo del usuario en el buzón SMTP de esta máquina (aiosmtpd) y devuelve los correos que llegan.
     Public Function Correos(accion As Action, Optional sCuenta As String = "empresa@example.com") As String()
         Dim sBuzon = IO.Path.Combine(IO.Path.GetTempPath(), "buzon-" & Guid.NewGuid().ToString("N"))

@@ -316,6 +316,41 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
+    ' J160: Modelo 347 abierto desde la cinta en la ventana principal maximizada: Ventas y Compras, alineados a la derecha
+    ' de su barra, quedan en la pantalla y Ventas se pulsa con el ratón.
+    <Fact>
+    Public Sub Modelo347VentasAlAlcanceEnLaVentanaPrincipal()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura, strSerie, numCdCliente, fecFecha, numTotalFactura, bolUtilPREesp) VALUES ('M-347/9', 'A', 802, @p0, 4000, 0)", New Date(Now.Year, 1, 15))
+        Dim frmP = PrincipalMaximizada()
+        Llamar(frmP, "btn347_ItemClick", Nothing, Nothing)
+        Dim frm = frmP.MdiChildren.Single(Function(x) x.Name = "frmMod347")
+        PulsarEnPantalla(frmP, Ctl(Ctl(frm, "nbCompras"), "Vista"))
+        PulsarEnPantalla(frmP, Ctl(Ctl(frm, "nbVentas"), "Vista"))
+        Dim dt = Filas("SELECT numCodigo, numTotal FROM Modelo347")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(802, CInt(dt.Rows(0)("numCodigo")))
+        Assert.Equal(4000.0, CDbl(dt.Rows(0)("numTotal")))
+        frm.Close()
+    End Sub
+
+    ' J152: Gestión Cajas abierta desde la cinta (un documento de la ventana principal): la pestaña Cobros / Pagos, su botón
+    ' Cobros y la rejilla de recibos quedan en la pantalla; Cobros muestra los recibos pendientes.
+    <Fact>
+    Public Sub GestionCajasCobrosAlAlcanceEnLaVentanaPrincipal()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frmP = PrincipalMaximizada()
+        Llamar(frmP, "btnGestionCajas_ItemClick", Nothing, Nothing)
+        Dim frm = frmP.MdiChildren.Single(Function(x) x.Name = "frmGestionCajas")
+        Dim tabMain = CType(Ctl(frm, "TabMAIN"), Control)
+        PulsarEnPantalla(frmP, tabMain.Controls.OfType(Of ToolStrip)().Single().Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Cobros / Pagos"))
+        PulsarEnPantalla(frmP, Ctl(Ctl(frm, "nbCobros"), "Vista"))
+        tmr.Stop()
+        Dim ctlV As Object = Ctl(frm, "CtlVencimientosII1")
+        AlAlcance(frmP, ctlV.GridTesoreria)
+        Assert.Contains("A-0002/1", Recibos(ctlV))
+        frm.Close()
+    End Sub
+
     ' IVA de caja (frmMain.btnIvaCaja_ItemClick): cobros de caja del periodo con el IVA que contienen; exento a cero; fechas al revés avisan.
     <Fact>
     Public Sub IvaCajaDeLosCobrosDelPeriodo()

@@ -284,6 +284,17 @@ Namespace DevExpress.XtraBars.Navigation
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property ButtonPadding As Padding
 
+        ''' <summary>Docked to a side, its buttons still run in a row (a ToolStrip docked left or right would stack them).</summary>
+        Public Overrides Property Dock As DockStyle
+            Get
+                Return MyBase.Dock
+            End Get
+            Set(value As DockStyle)
+                MyBase.Dock = value
+                LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow
+            End Set
+        End Property
+
         Private Sub AñadirBoton(elemento As NavElement)
             Dim boton As New ToolStripButton With {.ImageScaling = ToolStripItemImageScaling.None}
             If TypeOf elemento Is NavButton AndAlso CType(elemento, NavButton).Alignment = NavButtonAlignment.Right Then boton.Alignment = ToolStripItemAlignment.Right

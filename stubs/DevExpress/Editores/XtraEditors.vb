@@ -210,6 +210,21 @@ Namespace DevExpress.XtraEditors
             MyBase.OnLocationChanged(e)
         End Sub
 
+        ' An MDI child: Mono raises Activated as its window is made, before Load; as on Windows, Load comes first.
+        Private bCargado As Boolean
+        Private bActivarTrasCarga As Boolean
+
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            bCargado = True
+            MyBase.OnLoad(e)
+            If bActivarTrasCarga Then MyBase.OnActivated(EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnActivated(e As EventArgs)
+            bActivarTrasCarga = Not bCargado
+            If bCargado Then MyBase.OnActivated(e)
+        End Sub
+
         ' Close on a disabled form (AbrirFrmEspereConBloqueo disables them all): Mono ignores its WM_CLOSE; as on Windows, it closes.
         Protected Overrides Sub WndProc(ByRef m As Message)
             If m.Msg = &H10 AndAlso Not Enabled Then Enabled = True
