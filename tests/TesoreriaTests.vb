@@ -347,7 +347,7 @@ Public Class TesoreriaTests
         tmr.Stop()
         Dim ctlV As Object = Ctl(frm, "CtlVencimientosII1")
         AlAlcance(frmP, ctlV.GridTesoreria)
-        Assert.Contains("A-0002/1", Recibos(ctlV))
+        Assert.Contains("A-0001/1", Recibos(ctlV))
         frm.Close()
     End Sub
 

@@ -26,9 +26,12 @@ Namespace DevExpress.XtraBars.Docking2010
             If ctlMdi IsNot Nothing Then AddHandler ctlMdi.ControlAdded, AddressOf AñadirDocumento
         End Sub
 
-        ''' <summary>A form that becomes a document of a tabbed view takes the whole client area.</summary>
+        ''' <summary>A form that becomes a document of a tabbed view takes the whole client area once loaded (one closed in
+        ''' its own Load stays closed).</summary>
         Private Sub AñadirDocumento(sender As Object, e As ControlEventArgs)
-            If TypeOf View Is Views.Tabbed.TabbedView AndAlso TypeOf e.Control Is Form Then CType(e.Control, Form).WindowState = FormWindowState.Maximized
+            Dim frm = TryCast(e.Control, Form)
+            If frm Is Nothing OrElse Not TypeOf View Is Views.Tabbed.TabbedView Then Return
+            AddHandler frm.Load, Sub() If Not frm.IsDisposed AndAlso Not frm.Disposing Then frm.WindowState = FormWindowState.Maximized
         End Sub
     End Class
 

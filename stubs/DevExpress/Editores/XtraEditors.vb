@@ -217,7 +217,7 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnLoad(e As EventArgs)
             bCargado = True
             MyBase.OnLoad(e)
-            If bActivarTrasCarga Then MyBase.OnActivated(EventArgs.Empty)
+            If bActivarTrasCarga AndAlso Not IsDisposed Then MyBase.OnActivated(EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub OnActivated(e As EventArgs)
