@@ -123,7 +123,8 @@ Namespace DevExpress.XtraBars.Navigation
 
         Friend Overridable Sub Actualizar()
             If Vista Is Nothing Then Return
-            Vista.Text = If(_caption <> "", _caption, BarItem.TextoAyuda(SuperTip, Name, ImageOptions))
+            ' A button that shows only its image, whose art is missing here, shows its help or its name instead, to be found.
+            Vista.Text = If(_caption <> "", _caption, BarItem.TextoAyuda(SuperTip, Name, ImageOptions, ImageOptions.Dada))
             Vista.Available = _visible
             Vista.Enabled = _enabled
             Vista.Image = ImageOptions.Image
@@ -282,6 +283,17 @@ Namespace DevExpress.XtraBars.Navigation
         Public ReadOnly Property DefaultCategory As New TileNavCategory
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property ButtonPadding As Padding
+
+        ''' <summary>Docked to a side, its buttons still run in a row (a ToolStrip docked left or right would stack them).</summary>
+        Public Overrides Property Dock As DockStyle
+            Get
+                Return MyBase.Dock
+            End Get
+            Set(value As DockStyle)
+                MyBase.Dock = value
+                LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow
+            End Set
+        End Property
 
         Private Sub AñadirBoton(elemento As NavElement)
             Dim boton As New ToolStripButton With {.ImageScaling = ToolStripItemImageScaling.None}
