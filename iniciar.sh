@@ -26,6 +26,10 @@ mkdir -p "$FTP/ActualizacionGP4"
 # C:\Temp, where the updates and the release notes land, is this machine's temporary folder: the user's sRutaPDF
 # (/tmp in the shipped user), where "Novedades" looks for them.
 [ -L C:/Temp ] || { rm -rf C:/Temp; mkdir -p C:; ln -s /tmp C:/Temp; }
+# The database backups go to \\<server>\Temp\CopiaGPS, the SQL server's shared C:\Temp: the same folder, which the program (Mono,
+# MONO_IOMAP) and the SQL Server stand-in open as /127.0.0.1,14330/Temp.
+COMPARTIDA=/127.0.0.1,14330/Temp
+[ -L $COMPARTIDA ] || { mkdir -p $COMPARTIDA; cp -r $COMPARTIDA/* /tmp/ 2>/dev/null || true; rm -rf $COMPARTIDA; ln -s /tmp $COMPARTIDA; }
 echo "${TORRALIO_VERSION_FTP:-$(monodis --assembly TorraLio.exe | awk '/^Version:/{print $2}')}" > "$FTP/ActualizacionGP4/VersionGP4.ini"
 # The update (ActualizacionGP4.exe, a plain file here: no Windows installer runs on this machine) and its release
 # notes (a blank NovedadesGP4.docx) for the download of frmDescargarActu.

@@ -234,6 +234,38 @@ Public Class ConfiguracionTests
         Assert.Equal({"TorraLio" & Now.ToString("ddMMyyyy") & ".bak"}, lstEntradas)
     End Sub
 
+    ' Realizar Copia Manual (J22): la copia (TO DISK = 'C:\Temp\...') queda en C:\Temp del servidor, en esta máquina su carpeta
+    ' temporal, con el nombre que le da el programa, y es la base; la del mismo día se reemplaza (WITH INIT).
+    <Fact>
+    Public Sub CopiaManualQuedaEnLaCarpetaTemporalDeEstaMaquina()
+        Dim campo = ProgramaPrueba.Programa.GetType("modInicio").GetField("sqlIni")
+        Dim objIni = CType(campo.GetValue(Nothing), SqlDbConfi)
+        objIni.DbName = "TorraLio"
+        campo.SetValue(Nothing, objIni)
+        Dim sCopia = IO.Path.Combine(IO.Path.GetTempPath(), "TorraLio_" & Now.ToString("ddMMyyyy") & ".bak")
+        Dim lstErrores As New List(Of String)
+        Dim frm As New frmCopiaSeguridad
+        Dialogo(frm, Sub()
+                         Dim txt = CType(Ctl(frm, "txtClaveAdmin"), Control)
+                         txt.Text = "1"
+                         Reflejo.Llamar(txt, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                         For i = 1 To 2
+                             CType(Ctl(frm, "cmdCopiaManual"), Button).PerformClick()
+                         Next
+                         ' Un error de la base sale como aviso (objMsgBoxVoz.Alerta).
+                         lstErrores.AddRange(Application.OpenForms.Cast(Of Form)().SelectMany(Function(f) f.Controls.OfType(Of Label)()).Select(Function(l) l.Text).Where(Function(s) s.StartsWith("Error de Base de Datos")))
+                     End Sub, "DoShow")
+        Dim aCabecera(14) As Byte
+        If IO.File.Exists(sCopia) Then
+            Using fs = IO.File.OpenRead(sCopia)
+                fs.Read(aCabecera, 0, aCabecera.Length)
+            End Using
+            IO.File.Delete(sCopia)
+        End If
+        Assert.Empty(lstErrores)
+        Assert.Equal("SQLite format 3", System.Text.Encoding.ASCII.GetString(aCabecera))
+    End Sub
+
     <Fact>
     Public Sub InformesSeDefinenEnElGeneradorYSeEliminan()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)

@@ -226,9 +226,16 @@ CREATE TEMP VIEW sysdatabases AS SELECT * FROM sys_databases;"
             Case "WAITFOR"
                 Return Notificaciones.Esperar(Me, l, params)
             Case "BACKUP"
-                ' BACKUP DATABASE ... TO DISK = N'ruta': una copia del fichero de la base en esa ruta (\ como /).
+                ' BACKUP DATABASE ... TO DISK = N'ruta': una copia del fichero de la base en esa ruta (\ como /, y C:\Temp, como en el
+                ' programa, la carpeta temporal de esta máquina); WITH INIT reemplaza la copia que ya esté en ella.
                 Dim tDisco = l.FirstOrDefault(Function(t) t.Tipo = "S"c)
-                If tDisco IsNot Nothing Then Lanzar("VACUUM INTO " & New Tok("S"c, tDisco.Texto.Replace("\", "/")).ToString())
+                If tDisco IsNot Nothing Then
+                    Dim sRuta = tDisco.Texto
+                    If sRuta.StartsWith("C:\Temp\", StringComparison.OrdinalIgnoreCase) Then sRuta = Path.Combine(Path.GetTempPath(), sRuta.Substring(8))
+                    sRuta = sRuta.Replace("\", "/")
+                    If l.Any(Function(t) t.Up = "INIT") AndAlso File.Exists(sRuta) Then File.Delete(sRuta)
+                    Lanzar("VACUUM INTO " & New Tok("S"c, sRuta).ToString())
+                End If
                 Return Cuenta(-1)
             Case "DECLARE", "GRANT", "DENY", "REVOKE", "PRINT", "RAISERROR", "RETURN", "SAVE", "DBCC", "CHECKPOINT", "END"
                 Return Cuenta(-1)
