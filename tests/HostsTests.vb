@@ -174,6 +174,49 @@ Public Class HostsTests
         End Try
     End Sub
 
+    ' J3 con la ventana principal a la vista y el gestor de ventanas de iniciar.sh (openbox): pulsado Buscar Actualizaciones en la
+    ' barra de estado, la pregunta desactiva la ventana principal (como en Windows) y, confirmada la búsqueda, al cerrarse la
+    ' descarga la ventana principal vuelve a activarse y enseña el panel de la actualización con su botón ACTUALIZAR.
+    <Fact>
+    Public Sub BuscarActualizacionesEnseñaElPanelParaActualizar()
+        ServidorFtp("9.9.9.9")
+        Directory.CreateDirectory(Path.Combine(sCarpeta, "C:", "Temp"))
+        lstProcesos.Add(Process.Start(New ProcessStartInfo("openbox") With {.UseShellExecute = False}))
+        Assert.True(Esperar(Function() Xdotool("get_num_desktops") <> "", 30))
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        Dim sAnterior = Environment.CurrentDirectory
+        Dim campoCerrar = ProgramaPrueba.Programa.GetType("modInicio").GetField("bCerrarSinPregunta")
+        ' La pregunta se contesta como lo hace el usuario: Intro (Sí) cuando ya es la ventana activa (si no llega a serlo, Sí a los 10 s).
+        Dim tmr As New Timer With {.Interval = 100}, nEspera = 0
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmPregunta = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name.Contains("MessageBox"))
+                                 nEspera += 1
+                                 If frmPregunta Is Nothing OrElse (Form.ActiveForm IsNot frmPregunta AndAlso nEspera < 100) Then Exit Sub
+                                 tmr.Stop()
+                                 If Form.ActiveForm Is frmPregunta Then Xdotool("key Return") Else frmPregunta.DialogResult = DialogResult.Yes
+                             End Sub
+        Dim bActivada = False, bDesactivadaPorLaPregunta = False
+        AddHandler frmP.Activated, Sub() bActivada = True
+        AddHandler frmP.Deactivate, Sub() bDesactivadaPorLaPregunta = bDesactivadaPorLaPregunta OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name.Contains("MessageBox"))
+        Try
+            MostrarPrincipal()
+            Assert.True(Esperar(Function() bActivada, 30))
+            Environment.CurrentDirectory = sCarpeta
+            tmr.Start()
+            CType(Ctl(frmP, "RibbonStatusBar1"), ToolStrip).Items.Cast(Of ToolStripItem)().Single(Function(x) x.Text = "Buscar Actualizaciones").PerformClick()
+            Assert.True(bDesactivadaPorLaPregunta)
+            Assert.True(Esperar(Function() CType(Ctl(frmP, "PanelActu"), Control).Visible, 30))
+            Assert.True(CType(Ctl(frmP, "cmdActuualizar"), Control).Visible)
+        Finally
+            tmr.Stop()
+            Environment.CurrentDirectory = sAnterior
+            frmP.Dispose()
+            campoCerrar.SetValue(Nothing, False)
+            ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        End Try
+    End Sub
+
     ' J181 (IA): sin clave de OpenAI en la configuración general no se abre; con ella, la pregunta va al servicio y su
     ' respuesta sale en la ventana.
     <Fact>

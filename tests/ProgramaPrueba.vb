@@ -103,6 +103,16 @@ Public Module Reflejo
         frmP.Show()
     End Sub
 
+    ' xdotool en la pantalla de las pruebas: lo que escribe, o "" si acaba en error.
+    Public Function Xdotool(sArgumentos As String) As String
+        Using p = Process.Start(New ProcessStartInfo("xdotool", sArgumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            p.StandardError.ReadToEndAsync()
+            Dim sSalida = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return If(p.ExitCode = 0, sSalida.Trim(), "")
+        End Using
+    End Function
+
     ' Corre la acción con la cuenta de correo del usuario en el buzón SMTP de esta máquina (aiosmtpd) y devuelve los correos que llegan.
     Public Function Correos(accion As Action, Optional sCuenta As String = "empresa@example.com") As String()
         Dim sBuzon = IO.Path.Combine(IO.Path.GetTempPath(), "buzon-" & Guid.NewGuid().ToString("N"))

@@ -196,8 +196,16 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         ' Close on a disabled form (AbrirFrmEspereConBloqueo disables them all): Mono ignores its WM_CLOSE; as on Windows, it closes.
+        ' A window activated over a disabled form (ShowDialog disables them all): Mono ignores the form's WM_ACTIVATE (WA_INACTIVE), so
+        ' it stays active and is not activated again (Activated) when that window closes; as on Windows, it is deactivated.
         Protected Overrides Sub WndProc(ByRef m As Message)
             If m.Msg = &H10 AndAlso Not Enabled Then Enabled = True
+            If m.Msg = &H6 AndAlso m.WParam = IntPtr.Zero AndAlso Not Enabled Then
+                Enabled = True
+                MyBase.WndProc(m)
+                Enabled = False
+                Return
+            End If
             MyBase.WndProc(m)
         End Sub
     End Class
@@ -458,7 +466,9 @@ Namespace DevExpress.XtraEditors
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
+        ' Drawn with its skin, not in its container's back colour (a Button takes it: black on black in frmMain's update panel).
         Public Sub New()
+            BackColor = SystemColors.Control
             AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
         End Sub
 
