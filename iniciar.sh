@@ -1,14 +1,14 @@
 #!/bin/bash
 # Starts the program as its users do, with what it needs on this machine: the SQL Server stand-in with
 # the shipped database (created on first start), the update FTP server, the SMTP sink, the CUPS printer PDF,
-# Xvfb when no display is set, and TorraLio.exe under Mono.
+# Xvfb when no display is set, and TorraLio.exe under Mono (started as TorraLio).
 set -euo pipefail
 cd "$(dirname "$0")"
 export DEBIAN_FRONTEND=noninteractive MONO_IOMAP=all
 PAQUETES="mono-complete xvfb xauth openbox python3-pyftpdlib python3-aiosmtpd cups printer-driver-cups-pdf"
 FALTAN=$(for p in $PAQUETES; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 [ -z "$FALTAN" ] || { apt-get update -qq && apt-get install -y -qq $FALTAN >/dev/null; }
-[ -f 003_TorraLio/src/bin/Debug/net48/TorraLio.exe ] || dotnet build TorraLio.slnx -v q -nologo
+[ -f 003_TorraLio/src/bin/Debug/net48/TorraLio ] || dotnet build TorraLio.slnx -v q -nologo
 DATOS=$(realpath -m "${TORRALIO_DATOS:-$HOME/.torralio/datos}")
 SERVIDOR=stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll
 if [ ! -d "$DATOS" ]; then
@@ -73,9 +73,11 @@ mkdir -p "$OTROS/calendario/VEHICULOS"
 sed -i -e 's#https://www.googleapis.com/drive/v3/#http://127.0.0.1:8093/drive/v3/#' -e "s#https://www.googleapis.com/calendar/v3/#file://$OTROS/calendario/#" \
   -e 's#https://api.openai.com/v1/#http://127.0.0.1:8091/v1/#' -e 's#https://api.verifacti.com/verifactu/#http://127.0.0.1:8092/verifactu/#' TorraLio.exe.config
 sleep 2
+# Under Mono every copy of the program would be seen by the others as mono-sgen (Process.ProcessName reads the binary's name):
+# TorraLio, the copy of Mono's binary that the build leaves beside TorraLio.exe, starts it so that each copy is seen as TorraLio.
 if [ -z "${DISPLAY:-}" ]; then
   # A window manager gives Mono what Windows does: maximized windows and the Activated event the forms use.
-  xvfb-run -a -s "-screen 0 1920x1080x24" sh -c 'openbox & mono TorraLio.exe'
+  xvfb-run -a -s "-screen 0 1920x1080x24" sh -c 'openbox & ./TorraLio TorraLio.exe'
 else
-  mono TorraLio.exe
+  ./TorraLio TorraLio.exe
 fi

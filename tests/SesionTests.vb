@@ -96,22 +96,35 @@ Public Class SesionTests
         End Try
     End Sub
 
-    ' El programa (TorraLio.exe, en una carpeta suya con las conexiones) arranca: una sola instancia, la ventana principal,
-    ' la versión comprobada y el acceso, que carga la empresa y sus usuarios (quedan libres los conectados en este ordenador).
-    <Fact>
-    Public Sub ProgramaArrancaHastaElAccesoConLosUsuariosDeLaEmpresa()
+    ' Arranca el programa como iniciar.sh (TorraLio, junto a TorraLio.exe, en una carpeta suya con las conexiones; sin servidor de
+    ' actualizaciones, un puerto cerrado de esta máquina, la versión se lee de C:\Temp\VersionGP4.ini) y espera a que enseñe el
+    ' acceso; si ya corre otra copia en esta máquina, antes pregunta (Escritorio Remoto) y sigue con Sí (Intro).
+    Private Function ArrancarPrograma() As Process
         PrepararCarpeta()
         For Each sFichero In Directory.GetFiles(Path.GetDirectoryName(ProgramaPrueba.Programa.Location))
             If Not File.Exists(Path.Combine(sCarpeta, Path.GetFileName(sFichero))) Then File.Copy(sFichero, Path.Combine(sCarpeta, Path.GetFileName(sFichero)))
         Next
         Dim sExe = Path.Combine(sCarpeta, "TorraLio.exe")
-        ' Sin servidor de actualizaciones (un puerto cerrado de esta máquina), la versión se lee de C:\Temp\VersionGP4.ini.
         File.WriteAllText(sExe & ".config", File.ReadAllText(sExe & ".config").Replace(">actualizaciones.example<", ">127.0.0.1:9<"))
         Directory.CreateDirectory(Path.Combine(sCarpeta, "C:", "Temp"))
         File.WriteAllText(Path.Combine(sCarpeta, "C:", "Temp", "VersionGP4.ini"), CStr(ProgramaPrueba.Invocar("modConexion", "Obtener_Version", sExe)))
+        Dim p = Process.Start(New ProcessStartInfo(Path.Combine(sCarpeta, "TorraLio"), "TorraLio.exe") With {.WorkingDirectory = sCarpeta, .UseShellExecute = False})
+        For i = 1 To 240
+            Dim sPregunta = Xdotool("search --onlyvisible --name ^Atenci")
+            If sPregunta <> "" Then Xdotool("key --window " & sPregunta.Split()(0) & " Return")
+            If Xdotool("search --onlyvisible --name ^Control.de.Acceso") <> "" OrElse p.HasExited Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Return p
+    End Function
+
+    ' El programa arranca: una sola instancia, la ventana principal, la versión comprobada y el acceso, que carga la empresa y
+    ' sus usuarios (quedan libres los conectados en este ordenador).
+    <Fact>
+    Public Sub ProgramaArrancaHastaElAccesoConLosUsuariosDeLaEmpresa()
         programa.Funciones.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET bolConectado=1, strOrdenador=@p0 WHERE numIdUsuario=1", Environment.MachineName)
         Dim bLibre = False
-        Using p = Process.Start(New ProcessStartInfo("mono", """" & sExe & """") With {.WorkingDirectory = sCarpeta, .UseShellExecute = False})
+        Using p = ArrancarPrograma()
             For i = 1 To 120
                 Threading.Thread.Sleep(1000)
                 bLibre = Not CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
@@ -120,6 +133,27 @@ Public Class SesionTests
             If Not p.HasExited Then p.Kill()
         End Using
         Assert.True(bLibre)
+    End Sub
+
+    ' J1: con el programa abierto, otra copia arrancada igual pregunta si seguir (Escritorio Remoto); con No (tecla N) se acaba y
+    ' la primera sigue abierta.
+    <Fact>
+    Public Sub SegundaCopiaDelProgramaPreguntaYConNoSeAcaba()
+        Dim bAcabada = False, bPrimeraAbierta = False
+        Using p1 = ArrancarPrograma(), p2 = Process.Start(p1.StartInfo)
+            For i = 1 To 120
+                Dim sPregunta = Xdotool("search --onlyvisible --name ^Atenci")
+                If sPregunta <> "" Then Xdotool("key --window " & sPregunta.Split()(0) & " n") : Exit For
+                Threading.Thread.Sleep(500)
+            Next
+            bAcabada = p2.WaitForExit(30000)
+            bPrimeraAbierta = Not p1.HasExited
+            For Each p In {p1, p2}
+                If Not p.HasExited Then p.Kill()
+            Next
+        End Using
+        Assert.True(bAcabada)
+        Assert.True(bPrimeraAbierta)
     End Sub
 
     <Fact>
