@@ -739,4 +739,61 @@ Public Class CrmTests
             .EjecutarSqlParam("INSERT INTO ConPreClientes (nIdConPreCliente, strNumPresupuesto, nNumLineaDocumento, strReferencia, strDescripcion, numCantidad) VALUES (@p0, @p1, 1, 'SILLA', 'Silla plegable', 100), (@p0 + 1, @p1, 2, '.', 'NOTA', 0), (@p0 + 2, @p1, 3, 'MESA', 'Mesa redonda', 10)", nId * 10, "A2027000" & nId)
         End With
     End Sub
+    ' En el diálogo de colores que se abra pulsa la muestra del color dado y Aceptar.
+    Private Shared Function ElegirColor(cColor As Drawing.Color) As Timer
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmColor = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Text = "Color")
+                                 If frmColor Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 Dim Todos As Func(Of Control, IEnumerable(Of Control)) = Function(c) c.Controls.Cast(Of Control)().SelectMany(Function(h) {h}.Concat(Todos(h)))
+                                 Dim ctlMuestra = Todos(frmColor).First(Function(c) c.GetType().Name = "SmallColorControl" AndAlso CType(Ctl(c, "InternalColor"), Drawing.Color).ToArgb() = cColor.ToArgb())
+                                 Llamar(ctlMuestra, "OnClick", EventArgs.Empty)
+                                 Todos(frmColor).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                             End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
+    ' J125 (C.R.M. > Etapas, frmAuxiliar 'CRM'): el color de fondo de una etapa se elige en su rejilla y queda en su fila (por su
+    ' clave, ID); la barra del selector (J107) pinta la etapa con su color.
+    <Fact>
+    Public Sub EtapaTomaSuColorDesdeLaRejilla()
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim frmP = ProgramaPrueba.ObjetoGlobal("frmPrincipal")
+        Dim tmrColor As Timer = Nothing
+        Dim exFallo As Exception = Nothing
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmAux = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "frmAuxiliar" AndAlso f.Visible)
+                                 If frmAux Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 Try
+                                     Dim dgv = CType(Ctl(frmAux, "GridControl"), Control).Controls.OfType(Of DataGridView)().First()
+                                     tmrColor = ElegirColor(Drawing.Color.Red)
+                                     PulsarCelda(dgv, "Color Fondo", 0)
+                                 Catch ex As Exception
+                                     exFallo = ex
+                                 Finally
+                                     frmAux.Close()
+                                 End Try
+                             End Sub
+        tmr.Start()
+        Try
+            Llamar(Ctl(frmP, "btnEtapas"), "Pulsar")
+        Finally
+            tmr.Stop()
+            tmrColor?.Stop()
+            ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        End Try
+        If exFallo IsNot Nothing Then Throw exFallo
+        Assert.Equal(Drawing.Color.Red.ToArgb(), CInt(Filas("SELECT nColor1 FROM CRM WHERE ID=1").Rows(0)(0)))
+        Dim frm = CType(Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmCRM_II")), Form)
+        frm.MdiParent = CType(frmAnterior, Form)
+        frm.Show()
+        Application.DoEvents()
+        Dim hcc = CType(Ctl(Ctl(frm, "CtlBarraCrm1"), "PanelCabecera"), Control).Controls("htmlControl1")
+        Assert.Equal(Drawing.Color.Red.ToArgb(), CType(Ctl(Ctl(CallByName(hcc, "FindElementById", CallType.Method, "card"), "Style"), "BackColor"), Drawing.Color).ToArgb())
+        frm.Close()
+    End Sub
 End Class

@@ -90,6 +90,32 @@ Public Module Reflejo
         objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
     End Sub
 
+    ' Pulsa con el ratón la celda de esa columna y fila de la rejilla (el puntero va a ella, como lo lleva el usuario).
+    Public Sub PulsarCelda(dgv As DataGridView, sColumna As String, nFila As Integer)
+        Dim nColumna = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = sColumna).Index
+        Dim rCelda = dgv.GetCellDisplayRectangle(nColumna, nFila, False)
+        Dim pPunto = New Drawing.Point(rCelda.X + rCelda.Width \ 2, rCelda.Y + rCelda.Height \ 2)
+        Cursor.Position = dgv.PointToScreen(pPunto)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, pPunto.X, pPunto.Y, 0)
+        Llamar(dgv, "OnMouseDown", e)
+        Llamar(dgv, "OnMouseUp", e)
+        Llamar(dgv, "OnMouseClick", e)
+        Application.DoEvents()
+    End Sub
+
+    ' Abre el desplegable con su botón (como lo pulsa el ratón) si el programa no lo ha abierto, baja nBajar filas con la
+    ' flecha y elige con Intro.
+    Public Sub ElegirEnDesplegable(slue As Object, Optional nBajar As Integer = 0)
+        If Not slue.IsPopupOpen Then slue.PerformClick(slue.Properties.Buttons(0))
+        Application.DoEvents()
+        Dim txtBuscar = Ctl(slue, "_gridSearch")
+        For i = 1 To nBajar
+            Llamar(txtBuscar, "OnKeyDown", New KeyEventArgs(Keys.Down))
+        Next
+        Llamar(txtBuscar, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Application.DoEvents()
+    End Sub
+
     ' Los documentos que se abren desde otro son hijos de la ventana principal: aquí, la ventana vacía de modInicio,
     ' mostrada sin su carga (cinta, actualizaciones).
     Public Sub MostrarPrincipal()

@@ -2704,7 +2704,7 @@ CREATE TABLE [dbo].[CRM] (
 	[bMostrarCalendario] [bit] NULL CONSTRAINT [DF_CRM_bMostrarCalendario] DEFAULT ((0)),
 	[bNoMostrarTexto] [bit] NULL CONSTRAINT [DF_CRM_bNoMostrarTexto] DEFAULT ((0)),
 	[bVisibleCalen] [bit] NULL CONSTRAINT [DF_CRM_bVisibleCalen] DEFAULT ((0)),
-	[ID] [int] NULL CONSTRAINT [DF_CRM_ID] DEFAULT ((0)),
+	[ID] [int] NOT NULL CONSTRAINT [DF_CRM_ID] DEFAULT ((0)),
 	[IdEtapa] [int] NULL CONSTRAINT [DF_CRM_IdEtapa] DEFAULT ((0)),
 	[imgFoto] [image] NULL,
 	[nCdUsuario] [int] NULL CONSTRAINT [DF_CRM_nCdUsuario] DEFAULT ((0)),
@@ -2715,7 +2715,8 @@ CREATE TABLE [dbo].[CRM] (
 	[nProgreso] [real] NULL CONSTRAINT [DF_CRM_nProgreso] DEFAULT ((0)),
 	[sNombreEtapa] [nvarchar](50) NULL,
 	[sTamaño] [nvarchar](50) NULL,
-	[strCalendarioAsociado] [nvarchar](255) NULL
+	[strCalendarioAsociado] [nvarchar](255) NULL,
+	CONSTRAINT [PK_CRM] PRIMARY KEY CLUSTERED ([ID] ASC)
 )
 GO
 CREATE TABLE [dbo].[CRM_CarpetasVinculadas] (
@@ -4230,8 +4231,9 @@ CREATE TABLE [dbo].[GruposCuentas] (
 )
 GO
 CREATE TABLE [dbo].[GruposPagosHR] (
-	[numCdGrupo] [int] NULL CONSTRAINT [DF_GruposPagosHR_numCdGrupo] DEFAULT ((0)),
-	[strDescripcion] [nvarchar](50) NULL
+	[numCdGrupo] [int] NOT NULL CONSTRAINT [DF_GruposPagosHR_numCdGrupo] DEFAULT ((0)),
+	[strDescripcion] [nvarchar](50) NULL,
+	CONSTRAINT [PK_GruposPagosHR] PRIMARY KEY CLUSTERED ([numCdGrupo] ASC)
 )
 GO
 CREATE TABLE [dbo].[GruposUsuarios] (

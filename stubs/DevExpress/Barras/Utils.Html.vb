@@ -180,6 +180,14 @@ Namespace DevExpress.Utils.Html
             Return elemento
         End Function
 
+        ''' <summary>El color del elemento o, si no tiene, el del primero de sus padres que lo tenga: un texto se ve sobre el fondo de la caja que lo contiene.</summary>
+        Private Shared Function Heredado(elemento As DxHtmlElement, propiedad As Func(Of DxHtmlElement, Color)) As Color
+            Do While elemento IsNot Nothing AndAlso propiedad(elemento).IsEmpty
+                elemento = elemento.ParentElement
+            Loop
+            Return If(elemento Is Nothing, Color.Empty, propiedad(elemento))
+        End Function
+
         ''' <summary>Pinta los textos visibles uno debajo de otro, con los colores fijados desde el código; cada uno guarda su zona para los clics.</summary>
         Friend Sub Pintar(g As Graphics, zona As Rectangle, fuente As Font, datos As Object)
             Dim y As Integer = zona.Top
@@ -187,8 +195,9 @@ Namespace DevExpress.Utils.Html
                 Dim texto As String = Resolver(elemento.Texto, datos).Trim()
                 If texto = "" Then Continue For
                 Dim dueño As DxHtmlElement = If(elemento.TagName = "" AndAlso elemento.ParentElement IsNot Nothing, elemento.ParentElement, elemento)
-                Dim fondo As Color = dueño.Style.BackColor
-                Dim color As Color = If(dueño.Style.ForeColor.IsEmpty, SystemColors.ControlText, dueño.Style.ForeColor)
+                Dim fondo As Color = Heredado(dueño, Function(x) x.Style.BackColor)
+                Dim color As Color = Heredado(dueño, Function(x) x.Style.ForeColor)
+                If color.IsEmpty Then color = SystemColors.ControlText
                 Dim alto As Integer = CInt(g.MeasureString(texto, fuente, zona.Width).Height) + 2
                 If Not fondo.IsEmpty AndAlso fondo.A > 0 Then
                     Using pincel As New SolidBrush(fondo)

@@ -987,7 +987,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler g.CellBeginEdit, Sub(s, e)
                                             Dim c = ColumnaDe(e.ColumnIndex)
                                             If Not EsPrincipal(g) OrElse c Is Nothing Then Return
-                                            If Not Editable OrElse Not c.OptionsColumn.AllowEdit OrElse c.OptionsColumn.ReadOnly Then
+                                            If Not Editable OrElse Not c.OptionsColumn.AllowEdit OrElse c.OptionsColumn.ReadOnly OrElse TypeOf c.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemColorEdit Then
                                                 e.Cancel = True
                                                 Return
                                             End If
@@ -1015,7 +1015,9 @@ Namespace DevExpress.XtraGrid.Views.Base
                                              If Not EsPrincipal(g) OrElse e.RowIndex < 0 Then Return
                                              Dim c = ColumnaDe(e.ColumnIndex)
                                              AlPulsarCelda(e.RowIndex, c, EnRejilla(e.Button, e.Clicks))
-                                             If e.Button = MouseButtons.Left AndAlso Editable AndAlso c IsNot Nothing AndAlso c.OptionsColumn.AllowEdit AndAlso g.CurrentCell IsNot Nothing Then g.BeginEdit(True)
+                                             If e.Button = MouseButtons.Left AndAlso Editable AndAlso c IsNot Nothing AndAlso c.OptionsColumn.AllowEdit AndAlso g.CurrentCell IsNot Nothing Then
+                                                 If TypeOf c.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemColorEdit Then ElegirColor(e.RowIndex, c) Else g.BeginEdit(True)
+                                             End If
                                          End Sub
             AddHandler g.CellMouseDoubleClick, Sub(s, e) If EsPrincipal(g) AndAlso e.RowIndex >= 0 Then AlPulsarCelda(e.RowIndex, ColumnaDe(e.ColumnIndex), EnRejilla(e.Button, 2), True)
             AddHandler g.MouseUp, Sub(s, e) If EsPrincipal(g) AndAlso e.Button = MouseButtons.Right Then AlPedirMenu(EnRejilla(e.Button, 1).Location)
@@ -1025,6 +1027,16 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler g.MouseDown, Sub(s, e) If EsPrincipal(g) Then LanzarRatonAbajo(EnRejilla(e.Button, e.Clicks))
             AddHandler g.Enter, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(True)
             AddHandler g.Leave, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(False)
+        End Sub
+
+        ''' <summary>La celda de un ColorEdit no se teclea: despliega la paleta (aquí el diálogo de colores) y el color elegido queda en la celda.</summary>
+        Private Sub ElegirColor(h As Integer, c As GridColumn)
+            Dim actual = GetRowCellValue(h, c)
+            Using dlg As New ColorDialog With {.Color = If(TypeOf actual Is Color, CType(actual, Color), Color.Empty), .FullOpen = CType(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemColorEdit).ShowCustomColors}
+                If dlg.ShowDialog(oRejilla.FindForm()) <> DialogResult.OK Then Return
+                LanzarValorCambiado(h, c, dlg.Color, True)
+                SetRowCellValue(h, c, dlg.Color)
+            End Using
         End Sub
 
         ''' <summary>El ratón en coordenadas del GridControl, como las dan los eventos de la vista.</summary>
