@@ -141,16 +141,12 @@ Public Class InformesTests
         Assert.True(CType(Ctl(frm, "grdCliProView"), DevExpress.XtraGrid.Views.Grid.GridView).RowCount >= 2)
     End Sub
 
-    ' J169: "Informes y Listados" de la ficha de clientes: se elige el informe del grupo y su PDF sale con los datos de su consulta.
+    ' J169: "Informes y Listados" de la ficha de clientes: se elige el informe que se entrega en el grupo y su PDF sale con los clientes.
     <Fact>
     Public Sub InformeDeClientesSaleEnPdf()
         Dim f = programa.Funciones
         f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9201, 'LISTADO UNO'), (9202, 'LISTADO DOS')")
-        Dim sDiseño = "<XtraReportsLayoutSerializer PageWidth=""850"" PageHeight=""1100"" Margins=""50,50,50,50""><Bands><Item1 ControlType=""DetailBand"" Name=""Detail"" HeightF=""25""><Controls>" &
-            "<Item1 ControlType=""XRLabel"" Name=""lblNombre"" LocationFloat=""0,0"" SizeF=""300,20""><ExpressionBindings><Item1 EventName=""BeforePrint"" PropertyName=""Text"" Expression=""[strNombre]"" /></ExpressionBindings></Item1>" &
-            "</Controls></Item1></Bands></XtraReportsLayoutSerializer>"
-        f.EjecutarSqlParam("INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sOrderBy, sTodoEntero) VALUES ('Listado de Clientes', 'Clientes', 'Clientes', 0, 'SELECT numCdCliente, strNombre FROM Clientes WHERE numCdCliente>9200', 'ORDER BY strNombre', @p0)", sDiseño)
-        Dim sPdf = IO.Path.Combine(IO.Path.GetTempPath(), "Listado de Clientes.pdf")
+        Dim sPdf = IO.Path.Combine(IO.Path.GetTempPath(), "Clientes.pdf")
         If IO.File.Exists(sPdf) Then IO.File.Delete(sPdf)
         Dim tmrMsg = Contestar(DialogResult.OK)
         Dim frm As New frmClientes()
@@ -172,7 +168,7 @@ Public Class InformesTests
         Assert.Empty(lstMensajes)
         Dim sContenido = Text.Encoding.Default.GetString(New iTextSharp.text.pdf.PdfReader(sPdf).GetPageContent(1))
         Assert.True(sContenido.IndexOf("LISTADO DOS") < sContenido.IndexOf("LISTADO UNO") AndAlso sContenido.Contains("LISTADO DOS"), sContenido)
-        Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Text = "Listado de Clientes")?.Close()
+        Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Text = "Clientes")?.Close()
         frm.Close()
     End Sub
 

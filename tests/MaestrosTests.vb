@@ -560,16 +560,12 @@ Partial Class MaestrosTests
         Assert.Equal({"ACME", "ZETA"}, lstMarcas)
     End Sub
 
-    ' J36: botón de etiquetas del transportista en la ficha del proveedor: sin formato avisa; con él, una etiqueta por bulto al informe.
+    ' J36: botón de etiquetas del transportista en la ficha del proveedor: sin formato avisa; con el que se entrega, una etiqueta por bulto al informe.
     <Fact>
     Public Sub EtiquetasDeTransporteDelProveedorVanAlInforme()
-        Dim sDiseño = "<XtraReportsLayoutSerializer PageWidth=""400"" PageHeight=""300"" Margins=""10,10,10,10""><Bands><Item1 ControlType=""DetailBand"" Name=""Detail"" HeightF=""25""><Controls>" &
-            "<Item1 ControlType=""XRLabel"" Name=""lblNombre"" LocationFloat=""0,0"" SizeF=""300,20""><ExpressionBindings><Item1 EventName=""BeforePrint"" PropertyName=""Text"" Expression=""[strNombre] + ' ' + [strDomici] + ' BULTO ' + [nBulto]"" /></ExpressionBindings></Item1>" &
-            "</Controls></Item1></Bands></XtraReportsLayoutSerializer>"
-        programa.Funciones.EjecutarSqlParam("INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEntero) VALUES ('Etiqueta Bulto', 'Etiqueta', 'Etiquetas de Transporte', 1, 'SELECT strNombre, strDomici, nBulto FROM EtiTranspo', @p0)", sDiseño)
         CrearProveedor(891, "PROV ETIQUETAS")
         programa.Funciones.EjecutarSqlParam("UPDATE Proveedores SET numCdDomiEnvio=891 WHERE numCdProveedor=891")
-        Dim sPdf = IO.Path.Combine(IO.Path.GetTempPath(), "Etiqueta Bulto.pdf")
+        Dim sPdf = IO.Path.Combine(IO.Path.GetTempPath(), "Etiqueta Transporte.pdf")
         If IO.File.Exists(sPdf) Then IO.File.Delete(sPdf)
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
         Dim frm = FichaProveedor(891)
@@ -580,28 +576,25 @@ Partial Class MaestrosTests
         Ctl(frmEti, "slueDomiEnvio").ShowPopup()
         Ctl(frmEti, "slueDomiEnvio").ClosePopup()
         Ctl(frmEti, "cmdImprimir").PerformClick()
-        Ctl(frmEti, "slueFormatos").EditValue = "Etiqueta Bulto"
+        ElegirEnDesplegable(Ctl(frmEti, "slueFormatos"))
         Ctl(frmEti, "txtBultos").EditValue = 2
         Ctl(frmEti, "cmdImprimir").PerformClick()
         tmr.Stop()
-        Dim lstVistas = Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Text = "Etiqueta Bulto").ToList()
+        Dim lstVistas = Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Text = "Etiqueta Transporte").ToList()
         lstVistas.ForEach(Sub(f) f.Close())
         frm.Close()
         Assert.Contains("Seleccione un Informe antes de imprimir", lstMensajes)
         Assert.True(frmEti.IsDisposed)
         Assert.Equal(2, lstVistas.Count)
         Dim sContenido = Text.Encoding.Default.GetString(New iTextSharp.text.pdf.PdfReader(sPdf).GetPageContent(1))
-        Assert.Contains("PROV ETIQUETAS POLIGONO 891 BULTO 2", sContenido)
+        Assert.Contains("BULTO 2 DE 2", sContenido)
+        Assert.Contains("POLIGONO 891", sContenido)
     End Sub
 
-    ' J38: Herramientas > Llamamientos a Operarios: sin formato avisa; con él, cada operario marcado queda en Operarios_Llamamientos y recibe su PDF por correo.
+    ' J38: Herramientas > Llamamientos a Operarios: sin formato avisa; con el que se entrega, cada operario marcado queda en Operarios_Llamamientos y recibe su PDF por correo.
     <Fact>
     Public Sub LlamamientosLleganACadaOperarioMarcadoConSuPdf()
         MostrarPrincipal()
-        Dim sDiseño = "<XtraReportsLayoutSerializer PageWidth=""850"" PageHeight=""1100"" Margins=""50,50,50,50""><Bands><Item1 ControlType=""DetailBand"" Name=""Detail"" HeightF=""25""><Controls>" &
-            "<Item1 ControlType=""XRLabel"" Name=""lblNombre"" LocationFloat=""0,0"" SizeF=""400,20""><ExpressionBindings><Item1 EventName=""BeforePrint"" PropertyName=""Text"" Expression=""[strNombre]"" /></ExpressionBindings></Item1>" &
-            "</Controls></Item1></Bands></XtraReportsLayoutSerializer>"
-        programa.Funciones.EjecutarSqlParam("INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEntero) VALUES ('Llamamiento', 'Llamamiento', 'Operarios', 1, 'SELECT strNombre, strCif FROM Operarios_Llamamientos', @p0)", sDiseño)
         For Each n In {901, 902, 903}
             programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre, strApellidos, strNif, strSS, strEmail) VALUES (@p0, @p1, 'PEREZ', @p2, @p2, @p3)", n, "OPERARIO" & n, "NIF" & n, "op" & n & "@example.com")
         Next
@@ -617,7 +610,8 @@ Partial Class MaestrosTests
             vista.SetRowCellValue(FilaDe(vista, "numCodigo", n), "bolSelected", True)
         Next
         Pulsar(frmLla, "nbEnviarOutlook")
-        Ctl(frmLla, "slueFormatos").EditValue = "Llamamiento"
+        ' El grupo Operarios tiene la ficha y el llamamiento: el segundo.
+        ElegirEnDesplegable(Ctl(frmLla, "slueFormatos"), 1)
         Dim aCorreos = Correos(Sub() Pulsar(frmLla, "nbEnviarOutlook"))
         tmr.Stop()
         frmLla.Close()
@@ -628,5 +622,42 @@ Partial Class MaestrosTests
         Dim sCorreo = aCorreos.Single(Function(c) c.Contains("To: op903@example.com"))
         Assert.Contains("903.pdf", sCorreo)
         Assert.Contains("Llamamiento", sCorreo)
+        Assert.Equal("Llamamiento Operarios", Ctl(frmLla, "slueFormatos").Text)
+    End Sub
+
+    ' J51 (Almacén > Agrupaciones): el formato de etiquetas que se entrega se elige en su desplegable y, con doble clic en el
+    ' código de cada agrupación, su etiqueta sale en PDF con el código.
+    <Fact>
+    Public Sub EtiquetasDeDosAgrupacionesSalenConSuCodigo()
+        MostrarPrincipal()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO ArticulosAgrupacionEan (strCodBarrasAgrupacion, strDescripcion) VALUES ('8300000000901', 'FOCOS ESCENARIO'), ('8300000000902', 'ALTAVOCES SALA')")
+        Dim sPdf = IO.Path.Combine(IO.Path.GetTempPath(), "Etiqueta Agrupación.pdf")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim lstEtiquetas As New List(Of String)
+        Llamar(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), "btnAgrupaciones_ItemClick", Nothing, Nothing)
+        Application.DoEvents()
+        Dim frm = HijaDePrincipal("frmAgrupaciones")
+        Try
+            ElegirEnDesplegable(Ctl(frm, "slueFormatos"))
+            ' Con "No Generar Vista Previa" apagado, la etiqueta sale en su vista previa (el PDF).
+            Llamar(Ctl(Ctl(frm, "chkVistaPrevia"), "_check"), "OnClick", EventArgs.Empty)
+            Dim dgv = CType(Ctl(frm, "GridAgrupaciones"), Control).Controls.OfType(Of DataGridView)().First()
+            For Each sCodigo In {"8300000000901", "8300000000902"}
+                If IO.File.Exists(sPdf) Then IO.File.Delete(sPdf)
+                Dim nFila = dgv.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) CStr(c.FormattedValue) = sCodigo)).Index
+                PulsarCelda(dgv, "Código", nFila)
+                Llamar(dgv, "OnDoubleClick", EventArgs.Empty)
+                Application.DoEvents()
+                lstEtiquetas.Add(Text.Encoding.Default.GetString(New iTextSharp.text.pdf.PdfReader(sPdf).GetPageContent(1)))
+            Next
+        Finally
+            tmr.Stop()
+            Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Text = "Etiqueta Agrupación").ToList().ForEach(Sub(f) f.Close())
+            frm.Close()
+        End Try
+        Assert.Contains("8300000000901", lstEtiquetas(0))
+        Assert.Contains("FOCOS ESCENARIO", lstEtiquetas(0))
+        Assert.Contains("8300000000902", lstEtiquetas(1))
+        Assert.Contains("ALTAVOCES SALA", lstEtiquetas(1))
     End Sub
 End Class

@@ -94,7 +94,7 @@ Public Class clsInformes
             Case "PedProveedores" : Return {"Pedido de Compras", "Proveedores", "numCdProveedor", "strFormatoPedi", "strFormatoPedP"}
             Case "AlbProveedores" : Return {"Albarán de Compras", "Proveedores", "numCdProveedor", "strFormatoAlba", "strFormatoAlbP"}
             Case "FacProveedores" : Return {"Factura de Compras", "Proveedores", "numCdProveedor", "strFormatoFactu", "strFormatoFacP"}
-            Case "VtosClientes" : Return {"Recibos", "Clientes", "numCdCliente", "", "strFormatoRec"}
+            Case "VtosClientes" : Return {"Recibo de Clientes", "Clientes", "numCdCliente", "", "strFormatoRec"}
         End Select
         Return Nothing
     End Function
