@@ -136,6 +136,22 @@ Public Class SesionTests
         Assert.True(CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
     End Sub
 
+    ' J6: con el aviso de copias activado y una copia sin ver, el acceso (frmConexion.Conectar) enseña el aviso; su botón Cerrar
+    ' lo da por visto y lo apunta, y en el siguiente acceso ya no hay copia sin ver.
+    <Fact>
+    Public Sub AvisoDeCopiaSeCierraConSuBotonYNoVuelve()
+        programa.Funciones.ExecuteSql("INSERT INTO InfoCopiaFTP (numID, fecFecha, Hora, bolVisto) VALUES (1, '14/12/2026', '03:00', 0)")
+        Dim bCerrado = Dialogo(Sub()
+                                   ' Como Conectar cuando InfoCopiaFTP tiene una fila sin ver.
+                                   Dim frm As New frmInfoCopia
+                                   Ctl(frm, "memInfoCopia").Text = "Copia de Seguridad Realizada con Éxito"
+                                   frm.DoShow()
+                               End Sub, Sub(f) f.Controls.OfType(Of FlowLayoutPanel)().SelectMany(Function(p) p.Controls.OfType(Of Button)()).FirstOrDefault(Function(b) b.Text = "Cerrar")?.PerformClick())
+        Assert.True(bCerrado)
+        Assert.Equal(0, programa.Funciones.ConsultarSql("SELECT numID FROM InfoCopiaFTP WHERE bolVisto=0").Rows.Count)
+        Assert.Equal(1, programa.Funciones.ConsultarSql("SELECT strDatos FROM Inciden WHERE strTipoDocumento='COPIA SEGURIDAD'").Rows.Count)
+    End Sub
+
     ' Contesta la petición de la clave (InputBox) con la dada.
     Private Shared Function ContestarClave(sClave As String) As Timer
         Dim tmr As New Timer With {.Interval = 50}

@@ -48,7 +48,8 @@ Namespace DevExpress.XtraEditors
             Dim elemento As DxHtmlElement = Raiz.Pulsado(e.Location)
             Dim contenedor As Control = Parent
             Do While elemento IsNot Nothing AndAlso contenedor IsNot Nothing
-                Dim metodo = contenedor.GetType().GetMethod(elemento.OnClick, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+                ' El manejador (sender, args): un OnClick de la plantilla no es el OnClick(EventArgs) del control.
+                Dim metodo = contenedor.GetType().GetMethods(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).FirstOrDefault(Function(m) m.Name = elemento.OnClick AndAlso m.GetParameters().Length = 2)
                 If metodo IsNot Nothing Then
                     metodo.Invoke(contenedor, {Me, New DxHtmlElementMouseEventArgs(elemento, e)})
                     Return
