@@ -51,6 +51,32 @@ Public Class AlquilerTests
         End Using
     End Sub
 
+    ' J131: en el almacén EAN se elige un artículo con el ratón, la cabecera 'Altas Ean' despliega su panel y su botón crea la
+    ' unidad con código de barras.
+    <Fact>
+    Public Sub AltasEanDespliegaSuPanelYCreaLaUnidad()
+        Dim lstMensajes As New List(Of String)
+        Dim tmr = ProgramaPrueba.Contestar(Windows.Forms.DialogResult.Yes, lstMensajes)
+        Using frm As New frmAlmacenEAN2
+            frm.Show()
+            Windows.Forms.Application.DoEvents()
+            Dim nAntes = programa.Funciones.ConsultarSql("SELECT numID FROM Articulos_Ean WHERE strReferencia='SILLA'").Rows.Count
+            ' El contador de las unidades sigue a las que se dieron de alta sin él.
+            programa.Funciones.EjecutarSqlParam("DELETE FROM Contadores WHERE NomTabla='Articulos_Ean'")
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Contadores (NomTabla, A) VALUES ('Articulos_Ean', @p0)", CLng(programa.Funciones.ConsultarSql("SELECT MAX(numID) FROM Articulos_Ean").Rows(0)(0)))
+            Dim vista = CType(Miembro(frm, "grdArtiView"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim nFila = Enumerable.Range(0, vista.RowCount).First(Function(i) CStr(vista.GetRowCellValue(i, "strReferencia")) = "SILLA")
+            Clic(frm, PuntoDeCelda(vista, nFila, "strReferencia"))
+            Dim acc = CType(Miembro(frm, "AccordionControl1"), Windows.Forms.Control)
+            Clic(frm, CentroVisible(acc.Controls.OfType(Of Windows.Forms.Button)().First(Function(b) b.Text = "Altas Ean")))
+            Dim cmdCrear = CType(Miembro(frm, "cmdCrearEan"), Windows.Forms.Control)
+            Assert.Same(cmdCrear, ControlEn(frm, CentroVisible(cmdCrear)))
+            Clic(frm, CentroVisible(cmdCrear))
+            tmr.Stop()
+            Assert.Equal(nAntes + 1, programa.Funciones.ConsultarSql("SELECT numID FROM Articulos_Ean WHERE strReferencia='SILLA'").Rows.Count)
+        End Using
+    End Sub
+
     ' La orden de carga de un pedido de alquiler: una línea por unidad, una sola con la cantidad para los de 'Confirmar Cantidad',
     ' sin la referencia "."; al completarla otra vez no repite lo que ya tiene y al quitar se borran unidades sin leer.
     <Fact>

@@ -96,8 +96,9 @@ Public Class DocumentosVentaTests
         Return ctlD
     End Function
 
-    ' Pestaña Añadir Artículos: "cantidadxREFERENCIA" y, si se da, la fecha de inicio de la línea.
+    ' Pestaña Añadir Artículos (la que se elige tras Editar, pues Validar la oculta): "cantidadxREFERENCIA" y, si se da, la fecha de inicio de la línea.
     Private Sub AñadirLinea(ctlD As Object, sLinea As String, Optional fecInicio As Object = Nothing)
+        Ctl(ctlD, "TabCabecera").SelectedPage = Ctl(ctlD, "TabArticulos")
         Ctl(ctlD, "txtReferencia").Text = sLinea.Split("x"c)(1)
         ctlD.InformacionRef(sLinea.Split("x"c)(1), False)
         Ctl(ctlD, "txtCantidad").EditValue = CDbl(sLinea.Split("x"c)(0))
@@ -127,6 +128,19 @@ Public Class DocumentosVentaTests
         Assert.Equal("Pendiente", dr(4))
         Assert.Equal(2, programa.Funciones.ConsultarSql("SELECT numImporte FROM ConPreClientes WHERE strNumPresupuesto=@p0", sNum).Rows.Count)
         Assert.Equal("CONSULTAS", Ctl(ctlP, "CtlBarraMtoGestion1").ModoBarra)
+    End Sub
+
+    ' J69: validado el presupuesto, su pestaña Añadir Artículos se oculta y deja sitio a la del presupuesto: donde estaba la
+    ' referencia el ratón ya no alcanza casillas para añadir líneas.
+    <Fact>
+    Public Sub PresupuestoValidadoNoDejaAñadirLineasConElRaton()
+        Dim ctlP = NuevoPresupuesto("1xSILLA")
+        Dim ctlReferencia = CType(Ctl(ctlP, "txtReferencia"), Control)
+        Dim r = ctlReferencia.RectangleToScreen(ctlReferencia.ClientRectangle)
+        Dim ctlEnPunto = ControlEn(CType(ctlP, Control).FindForm(), New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+        Dim tabArticulos = CType(Ctl(ctlP, "TabArticulos"), Control)
+        Assert.False(ctlEnPunto Is tabArticulos OrElse tabArticulos.Contains(ctlEnPunto))
+        Assert.True(CType(Ctl(ctlP, "TabDocumento"), Control).Contains(ctlEnPunto))
     End Sub
 
     <Fact>

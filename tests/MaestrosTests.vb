@@ -143,6 +143,35 @@ Public Class MaestrosTests
         Return vCodigo
     End Function
 
+    ' Pulsa con el ratón el elemento de la barra de mantenimiento con ese texto; mientras no se vea, baja con la barra de
+    ' desplazamiento que se ve en el borde derecho de la barra, como el usuario.
+    Private Shared Sub PulsarConRaton(frm As Form, objBarra As Control, sTexto As String)
+        Dim acc = CType(Ctl(objBarra, "AccordionControl1"), Control)
+        For i = 1 To 20
+            Dim btn = acc.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = sTexto)
+            If btn IsNot Nothing AndAlso Not ZonaVisible(btn).IsEmpty AndAlso ControlEn(frm, CentroVisible(btn)) Is btn Then Clic(frm, CentroVisible(btn)) : Return
+            Dim rBarra = ZonaVisible(objBarra)
+            Dim ptDesplazar As New Drawing.Point(rBarra.Right - 4, rBarra.Bottom - 24)
+            Assert.IsAssignableFrom(Of ScrollBar)(ControlEn(frm, ptDesplazar))
+            Clic(frm, ptDesplazar)
+        Next
+        Assert.Fail(sTexto & " no se alcanza")
+    End Sub
+
+    ' J24: en la ficha de un cliente (vista de registro, la barra en 139x129) Eliminar se alcanza con el ratón y lo borra.
+    <Fact>
+    Public Sub ClienteEnSuFichaSeEliminaConElRatonDesdeLaBarra()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        CrearCliente(9301, "CLIENTE RATON")
+        Dim frm = AbrirFicha("frmClientes")
+        Llamar(Ctl(frm, "CtlBusquedas1"), "nbRecargarRejilla_ElementClick", Nothing, Nothing)
+        AbrirDesdeBusqueda(frm, "numCdCliente", 9301)
+        PulsarConRaton(frm, CType(Ctl(frm, "CtlBarraMto"), Control), "Eliminar")
+        tmr.Stop()
+        Assert.Equal(0, Filas("SELECT numCdCliente FROM Clientes WHERE numCdCliente=9301").Rows.Count)
+        frm.Close()
+    End Sub
+
     <Fact>
     Public Sub ProveedorSeCreaEditaBuscaYElimina()
         FichaCompleta("frmProveedores", "Proveedores", "numCdProveedor", "strNombre", "txtNombre", "PROVEEDOR UNO", "txtCif", "B33333333", "txtDomicilio", "C/ UNO", "txtCodPos", "28002", "txtPoblacion", "MADRID", "txtProvincia", "MADRID", "slueFormaPago", "1", "slueTipoIva", "1")

@@ -90,6 +90,59 @@ Public Module Reflejo
         objFrm.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(objFrm, aArgs)
     End Sub
 
+    ' El ratón: el control que se ve en ese punto de la pantalla (el de encima, dentro de lo que deja ver cada contenedor; con las
+    ' barras de desplazamiento que Mono añade aparte) y los mensajes del botón izquierdo que le llegan, como los manda X11.
+    Private ReadOnly mTodos As MethodInfo = GetType(Control.ControlCollection).GetMethod("GetAllControls", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+    Public Function ControlEn(ctlRaiz As Control, ptPantalla As Drawing.Point) As Control
+        Dim ctl = ctlRaiz
+        Do
+            Dim ctlPadre = ctl
+            ctl = CType(mTodos.Invoke(ctlPadre.Controls, Nothing), Control()).FirstOrDefault(Function(h) h.Visible AndAlso ctlPadre.RectangleToScreen(h.Bounds).Contains(ptPantalla))
+            If ctl Is Nothing Then Return ctlPadre
+        Loop
+    End Function
+
+    Public Sub Clic(ctlRaiz As Control, ptPantalla As Drawing.Point, Optional nClics As Integer = 1)
+        Dim ctl = ControlEn(ctlRaiz, ptPantalla)
+        Cursor.Position = ptPantalla
+        Dim pt = ctl.PointToClient(ptPantalla)
+        Dim lParam As New IntPtr((pt.Y << 16) Or (pt.X And &HFFFF))
+        For i = 1 To nClics
+            Mensaje(ctl, If(i = 1, &H201, &H203), New IntPtr(1), lParam) ' WM_LBUTTONDOWN, WM_LBUTTONDBLCLK
+            Mensaje(ctl, &H202, IntPtr.Zero, lParam) ' WM_LBUTTONUP
+        Next
+        Application.DoEvents()
+    End Sub
+
+    Private Sub Mensaje(ctl As Control, nMsg As Integer, wParam As IntPtr, lParam As IntPtr)
+        GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {Message.Create(ctl.Handle, nMsg, wParam, lParam)})
+    End Sub
+
+    ' La parte que se ve de un control (recortado por sus contenedores), en la pantalla.
+    Public Function ZonaVisible(ctl As Control) As Drawing.Rectangle
+        Dim r = ctl.RectangleToScreen(ctl.ClientRectangle)
+        Dim p = ctl.Parent
+        Do While p IsNot Nothing
+            r.Intersect(p.RectangleToScreen(p.ClientRectangle))
+            p = p.Parent
+        Loop
+        Return r
+    End Function
+
+    ' El centro de la parte que se ve de un control, en la pantalla.
+    Public Function CentroVisible(ctl As Control) As Drawing.Point
+        Dim r = ZonaVisible(ctl)
+        Return New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
+    End Function
+
+    ' El centro de la celda de una vista de rejilla (en el sustituto, una DataGridView con sus columnas visibles), en la pantalla.
+    Public Function PuntoDeCelda(objVista As Object, nFila As Integer, sCampo As String) As Drawing.Point
+        Dim dgv = CType(objVista.GridControl, Control).Controls.OfType(Of DataGridView)().First()
+        Dim nColumna = CType(objVista.VisibleColumns, IEnumerable).Cast(Of Object)().ToList().IndexOf(objVista.Columns(sCampo))
+        Dim r = dgv.GetCellDisplayRectangle(nColumna, nFila, False)
+        Return dgv.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+    End Function
+
     ' Los documentos que se abren desde otro son hijos de la ventana principal: aquí, la ventana vacía de modInicio,
     ' mostrada sin su carga (cinta, actualizaciones).
     Public Sub MostrarPrincipal()

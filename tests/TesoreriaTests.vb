@@ -75,6 +75,33 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
+    ' J152: el doble clic en el vencimiento de un proveedor (Tesorería Proveedores) abre Gestión Cajas en la página de cobros y
+    ' pagos, que oculta las otras; su Aceptar se alcanza con el ratón y lo paga como pago a proveedor.
+    <Fact>
+    Public Sub VencimientoDeProveedorSePagaEnCajaConDobleClic()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Proveedores (numCdProveedor, strNombre, strNif, strCtaContable) VALUES (702, 'CARPAS NORTE SL', 'B70200000', '400000702')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO VtosProveedores (strNumRecibo, strNumFactura, numCdProveedor, strNombre, numImporteVto, numPendienteVto, fecFechaVto, fecFechaFactura, strConcepto, bolPendiente, bolCobrado, numCdFormaPago) " &
+                                            "VALUES ('P-0702/1', 'P-0702', 702, 'CARPAS NORTE SL', 90, 90, @p0, @p0, 'FACTURA P-0702', 1, 0, 1)", New Date(2026, 5, 10))
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        MostrarPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        Llamar(frmP, "btnTesoreriaPro_ItemClick", Nothing, Nothing)
+        Application.DoEvents()
+        Dim frmT = frmP.MdiChildren.Single(Function(x) x.Text = "TESORERIA PROVEEDORES")
+        Dim vista As Object = Ctl(frmT, "CtlVencimientosII1").GridVtosViewT
+        Dim nFila = Recibos(Ctl(frmT, "CtlVencimientosII1")).IndexOf("P-0702/1")
+        Clic(frmT, PuntoDeCelda(vista, nFila, "imgVto"), 2)
+        Dim frmC = frmP.MdiChildren.Single(Function(x) x.Name = "frmGestionCajas")
+        Dim cmdAceptar = CType(Ctl(frmC, "cmdCobroPago"), Control)
+        Assert.Same(cmdAceptar, ControlEn(frmC, CentroVisible(cmdAceptar)))
+        Clic(frmC, CentroVisible(cmdAceptar))
+        tmr.Stop()
+        Dim dr = Filas("SELECT numCodigo, bolCobro, numImporte FROM CajaMovi WHERE strNumRecibo='P-0702/1'").Rows(0)
+        Assert.Equal({702.0, 0.0, 90.0}, {CDbl(dr(0)), CDbl(dr(1)), CDbl(dr(2))})
+        frmC.Close()
+        frmT.Close()
+    End Sub
+
     ' Gestión Cajas (frmMain.btnGestionCajas_ItemClick): cobro en efectivo de un recibo pendiente.
     <Fact>
     Public Sub CajaCobraUnRecibo()

@@ -343,6 +343,7 @@ Namespace DevExpress.XtraBars.Navigation
             End Get
             Set(value As Boolean)
                 _pageVisible = value
+                If Not value Then TryCast(Parent, NavigationFrame)?.DejarPagina(Me)
                 TryCast(Parent, TabPane)?.Reconstruir()
             End Set
         End Property
@@ -412,6 +413,11 @@ Namespace DevExpress.XtraBars.Navigation
         Protected Overridable Function ZonaPaginas() As Rectangle
             Return ClientRectangle
         End Function
+
+        ''' <summary>La página elegida que se oculta (PageVisible False) deja su sitio a la primera que se ve; la que elige el código se ve.</summary>
+        Friend Sub DejarPagina(pagina As NavigationPageBase)
+            If pagina Is _selectedPage Then _selectedPage = Pages.FirstOrDefault(Function(p) Not (TypeOf p Is TabNavigationPage AndAlso Not CType(p, TabNavigationPage).PageVisible))
+        End Sub
 
         Friend Overridable Sub Reconstruir()
             If _iniciando Then Return
@@ -566,8 +572,9 @@ Namespace DevExpress.XtraBars.Navigation
             End Set
         End Property
 
+        ''' <summary>Pulsar la cabecera despliega o pliega un grupo, o un elemento con panel (ContentContainer) si ExpandItemOnHeaderClick.</summary>
         Friend Sub Pulsar()
-            If Style = ElementStyle.Group Then Expanded = Not _expanded
+            If Style = ElementStyle.Group OrElse (ContentContainer IsNot Nothing AndAlso If(Acordeon?.ExpandItemOnHeaderClick, True)) Then Expanded = Not _expanded
             RaiseEvent Click(Me, EventArgs.Empty)
         End Sub
 
@@ -583,6 +590,7 @@ Namespace DevExpress.XtraBars.Navigation
         Implements ISupportInitialize
         Private ReadOnly _botones As New List(Of Control)
         Private _iniciando As Boolean
+        Private _anchoPedido As Integer
 
         Public Sub New()
             AutoScroll = True
@@ -618,7 +626,26 @@ Namespace DevExpress.XtraBars.Navigation
             Next
             Dim y As Integer = -VerticalScroll.Value
             Colocar(Elements, 0, y)
+            ' Más alto que lo que se ve: la barra de desplazamiento vertical ocupa el borde derecho y los botones le dejan sitio.
+            If y + VerticalScroll.Value > ClientSize.Height Then
+                For Each c As Control In Controls
+                    c.Width = Math.Max(40, c.Width - SystemInformation.VerticalScrollBarWidth)
+                Next
+            End If
             ResumeLayout()
+        End Sub
+
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            Reconstruir()
+        End Sub
+
+        ''' <summary>Acoplado a la izquierda de un padre más estrecho que él, se ciñe a lo que el padre deja ver, para que su barra de
+        ''' desplazamiento quede a la vista; vuelve al ancho pedido si el padre crece.</summary>
+        Protected Overrides Sub SetBoundsCore(x As Integer, y As Integer, width As Integer, height As Integer, specified As BoundsSpecified)
+            If (specified And BoundsSpecified.Width) <> 0 Then _anchoPedido = width
+            If Dock = DockStyle.Left AndAlso Parent IsNot Nothing AndAlso _anchoPedido > 0 Then width = Math.Min(_anchoPedido, Math.Max(40, Parent.ClientSize.Width - x))
+            MyBase.SetBoundsCore(x, y, width, height, specified)
         End Sub
 
         Private Sub Colocar(elementos As IEnumerable(Of AccordionControlElement), sangria As Integer, ByRef y As Integer)
