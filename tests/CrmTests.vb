@@ -161,6 +161,38 @@ Public Class CrmTests
         Return frm
     End Function
 
+    ' J108: en el alta del evento el cliente se elige con el ratón: el botón del desplegable (de tipo Default) lo abre y el doble
+    ' clic en su fila lo pone; Guardar da de alta el evento con ese cliente.
+    <Fact>
+    Public Sub EventoNuevoEligeSuClienteConElRaton()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmAltaEventoCRM"))
+        frm.nEtapaAltas = 1
+        Ctl(frm, "PanelMAIN").Enabled = True
+        frm.Show()
+        Llamar(frm, "frmAltaEventoCRM_Activated", frm, EventArgs.Empty)
+        Application.DoEvents()
+        Dim slue = Ctl(frm, "slueCliente")
+        Dim btnDesplegar = CType(slue, Control).Controls.OfType(Of FlowLayoutPanel)().SelectMany(Function(p) p.Controls.OfType(Of Button)()).
+            First(Function(b) CType(b.Tag, DevExpress.XtraEditors.Controls.EditorButton).Kind = DevExpress.XtraEditors.Controls.ButtonPredefines.Default)
+        Clic(CType(frm, Form), CentroVisible(btnDesplegar))
+        Assert.True(CBool(slue.IsPopupOpen))
+        Dim vista = Ctl(frm, "slueClienteView")
+        Dim nFila = Enumerable.Range(0, CInt(vista.RowCount)).First(Function(h) CInt(vista.GetRowCellValue(h, "numCdCliente")) = 1)
+        Dim pt = PuntoDeCelda(vista, nFila, "strNombre")
+        Clic(CType(vista.GridControl, Control).FindForm(), pt, 2)
+        Ctl(frm, "slueTipoEvento").EditValue = 1
+        Ctl(frm, "dtFechaInicio").EditValue = New Date(2027, 7, 3)
+        Ctl(frm, "dtFechaFin").EditValue = New Date(2027, 7, 3)
+        Ctl(frm, "txtLugar").Text = "JARDIN"
+        Ctl(frm, "txtNombreEvento").Text = "BODA RATON"
+        CallByName(Ctl(frm, "cmdGuardar"), "PerformClick", CallType.Method)
+        Application.DoEvents()
+        tmr.Stop()
+        Assert.Equal(1, CInt(Filas("SELECT nCdCliente FROM CRM_Eventos WHERE strNombreCliente='BODA RATON'").Rows(0)(0)))
+        frm.Close()
+    End Sub
+
     ' Alta con un nombre vacío primero y edición: crea y amplía las hojas de ruta por día.
     <Fact>
     Public Sub EventoSeDaDeAltaYSeEdita()

@@ -601,6 +601,30 @@ Public Class InformesTests
         Assert.Equal("Sólo se Pueden Modificar Presupuestos si el Estado es Confirmado o Finalizado", lstMensajes.Last())
         Assert.Equal(300.0, CDbl(Filas("SELECT numGastosDirectosR FROM EstrategiaComercial_Resumen WHERE numAño=@p0", nAño).Rows(0)(0)))
     End Sub
+    ' J167: al abrir la estrategia comercial, el clic en la casilla de grupos despliega los que hay y el doble clic elige uno,
+    ' con el que se guarda el concepto.
+    <Fact>
+    Public Sub EstrategiaComercialEligeElGrupoConElRaton()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO EstrategiaComercial_Grupos (numCdGrupo, strDescripcion) VALUES (9167, 'EVENTOS RATON')")
+        Dim tmr = Contestar(DialogResult.OK)
+        Dim frm = Cinta("btnEstrategiaComercial").MdiChildren.OfType(Of frmEstrategiaComercial)().Single()
+        Dim ctlEstr = Ctl(frm, "CtlEstrategiaComercial1")
+        Dim slue = Ctl(ctlEstr, "slueGrupos")
+        Clic(frm, CentroVisible(CType(slue, Control).Controls.OfType(Of TextBox)().First()))
+        Assert.True(CBool(slue.IsPopupOpen))
+        Dim vista = Ctl(ctlEstr, "slueGruposView")
+        Dim nFila = FilaCon(vista, "strDescripcion", "EVENTOS RATON")
+        Assert.True(nFila >= 0)
+        Clic(CType(vista.GridControl, Control).FindForm(), PuntoDeCelda(vista, nFila, "strDescripcion"), 2)
+        Ctl(ctlEstr, "txtConcepto").Text = "COMUNIONES"
+        Ctl(ctlEstr, "txtNumeroVentas").EditValue = 4
+        Ctl(ctlEstr, "txtCoste").EditValue = 50
+        Ctl(ctlEstr, "txtVenta").EditValue = 80
+        Pulsar(ctlEstr, "cmdOKConcepto")
+        tmr.Stop()
+        Assert.Equal(9167, CInt(Filas("SELECT numCdGrupo FROM EstrategiaComercial WHERE strConcepto='COMUNIONES'").Rows(0)(0)))
+    End Sub
+
     ' J168: estrategia financiera (solo con permiso): grupo nuevo (frmAuxiliar), concepto de gasto anual (sin grupo se avisa) y su
     ' mensual, cambio en la rejilla, nota de un mes (clic derecho), tasa y Recalcular con la facturación y el beneficio de un evento.
     <Fact>

@@ -133,7 +133,15 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Protected Overridable Sub OnEditValueChanged()
-            If Not Iniciando Then RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+            If Not Iniciando Then RaiseEvent EditValueChanged(Me, EventArgs.Empty) Else bCambioAlIniciar = True
+        End Sub
+
+        ''' <summary>A value the designer gave while initialising is announced once its Properties' EndInit comes.</summary>
+        Private bCambioAlIniciar As Boolean
+        Friend Sub AcabarInicio()
+            If Not bCambioAlIniciar OrElse Iniciando Then Return
+            bCambioAlIniciar = False
+            RaiseEvent EditValueChanged(Me, EventArgs.Empty)
         End Sub
 
         ''' <summary>A designer that never called EndInit leaves no editor muted once it is on screen.</summary>

@@ -148,8 +148,9 @@ Namespace DevExpress.XtraEditors
             End If
         End Sub
 
+        ''' <summary>The drop-down button (Combo, DropDown, or the editor's Default button) opens or closes the drop-down.</summary>
         Public Overrides Sub PerformClick(button As EditorButton)
-            If button IsNot Nothing AndAlso (button.Kind = ButtonPredefines.Combo OrElse button.Kind = ButtonPredefines.DropDown) Then
+            If button IsNot Nothing AndAlso (button.Kind = ButtonPredefines.Combo OrElse button.Kind = ButtonPredefines.DropDown OrElse button.Kind = ButtonPredefines.Default) Then
                 If IsPopupOpen Then
                     ClosePopup(PopupCloseMode.ButtonClick)
                 ElseIf Not [ReadOnly] Then
@@ -170,7 +171,7 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnClick(e As EventArgs)
             MyBase.OnClick(e)
-            If Not [ReadOnly] AndAlso Properties.TextEditStyle <> TextEditStyles.Standard AndAlso Not IsPopupOpen Then ShowPopup()
+            If Not [ReadOnly] AndAlso Properties.TextEditStyle <> TextEditStyles.Standard AndAlso Properties.ShowDropDown = ShowDropDown.SingleClick AndAlso Not IsPopupOpen Then ShowPopup()
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)

@@ -134,7 +134,8 @@ Namespace DevExpress.XtraEditors.Repository
             DisplayFormat.FormatString = item.DisplayFormat.FormatString
         End Sub
 
-        ''' <summary>Between BeginInit and EndInit (the designer's InitializeComponent) the editor raises no change events.</summary>
+        ''' <summary>Between BeginInit and EndInit (the designer's InitializeComponent) the editor raises no change events; EndInit raises
+        ''' EditValueChanged for a value given meanwhile.</summary>
         Friend nIniciando As Integer
 
         Public Overridable Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -142,6 +143,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
         Public Overridable Sub EndInit() Implements ISupportInitialize.EndInit
             If nIniciando > 0 Then nIniciando -= 1
+            OwnerEdit?.AcabarInicio()
         End Sub
     End Class
 
@@ -391,6 +393,11 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItemPopupBase
 
         Private _dataSource As Object
+
+        ''' <summary>A lookup's text is not typed (DisableTextEditor): a click on it opens the drop-down.</summary>
+        Public Sub New()
+            TextEditStyle = TextEditStyles.DisableTextEditor
+        End Sub
 
         Public Property DataSource As Object
             Get
