@@ -136,6 +136,22 @@ Public Class SesionTests
         Assert.True(CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
     End Sub
 
+    ' J98: tras entrar en una empresa que no es de las dos del histórico, la pestaña Utilidades de la cinta no enseña Histórico Antiguo.
+    <Fact>
+    Public Sub HistoricoAntiguoNoSeVeEnOtraEmpresaTrasEntrar()
+        programa.Funciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET bolConectado=0")
+        Dim lstElementos As New List(Of String)
+        Acceso(Sub(frmP) Call New frmConexion().DoShow2(), Sub(f)
+                                                          Entrar(f, "1")
+                                                          Dim rbn = CType(Ctl(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), "RibbonControl1"), Control)
+                                                          Dim Vistas = Function() rbn.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)())
+                                                          Vistas().OfType(Of ToolStripButton)().First(Function(v) v.Text = "Utilidades").PerformClick()
+                                                          lstElementos = Vistas().Where(Function(v) v.Available).Select(Function(v) v.Text).ToList()
+                                                      End Sub)
+        Assert.Contains("Hoja Cálculo", lstElementos)
+        Assert.DoesNotContain("Histórico Antiguo", lstElementos)
+    End Sub
+
     ' Contesta la petición de la clave (InputBox) con la dada.
     Private Shared Function ContestarClave(sClave As String) As Timer
         Dim tmr As New Timer With {.Interval = 50}

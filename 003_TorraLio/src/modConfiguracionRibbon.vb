@@ -44,6 +44,8 @@ Module modConfiguracionRibbon
         dtConfiguracion.Dispose()
         ' This must run after buttons and tabs are set, since it reads the final item visibility.
         ApagarGruposSinBotones(modInicio.frmPrincipal.RibbonControl1)
+        ' HacerTodoVisible también enseña el histórico antiguo, que el diseño oculta: sólo lo ven las empresas de frmMain_Load.
+        If objConfiguracion.struConfiGeneral.CifEmp <> "B59195396" AndAlso objConfiguracion.struConfiGeneral.CifEmp <> "B97999361" Then modInicio.frmPrincipal.rpgMenuHisto.Visible = False
     End Sub
 
     Private Sub HacerTodoVisible(ByVal ribbon As RibbonControl)
