@@ -622,7 +622,9 @@ Public Class InformesTests
         Ctl(ctlEstr, "txtVenta").EditValue = 80
         Pulsar(ctlEstr, "cmdOKConcepto")
         tmr.Stop()
-        Assert.Equal(9167, CInt(Filas("SELECT numCdGrupo FROM EstrategiaComercial WHERE strConcepto='COMUNIONES'").Rows(0)(0)))
+        Dim nGrupo = CInt(Filas("SELECT numCdGrupo FROM EstrategiaComercial WHERE strConcepto='COMUNIONES'").Rows(0)(0))
+        programa.Funciones.EjecutarSqlParam("DELETE FROM EstrategiaComercial WHERE strConcepto='COMUNIONES'") ' la estrategia del año (J167) cuenta sus conceptos
+        Assert.Equal(9167, nGrupo)
     End Sub
 
     ' J168: estrategia financiera (solo con permiso): grupo nuevo (frmAuxiliar), concepto de gasto anual (sin grupo se avisa) y su
