@@ -1,5 +1,7 @@
-' Stand-in for DevExpress: the types of DevExpress.XtraRichEdit that the program uses (a RichTextBox that loads and saves text, RTF and HTML, and exports PDF).
+' Stand-in for DevExpress: the types of DevExpress.XtraRichEdit that the program uses (a RichTextBox that loads and saves text, RTF, HTML and .docx, and exports PDF).
 Imports System.IO
+Imports DocumentFormat.OpenXml.Packaging
+Imports W = DocumentFormat.OpenXml.Wordprocessing
 Imports System.Net
 Imports System.Text.RegularExpressions
 
@@ -112,13 +114,18 @@ Namespace DevExpress.XtraRichEdit
             Return DocumentFormat.PlainText
         End Function
 
-        ' A .docx is not read: the editor stays empty.
+        ' A .docx (Office Open XML) gives its paragraphs as lines of text.
         Public Sub LoadDocument(fileName As String, Optional format As DocumentFormat = Nothing)
             Dim tipo As DocumentFormat = Formato(fileName, format)
             If tipo Is DocumentFormat.Rtf Then
                 LoadFile(fileName, RichTextBoxStreamType.RichText)
             ElseIf tipo Is DocumentFormat.Html Then
                 HtmlText = File.ReadAllText(fileName)
+            ElseIf tipo Is DocumentFormat.OpenXml Then
+                Using doc As WordprocessingDocument = WordprocessingDocument.Open(fileName, False)
+                    Text = String.Join(vbLf, doc.MainDocumentPart.Document.Body.Descendants(Of W.Paragraph)().Select(
+                        Function(p) String.Concat(p.Descendants().Select(Function(el) If(TypeOf el Is W.Text, el.InnerText, If(TypeOf el Is W.TabChar, vbTab, If(TypeOf el Is W.Break, vbLf, "")))))))
+                End Using
             ElseIf tipo Is DocumentFormat.PlainText Then
                 Text = File.ReadAllText(fileName)
             Else
@@ -132,6 +139,12 @@ Namespace DevExpress.XtraRichEdit
                 SaveFile(fileName, RichTextBoxStreamType.RichText)
             ElseIf tipo Is DocumentFormat.Html Then
                 File.WriteAllText(fileName, HtmlText)
+            ElseIf tipo Is DocumentFormat.OpenXml Then
+                ' One paragraph a line, in a WordprocessingML package.
+                Using doc As WordprocessingDocument = WordprocessingDocument.Create(fileName, Global.DocumentFormat.OpenXml.WordprocessingDocumentType.Document)
+                    doc.AddMainDocumentPart().Document = New W.Document(New W.Body(Lines.Select(
+                        Function(l) New W.Paragraph(New W.Run(New W.Text(l) With {.Space = Global.DocumentFormat.OpenXml.SpaceProcessingModeValues.Preserve})))))
+                End Using
             Else
                 File.WriteAllText(fileName, Text)
             End If

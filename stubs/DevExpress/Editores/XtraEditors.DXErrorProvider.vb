@@ -51,8 +51,14 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
             If container IsNot Nothing Then container.Add(Me)
         End Sub
 
-        ''' <summary>Auto checks a control when it loses the focus; the other modes only on Validate().</summary>
+        ''' <summary>Auto checks a control when it loses the focus, Manual only on Validate(); None and Disabled turn the checks off.</summary>
         Public Property ValidationMode As ValidationMode
+
+        Private ReadOnly Property Apagado As Boolean
+            Get
+                Return ValidationMode = ValidationMode.None OrElse ValidationMode = ValidationMode.Disabled
+            End Get
+        End Property
 
         Public Sub SetValidationRule(control As Control, rule As ValidationRuleBase)
             If control Is Nothing Then Return
@@ -65,9 +71,10 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
             _rules(control) = rule
         End Sub
 
-        ''' <summary>Checks every rule; False when any fails.</summary>
+        ''' <summary>Checks every rule; False when any fails (True, checking nothing, while validation is off).</summary>
         Public Function Validate() As Boolean
             Dim ok As Boolean = True
+            If Apagado Then Return True
             For Each c As Control In _rules.Keys.ToList()
                 If Not Validate(c) Then ok = False
             Next
@@ -77,7 +84,7 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
         ''' <summary>Checks the rule of one control (an editor's EditValue, or its text when typed).</summary>
         Public Function Validate(control As Control) As Boolean
             Dim rule As ValidationRuleBase = Nothing
-            If control Is Nothing OrElse Not _rules.TryGetValue(control, rule) Then Return True
+            If control Is Nothing OrElse Apagado OrElse Not _rules.TryGetValue(control, rule) Then Return True
             Dim be As BaseEdit = TryCast(control, BaseEdit)
             Dim value As Object = If(be IsNot Nothing, be.EditValue, CObj(control.Text))
             If TypeOf be Is TextEdit AndAlso TypeOf value Is String Then value = be.Text

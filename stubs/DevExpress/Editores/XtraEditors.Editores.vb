@@ -210,6 +210,12 @@ Namespace DevExpress.XtraEditors
             MyBase.OnLostFocus(e)
         End Sub
 
+        ''' <summary>A click anywhere on the editor (its caption, the rest of its box) puts the focus in it, as on its text.</summary>
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If _inner IsNot Nothing AndAlso _inner.CanFocus AndAlso Not _inner.ContainsFocus Then _inner.Focus()
+            MyBase.OnMouseDown(e)
+        End Sub
+
         Private Sub Inner_GotFocus(sender As Object, e As EventArgs)
             MyBase.OnGotFocus(e)
         End Sub
@@ -376,6 +382,54 @@ Namespace DevExpress.XtraEditors
             If Not p.Appearance.ForeColor.IsEmpty Then _box.ForeColor = p.Appearance.ForeColor
             _box.TextAlign = If(p.Appearance.TextOptions.HAlignment = HorzAlignment.Far, HorizontalAlignment.Right,
                                 If(p.Appearance.TextOptions.HAlignment = HorzAlignment.Center, HorizontalAlignment.Center, HorizontalAlignment.Left))
+            Dim nEtiqueta As Integer = If(Etiqueta = "", 0, FuenteEtiqueta.Height + 1)
+            If nAltoEtiqueta <> nEtiqueta Then
+                nAltoEtiqueta = nEtiqueta
+                PerformLayout()
+            End If
+            Invalidate()
+        End Sub
+
+        ''' <summary>The caption of the editor (AdvancedModeOptions.Label), or "" where advanced mode is turned off.</summary>
+        Private ReadOnly Property Etiqueta As String
+            Get
+                Return If(Properties.UseAdvancedMode = DefaultBoolean.False, "", If(Properties.AdvancedModeOptions.Label, ""))
+            End Get
+        End Property
+
+        Private ReadOnly Property FuenteEtiqueta As Font
+            Get
+                Dim a As AppearanceObject = Properties.AdvancedModeOptions.LabelAppearance
+                Return If(a.HasFont, a.Font, AppearanceObject.DefaultFont)
+            End Get
+        End Property
+
+        Private nAltoEtiqueta As Integer
+
+        ''' <summary>The text and the buttons go under the caption.</summary>
+        Public Overrides ReadOnly Property DisplayRectangle As Rectangle
+            Get
+                Dim r As Rectangle = MyBase.DisplayRectangle
+                Return New Rectangle(r.X, r.Y + nAltoEtiqueta, r.Width, Math.Max(0, r.Height - nAltoEtiqueta))
+            End Get
+        End Property
+
+        ''' <summary>The designer sets the caption after the settings that refresh the editor: it is shown once the editor is.</summary>
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            OnPropertiesChanged()
+        End Sub
+
+        ''' <summary>The caption takes the top of the editor, over the text; the whole editor is one box of the text's colour.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If _box Is Nothing OrElse Etiqueta = "" Then Return
+            Using fondo As New SolidBrush(_box.BackColor)
+                e.Graphics.FillRectangle(fondo, ClientRectangle)
+            End Using
+            Dim color As Color = Properties.AdvancedModeOptions.LabelAppearance.ForeColor
+            TextRenderer.DrawText(e.Graphics, Etiqueta, FuenteEtiqueta, New Rectangle(2, 0, Width - 4, nAltoEtiqueta),
+                                  If(color.IsEmpty, SystemColors.GrayText, color), TextFormatFlags.Left Or TextFormatFlags.EndEllipsis Or TextFormatFlags.NoPrefix)
         End Sub
 
         Private Sub Box_TextChanged(sender As Object, e As EventArgs)

@@ -49,7 +49,7 @@ Namespace DevExpress.XtraEditors.Repository
         MouseWheel
     End Enum
 
-    ''' <summary>Label and animations of the "advanced mode" editors (stored only).</summary>
+    ''' <summary>Label and animations of the "advanced mode" editors (TextEdit draws the label above its text).</summary>
     Public Class AdvancedModeOptions
         Public Property Label As String = ""
         Public Property AllowCaretAnimation As DefaultBoolean = DefaultBoolean.Default

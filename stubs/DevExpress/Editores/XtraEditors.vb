@@ -168,6 +168,12 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
+        ''' <summary>The skin's colours, once the form's own Load handlers have built it.</summary>
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            MyBase.OnLoad(e)
+            If Not IsDisposed Then DevExpress.LookAndFeel.UserLookAndFeel.Default.AplicarA(Me)
+        End Sub
+
         ' A modal form that disposes itself in its Closed handler: Mono raises Closed inside Close, and ShowDialog waits
         ' forever once the window is gone; as on Windows, it is hidden now (which ends ShowDialog) and disposed after.
         Private bLiberarTrasModal As Boolean

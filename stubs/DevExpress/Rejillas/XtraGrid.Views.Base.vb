@@ -231,6 +231,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             If oVistaDatos IsNot Nothing Then RemoveHandler oVistaDatos.ListChanged, AddressOf AlCambiarLista
             oVistaDatos = Nothing
             oLista = Nothing
+            ' Un DataSet sin DataMember muestra su primera tabla.
+            If TypeOf ds Is DataSet AndAlso CType(ds, DataSet).Tables.Count > 0 Then ds = CType(ds, DataSet).Tables(0)
             Dim l = If(ds Is Nothing, Nothing, ListBindingHelper.GetList(ds))
             Dim dv = TryCast(l, DataView)
             If dv IsNot Nothing Then
@@ -484,8 +486,9 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
         End Sub
 
-        Private Shared Function EsNoEnlazada(c As GridColumn) As Boolean
-            Return c.UnboundType <> UnboundColumnType.Bound
+        ''' <summary>Una columna no enlazada cuyo nombre es un campo del origen muestra ese campo, como una enlazada.</summary>
+        Private Function EsNoEnlazada(c As GridColumn) As Boolean
+            Return c.UnboundType <> UnboundColumnType.Bound AndAlso Propiedad(c.FieldName) Is Nothing
         End Function
 
         Private Function ValorNoEnlazado(c As GridColumn, nIndiceOrigen As Integer, fila As Object, valor As Object, bLeer As Boolean) As Object

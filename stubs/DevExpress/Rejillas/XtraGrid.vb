@@ -19,7 +19,7 @@ Namespace DevExpress.XtraGrid
         Public Const NewItemRowHandle As Integer = Integer.MinValue + 1
         Public Const AutoFilterRowHandle As Integer = Integer.MinValue + 2
 
-        Friend ReadOnly Rejilla As New DataGridView
+        Friend ReadOnly Rejilla As New RejillaDatos
         Friend ReadOnly Pie As New Label
         Friend ReadOnly Titulo As New Label With {.Dock = DockStyle.Top, .Visible = False, .TextAlign = ContentAlignment.MiddleCenter}
         Friend ReadOnly Detalle As New DataGridView With {.Dock = DockStyle.Bottom, .Visible = False, .AutoGenerateColumns = False, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersWidth = 24}
@@ -194,6 +194,21 @@ Namespace DevExpress.XtraGrid
             If v IsNot Nothing Then v.Mostrar(Rejilla, Pie, Titulo, bColumnas)
         End Sub
 
+    End Class
+
+    ''' <summary>
+    ''' El DataGridView de la rejilla. Mono no devuelve el foco a la rejilla cuando Escape cierra el editor de una celda (sí
+    ''' cuando se acepta): aquí vuelve, y las teclas siguientes (Suprimir...) llegan a la vista como en una fila sin editor.
+    ''' </summary>
+    Friend Class RejillaDatos
+        Inherits DataGridView
+
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            Dim bEditando = IsCurrentCellInEditMode
+            Dim bHecho = MyBase.ProcessDataGridViewKey(e)
+            If bEditando AndAlso Not IsCurrentCellInEditMode AndAlso Not Focused Then Focus()
+            Return bHecho
+        End Function
     End Class
 
     Public Class ViewOperationEventArgs
