@@ -358,6 +358,36 @@ Public Class AlquilerTests
         Assert.Equal({"1000002|SILLA|1|PEPE|FERIA", "2000001|CABLE|20|PEPE|FERIA"}, dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(o) CStr(o)))))
     End Sub
 
+    ' J146 con el ratón y el teclado: un clic en la casilla de la contraseña (bajo su texto) y la contraseña tecleada con Intro
+    ' quitan el bloqueo y cierran la ventana.
+    <Fact>
+    Public Sub LaContraseñaTecleadaQuitaElBloqueoDeAlmacen()
+        Dim f = programa.Funciones
+        f.ExecuteSql("UPDATE ConfiguracionUsuarios SET sClaveBlocSalidasAlma='4321' WHERE numIdUsuario=1")
+        Dim frmB As frmBloqueoAlmacen = Nothing, nEspera As Integer, bAbierta As Boolean
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 If frmB Is Nothing Then
+                                     frmB = Application.OpenForms.OfType(Of frmBloqueoAlmacen)().FirstOrDefault(Function(x) x.Visible)
+                                     If frmB Is Nothing Then Exit Sub
+                                     Clic(frmB.txtDesbloqueo, 4, frmB.txtDesbloqueo.Height - 3)
+                                     Escribir(frmB.txtDesbloqueo, "4321")
+                                     Teclas(frmB.txtDesbloqueo, "Return")
+                                 ElseIf nEspera < 30 Then
+                                     nEspera += 1
+                                 Else
+                                     tmr.Stop()
+                                     bAbierta = frmB.Visible
+                                     If bAbierta Then frmB.Hide()
+                                 End If
+                             End Sub
+        tmr.Start()
+        Llamar(New frmMain(""), "btnBloqueoAlmacen_ItemClick", Nothing, Nothing)
+        tmr.Stop()
+        Assert.False(bAbierta)
+        Assert.False(CBool(f.ConsultarSql("SELECT bBlocSalidasAlma FROM ConfiguracionUsuarios WHERE numIdUsuario=1").Rows(0)(0)))
+    End Sub
+
     ' J145: 'Reclamación de Artículos sin Devolver': sin elegir avisa; elegido el albarán con material fuera, un correo al cliente con
     ' el texto de reclamaciones del usuario y las unidades que faltan de su albarán de alquiler.
     <Fact>

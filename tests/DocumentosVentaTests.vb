@@ -473,6 +473,19 @@ Public Class DocumentosVentaTests
         frm.Close()
     End Sub
 
+    ' J95 en pantalla: las columnas del Resumen Diario (no enlazadas, con el nombre de los campos) enseñan cada documento del día.
+    <Fact>
+    Public Sub ResumenDiarioEnseñaLosDocumentosEnLaRejilla()
+        Dim sFactura As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA"), "txtNumeroDoc")
+        Dim frm = Cinta("btnInfoDia_ItemClick", "frmInfoDia")
+        Ctl(frm, "cmdCargar").PerformClick()
+        Application.DoEvents()
+        Dim g = Rejilla(Ctl(frm, "GridInfoDia"))
+        Dim nCol = g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = "Número").Index
+        Assert.Contains(sFactura, g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(nCol).FormattedValue)))
+        frm.Close()
+    End Sub
+
     ' J96: Archivar Documentos marca las facturas del rango y la serie; Anular quita la marca a todas.
     <Fact>
     Public Sub ArchivarYDesarchivarFacturas()

@@ -55,6 +55,20 @@ Partial Public Class DocumentosVentaTests
         frm.Close()
     End Sub
 
+    ' J97 en pantalla: los movimientos de las facturas de venta, una fila por línea con su referencia.
+    <Fact>
+    Public Sub TodosLosMovimientosEnseñanLasLineasDeLasFacturas()
+        Dim sFactura As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "3xSILLA", "1xMESA"), "txtNumeroDoc")
+        Dim frm = Cinta("cmdTodoMoviDocs_ItemClick", "frmTodoDocuMovi")
+        Dim ctlM = Ctl(frm, "CtlMovimientos1")
+        Pulsar(ctlM, "nbFacV")
+        Application.DoEvents()
+        Dim g = Rejilla(Ctl(ctlM, "GridControl"))
+        Dim Celda = Function(r As DataGridViewRow, sCampo As String) CStr(r.Cells(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = sCampo).Index).FormattedValue)
+        Assert.Equal({"MESA", "SILLA"}, g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Celda(r, "strNumFactura") = sFactura).Select(Function(r) Celda(r, "strReferencia")).OrderBy(Function(x) x))
+        frm.Close()
+    End Sub
+
     ' J90: Crear Factura Electrónica: sin domicilio de envío no se hace; con él y sus centros (fiscal, pagador,
     ' receptor) sale el XML Facturae con el número, las líneas y el total de la factura.
     <Fact>

@@ -131,7 +131,18 @@ Public Class HostsTests
         Directory.CreateDirectory(sFtp)
         File.WriteAllText(Path.Combine(sFtp, "VersionGP4.ini"), sVersion & vbLf)
         File.WriteAllText(Path.Combine(sFtp, "ActualizacionGP4.exe"), "TorraLio " & sVersion)
-        File.WriteAllBytes(Path.Combine(sFtp, "NovedadesGP4.docx"), New Byte() {80, 75, 5, 6}.Concat(New Byte(17) {}).ToArray())
+        ' Las novedades: un .docx (Office Open XML) de un párrafo.
+        Const W As String = "http://schemas.openxmlformats.org/"
+        Dim aPartes = {({"[Content_Types].xml", "<Types xmlns=""" & W & "package/2006/content-types""><Default Extension=""rels"" ContentType=""application/vnd.openxmlformats-package.relationships+xml""/><Default Extension=""xml"" ContentType=""application/xml""/><Override PartName=""/word/document.xml"" ContentType=""application/vnd.openxmlformats-officedocument.wordprocessingml.document.main+xml""/></Types>"}),
+                       ({"_rels/.rels", "<Relationships xmlns=""" & W & "package/2006/relationships""><Relationship Id=""rId1"" Type=""" & W & "officeDocument/2006/relationships/officeDocument"" Target=""word/document.xml""/></Relationships>"}),
+                       ({"word/document.xml", "<w:document xmlns:w=""" & W & "wordprocessingml/2006/main""><w:body><w:p><w:r><w:t>Novedades de la versión " & sVersion & "</w:t></w:r></w:p></w:body></w:document>"})}
+        Using zip As New Compression.ZipArchive(File.Create(Path.Combine(sFtp, "NovedadesGP4.docx")), Compression.ZipArchiveMode.Create)
+            For Each aParte In aPartes
+                Using sw As New StreamWriter(zip.CreateEntry(aParte(0)).Open())
+                    sw.Write(aParte(1))
+                End Using
+            Next
+        End Using
         Dim sGuion = Path.Combine(sCarpeta, "ftp.py")
         File.WriteAllLines(sGuion, {"import sys", "from pyftpdlib.authorizers import DummyAuthorizer", "from pyftpdlib.handlers import FTPHandler",
                                     "from pyftpdlib.servers import FTPServer", "FTPHandler.authorizer = DummyAuthorizer()",
@@ -143,7 +154,7 @@ Public Class HostsTests
 
     ' J3 (Buscar Actualizaciones) y J4 (Novedades): confirmada la búsqueda, frmDescargarActu baja del FTP la actualización y
     ' sus novedades a C:\Temp (bajo Mono, en la carpeta actual) y deja la ventana principal lista para enseñarlas; Novedades
-    ' las abre en el procesador de textos desde la carpeta del usuario, que en esta máquina es la misma.
+    ' las abre (el .docx, con su texto) en el procesador de textos desde la carpeta del usuario, que en esta máquina es la misma.
     <Fact>
     Public Sub BuscarActualizacionesLasDescargaYNovedadesLasEnseña()
         ServidorFtp("9.9.9.9")
@@ -164,6 +175,7 @@ Public Class HostsTests
             Llamar(frmP, "bbiInfoVersion_ItemClick", Nothing, Nothing)
             Dim frmNovedades = Application.OpenForms.Cast(Of Form)().Concat(frmP.MdiChildren).FirstOrDefault(Function(x) x.Text = "NovedadesGP4.docx")
             Assert.True(frmNovedades IsNot Nothing, String.Join(" | ", lstMensajes) & " / " & String.Join(" | ", Application.OpenForms.Cast(Of Form)().Select(Function(x) x.Text)))
+            Assert.Equal("Novedades de la versión 9.9.9.9", frmNovedades.Controls.OfType(Of Funciones.ctlProcesadorTexto)().Single().RichEditControl1.Text)
             frmNovedades.Close()
         Finally
             tmr.Stop()

@@ -315,6 +315,39 @@ Public Class InformesTests
         Assert.Equal(1, nRealizadas)
     End Sub
 
+    ' J180 con el ratón y el teclado: en Mis Tareas, un clic en el texto de una tarea (abre su editor), Escape y Suprimir la
+    ' marcan como realizada.
+    <Fact>
+    Public Sub SuprimirTrasEscapeMarcaLaTareaRealizada()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO TareasUsuarios (numID, fecFecha, strTarea, nIdUsuarioEnvia, strNombreUsuEnvia, nIdUsuarioRecibe, strNombreUsuRecibe, strPrioridad, bolRealizada) VALUES (9602, @p0, 'Llamar al montador', 1, 'Administrador', 1, 'Administrador', 'Normal', 0)", Today)
+        Dim tmrMsg = Contestar(DialogResult.Yes)
+        Dim frmT As Form = Nothing, nEspera As Integer
+        Dim tmr As New Timer With {.Interval = 100}
+        lstTemporizadores.Add(tmr)
+        AddHandler tmr.Tick, Sub()
+                                 If frmT Is Nothing Then
+                                     frmT = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = "frmTareas" AndAlso f.Visible)
+                                     If frmT Is Nothing Then Exit Sub
+                                     Dim g = Rejilla(Ctl(frmT, "GridTareas"))
+                                     Dim nCol = g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = "Tarea").Index
+                                     Dim nFila = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(nCol).Value) = "Llamar al montador").Index
+                                     Dim rCelda = g.GetCellDisplayRectangle(nCol, nFila, False)
+                                     Clic(g, rCelda.X + 5, rCelda.Y + rCelda.Height \ 2)
+                                     Teclas(g, "Escape", "Delete")
+                                 ElseIf nEspera < 30 Then
+                                     nEspera += 1
+                                 Else
+                                     tmr.Stop()
+                                     frmT.Close()
+                                 End If
+                             End Sub
+        tmr.Start()
+        Cinta("btiTareas")
+        tmrMsg.Stop()
+        Assert.Contains("¿Desea Marcar la Tarea como Realizada?", lstMensajes)
+        Assert.True(CBool(Filas("SELECT bolRealizada FROM TareasUsuarios WHERE numID=9602").Rows(0)(0)))
+    End Sub
+
     ' J183: conversaciones de la ficha de un transportista (botón Conversaciones): sin texto no se guarda; cada nota queda con su usuario.
     <Fact>
     Public Sub ConversacionesDeUnaFicha()
@@ -742,6 +775,25 @@ Public Class InformesTests
         CType(frm.Controls("tsHerramientas"), ToolStrip).Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = sTexto).PerformClick()
         tmr?.Stop()
         Application.DoEvents()
+    End Sub
+
+    ' J174 con el teclado: lo tecleado en el procesador de textos se guarda (Guardar) como .docx de Office Open XML, que vuelve
+    ' a abrirse con su texto.
+    <Fact>
+    Public Sub ProcesadorDeTextosGuardaYAbreUnDocx()
+        Dim sCarta = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "docx-" & Guid.NewGuid().ToString("N"))).FullName, "carta.docx")
+        Cinta("btnProcesadorTexto")
+        Dim frmTexto = frmPrincipal.MdiChildren.Last()
+        Dim rich = frmTexto.Controls.OfType(Of Funciones.ctlProcesadorTexto)().Single().RichEditControl1
+        Clic(rich, 10, 10)
+        Escribir(rich, "CARTA")
+        Esperar()
+        BotonVentana(frmTexto, "Guardar", sCarta)
+        Using zip = IO.Compression.ZipFile.OpenRead(sCarta), sr As New IO.StreamReader(zip.GetEntry("word/document.xml").Open())
+            Assert.Contains(">CARTA<", sr.ReadToEnd())
+        End Using
+        ProgramaPrueba.ObjetoGlobal("objSuite").ProcesadorTexto(frmPrincipal, sCarta, True)
+        Assert.Equal("CARTA", frmPrincipal.MdiChildren.Last().Controls.OfType(Of Funciones.ctlProcesadorTexto)().Single().RichEditControl1.Text)
     End Sub
 
     ' J174: herramientas de oficina de la cinta: hoja de cálculo (Guardar Como y Abrir), procesador de textos (Guardar y volver

@@ -168,6 +168,48 @@ Public Class MaestrosTests
         FichaCompleta("frmControlVehiculos", "ControlVehiculos", "numId", "strMatricula", "txtMatriculaCV", "1234ABC", "txtMarcaCV", "FORD", "txtModeloCV", "TRANSIT")
     End Sub
 
+    ' J37: en la ficha de operarios (Nuevo con F2) cada casilla lleva en pantalla su rótulo sobre el texto, como el de Nombre.
+    <Fact>
+    Public Sub LasCasillasDeLaFichaDeOperariosLlevanSuRotulo()
+        Dim frm = AbrirFicha("frmOperarios")
+        Teclas(frm, "F2")
+        Esperar()
+        Dim txt = CType(Ctl(frm, "txtNombre"), Control)
+        Dim nTinta As Integer
+        Using bmp As New Drawing.Bitmap(txt.Width, txt.Height)
+            Using g = Drawing.Graphics.FromImage(bmp)
+                g.CopyFromScreen(txt.PointToScreen(Drawing.Point.Empty), Drawing.Point.Empty, txt.Size)
+            End Using
+            For y = 0 To 9
+                For x = 4 To Math.Min(60, txt.Width - 1)
+                    If bmp.GetPixel(x, y).GetBrightness() < 0.85 Then nTinta += 1
+                Next
+            Next
+        End Using
+        frm.Dispose()
+        Assert.True(nTinta > 5, "píxeles de texto en el rótulo: " & nTinta)
+    End Sub
+
+    ' Con el teclado, en la ficha de un transportista: Editar (F3), Cancelar (F5, que apaga la validación) y Eliminar (F4); la
+    ' ventana, con sus casillas vacías, se cierra.
+    <Fact>
+    Public Sub TransportistaEliminadoConElTecladoDejaCerrarLaFicha()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Transportistas (numCdTransportista, strNombre) VALUES (9702, 'TRANSPORTES BORRAR')")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm = AbrirFicha("frmTransportistas")
+        AbrirDesdeBusqueda(frm, "numCdTransportista", 9702)
+        Application.DoEvents()
+        Teclas(frm, "F3", "F5", "F4")
+        Esperar()
+        Assert.Equal(0, Filas("SELECT numCdTransportista FROM Transportistas WHERE numCdTransportista=9702").Rows.Count)
+        frm.Close()
+        Application.DoEvents()
+        tmr.Stop()
+        Dim bAbierta = frm.Visible
+        If bAbierta Then frm.Dispose()
+        Assert.False(bAbierta)
+    End Sub
+
     ' Rellena la cuenta de un banco en frmBancos y la guarda.
     Private Shared Sub AltaBanco(frm As Form, sNombre As String, sCuenta As String)
         Dim objBarra = Ctl(frm, "CtlBarraMto")

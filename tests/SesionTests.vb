@@ -255,6 +255,33 @@ Public Class SesionTests
         aVentanas(2).Close()
     End Sub
 
+    ' J13 con el ratón: Skin Negro, pulsado en su menú de la barra de acceso rápido, pone la ventana principal oscura y el texto
+    ' de sus controles claro (el botón ACTUALIZAR de las novedades, J2, se lee sobre su panel).
+    <Fact>
+    Public Sub SkinNegroPoneFondoOscuroYTextoClaro()
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        MostrarPrincipal()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim Items As Func(Of ToolStripItemCollection, IEnumerable(Of ToolStripItem)) = Nothing
+        Items = Function(c) c.Cast(Of ToolStripItem)().SelectMany(Function(i) {i}.Concat(If(TypeOf i Is ToolStripDropDownItem, Items(CType(i, ToolStripDropDownItem).DropDownItems), {})))
+        Dim Barras As Func(Of Control, IEnumerable(Of ToolStrip)) = Nothing
+        Barras = Function(c) c.Controls.Cast(Of Control)().SelectMany(Function(h) If(TypeOf h Is ToolStrip, {CType(h, ToolStrip)}, Barras(h)))
+        Try
+            Barras(frmP).SelectMany(Function(b) Items(b.Items)).First(Function(i) i.Text = "Skin Negro").PerformClick()
+        Catch ex As FileNotFoundException
+            ' El icono se lee junto al ejecutable, que aquí es el de xunit (véase la prueba siguiente).
+        End Try
+        Dim nFondo = frmP.BackColor.GetBrightness(), nTexto = CType(Ctl(frmP, "cmdActuualizar"), Control).ForeColor.GetBrightness()
+        tmr.Stop()
+        DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(DevExpress.LookAndFeel.SkinStyle.WXI, "Calmness")
+        frmP.Dispose()
+        ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        programa.Funciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET sSkinGPM='Calmness' WHERE numIdUsuario=1")
+        Assert.True(nFondo < 0.3, "fondo " & nFondo)
+        Assert.True(nTexto > 0.7, "texto " & nTexto)
+    End Sub
+
     <Fact>
     Public Sub SkinSeNiegaConVentanasAbiertasYSiNoSeGuardaYCambiaElIcono()
         Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
