@@ -364,6 +364,7 @@ Public Class AlquilerTests
     Public Sub LaContraseñaTecleadaQuitaElBloqueoDeAlmacen()
         Dim f = programa.Funciones
         f.ExecuteSql("UPDATE ConfiguracionUsuarios SET sClaveBlocSalidasAlma='4321' WHERE numIdUsuario=1")
+        Dim tmrMsg = ProgramaPrueba.Contestar(DialogResult.OK, New List(Of String))
         Dim frmB As frmBloqueoAlmacen = Nothing, nEspera As Integer, bAbierta As Boolean
         Dim tmr As New Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
@@ -378,12 +379,17 @@ Public Class AlquilerTests
                                  Else
                                      tmr.Stop()
                                      bAbierta = frmB.Visible
-                                     If bAbierta Then frmB.Hide()
+                                     If bAbierta Then
+                                         ' Sin la contraseña la ventana no se deja cerrar: se suelta para acabar la prueba.
+                                         frmB.GetType().GetField("bSalir", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frmB, True)
+                                         frmB.Close()
+                                     End If
                                  End If
                              End Sub
         tmr.Start()
         Llamar(New frmMain(""), "btnBloqueoAlmacen_ItemClick", Nothing, Nothing)
         tmr.Stop()
+        tmrMsg.Stop()
         Assert.False(bAbierta)
         Assert.False(CBool(f.ConsultarSql("SELECT bBlocSalidasAlma FROM ConfiguracionUsuarios WHERE numIdUsuario=1").Rows(0)(0)))
     End Sub
