@@ -4,13 +4,7 @@ Imports System.Windows.Forms
 ' Lo que el usuario hace con el ratón y el teclado, como llega a la pantalla: xdotool en el Xvfb de la prueba (de 1920x1080
 ' en .ci/run; el puntero sobre la ventana le da las teclas). Los eventos quedan en la cola de X: los atiende el bucle de
 ' mensajes de la ventana (el de un diálogo modal, o Esperar), como los de un usuario.
-Public Module Usuario
-    Private Sub Xdotool(sArgumentos As String)
-        Using p = Process.Start(New ProcessStartInfo("xdotool", sArgumentos) With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
-    End Sub
-
+Partial Public Module Reflejo
     ' Un clic en el punto (x, y) del control.
     Public Sub Clic(ctl As Control, x As Integer, y As Integer)
         Dim pt = ctl.PointToScreen(New Point(x, y))

@@ -183,12 +183,6 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
-        ''' <summary>The skin's colours, once the form's own Load handlers have built it.</summary>
-        Protected Overrides Sub OnLoad(e As EventArgs)
-            MyBase.OnLoad(e)
-            If Not IsDisposed Then DevExpress.LookAndFeel.UserLookAndFeel.Default.AplicarA(Me)
-        End Sub
-
         ' A modal form that disposes itself in its Closed handler: Mono raises Closed inside Close, and ShowDialog waits
         ' forever once the window is gone; as on Windows, it is hidden now (which ends ShowDialog) and disposed after.
         Private bLiberarTrasModal As Boolean
@@ -217,13 +211,16 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         ' An MDI child: Mono raises Activated as its window is made, before Load; as on Windows, Load comes first.
+        ' The skin's colours are applied once the form's own Load handlers have built it.
         Private bCargado As Boolean
         Private bActivarTrasCarga As Boolean
 
         Protected Overrides Sub OnLoad(e As EventArgs)
             bCargado = True
             MyBase.OnLoad(e)
-            If bActivarTrasCarga AndAlso Not IsDisposed Then MyBase.OnActivated(EventArgs.Empty)
+            If IsDisposed Then Return
+            DevExpress.LookAndFeel.UserLookAndFeel.Default.AplicarA(Me)
+            If bActivarTrasCarga Then MyBase.OnActivated(EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub OnActivated(e As EventArgs)
