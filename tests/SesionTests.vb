@@ -338,7 +338,10 @@ Public Class SesionTests
         Catch ex As FileNotFoundException
             ' El icono se lee junto al ejecutable, que aquí es el de xunit (véase la prueba siguiente).
         End Try
-        Dim nFondo = frmP.BackColor.GetBrightness(), nTexto = CType(Ctl(frmP, "cmdActuualizar"), Control).ForeColor.GetBrightness()
+        ' El panel de actualizar, sobre el fondo de la ventana, lleva texto claro; su botón ACTUALIZAR se lee sobre su propio fondo.
+        Dim btnActualizar = CType(Ctl(frmP, "cmdActuualizar"), Control)
+        Dim nFondo = frmP.BackColor.GetBrightness(), nTexto = CType(Ctl(frmP, "PanelActu"), Control).ForeColor.GetBrightness()
+        Dim nContraste = Math.Abs(btnActualizar.ForeColor.GetBrightness() - btnActualizar.BackColor.GetBrightness())
         tmr.Stop()
         DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(DevExpress.LookAndFeel.SkinStyle.WXI, "Calmness")
         frmP.Dispose()
@@ -346,6 +349,7 @@ Public Class SesionTests
         programa.Funciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET sSkinGPM='Calmness' WHERE numIdUsuario=1")
         Assert.True(nFondo < 0.3, "fondo " & nFondo)
         Assert.True(nTexto > 0.7, "texto " & nTexto)
+        Assert.True(nContraste > 0.5, "ACTUALIZAR " & nContraste)
     End Sub
 
     <Fact>
