@@ -357,3 +357,42 @@ Partial Class ArticulosTests
         Assert.Equal(1, Filas(sFilas))
     End Sub
 End Class
+
+Partial Class ArticulosTests
+    ' J43: Almacén > Artículos > Nuevo: la familia se busca en su lista (se abre con el cursor en su buscador), la subfamilia en la suya (clic
+    ' en su buscador) y se teclean la referencia (Intro pasa a la descripción) y la descripción; F6 valida. Sin referencia, el aviso del programa.
+    <Fact>
+    Public Sub ArticuloNuevoSeTecleaDesdeLaCinta()
+        If Filas("Familias WHERE strCdFamilia='FA'") = 0 Then
+            AltaAuxiliar("Familias", "txtCodigoFamilia=FA;txtDescriFamilia=CARPAS")
+            AltaAuxiliar("SubFamilias", "txtCodigoSubFamilia=SA;txtDescriSubFamilia=GRANDES")
+        End If
+        Dim campo = ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal")
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim lstMensajes As New List(Of String)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Try
+            Dim frmP = CType(campo.GetValue(Nothing), Form)
+            MostrarPrincipal()
+            ' Almacén > Artículos > Artículos, como el clic en la cinta.
+            Clicar(Ctl(frmP, "btnArticulos"))
+            Dim frmArt = frmP.MdiChildren.OfType(Of frmArticulos)().Single()
+            Dim nbNuevo = CType(Ctl(Ctl(Ctl(frmArt, "CtlBuscarArticulos1"), "nbNuevo"), "Vista"), ToolStripItem)
+            For Each sRef In {"", "TECLA1", "TECLA2"}
+                nbNuevo.PerformClick()
+                Application.DoEvents()
+                Usuario(Puntero(frmArt, 10, 10), "type FA", "key Return")
+                Usuario(Clic(ListaAbierta(), 40, 10), "type SA", "key Return")
+                If sRef <> "" Then Usuario(Clic(frmArt.txtReferencia, 10, 5), "type " & sRef, "key Return", "type ARTICULO_" & sRef)
+                Usuario("key F6")
+            Next
+            frmArt.Close()
+        Finally
+            tmr.Stop()
+            CType(campo.GetValue(Nothing), Form).Hide()
+            campo.SetValue(Nothing, frmAnterior)
+        End Try
+        Assert.Contains("Introduzca un Código de Referencia.", lstMensajes)
+        Assert.Equal(2, Filas("Articulos WHERE strReferencia IN ('TECLA1', 'TECLA2') AND strDescripcion LIKE 'ARTICULO_TECLA_' AND strCodFamilia='FA' AND strCodSubFamilia='SA'"))
+    End Sub
+End Class

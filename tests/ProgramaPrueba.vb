@@ -129,4 +129,40 @@ Public Module Reflejo
         End Using
         Return IO.Directory.GetFiles(IO.Path.Combine(sBuzon, "new")).Select(Function(f) IO.File.ReadAllText(f)).ToArray()
     End Function
+
+    ' Lo que el usuario hace con el ratón y el teclado (xdotool en la pantalla de la prueba), hasta que el programa lo ha recibido.
+    Public Sub Usuario(ParamArray aOrdenes() As String)
+        For Each sOrden In aOrdenes
+            Using pro = Process.Start(New ProcessStartInfo("xdotool", sOrden) With {.UseShellExecute = False})
+                Do Until pro.WaitForExit(20)
+                    Application.DoEvents()
+                Loop
+            End Using
+        Next
+        For i = 1 To 20
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Next
+    End Sub
+
+    ' El ratón sobre el punto (x, y) del control; con un clic.
+    Public Function Puntero(ctl As Control, x As Integer, y As Integer) As String
+        Dim pt = ctl.PointToScreen(New Point(x, y))
+        Return "mousemove " & pt.X & " " & pt.Y
+    End Function
+
+    Public Function Clic(ctl As Control, x As Integer, y As Integer) As String
+        Return Puntero(ctl, x, y) & " click 1"
+    End Function
+
+    ' El clic del usuario en un elemento de la cinta, de una barra o de un acordeón (lo que el stand-in hace al pulsarlo).
+    Public Sub Clicar(objElemento As Object)
+        objElemento.GetType().GetMethod("Pulsar", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(objElemento, Nothing)
+        Application.DoEvents()
+    End Sub
+
+    ' La lista desplegada (la ventana del desplegable que se ve).
+    Public Function ListaAbierta() As Form
+        Return Application.OpenForms.Cast(Of Form)().Last(Function(f) f.Visible AndAlso f.GetType().Name = "PopupHostForm")
+    End Function
 End Module

@@ -48,17 +48,12 @@ Partial Public Class clsFunciones
         Next
     End Sub
 
-    ' Pone en solo lectura (o quita) los controles de datos del formulario.
-    Public Sub BloquearDesbloquearTodo(ByVal frm As Control, Optional ByVal bBloquear As Boolean = True)
+    ' Habilita (True, lo que se toma sin indicarlo) o deshabilita (False) los controles de datos del formulario;
+    ' quien llama abre o cierra después los que le toquen (Enabled).
+    Public Sub BloquearDesbloquearTodo(ByVal frm As Control, Optional ByVal bHabilitar As Boolean = True)
         For Each ctl As Control In TodosLosControles(frm)
             If Not (TypeOf ctl.Tag Is String AndAlso CStr(ctl.Tag) <> "") Then Continue For
-            If TienePropiedad(ctl, "Properties") Then
-                CObj(ctl).Properties.ReadOnly = bBloquear
-            ElseIf TypeOf ctl Is TextBoxBase Then
-                CType(ctl, TextBoxBase).ReadOnly = bBloquear
-            Else
-                ctl.Enabled = Not bBloquear
-            End If
+            ctl.Enabled = bHabilitar
         Next
     End Sub
 

@@ -109,7 +109,7 @@ Partial Public Class frmArticulos
         cmdRegAnterior.Visible = False
         cmdRegSiguiente.Visible = False
         EnciendeBotonesBarra(False)
-        ' Unlocks every field for input; Cancelar locks them again.
+        ' Disables every field but the family; closing the subfamily list enables them again.
         objFunciones.BloquearDesbloquearTodo(Me, False)
         slueFamilias.Enabled = True
         ' Opens the family list first because Validar refuses a record without a family.

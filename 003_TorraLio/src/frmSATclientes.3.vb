@@ -347,8 +347,8 @@ Partial Public Class frmSATclientes
         obRegistros = objFunciones.ConsultarRegistroNew("SAT_Clientes", "strNumOrdenCli", txtNumeroDoc.Text, 1)
         objBloqueos.EliminaBloqueo("SAT_Clientes", txtNumeroDoc.Text, objFunciones.UsuarioNum)
         modifiedCells.Clear()
-        ' After saving, the form is read-only again, and the serial number and state stay disabled
-        ' until the next edit or creation.
+        ' After saving, the fields are enabled again but the serial number and state, which stay
+        ' disabled until the next edit or creation.
         objFunciones.BloquearDesbloquearTodo(Me, True)
         txtNumSerie.Enabled = False
         CtlBarraMto.aceImprimir.Visible = True
