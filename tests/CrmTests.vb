@@ -161,6 +161,39 @@ Public Class CrmTests
         Return frm
     End Function
 
+    ' J108: alta de un evento con el teclado (la ficha es más ancha que la pantalla de la prueba: el cursor va a cada cuadro como con el
+    ' tabulador); el tipo se escoge en su lista después del usuario (VENDEDORA) y, sin usuario propio (BODA), lo deja: Guardar da de alta
+    ' el evento con ese usuario.
+    <Fact>
+    Public Sub TipoDeEventoSinUsuarioDejaElUsuarioEscogido()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        If Filas("SELECT numIdUsuario FROM ConfiguracionUsuarios WHERE numIdUsuario=9602").Rows.Count = 0 Then programa.Funciones.EjecutarSqlParam("INSERT INTO ConfiguracionUsuarios (numIdUsuario, strUsuario, strClave) VALUES (9602, 'VENDEDORA', '1')")
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmAltaEventoCRM"))
+        frm.nEtapaAltas = 1
+        Ctl(frm, "PanelMAIN").Enabled = True
+        frm.Show()
+        Llamar(frm, "frmAltaEventoCRM_Activated", frm, EventArgs.Empty) ' abre la lista de tipos, con el cursor en su buscador
+        Application.DoEvents()
+        Usuario(Puntero(frm, 10, 10), "type CONCIERTO", "key Return")
+        For Each aLista In {({"slueUsuario", "VENDEDORA"}), ({"slueTipoEvento", "BODA"}), ({"slueCliente", "EVENTOS"})}
+            Ctl(frm, aLista(0)).Focus()
+            Usuario("key F4") ' abre la lista
+            Usuario(Clic(ListaAbierta(), 40, 10), "type " & aLista(1), "key Return")
+        Next
+        Ctl(frm, "txtNombreEvento").Focus()
+        Usuario("type BODA_VENDEDORA")
+        Ctl(frm, "txtLugar").Focus()
+        Usuario("type FINCA")
+        Ctl(frm, "cmdGuardar").PerformClick()
+        Application.DoEvents()
+        tmr.Stop()
+        If frm.Visible Then frm.Close()
+        Dim dt = Filas("SELECT numIdUsuario, nCdEvento FROM CRM_Eventos WHERE strNombreCliente='BODA_VENDEDORA'")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(9602, CInt(dt.Rows(0)("numIdUsuario")))
+        Assert.Equal(1, CInt(dt.Rows(0)("nCdEvento")))
+    End Sub
+
     ' Alta con un nombre vacío primero y edición: crea y amplía las hojas de ruta por día.
     <Fact>
     Public Sub EventoSeDaDeAltaYSeEdita()

@@ -117,7 +117,8 @@ Public Class clsFunciones
     End Function
 
     ' Devuelve el valor de sCampoDevuelto de la primera fila de sTabla donde sCampoBuscado = vValor.
-    ' Sin fila o con NULL devuelve el vacío del tipo de la columna ("", 0, False, Nothing); las imágenes como Image.
+    ' Con NULL devuelve el vacío del tipo de la columna ("", 0, False, Nothing); sin fila, el de una columna numérica es
+    ' Nothing, que leen "" las cadenas que lo reciben y 0 las variables numéricas. Las imágenes, como Image.
     Public Function Vinculo(ByVal sTabla As String, ByVal sCampoDevuelto As String, ByVal sCampoBuscado As String, ByVal vValor As Object,
                             Optional ByVal nTipoBuscado As NumTipoDato = NumTipoDato.Texto, Optional ByVal nTipoDevuelto As NumTipoDato = NumTipoDato.Texto,
                             Optional ByVal sWhere As String = "", Optional ByVal bOtraBD As Boolean = False, Optional ByVal cnOtraBD As SqlConnection = Nothing) As Object
@@ -130,7 +131,7 @@ Public Class clsFunciones
         If tTipo Is GetType(String) Then Return ""
         If tTipo Is GetType(Boolean) Then Return False
         If tTipo Is GetType(DateTime) OrElse tTipo Is GetType(Byte()) Then Return Nothing
-        If tTipo IsNot GetType(Object) Then Return 0
+        If tTipo IsNot GetType(Object) Then Return If(dtDatos.Rows.Count > 0, CObj(0), Nothing)
         Select Case nTipoDevuelto
             Case NumTipoDato.Numerico : Return 0
             Case NumTipoDato.Booleano : Return False
