@@ -36,6 +36,40 @@ Public Class TesoreriaTests
         Return Enumerable.Range(0, CInt(ctlV.GridVtosViewT.RowCount)).Select(Function(i) CStr(ctlV.GridVtosViewT.GetRowCellValue(i, "strNumRecibo"))).ToList()
     End Function
 
+    ' J65: Tesorería > Tipos de IVA: Nuevo, la descripción y los porcentajes con decimales tecleados (5,5 y 0,6) y Validar dan de alta el tipo.
+    <Fact>
+    Public Sub TipoDeIvaConDecimalesSeDaDeAlta()
+        Dim campo = ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal")
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim tmrMensajes = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frm = Application.OpenForms.OfType(Of frmAuxiliar)().FirstOrDefault(Function(f) f.Visible)
+                                 If frm Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 Clicar(Ctl(frm, "aceNuevo")) ' deja el cursor en la descripción
+                                 Usuario(Puntero(frm, 10, 10), "type SUPERREDUCIDO_FR")
+                                 For Each aCampo In {({"txtTpcIva", "5,5"}), ({"txtTpcRe", "0,6"})}
+                                     Ctl(frm, aCampo(0)).Focus()
+                                     Usuario("key End BackSpace", "type " & aCampo(1))
+                                 Next
+                                 Clicar(Ctl(frm, "aceValidar"))
+                                 frm.Close()
+                             End Sub
+        tmr.Start()
+        Try
+            Clicar(Ctl(campo.GetValue(Nothing), "btnTiposIva"))
+        Finally
+            tmr.Stop()
+            tmrMensajes.Stop()
+            campo.SetValue(Nothing, frmAnterior)
+        End Try
+        Dim dt = Filas("SELECT numTpcIva, numTpcRe FROM TiposIva WHERE strDescripcion='SUPERREDUCIDO_FR'")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(5.5, CDbl(dt.Rows(0)("numTpcIva")), 3)
+        Assert.Equal(0.6, CDbl(dt.Rows(0)("numTpcRe")), 3)
+    End Sub
+
     ' Tesorería Clientes (frmMain.btnTesoreria_ItemClick): todos los vencimientos y los pendientes.
     <Fact>
     Public Sub TesoreriaClientesMuestraVencimientos()

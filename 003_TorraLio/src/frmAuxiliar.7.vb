@@ -292,9 +292,9 @@ Partial Public Class frmAuxiliar
                 strValores = strValores & "," & txtNVto.EditValue
                 strValores = strValores & "," & txt1Vto.EditValue
                 strValores = strValores & "," & txtInterVto.EditValue
-                strValores = strValores & "," & txtPorGC.EditValue
-                strValores = strValores & "," & txtMinGC.EditValue
-                strValores = strValores & "," & txtMaxGC.EditValue
+                strValores = strValores & "," & objFunciones.PuntosXComas(txtPorGC.EditValue, False)
+                strValores = strValores & "," & objFunciones.PuntosXComas(txtMinGC.EditValue, False)
+                strValores = strValores & "," & objFunciones.PuntosXComas(txtMaxGC.EditValue, False)
 
                 strValores = strValores & ",'" & objFunciones.CaracterNoValido(txtNotasFP.Text) & "'"
                 strValores = strValores & "," & CLng(chkNoVto.Checked)
@@ -305,8 +305,8 @@ Partial Public Class frmAuxiliar
             Case = "TiposIva"
                 strValores = txtCodigoTI.EditValue
                 strValores = strValores & ",'" & ComillasSql(strDescripcionTI.Text) & "'"
-                strValores = strValores & "," & txtTpcIva.EditValue
-                strValores = strValores & "," & txtTpcRe.EditValue
+                strValores = strValores & "," & objFunciones.PuntosXComas(txtTpcIva.EditValue, False)
+                strValores = strValores & "," & objFunciones.PuntosXComas(txtTpcRe.EditValue, False)
 
                 lSql = "INSERT INTO " & sTabla & " (numCodigo, strDescripcion, numTpcIva, numTpcRe) VALUES (" & strValores & ")"
 
