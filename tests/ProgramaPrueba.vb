@@ -145,10 +145,11 @@ Public Module Reflejo
         Next
     End Sub
 
-    ' El ratón sobre el punto (x, y) del control; con un clic.
+    ' El ratón sobre el punto (x, y) del control, dentro de la pantalla (una ventana más grande sigue bajo él); con un clic.
     Public Function Puntero(ctl As Control, x As Integer, y As Integer) As String
         Dim pt = ctl.PointToScreen(New Point(x, y))
-        Return "mousemove " & pt.X & " " & pt.Y
+        Dim rPantalla = Screen.PrimaryScreen.Bounds
+        Return "mousemove " & Math.Min(Math.Max(pt.X, rPantalla.Left), rPantalla.Right - 1) & " " & Math.Min(Math.Max(pt.Y, rPantalla.Top), rPantalla.Bottom - 1)
     End Function
 
     Public Function Clic(ctl As Control, x As Integer, y As Integer) As String
