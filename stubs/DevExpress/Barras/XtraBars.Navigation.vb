@@ -306,11 +306,21 @@ Namespace DevExpress.XtraBars.Navigation
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
+        ''' <summary>As in the nav bar, a right-aligned button takes the buttons after it to the right margin too, and they keep their
+        ''' order from left to right (a ToolStrip lays its right-aligned items out from its right edge: they go in last first).</summary>
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            Dim bDerecha As Boolean
+            Dim lstDerecha As New List(Of ToolStripItem)
             For Each elemento As NavElement In Buttons
                 If elemento.Vista Is Nothing Then Continue For
-                If TypeOf elemento Is NavButton AndAlso CType(elemento, NavButton).Alignment = NavButtonAlignment.Right Then elemento.Vista.Alignment = ToolStripItemAlignment.Right
+                bDerecha = bDerecha OrElse (TypeOf elemento Is NavButton AndAlso CType(elemento, NavButton).Alignment = NavButtonAlignment.Right)
+                elemento.Vista.Alignment = If(bDerecha, ToolStripItemAlignment.Right, ToolStripItemAlignment.Left)
+                If bDerecha Then lstDerecha.Insert(0, elemento.Vista)
                 elemento.Actualizar()
+            Next
+            For Each boton As ToolStripItem In lstDerecha
+                Items.Remove(boton)
+                Items.Add(boton)
             Next
         End Sub
     End Class
