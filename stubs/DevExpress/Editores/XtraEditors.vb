@@ -210,6 +210,15 @@ Namespace DevExpress.XtraEditors
             MyBase.OnLocationChanged(e)
         End Sub
 
+        ' Its own drop-down (a pop-up window it owns) takes the activation here; on Windows a drop-down does not, so the form
+        ' is neither deactivated nor activated again around it (an Activated handler that opens a drop-down opened it for ever).
+        Private bCedidaADesplegable As Boolean
+
+        Protected Overrides Sub OnDeactivate(e As EventArgs)
+            bCedidaADesplegable = OwnedForms.Any(Function(f) TypeOf f Is PopupHostForm AndAlso f.Visible)
+            If Not bCedidaADesplegable Then MyBase.OnDeactivate(e)
+        End Sub
+
         ' An MDI child: Mono raises Activated as its window is made, before Load; as on Windows, Load comes first.
         Private bCargado As Boolean
         Private bActivarTrasCarga As Boolean
@@ -221,6 +230,10 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overrides Sub OnActivated(e As EventArgs)
+            If bCedidaADesplegable Then
+                bCedidaADesplegable = False
+                Return
+            End If
             bActivarTrasCarga = Not bCargado
             If bCargado Then MyBase.OnActivated(e)
         End Sub
