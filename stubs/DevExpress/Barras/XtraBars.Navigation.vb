@@ -128,6 +128,8 @@ Namespace DevExpress.XtraBars.Navigation
             Vista.Available = _visible
             Vista.Enabled = _enabled
             Vista.Image = ImageOptions.Image
+            ' Mono's ToolStrip does not lay itself out again when an item becomes available: a button shown later stayed out.
+            Vista.Owner?.PerformLayout()
         End Sub
 
         Friend Overridable Sub Pulsar()
