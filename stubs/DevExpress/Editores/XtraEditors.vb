@@ -920,9 +920,25 @@ Namespace DevExpress.XtraEditors
     Partial Public Class HtmlContentControl
         Inherits Panel
         Implements ISupportInitialize
+
+        ' The template lays its content out again at each size: a control it places across its width (the card's margin on
+        ' both sides) keeps that margin as this control is resized, instead of staying as wide as designed (past the screen).
+        Private ReadOnly _margenes As New Dictionary(Of Control, Integer)
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            For Each ctl As Control In Controls
+                Dim nMargen As Integer = ClientSize.Width - ctl.Right
+                If ctl.Dock = DockStyle.None AndAlso ctl.Left > 0 AndAlso Math.Abs(nMargen - ctl.Left) <= 1 Then _margenes(ctl) = nMargen
+            Next
+        End Sub
+
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            For Each par As KeyValuePair(Of Control, Integer) In _margenes
+                par.Key.Width = Math.Max(0, ClientSize.Width - par.Key.Left - par.Value)
+            Next
         End Sub
     End Class
 
