@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Windows.Forms
 Imports Xunit
 
 ' Maestros de artículos y tablas auxiliares (frmAuxiliar), como los abren los botones del menú.
@@ -355,5 +356,71 @@ Partial Class ArticulosTests
         Responder(DialogResult.OK, Sub() Llamar(frmP, sBoton, Nothing, Nothing))
         tmr.Stop()
         Assert.Equal(1, Filas(sFilas))
+    End Sub
+    ' Artículos abierto desde la cinta en la ventana principal a 1920x1080 (el manejador mira qué elemento se pulsó): su
+    ' búsqueda (CtlBuscarArticulos1).
+    Private Shared Function BusquedaArticulos(frmP As Form) As Object
+        Llamar(frmP, "btnArticulos_ItemClick", Nothing, New DevExpress.XtraBars.ItemClickEventArgs(Ctl(frmP, "btnArticulos")))
+        Return Ctl(frmP.MdiChildren.Single(Function(x) x.Name = "frmArticulos"), "CtlBuscarArticulos1")
+    End Function
+
+    Private Shared Function Botones(ctlPadre As Control) As IEnumerable(Of Button)
+        Return ctlPadre.Controls.OfType(Of Button)().Concat(ctlPadre.Controls.Cast(Of Control)().SelectMany(AddressOf Botones))
+    End Function
+
+    ' Herramientas de la búsqueda: el botón, pulsado donde está, y la opción de su menú.
+    Private Shared Sub Herramienta(frmP As Form, ctlB As Object, sOpcion As String)
+        PulsarEnPantalla(frmP, Ctl(ctlB, "ddOpciones"))
+        CType(Ctl(Ctl(ctlB, "PopupMenu1"), "_menu"), ContextMenuStrip).Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = sOpcion).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ' J43: el interruptor del modo edición de la rejilla de búsqueda (a la derecha de una cabecera diseñada con 2209 px,
+    ' colocada por su plantilla HTML) queda en la pantalla a 1920x1080 y cambia el modo.
+    <Fact>
+    Public Sub ArticulosModoEdicionRejillaAlAlcanceEnLaVentanaPrincipal()
+        Dim frmP = PrincipalMaximizada()
+        Dim ctlB = BusquedaArticulos(frmP)
+        Dim nbEditar = Ctl(ctlB, "cmdEditarRejilla")
+        PulsarEnPantalla(frmP, Ctl(nbEditar, "Vista"))
+        Assert.Equal("Desactivar Modo Edición Rejilla", CStr(nbEditar.Caption))
+        Assert.True(CBool(Ctl(ctlB, "grdBuscarView").OptionsBehavior.Editable))
+        CType(ctlB, Control).FindForm().Close()
+    End Sub
+
+    ' J46: Herramientas > Eliminar Artículos sin Comprobar Movimientos; la fecha se elige en el calendario de su desplegable
+    ' (entero: la línea de hoy queda dentro y, pulsada, pone hoy) y, tras buscar los artículos sin movimientos desde ella, el
+    ' botón Eliminar Referencias (que se muestra entonces) queda en la pantalla y pide confirmación.
+    <Fact>
+    Public Sub SinMovimientosEliminarReferenciasAlAlcanceEnLaVentanaPrincipal()
+        AltaArticulos("SM1").Close()
+        Dim frmP = PrincipalMaximizada()
+        Dim ctlB = BusquedaArticulos(frmP)
+        Herramienta(frmP, ctlB, "Eliminar Artículos sin Comprobar Movimientos")
+        Dim frm = frmP.MdiChildren.Single(Function(x) x.Name = "frmRefSinMovimientos")
+        Dim dtFecha = CType(Ctl(frm, "dtFecha"), DevExpress.XtraEditors.DateEdit)
+        PulsarEnPantalla(frmP, Botones(dtFecha).Single(Function(b) b.Text = "▾"))
+        Dim frmDesplegable = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "PopupHostForm" AndAlso f.Visible)
+        Dim calHoy = frmDesplegable.Controls.OfType(Of MonthCalendar)().Single()
+        Dim aHoy = Enumerable.Range(0, calHoy.Height).Where(Function(y) calHoy.HitTest(40, y).HitArea = MonthCalendar.HitArea.TodayLink).ToArray()
+        Dim ptHoy As New Drawing.Point(40, aHoy(aHoy.Length \ 2))
+        Assert.True(frmDesplegable.RectangleToScreen(frmDesplegable.ClientRectangle).Contains(calHoy.PointToScreen(ptHoy)))
+        For Each sEvento In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(sEvento, Todos).Invoke(calHoy, {New MouseEventArgs(MouseButtons.Left, 1, ptHoy.X, ptHoy.Y, 0)})
+        Next
+        Application.DoEvents()
+        Assert.Equal(Date.Today, CDate(dtFecha.EditValue).Date)
+        Dim lstMensajes As New List(Of String)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.No, lstMensajes)
+        Try
+            PulsarEnPantalla(frmP, Ctl(frm, "cmdActuFechaMovi"))
+            PulsarEnPantalla(frmP, Ctl(Ctl(frm, "nbEliminar"), "Vista"))
+        Finally
+            tmr.Stop()
+        End Try
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("¿Desea eliminar las referencias seleccionadas?"))
+        Assert.Equal(1, Filas("Articulos WHERE strReferencia='SM1'"))
+        frm.Close()
+        CType(ctlB, Control).FindForm().Close()
     End Sub
 End Class

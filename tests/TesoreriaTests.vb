@@ -333,6 +333,25 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
+    ' J160: tras Ventas, los botones de Modelo 347 alineados a la derecha quedan en la pantalla en el orden del diseñador
+    ' (Ventas, Compras y los que Ventas muestra: Imprimir Carta, Enviar E-mail, Convertir a PDF); Convertir a PDF, pulsado
+    ' donde está, pregunta por el informe.
+    <Fact>
+    Public Sub Modelo347BotonesDeLaDerechaEnSuOrdenYAlAlcance()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura, strSerie, numCdCliente, fecFecha, numTotalFactura, bolUtilPREesp) VALUES ('M-347/8', 'A', 801, @p0, 5000, 0)", New Date(Now.Year, 2, 15))
+        Dim frmP = PrincipalMaximizada()
+        Llamar(frmP, "btn347_ItemClick", Nothing, Nothing)
+        Dim frm = frmP.MdiChildren.Single(Function(x) x.Name = "frmMod347")
+        PulsarEnPantalla(frmP, Ctl(Ctl(frm, "nbVentas"), "Vista"))
+        Dim aX = {"nbVentas", "nbCompras", "nbImprimir", "nbEmail", "nbConvertirPDF"}.Select(Function(s) AlAlcance(frmP, Ctl(Ctl(frm, s), "Vista")).X).ToArray()
+        Assert.Equal(aX.OrderBy(Function(x) x), aX)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.No, lstMensajes)
+        PulsarEnPantalla(frmP, Ctl(Ctl(frm, "nbConvertirPDF"), "Vista"))
+        tmr.Stop()
+        Assert.Contains("¿Desea Convertir el Informe 347 a PDF?", lstMensajes)
+        frm.Close()
+    End Sub
+
     ' J152: Gestión Cajas abierta desde la cinta (un documento de la ventana principal): la pestaña Cobros / Pagos, su botón
     ' Cobros y la rejilla de recibos quedan en la pantalla; Cobros muestra los recibos pendientes.
     <Fact>
