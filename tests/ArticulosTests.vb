@@ -393,7 +393,7 @@ Partial Class ArticulosTests
     ' botón Eliminar Referencias (que se muestra entonces) queda en la pantalla y pide confirmación.
     <Fact>
     Public Sub SinMovimientosEliminarReferenciasAlAlcanceEnLaVentanaPrincipal()
-        AltaArticulos("SM1").Close()
+        AltaArticulos("SME1").Close()
         Dim frmP = PrincipalMaximizada()
         Dim ctlB = BusquedaArticulos(frmP)
         Herramienta(frmP, ctlB, "Eliminar Artículos sin Comprobar Movimientos")
@@ -419,7 +419,7 @@ Partial Class ArticulosTests
             tmr.Stop()
         End Try
         Assert.Contains(lstMensajes, Function(s) s.StartsWith("¿Desea eliminar las referencias seleccionadas?"))
-        Assert.Equal(1, Filas("Articulos WHERE strReferencia='SM1'"))
+        Assert.Equal(1, Filas("Articulos WHERE strReferencia='SME1'"))
         frm.Close()
         CType(ctlB, Control).FindForm().Close()
     End Sub
