@@ -210,6 +210,15 @@ Namespace DevExpress.XtraEditors
             MyBase.OnLocationChanged(e)
         End Sub
 
+        ' Its own drop-down (a pop-up window it owns) takes the activation here; on Windows a drop-down does not, so the form
+        ' is neither deactivated nor activated again around it (an Activated handler that opens a drop-down opened it for ever).
+        Private bCedidaADesplegable As Boolean
+
+        Protected Overrides Sub OnDeactivate(e As EventArgs)
+            bCedidaADesplegable = OwnedForms.Any(Function(f) TypeOf f Is PopupHostForm AndAlso f.Visible)
+            If Not bCedidaADesplegable Then MyBase.OnDeactivate(e)
+        End Sub
+
         ' An MDI child: Mono raises Activated as its window is made, before Load; as on Windows, Load comes first.
         ' The skin's colours are applied once the form's own Load handlers have built it.
         Private bCargado As Boolean
@@ -224,6 +233,10 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overrides Sub OnActivated(e As EventArgs)
+            If bCedidaADesplegable Then
+                bCedidaADesplegable = False
+                Return
+            End If
             bActivarTrasCarga = Not bCargado
             If bCargado Then MyBase.OnActivated(e)
         End Sub
@@ -920,9 +933,25 @@ Namespace DevExpress.XtraEditors
     Partial Public Class HtmlContentControl
         Inherits Panel
         Implements ISupportInitialize
+
+        ' The template lays its content out again at each size: a control it places across its width (the card's margin on
+        ' both sides) keeps that margin as this control is resized, instead of staying as wide as designed (past the screen).
+        Private ReadOnly _margenes As New Dictionary(Of Control, Integer)
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            For Each ctl As Control In Controls
+                Dim nMargen As Integer = ClientSize.Width - ctl.Right
+                If ctl.Dock = DockStyle.None AndAlso ctl.Left > 0 AndAlso Math.Abs(nMargen - ctl.Left) <= 1 Then _margenes(ctl) = nMargen
+            Next
+        End Sub
+
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            For Each par As KeyValuePair(Of Control, Integer) In _margenes
+                par.Key.Width = Math.Max(0, ClientSize.Width - par.Key.Left - par.Value)
+            Next
         End Sub
     End Class
 
