@@ -187,8 +187,11 @@ Namespace DevExpress.XtraEditors
         ' forever once the window is gone; as on Windows, it is hidden now (which ends ShowDialog) and disposed after.
         Private bLiberarTrasModal As Boolean
 
+        ' A form never disposed, reached by its finalizer: Mono's Form.Dispose would lay its owner out on the finalizer thread with
+        ' fonts already finalized (a GDI+ error there ends the process); as on Windows, nothing of the window is touched there.
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing AndAlso Modal AndAlso IsHandleCreated Then
+            If Not disposing Then Return
+            If Modal AndAlso IsHandleCreated Then
                 Hide()
                 If Not bLiberarTrasModal Then AddHandler Application.Idle, AddressOf LiberarTrasModal
                 bLiberarTrasModal = True
