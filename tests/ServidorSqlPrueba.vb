@@ -48,7 +48,7 @@ Public Class ServidorSqlPrueba
     End Function
 
     Private Shared Function BuscarRaiz() As String
-        Dim sRuta = AppDomain.CurrentDomain.BaseDirectory
+        Dim sRuta = Path.GetDirectoryName(GetType(ServidorSqlPrueba).Assembly.Location)
         Do Until File.Exists(Path.Combine(sRuta, "TorraLio.slnx"))
             sRuta = Path.GetDirectoryName(sRuta.TrimEnd(Path.DirectorySeparatorChar))
         Loop
