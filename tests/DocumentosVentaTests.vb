@@ -393,7 +393,8 @@ Public Class DocumentosVentaTests
         Assert.Equal("Finalizado", Fila("SELECT strEstado FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0))
     End Sub
 
-    ' J75: el alta y cada edición validada guardan una versión de las líneas; Versiones vuelve a la elegida.
+    ' J75: el alta y cada edición validada guardan una versión de las líneas; Versiones vuelve a la elegida con un doble clic
+    ' en ella (la ventana se cierra, y libera su rejilla, dentro del doble clic).
     <Fact>
     Public Sub VersionesDeUnPresupuesto()
         Dim ctlP = NuevoPresupuesto("1xSILLA")
@@ -406,10 +407,15 @@ Public Class DocumentosVentaTests
         Assert.Equal({1, 2, 3}, programa.Funciones.ConsultarSql("SELECT COUNT(*) FROM ConPreClientes_Versiones WHERE strNumPresupuesto=@p0 GROUP BY numVersion ORDER BY numVersion", sPresu).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
         dicDialogos("frmControlVersionesPre") = Sub(f)
                                                     Dim vista = Ctl(f, "GridVersionesView")
-                                                    vista.FocusedRowHandle = Enumerable.Range(0, vista.RowCount).First(Function(i) CInt(vista.GetRowCellValue(i, "numVersion")) = 2)
-                                                    Llamar(f, "GridVersionesView_DoubleClick", vista, EventArgs.Empty)
+                                                    Dim nFila = Enumerable.Range(0, vista.RowCount).First(Function(i) CInt(vista.GetRowCellValue(i, "numVersion")) = 2)
+                                                    Clic(f, PuntoDeCelda(vista, nFila, "strDescripcion"), 2)
                                                 End Sub
+        Dim lstErrores As New List(Of Exception)
+        Dim manejador As Threading.ThreadExceptionEventHandler = Sub(s, e) lstErrores.Add(e.Exception)
+        AddHandler Application.ThreadException, manejador
         Llamar(ctlP, "nbVersiones_ItemClick", Nothing, Nothing)
+        RemoveHandler Application.ThreadException, manejador
+        Assert.Empty(lstErrores)
         Assert.Equal(2, CInt(Fila("SELECT numVersion FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0)))
         Assert.Equal({"MESA", "SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConPreClientes WHERE strNumPresupuesto=@p0 ORDER BY strReferencia", sPresu).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
     End Sub

@@ -209,6 +209,15 @@ Namespace DevExpress.XtraGrid
             If bEditando AndAlso Not IsCurrentCellInEditMode AndAlso Not Focused Then Focus()
             Return bHecho
         End Function
+
+        ' La DataGridView de Mono busca la celda bajo el puntero después de lanzar DoubleClick: si el manejador ha cerrado su
+        ' ventana (y liberado la rejilla), el doble clic acaba ahí, como en la rejilla de DevExpress.
+        Protected Overrides Sub OnDoubleClick(e As EventArgs)
+            Try
+                MyBase.OnDoubleClick(e)
+            Catch ex As ObjectDisposedException When IsDisposed
+            End Try
+        End Sub
     End Class
 
     Public Class ViewOperationEventArgs
