@@ -96,6 +96,20 @@ Partial Public Class DocumentosVentaTests
         Assert.Contains("<InvoiceTotal>96.80</InvoiceTotal>", sXml)
     End Sub
 
+    ' J80: el menú Opciones de la factura, abierto con el ratón en su botón, trae cada opción una vez (el diseñador guarda
+    ' sus enlaces con ItemLinks.Add y también en LinksPersistInfo).
+    <Fact>
+    Public Sub OpcionesDeLaFacturaUnaVezCadaUna()
+        Dim ctlF = NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA")
+        Dim ddOpciones As Control = Ctl(ctlF, "ddOpciones")
+        Clic(ddOpciones.FindForm(), CentroVisible(ddOpciones))
+        Dim cms = CType(Ctl(Ctl(ctlF, "PopupMenu1"), "_menu"), ContextMenuStrip)
+        Dim lstOpciones = cms.Items.Cast(Of ToolStripItem)().Where(Function(i) i.Available).Select(Function(i) i.Text).ToList()
+        cms.Close()
+        Assert.Contains("Crear Factura Electrónica", lstOpciones)
+        Assert.Equal(lstOpciones.Distinct(), lstOpciones)
+    End Sub
+
     ' J92: Importar Referencias de otros Documentos: sin marcar líneas avisa; la marcada del pedido elegido pasa a la factura.
     <Fact>
     Public Sub ImportarLineasDeUnPedidoALaFactura()

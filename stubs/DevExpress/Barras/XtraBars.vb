@@ -513,7 +513,14 @@ Namespace DevExpress.XtraBars
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
+        ' Al acabar la inicialización, los enlaces guardados por el diseñador (LinksPersistInfo) son los del menú: los que
+        ' el mismo diseñador añadió también con ItemLinks.Add no se repiten.
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            If LinksPersistInfo.Count = 0 Then Return
+            ItemLinks.Clear()
+            For Each p In LinksPersistInfo
+                ItemLinks.Add(p.Item, p.BeginGroup)
+            Next
         End Sub
     End Class
 
