@@ -226,6 +226,54 @@ Public Class CrmTests
         Assert.Equal(1, CInt(dt.Rows(0)("nCdEvento")))
     End Sub
 
+    ' J108 en el alta que abre la barra de etapas del selector (un diálogo modal), con el gestor de ventanas de iniciar.sh: Guardar
+    ' sin cliente avisa y abre la lista de clientes, que sigue abierta tras el aviso; elegido el cliente, Guardar da de alta el
+    ' evento del tipo escogido (BODA, sin usuario propio) con el usuario que tenía.
+    <Fact>
+    Public Sub AltaDesdeLaBarraEligeElClienteTrasElAviso()
+        Dim proVentanas = Process.Start(New ProcessStartInfo("openbox") With {.UseShellExecute = False})
+        Dim tmrAviso = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim bListaAbierta As Boolean, exFallo As Exception = Nothing
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmAlta = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "frmAltaEventoCRM" AndAlso f.Visible)
+                                 If frmAlta Is Nothing OrElse Not CBool(Ctl(frmAlta, "slueTipoEvento").IsPopupOpen) Then Exit Sub
+                                 tmr.Stop()
+                                 Try
+                                     Usuario("type BODA", "key Return")
+                                     Usuario(Puntero(Ctl(frmAlta, "txtNombreEvento"), 10, 10) & " click 1", "type BODA_BARRA")
+                                     Usuario(Puntero(Ctl(frmAlta, "txtLugar"), 10, 10) & " click 1", "type FINCA")
+                                     Usuario(Puntero(Ctl(frmAlta, "cmdGuardar"), 10, 10) & " click 1")
+                                     bListaAbierta = CBool(Ctl(frmAlta, "slueCliente").IsPopupOpen)
+                                     If bListaAbierta Then Usuario("type EVENTOS", "key Return", Puntero(Ctl(frmAlta, "cmdGuardar"), 10, 10) & " click 1")
+                                 Catch ex As Exception
+                                     exFallo = ex
+                                 Finally
+                                     If frmAlta.Visible Then frmAlta.Close()
+                                 End Try
+                             End Sub
+        Dim frm = CType(AbrirPantalla("frmCRM_II"), Form)
+        Try
+            For i = 1 To 100
+                If Xdotool("get_num_desktops") <> "" Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            tmr.Start()
+            Usuario(Puntero(CType(Ctl(Ctl(frm, "CtlBarraCrm1"), "PanelCabecera"), Control).Controls("htmlControl1"), 10, 5) & " click 1")
+        Finally
+            tmr.Stop()
+            tmrAviso.Stop()
+            frm.Close()
+            proVentanas.Kill()
+        End Try
+        If exFallo IsNot Nothing Then Throw exFallo
+        Assert.Contains("Seleccione un Cliente", lstMensajes)
+        Assert.True(bListaAbierta)
+        Dim dt = Filas("SELECT nCdCliente, numIdUsuario, nCdEvento FROM CRM_Eventos WHERE strNombreCliente='BODA_BARRA'")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal({1, 1, 1}, {CInt(dt.Rows(0)(0)), CInt(dt.Rows(0)(1)), CInt(dt.Rows(0)(2))})
+    End Sub
+
     ' Alta con un nombre vacío primero y edición: crea y amplía las hojas de ruta por día.
     <Fact>
     Public Sub EventoSeDaDeAltaYSeEdita()

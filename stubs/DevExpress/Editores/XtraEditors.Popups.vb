@@ -99,6 +99,7 @@ Namespace DevExpress.XtraEditors
             ' The owner of a pop-up window must be a top-level form (not an MDI child).
             Dim owner As Form = TryCast(TopLevelControl, Form)
             If owner IsNot Nothing AndAlso _host.Owner IsNot owner Then _host.Owner = owner
+            If TypeOf owner Is XtraForm Then DirectCast(owner, XtraForm).ConservarContextoModal()
             _host.Show()
             _host.Activate()
             RaiseEvent Popup(Me, EventArgs.Empty)

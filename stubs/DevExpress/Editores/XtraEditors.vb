@@ -232,7 +232,19 @@ Namespace DevExpress.XtraEditors
             If bActivarTrasCarga Then MyBase.OnActivated(EventArgs.Empty)
         End Sub
 
+        ' A modal form (ShowDialog) after a dialog it opened: Mono's loop of that dialog leaves the form without its
+        ' ApplicationContext, and then sends back to the form every window it shows (its drop-downs closed as they opened);
+        ' as on Windows, the form keeps it while it is modal (kept as it is activated, given back before a drop-down shows).
+        Private Shared ReadOnly fiContexto As Reflection.FieldInfo = GetType(Form).GetField("context", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Private oContextoModal As Object
+
+        Friend Sub ConservarContextoModal()
+            If Not Modal OrElse fiContexto Is Nothing Then Return
+            If fiContexto.GetValue(Me) Is Nothing Then fiContexto.SetValue(Me, oContextoModal) Else oContextoModal = fiContexto.GetValue(Me)
+        End Sub
+
         Protected Overrides Sub OnActivated(e As EventArgs)
+            ConservarContextoModal()
             If bCedidaADesplegable Then
                 bCedidaADesplegable = False
                 Return
