@@ -366,6 +366,30 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
+    ' J117: un doble clic en un sitio vacío del calendario de eventos abre el alta de un evento (frmAltaEventoCRM, nuevo) en el día que se ve.
+    <Fact>
+    Public Sub CalendarioDobleClicEnVacioAbreElAlta()
+        Dim frm = CType(Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmCalendarioCRM")), Form)
+        frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        frm.Show()
+        Application.DoEvents()
+        Dim objScheduler = CType(Ctl(frm, "SchedulerControl1"), DevExpress.XtraScheduler.SchedulerControl)
+        Dim fecAlta As Object = Nothing, nIdAlta As Long = -1
+        Dim tmr = AlAbrir("frmAltaEventoCRM", Sub(frmAlta)
+                                                   fecAlta = Ctl(frmAlta, "dtFechaInicio").EditValue
+                                                   nIdAlta = frmAlta.nIdEvento
+                                               End Sub)
+        Try
+            Dim lista = CType(Ctl(objScheduler, "lista"), ListView)
+            Usuario(Puntero(lista, 300, lista.Height - 20) & " click --repeat 2 --delay 100 1")
+        Finally
+            tmr.Stop()
+            frm.Close()
+        End Try
+        Assert.Equal(0, nIdAlta)
+        Assert.Equal(objScheduler.Start, CDate(fecAlta).Date)
+    End Sub
+
     ' Etapas, tipos de evento y técnicos (C.R.M. > Ficheros, frmAuxiliar): la etapa y el tipo nuevos sirven para el alta, que apunta los gastos fijos del tipo.
     <Fact>
     Public Sub EtapaYTipoNuevosSirvenParaElAltaDelEvento()

@@ -577,8 +577,21 @@ Namespace DevExpress.XtraScheduler
             If e.KeyCode = Keys.Enter Then EditarCita()
         End Sub
 
+        ' Mono's list raises MouseDoubleClick only on an item: a double click on an empty place is its second press (MouseDown with
+        ' two clicks), and the new appointment opens as the button is released.
+        Private bDobleEnVacio As Boolean
+
+        Private Sub lista_MouseDown(sender As Object, e As MouseEventArgs) Handles lista.MouseDown
+            bDobleEnVacio = e.Button = MouseButtons.Left AndAlso e.Clicks = 2 AndAlso lista.GetItemAt(e.X, e.Y) Is Nothing
+        End Sub
+
         ' The right button opens the menu of the appointment under the mouse, or the menu of the view; the handlers may change its items.
         Private Sub lista_MouseUp(sender As Object, e As MouseEventArgs) Handles lista.MouseUp
+            If bDobleEnVacio Then
+                bDobleEnVacio = False
+                lista.SelectedItems.Clear()
+                EditarCita()
+            End If
             If e.Button <> MouseButtons.Right Then Return
             Dim item As ListViewItem = lista.GetItemAt(e.X, e.Y)
             lista.SelectedItems.Clear()
@@ -591,8 +604,7 @@ Namespace DevExpress.XtraScheduler
         End Sub
 
         Private Sub lista_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles lista.MouseDoubleClick
-            If lista.GetItemAt(e.X, e.Y) Is Nothing Then lista.SelectedItems.Clear()
-            EditarCita()
+            If lista.GetItemAt(e.X, e.Y) IsNot Nothing Then EditarCita()
         End Sub
 
         ' Double click (or Enter) edits the selected appointment; on an empty place it creates one for the first day shown.
