@@ -381,7 +381,7 @@ Public Class CrmTests
                                                End Sub)
         Try
             Dim lista = CType(Ctl(objScheduler, "lista"), ListView)
-            Usuario(Puntero(lista, 300, lista.Height - 20) & " click --repeat 2 --delay 100 1")
+            Clic(frm, lista.PointToScreen(New Drawing.Point(300, lista.Height - 20)), 2)
         Finally
             tmr.Stop()
             frm.Close()
