@@ -321,23 +321,39 @@ Public Class SesionTests
         aVentanas(2).Close()
     End Sub
 
+    ' El botón de la cinta (de su barra de acceso rápido o de sus menús) con ese texto.
+    Private Shared Function BotonCinta(frmP As Form, sTexto As String) As ToolStripItem
+        Dim Items As Func(Of ToolStripItemCollection, IEnumerable(Of ToolStripItem)) = Nothing
+        Items = Function(c) c.Cast(Of ToolStripItem)().SelectMany(Function(i) {i}.Concat(If(TypeOf i Is ToolStripDropDownItem, Items(CType(i, ToolStripDropDownItem).DropDownItems), {})))
+        Dim Barras As Func(Of Control, IEnumerable(Of ToolStrip)) = Nothing
+        Barras = Function(c) c.Controls.Cast(Of Control)().SelectMany(Function(h) If(TypeOf h Is ToolStrip, {CType(h, ToolStrip)}, Barras(h)))
+        Return Barras(frmP).SelectMany(Function(b) Items(b.Items)).First(Function(i) i.Text = sTexto)
+    End Function
+
+    ' Un skin elegido en su menú de la barra de acceso rápido (el icono se lee junto al ejecutable, que aquí es el de xunit:
+    ' véase la prueba siguiente).
+    Private Shared Sub PulsarSkin(frmP As Form, sSkin As String)
+        Try
+            BotonCinta(frmP, sSkin).PerformClick()
+        Catch ex As FileNotFoundException
+        End Try
+        Application.DoEvents()
+    End Sub
+
     ' J13 con el ratón: Skin Negro, pulsado en su menú de la barra de acceso rápido, pone la ventana principal oscura y el texto
-    ' de sus controles claro (el botón ACTUALIZAR de las novedades, J2, se lee sobre su panel).
+    ' de sus controles claro (el botón ACTUALIZAR de las novedades, J2, se lee sobre su panel); lo que se ve de ella, la zona
+    ' donde se abren las pantallas, pasa de claro con Skin Blanco a oscuro con Skin Negro.
     <Fact>
     Public Sub SkinNegroPoneFondoOscuroYTextoClaro()
         Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
         Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
         MostrarPrincipal()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
-        Dim Items As Func(Of ToolStripItemCollection, IEnumerable(Of ToolStripItem)) = Nothing
-        Items = Function(c) c.Cast(Of ToolStripItem)().SelectMany(Function(i) {i}.Concat(If(TypeOf i Is ToolStripDropDownItem, Items(CType(i, ToolStripDropDownItem).DropDownItems), {})))
-        Dim Barras As Func(Of Control, IEnumerable(Of ToolStrip)) = Nothing
-        Barras = Function(c) c.Controls.Cast(Of Control)().SelectMany(Function(h) If(TypeOf h Is ToolStrip, {CType(h, ToolStrip)}, Barras(h)))
-        Try
-            Barras(frmP).SelectMany(Function(b) Items(b.Items)).First(Function(i) i.Text = "Skin Negro").PerformClick()
-        Catch ex As FileNotFoundException
-            ' El icono se lee junto al ejecutable, que aquí es el de xunit (véase la prueba siguiente).
-        End Try
+        Dim ctlMdi = frmP.Controls.OfType(Of MdiClient)().Single()
+        PulsarSkin(frmP, "Skin Blanco")
+        Dim nZonaBlanco = ctlMdi.BackColor.GetBrightness()
+        PulsarSkin(frmP, "Skin Negro")
+        Dim nZonaNegro = ctlMdi.BackColor.GetBrightness()
         ' El panel de actualizar, sobre el fondo de la ventana, lleva texto claro; su botón ACTUALIZAR se lee sobre su propio fondo.
         Dim btnActualizar = CType(Ctl(frmP, "cmdActuualizar"), Control)
         Dim nFondo = frmP.BackColor.GetBrightness(), nTexto = CType(Ctl(frmP, "PanelActu"), Control).ForeColor.GetBrightness()
@@ -350,6 +366,39 @@ Public Class SesionTests
         Assert.True(nFondo < 0.3, "fondo " & nFondo)
         Assert.True(nTexto > 0.7, "texto " & nTexto)
         Assert.True(nContraste > 0.5, "ACTUALIZAR " & nContraste)
+        Assert.True(nZonaBlanco > 0.9 AndAlso nZonaNegro < 0.5, "zona de las pantallas " & nZonaBlanco & " / " & nZonaNegro)
+    End Sub
+
+    ' J4 y Cerrar Todas las Ventanas con el ratón: Novedades, en el menú Utilidades de la barra de acceso rápido, abre las
+    ' novedades en el procesador de textos; Cerrar Todas las Ventanas la cierra con las demás ventanas del programa.
+    <Fact>
+    Public Sub CerrarTodasLasVentanasCierraLasNovedades()
+        Dim objConfi = CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones)
+        Dim sRutaPDF = objConfi.struConfiUsuarios.RutaPDF
+        sCarpeta = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "novedades-" & Guid.NewGuid().ToString("N"))).FullName
+        Using rich As New DevExpress.XtraRichEdit.RichEditControl With {.Text = "NOVEDADES"}
+            rich.SaveDocument(Path.Combine(sCarpeta, "NovedadesGP4.docx"))
+        End Using
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        MostrarPrincipal()
+        Dim ClicBoton = Sub(i As ToolStripItem)
+                            Clic(i.Owner, i.Bounds.X + i.Bounds.Width \ 2, i.Bounds.Y + i.Bounds.Height \ 2)
+                            Esperar()
+                        End Sub
+        Try
+            objConfi.struConfiUsuarios.RutaPDF = sCarpeta
+            Dim btnNovedades = BotonCinta(frmP, "Novedades")
+            ClicBoton(btnNovedades.OwnerItem)
+            ClicBoton(btnNovedades)
+            Dim frmNovedades = frmP.MdiChildren.Single(Function(f) f.Text = "NovedadesGP4.docx")
+            ClicBoton(BotonCinta(frmP, "Cerrar Todas las Ventanas"))
+            Assert.True(frmNovedades.IsDisposed)
+        Finally
+            objConfi.struConfiUsuarios.RutaPDF = sRutaPDF
+            frmP.Dispose()
+            ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        End Try
     End Sub
 
     <Fact>

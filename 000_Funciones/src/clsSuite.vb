@@ -227,7 +227,8 @@ Public Class clsSuite
 #Region "Ventanas y archivos"
 
     Private Function Ventana(ByVal frm As Form, ByVal sTitulo As String, ByVal ctl As Control, Optional ByVal bModal As Boolean = False) As Form
-        Dim frmVentana As New Form With {.Text = sTitulo, .Size = New Size(1000, 700), .StartPosition = FormStartPosition.CenterScreen}
+        ' Con nombre, como las demás ventanas del programa: Cerrar Todas las Ventanas, los skins y la salida la cuentan.
+        Dim frmVentana As New Form With {.Name = "frmSuite", .Text = sTitulo, .Size = New Size(1000, 700), .StartPosition = FormStartPosition.CenterScreen}
         ctl.Dock = DockStyle.Fill
         frmVentana.Controls.Add(ctl)
         frmVentana.Controls.Add(New ToolStrip With {.Name = "tsHerramientas", .Dock = DockStyle.Top})

@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress: the types of DevExpress.XtraBars.Docking2010 that the program uses (MDI children are MDI windows; in a
-' tabbed view each fills the main window's client area, as a tabbed document does).
+' tabbed view each fills the main window's client area, as a tabbed document does; the view's background colours that area).
 Imports System.ComponentModel
 
 Namespace DevExpress.XtraBars.Docking2010
@@ -23,7 +23,10 @@ Namespace DevExpress.XtraBars.Docking2010
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             Dim ctlMdi As MdiClient = MdiParent?.Controls.OfType(Of MdiClient)().FirstOrDefault()
-            If ctlMdi IsNot Nothing Then AddHandler ctlMdi.ControlAdded, AddressOf AñadirDocumento
+            If ctlMdi Is Nothing Then Return
+            AddHandler ctlMdi.ControlAdded, AddressOf AñadirDocumento
+            ' The view's background is that of the area the documents lie on (the program sets it with the skin).
+            If View IsNot Nothing Then AddHandler View.Appearance.Changed, Sub() If Not View.Appearance.BackColor.IsEmpty Then ctlMdi.BackColor = View.Appearance.BackColor
         End Sub
 
         ''' <summary>A form that becomes a document of a tabbed view takes the whole client area once loaded (one closed in
