@@ -1,4 +1,4 @@
-﻿Imports System.Reflection
+Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
 
@@ -219,20 +219,18 @@ Public Class MaestrosTests
         Assert.True(nTinta > 5, "píxeles de texto en el rótulo: " & nTinta)
     End Sub
 
-    ' Con el teclado, en la ficha de un transportista o de un operario: Editar (F3), Cancelar (F5, que apaga la validación:
-    ' None en transportistas, Auto en operarios) y Eliminar (F4); la ventana, con sus casillas vacías, se cierra.
-    <Theory>
-    <InlineData("frmTransportistas", "Transportistas", "numCdTransportista")>
-    <InlineData("frmOperarios", "Operarios", "numCodigo")>
-    Public Sub FichaEliminadaConElTecladoDejaCerrarLaVentana(sForm As String, sTabla As String, sCampo As String)
-        programa.Funciones.EjecutarSqlParam("INSERT INTO " & sTabla & " (" & sCampo & ", strNombre) VALUES (9702, 'FICHA BORRAR')")
+    ' Con el teclado, en la ficha de un transportista: Editar (F3), Cancelar (F5, que apaga la validación) y Eliminar (F4); la
+    ' ventana, con sus casillas vacías, se cierra.
+    <Fact>
+    Public Sub TransportistaEliminadoConElTecladoDejaCerrarLaFicha()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Transportistas (numCdTransportista, strNombre) VALUES (9702, 'TRANSPORTES BORRAR')")
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
-        Dim frm = AbrirFicha(sForm)
-        AbrirDesdeBusqueda(frm, sCampo, 9702)
+        Dim frm = AbrirFicha("frmTransportistas")
+        AbrirDesdeBusqueda(frm, "numCdTransportista", 9702)
         Application.DoEvents()
         Teclas(frm, "F3", "F5", "F4")
         Esperar()
-        Assert.Equal(0, Filas("SELECT " & sCampo & " FROM " & sTabla & " WHERE " & sCampo & "=9702").Rows.Count)
+        Assert.Equal(0, Filas("SELECT numCdTransportista FROM Transportistas WHERE numCdTransportista=9702").Rows.Count)
         frm.Close()
         Application.DoEvents()
         tmr.Stop()

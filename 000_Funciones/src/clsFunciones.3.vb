@@ -1,4 +1,4 @@
-﻿' Formularios y rejillas: preparar, limpiar, bloquear, liberar, agrupar y totalizar.
+' Formularios y rejillas: preparar, limpiar, bloquear, liberar, agrupar y totalizar.
 ' Los controles de DevExpress llegan como Object: las rejillas normales y las de bandas usan los mismos miembros.
 Partial Public Class clsFunciones
 
@@ -57,12 +57,8 @@ Partial Public Class clsFunciones
         Next
     End Sub
 
-    ' Valida con el proveedor de validación del formulario; True si hay errores. Las reglas valen mientras se introduce un
-    ' registro (Altas y Editar ponen el modo Manual); al cancelar o guardar, los formularios lo pasan a Auto, None o
-    ' Disabled, y nada queda por validar (ni al cerrar la ventana tras eliminar la ficha).
+    ' Valida con el proveedor de validación del formulario; True si hay errores.
     Public Function ControlForm(ByVal dxValidacion As Object) As Boolean
-        Dim dxProveedor = TryCast(dxValidacion, DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider)
-        If dxProveedor IsNot Nothing AndAlso dxProveedor.ValidationMode <> DevExpress.XtraEditors.DXErrorProvider.ValidationMode.Manual Then Return False
         Return Not CBool(dxValidacion.Validate())
     End Function
 
