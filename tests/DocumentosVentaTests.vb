@@ -420,7 +420,7 @@ Public Class DocumentosVentaTests
         Assert.Equal({"MESA", "SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConPreClientes WHERE strNumPresupuesto=@p0 ORDER BY strReferencia", sPresu).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
     End Sub
 
-    ' J76: Comparativa abre el presupuesto elegido en otra ventana.
+    ' J76: Comparativa abre el presupuesto elegido en otra ventana, en la página del documento (no en la lista).
     <Fact>
     Public Sub ComparativaAbreElPresupuestoElegido()
         Dim ctlP = NuevoPresupuesto("1xMESA")
@@ -432,7 +432,9 @@ Public Class DocumentosVentaTests
                                              End Sub
         Llamar(ctlP, "nbComparativaPre_ItemClick", Nothing, Nothing)
         Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
-        Assert.Contains(frmP.MdiChildren, Function(f) f.Text = "PRESUPUESTO Nº " & sPresu AndAlso CStr(Ctl(Ctl(f, "CtlPresuEventos1"), "txtNumeroDoc")) = sPresu)
+        Dim frmAbierto = frmP.MdiChildren.Single(Function(f) f.Text = "PRESUPUESTO Nº " & sPresu)
+        Assert.Equal(sPresu, CStr(Ctl(Ctl(frmAbierto, "CtlPresuEventos1"), "txtNumeroDoc")))
+        Assert.Equal(1, CInt(Ctl(Ctl(frmAbierto, "CtlPresuEventos1"), "NavigationMAIN").SelectedPageIndex))
     End Sub
 
     ' J81: Fusionar Presupuestos pasa las líneas de los marcados al que permanece y borra los otros.

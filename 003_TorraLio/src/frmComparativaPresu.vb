@@ -40,6 +40,7 @@ Public Class frmComparativaPresu
             ' this form.
             Me.Close()
             FrmPresupuestosClientes.CtlPresuEventos1.CargarDocumento()
+            FrmPresupuestosClientes.CtlPresuEventos1.NavigationMAIN.SelectedPageIndex = 1
             Call CerrarFrmEspereConBloqueo()
             FrmPresupuestosClientes.Focus()
             Application.DoEvents()
