@@ -188,7 +188,8 @@ Public Class HostsTests
 
     ' J3 con la ventana principal a la vista y el gestor de ventanas de iniciar.sh (openbox): pulsado Buscar Actualizaciones en la
     ' barra de estado, la pregunta desactiva la ventana principal (como en Windows) y, confirmada la búsqueda, al cerrarse la
-    ' descarga la ventana principal vuelve a activarse y enseña el panel de la actualización con su botón ACTUALIZAR.
+    ' descarga la ventana principal vuelve a activarse y enseña el panel de la actualización con su botón ACTUALIZAR y las
+    ' novedades bajadas (C:\Temp\NovedadesGP4.docx).
     <Fact>
     Public Sub BuscarActualizacionesEnseñaElPanelParaActualizar()
         ServidorFtp("9.9.9.9")
@@ -220,6 +221,7 @@ Public Class HostsTests
             Assert.True(bDesactivadaPorLaPregunta)
             Assert.True(Esperar(Function() CType(Ctl(frmP, "PanelActu"), Control).Visible, 30))
             Assert.True(CType(Ctl(frmP, "cmdActuualizar"), Control).Visible)
+            Assert.Equal("Novedades de la versión 9.9.9.9", CType(Ctl(frmP, "DocNovedades"), Control).Text)
         Finally
             tmr.Stop()
             Environment.CurrentDirectory = sAnterior

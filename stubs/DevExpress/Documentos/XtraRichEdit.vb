@@ -122,7 +122,8 @@ Namespace DevExpress.XtraRichEdit
             ElseIf tipo Is DocumentFormat.Html Then
                 HtmlText = File.ReadAllText(fileName)
             ElseIf tipo Is DocumentFormat.OpenXml Then
-                Using doc As WordprocessingDocument = WordprocessingDocument.Open(fileName, False)
+                ' Read through a FileStream, which maps a Windows path (C:\Temp\...) as the program's other file calls do.
+                Using fichero As FileStream = File.OpenRead(fileName), doc As WordprocessingDocument = WordprocessingDocument.Open(fichero, False)
                     Text = String.Join(vbLf, doc.MainDocumentPart.Document.Body.Descendants(Of W.Paragraph)().Select(
                         Function(p) String.Concat(p.Descendants().Select(Function(el) If(TypeOf el Is W.Text, el.InnerText, If(TypeOf el Is W.TabChar, vbTab, If(TypeOf el Is W.Break, vbLf, "")))))))
                 End Using
