@@ -637,7 +637,8 @@ Partial Class MaestrosTests
     <Fact>
     Public Sub EtiquetasDeTransporteDelProveedorVanAlInforme()
         CrearProveedor(891, "PROV ETIQUETAS")
-        programa.Funciones.EjecutarSqlParam("UPDATE Proveedores SET numCdDomiEnvio=891 WHERE numCdProveedor=891")
+        programa.Funciones.EjecutarSqlParam("UPDATE Proveedores SET numCdDomiReco=891 WHERE numCdProveedor=891")
+        programa.Funciones.EjecutarSqlParam("UPDATE DomRecoProv SET strNif='B891', strPais='ESPAÑA', strTelefo='' WHERE numIdDomReco=891")
         Dim sPdf = IO.Path.Combine(IO.Path.GetTempPath(), "Etiqueta Transporte.pdf")
         If IO.File.Exists(sPdf) Then IO.File.Delete(sPdf)
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -645,6 +646,8 @@ Partial Class MaestrosTests
         Dim slueTrans = Ctl(frm, "slueTransportista")
         slueTrans.PerformClick(slueTrans.Properties.Buttons(1))
         Dim frmEti = Application.OpenForms.OfType(Of Form)().Last(Function(f) f.GetType().Name = "frmEtiquetaTrans")
+        ' La ventana se abre con el domicilio de recogida del proveedor, cada dato en su casilla.
+        Assert.Equal({"PROV ETIQUETAS", "POLIGONO 891", "ARGANDA"}, {"txtNombre", "txtDomicilio", "txtPoblacion"}.Select(Function(s) CStr(Ctl(frmEti, s).Text)))
         ' El domicilio de recogida se elige en su desplegable.
         Ctl(frmEti, "slueDomiEnvio").ShowPopup()
         Ctl(frmEti, "slueDomiEnvio").ClosePopup()

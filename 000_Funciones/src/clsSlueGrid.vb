@@ -42,10 +42,10 @@ Public Class clsSlueGrid
                    {{"Código", sCampoCodigo, "70"}, {"Nombre", "strNombre", "250"}, {"Nombre Comercial", "strNomComercial", "180"}, {"N.I.F.", "strNif", "90"}, {"Población", "strPoblaci", "120"}, {"Teléfono", "strTelefo", "90"}})
     End Sub
 
-    ''' <summary>Domicilios de envío (o recogida) del cliente o proveedor nCodigo; las pantallas leen el domicilio por posición (1, 3 a 6).</summary>
+    ''' <summary>Domicilios de envío (o recogida) del cliente o proveedor nCodigo; las pantallas leen la fila por posición (1 nombre, 2 N.I.F., 3 domicilio, 4 C.P., 5 población, 6 provincia, 7 país, 8 teléfono).</summary>
     Public Sub CargarDomicilioCli(ByVal objVista As GridView, ByVal objSlue As SearchLookUpEdit, ByVal nCodigo As Long, Optional ByVal sTabla As String = "DomEnvioClien",
                                   Optional ByVal sTipo As String = "Cliente", Optional ByVal sCampoId As String = "numIdDomEnvio", Optional ByVal sCampoCliPro As String = "numIdCliente")
-        LlenarSlue(objVista, objSlue, Consulta("SELECT " & sCampoId & ", strDomici, strNombre, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strNif FROM " & sTabla & " WHERE " & sCampoCliPro & "=@p0 ORDER BY " & sCampoId, nCodigo),
+        LlenarSlue(objVista, objSlue, Consulta("SELECT " & sCampoId & ", strNombre, strNif, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo FROM " & sTabla & " WHERE " & sCampoCliPro & "=@p0 ORDER BY " & sCampoId, nCodigo),
                    sCampoId, "strDomici",
                    {{"ID", sCampoId, "50"}, {"Nombre", "strNombre", "180"}, {"Domicilio", "strDomici", "220"}, {"C.P.", "strCodPos", "60"}, {"Población", "strPoblaci", "120"}, {"Provincia", "strProvinc", "100"}},
                    "Domicilios del " & sTipo)
