@@ -682,9 +682,14 @@ Partial Class MaestrosTests
         Pulsar(frm, "btnLlamamientos")
         Dim frmLla = HijaDePrincipal("frmLlamamientosOperarios")
         Dim vista = Ctl(frmLla, "grdOperariosView")
+        ' Cada operario se marca con un clic en su casilla, que queda pintada marcada sin preguntar por el e-mail.
+        Dim dgv = CType(vista.GridControl, Control).Controls.OfType(Of DataGridView)().First()
         For Each n In {901, 903}
-            vista.SetRowCellValue(FilaDe(vista, "numCodigo", n), "bolSelected", True)
+            Clic(frmLla, PuntoDeCelda(vista, FilaDe(vista, "numCodigo", n), "bolSelected"))
         Next
+        dgv.Refresh()
+        Assert.Equal({True, False, True}, {901, 902, 903}.Select(Function(n) Equals(dgv.Rows(FilaDe(vista, "numCodigo", n)).Cells(0).Value, True)))
+        Assert.DoesNotContain("¿Desea Actualizar el E-mail en la ficha del Operario?", lstMensajes)
         Pulsar(frmLla, "nbEnviarOutlook")
         ' El grupo Operarios tiene la ficha y el llamamiento: el segundo.
         ElegirEnDesplegable(Ctl(frmLla, "slueFormatos"), 1)

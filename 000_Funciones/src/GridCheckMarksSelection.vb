@@ -70,7 +70,10 @@ Public Class GridCheckMarksSelection
         If objInfo.HitTest = GridHitTest.Column Then
             If hsSeleccion.Count = objVista.RowCount Then ClearSelection() Else SelectAll()
         ElseIf objInfo.HitTest = GridHitTest.RowCell Then
-            objVista.SetRowCellValue(objInfo.RowHandle, colSeleccion, Not hsSeleccion.Contains(objVista.GetDataSourceRowIndex(objInfo.RowHandle)))
+            ' Marcar una fila no es editar un dato: no lanza CellValueChanged, solo se vuelve a pintar.
+            Dim nFila As Integer = objVista.GetDataSourceRowIndex(objInfo.RowHandle)
+            If Not hsSeleccion.Remove(nFila) Then hsSeleccion.Add(nFila)
+            objVista.RefreshRow(objInfo.RowHandle)
         End If
 
     End Sub

@@ -173,6 +173,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private ReadOnly lSeleccion As New List(Of Integer)
         Private nFilaSuperior As Integer
         Friend bSincronizando As Boolean
+        Private bCopiandoCasilla As Boolean
         Friend oRejilla As DataGridView
         Friend ReadOnly dColumnas As New Dictionary(Of DataGridViewColumn, GridColumn)
 
@@ -975,7 +976,15 @@ Namespace DevExpress.XtraGrid.Views.Base
                                              If g IsNot oRejilla OrElse Not EnPantalla() OrElse e.RowIndex < 0 Then Return
                                              Dim c = ColumnaDe(e.ColumnIndex)
                                              If c Is Nothing Then Return
-                                             If EsNoEnlazada(c) Then e.Value = GetRowCellValue(e.RowIndex, c)
+                                             If EsNoEnlazada(c) Then
+                                                 e.Value = GetRowCellValue(e.RowIndex, c)
+                                                 ' La casilla de Mono se pinta con el Value de la celda (o con lo que su clic marcó), no con el valor formateado.
+                                                 Dim celda = TryCast(g.Rows(e.RowIndex).Cells(e.ColumnIndex), DataGridViewCheckBoxCell)
+                                                 If celda IsNot Nothing Then
+                                                     celda.EditingCellValueChanged = False
+                                                     If Not Equals(celda.Value, e.Value) Then bCopiandoCasilla = True : celda.Value = e.Value : bCopiandoCasilla = False
+                                                 End If
+                                             End If
                                              If TypeOf g.Columns(e.ColumnIndex) Is DataGridViewImageColumn AndAlso TypeOf e.Value IsNot Image Then
                                                  ' Una imagen guardada como bytes se dibuja; otro valor (texto, número) deja la celda en blanco.
                                                  e.Value = If(TypeOf e.Value Is Byte() AndAlso CType(e.Value, Byte()).Length > 0, Image.FromStream(New IO.MemoryStream(CType(e.Value, Byte()))), Nothing)
@@ -1008,7 +1017,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                                          End Sub
             AddHandler g.CellValueChanged, Sub(s, e)
                                                Dim c = ColumnaDe(e.ColumnIndex)
-                                               If Not EsPrincipal(g) OrElse e.RowIndex < 0 OrElse c Is Nothing Then Return
+                                               If Not EsPrincipal(g) OrElse e.RowIndex < 0 OrElse c Is Nothing OrElse bCopiandoCasilla Then Return
                                                Dim v = g.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
                                                If EsNoEnlazada(c) Then ValorNoEnlazado(c, GetDataSourceRowIndex(e.RowIndex), GetRow(e.RowIndex), v, False)
                                                LanzarValorCambiado(e.RowIndex, c, v)
