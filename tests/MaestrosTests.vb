@@ -635,7 +635,8 @@ Partial Class MaestrosTests
     <Fact>
     Public Sub EtiquetasDeTransporteDelProveedorVanAlInforme()
         CrearProveedor(891, "PROV ETIQUETAS")
-        programa.Funciones.EjecutarSqlParam("UPDATE Proveedores SET numCdDomiEnvio=891 WHERE numCdProveedor=891")
+        programa.Funciones.EjecutarSqlParam("UPDATE Proveedores SET numCdDomiReco=891 WHERE numCdProveedor=891")
+        programa.Funciones.EjecutarSqlParam("UPDATE DomRecoProv SET strNif='B891', strPais='ESPAÑA', strTelefo='' WHERE numIdDomReco=891")
         Dim sPdf = IO.Path.Combine(IO.Path.GetTempPath(), "Etiqueta Transporte.pdf")
         If IO.File.Exists(sPdf) Then IO.File.Delete(sPdf)
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -643,6 +644,8 @@ Partial Class MaestrosTests
         Dim slueTrans = Ctl(frm, "slueTransportista")
         slueTrans.PerformClick(slueTrans.Properties.Buttons(1))
         Dim frmEti = Application.OpenForms.OfType(Of Form)().Last(Function(f) f.GetType().Name = "frmEtiquetaTrans")
+        ' La ventana se abre con el domicilio de recogida del proveedor, cada dato en su casilla.
+        Assert.Equal({"PROV ETIQUETAS", "POLIGONO 891", "ARGANDA"}, {"txtNombre", "txtDomicilio", "txtPoblacion"}.Select(Function(s) CStr(Ctl(frmEti, s).Text)))
         ' El domicilio de recogida se elige en su desplegable.
         Ctl(frmEti, "slueDomiEnvio").ShowPopup()
         Ctl(frmEti, "slueDomiEnvio").ClosePopup()
@@ -677,9 +680,14 @@ Partial Class MaestrosTests
         Pulsar(frm, "btnLlamamientos")
         Dim frmLla = HijaDePrincipal("frmLlamamientosOperarios")
         Dim vista = Ctl(frmLla, "grdOperariosView")
+        ' Cada operario se marca con un clic en su casilla, que queda pintada marcada sin preguntar por el e-mail.
+        Dim dgv = CType(vista.GridControl, Control).Controls.OfType(Of DataGridView)().First()
         For Each n In {901, 903}
-            vista.SetRowCellValue(FilaDe(vista, "numCodigo", n), "bolSelected", True)
+            Clic(frmLla, PuntoDeCelda(vista, FilaDe(vista, "numCodigo", n), "bolSelected"))
         Next
+        dgv.Refresh()
+        Assert.Equal({True, False, True}, {901, 902, 903}.Select(Function(n) Equals(dgv.Rows(FilaDe(vista, "numCodigo", n)).Cells(0).Value, True)))
+        Assert.DoesNotContain("¿Desea Actualizar el E-mail en la ficha del Operario?", lstMensajes)
         Pulsar(frmLla, "nbEnviarOutlook")
         ' El grupo Operarios tiene la ficha y el llamamiento: el segundo.
         ElegirEnDesplegable(Ctl(frmLla, "slueFormatos"), 1)
