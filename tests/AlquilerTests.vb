@@ -143,6 +143,63 @@ Public Class AlquilerTests
         Assert.Equal({0.0, 3.0}, {CDbl(dr(0)), CDbl(dr(1))})
     End Sub
 
+    ' J135: el martillo de 'Artículos en Revisión' crea la orden de reparación de la fila pulsada. Mientras el usuario teclea el
+    ' diagnóstico (aquí 45 s: más que los 30 s del CommandTimeout con que SqlClient corta la espera de la escucha de SqlDependency),
+    ' ningún aviso recarga la rejilla con las demás filas de OrdenesCargaEAN, y el UPDATE va a la fila de la unidad, no a otra.
+    <Fact>
+    Public Sub LaOrdenDeReparacionDeUnaUnidadEnRevisionVaASuFila()
+        Dim f = programa.Funciones
+        ' Otro pedido ya devuelto (PA-7) y la unidad que sigue fuera (PA-8), con sus propios códigos.
+        For Each sPedido In {"PA-7", "PA-8"}
+            f.EjecutarSqlParam("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, numStock, numCoste, numCdAlmacen, bolConfirCantLaser) VALUES (@p0, @p1, 'SILLA', 'SILLA', 1, 10, 1, 0)",
+                               f.ContadorPorMaximo("Articulos_Ean", "numID"), "100000" & sPedido.Last())
+            f.EjecutarSqlParam("INSERT INTO OrdenesCargaEAN (numID, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numLeidos, numSalidas, numDevueltas, numEnRevision, " &
+                               "numUltimasDev, strEan, bolConfirCantLaser, bolSubAlquiler, bolRevision, bolAvisoEnvioSat, bAñadido) VALUES (@p0, @p1, 'SILLA', 'SILLA', 1, 0, 1, @p3, @p4, 0, 0, @p2, 0, 0, 0, 0, 0)",
+                               f.ContadorPorMaximo("OrdenesCargaEAN", "numID"), sPedido, "100000" & sPedido.Last(), If(sPedido = "PA-7", 0, 1), If(sPedido = "PA-7", 1, 0))
+        Next
+        ' La escucha de los avisos (SqlDependency.Start) empieza aquí de nuevo, como al abrir el programa: su espera corre desde ahora.
+        ProgramaPrueba.Invocar("modInicio", "StopSqlDependency")
+        ' La unidad vuelve por 'Devolución Masiva' y, por ser de un artículo que se revisa al devolverlo, queda en revisión.
+        f.ExecuteSql("UPDATE Articulos SET bolRevision=1 WHERE strReferencia='SILLA'")
+        Try
+            Using frm As New frmOrdenCargaEANEntrada
+                frm.Show()
+                CType(Miembro(frm, "txtCodBarras"), Control).Text = "1000008"
+                Llamar(frm, "txtCodBarras_KeyDown", frm, New KeyEventArgs(Keys.Enter))
+                Esperar()
+            End Using
+        Finally
+            f.ExecuteSql("UPDATE Articulos SET bolRevision=0 WHERE strReferencia='SILLA'")
+        End Try
+        Assert.Equal(1, CInt(f.ConsultarSql("SELECT numEnRevision FROM OrdenesCargaEAN WHERE strNumPedido='PA-8'").Rows(0)(0)))
+        Using frm As New frmOrdenCargaEANRevision
+            frm.Show()
+            Llamar(frm, "frmOrdenCargaEANEntrada_Activated", frm, EventArgs.Empty)
+            Dim vista = CType(Miembro(frm, "GridAlquiladoView"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim nFilas = vista.RowCount
+            Dim nFila = Enumerable.Range(0, nFilas).First(Function(i) CStr(vista.GetRowCellValue(i, "strNumPedido")) = "PA-8")
+            ' Sí a la pregunta; el diagnóstico, tecleado sin prisa (o en cuanto la rejilla cambie).
+            Dim reloj As Stopwatch = Nothing
+            Dim tmr As New Timer With {.Interval = 100}
+            AddHandler tmr.Tick, Sub()
+                                     For Each frmDialogo In Application.OpenForms.Cast(Of Form)().ToList()
+                                         If frmDialogo.GetType().Name.Contains("MessageBox") Then frmDialogo.DialogResult = DialogResult.Yes
+                                         If frmDialogo.Text = "Orden de Reparación" Then
+                                             If reloj Is Nothing Then reloj = Stopwatch.StartNew()
+                                             If reloj.Elapsed.TotalSeconds < 45 AndAlso vista.RowCount = nFilas Then Continue For
+                                             frmDialogo.Controls.OfType(Of TextBox)().Single().Text = "PATA ROTA"
+                                             frmDialogo.DialogResult = DialogResult.OK
+                                         End If
+                                     Next
+                                 End Sub
+            tmr.Start()
+            Clic(CType(Miembro(frm, "GridAlquilado"), Control), PuntoDeCelda(vista, nFila, "imgOrdenRepa"))
+            tmr.Stop()
+        End Using
+        Assert.Equal({"PA-7|0", "PA-8|0"}, f.ConsultarSql("SELECT strNumPedido, numEnRevision FROM OrdenesCargaEAN WHERE strNumPedido IN ('PA-7', 'PA-8') ORDER BY numID").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & CInt(r(1))))
+        Assert.Equal(1, f.ConsultarSql("SELECT strNumOrden FROM OrdenReparacion WHERE strEan='1000008' AND strDiagnostico='PATA ROTA'").Rows.Count)
+    End Sub
+
     ' J136: 'Avisos Envíos S.A.T.': leer el código de una unidad alquilada la marca para enviarla al S.A.T. al volver.
     <Fact>
     Public Sub LeerUnaUnidadAlquiladaLaAvisaParaElSat()

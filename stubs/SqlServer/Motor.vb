@@ -20,6 +20,7 @@ Partial Public Class Motor
     Public bSoloFormato As Boolean ' SET FMTONLY ON: sólo las columnas, sin filas ni cambios
     Public bInfoClave As Boolean ' SET NO_BROWSETABLE ON: FillSchema y SqlCommandBuilder piden tabla y clave de cada columna
     Public Salida As Action(Of Resultado)
+    Public Atencion As Func(Of Boolean) ' el cliente ha mandado una atención (cancela la petición en curso)
     Private objEsquema As Esquema, numVersion As Integer = -1
 
     Public Shared Function Ruta(sBase As String) As String

@@ -41,7 +41,9 @@ Public Module Notificaciones
         End SyncLock
     End Sub
 
-    ''' <summary>WAITFOR(RECEIVE ... FROM [cola]), TIMEOUT n: espera un aviso para esa cola hasta n ms.</summary>
+    ''' <summary>WAITFOR(RECEIVE ... FROM [cola]), TIMEOUT n: espera un aviso para esa cola hasta n ms; una atención del cliente
+    ''' (SqlClient la manda al vencer su CommandTimeout, 30 s, antes que los 60 s de la escucha de SqlDependency) la corta
+    ''' en el acto, como en SQL Server: si no, la escucha da la conexión por rota y avisa con Info=Error a todas las dependencias.</summary>
     Public Function Esperar(m As Motor, l As List(Of Tok), params As Dictionary(Of String, Object)) As Resultado
         Dim r As New Resultado With {.Columnas = New List(Of Columna) From {New Columna("message_type_name", "nvarchar"), New Columna("conversation_handle", "guid"), New Columna("message_body", "xml")}}
         Dim f = l.FindIndex(Function(x) x.Up = "FROM")
@@ -62,8 +64,8 @@ Public Module Notificaciones
                     Exit Do
                 End If
                 Dim resto = fin - DateTime.UtcNow
-                If resto <= TimeSpan.Zero Then Exit Do
-                Monitor.Wait(Colas, resto)
+                If resto <= TimeSpan.Zero OrElse (m.Atencion IsNot Nothing AndAlso m.Atencion()) Then Exit Do
+                Monitor.Wait(Colas, If(resto.TotalMilliseconds > 100, TimeSpan.FromMilliseconds(100), resto))
             Loop
         End SyncLock
         Return r

@@ -15,6 +15,7 @@ Public Class Sesion
     Public Sub New(cliente As TcpClient)
         objCanal = New CanalTds(cliente.GetStream())
         objMotor.Salida = AddressOf Escribir
+        objMotor.Atencion = AddressOf objCanal.HayDatos
     End Sub
 
     Public Sub Atender()

@@ -39,6 +39,11 @@ Public Class CanalTds
         Loop
     End Function
 
+    ''' <summary>El cliente ha escrito algo que aún no se ha leído (en mitad de una petición, sólo puede ser una atención).</summary>
+    Public Function HayDatos() As Boolean
+        Return objRed.DataAvailable
+    End Function
+
     Private Function LeerTodo(buf As Byte(), n As Integer) As Boolean
         Dim i = 0
         While i < n
