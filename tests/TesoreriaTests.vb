@@ -298,6 +298,22 @@ Public Class TesoreriaTests
         Assert.False(IO.File.Exists(sRuta & "\SUENLACE.DAT"))
     End Sub
 
+    ' J162, A3 ASESOR desde la cinta en la ventana principal maximizada: su botón, el último de la barra de programas de
+    ' contabilidad (sin imagen aquí, con su nombre), queda en la barra, en la pantalla, y se pulsa donde está.
+    <Fact>
+    Public Sub TraspasoA3AlAlcanceEnLaVentanaPrincipal()
+        programa.Funciones.EjecutarSqlParam("UPDATE ConfiguracionGeneral SET strRutaContabilidad=@p0 WHERE Id=1", IO.Path.GetTempPath())
+        ProgramaPrueba.Invocar("modInicio", "CargarConfiguracionGeneral")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.No, lstMensajes)
+        Dim frmP = PrincipalMaximizada()
+        Llamar(frmP, "btnTraspasoAsi_ItemClick", Nothing, Nothing)
+        Dim frm = frmP.MdiChildren.Single(Function(x) x.Name = "frmTraspasoAsientos")
+        PulsarEnPantalla(frmP, Ctl(Ctl(frm, "nbAceptarA3Software"), "Vista"))
+        tmr.Stop()
+        frm.Close()
+        Assert.Contains("Ha seleccionado la opción A3 ASESOR, ¿Desea continuar?", lstMensajes)
+    End Sub
+
     ' Introducir asientos (frmMain.btnIntroAsientos_ItemClick): líneas sin título o descuadradas no pasan; cuadrado, pasa a XDiario.
     <Fact>
     Public Sub AsientoManualSeValidaCuadrado()

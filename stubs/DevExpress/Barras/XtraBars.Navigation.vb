@@ -306,6 +306,33 @@ Namespace DevExpress.XtraBars.Navigation
             Items.Add(boton)
         End Sub
 
+        Private _bAjustando As Boolean
+
+        ''' <summary>The pane has no overflow drop-down in DevExpress: when the buttons that show their name for missing art do not fit,
+        ''' they narrow alike (the name clipped, whole in its tooltip) so that every button stays in the pane.</summary>
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            If Not _bAjustando Then
+                _bAjustando = True
+                Try
+                    Dim lstNombres = Buttons.Where(Function(b) b.Vista IsNot Nothing AndAlso b.Vista.Available AndAlso b.Caption = "" AndAlso b.Vista.Text <> "").Select(Function(b) b.Vista).ToList()
+                    For Each boton In lstNombres
+                        boton.AutoSize = True
+                    Next
+                    Dim numSobra = Items.Cast(Of ToolStripItem)().Where(Function(i) i.Available).Sum(Function(i) i.GetPreferredSize(Size.Empty).Width + i.Margin.Horizontal) - DisplayRectangle.Width
+                    If numSobra > 0 AndAlso lstNombres.Count > 0 Then
+                        For Each boton In lstNombres
+                            Dim numAncho = boton.GetPreferredSize(Size.Empty).Width - CInt(Math.Ceiling(numSobra / lstNombres.Count))
+                            boton.AutoSize = False
+                            boton.Width = Math.Max(16, numAncho)
+                        Next
+                    End If
+                Finally
+                    _bAjustando = False
+                End Try
+            End If
+            MyBase.OnLayout(e)
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         ''' <summary>As in the nav bar, a right-aligned button takes the buttons after it to the right margin too, and they keep their
