@@ -463,3 +463,48 @@ Partial Class ArticulosTests
         Assert.Equal(2, Filas("Articulos WHERE strReferencia IN ('TECLA1', 'TECLA2') AND strDescripcion LIKE 'ARTICULO_TECLA_' AND strCodFamilia='FA' AND strCodSubFamilia='SA'"))
     End Sub
 End Class
+
+Partial Class ArticulosTests
+    ' J43, J48: Almacén > Artículos > Nuevo: el P.V.P. se teclea con la coma de es-ES (45, 5 y 25,50) y F6 valida; en Cambiar Tarifas
+    ' se teclea un 10 % sólo para el P.V.P. y se pulsa Aceptar: quedan 49,50, 5,50 y 28,05, como los calcula SQL Server.
+    <Fact>
+    Public Sub PvpConDecimalesTecleadoYSubidoUnDiezPorCiento()
+        If Filas("Familias WHERE strCdFamilia='FA'") = 0 Then
+            AltaAuxiliar("Familias", "txtCodigoFamilia=FA;txtDescriFamilia=CARPAS")
+            AltaAuxiliar("SubFamilias", "txtCodigoSubFamilia=SA;txtDescriSubFamilia=GRANDES")
+        End If
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
+        Dim campo = ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal")
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, New List(Of String))
+        Try
+            Dim frmP = CType(campo.GetValue(Nothing), Form)
+            MostrarPrincipal()
+            Clicar(Ctl(frmP, "btnArticulos"))
+            Dim frmArt = frmP.MdiChildren.OfType(Of frmArticulos)().Single()
+            Dim nbNuevo = CType(Ctl(Ctl(Ctl(frmArt, "CtlBuscarArticulos1"), "nbNuevo"), "Vista"), ToolStripItem)
+            For Each sArticulo In {"DEC45 45", "DEC5 5", "DEC25 25,50"}
+                nbNuevo.PerformClick()
+                Application.DoEvents()
+                Usuario(Puntero(frmArt, 10, 10), "type FA", "key Return")
+                Usuario(Puntero(ListaAbierta(), 40, 10) & " click 1", "type SA", "key Return")
+                Usuario(Puntero(frmArt.txtReferencia, 10, 5) & " click 1", "type " & sArticulo.Split(" "c)(0), "key Return", "type ARTICULO")
+                Usuario(Puntero(frmArt.txtPVP, 10, 5) & " click 1", "key ctrl+a", "type " & sArticulo.Split(" "c)(1), "key F6")
+            Next
+            frmArt.Close()
+            Dim frmTar As New frmCambiarTarifas()
+            frmTar.Show()
+            Usuario(Puntero(CType(Ctl(frmTar, "txtPorPvP"), Control), 10, 5) & " click 1", "type 10")
+            Usuario(Puntero(CType(Ctl(frmTar, "cmdAceptar"), Control), 10, 5) & " click 1")
+            Assert.True(frmTar.IsDisposed) ' cambiadas las tarifas, la ventana se cierra
+        Finally
+            tmr.Stop()
+            Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+            CType(campo.GetValue(Nothing), Form).Hide()
+            campo.SetValue(Nothing, frmAnterior)
+        End Try
+        Dim dt = programa.Funciones.ConsultarSql("SELECT strReferencia, numPVP FROM Articulos WHERE strReferencia IN ('DEC45', 'DEC5', 'DEC25') ORDER BY numPVP")
+        Assert.Equal({"DEC5 5,50", "DEC25 28,05", "DEC45 49,50"}, dt.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & CDec(r(1)).ToString("0.00", New Globalization.CultureInfo("es-ES"))))
+    End Sub
+End Class

@@ -291,7 +291,8 @@ Public Class clsFunciones
         Return lControles
     End Function
 
-    ' Valor de un control para guardar en una columna del tipo tTipo; vacío da 0, False, "" o NULL según el tipo.
+    ' Valor de un control para guardar en una columna del tipo tTipo; vacío da 0, False, "" o NULL según el tipo, y un número
+    ' tecleado ("25,50") se lee con la cultura del programa (es-ES) y se guarda con el tipo numérico de la columna.
     Private Function ValorCampo(ByVal ctl As Control, ByVal tTipo As Type) As Object
         Dim oValor As Object = ValorControl(ctl)
         If TypeOf oValor Is Image Then Return ImagenABytes(CType(oValor, Image))
@@ -303,6 +304,7 @@ Public Class clsFunciones
         End If
         If tTipo Is GetType(Boolean) Then Return CBool(oValor)
         If tTipo Is GetType(String) Then Return CStr(oValor)
+        If TypeOf oValor Is String AndAlso IsNumeric(oValor) AndAlso Type.GetTypeCode(tTipo) >= TypeCode.SByte AndAlso Type.GetTypeCode(tTipo) <= TypeCode.Decimal Then Return Convert.ChangeType(CDec(oValor), tTipo)
         Return oValor
     End Function
 

@@ -72,10 +72,10 @@ Public Class frmCambiarTarifas
             End If
         End If
 
-        ' A list is only touched when its percentage is above zero. The Ultimo snapshot is taken
+        ' A list is only touched when its percentage is above zero (an empty one is zero). The Ultimo snapshot is taken
         ' first so the previous price is kept. Index 0 of the radio group is "+", anything else
         ' subtracts. For example, 100 at 10% becomes 110 or 90.
-        If txtPorPvP.EditValue > 0 Then
+        If objFunciones.QuitarNuloN(txtPorPvP.EditValue) > 0 Then
             sqlCmd = "UPDATE Articulos SET numPVPUltimo=numPVP " & strCondiciones
             objFunciones.ExecuteSql(sqlCmd, False, Nothing)
 
@@ -88,7 +88,7 @@ Public Class frmCambiarTarifas
             End If
         End If
 
-        If txtPorTar1.EditValue > 0 Then
+        If objFunciones.QuitarNuloN(txtPorTar1.EditValue) > 0 Then
             sqlCmd = "UPDATE Articulos SET numTarifa1Ultimo=numTarifa1 " & strCondiciones
             objFunciones.ExecuteSql(sqlCmd, False, Nothing)
 
@@ -101,7 +101,7 @@ Public Class frmCambiarTarifas
             End If
         End If
 
-        If txtPorTar2.EditValue > 0 Then
+        If objFunciones.QuitarNuloN(txtPorTar2.EditValue) > 0 Then
             sqlCmd = "UPDATE Articulos SET numTarifa2Ultimo=numTarifa2 " & strCondiciones
             objFunciones.ExecuteSql(sqlCmd, False, Nothing)
 
@@ -114,7 +114,7 @@ Public Class frmCambiarTarifas
             End If
         End If
 
-        If txtPorTar3.EditValue > 0 Then
+        If objFunciones.QuitarNuloN(txtPorTar3.EditValue) > 0 Then
             sqlCmd = "UPDATE Articulos SET numTarifa3Ultimo=numTarifa3 " & strCondiciones
             objFunciones.ExecuteSql(sqlCmd, False, Nothing)
 
@@ -127,7 +127,7 @@ Public Class frmCambiarTarifas
             End If
         End If
 
-        If txtPorTar4.EditValue > 0 Then
+        If objFunciones.QuitarNuloN(txtPorTar4.EditValue) > 0 Then
             sqlCmd = "UPDATE Articulos SET numTarifa4Ultimo=numTarifa4 " & strCondiciones
             objFunciones.ExecuteSql(sqlCmd, False, Nothing)
 

@@ -51,6 +51,7 @@ Partial Public Class Motor
         Dim i = 1
         If i < d.Count AndAlso d(i).EsNombre() Then
             c.Tipo = d(i).Texto.ToLowerInvariant() : i += 1
+            If i < d.Count AndAlso d(i).Up = "REAL" Then i += 1 ' la marca de afinidad que pone Sql()
             If i < d.Count AndAlso d(i).Texto = "(" Then
                 Dim f = Grupo(d, i)
                 c.Tipo &= ("(" & String.Concat(d.GetRange(i + 1, f - i - 1).Select(Function(t) t.Texto.ToLowerInvariant())) & ")").Replace("(-1)", "(max)")
@@ -126,7 +127,9 @@ Partial Public Class Motor
                 If def.PkCols.Count = 1 AndAlso def.PkCols(0).Equals(c.Nombre, StringComparison.OrdinalIgnoreCase) Then bPk = False
                 Continue For
             End If
-            sb.Append(c.Tipo.Replace("(max)", "(-1)"))
+            ' money y decimal se guardan como números reales (afinidad REAL de SQLite por la marca " real" tras el nombre del tipo,
+            ' que se quita al leerlo): SQL Server no los hace enteros, y 45 * 10 / 100 da 4,5 y no 4.
+            sb.Append(Text.RegularExpressions.Regex.Replace(c.Tipo.Replace("(max)", "(-1)"), "^((small)?money|decimal|numeric)\b", "$1 real"))
             If Esquema.EsTexto(c.Tipo) OrElse c.Tipo.StartsWith("uniqueid") Then sb.Append(" COLLATE TSQL")
             If c.NoNulo Then sb.Append(" NOT NULL")
             If c.DefNombre IsNot Nothing Then sb.Append(" CONSTRAINT ").Append(Q(c.DefNombre))

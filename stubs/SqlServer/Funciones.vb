@@ -304,7 +304,7 @@ Public Module FuncionesTsql
                                                               End Function)
         cn.CreateFunction(Of Object, Object)("tsql_nombreobj", Function(v) If(Cadena(v) Is Nothing, Nothing, Cadena(v).Split("."c).Last().Trim("["c, "]"c, """"c)))
         cn.CreateFunction(Of Object)("newid", Function() Guid.NewGuid().ToString().ToUpperInvariant(), False)
-        cn.CreateFunction(Of Object, Object)("tsql_tipo", Function(v) Cadena(v).Split("("c)(0).Trim().ToLowerInvariant())
+        cn.CreateFunction(Of Object, Object)("tsql_tipo", Function(v) Cadena(v).Split("("c)(0).Replace(" real", "").Trim().ToLowerInvariant())
         cn.CreateFunction(Of Object, Object)("tsql_largo", Function(v)
                                                                Dim s = Cadena(v).ToLowerInvariant()
                                                                If Not s.Contains("char") AndAlso Not s.Contains("binary") Then Return Nothing

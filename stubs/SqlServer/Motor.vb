@@ -298,7 +298,7 @@ CREATE TEMP VIEW sysdatabases AS SELECT * FROM sys_databases;"
                 For i = 0 To rd.FieldCount - 1
                     Dim s As String
                     Try
-                        s = rd.GetDataTypeName(i)
+                        s = rd.GetDataTypeName(i).Replace(" real", "")
                     Catch
                         s = ""
                     End Try

@@ -14,7 +14,7 @@ Public Class Esquema
                     Dim t = r.GetString(0)
                     If Not Tablas.ContainsKey(t) Then Tablas(t) = New List(Of String()) : Nombres(t) = t
                     If r.IsDBNull(1) Then Continue While
-                    Dim c = r.GetString(1), sTipo = r.GetString(2).ToLowerInvariant()
+                    Dim c = r.GetString(1), sTipo = r.GetString(2).ToLowerInvariant().Replace(" real", "")
                     Tablas(t).Add({c, sTipo})
                     Nombres(c) = c
                     If Not TipoGlobal.ContainsKey(c) Then TipoGlobal(c) = sTipo
