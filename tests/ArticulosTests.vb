@@ -388,6 +388,24 @@ Partial Class ArticulosTests
         CType(ctlB, Control).FindForm().Close()
     End Sub
 
+    ' J43: en la búsqueda de artículos (de sólo lectura en su diseñador), un clic en un artículo e Intro lo abren en su ficha,
+    ' sin activar y desactivar antes el modo edición de la rejilla.
+    <Fact>
+    Public Sub ArticuloSeAbreConIntroDesdeLaBusqueda()
+        AltaArticulos("INTRO43").Close()
+        Dim lstMensajes As New List(Of String)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim ctlB = BusquedaArticulos(PrincipalMaximizada())
+        Dim vista = Ctl(ctlB, "grdBuscarView")
+        Dim pt = PuntoDeCelda(vista, CInt(vista.LocateByValue("strReferencia", "INTRO43")), "strDescripcion")
+        Usuario("mousemove " & pt.X & " " & pt.Y & " click 1", "key Return")
+        tmr.Stop()
+        Dim frm = CType(CType(ctlB, Control).FindForm(), frmArticulos)
+        Assert.Empty(lstMensajes)
+        Assert.Equal("INTRO43", frm.txtReferencia.Text)
+        frm.Close()
+    End Sub
+
     ' J46: Herramientas > Eliminar Artículos sin Comprobar Movimientos; la fecha se elige en el calendario de su desplegable
     ' (entero: la línea de hoy queda dentro y, pulsada, pone hoy) y, tras buscar los artículos sin movimientos desde ella, el
     ' botón Eliminar Referencias (que se muestra entonces) queda en la pantalla y pide confirmación.

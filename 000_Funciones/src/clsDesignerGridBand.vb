@@ -37,7 +37,8 @@ Public Class clsDesignerGridBand
             CrearColumnas(objVista, sTituloBanda, sDatosGridView, sTitulo, dtDatos)
             ' Los eventos de las rejillas (clsEventosBANDEDGRID, clsEventosGRIDVIEW) leen en Tag la tabla de la vista.
             If objVista.Tag Is Nothing Then objVista.Tag = sTabla
-            objVista.OptionsBehavior.Editable = Not bSoloLectura
+            ' Con bSoloLectura la vista queda de sólo lectura; si no, conserva lo que le dio su diseñador.
+            If bSoloLectura Then objVista.OptionsBehavior.Editable = False
             objVista.OptionsView.ShowGroupPanel = bPanelGrupos
             objVista.OptionsView.ShowAutoFilterRow = bFilaFiltro
         End If
