@@ -421,6 +421,33 @@ Public Class MaestrosTests
         Assert.Equal(12.5, CDbl(dt.Rows(0)(0)))
         Assert.Equal("UD", dt.Rows(0)(1))
     End Sub
+
+    ' J26: la condición especial de una subfamilia, buscada y elegida en su lista (Intro) dos veces, se guarda una vez y la
+    ' segunda avisa.
+    <Fact>
+    Public Sub CondicionEspecialPorSubFamiliaSeGuardaUnaVez()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        CrearCliente(826, "DTO SF")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO SubFamilias (strCdSubFamilia, strDescripcion) VALUES ('SF826', 'BARRAS')")
+        Dim frm = AbrirFicha("frmClientes")
+        Ctl(frm, "txtCodigo").EditValue = 826
+        Llamar(frm, "CargarDocumento")
+        EnDialogo("frmDtoPrecioEspecial", Sub(f)
+                                              For n = 1 To 2
+                                                  Dim slue = Ctl(f, "slueSubFamilias")
+                                                  slue.ShowPopup()
+                                                  Ctl(slue, "_gridSearch").Text = "SF826"
+                                                  ElegirEnDesplegable(slue)
+                                                  Ctl(f, "txtPorDto").EditValue = 7.5
+                                                  Ctl(f, "btnAceptar").PerformClick()
+                                              Next
+                                          End Sub)
+        Ctl(frm, "btnCondiEspDto").PerformClick()
+        tmr.Stop()
+        frm.Close()
+        Assert.Equal({"La SubFamilia ya existe"}, lstMensajes)
+        Assert.Equal(1, Filas("SELECT numID FROM DtosEspeciales WHERE numCodigo=826 AND sTipo='Cliente' AND strSubFamilia='SF826'").Rows.Count)
+    End Sub
 End Class
 
 Partial Class MaestrosTests

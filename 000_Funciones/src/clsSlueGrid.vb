@@ -138,8 +138,10 @@ Public Class clsSlueGrid
         CargarCodigoDescripcion(objVista, objSlue, "Familias", "strCdFamilia", "Familia")
     End Sub
 
+    ''' <summary>SubFamilias: el combo muestra el código (frmDtoPrecioEspecial lo busca en Text y pone la descripción aparte).</summary>
     Public Sub CargarSubFamilias(ByVal objVista As GridView, ByVal objSlue As SearchLookUpEdit)
-        CargarCodigoDescripcion(objVista, objSlue, "SubFamilias", "strCdSubFamilia", "SubFamilia")
+        LlenarSlue(objVista, objSlue, Consulta("SELECT strCdSubFamilia, strDescripcion FROM SubFamilias ORDER BY strDescripcion"),
+                   "strCdSubFamilia", "strCdSubFamilia", {{"Código", "strCdSubFamilia", "80"}, {"SubFamilia", "strDescripcion", "250"}})
     End Sub
 
     Public Sub CargarGrupoRef(ByVal objVista As GridView, ByVal objSlue As SearchLookUpEdit, ByVal sCampoValor As String)
