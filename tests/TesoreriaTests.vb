@@ -138,6 +138,40 @@ Public Class TesoreriaTests
         frmT.Close()
     End Sub
 
+    ' J152: Gestión Cajas > Cobros / Pagos > Cobros, doble clic en el vencimiento de un cliente; cobrado por pagaré con su cuenta
+    ' bancaria, Aceptar (pulsado con el ratón) rechaza un D.C. equivocado y acepta el correcto (2100 0418 45 0200051332).
+    <Fact>
+    Public Sub CobroPorPagareCompruebaLosDigitosDeControl()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, numImporteVto, numPendienteVto, fecFechaVto, fecFechaFactura, strConcepto, bolPendiente, bolCobrado, numCdFormaPago) " &
+                                            "VALUES ('A-0152/1', 'A-0152', 801, 'TALLERES SUR', 80, 80, @p0, @p0, 'FACTURA A-0152', 1, 0, 1)", New Date(2026, 5, 10))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO SubCuentas (strCodigo, strTitulo) VALUES ('431000801', 'EFECTOS EN CARTERA')")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frmP = PrincipalMaximizada()
+        Llamar(frmP, "btnGestionCajas_ItemClick", Nothing, Nothing)
+        Dim frmC = frmP.MdiChildren.Single(Function(x) x.Name = "frmGestionCajas")
+        PulsarEnPantalla(frmP, CType(Ctl(frmC, "TabMAIN"), Control).Controls.OfType(Of ToolStrip)().Single().Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Cobros / Pagos"))
+        PulsarEnPantalla(frmP, Ctl(Ctl(frmC, "nbCobros"), "Vista"))
+        Dim ctlV As Object = Ctl(frmC, "CtlVencimientosII1")
+        Clic(frmC, PuntoDeCelda(ctlV.GridVtosViewT, Recibos(ctlV).IndexOf("A-0152/1"), "imgVto"), 2)
+        Ctl(frmC, "cboFormaPago").SelectedIndex = Ctl(frmC, "cboFormaPago").Properties.Items.IndexOf("Pagaré")
+        Ctl(frmC, "fecEmisionDoc").EditValue = New Date(2026, 5, 1)
+        Ctl(frmC, "fecVtoDoc").EditValue = New Date(2026, 6, 1)
+        Ctl(frmC, "txtNumDoc").Text = "PAG-152"
+        Ctl(frmC, "slueCtaDoc").EditValue = "431000801"
+        Dim cmdAceptar = CType(Ctl(frmC, "cmdCobroPago"), Control)
+        For Each sDc In {"46", "45"}
+            For Each a In {({"txtEntidad", "2100"}), ({"txtSucursal", "0418"}), ({"txtDc", sDc}), ({"txtCuenta", "0200051332"})}
+                Ctl(frmC, a(0)).Text = a(1)
+            Next
+            Clic(frmC, CentroVisible(cmdAceptar))
+            If sDc = "46" Then Assert.Equal(0, Filas("SELECT numID FROM CajaMovi WHERE strNumRecibo='A-0152/1'").Rows.Count)
+        Next
+        tmr.Stop()
+        Assert.Equal({"La cuenta es incorrecta, revísela"}, lstMensajes.ToArray())
+        Assert.Equal(80.0, CDbl(Filas("SELECT numPagare FROM CajaMovi WHERE strNumRecibo='A-0152/1'").Rows(0)(0)))
+        frmC.Close()
+    End Sub
+
     ' Gestión Cajas (frmMain.btnGestionCajas_ItemClick): cobro en efectivo de un recibo pendiente.
     <Fact>
     Public Sub CajaCobraUnRecibo()

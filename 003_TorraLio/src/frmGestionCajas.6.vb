@@ -49,9 +49,9 @@ Partial Public Class frmGestionCajas
                         ' account fields still have to be filled in for the check to run.
                         If txtDc.Text <> "**" Then
                             Dim sIBan As String = objFunciones.BancoControlDigito(txtEntidad.Text, txtSucursal.Text, txtDc.Text, txtCuenta.Text)
-                            ' BancoControlDigito returns the computed control digits, which must
-                            ' equal what the user typed.
-                            If sIBan <> txtDc.Text Then
+                            ' BancoControlDigito returns "Correcto" when the typed control digits
+                            ' are right (otherwise the digits it computed).
+                            If sIBan <> "Correcto" Then
                                 objMsgBoxVoz.Show("La cuenta es incorrecta, revísela", False, False, False, "", "")
                                 txtEntidad.Focus()
                                 Exit Sub
