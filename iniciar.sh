@@ -24,8 +24,9 @@ cd 003_TorraLio/src/bin/Debug/net48
 FTP=$(dirname "$DATOS")/ftp
 mkdir -p "$FTP/ActualizacionGP4"
 # C:\Temp, where the updates and the release notes land, is this machine's temporary folder: the user's sRutaPDF
-# (/tmp in the shipped user), where "Novedades" looks for them.
-[ -L C:/Temp ] || { rm -rf C:/Temp; mkdir -p C:; ln -s /tmp C:/Temp; }
+# (/tmp in the shipped user), where "Novedades" looks for them. The code also writes to C:\temp, c:\temp and c:\Temp (Unir PDFs,
+# reports, the image gallery, e-invoices): under Mono each spelling is another folder, each the same /tmp.
+for T in C:/Temp C:/temp c:/Temp c:/temp; do [ -L $T ] || { rm -rf $T; mkdir -p ${T%/*}; ln -s /tmp $T; }; done
 # The database backups go to \\<server>\Temp\CopiaGPS, the SQL server's shared C:\Temp: the same folder, which the program (Mono,
 # MONO_IOMAP) and the SQL Server stand-in open as /127.0.0.1,14330/Temp.
 COMPARTIDA=/127.0.0.1,14330/Temp

@@ -749,9 +749,10 @@ Public Class InformesTests
         Dim sCarpeta = IO.Path.Combine(IO.Path.GetTempPath(), "h8-unirpdf-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(sCarpeta)
         Dim sDirAnterior = Environment.CurrentDirectory
-        ' C:\temp, donde el programa compone la vista previa, es relativa a su carpeta en Mono (como la crea iniciar.sh).
+        ' C:\temp, donde el programa compone la vista previa, es relativa a su carpeta en Mono: como la deja iniciar.sh.
         Environment.CurrentDirectory = sCarpeta
-        IO.Directory.CreateDirectory(IO.Path.Combine(sCarpeta, "C:", "temp"))
+        Dim sEnlaces = IO.File.ReadAllLines(IO.Path.Combine(ServidorSqlPrueba.RaizRepositorio, "iniciar.sh")).Single(Function(l) l.Contains("C:/Temp") AndAlso l.Contains("ln -s /tmp"))
+        Process.Start(New ProcessStartInfo("bash", "-c '" & sEnlaces & "'") With {.UseShellExecute = False, .WorkingDirectory = sCarpeta}).WaitForExit()
         Try
             Dim sUno = IO.Path.Combine(sCarpeta, "uno.pdf"), sDos = IO.Path.Combine(sCarpeta, "dos.pdf")
             CrearPdf(sUno, "PAGINA UNO")
