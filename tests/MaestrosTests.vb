@@ -219,6 +219,26 @@ Public Class MaestrosTests
         Assert.True(nTinta > 5, "píxeles de texto en el rótulo: " & nTinta)
     End Sub
 
+    ' J39: en la ficha de un comercial, tras Validar en blanco (cada obligatorio lleva su icono), "5,5" tecleado en % Comisión se
+    ' ve: el icono de Domicilio, su vecino de la izquierda, queda dentro de Domicilio y no tapa el texto.
+    <Fact>
+    Public Sub ComisionTecleadaSeVeJuntoAlIconoDelVecino()
+        Dim frm = AbrirFicha("frmRepresentantes")
+        Dim objBarra = Ctl(frm, "CtlBarraMto")
+        Pulsar(objBarra, "aceNuevo")
+        Pulsar(objBarra, "aceValidar")
+        Dim txt = CType(Ctl(frm, "txtPorComision"), Control)
+        Dim box = txt.Controls.OfType(Of TextBox)().First()
+        Clic(box, box.Width - 4, box.Height \ 2)
+        Escribir(box, "5,5")
+        Esperar()
+        Dim ctlEncima = ControlEn(frm, box.PointToScreen(New Drawing.Point(3, box.Height \ 2)))
+        Dim sTexto = txt.Text
+        frm.Dispose()
+        Assert.Equal("5,5", sTexto)
+        Assert.Same(box, ctlEncima)
+    End Sub
+
     ' Con el teclado, en la ficha de un transportista: Editar (F3), Cancelar (F5, que apaga la validación) y Eliminar (F4); la
     ' ventana, con sus casillas vacías, se cierra.
     <Fact>

@@ -44,6 +44,10 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
 
         Private ReadOnly _rules As New Dictionary(Of Control, ValidationRuleBase)
         Private ReadOnly _errors As New ErrorProvider With {.BlinkStyle = ErrorBlinkStyle.NeverBlink}
+        ' Como en DevExpress, el icono de un editor va dentro de él, a la izquierda, y el texto a su lado (el de ErrorProvider
+        ' queda fuera, sobre el editor vecino, y tapaba lo que en este se escribía).
+        Private ReadOnly _iconos As New Dictionary(Of Control, PictureBox)
+        Private ReadOnly _avisos As New ToolTip
 
         Public Sub New()
         End Sub
@@ -92,12 +96,27 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
                 RemoveControlError(control)
                 Return True
             End If
-            _errors.SetError(control, If(rule.ErrorText = "", "Valor no válido", rule.ErrorText))
+            Dim sTexto As String = If(rule.ErrorText = "", "Valor no válido", rule.ErrorText)
+            If be Is Nothing Then _errors.SetError(control, sTexto) Else MostrarIcono(be, sTexto)
             Return False
         End Function
 
+        ''' <summary>El icono, acoplado a la izquierda del editor (al fondo del orden, se coloca antes que su texto, que ocupa el resto).</summary>
+        Private Sub MostrarIcono(be As BaseEdit, sTexto As String)
+            Dim pic As PictureBox = Nothing
+            If Not _iconos.TryGetValue(be, pic) Then
+                pic = New PictureBox With {.Dock = DockStyle.Left, .Width = _errors.Icon.Width + 2, .SizeMode = PictureBoxSizeMode.CenterImage, .Image = _errors.Icon.ToBitmap()}
+                be.Controls.Add(pic)
+                _iconos(be) = pic
+            End If
+            _avisos.SetToolTip(pic, sTexto)
+            pic.Visible = True
+        End Sub
+
         Public Sub RemoveControlError(control As Control)
-            If control IsNot Nothing Then _errors.SetError(control, "")
+            If control Is Nothing Then Return
+            _errors.SetError(control, "")
+            If _iconos.ContainsKey(control) Then _iconos(control).Visible = False
         End Sub
 
         Private Sub Control_Validating(sender As Object, e As CancelEventArgs)
@@ -110,7 +129,7 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then _errors.Dispose()
+            If disposing Then _errors.Dispose() : _avisos.Dispose()
             MyBase.Dispose(disposing)
         End Sub
     End Class
