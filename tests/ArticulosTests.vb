@@ -232,22 +232,47 @@ Partial Class ArticulosTests
 End Class
 
 Partial Class ArticulosTests
+    ' J49: el artículo toma su foto con el menú de la imagen de la rejilla en modo edición (clic derecho, Load... y el archivo);
+    ' Comprimir Imágenes deja su miniatura de 120 px, y Exportar la guarda.
     <Fact>
     Public Sub ComprimirYExportarImagenes()
-        Dim frmArt = AltaArticulos()
-        Llamar(frmArt, "CtlBuscarArticulos1_ClickNuevo")
-        Poner(frmArt, "txtReferencia=IMG1;txtDescripcion=FOTO;slueFamilias=FA;slueSubFamilias=SA")
-        CType(Miembro(frmArt, "picImage"), DevExpress.XtraEditors.PictureEdit).Image = New Bitmap(300, 200)
-        Llamar(frmArt, "CtlBarraMtoArticulos1_ClickValidar")
+        Dim frmArt = AltaArticulos("IMG1")
+        Dim sFoto = IO.Path.Combine(IO.Path.GetTempPath(), "foto-" & Guid.NewGuid().ToString("N") & ".png")
+        Using bmp As New Bitmap(300, 200)
+            bmp.Save(sFoto, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        CType(Miembro(frmArt, "slueFamilias"), DevExpress.XtraEditors.SearchLookUpEdit).ClosePopup()
+        Llamar(frmArt, "aceBuscar_ElementClick", Nothing, Nothing)
+        Dim ctlB = Miembro(frmArt, "CtlBuscarArticulos1")
+        Llamar(ctlB, "cmdEditarRejilla_ElementClick", Nothing, Nothing)
+        Esperar()
+        Dim tmr As New Timer With {.Interval = 200}
+        AddHandler tmr.Tick, Sub()
+                                 If Not Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Text = "Open" AndAlso f.Visible) Then Return
+                                 tmr.Stop()
+                                 Xdotool("type " & sFoto)
+                                 Xdotool("key Return")
+                             End Sub
+        tmr.Start()
+        Dim dgv = Rejilla(Ctl(ctlB, "grdBuscar"))
+        Dim r = dgv.GetCellDisplayRectangle(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = "Imagen").Index, Ctl(ctlB, "grdBuscarView").LocateByValue("strReferencia", "IMG1"), False)
+        Dim pt = dgv.PointToScreen(New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+        Xdotool("mousemove " & pt.X & " " & pt.Y & " click 3")
+        Esperar()
+        ' Load..., el primer elemento que se puede pulsar, bajo Cut, Copy, Paste, Delete y la raya.
+        Xdotool("mousemove_relative 40 107 click 1")
+        Esperar()
+        tmr.Stop()
         frmArt.Close()
+        Dim nAncho = Function(sCampo As String) Image.FromStream(New IO.MemoryStream(CType(programa.Funciones.ConsultarSql("SELECT " & sCampo & " FROM ArticulosImagen WHERE strReferencia='IMG1'").Rows(0)(0), Byte()))).Width
+        Assert.Equal(300, nAncho("imgFoto"))
         Dim frm As New frmImagenesArti()
         frm.Show()
         Pulsar(frm, "cmdRecargarRef_Click")
         Dim v = CType(Miembro(frm, "grdBuscarView"), DevExpress.XtraGrid.Views.Grid.GridView)
         v.SetRowCellValue(v.LocateByValue("strReferencia", "IMG1"), "bolSelected", True)
-        programa.Funciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFoto", Funciones.NumTipoDato.Texto, New Bitmap(300, 200), "IMG1")
         Responder(DialogResult.OK, Sub() Pulsar(frm, "SimpleButton1_Click"))
-        Assert.False(IsDBNull(programa.Funciones.ConsultarSql("SELECT imgFotoMini FROM ArticulosImagen WHERE strReferencia='IMG1'").Rows(0)(0)))
+        Assert.Equal(120, nAncho("imgFotoMini"))
         Pulsar(frm, "cmdRecargarRef_Click")
         v.SetRowCellValue(v.LocateByValue("strReferencia", "IMG1"), "bolSelected", True)
         Dim sCarpeta = IO.Path.Combine(IO.Path.GetTempPath(), "imgarti-" & Guid.NewGuid().ToString("N"))

@@ -1066,6 +1066,46 @@ Namespace DevExpress.XtraEditors
             End Try
         End Sub
 
+        ''' <summary>El clic derecho abre el menú propio del editor (ShowMenu, sin ContextMenu de la aplicación).</summary>
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            MyBase.OnMouseUp(e)
+            If e.Button <> MouseButtons.Right OrElse Not Properties.ShowMenu OrElse Properties.ContextMenu IsNot Nothing Then Return
+            MenuImagen(Function() Image, Sub(img) EditValue = If(img Is Nothing OrElse Not TypeOf MyBase.EditValue Is Byte(), CObj(img), ByteImageConverter.ToByteArray(img, Imaging.ImageFormat.Png)),
+                       Properties.ReadOnly OrElse Not Enabled).Show(_picture, e.Location)
+        End Sub
+
+        ''' <summary>El menú de imagen de DevExpress: Cut, Copy, Paste, Delete, Load y Save sobre la imagen que leer da y escribir pone.</summary>
+        Friend Shared Function MenuImagen(leer As Func(Of Image), escribir As Action(Of Image), bSoloLectura As Boolean) As ContextMenuStrip
+            Dim menu As New ContextMenuStrip()
+            Dim bImagen As Boolean = leer() IsNot Nothing
+            Dim bPegar As Boolean
+            Try
+                bPegar = Clipboard.ContainsImage()
+            Catch ex As Exception
+            End Try
+            menu.Items.Add("Cut", Nothing, Sub()
+                                                Clipboard.SetImage(leer())
+                                                escribir(Nothing)
+                                            End Sub).Enabled = bImagen AndAlso Not bSoloLectura
+            menu.Items.Add("Copy", Nothing, Sub() Clipboard.SetImage(leer())).Enabled = bImagen
+            menu.Items.Add("Paste", Nothing, Sub() escribir(Clipboard.GetImage())).Enabled = bPegar AndAlso Not bSoloLectura
+            menu.Items.Add("Delete", Nothing, Sub() escribir(Nothing)).Enabled = bImagen AndAlso Not bSoloLectura
+            menu.Items.Add(New ToolStripSeparator())
+            menu.Items.Add("Load...", Nothing, Sub()
+                                                   Using dlg As New OpenFileDialog With {.Filter = "Image Files|*.bmp;*.jpg;*.jpeg;*.png;*.gif;*.tif;*.tiff;*.ico|All Files|*.*"}
+                                                       If dlg.ShowDialog() = DialogResult.OK Then escribir(ByteImageConverter.FromByteArray(IO.File.ReadAllBytes(dlg.FileName)))
+                                                   End Using
+                                               End Sub).Enabled = Not bSoloLectura
+            menu.Items.Add("Save...", Nothing, Sub()
+                                                   Using dlg As New SaveFileDialog With {.Filter = "PNG|*.png|JPEG|*.jpg|BMP|*.bmp", .DefaultExt = "png"}
+                                                       If dlg.ShowDialog() <> DialogResult.OK Then Return
+                                                       Dim sExt As String = IO.Path.GetExtension(dlg.FileName).ToLowerInvariant()
+                                                       leer().Save(dlg.FileName, If(sExt = ".jpg" OrElse sExt = ".jpeg", Imaging.ImageFormat.Jpeg, If(sExt = ".bmp", Imaging.ImageFormat.Bmp, Imaging.ImageFormat.Png)))
+                                                   End Using
+                                               End Sub).Enabled = bImagen
+            Return menu
+        End Function
+
     End Class
 
     ''' <summary>A colour chooser; Color is the value.</summary>

@@ -1032,7 +1032,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                                              End If
                                          End Sub
             AddHandler g.CellMouseDoubleClick, Sub(s, e) If EsPrincipal(g) AndAlso e.RowIndex >= 0 Then AlPulsarCelda(e.RowIndex, ColumnaDe(e.ColumnIndex), EnRejilla(e.Button, 2), True)
-            AddHandler g.MouseUp, Sub(s, e) If EsPrincipal(g) AndAlso e.Button = MouseButtons.Right Then AlPedirMenu(EnRejilla(e.Button, 1).Location)
+            AddHandler g.MouseUp, Sub(s, e) If EsPrincipal(g) AndAlso e.Button = MouseButtons.Right AndAlso Not MenuImagenCelda(g, e.Location) Then AlPedirMenu(EnRejilla(e.Button, 1).Location)
             AddHandler g.KeyDown, Sub(s, e) If EsPrincipal(g) Then LanzarTecla(e)
             AddHandler g.DoubleClick, Sub(s, e) If EsPrincipal(g) Then LanzarDobleClic(e)
             AddHandler g.Click, Sub(s, e) If EsPrincipal(g) Then LanzarClic(e)
@@ -1050,6 +1050,26 @@ Namespace DevExpress.XtraGrid.Views.Base
                 SetRowCellValue(h, c, dlg.Color)
             End Using
         End Sub
+
+        ''' <summary>En una celda que se edita con un PictureEdit, el botón derecho abre el menú de imagen de su editor (Load, Delete...), que
+        ''' deja la imagen en la celda (bytes en una columna de bytes, como PictureStoreMode Default).</summary>
+        Private Function MenuImagenCelda(g As DataGridView, pt As Point) As Boolean
+            Dim hit = g.HitTest(pt.X, pt.Y)
+            Dim c = ColumnaDe(hit.ColumnIndex)
+            Dim pe = TryCast(c?.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit)
+            If hit.RowIndex < 0 OrElse pe Is Nothing OrElse Not pe.ShowMenu OrElse Not Editable OrElse Not c.OptionsColumn.AllowEdit OrElse c.OptionsColumn.ReadOnly Then Return False
+            Dim h = hit.RowIndex
+            Dim leer = Function() As Image
+                           Dim v = GetRowCellValue(h, c)
+                           Return If(TypeOf v Is Image, CType(v, Image), DevExpress.XtraEditors.Controls.ByteImageConverter.FromByteArray(TryCast(v, Byte())))
+                       End Function
+            Dim escribir = Sub(img As Image)
+                               Dim v As Object = If(img Is Nothing, CObj(DBNull.Value), If(GetType(Image).IsAssignableFrom(c.ColumnType), CObj(img), DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(img, Imaging.ImageFormat.Png)))
+                               SetRowCellValue(h, c, v)
+                           End Sub
+            DevExpress.XtraEditors.PictureEdit.MenuImagen(leer, escribir, pe.ReadOnly).Show(g, pt)
+            Return True
+        End Function
 
         ''' <summary>El ratón en coordenadas del GridControl, como las dan los eventos de la vista.</summary>
         Private Function EnRejilla(boton As MouseButtons, nClics As Integer) As MouseEventArgs
