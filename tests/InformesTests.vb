@@ -543,6 +543,8 @@ Public Class InformesTests
         Assert.StartsWith("ACCESO DENEGADO", lstMensajes.Single())
         f.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre, strApellidos, numCdUsuario) VALUES (9951, 'LUIS', 'MORA', 1)")
         Dim frm = Cinta("btnCalenGeral").MdiChildren.OfType(Of frmCalendarioGeneral)().Single()
+        ' El navegador de fechas enseña las fechas de la agenda (hoy), no las que dejó el diseñador (febrero de 2018).
+        Assert.Equal(Today, CType(Ctl(frm, "DateNavigator1"), DevExpress.XtraScheduler.DateNavigator).DateTime)
         Pulsar(frm, "btnVtosPendientesCobro")
         Dim dt = Filas("SELECT fFechaIni, strTitulo, strDescripcion, nIdDocumento FROM CalendarioGeneral WHERE sTipoCita='COBRO PENDIENTE' ORDER BY nIdDocumento")
         Assert.Equal({"AG-3", "R-1"}, dt.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("nIdDocumento"))).ToArray())

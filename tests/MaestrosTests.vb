@@ -724,6 +724,37 @@ Partial Class MaestrosTests
         Assert.Equal("Llamamiento Operarios", Ctl(frmLla, "slueFormatos").Text)
     End Sub
 
+    ' J38: en Llamamientos, el calendario de Fecha Llamamiento pinta el número de cada día y el día pulsado queda elegido.
+    <Fact>
+    Public Sub FechaDeLlamamientoSeEligeEnSuCalendario()
+        MostrarPrincipal()
+        Dim frm = AbrirFicha("frmOperarios")
+        Pulsar(frm, "btnLlamamientos")
+        Dim frmLla = HijaDePrincipal("frmLlamamientosOperarios")
+        frm.Hide()
+        Esperar()
+        Dim cc = Ctl(frmLla, "ccFechaEnvio")
+        Dim cal = CType(cc, Control).Controls.OfType(Of MonthCalendar)().Single()
+        Dim dDia = New Date(Today.Year, Today.Month, If(Today.Day = 20, 21, 20))
+        Dim pt = (From y In Enumerable.Range(0, cal.Height) From x In Enumerable.Range(0, cal.Width)
+                  Let h = cal.HitTest(x, y) Where h.HitArea = MonthCalendar.HitArea.Date AndAlso h.Time.Date = dDia Select New Drawing.Point(x, y)).ToList()
+        Dim rDia = New Drawing.Rectangle(pt.Min(Function(p) p.X), pt.Min(Function(p) p.Y), pt.Max(Function(p) p.X) - pt.Min(Function(p) p.X) + 1, pt.Max(Function(p) p.Y) - pt.Min(Function(p) p.Y) + 1)
+        Dim nTinta As Integer
+        Using bmp As New Drawing.Bitmap(rDia.Width, rDia.Height)
+            Using g = Drawing.Graphics.FromImage(bmp)
+                g.CopyFromScreen(cal.PointToScreen(rDia.Location), Drawing.Point.Empty, rDia.Size)
+            End Using
+            nTinta = (From y In Enumerable.Range(0, bmp.Height) From x In Enumerable.Range(0, bmp.Width) Where bmp.GetPixel(x, y).GetBrightness() < 0.5).Count()
+        End Using
+        Clic(cal, rDia.X + rDia.Width \ 2, rDia.Y + rDia.Height \ 2)
+        Esperar()
+        Dim vFecha = cc.EditValue
+        frmLla.Close()
+        frm.Close()
+        Assert.True(nTinta > 5, "píxeles del número del día: " & nTinta & " en " & rDia.ToString())
+        Assert.Equal(dDia, CDate(vFecha))
+    End Sub
+
     ' J51 (Almacén > Agrupaciones): el formato de etiquetas que se entrega se elige en su desplegable y, con doble clic en el
     ' código de cada agrupación, su etiqueta sale en PDF con el código.
     <Fact>

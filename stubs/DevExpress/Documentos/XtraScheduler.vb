@@ -492,8 +492,12 @@ Namespace DevExpress.XtraScheduler
             Set(value As DateTime)
                 _start = value.Date
                 Refrescar()
+                RaiseEvent InicioCambiado(Me, EventArgs.Empty)
             End Set
         End Property
+
+        ''' <summary>Las fechas que se ven han cambiado: el DateNavigator enlazado las sigue.</summary>
+        Friend Event InicioCambiado As EventHandler
 
         Public Property DataStorage As SchedulerStorage
             Get
@@ -635,10 +639,11 @@ Namespace DevExpress.XtraScheduler
         Implements ISupportInitialize
 
         Private iniciando As Boolean
+        Private WithEvents _scheduler As SchedulerControl
 
         Public Event EditValueChanged As EventHandler
 
-        ' Picking a day moves the linked scheduler to it (not while the designer sets the first date).
+        ' Picking a day moves the linked scheduler to it (not while the designer sets the first date, nor while it follows the scheduler).
         Public Sub New()
             Dim calendario As MonthCalendar = Controls.OfType(Of MonthCalendar)().FirstOrDefault()
             If calendario IsNot Nothing Then AddHandler calendario.DateChanged, Sub()
@@ -646,6 +651,14 @@ Namespace DevExpress.XtraScheduler
                                                                                     If SchedulerControl IsNot Nothing Then SchedulerControl.Start = DateTime
                                                                                     RaiseEvent EditValueChanged(Me, EventArgs.Empty)
                                                                                 End Sub
+        End Sub
+
+        ''' <summary>Como en DevExpress, el navegador enseña las fechas del SchedulerControl enlazado (no la que dejó el diseñador).</summary>
+        Private Sub _scheduler_InicioCambiado(sender As Object, e As EventArgs) Handles _scheduler.InicioCambiado
+            If iniciando OrElse DateTime = _scheduler.Start Then Return
+            iniciando = True
+            DateTime = _scheduler.Start
+            iniciando = False
         End Sub
 
         Public Shadows Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -658,6 +671,13 @@ Namespace DevExpress.XtraScheduler
 
         Public ReadOnly Property Appearance As New Utils.AppearanceObject
         Public Property SchedulerControl As SchedulerControl
+            Get
+                Return _scheduler
+            End Get
+            Set(value As SchedulerControl)
+                _scheduler = value
+            End Set
+        End Property
         Public Property ShowWeekNumbers As Boolean
         Public Property FirstDayOfWeek As DayOfWeek
         Public Property CellPadding As Padding

@@ -510,9 +510,20 @@ Namespace DevExpress.XtraEditors.Controls
         Private ReadOnly _calendar As New MonthCalendar With {.Dock = DockStyle.Fill, .MaxSelectionCount = 1}
 
         Public Sub New()
+            AjustarFuente(_calendar)
             Controls.Add(_calendar)
             Size = New Size(230, 180)
             AddHandler _calendar.DateChanged, Sub(s, e) RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Mono's MonthCalendar makes its day cells Font.Height tall, and libgdiplus leaves out a line taller than its box
+        ''' (DejaVu Sans at 8.25 points: 13 against 14): no day or day name was drawn. It takes the next size whose line fits.</summary>
+        Friend Shared Sub AjustarFuente(cal As MonthCalendar)
+            Using g As Graphics = cal.CreateGraphics()
+                Do While Math.Ceiling(g.MeasureString("0", cal.Font).Height) > cal.Font.Height
+                    cal.Font = New Font(cal.Font.FontFamily, cal.Font.Size + 0.25F)
+                Loop
+            End Using
         End Sub
 
         Public Event EditValueChanged As EventHandler

@@ -544,13 +544,7 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Function CreatePopupContent() As Control
             Dim cal As New MonthCalendar With {.MaxSelectionCount = 1}
-            ' Mono's MonthCalendar makes its day cells Font.Height tall, and libgdiplus leaves out a line taller than its box
-            ' (DejaVu Sans at 8.25 points: 13 against 14): no day or day name was drawn. It takes the next size whose line fits.
-            Using g As Graphics = cal.CreateGraphics()
-                Do While Math.Ceiling(g.MeasureString("0", cal.Font).Height) > cal.Font.Height
-                    cal.Font = New Font(cal.Font.FontFamily, cal.Font.Size + 0.25F)
-                Loop
-            End Using
+            CalendarControl.AjustarFuente(cal)
             AddHandler cal.DateSelected, Sub(s, e) ClosePopup(PopupCloseMode.Normal)
             AddHandler cal.KeyDown, Sub(s, e)
                                         If e.KeyCode = Keys.Enter Then ClosePopup(PopupCloseMode.Normal)
