@@ -274,6 +274,30 @@ Public Class CrmTests
         Assert.Equal({1, 1, 1}, {CInt(dt.Rows(0)(0)), CInt(dt.Rows(0)(1)), CInt(dt.Rows(0)(2))})
     End Sub
 
+    ' J108/J78: una etapa guardada sin colores (0, transparentes) se ve en la barra del selector con su nombre, y un clic en él
+    ' abre el alta de un evento en esa etapa.
+    <Fact>
+    Public Sub EtapaSinColoresSeVeYAbreElAlta()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, nColor1, nColorTexto, bNoMostrarTexto) VALUES (5, 5, 'SIN COLOR', 5, 0, 0, 0)")
+        Dim nEtapa As Integer
+        Dim tmr = AlAbrir("frmAltaEventoCRM", Sub(f) nEtapa = f.nEtapaAltas)
+        Dim frm = CType(AbrirPantalla("frmCRM_II"), Form)
+        Try
+            Dim hcc = CType(Ctl(Ctl(frm, "CtlBarraCrm1"), "PanelCabecera"), Control).Controls("htmlControl5")
+            Dim rTitulo As Drawing.Rectangle
+            Using bmp As New Drawing.Bitmap(hcc.Width, hcc.Height)
+                hcc.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, hcc.Width, hcc.Height))
+                rTitulo = CType(Ctl(CallByName(hcc, "FindElementById", CallType.Method, "Titulo"), "Zona"), Drawing.Rectangle)
+                Assert.True(Enumerable.Range(rTitulo.Left, rTitulo.Width).Any(Function(x) Enumerable.Range(rTitulo.Top, rTitulo.Height).Any(Function(y) bmp.GetPixel(x, y).GetBrightness() < 0.3)))
+            End Using
+            Usuario(Puntero(hcc, rTitulo.X + 5, rTitulo.Y + rTitulo.Height \ 2) & " click 1")
+        Finally
+            tmr.Stop()
+            frm.Close()
+        End Try
+        Assert.Equal(5, nEtapa)
+    End Sub
+
     ' Alta con un nombre vacío primero y edición: crea y amplía las hojas de ruta por día.
     <Fact>
     Public Sub EventoSeDaDeAltaYSeEdita()

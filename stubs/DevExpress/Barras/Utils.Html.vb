@@ -154,11 +154,11 @@ Namespace DevExpress.Utils.Html
             Next
         End Function
 
-        ''' <summary>El fondo que el código fijó al elemento más interior que lo tiene, o Empty.</summary>
+        ''' <summary>El fondo que el código fijó al elemento más interior que lo tiene (no transparente), o Empty.</summary>
         Friend Function FondoDestacado() As Color
             For Each elemento As DxHtmlElement In Visibles()
-                If elemento.Style.BackColor.IsEmpty Then Continue For
-                If Not elemento.Visibles().Any(Function(h) Not h.Style.BackColor.IsEmpty) Then Return elemento.Style.BackColor
+                If elemento.Style.BackColor.A = 0 Then Continue For
+                If Not elemento.Visibles().Any(Function(h) h.Style.BackColor.A > 0) Then Return elemento.Style.BackColor
             Next
             Return Color.Empty
         End Function
@@ -180,9 +180,9 @@ Namespace DevExpress.Utils.Html
             Return elemento
         End Function
 
-        ''' <summary>El color del elemento o, si no tiene, el del primero de sus padres que lo tenga: un texto se ve sobre el fondo de la caja que lo contiene.</summary>
+        ''' <summary>El color del elemento o, si no tiene (o es transparente), el del primero de sus padres que lo tenga: un texto se ve sobre el fondo de la caja que lo contiene.</summary>
         Private Shared Function Heredado(elemento As DxHtmlElement, propiedad As Func(Of DxHtmlElement, Color)) As Color
-            Do While elemento IsNot Nothing AndAlso propiedad(elemento).IsEmpty
+            Do While elemento IsNot Nothing AndAlso propiedad(elemento).A = 0
                 elemento = elemento.ParentElement
             Loop
             Return If(elemento Is Nothing, Color.Empty, propiedad(elemento))
