@@ -484,6 +484,25 @@ Public Class InformesTests
         tmr.Stop()
         Assert.Single(lstMensajes)
     End Sub
+    ' J176: 'Aceptar Contrato' cabe en su barra (de 123 de ancho; DevExpress no tiene menú de desbordamiento) y el ratón lo pulsa
+    ' allí: el contrato se guarda.
+    <Fact>
+    Public Sub AceptarContratoEstaEnSuBarraYGuarda()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9803, 'AYUNTAMIENTO TRES')")
+        Dim tmr = Contestar(DialogResult.OK)
+        Dim frm = Cinta("btnContratos").MdiChildren.OfType(Of frmContratos)().Single()
+        Pestaña(frm, "TabPane2", "TabAltas")
+        Elegir(frm, "slueNombre", "slueViewNombre", "numCdCliente", 9803)
+        frm.txtContrato.Text = "LIMPIEZA COLEGIOS"
+        frm.dtFechaInicio.EditValue = New Date(2026, 1, 1)
+        frm.dtFechaFin.EditValue = New Date(2026, 12, 31)
+        Ctl(frm, "txtBaseImp").EditValue = 100
+        Dim tnp = CType(Ctl(frm, "tnpBarra"), ToolStrip)
+        Dim boton = tnp.Items.Cast(Of ToolStripItem)().Single(Function(b) b.Text = "Aceptar Contrato")
+        Usuario(Puntero(tnp, boton.Bounds.X + boton.Width \ 2, boton.Bounds.Y + boton.Height \ 2) & " click 1")
+        tmr.Stop()
+        Assert.Equal(1, Filas("SELECT numID FROM Contratos WHERE strContrato='LIMPIEZA COLEGIOS'").Rows.Count)
+    End Sub
     ' Elige en la lista desplegable la fila con ese valor (el cierre lanza QueryCloseUp).
     Private Shared Sub Elegir(frm As Object, sSlue As String, sVista As String, sCampo As String, vValor As Object)
         Dim slue = Ctl(frm, sSlue)

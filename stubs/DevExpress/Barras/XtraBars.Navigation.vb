@@ -308,13 +308,13 @@ Namespace DevExpress.XtraBars.Navigation
 
         Private _bAjustando As Boolean
 
-        ''' <summary>The pane has no overflow drop-down in DevExpress: when the buttons that show their name for missing art do not fit,
-        ''' they narrow alike (the name clipped, whole in its tooltip) so that every button stays in the pane.</summary>
+        ''' <summary>The pane has no overflow drop-down in DevExpress: when the buttons with a text (their caption, or their name for
+        ''' missing art) do not fit, they narrow alike (the text clipped, whole in its tooltip) so that every button stays in the pane.</summary>
         Protected Overrides Sub OnLayout(e As LayoutEventArgs)
             If Not _bAjustando Then
                 _bAjustando = True
                 Try
-                    Dim lstNombres = Buttons.Where(Function(b) b.Vista IsNot Nothing AndAlso b.Vista.Available AndAlso b.Caption = "" AndAlso b.Vista.Text <> "").Select(Function(b) b.Vista).ToList()
+                    Dim lstNombres = Buttons.Where(Function(b) b.Vista IsNot Nothing AndAlso b.Vista.Available AndAlso b.Vista.Text <> "").Select(Function(b) b.Vista).ToList()
                     For Each boton In lstNombres
                         boton.AutoSize = True
                     Next
