@@ -810,6 +810,32 @@ Public Class InformesTests
             Environment.CurrentDirectory = sDirAnterior
         End Try
     End Sub
+    ' J175: los botones de arriba de Unir PDFs (de 17 de alto) enseñan su texto; el ratón pulsa 'Seleccionar Archivo PDF' y el PDF
+    ' elegido entra en la lista.
+    <Fact>
+    Public Sub LosBotonesDeUnirPdfsEnseñanSuTexto()
+        Dim sCarpeta = IO.Path.Combine(IO.Path.GetTempPath(), "h8-botones-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(sCarpeta, "C:", "temp"))
+        Dim sDirAnterior = Environment.CurrentDirectory
+        Environment.CurrentDirectory = sCarpeta
+        Try
+            Dim sUno = IO.Path.Combine(sCarpeta, "uno.pdf")
+            CrearPdf(sUno, "PAGINA UNO")
+            Dim frm = Cinta("btnUnirPdf").MdiChildren.OfType(Of Informes.frmUnirPdf)().Single()
+            Dim cmd = CType(Ctl(frm, "cmdArchivoPdf"), Control)
+            Using bmp As New Drawing.Bitmap(cmd.Width, cmd.Height)
+                cmd.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, cmd.Width, cmd.Height))
+                Assert.True(Enumerable.Range(4, cmd.Width - 8).Any(Function(x) bmp.GetPixel(x, cmd.Height \ 2).GetBrightness() < 0.3))
+            End Using
+            Dim tmr = ElegirEnDialogo(sUno)
+            Usuario(Puntero(cmd, cmd.Width \ 2, cmd.Height \ 2) & " click 1")
+            tmr.Stop()
+            Assert.Equal({sUno}, CType(Ctl(frm, "lbcListapdfRuta"), ListBox).Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToArray())
+            frm.Close()
+        Finally
+            Environment.CurrentDirectory = sDirAnterior
+        End Try
+    End Sub
     ' Pulsa un botón de la barra de una ventana de herramientas de oficina (objSuite).
     Private Sub BotonVentana(frm As Form, sTexto As String, Optional sRutaDialogo As String = Nothing)
         Dim tmr = If(sRutaDialogo Is Nothing, Nothing, ElegirEnDialogo(sRutaDialogo))

@@ -557,6 +557,16 @@ Namespace DevExpress.XtraEditors
         Public Property ToolTip As String = ""
         Public Property ToolTipTitle As String = ""
         Public Property SuperTip As SuperToolTip
+
+        ''' <summary>DevExpress draws the caption whatever the button's height, clipped; Mono's Button leaves out a line taller than its
+        ''' inner box (the height less 8). A button that shows only its image, whose art is missing here, shows its tooltip or its name instead.</summary>
+        Protected Overrides Sub OnPaint(pevent As PaintEventArgs)
+            MyBase.OnPaint(pevent)
+            Dim texto As String = If(Text <> "", Text, If(ImageOptions.Dada, If(ToolTip <> "", ToolTip, Name), ""))
+            If texto = "" OrElse (texto = Text AndAlso Font.Height < ClientSize.Height - 8) Then Return
+            TextRenderer.DrawText(pevent.Graphics, texto, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText),
+                                  TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.WordBreak)
+        End Sub
     End Class
 
     ''' <summary>A button that shows a drop-down (a PopupMenu) under it.</summary>
