@@ -324,6 +324,46 @@ Public Class AlquilerTests
         Assert.Contains("Introduzca la Fecha de Inicio del Evento", lstMensajes)
     End Sub
 
+    ' J132: la orden de un pedido sin tipo de evento (como la que da CREAR EVENTO de 'Control de Eventos') se pinta como ficha en
+    ' 'Control Material Alquilado' y el clic derecho del ratón en ella abre el menú de sus acciones (Ver Orden de Carga...).
+    <Fact>
+    Public Sub LaFichaDeUnaOrdenSinTipoDeEventoSePintaYAbreSusAcciones()
+        Dim f = programa.Funciones
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
+        f.ExecuteSql("DELETE FROM AvisosAlquiler")
+        CrearPedidoAlquiler("PA-SINTIPO", "MESA", 1)
+        f.EjecutarSqlParam("UPDATE PedClientes SET fecFechaSolicitud=@p0 WHERE strNumPedido='PA-SINTIPO'", Today.AddDays(1))
+        Call New clsOrdenCarga().CrearOrdenCargaEAN("PA-SINTIPO")
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmI = Application.OpenForms.OfType(Of frmIniciarAvisosAlquiler)().FirstOrDefault(Function(x) x.Visible)
+                                 If frmI Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 frmI.dtFechaInicio.EditValue = Today.AddDays(-1)
+                                 frmI.dtFechaFin.EditValue = Today.AddDays(7)
+                                 Llamar(frmI, "btnActuFechas_Click", frmI, EventArgs.Empty)
+                             End Sub
+        tmr.Start()
+        MostrarPrincipal()
+        Llamar(New frmMain(""), "btnAvisosAlquileres_ItemClick", Nothing, Nothing)
+        tmr.Stop()
+        Dim frmA = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).MdiChildren.OfType(Of frmAvisosAlquilerNEW)().Single()
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        Try
+            Dim vista = CType(Miembro(frmA, "grdEventosView"), DevExpress.XtraGrid.Views.Tile.TileView)
+            Dim nFila = Enumerable.Range(0, vista.RowCount).First(Function(i) CStr(vista.GetRowCellValue(i, "strNumDocumento")) = "PA-SINTIPO")
+            Dim pt = PuntoDeCelda(vista, nFila, "strNumDocumento")
+            Usuario("mousemove " & pt.X & " " & pt.Y & " click 3")
+            Dim menu = CType(Miembro(Miembro(frmA, "PopupMenu1"), "_menu"), ContextMenuStrip)
+            Assert.True(menu.Visible)
+            Assert.Contains("Ver Orden de Carga", menu.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
+            menu.Close()
+        Finally
+            frmA.Close()
+        End Try
+    End Sub
+
     ' J137: 'Material Perdido': devolver al almacén deja la unidad disponible; facturar pide cliente y, con él, crea la factura del
     ' artículo y lo saca del stock; eliminar lo quita de la lista.
     <Fact>

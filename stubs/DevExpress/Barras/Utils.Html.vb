@@ -56,9 +56,9 @@ Namespace DevExpress.Utils.Html
             BackColor = color
         End Sub
 
-        ''' <summary>Colores con nombre, como "@Red".</summary>
+        ''' <summary>Colores con nombre, como "@Red"; sin color (Nothing), ninguno.</summary>
         Public Sub SetBackgroundColor(color As String)
-            BackColor = System.Drawing.Color.FromName(color.TrimStart("@"c))
+            BackColor = If(String.IsNullOrEmpty(color), System.Drawing.Color.Empty, System.Drawing.Color.FromName(color.TrimStart("@"c)))
         End Sub
 
         Public Sub SetForeColor(color As Color)

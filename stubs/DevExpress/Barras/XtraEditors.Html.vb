@@ -19,7 +19,11 @@ Namespace DevExpress.XtraEditors
                                                                           _raiz = Nothing
                                                                           Invalidate()
                                                                       End Sub}
-                    AddHandler Paint, Sub(sender, e) Raiz.Pintar(e.Graphics, ClientRectangle, Font, _dataContext)
+                    ' A template whose resource is a blank placeholder here shows the control's name instead, to be found (as a button with missing art).
+                    AddHandler Paint, Sub(sender, e)
+                                          If _htmlTemplate.Template = "" Then TextRenderer.DrawText(e.Graphics, Name, Font, ClientRectangle, ForeColor, TextFormatFlags.HorizontalCenter)
+                                          Raiz.Pintar(e.Graphics, ClientRectangle, Font, _dataContext)
+                                      End Sub
                     AddHandler MouseClick, AddressOf AlPulsar
                 End If
                 Return _htmlTemplate
