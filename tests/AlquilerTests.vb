@@ -352,7 +352,9 @@ Public Class AlquilerTests
         Threading.Thread.CurrentThread.CurrentCulture = culAnterior
         Try
             Dim vista = CType(Miembro(frmA, "grdEventosView"), DevExpress.XtraGrid.Views.Tile.TileView)
+            Esperar()
             Dim nFila = Enumerable.Range(0, vista.RowCount).First(Function(i) CStr(vista.GetRowCellValue(i, "strNumDocumento")) = "PA-SINTIPO")
+            Rejilla(vista.GridControl).FirstDisplayedScrollingRowIndex = nFila ' la rueda del ratón la trae a la vista
             Dim pt = PuntoDeCelda(vista, nFila, "strNumDocumento")
             Usuario("mousemove " & pt.X & " " & pt.Y & " click 3")
             Dim menu = CType(Miembro(Miembro(frmA, "PopupMenu1"), "_menu"), ContextMenuStrip)

@@ -294,6 +294,7 @@ Public Class CrmTests
         Finally
             tmr.Stop()
             frm.Close()
+            programa.Funciones.EjecutarSqlParam("DELETE FROM CRM WHERE ID=5") ' las etapas nuevas de otras pruebas siguen a las suyas
         End Try
         Assert.Equal(5, nEtapa)
     End Sub

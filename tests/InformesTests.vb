@@ -502,6 +502,7 @@ Public Class InformesTests
         Usuario(Puntero(tnp, boton.Bounds.X + boton.Width \ 2, boton.Bounds.Y + boton.Height \ 2) & " click 1")
         tmr.Stop()
         Assert.Equal(1, Filas("SELECT numID FROM Contratos WHERE strContrato='LIMPIEZA COLEGIOS'").Rows.Count)
+        programa.Funciones.EjecutarSqlParam("DELETE FROM Contratos WHERE strContrato='LIMPIEZA COLEGIOS'") ' J176 cuenta los contratos
     End Sub
     ' Elige en la lista desplegable la fila con ese valor (el cierre lanza QueryCloseUp).
     Private Shared Sub Elegir(frm As Object, sSlue As String, sVista As String, sCampo As String, vValor As Object)
