@@ -484,6 +484,26 @@ Public Class InformesTests
         tmr.Stop()
         Assert.Single(lstMensajes)
     End Sub
+    ' J176: 'Aceptar Contrato' cabe en su barra (de 123 de ancho; DevExpress no tiene menú de desbordamiento) y el ratón lo pulsa
+    ' allí: el contrato se guarda.
+    <Fact>
+    Public Sub AceptarContratoEstaEnSuBarraYGuarda()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9803, 'AYUNTAMIENTO TRES')")
+        Dim tmr = Contestar(DialogResult.OK)
+        Dim frm = Cinta("btnContratos").MdiChildren.OfType(Of frmContratos)().Single()
+        Pestaña(frm, "TabPane2", "TabAltas")
+        Elegir(frm, "slueNombre", "slueViewNombre", "numCdCliente", 9803)
+        frm.txtContrato.Text = "LIMPIEZA COLEGIOS"
+        frm.dtFechaInicio.EditValue = New Date(2026, 1, 1)
+        frm.dtFechaFin.EditValue = New Date(2026, 12, 31)
+        Ctl(frm, "txtBaseImp").EditValue = 100
+        Dim tnp = CType(Ctl(frm, "tnpBarra"), ToolStrip)
+        Dim boton = tnp.Items.Cast(Of ToolStripItem)().Single(Function(b) b.Text = "Aceptar Contrato")
+        Usuario(Puntero(tnp, boton.Bounds.X + boton.Width \ 2, boton.Bounds.Y + boton.Height \ 2) & " click 1")
+        tmr.Stop()
+        Assert.Equal(1, Filas("SELECT numID FROM Contratos WHERE strContrato='LIMPIEZA COLEGIOS'").Rows.Count)
+        programa.Funciones.EjecutarSqlParam("DELETE FROM Contratos WHERE strContrato='LIMPIEZA COLEGIOS'") ' J176 cuenta los contratos
+    End Sub
     ' Elige en la lista desplegable la fila con ese valor (el cierre lanza QueryCloseUp).
     Private Shared Sub Elegir(frm As Object, sSlue As String, sVista As String, sCampo As String, vValor As Object)
         Dim slue = Ctl(frm, sSlue)
@@ -789,6 +809,32 @@ Public Class InformesTests
             Assert.Contains("PAGINA DOS", TextoPagina(lector, 1))
             Assert.Contains("PAGINA UNO", TextoPagina(lector, 3))
             lector.Close()
+            frm.Close()
+        Finally
+            Environment.CurrentDirectory = sDirAnterior
+        End Try
+    End Sub
+    ' J175: los botones de arriba de Unir PDFs (de 17 de alto) enseñan su texto; el ratón pulsa 'Seleccionar Archivo PDF' y el PDF
+    ' elegido entra en la lista.
+    <Fact>
+    Public Sub LosBotonesDeUnirPdfsEnseñanSuTexto()
+        Dim sCarpeta = IO.Path.Combine(IO.Path.GetTempPath(), "h8-botones-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(sCarpeta, "C:", "temp"))
+        Dim sDirAnterior = Environment.CurrentDirectory
+        Environment.CurrentDirectory = sCarpeta
+        Try
+            Dim sUno = IO.Path.Combine(sCarpeta, "uno.pdf")
+            CrearPdf(sUno, "PAGINA UNO")
+            Dim frm = Cinta("btnUnirPdf").MdiChildren.OfType(Of Informes.frmUnirPdf)().Single()
+            Dim cmd = CType(Ctl(frm, "cmdArchivoPdf"), Control)
+            Using bmp As New Drawing.Bitmap(cmd.Width, cmd.Height)
+                cmd.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, cmd.Width, cmd.Height))
+                Assert.True(Enumerable.Range(4, cmd.Width - 8).Any(Function(x) bmp.GetPixel(x, cmd.Height \ 2).GetBrightness() < 0.3))
+            End Using
+            Dim tmr = ElegirEnDialogo(sUno)
+            Usuario(Puntero(cmd, cmd.Width \ 2, cmd.Height \ 2) & " click 1")
+            tmr.Stop()
+            Assert.Equal({sUno}, CType(Ctl(frm, "lbcListapdfRuta"), ListBox).Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToArray())
             frm.Close()
         Finally
             Environment.CurrentDirectory = sDirAnterior
