@@ -111,19 +111,16 @@ Partial Public Class ctlAsignarOperariosCRM
     ''' </summary>
     Private bSoloUnaVez As Boolean
     ''' <summary>
-    ''' This list starts as Nothing and must be assigned before it is enumerated or added to.
-    ''' </summary>
-    ''' <summary>
     ''' Both lists start as empty instances rather than Nothing, so any read before data is loaded
     ''' sees zero items instead of failing.
     ''' </summary>
-    Dim Eventos As List(Of cEventos)
+    Dim Eventos As New List(Of cEventos)
     Private bCanceloCambio As Boolean
     Dim sAntiguoValor As String
     ''' <summary>
-    ''' Like Eventos, this list starts as Nothing, and nCdOper starts at 0.
+    ''' Like Eventos, this list starts empty, and nCdOper starts at 0.
     ''' </summary>
-    Dim Operarios As List(Of cOperarios)
+    Dim Operarios As New List(Of cOperarios)
     Dim nCdOper As Long
 
 

@@ -18,7 +18,10 @@ Partial Public Class frmCRM
             .CargarEspaciosCustom(slueEspacioView, slueEspacio)
             .CargarGruposCRM(slueEtapaView, slueEtapa)
         End With
-        ' Los documentos del evento empiezan en consulta, que es lo que piden sus altas (bbPedCli, AbrirCRM).
+        ' Los documentos del evento se inicializan como en sus pantallas (frmPresupuestosClientes, frmPedidosClientes) y
+        ' empiezan en consulta, que es lo que piden sus altas (bbPedCli, AbrirCRM).
+        CtlPresuEventos1.InicializaCtl()
+        CtlPedidosEvento1.InicializaCtl()
         CtlPresuEventos1.CtlBarraMtoGestion1.ControlModo("CONSULTAS")
         CtlPedidosEvento1.CtlBarraMtoGestion1.ControlModo("CONSULTAS")
     End Sub

@@ -11,6 +11,7 @@ Partial Class frmCRM
         cboTipoDoc.Properties.AutoHeight = False
         cboTipoDoc.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         cboTipoDoc.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        cboTipoDoc.Properties.Items.AddRange(New Object() {"Presupuesto", "Pedido", "Albarán", "Factura", "Presupuesto Proveedor", "Pedido Proveedor", "Albarán Proveedor", "Factura Proveedor"})
         cboTipoDoc.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
         cboTipoDoc.Size = New Size(150, 30)
         cboTipoDoc.TabIndex = 2478
