@@ -487,7 +487,11 @@ Public Class CrmTests
         programa.Funciones.EjecutarSqlParam("INSERT INTO ConAlbClientes (nIdConAlbCliente, strNumAlbaran, sNumPedido, strReferencia) VALUES (9100, 'AV910', 'PV910', 'SILLA')")
         Dim frm = AbrirFicha(910)
         PulsarEnFicha(frm, "cmdInfoVincular")
-        Ctl(frm, "cboTipoDoc").Text = "Pedido"
+        Dim cboTipo = CType(Ctl(frm, "cboTipoDoc"), Control) ' el tipo se elige en su lista, con el ratón (su botón, luego "Pedido")
+        Usuario(Puntero(cboTipo, cboTipo.Width - 4, cboTipo.Height \ 2) & " click 1")
+        Dim lstTipos = CType(Ctl(cboTipo, "PopupContent"), ListBox)
+        Dim rPedido = lstTipos.GetItemRectangle(lstTipos.FindStringExact("Pedido"))
+        Usuario(Puntero(lstTipos, rPedido.X + 10, rPedido.Y + rPedido.Height \ 2) & " click 1")
         PulsarEnFicha(frm, "cmdVincularDoc")
         Assert.Contains(lstMensajes, Function(s) s.StartsWith("Debe Seleccionar un Documento"))
         Ctl(frm, "slueDocPendientes").EditValue = "PV910"
@@ -798,6 +802,58 @@ Public Class CrmTests
         Dim dr = dt.Rows.Cast(Of DataRow).Single(Function(r) r("Evento").ToString().StartsWith("GANTT"))
         Assert.Equal({"GANTT UNO (SALA)", Today.AddDays(5).ToString("d")}, {CStr(dr("Evento")), CDate(dr("fFechaEventoFin")).ToString("d")})
         frm.Close()
+    End Sub
+
+    ' J110/J78: en la ficha del evento, Presupuesto abre el presupuesto del evento en alta; la referencia tecleada con Intro, su
+    ' cantidad y OK hacen la línea en el almacén del presupuesto y Validar lo guarda unido al evento.
+    <Fact>
+    Public Sub PresupuestoDelEventoTomaLineasTecleadas()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (950, 1, 1, 950, 1, 'BODA TECLEADA', 'FINCA', @p0, @p0)", New Date(2027, 6, 12))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, numCdFormaPago) VALUES (950, 'CLIENTE CONTADO', 1)")
+        If Filas("SELECT strReferencia FROM Articulos WHERE strReferencia='SILLA950'").Rows.Count = 0 Then programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numPVP) VALUES ('SILLA950', 'SILLA PLEGABLE', 10)")
+        Dim lstErrores As New List(Of Exception)
+        Dim manejador As Threading.ThreadExceptionEventHandler = Sub(s, e) lstErrores.Add(e.Exception)
+        AddHandler Application.ThreadException, manejador
+        Dim frm = AbrirFicha(950)
+        IrAPestaña(frm, 1)
+        Usuario(Puntero(CType(Ctl(frm, "ddPreCli"), Control), 10, 5) & " click 1")
+        Dim ctlPre = Ctl(frm, "CtlPresuEventos1")
+        Usuario(Puntero(CType(Ctl(ctlPre, "txtReferencia"), Control), 10, 5) & " click 1", "type SILLA950", "key Return", "type 20", "key Return")
+        Usuario(Puntero(CType(Ctl(ctlPre, "btnOK"), Control), 5, 5) & " click 1")
+        Clicar(Ctl(Ctl(ctlPre, "CtlBarraMtoGestion1"), "aceValidar"))
+        RemoveHandler Application.ThreadException, manejador
+        Assert.Empty(lstErrores)
+        Dim dt = Filas("SELECT ConPreClientes.strReferencia, ConPreClientes.numCantidad, ConPreClientes.numCdAlmacen FROM PreClientes INNER JOIN ConPreClientes ON PreClientes.strNumPresupuesto = ConPreClientes.strNumPresupuesto WHERE PreClientes.numIdEvento=950")
+        Assert.Equal({"SILLA950", "20", "1"}, {CStr(dt.Rows(0)(0)), CStr(CDec(dt.Rows(0)(1))), CStr(dt.Rows(0)(2))})
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
+    ' J109/J170: en la hoja de ruta del evento, ASIGNAR OPERARIOS enseña sus días; el clic en el día y luego en el operario
+    ' (de un oficio, activo) lo pone en la hoja de ruta de ese día.
+    <Fact>
+    Public Sub OperarioSeAsignaALaHojaDeRutaDelEvento()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        With programa.Funciones
+            .EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (951, 1, 1, 1, 1, 'BODA OPERARIOS', 'FINCA', @p0, @p0)", New Date(2027, 6, 14))
+            .EjecutarSqlParam("INSERT INTO CRM_Eventos_Info (numID, numIdEvento, numIdProyecto, sDescriProyecto) VALUES (951, 951, 1, 'MONTAJE')")
+            .EjecutarSqlParam("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento, bDiaTrabajo) VALUES ('HR951', 951, @p0, 1)", New Date(2027, 6, 14))
+            If Filas("SELECT numCdTecnico FROM Tecnicos WHERE numCdTecnico=95").Rows.Count = 0 Then .EjecutarSqlParam("INSERT INTO Tecnicos (numCdTecnico, strDescripcion) VALUES (95, 'RIGGER')")
+            .EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre, strApellidos, numCdTecnico, bolActivo, numPrecioDia) VALUES (951, 'AAA RIGGER', 'PRUEBA', 95, 1, 90)")
+        End With
+        Dim frm = AbrirFicha(951)
+        IrAPestaña(frm, 3)
+        PulsarEnFicha(frm, "cmdAsignarOper")
+        Dim ctlAsig = Ctl(frm, "CtlAsignarOperariosCRM1")
+        Dim vistaDias = Ctl(ctlAsig, "TileEventosView")
+        Clic(CType(frm, Control), PuntoDeCelda(vistaDias, 0, vistaDias.VisibleColumns(0).FieldName))
+        Dim vistaOper = Ctl(ctlAsig, "TileViewOperarios")
+        Dim nFila = Enumerable.Range(0, vistaOper.RowCount).First(Function(i) CLng(vistaOper.GetRowCellValue(i, "numCdOperario")) = 951)
+        Clic(CType(frm, Control), PuntoDeCelda(vistaOper, nFila, vistaOper.VisibleColumns(0).FieldName))
+        Assert.Equal({"HR951", "AAA RIGGER PRUEBA"}, Filas("SELECT strNumHojaRuta, strNomOperario FROM CRM_HojasRuta_Operarios WHERE numIdEvento=951 AND numCdOperario=951").Rows(0).ItemArray.Select(Function(o) CStr(o)))
+        CerrarFicha(frm)
+        tmr.Stop()
     End Sub
 
     ' Presupuesto del evento abierto en la ficha (como la rejilla de documentos): Crear descripciones con IA las pide al servicio de OpenAI (UrlApiOpenAI) y Aceptar las guarda en sus líneas.
