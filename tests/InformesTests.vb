@@ -344,6 +344,26 @@ Public Class InformesTests
         Assert.True(CBool(Filas("SELECT bolRealizada FROM TareasUsuarios WHERE numID=9602").Rows(0)(0)))
     End Sub
 
+    ' J180 con el ratón: un clic en el indicador de una tarea la enfoca; Suprimir y Sí marcan esa como realizada, no la enfocada antes.
+    <Fact>
+    Public Sub SuprimirMarcaLaTareaElegidaPorSuIndicador()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO TareasUsuarios (numID, fecFecha, strTarea, nIdUsuarioEnvia, strNombreUsuEnvia, nIdUsuarioRecibe, strNombreUsuRecibe, strPrioridad, bolRealizada) VALUES (9603, @p0, 'Llamar al cliente', 1, 'Administrador', 1, 'Administrador', 'Normal', 0), (9604, @p0, 'Preparar montaje', 1, 'Administrador', 1, 'Administrador', 'Normal', 0)", Today)
+        Dim tmrMsg = Contestar(DialogResult.Yes)
+        Dim tmr = EnDialogo("frmTareas", Sub(frm)
+                                             Dim g = Rejilla(Ctl(frm, "GridTareas"))
+                                             Dim nCol = g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = "Tarea").Index
+                                             Dim nFila = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(nCol).Value) = "Preparar montaje").Index
+                                             Dim rFila = g.GetRowDisplayRectangle(nFila, False)
+                                             Clic(g, g.RowHeadersWidth \ 2, rFila.Y + rFila.Height \ 2)
+                                             Teclas(g, "Delete")
+                                             Esperar()
+                                         End Sub)
+        Cinta("btiTareas")
+        tmr.Stop()
+        tmrMsg.Stop()
+        Assert.Equal({False, True}, Filas("SELECT bolRealizada FROM TareasUsuarios WHERE numID IN (9603, 9604) ORDER BY numID").Rows.Cast(Of DataRow)().Select(Function(r) CBool(r(0))).ToArray())
+    End Sub
+
     ' J183: conversaciones de la ficha de un transportista (botón Conversaciones): sin texto no se guarda; cada nota queda con su usuario.
     <Fact>
     Public Sub ConversacionesDeUnaFicha()

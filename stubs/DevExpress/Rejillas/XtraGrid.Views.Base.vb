@@ -1036,7 +1036,16 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler g.KeyDown, Sub(s, e) If EsPrincipal(g) Then LanzarTecla(e)
             AddHandler g.DoubleClick, Sub(s, e) If EsPrincipal(g) Then LanzarDobleClic(e)
             AddHandler g.Click, Sub(s, e) If EsPrincipal(g) Then LanzarClic(e)
-            AddHandler g.MouseDown, Sub(s, e) If EsPrincipal(g) Then LanzarRatonAbajo(EnRejilla(e.Button, e.Clicks))
+            AddHandler g.MouseDown, Sub(s, e)
+                                        If Not EsPrincipal(g) Then Return
+                                        ' Pulsar el indicador de una fila la enfoca, como una celda (Mono solo la selecciona).
+                                        Dim ht = g.HitTest(e.X, e.Y)
+                                        If ht.Type = DataGridViewHitTestType.RowHeader AndAlso ht.RowIndex >= 0 AndAlso ht.RowIndex <> nFoco Then
+                                            If Not OptionsSelection.MultiSelect Then lSeleccion.Clear()
+                                            CambiarFoco(ht.RowIndex)
+                                        End If
+                                        LanzarRatonAbajo(EnRejilla(e.Button, e.Clicks))
+                                    End Sub
             AddHandler g.Enter, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(True)
             AddHandler g.Leave, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(False)
         End Sub
