@@ -764,6 +764,65 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
+    ' Días Trabajados por Operario (J120) con el ratón: Filtrar agrupa por el operario oculto; cada uno tiene su fila de grupo
+    ' (con su nombre) encima de sus días.
+    <Fact>
+    Public Sub DiasTrabajadosConUnaFilaDeGrupoPorOperario()
+        EventoConOperarios(925, "FERIA925", New Date(2026, 9, 3))
+        Dim frm = AbrirPantalla("frmEventosPorDiasOperarios", "btnEventosPOrdiasOper")
+        Ctl(frm, "dtDeFecha").EditValue = New Date(2026, 9, 1)
+        Ctl(frm, "dtAFecha").EditValue = New Date(2026, 9, 30)
+        Dim btn = CType(Ctl(frm, "btnFiltrar"), Control)
+        Clic(btn, btn.Width \ 2, btn.Height \ 2)
+        Esperar()
+        Dim g = Rejilla(Ctl(frm, "GridEventos"))
+        Assert.Equal({44, 44}, g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Height))
+        Dim r0 = g.GetRowDisplayRectangle(0, False)
+        Using bmp As New Drawing.Bitmap(r0.Width, 22)
+            Using gr = Drawing.Graphics.FromImage(bmp)
+                gr.CopyFromScreen(g.PointToScreen(r0.Location), Drawing.Point.Empty, bmp.Size)
+            End Using
+            Assert.Equal(Drawing.SystemColors.Control.ToArgb(), bmp.GetPixel(bmp.Width - 3, 5).ToArgb())
+            Assert.Contains(Enumerable.Range(0, 300), Function(x) bmp.GetPixel(x, 11).GetBrightness() < 0.3)
+        End Using
+        frm.Close()
+    End Sub
+
+    ' Pagos Operarios Eventos (J121) con el ratón: el botón del detalle de un operario abre sus días; con la rejilla editable, un
+    ' clic en la casilla de un día lo marca pagado.
+    <Fact>
+    Public Sub PagarUnDiaConElBotonDelDetalle()
+        EventoConOperarios(926, "FERIA926", New Date(2026, 9, 9))
+        Dim frm = AbrirPantalla("frmPagosOperarios", "btnNominaServAlqCRM")
+        Ctl(frm, "seAño").EditValue = 2026
+        Ctl(frm, "cboMes").SelectedIndex = 8
+        Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
+        Llamar(Ctl(frm, "nbEditarRejilla"), "Pulsar")
+        Esperar()
+        Dim vista = Ctl(frm, "grdNominaView")
+        Dim g = Rejilla(Ctl(frm, "grdNomina"))
+        Dim h As Integer = vista.LocateByValue("numCdOperario", 2)
+        Dim rFila = g.GetRowDisplayRectangle(h, False)
+        Using bmp As New Drawing.Bitmap(9, 9)
+            Using gr = Drawing.Graphics.FromImage(bmp)
+                gr.CopyFromScreen(g.PointToScreen(New Drawing.Point(g.RowHeadersWidth - 13, rFila.Bottom - 16)), Drawing.Point.Empty, bmp.Size)
+            End Using
+            Assert.True(Enumerable.Range(0, 81).Count(Function(i) bmp.GetPixel(i Mod 9, i \ 9).GetBrightness() < 0.3) >= 20)
+        End Using
+        Clic(g, g.RowHeadersWidth - 9, rFila.Bottom - 11)
+        Esperar()
+        Dim detalle = vista.GetDetailView(h, 0)
+        Assert.NotNull(detalle)
+        Dim gd = CType(Ctl(frm, "grdNomina"), Control).Controls.OfType(Of DataGridView)().First(Function(d) d IsNot g AndAlso d.Visible)
+        Dim nCol = gd.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = CStr(detalle.Columns("bolPagado").Caption)).Index
+        Dim rCasilla = gd.GetCellDisplayRectangle(nCol, CInt(detalle.LocateByValue("numID", 9262)), False)
+        Clic(gd, rCasilla.X + rCasilla.Width \ 2, rCasilla.Y + rCasilla.Height \ 2)
+        Clic(gd, gd.GetCellDisplayRectangle(0, 0, False).X + 5, rCasilla.Y + rCasilla.Height \ 2)
+        Esperar()
+        Assert.True(CBool(Filas("SELECT bolPagado FROM CRM_GastosEvento WHERE numID=9262").Rows(0)(0)))
+        frm.Close()
+    End Sub
+
     ' Resumen Gastos Eventos (J122): Asignar Comisiones pone la del comercial a los eventos sin ella y el resumen da gastos, beneficio y comisión.
     <Fact>
     Public Sub ResumenDeGastosConComisionDelComercial()

@@ -106,6 +106,27 @@ Public Class DisponibilidadTests
         Assert.Contains("La Fecha de Inicio NO Puede ser Mayor que la Fecha Fin", lstMensajes)
     End Sub
 
+    ' J142 con el ratón: Filtrar muestra las columnas del almacén bajo su banda, con la cabecera de dos filas (bandas y columnas) y
+    ' cada título entero, no las 133 columnas del diseño ("…").
+    <Fact>
+    Public Sub LaDisponibilidadMuestraSusCabecerasYBandas()
+        Dim frm = CType(FaltaEnPedidos("TARIMA", "btnDisponibilidad_ItemClick"), frmDisponibilidadMultiAlmacen)
+        frm.slueRef.ShowPopup()
+        Dim vRef = frm.slueRefView
+        vRef.FocusedRowHandle = Enumerable.Range(0, vRef.RowCount).First(Function(i) CStr(vRef.GetRowCellValue(i, "strReferencia")) = "TARIMA")
+        frm.slueRef.ClosePopup()
+        frm.dtFin.EditValue = fec4
+        frm.dtInicio.EditValue = fec1
+        Dim btn = CType(Ctl(frm, "cmdFiltrar"), Control)
+        Clic(btn, btn.Width \ 2, btn.Height \ 2)
+        Esperar()
+        Dim g = Rejilla(Ctl(frm, "grdDisponibilidad"))
+        Assert.Equal({"Fecha", " ", "Dispo.", "Stock", "Presupuestadas", "Pedidas", "Alquiladas", "Pedidas Prov.", "Alq. Prov.", "S.A.T.", "Perdido"}, g.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.HeaderText))
+        Assert.Equal(46, g.ColumnHeadersHeight)
+        Assert.All(g.Columns.Cast(Of DataGridViewColumn)(), Sub(c) Assert.True(TextRenderer.MeasureText(c.HeaderText, g.Font).Width <= c.Width, c.HeaderText))
+        frm.Close()
+    End Sub
+
     ' J143: 'Faltas de Material en Eventos': de pedidos, las líneas del día que falta agrupadas por evento; pulsada una, sus pedidos del día.
     <Fact>
     Public Sub LasFaltasEnEventosListanLosPedidosDelDiaQueFalta()

@@ -100,7 +100,7 @@ Namespace DevExpress.XtraGrid.Columns
             End Set
         End Property
 
-        ''' <summary>Agrupar solo ordena por la columna: los grupos no se dibujan.</summary>
+        ''' <summary>Agrupar ordena por la columna; la vista dibuja una fila de grupo encima de la primera fila de cada valor.</summary>
         Public Property GroupIndex As Integer
             Get
                 Return _groupIndex

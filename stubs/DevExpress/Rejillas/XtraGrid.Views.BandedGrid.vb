@@ -6,7 +6,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 
 Namespace DevExpress.XtraGrid.Views.BandedGrid
 
-    ''' <summary>Vista en tabla con bandas: las columnas de una banda oculta no se muestran.</summary>
+    ''' <summary>Vista en tabla con bandas: los títulos de las bandas encima de los de sus columnas; las columnas de una banda oculta o quitada de la vista no se muestran.</summary>
     Public Class BandedGridView
         Inherits GridView
 
@@ -24,8 +24,30 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
 
         Friend Overrides Function EsMostrable(c As GridColumn) As Boolean
             Dim b = TryCast(c, BandedGridColumn)?.OwnerBand
-            Return c.Visible AndAlso (b Is Nothing OrElse b.Visible)
+            Return c.Visible AndAlso (b Is Nothing OrElse b.Visible AndAlso Bands.Contains(b))
         End Function
+
+        Friend Overrides Function FilasCabecera() As Integer
+            Return If(OptionsView.ShowBands AndAlso Bands.Count > 0, 2, 1)
+        End Function
+
+        ''' <summary>La cabecera de una columna: arriba la parte de su banda (el título centrado en toda la banda), abajo su título.</summary>
+        Friend Overrides Sub PintarCabecera(e As DataGridViewCellPaintingEventArgs, c As DevExpress.XtraGrid.Columns.GridColumn)
+            Dim b = TryCast(c, BandedGridColumn)?.OwnerBand
+            If FilasCabecera() < 2 OrElse b Is Nothing Then Return
+            Dim g = oRejilla
+            Dim lColumnas = g.Columns.Cast(Of DataGridViewColumn)().Where(Function(d) d.Visible AndAlso TryCast(dColumnas(d), BandedGridColumn)?.OwnerBand Is b).ToList()
+            Dim nAntes = lColumnas.TakeWhile(Function(d) d.Index <> e.ColumnIndex).Sum(Function(d) d.Width)
+            Dim rBanda As New Rectangle(e.CellBounds.X - nAntes, e.CellBounds.Y, lColumnas.Sum(Function(d) d.Width), e.CellBounds.Height \ 2)
+            Dim rColumna As New Rectangle(e.CellBounds.X, rBanda.Bottom, e.CellBounds.Width, e.CellBounds.Height - rBanda.Height)
+            e.PaintBackground(e.CellBounds, False)
+            e.Graphics.SetClip(e.CellBounds)
+            e.Graphics.DrawLine(SystemPens.ControlDark, e.CellBounds.Left, rBanda.Bottom - 1, e.CellBounds.Right, rBanda.Bottom - 1)
+            TextRenderer.DrawText(e.Graphics, b.Caption, g.ColumnHeadersDefaultCellStyle.Font, rBanda, SystemColors.ControlText, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+            e.Graphics.ResetClip()
+            TextRenderer.DrawText(e.Graphics, c.Caption, g.ColumnHeadersDefaultCellStyle.Font, rColumna, SystemColors.ControlText, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+            e.Handled = True
+        End Sub
     End Class
 
     ''' <summary>Las columnas de una vista con bandas, que son columnas de banda.</summary>

@@ -824,12 +824,13 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         ''' <summary>Valor de un total sobre las filas visibles (Custom lo calcula el programa en CustomSummaryCalculate).</summary>
-        Friend Function CalcularTotal(item As DevExpress.XtraGrid.GridSummaryItem) As Object
+        Friend Function CalcularTotal(item As DevExpress.XtraGrid.GridSummaryItem, Optional nDesde As Integer = 0, Optional nHasta As Integer = -1) As Object
             Dim c = If(Columns(item.FieldName), item.Columna)
+            If nHasta < 0 Then nHasta = RowCount - 1
             If item.SummaryType = SummaryItemType.Custom Then
                 Dim e As New CustomSummaryEventArgs(CustomSummaryProcess.Start, item, DevExpress.XtraGrid.GridControl.InvalidRowHandle, Nothing, Nothing)
                 LanzarTotal(e)
-                For h = 0 To RowCount - 1
+                For h = nDesde To nHasta
                     e = New CustomSummaryEventArgs(CustomSummaryProcess.Calculate, item, h, If(c Is Nothing, GetRowCellValue(h, item.FieldName), GetRowCellValue(h, c)), e.TotalValue)
                     LanzarTotal(e)
                 Next
@@ -837,9 +838,9 @@ Namespace DevExpress.XtraGrid.Views.Base
                 LanzarTotal(e)
                 Return e.TotalValue
             End If
-            If item.SummaryType = SummaryItemType.Count Then Return RowCount
+            If item.SummaryType = SummaryItemType.Count Then Return nHasta - nDesde + 1
             Dim nTotal As Decimal, nCuenta As Integer
-            For h = 0 To RowCount - 1
+            For h = nDesde To nHasta
                 Dim v = If(c Is Nothing, GetRowCellValue(h, item.FieldName), GetRowCellValue(h, c))
                 If v Is Nothing OrElse TypeOf v Is DBNull OrElse Not IsNumeric(v) Then Continue For
                 nTotal += Convert.ToDecimal(v)
@@ -920,6 +921,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     g.MultiSelect = OptionsSelection.MultiSelect
                     g.ColumnHeadersVisible = OptionsView.ShowColumnHeaders
                     g.RowHeadersVisible = OptionsView.ShowIndicator
+                    g.ColumnHeadersHeight = 23 * FilasCabecera()
                     g.AutoSizeColumnsMode = If(OptionsView.ColumnAutoWidth, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
                     g.DataSource = oLista
                 Finally
@@ -970,8 +972,10 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler g.SelectionChanged, Sub(s, e) If EsPrincipal(g) Then TomarSeleccionRejilla()
             AddHandler g.DataBindingComplete, Sub(s, e)
                                                   bPendienteFoco = False
-                                                  If g Is oRejilla AndAlso EnPantalla() Then SincronizarFoco()
+                                                  If g Is oRejilla AndAlso EnPantalla() Then SincronizarFoco() : AjustarFilas(g)
                                               End Sub
+            AddHandler g.RowPostPaint, Sub(s, e) If g Is oRejilla AndAlso EnPantalla() AndAlso e.RowIndex >= 0 Then PintarFila(e)
+            AddHandler g.CellPainting, Sub(s, e) If g Is oRejilla AndAlso EnPantalla() AndAlso e.RowIndex < 0 AndAlso e.ColumnIndex >= 0 Then PintarCabecera(e, ColumnaDe(e.ColumnIndex))
             AddHandler g.CellFormatting, Sub(s, e)
                                              If g IsNot oRejilla OrElse Not EnPantalla() OrElse e.RowIndex < 0 Then Return
                                              Dim c = ColumnaDe(e.ColumnIndex)
@@ -1072,6 +1076,22 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Function
 
         Friend Overridable Sub AplicarEstilo(h As Integer, c As GridColumn, valor As Object, estilo As DataGridViewCellStyle)
+        End Sub
+
+        ''' <summary>Filas de la cabecera de columnas (las vistas con bandas ponen encima la de las bandas).</summary>
+        Friend Overridable Function FilasCabecera() As Integer
+            Return 1
+        End Function
+
+        Friend Overridable Sub PintarCabecera(e As DataGridViewCellPaintingEventArgs, c As GridColumn)
+        End Sub
+
+        ''' <summary>Lo que la vista dibuja sobre una fila ya pintada (filas de grupo, botón del detalle).</summary>
+        Friend Overridable Sub PintarFila(e As DataGridViewRowPostPaintEventArgs)
+        End Sub
+
+        ''' <summary>Alto de cada fila del DataGridView tras enlazarlo (la que abre grupos deja sitio a sus filas de grupo).</summary>
+        Friend Overridable Sub AjustarFilas(g As DataGridView)
         End Sub
 
         Friend Overridable Sub AlPulsarCelda(h As Integer, c As GridColumn, e As MouseEventArgs, Optional bDoble As Boolean = False)

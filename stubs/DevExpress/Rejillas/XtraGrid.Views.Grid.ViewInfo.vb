@@ -32,7 +32,7 @@ Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
         End Property
     End Class
 
-    ''' <summary>La fila de grupo que se dibuja (no se lanza: no hay grupos).</summary>
+    ''' <summary>La fila de grupo que se dibuja (CustomDrawGroupRow no se lanza).</summary>
     Public Class GridGroupRowInfo
         Public Property RowHandle As Integer
         Public Property Column As GridColumn

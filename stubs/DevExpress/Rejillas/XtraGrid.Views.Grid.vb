@@ -150,7 +150,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             GroupSummary = New DevExpress.XtraGrid.GridSummaryItemCollection(Nothing, Me)
         End Sub
 
-        ''' <summary>Sin agrupar no hay grupos que abrir o cerrar.</summary>
+        ''' <summary>Los grupos se muestran siempre abiertos: no hay grupos que abrir o cerrar.</summary>
         Public Sub ExpandAllGroups()
         End Sub
 
@@ -250,11 +250,77 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RaiseEvent RowCellStyle(Me, New RowCellStyleEventArgs(h, c, valor, oApariencia))
             If Not oApariencia.BackColor.IsEmpty Then estilo.BackColor = oApariencia.BackColor
             If Not oApariencia.ForeColor.IsEmpty Then estilo.ForeColor = oApariencia.ForeColor
+            ' Los datos de la fila van debajo de las filas de grupo que empiezan en ella.
+            If GroupCount > 0 Then estilo.Padding = New Padding(0, oRejilla.RowTemplate.Height * GruposQueEmpiezan(h).Count, 0, 0)
             If oApariencia.Font IsNot AppearanceObject.DefaultFont OrElse oApariencia.FontStyleDelta <> FontStyle.Regular Then
                 Dim f = If(oApariencia.Font IsNot AppearanceObject.DefaultFont, oApariencia.Font, If(estilo.Font, oRejilla.Font))
                 estilo.Font = New Font(f, f.Style Or oApariencia.FontStyleDelta)
             End If
         End Sub
+
+        ''' <summary>Las columnas de agrupar, por su nivel.</summary>
+        Private Function ColumnasGrupo() As List(Of GridColumn)
+            Return Columns.Where(Function(c) c.GroupIndex >= 0).OrderBy(Function(c) c.GroupIndex).ToList()
+        End Function
+
+        ''' <summary>Los niveles de grupo que empiezan en la fila h (sus filas de grupo van encima de ella): desde el primero cuyo valor cambia.</summary>
+        Private Function GruposQueEmpiezan(h As Integer) As List(Of GridColumn)
+            Dim lGrupos = ColumnasGrupo()
+            Dim n = If(h = 0, 0, lGrupos.FindIndex(Function(c) Not Equals(GetRowCellValue(h, c), GetRowCellValue(h - 1, c))))
+            Return If(n < 0, New List(Of GridColumn), lGrupos.Skip(n).ToList())
+        End Function
+
+        ''' <summary>El texto de una fila de grupo: "título: valor" y los totales de grupo de sus filas entre paréntesis.</summary>
+        Private Function TextoGrupo(h As Integer, c As GridColumn) As String
+            Dim nFin = h
+            Do While nFin + 1 < RowCount AndAlso ColumnasGrupo().TakeWhile(Function(k) k IsNot c).Concat({c}).All(Function(k) Equals(GetRowCellValue(nFin + 1, k), GetRowCellValue(h, k)))
+                nFin += 1
+            Loop
+            Dim lTotales = GroupSummary.Where(Function(s) TypeOf s IsNot GridGroupSummaryItem OrElse CType(s, GridGroupSummaryItem).ShowInGroupColumnFooter Is Nothing).Select(Function(s) s.GetDisplayText(CalcularTotal(s, h, nFin))).ToList()
+            Return c.Caption & ": " & GetRowCellDisplayText(h, c) & If(lTotales.Count > 0, " (" & String.Join(", ", lTotales) & ")", "")
+        End Function
+
+        Friend Overrides Sub AjustarFilas(g As DataGridView)
+            If GroupCount = 0 Then Return
+            For h = 0 To Math.Min(RowCount, g.Rows.Count) - 1
+                g.Rows(h).Height = g.RowTemplate.Height * (1 + GruposQueEmpiezan(h).Count)
+            Next
+        End Sub
+
+        ''' <summary>Encima de la fila, las filas de grupo que empiezan en ella; en su indicador, el botón que abre o cierra su detalle.</summary>
+        Friend Overrides Sub PintarFila(e As DataGridViewRowPostPaintEventArgs)
+            Dim g = oRejilla
+            Dim nAlto = g.RowTemplate.Height
+            Dim lGrupos = If(GroupCount = 0, New List(Of GridColumn), GruposQueEmpiezan(e.RowIndex))
+            For i = 0 To lGrupos.Count - 1
+                Dim r As New Rectangle(e.RowBounds.X, e.RowBounds.Y + i * nAlto, e.RowBounds.Width, nAlto)
+                e.Graphics.FillRectangle(SystemBrushes.Control, r)
+                e.Graphics.DrawLine(SystemPens.ControlDark, r.Left, r.Bottom - 1, r.Right, r.Bottom - 1)
+                r.X += 6 + 16 * (lGrupos(i).GroupIndex)
+                TextRenderer.DrawText(e.Graphics, TextoGrupo(e.RowIndex, lGrupos(i)), g.Font, r, SystemColors.ControlText, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+            Next
+            If TieneDetalle(e.RowIndex) AndAlso g.RowHeadersVisible Then
+                Dim rBoton = BotonDetalle(e.RowBounds.Y + lGrupos.Count * nAlto, e.RowBounds.Height - lGrupos.Count * nAlto)
+                e.Graphics.FillRectangle(SystemBrushes.Window, rBoton)
+                e.Graphics.DrawRectangle(SystemPens.ControlDarkDark, rBoton)
+                Dim nMedio = rBoton.Y + rBoton.Height \ 2
+                e.Graphics.DrawLine(SystemPens.ControlText, rBoton.X + 2, nMedio, rBoton.Right - 2, nMedio)
+                If GetDetailView(e.RowIndex, 0) Is Nothing Then e.Graphics.DrawLine(SystemPens.ControlText, rBoton.X + rBoton.Width \ 2, rBoton.Y + 2, rBoton.X + rBoton.Width \ 2, rBoton.Bottom - 2)
+            End If
+        End Sub
+
+        ''' <summary>El botón del detalle, en la parte derecha del indicador de la fila (coordenadas del DataGridView).</summary>
+        Friend Function BotonDetalle(nY As Integer, nAlto As Integer) As Rectangle
+            Return New Rectangle(oRejilla.RowHeadersWidth - 13, nY + (nAlto - 9) \ 2, 9, 9)
+        End Function
+
+        ''' <summary>Si la fila es maestra con filas de detalle por la relación del primer nivel (sin ellas DevExpress no dibuja el botón).</summary>
+        Friend Function TieneDetalle(h As Integer) As Boolean
+            Dim nivel = GridControl?.LevelTree.Nodes.FirstOrDefault()
+            Dim fila = GetDataRow(h)
+            If nivel Is Nothing OrElse fila Is Nothing OrElse GridControl.MainView IsNot Me OrElse Not OptionsView.ShowDetailButtons OrElse Not fila.Table.ChildRelations.Contains(nivel.RelationName) Then Return False
+            Return fila.GetChildRows(nivel.RelationName).Length > 0
+        End Function
 
         Friend Overrides Sub AlPulsarCelda(h As Integer, c As GridColumn, e As MouseEventArgs, Optional bDoble As Boolean = False)
             If Not bDoble Then RaiseEvent RowCellClick(Me, New RowCellClickEventArgs(h, c, e))

@@ -60,11 +60,11 @@ Namespace DevExpress.XtraGrid
             Controls.Add(Titulo)
             AddHandler Rejilla.KeyDown, Sub(s, e) OnKeyDown(e)
             AddHandler Rejilla.DoubleClick, Sub(s, e) OnDoubleClick(e)
-            ' Pulsar el indicador de una fila abre o cierra su detalle (maestro-detalle).
+            ' Pulsar el botón del detalle (a la derecha del indicador de una fila maestra) lo abre o lo cierra.
             AddHandler Rejilla.MouseClick, Sub(s, e)
                                                Dim v = TryCast(_mainView, Views.Grid.GridView)
                                                Dim ht = Rejilla.HitTest(e.X, e.Y)
-                                               If v Is Nothing OrElse LevelTree.Nodes.Count = 0 OrElse ht.Type <> DataGridViewHitTestType.RowHeader Then Return
+                                               If v Is Nothing OrElse LevelTree.Nodes.Count = 0 OrElse ht.Type <> DataGridViewHitTestType.RowHeader OrElse e.X < Rejilla.RowHeadersWidth - 16 OrElse Not v.TieneDetalle(ht.RowIndex) Then Return
                                                If v.GetDetailView(ht.RowIndex, 0) Is Nothing Then v.ExpandMasterRow(ht.RowIndex) Else v.CollapseAllDetails()
                                            End Sub
         End Sub
@@ -279,7 +279,7 @@ Namespace DevExpress.XtraGrid
         Public ReadOnly Property CancelEdit As New NavigatorButton
     End Class
 
-    ''' <summary>Nivel de detalle (relación maestro-detalle); se guarda, el detalle no se muestra.</summary>
+    ''' <summary>Nivel de detalle (relación maestro-detalle): la vista y la relación del detalle que abre su botón.</summary>
     Public Class GridLevelNode
         Public Property LevelTemplate As BaseView
         Public Property RelationName As String = ""
