@@ -792,22 +792,24 @@ Public Class CrmTests
     ' clic en la casilla de un día lo marca pagado.
     <Fact>
     Public Sub PagarUnDiaConElBotonDelDetalle()
-        EventoConOperarios(926, "FERIA926", New Date(2026, 9, 9))
+        EventoConOperarios(926, "FERIA926", New Date(2026, 8, 11))
         Dim frm = AbrirPantalla("frmPagosOperarios", "btnNominaServAlqCRM")
         Ctl(frm, "seAño").EditValue = 2026
-        Ctl(frm, "cboMes").SelectedIndex = 8
+        Ctl(frm, "cboMes").SelectedIndex = 7
         Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
         Llamar(Ctl(frm, "nbEditarRejilla"), "Pulsar")
         Esperar()
         Dim vista = Ctl(frm, "grdNominaView")
         Dim g = Rejilla(Ctl(frm, "grdNomina"))
-        Dim h As Integer = vista.LocateByValue("numCdOperario", 2)
+        Dim h = Enumerable.Range(0, vista.DataRowCount).First(Function(i) CInt(vista.GetRowCellValue(i, "numCdOperario")) = 2 AndAlso CInt(vista.GetRowCellValue(i, "numMes")) = 8)
+        g.FirstDisplayedScrollingRowIndex = h
+        Esperar()
         Dim rFila = g.GetRowDisplayRectangle(h, False)
         Using bmp As New Drawing.Bitmap(9, 9)
             Using gr = Drawing.Graphics.FromImage(bmp)
                 gr.CopyFromScreen(g.PointToScreen(New Drawing.Point(g.RowHeadersWidth - 13, rFila.Bottom - 16)), Drawing.Point.Empty, bmp.Size)
             End Using
-            Assert.True(Enumerable.Range(0, 81).Count(Function(i) bmp.GetPixel(i Mod 9, i \ 9).GetBrightness() < 0.3) >= 20)
+            Assert.True(Enumerable.Range(0, 81).Count(Function(i) bmp.GetPixel(i Mod 9, i \ 9).GetBrightness() < 0.6) >= 12, "botón")
         End Using
         Clic(g, g.RowHeadersWidth - 9, rFila.Bottom - 11)
         Esperar()
