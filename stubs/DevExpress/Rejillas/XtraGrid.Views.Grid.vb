@@ -283,7 +283,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend Overrides Sub AjustarFilas(g As DataGridView)
             If GroupCount = 0 Then Return
             For h = 0 To Math.Min(RowCount, g.Rows.Count) - 1
-                g.Rows(h).Height = g.RowTemplate.Height * (1 + GruposQueEmpiezan(h).Count)
+                Dim nAlto = g.RowTemplate.Height * (1 + GruposQueEmpiezan(h).Count)
+                If g.Rows(h).Height <> nAlto Then g.Rows(h).Height = nAlto
             Next
         End Sub
 
