@@ -855,8 +855,8 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' J109/J170: en la hoja de ruta del evento, ASIGNAR OPERARIOS enseña sus días; el clic en el día y luego en el operario
-    ' (de un oficio, activo) lo pone en la hoja de ruta de ese día.
+    ' J109/J170: en la hoja de ruta del evento, ASIGNAR OPERARIOS enseña sus días; el clic en el día y luego en cada operario
+    ' (de un oficio, activo) los pone, uno tras otro, en la hoja de ruta de ese día.
     <Fact>
     Public Sub OperarioSeAsignaALaHojaDeRutaDelEvento()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -866,6 +866,7 @@ Public Class CrmTests
             .EjecutarSqlParam("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento, bDiaTrabajo) VALUES ('HR951', 951, @p0, 1)", New Date(2027, 6, 14))
             If Filas("SELECT numCdTecnico FROM Tecnicos WHERE numCdTecnico=95").Rows.Count = 0 Then .EjecutarSqlParam("INSERT INTO Tecnicos (numCdTecnico, strDescripcion) VALUES (95, 'RIGGER')")
             .EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre, strApellidos, numCdTecnico, bolActivo, numPrecioDia) VALUES (951, 'AAA RIGGER', 'PRUEBA', 95, 1, 90)")
+            .EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre, strApellidos, numCdTecnico, bolActivo, numPrecioDia) VALUES (952, 'AAB RIGGER', 'SEGUNDO', 95, 1, 90)")
         End With
         Dim frm = AbrirFicha(951)
         IrAPestaña(frm, 3)
@@ -874,10 +875,20 @@ Public Class CrmTests
         Dim vistaDias = Ctl(ctlAsig, "TileEventosView")
         Clic(CType(frm, Control), PuntoDeCelda(vistaDias, 0, vistaDias.VisibleColumns(0).FieldName))
         Dim vistaOper = Ctl(ctlAsig, "TileViewOperarios")
-        Dim nFila = Enumerable.Range(0, vistaOper.RowCount).First(Function(i) CLng(vistaOper.GetRowCellValue(i, "numCdOperario")) = 951)
-        Clic(CType(frm, Control), PuntoDeCelda(vistaOper, nFila, vistaOper.VisibleColumns(0).FieldName))
-        Assert.Equal({"HR951", "AAA RIGGER PRUEBA"}, Filas("SELECT strNumHojaRuta, strNomOperario FROM CRM_HojasRuta_Operarios WHERE numIdEvento=951 AND numCdOperario=951").Rows(0).ItemArray.Select(Function(o) CStr(o)))
+        ' Uno tras otro: el segundo clic llega a la lista de operarios que el primero ha rehecho.
+        Dim lstErrores As New List(Of Exception)
+        Dim manejador As Threading.ThreadExceptionEventHandler = Sub(s, e) lstErrores.Add(e.Exception)
+        AddHandler Application.ThreadException, manejador
+        For Each nCdOperario In {951, 952}
+            Dim nFila = Enumerable.Range(0, vistaOper.RowCount).First(Function(i) CLng(vistaOper.GetRowCellValue(i, "numCdOperario")) = nCdOperario)
+            Clic(CType(frm, Control), PuntoDeCelda(vistaOper, nFila, vistaOper.VisibleColumns(0).FieldName))
+        Next
+        RemoveHandler Application.ThreadException, manejador
+        Assert.Empty(lstErrores)
+        Assert.Equal({"HR951 AAA RIGGER PRUEBA", "HR951 AAB RIGGER SEGUNDO"}, Filas("SELECT strNumHojaRuta + ' ' + strNomOperario FROM CRM_HojasRuta_Operarios WHERE numIdEvento=951 ORDER BY numCdOperario").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
         CerrarFicha(frm)
+        ' Los gastos de los operarios toman el número siguiente al mayor: no se quedan con los que otras pruebas ponen.
+        programa.Funciones.EjecutarSqlParam("DELETE FROM CRM_GastosEvento WHERE numIdEvento=951")
         tmr.Stop()
     End Sub
 

@@ -639,7 +639,9 @@ Namespace DevExpress.XtraGrid.Views.Base
             Finally
                 bSincronizando = False
             End Try
-            Invalidar(False)
+            ' Una lista sin avisos no dice al DataGridView que la fila se ha ido: se enlaza de nuevo cuando acabe lo que
+            ' se está haciendo (un clic en la fila sigue en el DataGridView), como RefreshData.
+            Invalidar(TypeOf oLista IsNot IBindingList)
         End Sub
 
         ''' <summary>Lleva a la fila lo que se está editando en la celda.</summary>
@@ -694,7 +696,8 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Friend Sub SincronizarFoco()
             Dim g = oRejilla
-            If g Is Nothing OrElse g.Columns.Count = 0 Then Return
+            ' Mientras el DataGridView tiene otras filas que la lista (borradas de una lista sin avisos), espera a enlazarse.
+            If g Is Nothing OrElse g.Columns.Count = 0 OrElse g.Rows.Count <> RowCount Then Return
             bSincronizando = True
             Try
                 If nFoco >= 0 AndAlso nFoco < g.Rows.Count Then
