@@ -414,19 +414,29 @@ Partial Class ArticulosTests
     End Sub
 
     ' J43: en la búsqueda de artículos (de sólo lectura en su diseñador), un clic en un artículo e Intro lo abren en su ficha,
-    ' sin activar y desactivar antes el modo edición de la rejilla.
+    ' sin activar y desactivar antes el modo edición de la rejilla; también en la ventana en la que antes se ha dado de alta
+    ' otro artículo (Nuevo, tecleado, Validar pulsado en la barra lateral y vuelta a BUSCAR).
     <Fact>
     Public Sub ArticuloSeAbreConIntroDesdeLaBusqueda()
         AltaArticulos("INTRO43").Close()
         Dim lstMensajes As New List(Of String)
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
         Dim ctlB = BusquedaArticulos(PrincipalMaximizada())
+        Dim frm = CType(CType(ctlB, Control).FindForm(), frmArticulos)
+        CType(Ctl(Ctl(ctlB, "nbNuevo"), "Vista"), ToolStripItem).PerformClick()
+        Application.DoEvents()
+        Usuario(Puntero(frm, 10, 10), "type FA", "key Return")
+        Usuario(Puntero(ListaAbierta(), 40, 10) & " click 1", "type SA", "key Return")
+        Usuario(Puntero(frm.txtReferencia, 10, 5) & " click 1", "type INTRO43B", "key Return", "type ARTICULO")
+        Usuario(Puntero(Botones(Ctl(Ctl(frm, "CtlBarraMtoArticulos1"), "AccordionControl1")).Single(Function(b) b.Text = "Validar"), 20, 10) & " click 1")
+        CType(Ctl(Ctl(frm, "aceBuscar"), "Vista"), ToolStripItem).PerformClick()
+        Application.DoEvents()
         Dim vista = Ctl(ctlB, "grdBuscarView")
         Dim pt = PuntoDeCelda(vista, CInt(vista.LocateByValue("strReferencia", "INTRO43")), "strDescripcion")
         Usuario("mousemove " & pt.X & " " & pt.Y & " click 1", "key Return")
         tmr.Stop()
-        Dim frm = CType(CType(ctlB, Control).FindForm(), frmArticulos)
         Assert.Empty(lstMensajes)
+        Assert.Equal(1, Filas("Articulos WHERE strReferencia='INTRO43B'"))
         Assert.Equal("INTRO43", frm.txtReferencia.Text)
         frm.Close()
     End Sub

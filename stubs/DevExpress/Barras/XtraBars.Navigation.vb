@@ -667,6 +667,9 @@ Namespace DevExpress.XtraBars.Navigation
         Friend Sub Reconstruir()
             If _iniciando Then Return
             SuspendLayout()
+            ' Como en el acordeón real, que dibuja sus elementos, el foco que tenía un elemento queda en el acordeón (un botón
+            ' enfocado que se libera deja la ventana sin foco: ni teclas ni clics llegan después a sus otros controles).
+            If _botones.Any(Function(b) b.Focused) Then Focus()
             For Each boton As Control In _botones
                 Controls.Remove(boton)
                 boton.Dispose()
