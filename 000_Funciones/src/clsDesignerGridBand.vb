@@ -74,7 +74,7 @@ Public Class clsDesignerGridBand
 
         If Not bSoloConsulta OrElse objVista.Columns.Count = 0 Then
             CrearColumnas(objVista, "", sDatosGridView, sTitulo, dtDatos)
-            objVista.OptionsBehavior.Editable = Not bSoloLectura
+            If bSoloLectura Then objVista.OptionsBehavior.Editable = False
             objVista.OptionsView.ShowGroupPanel = bPanelGrupos
         End If
 
