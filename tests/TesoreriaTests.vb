@@ -515,6 +515,34 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
+    ' J153: IVA de caja, Proveedores y el botón "Agrupar por Tipo de IVA" (pulsado con el ratón): la fila del pago lleva encima su fila de grupo.
+    <Fact>
+    Public Sub IvaCajaAgrupaLosPagosPorTipoDeIva()
+        Dim f = programa.Funciones
+        f.EjecutarSqlParam("INSERT INTO Proveedores (numCdProveedor, strNombre, bolPersonalEmp) VALUES (9531, 'MADERAS RIO', 0)")
+        f.EjecutarSqlParam("INSERT INTO FacProveedores (strNumFactura, numCdProvedor, strNomProve, fecFecha, numTotalImporte, numTotalIva, numTotalFactura) VALUES ('F-9531', 9531, 'MADERAS RIO', @p0, 100, 21, 121)", New Date(2022, 4, 1))
+        f.EjecutarSqlParam("INSERT INTO VtosProveedores (strNumRecibo, strNumFactura, numImporteVto) VALUES ('F-9531/1', 'F-9531', 121)")
+        f.EjecutarSqlParam("INSERT INTO ResumenIva (strNumDocumento, strTipoDocumento, Iva1) VALUES ('F-9531', 'Fac Com', 21)")
+        f.EjecutarSqlParam("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, strNumRecibo, fecFechaCaja, fecFechaDoc, numImporte, bolPago, strFormaPago) VALUES (9531, 1, 1, 'F-9531/1', @p0, @p0, 121, 1, 'Efectivo')", New Date(2022, 4, 20))
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmIvaCaja"))
+        frm.Show()
+        Application.DoEvents()
+        Ctl(frm, "slueCajas").EditValue = 1
+        Ctl(frm, "chkTodasCajas").Checked = True
+        Ctl(frm, "dtDeFecha").EditValue = New Date(2022, 4, 1)
+        Ctl(frm, "dtAFecha").EditValue = New Date(2022, 4, 30)
+        Llamar(Ctl(frm, "nbCompras"), "Pulsar")
+        Esperar()
+        Clic(CType(frm, Control), CentroVisible(CType(Ctl(frm, "cmdAgruparTipoIva"), Control)))
+        Esperar()
+        tmr.Stop()
+        Dim g = Rejilla(Ctl(frm, "grdCompras"))
+        Assert.Equal(0, CInt(Ctl(frm, "grdComprasView").Columns("Iva1").GroupIndex))
+        Assert.Equal(2 * g.RowTemplate.Height, g.Rows(0).Height)
+        frm.Close()
+    End Sub
+
     ' Remesas Clientes (frmMain.btnRemesasClientes_ItemClick): alta, añadir recibos domiciliados, validar y escribir la norma 58.
     <Fact>
     Public Sub RemesaClientesSeValidaYEscribeNorma58()

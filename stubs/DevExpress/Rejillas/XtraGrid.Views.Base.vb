@@ -326,6 +326,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                 AjustarFoco(filaFoco IsNot Nothing)
             End If
             SincronizarFoco()
+            ' La DataView reordenada no vuelve a lanzar DataBindingComplete en Mono: las filas de grupo se ajustan aquí.
+            If oRejilla IsNot Nothing AndAlso EnPantalla() Then AjustarFilas(oRejilla)
             Invalidar(False)
         End Sub
 
@@ -1110,7 +1112,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend Overridable Sub PintarFila(e As DataGridViewRowPostPaintEventArgs)
         End Sub
 
-        ''' <summary>Alto de cada fila del DataGridView tras enlazarlo (la que abre grupos deja sitio a sus filas de grupo).</summary>
+        ''' <summary>Alto de cada fila del DataGridView tras enlazarlo o reordenarlo (la que abre grupos deja sitio a sus filas de grupo).</summary>
         Friend Overridable Sub AjustarFilas(g As DataGridView)
         End Sub
 
