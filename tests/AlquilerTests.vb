@@ -273,6 +273,26 @@ Public Class AlquilerTests
         Assert.Equal(Today, CDate(f.ConsultarSql("SELECT fFechaInventario FROM Articulos_Ean WHERE strEan='1000002'").Rows(0)(0)))
     End Sub
 
+    ' 'Control Material Alquilado' desde la cinta: en su ventana de fechas (antes, con bSinFechas, Actualizar sin ellas) pone de
+    ' ayer a dentro de una semana.
+    Private Function AbrirControlMaterial(Optional bSinFechas As Boolean = False) As frmAvisosAlquilerNEW
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmI = Application.OpenForms.OfType(Of frmIniciarAvisosAlquiler)().FirstOrDefault(Function(x) x.Visible)
+                                 If frmI Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 If bSinFechas Then Llamar(frmI, "btnActuFechas_Click", frmI, EventArgs.Empty)
+                                 frmI.dtFechaInicio.EditValue = Today.AddDays(-1)
+                                 frmI.dtFechaFin.EditValue = Today.AddDays(7)
+                                 Llamar(frmI, "btnActuFechas_Click", frmI, EventArgs.Empty)
+                             End Sub
+        tmr.Start()
+        MostrarPrincipal()
+        Llamar(New frmMain(""), "btnAvisosAlquileres_ItemClick", Nothing, Nothing)
+        tmr.Stop()
+        Return CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).MdiChildren.OfType(Of frmAvisosAlquilerNEW)().Single()
+    End Function
+
     ' J132: 'Control Material Alquilado', sin avisos, pide las fechas (sin fecha avisa) y pone una ficha por documento pendiente;
     ' cada 5 segundos recarga si otro puesto avisa en ControlAlquiler (aquí, una nota de almacén).
     <Fact>
@@ -287,21 +307,7 @@ Public Class AlquilerTests
         f.EjecutarSqlParam("INSERT INTO PreClientes (strNumPresupuesto, strNomCliente, strObserva, bolAlquiler, strEstado, fecFecha, fecFechaSolicitud) VALUES ('PR-AV', 'CLIENTE', 'FERIA', 1, 'Confirmado', @p0, @p0)", Today)
         Dim lstMensajes As New List(Of String)
         Dim tmrMsg = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 Dim frmI = Application.OpenForms.OfType(Of frmIniciarAvisosAlquiler)().FirstOrDefault(Function(x) x.Visible)
-                                 If frmI Is Nothing Then Exit Sub
-                                 tmr.Stop()
-                                 Llamar(frmI, "btnActuFechas_Click", frmI, EventArgs.Empty)
-                                 frmI.dtFechaInicio.EditValue = Today.AddDays(-1)
-                                 frmI.dtFechaFin.EditValue = Today.AddDays(7)
-                                 Llamar(frmI, "btnActuFechas_Click", frmI, EventArgs.Empty)
-                             End Sub
-        tmr.Start()
-        MostrarPrincipal()
-        Llamar(New frmMain(""), "btnAvisosAlquileres_ItemClick", Nothing, Nothing)
-        tmr.Stop()
-        Dim frmA = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).MdiChildren.OfType(Of frmAvisosAlquilerNEW)().Single()
+        Dim frmA = AbrirControlMaterial(True)
         Dim vista = CType(Miembro(frmA, "grdEventosView"), DevExpress.XtraGrid.Views.Tile.TileView)
         Dim Fichas = Function() Enumerable.Range(0, vista.RowCount).Select(Function(i) CStr(vista.GetRowCellValue(i, "sTexto"))).ToList()
         Assert.Contains("Presupuesto Confirmado Nº PR-AV", Fichas())
@@ -335,20 +341,7 @@ Public Class AlquilerTests
         CrearPedidoAlquiler("PA-SINTIPO", "MESA", 1)
         f.EjecutarSqlParam("UPDATE PedClientes SET fecFechaSolicitud=@p0 WHERE strNumPedido='PA-SINTIPO'", Today.AddDays(1))
         Call New clsOrdenCarga().CrearOrdenCargaEAN("PA-SINTIPO")
-        Dim tmr As New Timer With {.Interval = 100}
-        AddHandler tmr.Tick, Sub()
-                                 Dim frmI = Application.OpenForms.OfType(Of frmIniciarAvisosAlquiler)().FirstOrDefault(Function(x) x.Visible)
-                                 If frmI Is Nothing Then Exit Sub
-                                 tmr.Stop()
-                                 frmI.dtFechaInicio.EditValue = Today.AddDays(-1)
-                                 frmI.dtFechaFin.EditValue = Today.AddDays(7)
-                                 Llamar(frmI, "btnActuFechas_Click", frmI, EventArgs.Empty)
-                             End Sub
-        tmr.Start()
-        MostrarPrincipal()
-        Llamar(New frmMain(""), "btnAvisosAlquileres_ItemClick", Nothing, Nothing)
-        tmr.Stop()
-        Dim frmA = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).MdiChildren.OfType(Of frmAvisosAlquilerNEW)().Single()
+        Dim frmA = AbrirControlMaterial()
         Threading.Thread.CurrentThread.CurrentCulture = culAnterior
         Try
             Dim vista = CType(Miembro(frmA, "grdEventosView"), DevExpress.XtraGrid.Views.Tile.TileView)

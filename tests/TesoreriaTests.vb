@@ -483,6 +483,18 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
+    ' IVA de caja de la caja 1 con todas las cajas, del día dDesde al dHasta.
+    Private Function AbrirIvaCaja(dDesde As Date, dHasta As Date) As Object
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmIvaCaja"))
+        frm.Show()
+        Application.DoEvents()
+        Ctl(frm, "slueCajas").EditValue = 1
+        Ctl(frm, "chkTodasCajas").Checked = True
+        Ctl(frm, "dtDeFecha").EditValue = dDesde
+        Ctl(frm, "dtAFecha").EditValue = dHasta
+        Return frm
+    End Function
+
     ' IVA de caja (frmMain.btnIvaCaja_ItemClick): cobros de caja del periodo con el IVA que contienen; exento a cero; fechas al revés avisan.
     <Fact>
     Public Sub IvaCajaDeLosCobrosDelPeriodo()
@@ -492,13 +504,7 @@ Public Class TesoreriaTests
             programa.Funciones.EjecutarSqlParam("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, strNumRecibo, fecFechaCaja, fecFechaDoc, numImporte, bolCobro, strFormaPago) VALUES (@p0, 1, 1, @p1, @p2, @p2, @p3, 1, 'Efectivo')", o(4), o(0), New Date(2022, 4, 20), o(1))
         Next
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
-        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmIvaCaja"))
-        frm.Show()
-        Application.DoEvents()
-        Ctl(frm, "slueCajas").EditValue = 1
-        Ctl(frm, "chkTodasCajas").Checked = True
-        Ctl(frm, "dtDeFecha").EditValue = New Date(2022, 4, 30)
-        Ctl(frm, "dtAFecha").EditValue = New Date(2022, 4, 1)
+        Dim frm = AbrirIvaCaja(New Date(2022, 4, 30), New Date(2022, 4, 1))
         Llamar(frm, "nbVentas_ElementClick", Nothing, Nothing)
         Assert.Contains(lstMensajes, Function(s) s.Contains("Revise el Rango de Fechas"))
         Ctl(frm, "dtDeFecha").EditValue = New Date(2022, 4, 1)
@@ -525,13 +531,7 @@ Public Class TesoreriaTests
         f.EjecutarSqlParam("INSERT INTO ResumenIva (strNumDocumento, strTipoDocumento, Iva1) VALUES ('F-9531', 'Fac Com', 21)")
         f.EjecutarSqlParam("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, strNumRecibo, fecFechaCaja, fecFechaDoc, numImporte, bolPago, strFormaPago) VALUES (9531, 1, 1, 'F-9531/1', @p0, @p0, 121, 1, 'Efectivo')", New Date(2022, 4, 20))
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
-        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmIvaCaja"))
-        frm.Show()
-        Application.DoEvents()
-        Ctl(frm, "slueCajas").EditValue = 1
-        Ctl(frm, "chkTodasCajas").Checked = True
-        Ctl(frm, "dtDeFecha").EditValue = New Date(2022, 4, 1)
-        Ctl(frm, "dtAFecha").EditValue = New Date(2022, 4, 30)
+        Dim frm = AbrirIvaCaja(New Date(2022, 4, 1), New Date(2022, 4, 30))
         Llamar(Ctl(frm, "nbCompras"), "Pulsar")
         Esperar()
         Clic(CType(frm, Control), CentroVisible(CType(Ctl(frm, "cmdAgruparTipoIva"), Control)))
