@@ -484,15 +484,19 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Documentos del evento (menú de la ficha): el pedido nuevo queda unido al evento y con su cliente.
+    ' Documentos del evento (J110): la flecha del botón Presupuesto abre su menú y "Pedido Cliente" empieza el pedido unido al evento y con su cliente.
     <Fact>
     Public Sub PedidoNuevoDesdeLaFichaQuedaUnidoAlEvento()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
         programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (905, 1, 1, 1, 2, 'FESTIVAL', 'PARQUE', @p0, @p0)", New Date(2027, 11, 5))
-        ProgramaPrueba.Invocar("modAbrirForms", "AbrirCRM", 905L)
-        Dim objForms = ProgramaPrueba.Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim frm As Object = objForms.GetType().GetProperty("frmCRM").GetValue(objForms)
-        Llamar(frm, "bbPedCli_ItemClick", frm, Nothing)
+        Dim frm = AbrirFicha(905)
+        IrAPestaña(frm, 1)
+        Dim btn = CType(Ctl(frm, "ddPreCli"), Control)
+        Usuario(Puntero(btn, btn.Width - 6, btn.Height \ 2) & " click 1")
+        Dim cms = CType(Ctl(Ctl(frm, "PopupMenu1"), "_menu"), ContextMenuStrip)
+        Assert.True(cms IsNot Nothing AndAlso cms.Visible, "la flecha no abre el menú")
+        Dim rPedido = cms.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Pedido Cliente").Bounds
+        Usuario(Puntero(cms, rPedido.X + 10, rPedido.Y + rPedido.Height \ 2) & " click 1")
         Dim ctlPed = Ctl(frm, "CtlPedidosEvento1")
         Assert.Equal("ALTAS", ctlPed.CtlBarraMtoGestion1.ModoBarra)
         Assert.Equal(905, CInt(Ctl(ctlPed, "txtIdEvento").EditValue))

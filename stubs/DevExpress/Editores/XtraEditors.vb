@@ -569,12 +569,44 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    ''' <summary>A button that shows a drop-down (a PopupMenu) under it.</summary>
+    ''' <summary>A button that shows a drop-down (a PopupMenu) under it: its arrow part, at the right (the default split style),
+    ''' opens it; a click on the rest of the button is the button's Click.</summary>
     Public Class DropDownButton
         Inherits SimpleButton
 
         ''' <summary>The menu shown (an object with ShowPopup(Point)).</summary>
         Public Property DropDownControl As Object
+
+        Private _enFlecha As Boolean
+
+        Private Function ZonaFlecha() As Rectangle
+            Return New Rectangle(Width - 18, 0, 18, Height)
+        End Function
+
+        Protected Overrides Sub OnPaint(pevent As PaintEventArgs)
+            MyBase.OnPaint(pevent)
+            Dim r As Rectangle = ZonaFlecha()
+            pevent.Graphics.DrawLine(SystemPens.ControlDark, r.X, r.Y + 4, r.X, r.Bottom - 5)
+            Dim x As Integer = r.X + r.Width \ 2, y As Integer = r.Y + r.Height \ 2
+            Using b As New SolidBrush(If(Enabled, ForeColor, SystemColors.GrayText))
+                pevent.Graphics.FillPolygon(b, {New Point(x - 4, y - 2), New Point(x + 4, y - 2), New Point(x, y + 2)})
+            End Using
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(mevent As MouseEventArgs)
+            _enFlecha = mevent.Button = MouseButtons.Left AndAlso ZonaFlecha().Contains(mevent.Location)
+            MyBase.OnMouseDown(mevent)
+        End Sub
+
+        Protected Overrides Sub OnMouseUp(mevent As MouseEventArgs)
+            MyBase.OnMouseUp(mevent)
+            _enFlecha = False
+        End Sub
+
+        ' A click released on the arrow part opens the drop-down instead of the button's Click.
+        Protected Overrides Sub OnClick(e As EventArgs)
+            If _enFlecha Then ShowDropDown() Else MyBase.OnClick(e)
+        End Sub
 
         Public Sub ShowDropDown()
             If DropDownControl Is Nothing Then Return
