@@ -307,6 +307,34 @@ Partial Class ArticulosTests
         frmArt.Close()
     End Sub
 
+    ' J44: Evolución > Documentos: el detalle de la fila del artículo tiene una pestaña por documento con líneas suyas; el usuario
+    ' pulsa la de los albaranes de compra y luego la de los de venta, y el detalle enseña el albarán de cada uno.
+    <Fact>
+    Public Sub EvolucionEnseñaCadaDocumentoEnSuPestaña()
+        MostrarPrincipal()
+        Dim frmArt = AltaArticulos("EV3")
+        With programa.Funciones
+            .EjecutarSqlParam("INSERT INTO AlbProveedores (strNumAlbaran, fecFecha, strNomProve) VALUES ('AP-EV3', @p0, 'PROV EVOLUCION')", New Date(2026, 3, 1))
+            .EjecutarSqlParam("INSERT INTO ConAlbProveedores (strNumAlbaran, strReferencia, numCdAlmacen, numCantidad, numServidas) VALUES ('AP-EV3', 'EV3', 1, 5, 0)")
+            .EjecutarSqlParam("INSERT INTO AlbClientes (strNumAlbaran, fecFecha, strNomCliente) VALUES ('AV-EV3', @p0, 'CLIENTE EVOLUCION')", New Date(2026, 4, 1))
+            .EjecutarSqlParam("INSERT INTO ConAlbClientes (strNumAlbaran, strReferencia, numCdAlmacen, numCantidad, numServidas) VALUES ('AV-EV3', 'EV3', 1, 2, 0)")
+        End With
+        frmArt.txtReferencia.Text = "EV3"
+        frmArt.CargarDocumento()
+        Pulsar(frmArt, "nbEvolucion_Click")
+        frmArt.Close()
+        Dim frmEvo = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).MdiChildren.OfType(Of frmEvolucionRef)().Last()
+        Dim grd = CType(Miembro(frmEvo, "grdAuxiliar"), Control)
+        Dim tabDetalle = grd.Controls.OfType(Of TabControl)().Single()
+        Dim dgvDetalle = grd.Controls.OfType(Of DataGridView)().Last()
+        For Each sPar In {"Albaranes de Compras=AP-EV3", "Albaranes de Ventas=AV-EV3"}
+            Dim r = tabDetalle.GetTabRect(tabDetalle.TabPages.Cast(Of TabPage)().ToList().FindIndex(Function(p) p.Text = sPar.Split("="c)(0)))
+            Usuario(Puntero(tabDetalle, r.X + r.Width \ 2, r.Y + r.Height \ 2) & " click 1")
+            Assert.Equal(sPar.Split("="c)(1), dgvDetalle.Rows(0).Cells(dgvDetalle.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = "Nº Albarán").Index).Value)
+        Next
+        frmEvo.Close()
+    End Sub
+
     ' J46: Herramientas > Eliminar Artículos sin Comprobar Movimientos de la búsqueda de artículos: sin fecha avisa; con ella marca los que
     ' no se movieron desde esa fecha (con la barra de progreso de la ventana principal) y borra los elegidos.
     <Fact>

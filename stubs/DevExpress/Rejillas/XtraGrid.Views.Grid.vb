@@ -178,25 +178,45 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Function
 
         Private oDetalle As ColumnView
-        Private nFilaDetalle As Integer = DevExpress.XtraGrid.GridControl.InvalidRowHandle
+        Friend nFilaDetalle As Integer = DevExpress.XtraGrid.GridControl.InvalidRowHandle
         Private nRelacionDetalle As Integer
 
-        ''' <summary>Abre el detalle de una fila maestra (uno a la vez): la vista del nivel (LevelTemplate) con las filas hijas por su relación, debajo de la rejilla.</summary>
+        ''' <summary>
+        ''' Abre el detalle de una fila maestra (uno a la vez), debajo de la rejilla: la relación relationIndex de su tabla (en el
+        ''' orden de ChildRelations) con la vista de su nivel (el LevelTemplate del mismo nombre), y encima una pestaña por relación.
+        ''' </summary>
         Public Sub ExpandMasterRow(rowHandle As Integer, Optional relationIndex As Integer = 0)
-            Dim nivel = GridControl?.LevelTree.Nodes.ElementAtOrDefault(relationIndex)
             Dim fila = TryCast(GetRow(rowHandle), DataRowView)?.Row
-            Dim vista = TryCast(nivel?.LevelTemplate, ColumnView)
-            If fila Is Nothing OrElse vista Is Nothing OrElse Not fila.Table.ChildRelations.Contains(nivel.RelationName) Then Return
+            Dim rel = fila?.Table.ChildRelations.Cast(Of DataRelation)().ElementAtOrDefault(relationIndex)
+            Dim vista = TryCast(NivelDe(rel)?.LevelTemplate, ColumnView)
+            If vista Is Nothing Then Return
             CollapseAllDetails()
-            Dim rel = fila.Table.ChildRelations(nivel.RelationName)
             Dim lFiltro = rel.ChildColumns.Select(Function(c, i) "[" & c.ColumnName & "]" & If(IsDBNull(fila(rel.ParentColumns(i))), " IS NULL", "=" & New DevExpress.Data.Filtering.OperandValue(fila(rel.ParentColumns(i))).LegacyToString()))
             vista.EnlazarDatos(New DataView(rel.ChildTable, String.Join(" AND ", lFiltro), "", DataViewRowState.CurrentRows))
             oDetalle = vista
             nFilaDetalle = rowHandle
             nRelacionDetalle = relationIndex
-            GridControl.MostrarDetalle(vista)
+            GridControl.MostrarDetalle(vista, RelacionesConFilas(rowHandle).Union({relationIndex}).OrderBy(Function(i) i).ToDictionary(Function(i) i, Function(i) TituloDetalle(fila.Table.ChildRelations(i))), relationIndex)
             RaiseEvent MasterRowExpanded(Me, New CustomMasterRowEventArgs With {.RowHandle = rowHandle, .RelationIndex = relationIndex})
         End Sub
+
+        ''' <summary>El nivel (LevelTree) de una relación, por su nombre.</summary>
+        Private Function NivelDe(rel As DataRelation) As DevExpress.XtraGrid.GridLevelNode
+            Return If(rel Is Nothing, Nothing, GridControl?.LevelTree.Nodes.FirstOrDefault(Function(n) String.Compare(n.RelationName, rel.RelationName, True) = 0))
+        End Function
+
+        ''' <summary>El título de la pestaña de una relación: el ViewCaption de la vista de su nivel, o el nombre de la relación.</summary>
+        Private Function TituloDetalle(rel As DataRelation) As String
+            Dim v = NivelDe(rel).LevelTemplate
+            Return If(v IsNot Nothing AndAlso v.ViewCaption <> "", v.ViewCaption, rel.RelationName)
+        End Function
+
+        ''' <summary>Las relaciones de la fila maestra (su índice en ChildRelations) con nivel y filas hijas: las que el usuario puede abrir.</summary>
+        Friend Function RelacionesConFilas(h As Integer) As List(Of Integer)
+            Dim fila = GetDataRow(h)
+            If fila Is Nothing Then Return New List(Of Integer)
+            Return Enumerable.Range(0, fila.Table.ChildRelations.Count).Where(Function(i) NivelDe(fila.Table.ChildRelations(i)) IsNot Nothing AndAlso fila.GetChildRows(fila.Table.ChildRelations(i)).Length > 0).ToList()
+        End Function
 
         Public Function GetDetailView(rowHandle As Integer, relationIndex As Integer) As BaseView
             Return If(rowHandle = nFilaDetalle AndAlso relationIndex = nRelacionDetalle, oDetalle, Nothing)
@@ -306,7 +326,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 e.Graphics.DrawRectangle(SystemPens.ControlDarkDark, rBoton)
                 Dim nMedio = rBoton.Y + rBoton.Height \ 2
                 e.Graphics.DrawLine(SystemPens.ControlText, rBoton.X + 2, nMedio, rBoton.Right - 2, nMedio)
-                If GetDetailView(e.RowIndex, 0) Is Nothing Then e.Graphics.DrawLine(SystemPens.ControlText, rBoton.X + rBoton.Width \ 2, rBoton.Y + 2, rBoton.X + rBoton.Width \ 2, rBoton.Bottom - 2)
+                If nFilaDetalle <> e.RowIndex Then e.Graphics.DrawLine(SystemPens.ControlText, rBoton.X + rBoton.Width \ 2, rBoton.Y + 2, rBoton.X + rBoton.Width \ 2, rBoton.Bottom - 2)
             End If
         End Sub
 
@@ -315,12 +335,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return New Rectangle(oRejilla.RowHeadersWidth - 13, nY + (nAlto - 9) \ 2, 9, 9)
         End Function
 
-        ''' <summary>Si la fila es maestra con filas de detalle por la relación del primer nivel (sin ellas DevExpress no dibuja el botón).</summary>
+        ''' <summary>Si la fila es maestra con filas de detalle por alguna de sus relaciones (sin ellas DevExpress no dibuja el botón).</summary>
         Friend Function TieneDetalle(h As Integer) As Boolean
-            Dim nivel = GridControl?.LevelTree.Nodes.FirstOrDefault()
-            Dim fila = GetDataRow(h)
-            If nivel Is Nothing OrElse fila Is Nothing OrElse GridControl.MainView IsNot Me OrElse Not OptionsView.ShowDetailButtons OrElse Not fila.Table.ChildRelations.Contains(nivel.RelationName) Then Return False
-            Return fila.GetChildRows(nivel.RelationName).Length > 0
+            If GridControl Is Nothing OrElse GridControl.MainView IsNot Me OrElse Not OptionsView.ShowDetailButtons Then Return False
+            Return RelacionesConFilas(h).Count > 0
         End Function
 
         Friend Overrides Sub AlPulsarCelda(h As Integer, c As GridColumn, e As MouseEventArgs, Optional bDoble As Boolean = False)

@@ -23,7 +23,9 @@ Namespace DevExpress.XtraGrid
         Friend ReadOnly Pie As New Label
         Friend ReadOnly Titulo As New Label With {.Dock = DockStyle.Top, .Visible = False, .TextAlign = ContentAlignment.MiddleCenter}
         Friend ReadOnly Detalle As New DataGridView With {.Dock = DockStyle.Bottom, .Visible = False, .AutoGenerateColumns = False, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersWidth = 24}
+        Friend ReadOnly PestañasDetalle As New TabControl With {.Dock = DockStyle.Bottom, .Visible = False, .Height = 24}
         Private ReadOnly PieDetalle As New Label, TituloDetalle As New Label
+        Private bLlenandoPestañas As Boolean
         Private _vistaDetalle As BaseView
         Private _dataSource As Object
         Private _mainView As BaseView
@@ -55,6 +57,7 @@ Namespace DevExpress.XtraGrid
             Pie.Visible = False
             Pie.AutoEllipsis = True
             Controls.Add(Rejilla)
+            Controls.Add(PestañasDetalle)
             Controls.Add(Detalle)
             Controls.Add(Pie)
             Controls.Add(Titulo)
@@ -65,8 +68,14 @@ Namespace DevExpress.XtraGrid
                                                Dim v = TryCast(_mainView, Views.Grid.GridView)
                                                Dim ht = Rejilla.HitTest(e.X, e.Y)
                                                If v Is Nothing OrElse LevelTree.Nodes.Count = 0 OrElse ht.Type <> DataGridViewHitTestType.RowHeader OrElse e.X < Rejilla.RowHeadersWidth - 16 OrElse Not v.TieneDetalle(ht.RowIndex) Then Return
-                                               If v.GetDetailView(ht.RowIndex, 0) Is Nothing Then v.ExpandMasterRow(ht.RowIndex) Else v.CollapseAllDetails()
+                                               If v.nFilaDetalle <> ht.RowIndex Then v.ExpandMasterRow(ht.RowIndex, v.RelacionesConFilas(ht.RowIndex)(0)) Else v.CollapseAllDetails()
                                            End Sub
+            ' Pulsar una pestaña del detalle abre el de esa relación en la misma fila maestra.
+            AddHandler PestañasDetalle.SelectedIndexChanged, Sub(s, e)
+                                                                  Dim v = TryCast(_mainView, Views.Grid.GridView)
+                                                                  If bLlenandoPestañas OrElse v Is Nothing OrElse PestañasDetalle.SelectedTab Is Nothing Then Return
+                                                                  v.ExpandMasterRow(v.nFilaDetalle, CInt(PestañasDetalle.SelectedTab.Tag))
+                                                              End Sub
         End Sub
 
         Public Property DataSource As Object
@@ -124,10 +133,20 @@ Namespace DevExpress.XtraGrid
             End Get
         End Property
 
-        Friend Sub MostrarDetalle(v As ColumnView)
+        Friend Sub MostrarDetalle(v As ColumnView, Optional dPestañas As Dictionary(Of Integer, String) = Nothing, Optional nRelacion As Integer = 0)
             _vistaDetalle = v
             Detalle.Visible = v IsNot Nothing
+            PestañasDetalle.Visible = v IsNot Nothing
             If v Is Nothing Then Detalle.DataSource = Nothing Else v.Mostrar(Detalle, PieDetalle, TituloDetalle, True)
+            If v Is Nothing Then Return
+            ' Una pestaña por relación (su índice en Tag), la abierta elegida.
+            bLlenandoPestañas = True
+            PestañasDetalle.TabPages.Clear()
+            For Each p In dPestañas
+                PestañasDetalle.TabPages.Add(New TabPage(p.Value) With {.Tag = p.Key})
+            Next
+            PestañasDetalle.SelectedIndex = dPestañas.Keys.ToList().IndexOf(nRelacion)
+            bLlenandoPestañas = False
         End Sub
 
         Friend Sub AlRegistrarVista(v As BaseView)
