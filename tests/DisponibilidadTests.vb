@@ -142,6 +142,31 @@ Public Class DisponibilidadTests
         frm.Close()
     End Sub
 
+    ' J143 con el ratón: Contraer Rejilla cierra los grupos (de cada evento queda su fila de grupo); el botón de la fila de grupo
+    ' de un evento lo abre de nuevo.
+    <Fact>
+    Public Sub LasFaltasEnEventosSeContraenYUnGrupoSeAbreConSuBoton()
+        Dim frm = FaltaEnPedidos("BAFLE", "btnFaltasDispo_ItemClick")
+        Dim chk = CType(Ctl(frm, "chkPedidos"), Control)
+        Clic(chk, chk.Width \ 2, chk.Height \ 2)
+        Esperar()
+        Dim btn = CType(Ctl(frm, "cmdContraer"), Control)
+        Clic(btn, btn.Width \ 2, btn.Height \ 2)
+        Esperar()
+        Dim vista = Ctl(frm, "GridDetallesView")
+        Dim g = Rejilla(Ctl(frm, "GridDetalles"))
+        Dim lEventos = Enumerable.Range(0, CInt(vista.RowCount)).Select(Function(i) CStr(vista.GetRowCellValue(i, "strObserva"))).ToList()
+        Assert.Equal(lEventos.Distinct().Count(), g.Rows.Cast(Of DataGridViewRow)().Count(Function(r) r.Visible AndAlso r.Height = g.RowTemplate.Height))
+        Assert.Equal(lEventos.Distinct().Count(), g.Rows.Cast(Of DataGridViewRow)().Count(Function(r) r.Visible))
+        Clic(g, g.RowHeadersWidth + 8, g.GetRowDisplayRectangle(0, False).Y + g.RowTemplate.Height \ 2)
+        Esperar()
+        Dim nBoda = lEventos.Where(Function(s) s = lEventos(0)).Count()
+        Assert.True(nBoda > 1)
+        Assert.All(g.Rows.Cast(Of DataGridViewRow)().Take(nBoda), Sub(r) Assert.True(r.Visible))
+        Assert.Equal(2 * g.RowTemplate.Height, g.Rows(0).Height)
+        frm.Close()
+    End Sub
+
     ' J144: 'Faltas de Material en Pedidos': fechas al revés avisan; filtrado, una fila por referencia y mes con lo pedido cada día, y
     ' al pulsar un día los pedidos que lo piden.
     <Fact>

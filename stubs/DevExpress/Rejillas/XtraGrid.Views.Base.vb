@@ -1033,14 +1033,14 @@ Namespace DevExpress.XtraGrid.Views.Base
                                            End Sub
             AddHandler g.DataError, Sub(s, e) e.ThrowException = False
             AddHandler g.CellMouseClick, Sub(s, e)
-                                             If Not EsPrincipal(g) OrElse e.RowIndex < 0 Then Return
+                                             If Not EsPrincipal(g) OrElse e.RowIndex < 0 OrElse EnFilaGrupo(e.RowIndex, False) Then Return
                                              Dim c = ColumnaDe(e.ColumnIndex)
                                              AlPulsarCelda(e.RowIndex, c, EnRejilla(e.Button, e.Clicks))
                                              If e.Button = MouseButtons.Left AndAlso Editable AndAlso c IsNot Nothing AndAlso c.OptionsColumn.AllowEdit AndAlso g.CurrentCell IsNot Nothing Then
                                                  If TypeOf c.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemColorEdit Then ElegirColor(e.RowIndex, c) Else g.BeginEdit(True)
                                              End If
                                          End Sub
-            AddHandler g.CellMouseDoubleClick, Sub(s, e) If EsPrincipal(g) AndAlso e.RowIndex >= 0 Then AlPulsarCelda(e.RowIndex, ColumnaDe(e.ColumnIndex), EnRejilla(e.Button, 2), True)
+            AddHandler g.CellMouseDoubleClick, Sub(s, e) If EsPrincipal(g) AndAlso e.RowIndex >= 0 AndAlso Not EnFilaGrupo(e.RowIndex, True) Then AlPulsarCelda(e.RowIndex, ColumnaDe(e.ColumnIndex), EnRejilla(e.Button, 2), True)
             AddHandler g.MouseUp, Sub(s, e) If EsPrincipal(g) AndAlso e.Button = MouseButtons.Right AndAlso Not MenuImagenCelda(g, e.Location) Then AlPedirMenu(EnRejilla(e.Button, 1).Location)
             AddHandler g.KeyDown, Sub(s, e) If EsPrincipal(g) Then LanzarTecla(e)
             AddHandler g.DoubleClick, Sub(s, e) If EsPrincipal(g) Then LanzarDobleClic(e)
@@ -1118,6 +1118,11 @@ Namespace DevExpress.XtraGrid.Views.Base
         ''' <summary>Alto de cada fila del DataGridView tras enlazarlo o reordenarlo (la que abre grupos deja sitio a sus filas de grupo).</summary>
         Friend Overridable Sub AjustarFilas(g As DataGridView)
         End Sub
+
+        ''' <summary>Si el clic en la fila h cae en una fila de grupo dibujada encima de ella (la vista de rejilla la abre o la cierra).</summary>
+        Friend Overridable Function EnFilaGrupo(h As Integer, bDoble As Boolean) As Boolean
+            Return False
+        End Function
 
         Friend Overridable Sub AlPulsarCelda(h As Integer, c As GridColumn, e As MouseEventArgs, Optional bDoble As Boolean = False)
         End Sub

@@ -150,11 +150,22 @@ Namespace DevExpress.XtraGrid.Views.Grid
             GroupSummary = New DevExpress.XtraGrid.GridSummaryItemCollection(Nothing, Me)
         End Sub
 
-        ''' <summary>Los grupos se muestran siempre abiertos: no hay grupos que abrir o cerrar.</summary>
+        ''' <summary>Los grupos cerrados: el nivel y los valores de sus columnas de agrupar hasta él.</summary>
+        Private ReadOnly lCerrados As New HashSet(Of String)
+
         Public Sub ExpandAllGroups()
+            lCerrados.Clear()
+            If oRejilla IsNot Nothing Then AjustarFilas(oRejilla)
         End Sub
 
+        ''' <summary>Cierra los grupos de todos los niveles: de cada uno queda su fila de grupo.</summary>
         Public Sub CollapseAllGroups()
+            For h = 0 To RowCount - 1
+                For Each c In GruposQueEmpiezan(h)
+                    lCerrados.Add(ClaveGrupo(h, c))
+                Next
+            Next
+            If oRejilla IsNot Nothing Then AjustarFilas(oRejilla)
         End Sub
 
         Public ReadOnly Property GroupCount As Integer
@@ -251,7 +262,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If Not oApariencia.BackColor.IsEmpty Then estilo.BackColor = oApariencia.BackColor
             If Not oApariencia.ForeColor.IsEmpty Then estilo.ForeColor = oApariencia.ForeColor
             ' Los datos de la fila van debajo de las filas de grupo que empiezan en ella.
-            If GroupCount > 0 Then estilo.Padding = New Padding(0, oRejilla.RowTemplate.Height * GruposQueEmpiezan(h).Count, 0, 0)
+            If GroupCount > 0 Then estilo.Padding = New Padding(0, oRejilla.RowTemplate.Height * GruposVisibles(h).Count, 0, 0)
             If oApariencia.Font IsNot AppearanceObject.DefaultFont OrElse oApariencia.FontStyleDelta <> FontStyle.Regular Then
                 Dim f = If(oApariencia.Font IsNot AppearanceObject.DefaultFont, oApariencia.Font, If(estilo.Font, oRejilla.Font))
                 estilo.Font = New Font(f, f.Style Or oApariencia.FontStyleDelta)
@@ -270,6 +281,24 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return If(n < 0, New List(Of GridColumn), lGrupos.Skip(n).ToList())
         End Function
 
+        ''' <summary>La clave de un grupo en lCerrados: su nivel y los valores de la fila h en las columnas de agrupar hasta él.</summary>
+        Private Function ClaveGrupo(h As Integer, c As GridColumn) As String
+            Return c.GroupIndex & ":" & String.Join(ChrW(0), ColumnasGrupo().TakeWhile(Function(k) k IsNot c).Concat({c}).Select(Function(k) Convert.ToString(GetRowCellValue(h, k))))
+        End Function
+
+        ''' <summary>El nivel del primer grupo cerrado que contiene la fila h (el número de niveles si todos están abiertos).</summary>
+        Private Function PrimerCerrado(h As Integer) As Integer
+            Dim lGrupos = ColumnasGrupo()
+            Dim n = If(lCerrados.Count = 0, -1, lGrupos.FindIndex(Function(c) lCerrados.Contains(ClaveGrupo(h, c))))
+            Return If(n < 0, lGrupos.Count, n)
+        End Function
+
+        ''' <summary>Las filas de grupo que se ven encima de la fila h: las que empiezan en ella hasta la del primer grupo cerrado.</summary>
+        Private Function GruposVisibles(h As Integer) As List(Of GridColumn)
+            Dim n = PrimerCerrado(h)
+            Return GruposQueEmpiezan(h).Where(Function(c) ColumnasGrupo().IndexOf(c) <= n).ToList()
+        End Function
+
         ''' <summary>El texto de una fila de grupo: "título: valor" y los totales de grupo de sus filas entre paréntesis.</summary>
         Private Function TextoGrupo(h As Integer, c As GridColumn) As String
             Dim nFin = h
@@ -280,24 +309,44 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return c.Caption & ": " & GetRowCellDisplayText(h, c) & If(lTotales.Count > 0, " (" & String.Join(", ", lTotales) & ")", "")
         End Function
 
+        ''' <summary>Cada fila tiene el alto de sus filas de grupo visibles y el de sus datos si sus grupos están abiertos; sin nada que ver, se oculta
+        ''' (antes pasa el foco a la fila que lleva su grupo cerrado).</summary>
         Friend Overrides Sub AjustarFilas(g As DataGridView)
-            If GroupCount = 0 Then Return
-            For h = 0 To Math.Min(RowCount, g.Rows.Count) - 1
-                Dim nAlto = g.RowTemplate.Height * (1 + GruposQueEmpiezan(h).Count)
-                If g.Rows(h).Height <> nAlto Then g.Rows(h).Height = nAlto
+            If GroupCount = 0 AndAlso lCerrados.Count = 0 Then Return
+            If GroupCount = 0 Then lCerrados.Clear()
+            Dim nFilas = Math.Min(RowCount, g.Rows.Count)
+            Dim aAlto = Enumerable.Range(0, nFilas).Select(Function(h) g.RowTemplate.Height * (GruposVisibles(h).Count + If(PrimerCerrado(h) = GroupCount, 1, 0))).ToArray()
+            Dim nVisible = FocusedRowHandle
+            Do While nVisible > 0 AndAlso nVisible < nFilas AndAlso aAlto(nVisible) = 0
+                nVisible -= 1
+            Loop
+            If nVisible <> FocusedRowHandle Then FocusedRowHandle = nVisible
+            For h = 0 To nFilas - 1
+                If aAlto(h) > 0 AndAlso g.Rows(h).Height <> aAlto(h) Then g.Rows(h).Height = aAlto(h)
+                If g.Rows(h).Visible <> (aAlto(h) > 0) Then g.Rows(h).Visible = aAlto(h) > 0
             Next
+            g.Invalidate()
         End Sub
 
         ''' <summary>Encima de la fila, las filas de grupo que empiezan en ella; en su indicador, el botón que abre o cierra su detalle.</summary>
         Friend Overrides Sub PintarFila(e As DataGridViewRowPostPaintEventArgs)
             Dim g = oRejilla
             Dim nAlto = g.RowTemplate.Height
-            Dim lGrupos = If(GroupCount = 0, New List(Of GridColumn), GruposQueEmpiezan(e.RowIndex))
+            Dim lGrupos = If(GroupCount = 0, New List(Of GridColumn), GruposVisibles(e.RowIndex))
             For i = 0 To lGrupos.Count - 1
                 Dim r As New Rectangle(e.RowBounds.X, e.RowBounds.Y + i * nAlto, e.RowBounds.Width, nAlto)
                 e.Graphics.FillRectangle(SystemBrushes.Control, r)
                 e.Graphics.DrawLine(SystemPens.ControlDark, r.Left, r.Bottom - 1, r.Right, r.Bottom - 1)
                 r.X += 6 + 16 * (lGrupos(i).GroupIndex)
+                If OptionsView.ShowGroupExpandCollapseButtons Then
+                    Dim rBoton = BotonGrupo(e.RowBounds, i, lGrupos(i))
+                    e.Graphics.FillRectangle(SystemBrushes.Window, rBoton)
+                    e.Graphics.DrawRectangle(SystemPens.ControlDarkDark, rBoton)
+                    Dim nMedio = rBoton.Y + rBoton.Height \ 2
+                    e.Graphics.DrawLine(SystemPens.ControlText, rBoton.X + 2, nMedio, rBoton.Right - 2, nMedio)
+                    If lCerrados.Contains(ClaveGrupo(e.RowIndex, lGrupos(i))) Then e.Graphics.DrawLine(SystemPens.ControlText, rBoton.X + rBoton.Width \ 2, rBoton.Y + 2, rBoton.X + rBoton.Width \ 2, rBoton.Bottom - 2)
+                    r.X = rBoton.Right + 5
+                End If
                 TextRenderer.DrawText(e.Graphics, TextoGrupo(e.RowIndex, lGrupos(i)), g.Font, r, SystemColors.ControlText, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
             Next
             If TieneDetalle(e.RowIndex) AndAlso g.RowHeadersVisible Then
@@ -309,6 +358,28 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If GetDetailView(e.RowIndex, 0) Is Nothing Then e.Graphics.DrawLine(SystemPens.ControlText, rBoton.X + rBoton.Width \ 2, rBoton.Y + 2, rBoton.X + rBoton.Width \ 2, rBoton.Bottom - 2)
             End If
         End Sub
+
+        ''' <summary>El botón que abre o cierra la i-ésima fila de grupo de una fila: pasado el indicador, al principio de su sangría (coordenadas del DataGridView).</summary>
+        Private Function BotonGrupo(rFila As Rectangle, i As Integer, c As GridColumn) As Rectangle
+            Dim nAlto = oRejilla.RowTemplate.Height
+            Return New Rectangle(rFila.X + If(oRejilla.RowHeadersVisible, oRejilla.RowHeadersWidth, 0) + 4 + 16 * c.GroupIndex, rFila.Y + i * nAlto + (nAlto - 9) \ 2, 9, 9)
+        End Function
+
+        ''' <summary>Un clic en una fila de grupo de la fila h no llega a sus celdas: en su botón, o con doble clic, abre o cierra el grupo.</summary>
+        Friend Overrides Function EnFilaGrupo(h As Integer, bDoble As Boolean) As Boolean
+            If GroupCount = 0 Then Return False
+            Dim pt = oRejilla.PointToClient(Control.MousePosition)
+            Dim rFila = oRejilla.GetRowDisplayRectangle(h, False)
+            Dim lGrupos = GruposVisibles(h)
+            Dim i = (pt.Y - rFila.Y) \ oRejilla.RowTemplate.Height
+            If pt.Y < rFila.Y OrElse i >= lGrupos.Count Then Return False
+            If bDoble OrElse (OptionsView.ShowGroupExpandCollapseButtons AndAlso BotonGrupo(rFila, i, lGrupos(i)).Contains(pt)) Then
+                Dim sClave = ClaveGrupo(h, lGrupos(i))
+                If Not lCerrados.Remove(sClave) Then lCerrados.Add(sClave)
+                AjustarFilas(oRejilla)
+            End If
+            Return True
+        End Function
 
         ''' <summary>El botón del detalle, en la parte derecha del indicador de la fila (coordenadas del DataGridView).</summary>
         Friend Function BotonDetalle(nY As Integer, nAlto As Integer) As Rectangle
