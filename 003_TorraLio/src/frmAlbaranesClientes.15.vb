@@ -371,6 +371,9 @@ Partial Public Class frmAlbaranesClientes
         modifiedCells.Clear()
         CalcularPartidasEstadisticas(sNumAlbaran)
 
+        ' Stock leaves the warehouse only for sale items, and only after the line is saved.
+        If objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", txtReferencia.Text, 1, 3, "", False, Nothing) Then objFunciones.MoverAlmacenCompraVenta("SALIDA", txtReferencia.Text, slueAlmacen.EditValue, txtCantidad.EditValue, 0)
+
 
         If CtlBarraMtoGestion1.ModoBarra = "EDITAR" Then
 

@@ -242,6 +242,9 @@ Partial Public Class frmAlbaranesProve
         'Partidas Estadisticas.---------------------------------------------------
         CalcularPartidasEstadisticas(sNumDoc)
 
+        ' Stock enters the warehouse only for purchase/sale items, and only after the line is saved.
+        If modInicio.objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing) Then modInicio.objFunciones.MoverAlmacenCompraVenta("ENTRADA", txtReferencia.Text, slueAlmacen.EditValue, txtCantidad.EditValue, 0)
+
         ' Only additions made while editing an existing delivery note are logged. Lines added
         ' during ALTAS are not.
         If CtlBarraMtoGestion1.ModoBarra = "EDITAR" Then

@@ -198,6 +198,9 @@ Partial Public Class frmFacturasProve
 
         CalcularPartidasEstadisticas(sFactura)
 
+        ' Stock enters the warehouse only for purchase/sale items, and only after the line is saved.
+        If objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", txtReferencia.Text, 1, 3, "", False, Nothing) Then objFunciones.MoverAlmacenCompraVenta("ENTRADA", txtReferencia.Text, slueAlmacen.EditValue, txtCantidad.EditValue, 0)
+
 
         'Si está en edición
         If CtlBarraMtoGestion1.ModoBarra = "EDITAR" Then
