@@ -38,14 +38,12 @@ Partial Public Class frmAlbaranesClientes
                 End If
 
                 AlmacenYDocsVinculados()
-                If Consult Then
-                    For NumLinea = 0 To gridDetallesView.RowCount - 1
+                For NumLinea = 0 To gridDetallesView.RowCount - 1
 
-                        Consult = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(NumLinea, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Boleano, "", False, Nothing)
+                    Consult = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(NumLinea, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Boleano, "", False, Nothing)
 
-                        objFunciones.MoverAlmacenCompraVenta("ENTRADA", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(NumLinea, "strReferencia")), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(NumLinea, "numCdAlmacen"))), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(NumLinea, "numCantidad"))), 0)
-                    Next
-                End If
+                    If Consult Then objFunciones.MoverAlmacenCompraVenta("ENTRADA", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(NumLinea, "strReferencia")), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(NumLinea, "numCdAlmacen"))), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(NumLinea, "numCantidad"))), 0)
+                Next
                 ' Draft lines are stored under the user's number rather than a note number, so
                 ' that is the key deleted.
                 objFunciones.Eliminar_Registro("ConAlbClientes", "strNumAlbaran", objFunciones.UsuarioNum, "'", "", "")
