@@ -201,6 +201,20 @@ Public Class DocumentosCompraTests
         Assert.Equal({"SILLA", 3.5D, 3D}, {drLinea(0), CDec(drLinea(1)), CDec(drLinea(2))})
     End Sub
 
+    ' Albarán nuevo (sin líneas no se valida y queda en la pestaña de artículos): la línea tecleada en su entrada (referencia,
+    ' Intro, cantidad, Intro, btnOK) da entrada en el almacén al artículo de compra-venta, que el albarán guardado conserva.
+    <Fact>
+    Public Sub AlbaranConLineaTecleadaDaEntradaEnAlmacen()
+        Dim nStock = StockSilla()
+        Dim frm As Object = NuevoDocumento("frmAlbaranesProve")
+        Usuario(Puntero(Ctl(frm, "txtReferencia"), 10, 5) & " click 1", "type SILLA", "key Return", "type 5", "key Return")
+        Usuario(Puntero(Ctl(frm, "btnOK"), 5, 5) & " click 1")
+        Assert.Equal(nStock + 5D, StockSilla())
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal(5D, CDec(Fila("SELECT numCantidad FROM ConAlbProveedores WHERE strNumAlbaran=@p0", Ctl(frm, "txtNumeroDoc"))(0)))
+        Assert.Equal(nStock + 5D, StockSilla())
+    End Sub
+
     Private Function StockSilla() As Decimal
         Return CDec(If(Fila("SELECT numStock FROM Almacen1 WHERE IdArticulo='SILLA'")?(0), 0))
     End Function
