@@ -1021,6 +1021,22 @@ Public Class CrmTests
         End Try
     End Sub
 
+    ' J110/J109: en la ficha del evento, el doble clic en la fila del presupuesto (en su número) lo abre en la pantalla de
+    ' presupuestos del evento.
+    <Fact>
+    Public Sub DobleClicEnElPresupuestoDelEventoLoAbre()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        PresupuestoDelEvento(942)
+        Dim frm = AbrirFicha(942)
+        IrAPestaña(frm, 1)
+        Dim pt = PuntoDeCelda(Ctl(frm, "GridViewPreV"), 0, "strNumPresupuesto")
+        Usuario("mousemove " & pt.X & " " & pt.Y & " click --repeat 2 --delay 80 1")
+        Assert.Equal("A2027000942", Ctl(frm, "CtlPresuEventos1").txtNumeroDoc)
+        Assert.Equal(1, CInt(Ctl(frm, "NavigationFrameDoc").SelectedPageIndex))
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
     ' Evento nId con el presupuesto A2027000<nId>: dos artículos y una línea de nota (".").
     Private Sub PresupuestoDelEvento(nId As Long)
         With programa.Funciones

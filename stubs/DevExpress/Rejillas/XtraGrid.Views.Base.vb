@@ -1043,7 +1043,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler g.CellMouseDoubleClick, Sub(s, e) If EsPrincipal(g) AndAlso e.RowIndex >= 0 Then AlPulsarCelda(e.RowIndex, ColumnaDe(e.ColumnIndex), EnRejilla(e.Button, 2), True)
             AddHandler g.MouseUp, Sub(s, e) If EsPrincipal(g) AndAlso e.Button = MouseButtons.Right AndAlso Not MenuImagenCelda(g, e.Location) Then AlPedirMenu(EnRejilla(e.Button, 1).Location)
             AddHandler g.KeyDown, Sub(s, e) If EsPrincipal(g) Then LanzarTecla(e)
-            AddHandler g.DoubleClick, Sub(s, e) If EsPrincipal(g) Then LanzarDobleClic(e)
+            AddHandler g.DoubleClick, Sub(s, e) If EsPrincipal(g) Then LanzarDobleClic(EnRejilla(If(TryCast(e, MouseEventArgs)?.Button, MouseButtons.Left), 2))
             AddHandler g.Click, Sub(s, e) If EsPrincipal(g) Then LanzarClic(e)
             AddHandler g.MouseDown, Sub(s, e)
                                         If Not EsPrincipal(g) Then Return
