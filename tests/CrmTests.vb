@@ -541,7 +541,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' SubAlquilar Material (J112): la línea que falta recibe su proveedor al soltarlo en ella y Crear Pedidos hace el pedido de compra del evento.
+    ' SubAlquilar Material (J112): la línea que falta recibe su proveedor al arrastrar su ficha hasta ella y Crear Pedidos hace el pedido de compra del evento.
     <Fact>
     Public Sub MaterialQueFaltaSeSubalquilaConUnPedidoDeCompra()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
@@ -563,13 +563,12 @@ Public Class CrmTests
         CType(Ctl(ctlSub, "cmdCrearPedidos"), Button).PerformClick()
         Assert.Contains(lstMensajes, Function(s) s.StartsWith("Debe Asignar un Proveedor"))
 
-        Dim tiles = Ctl(ctlSub, "TileViewProveedores")
-        tiles.FocusedRowHandle = 0
-        Llamar(ctlSub, "TileViewProveedores_ItemPress", tiles, Nothing)
-        Dim dgv = CType(Ctl(ctlSub, "grdFaltas"), Control).Controls.OfType(Of DataGridView)().First()
+        ' El proveedor se arrastra con el ratón desde su ficha hasta la línea.
+        Dim dgvProve = Rejilla(Ctl(ctlSub, "TileProveedores"))
+        Dim dgv = Rejilla(Ctl(ctlSub, "grdFaltas"))
+        Dim rFicha = dgvProve.GetCellDisplayRectangle(0, 0, False)
         Dim rCelda = dgv.GetCellDisplayRectangle(1, 0, False)
-        Dim ptSoltar = dgv.PointToScreen(New Drawing.Point(rCelda.X + 2, rCelda.Y + 2))
-        Llamar(ctlSub, "DDArticulo_DragDrop", Nothing, New DevExpress.Utils.DragDrop.DragDropEventArgs With {.Location = ptSoltar})
+        Usuario(Puntero(dgvProve, rFicha.X + 5, rFicha.Y + 5) & " mousedown 1", Puntero(dgvProve, rFicha.X + 20, rFicha.Y + 20), Puntero(dgv, rCelda.X + 2, rCelda.Y + 2), "mouseup 1")
         Assert.Equal(1, CInt(Filas("SELECT nCdProveTmp FROM ConPedClientes WHERE nIdConPedCliente=9120").Rows(0)(0)))
         vista = Ctl(ctlSub, "grdArticulosView")
         vista.SetRowCellValue(0, "bolSelected", True)

@@ -1,9 +1,11 @@
-' Stand-in for DevExpress: the types of DevExpress.Utils.Behaviors that the program uses (behaviours are kept, not applied).
+' Stand-in for DevExpress: the types of DevExpress.Utils.Behaviors that the program uses (a behaviour is attached to the view it is set on).
 Imports System.ComponentModel
 
 Namespace DevExpress.Utils.Behaviors
 
     Public Class Behavior
+        Friend Overridable Sub Adjuntar(destino As Object)
+        End Sub
     End Class
 
     Public Class BehaviorManager
@@ -19,6 +21,9 @@ Namespace DevExpress.Utils.Behaviors
 
         Public Sub SetBehaviors(destino As Object, comportamientos As Behavior())
             _comportamientos(destino) = comportamientos
+            For Each b In comportamientos
+                b.Adjuntar(destino)
+            Next
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -1,12 +1,35 @@
-' Stand-in for DevExpress: the types of DevExpress.Utils.DragDrop that the program uses (drag and drop between grids is not offered).
+' Stand-in for DevExpress: the types of DevExpress.Utils.DragDrop that the program uses (drag and drop of grid and tile rows).
 Imports System.ComponentModel
+Imports DevExpress.XtraGrid.Views.Base
 
 Namespace DevExpress.Utils.DragDrop
 
+    Public Enum DragDropActions
+        None = 0
+        Copy = 1
+        Move = 2
+        Link = 4
+        All = 7
+    End Enum
+
+    Public Enum InsertType
+        None
+        Before
+        After
+        AsChild
+    End Enum
+
     Public Class DragDropEventArgs
         Inherits EventArgs
+        ''' <summary>El puntero, en coordenadas de pantalla.</summary>
         Public Property Location As Point
+        ''' <summary>Las filas arrastradas (sus row handles).</summary>
         Public Property Data As Object
+        Public Property Source As Object
+        Public Property Target As Object
+        Public Property Action As DragDropActions = DragDropActions.Move
+        Public Property InsertType As InsertType
+        Public Property Handled As Boolean
     End Class
 
     Public Class BeginDragDropEventArgs
@@ -17,17 +40,128 @@ Namespace DevExpress.Utils.DragDrop
         Inherits DragDropEventArgs
     End Class
 
+    Public Class DragOverEventArgs
+        Inherits DragDropEventArgs
+    End Class
+
     Public Class EndDragDropEventArgs
         Inherits DragDropEventArgs
     End Class
 
+    ''' <summary>
+    ''' Arrastre de filas entre las vistas que llevan el comportamiento: pulsar una fila y mover el ratón más allá de
+    ''' SystemInformation.DragSize lo empieza (BeginDragDrop en el origen); sobre cada vista con el comportamiento se lanzan
+    ''' DragEnter y DragOver; soltar encima lanza DragDrop en la de debajo y después EndDragDrop en el origen. Dentro de una
+    ''' misma vista, si DragDrop no lo maneja (Handled) ni deja Action en None, la fila se mueve al sitio donde se suelta.
+    ''' </summary>
     Public Class DragDropBehavior
         Inherits Behaviors.Behavior
         Public Property Events As DragDropEvents
+        Private oVista As ColumnView
+
+        Private Shared ReadOnly lComportamientos As New List(Of DragDropBehavior)
+        Private Shared oPulsado As DragDropBehavior, oDestino As DragDropBehavior
+        Private Shared ptPulsado As Point, ptRaton As Point, aFilas As Integer(), bArrastrando As Boolean
 
         Public Shared Function Create(tipoOrigen As Type, previsualizar As Boolean, arrastrar As Boolean, soltar As Boolean, insertar As Boolean, eventos As DragDropEvents) As DragDropBehavior
             Return New DragDropBehavior With {.Events = eventos}
         End Function
+
+        Friend Overrides Sub Adjuntar(destino As Object)
+            oVista = TryCast(destino, ColumnView)
+            If oVista IsNot Nothing Then lComportamientos.Add(Me)
+        End Sub
+
+        Private Shared Function De(vista As ColumnView) As DragDropBehavior
+            Return lComportamientos.FirstOrDefault(Function(b) b.oVista Is vista)
+        End Function
+
+        ''' <summary>La vista con el comportamiento que se ve bajo el puntero.</summary>
+        Private Shared Function BajoPuntero() As DragDropBehavior
+            Return lComportamientos.FirstOrDefault(Function(b) b.oVista.GridControl IsNot Nothing AndAlso b.oVista.GridControl.MainView Is b.oVista AndAlso Not b.oVista.GridControl.IsDisposed AndAlso
+                b.oVista.GridControl.Visible AndAlso b.oVista.GridControl.RectangleToScreen(b.oVista.GridControl.ClientRectangle).Contains(ptRaton))
+        End Function
+
+        Private Function Argumentos(Of T As {DragDropEventArgs, New})(origen As DragDropBehavior) As T
+            Dim e As New T With {.Location = ptRaton, .Data = aFilas, .Source = origen.oVista, .Target = oVista}
+            Dim hi = If(oVista.oRejilla Is Nothing, Nothing, oVista.PruebaPunto(oVista.GridControl.PointToClient(ptRaton)))
+            If hi IsNot Nothing AndAlso hi.RowIndex >= 0 Then
+                Dim r = oVista.oRejilla.GetRowDisplayRectangle(hi.RowIndex, False)
+                e.InsertType = If(oVista.GridControl.PointToClient(ptRaton).Y - oVista.oRejilla.Top < r.Top + r.Height \ 2, InsertType.Before, InsertType.After)
+            End If
+            Return e
+        End Function
+
+        ''' <summary>Una fila pulsada con el botón izquierdo puede empezar un arrastre.</summary>
+        Friend Shared Sub AlPulsar(vista As ColumnView, g As DataGridView, e As MouseEventArgs)
+            oPulsado = Nothing
+            bArrastrando = False
+            Dim h = g.HitTest(e.X, e.Y).RowIndex
+            ptRaton = g.PointToScreen(e.Location)
+            If e.Button <> MouseButtons.Left OrElse h < 0 OrElse De(vista) Is Nothing Then Return
+            oPulsado = De(vista)
+            ptPulsado = ptRaton
+            aFilas = If(vista.GetSelectedRows().Contains(h), vista.GetSelectedRows(), {h})
+        End Sub
+
+        Friend Shared Sub AlMover(g As DataGridView, e As MouseEventArgs)
+            ptRaton = g.PointToScreen(e.Location)
+            If oPulsado Is Nothing OrElse e.Button <> MouseButtons.Left Then Return
+            If Not bArrastrando Then
+                Dim zona As New Rectangle(ptPulsado.X - SystemInformation.DragSize.Width \ 2, ptPulsado.Y - SystemInformation.DragSize.Height \ 2, SystemInformation.DragSize.Width, SystemInformation.DragSize.Height)
+                If zona.Contains(ptRaton) Then Return
+                bArrastrando = True
+                oDestino = Nothing
+                oPulsado.Events?.LanzarInicio(oPulsado, oPulsado.Argumentos(Of BeginDragDropEventArgs)(oPulsado))
+            End If
+            Dim b = BajoPuntero()
+            If b IsNot oDestino AndAlso b IsNot Nothing Then b.Events?.LanzarEntrada(b, b.Argumentos(Of DragEnterEventArgs)(oPulsado))
+            oDestino = b
+            If b IsNot Nothing Then b.Events?.LanzarEncima(b, b.Argumentos(Of DragOverEventArgs)(oPulsado))
+        End Sub
+
+        Friend Shared Sub AlSoltar(e As MouseEventArgs)
+            Dim origen = oPulsado
+            oPulsado = Nothing
+            If origen Is Nothing OrElse Not bArrastrando Then Return
+            bArrastrando = False
+            Dim b = BajoPuntero()
+            Dim accion = DragDropActions.None
+            If b IsNot Nothing Then
+                Dim ea = b.Argumentos(Of DragDropEventArgs)(origen)
+                b.Events?.LanzarSoltar(b, ea)
+                accion = ea.Action
+                If b Is origen AndAlso Not ea.Handled AndAlso accion <> DragDropActions.None Then b.MoverFilas(ea)
+            End If
+            Dim fin = origen.Argumentos(Of EndDragDropEventArgs)(origen)
+            fin.Target = b?.oVista
+            fin.Action = accion
+            origen.Events?.LanzarFin(origen, fin)
+        End Sub
+
+        ''' <summary>Lo que hace la rejilla al soltar dentro de ella: las filas arrastradas pasan delante o detrás de la de debajo.</summary>
+        Private Sub MoverFilas(e As DragDropEventArgs)
+            Dim hDestino = oVista.PruebaPunto(oVista.GridControl.PointToClient(e.Location)).RowIndex
+            Dim drDestino = oVista.GetDataRow(hDestino)
+            Dim lFilas = aFilas.Select(Function(h) oVista.GetDataRow(h)).Where(Function(dr) dr IsNot Nothing AndAlso dr IsNot drDestino).ToList()
+            If lFilas.Count = 0 Then Return
+            Dim t = lFilas(0).Table
+            Dim lValores = lFilas.Select(Function(dr) dr.ItemArray).ToList()
+            For Each dr In lFilas
+                t.Rows.Remove(dr)
+            Next
+            Dim n = If(drDestino Is Nothing, t.Rows.Count, t.Rows.IndexOf(drDestino) + If(e.InsertType = InsertType.After, 1, 0))
+            Dim nueva As DataRow = Nothing
+            For Each valores In lValores
+                nueva = t.NewRow()
+                nueva.ItemArray = valores
+                t.Rows.InsertAt(nueva, n)
+                n += 1
+            Next
+            For h = 0 To oVista.RowCount - 1
+                If oVista.GetDataRow(h) Is nueva Then oVista.FocusedRowHandle = h
+            Next
+        End Sub
     End Class
 
     Public Class DragDropEvents
@@ -36,6 +170,7 @@ Namespace DevExpress.Utils.DragDrop
 
         Public Event BeginDragDrop As EventHandler(Of BeginDragDropEventArgs)
         Public Event DragEnter As EventHandler(Of DragEnterEventArgs)
+        Public Event DragOver As EventHandler(Of DragOverEventArgs)
         Public Event DragDrop As EventHandler(Of DragDropEventArgs)
         Public Event EndDragDrop As EventHandler(Of EndDragDropEventArgs)
 
@@ -43,6 +178,22 @@ Namespace DevExpress.Utils.DragDrop
         End Sub
         Public Sub New(container As IContainer)
             container?.Add(Me)
+        End Sub
+
+        Friend Sub LanzarInicio(sender As Object, e As BeginDragDropEventArgs)
+            RaiseEvent BeginDragDrop(sender, e)
+        End Sub
+        Friend Sub LanzarEntrada(sender As Object, e As DragEnterEventArgs)
+            RaiseEvent DragEnter(sender, e)
+        End Sub
+        Friend Sub LanzarEncima(sender As Object, e As DragOverEventArgs)
+            RaiseEvent DragOver(sender, e)
+        End Sub
+        Friend Sub LanzarSoltar(sender As Object, e As DragDropEventArgs)
+            RaiseEvent DragDrop(sender, e)
+        End Sub
+        Friend Sub LanzarFin(sender As Object, e As EndDragDropEventArgs)
+            RaiseEvent EndDragDrop(sender, e)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

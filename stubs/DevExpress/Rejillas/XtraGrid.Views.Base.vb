@@ -1053,8 +1053,11 @@ Namespace DevExpress.XtraGrid.Views.Base
                                             If Not OptionsSelection.MultiSelect Then lSeleccion.Clear()
                                             CambiarFoco(ht.RowIndex)
                                         End If
-                                        LanzarRatonAbajo(EnRejilla(e.Button, e.Clicks))
+                                        LanzarRatonAbajo(New MouseEventArgs(e.Button, e.Clicks, e.X + g.Left, e.Y + g.Top, e.Delta))
+                                        DevExpress.Utils.DragDrop.DragDropBehavior.AlPulsar(Me, g, e)
                                     End Sub
+            AddHandler g.MouseMove, Sub(s, e) DevExpress.Utils.DragDrop.DragDropBehavior.AlMover(g, e)
+            AddHandler g.MouseUp, Sub(s, e) DevExpress.Utils.DragDrop.DragDropBehavior.AlSoltar(e)
             AddHandler g.Enter, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(True)
             AddHandler g.Leave, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(False)
         End Sub

@@ -52,7 +52,7 @@ Namespace DevExpress.XtraGrid.Views.Tile
         Public Property GroupColumn As GridColumn
     End Class
 
-    ''' <summary>Vista de fichas: las filas se ven como lista en el DataGridView; pulsar una lanza ItemClick/ItemPress.</summary>
+    ''' <summary>Vista de fichas: las filas se ven como lista en el DataGridView; pulsar una lanza ItemPress; el clic, ItemClick.</summary>
     Public Class TileView
         Inherits ColumnView
 
@@ -102,9 +102,16 @@ Namespace DevExpress.XtraGrid.Views.Tile
             ElseIf e.Button = MouseButtons.Right Then
                 RaiseEvent ItemRightClick(Me, ea)
             Else
-                RaiseEvent ItemPress(Me, ea)
                 RaiseEvent ItemClick(Me, ea)
             End If
+        End Sub
+
+        ''' <summary>Pulsar una ficha la enfoca y lanza ItemPress en el acto, antes de que la pulsación acabe en arrastre o en clic.</summary>
+        Private Sub AlPresionar(sender As Object, e As MouseEventArgs) Handles MyBase.MouseDown
+            Dim hi = CalcHitInfo(e.Location)
+            If e.Button <> MouseButtons.Left OrElse hi.RowHandle < 0 Then Return
+            FocusedRowHandle = hi.RowHandle
+            RaiseEvent ItemPress(Me, New TileViewItemClickEventArgs(New TileViewItem(hi.RowHandle, Convert.ToString(GetRowCellValue(hi.RowHandle, VisibleColumns.FirstOrDefault())))))
         End Sub
     End Class
 
