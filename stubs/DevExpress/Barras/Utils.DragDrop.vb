@@ -61,7 +61,7 @@ Namespace DevExpress.Utils.DragDrop
 
         Private Shared ReadOnly lComportamientos As New List(Of DragDropBehavior)
         Private Shared oPulsado As DragDropBehavior, oDestino As DragDropBehavior
-        Private Shared ptPulsado As Point, ptRaton As Point, aFilas As Integer(), bArrastrando As Boolean
+        Private Shared ptPulsado As Point, ptRaton As Point, aFilas As Integer(), bArrastrando As Boolean, bSoltado As Boolean
 
         Public Shared Function Create(tipoOrigen As Type, previsualizar As Boolean, arrastrar As Boolean, soltar As Boolean, insertar As Boolean, eventos As DragDropEvents) As DragDropBehavior
             Return New DragDropBehavior With {.Events = eventos}
@@ -92,10 +92,18 @@ Namespace DevExpress.Utils.DragDrop
             Return e
         End Function
 
+        ''' <summary>Si la pulsación en curso (o la última) ha sido un arrastre: su botón suelto no es un clic en la rejilla.</summary>
+        Friend Shared ReadOnly Property Arrastrado As Boolean
+            Get
+                Return bArrastrando OrElse bSoltado
+            End Get
+        End Property
+
         ''' <summary>Una fila pulsada con el botón izquierdo puede empezar un arrastre.</summary>
         Friend Shared Sub AlPulsar(vista As ColumnView, g As DataGridView, e As MouseEventArgs)
             oPulsado = Nothing
             bArrastrando = False
+            bSoltado = False
             Dim h = g.HitTest(e.X, e.Y).RowIndex
             ptRaton = g.PointToScreen(e.Location)
             If e.Button <> MouseButtons.Left OrElse h < 0 OrElse De(vista) Is Nothing Then Return
@@ -125,6 +133,7 @@ Namespace DevExpress.Utils.DragDrop
             oPulsado = Nothing
             If origen Is Nothing OrElse Not bArrastrando Then Return
             bArrastrando = False
+            bSoltado = True
             Dim b = BajoPuntero()
             Dim accion = DragDropActions.None
             If b IsNot Nothing Then

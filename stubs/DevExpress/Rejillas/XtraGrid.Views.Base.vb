@@ -1033,7 +1033,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                                            End Sub
             AddHandler g.DataError, Sub(s, e) e.ThrowException = False
             AddHandler g.CellMouseClick, Sub(s, e)
-                                             If Not EsPrincipal(g) OrElse e.RowIndex < 0 Then Return
+                                             If Not EsPrincipal(g) OrElse e.RowIndex < 0 OrElse DevExpress.Utils.DragDrop.DragDropBehavior.Arrastrado Then Return
                                              Dim c = ColumnaDe(e.ColumnIndex)
                                              AlPulsarCelda(e.RowIndex, c, EnRejilla(e.Button, e.Clicks))
                                              If e.Button = MouseButtons.Left AndAlso Editable AndAlso c IsNot Nothing AndAlso c.OptionsColumn.AllowEdit AndAlso g.CurrentCell IsNot Nothing Then
@@ -1044,7 +1044,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler g.MouseUp, Sub(s, e) If EsPrincipal(g) AndAlso e.Button = MouseButtons.Right AndAlso Not MenuImagenCelda(g, e.Location) Then AlPedirMenu(EnRejilla(e.Button, 1).Location)
             AddHandler g.KeyDown, Sub(s, e) If EsPrincipal(g) Then LanzarTecla(e)
             AddHandler g.DoubleClick, Sub(s, e) If EsPrincipal(g) Then LanzarDobleClic(e)
-            AddHandler g.Click, Sub(s, e) If EsPrincipal(g) Then LanzarClic(e)
+            AddHandler g.Click, Sub(s, e) If EsPrincipal(g) AndAlso Not DevExpress.Utils.DragDrop.DragDropBehavior.Arrastrado Then LanzarClic(e)
             AddHandler g.MouseDown, Sub(s, e)
                                         If Not EsPrincipal(g) Then Return
                                         ' Pulsar el indicador de una fila la enfoca, como una celda (Mono solo la selecciona).
