@@ -76,10 +76,11 @@ Namespace DevExpress.Utils.DragDrop
             Return lComportamientos.FirstOrDefault(Function(b) b.oVista Is vista)
         End Function
 
-        ''' <summary>La vista con el comportamiento que se ve bajo el puntero.</summary>
-        Private Shared Function BajoPuntero() As DragDropBehavior
-            Return lComportamientos.FirstOrDefault(Function(b) b.oVista.GridControl IsNot Nothing AndAlso b.oVista.GridControl.MainView Is b.oVista AndAlso Not b.oVista.GridControl.IsDisposed AndAlso
-                b.oVista.GridControl.Visible AndAlso b.oVista.GridControl.RectangleToScreen(b.oVista.GridControl.ClientRectangle).Contains(ptRaton))
+        ''' <summary>La vista con el comportamiento que se ve bajo el puntero (la del formulario del origen antes que otra que quede detrás).</summary>
+        Private Shared Function BajoPuntero(origen As DragDropBehavior) As DragDropBehavior
+            Return lComportamientos.Where(Function(b) b.oVista.GridControl IsNot Nothing AndAlso b.oVista.GridControl.MainView Is b.oVista AndAlso Not b.oVista.GridControl.IsDisposed AndAlso
+                b.oVista.GridControl.Visible AndAlso b.oVista.GridControl.RectangleToScreen(b.oVista.GridControl.ClientRectangle).Contains(ptRaton)).
+                OrderBy(Function(b) If(b.oVista.GridControl.FindForm() Is origen.oVista.GridControl.FindForm(), 0, 1)).FirstOrDefault()
         End Function
 
         Private Function Argumentos(Of T As {DragDropEventArgs, New})(origen As DragDropBehavior) As T
@@ -106,6 +107,8 @@ Namespace DevExpress.Utils.DragDrop
             bSoltado = False
             Dim h = g.HitTest(e.X, e.Y).RowIndex
             ptRaton = g.PointToScreen(e.Location)
+            ' Las vistas de las ventanas cerradas dejan la lista.
+            lComportamientos.RemoveAll(Function(b) b.oVista.GridControl IsNot Nothing AndAlso b.oVista.GridControl.IsDisposed)
             If e.Button <> MouseButtons.Left OrElse h < 0 OrElse De(vista) Is Nothing Then Return
             oPulsado = De(vista)
             ptPulsado = ptRaton
@@ -122,19 +125,19 @@ Namespace DevExpress.Utils.DragDrop
                 oDestino = Nothing
                 oPulsado.Events?.LanzarInicio(oPulsado, oPulsado.Argumentos(Of BeginDragDropEventArgs)(oPulsado))
             End If
-            Dim b = BajoPuntero()
+            Dim b = BajoPuntero(oPulsado)
             If b IsNot oDestino AndAlso b IsNot Nothing Then b.Events?.LanzarEntrada(b, b.Argumentos(Of DragEnterEventArgs)(oPulsado))
             oDestino = b
             If b IsNot Nothing Then b.Events?.LanzarEncima(b, b.Argumentos(Of DragOverEventArgs)(oPulsado))
         End Sub
 
-        Friend Shared Sub AlSoltar(e As MouseEventArgs)
+        Friend Shared Sub AlSoltar()
             Dim origen = oPulsado
             oPulsado = Nothing
             If origen Is Nothing OrElse Not bArrastrando Then Return
             bArrastrando = False
             bSoltado = True
-            Dim b = BajoPuntero()
+            Dim b = BajoPuntero(origen)
             Dim accion = DragDropActions.None
             If b IsNot Nothing Then
                 Dim ea = b.Argumentos(Of DragDropEventArgs)(origen)

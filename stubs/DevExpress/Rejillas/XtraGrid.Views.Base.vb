@@ -1057,7 +1057,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                                         DevExpress.Utils.DragDrop.DragDropBehavior.AlPulsar(Me, g, e)
                                     End Sub
             AddHandler g.MouseMove, Sub(s, e) DevExpress.Utils.DragDrop.DragDropBehavior.AlMover(g, e)
-            AddHandler g.MouseUp, Sub(s, e) DevExpress.Utils.DragDrop.DragDropBehavior.AlSoltar(e)
+            AddHandler g.MouseUp, Sub(s, e) DevExpress.Utils.DragDrop.DragDropBehavior.AlSoltar()
             AddHandler g.Enter, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(True)
             AddHandler g.Leave, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(False)
         End Sub
