@@ -1033,7 +1033,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                                            End Sub
             AddHandler g.DataError, Sub(s, e) e.ThrowException = False
             AddHandler g.CellMouseClick, Sub(s, e)
-                                             If Not EsPrincipal(g) OrElse e.RowIndex < 0 OrElse EnFilaGrupo(e.RowIndex, False) Then Return
+                                             If Not EsPrincipal(g) OrElse e.RowIndex < 0 OrElse DevExpress.Utils.DragDrop.DragDropBehavior.Arrastrado OrElse EnFilaGrupo(e.RowIndex, False) Then Return
                                              Dim c = ColumnaDe(e.ColumnIndex)
                                              AlPulsarCelda(e.RowIndex, c, EnRejilla(e.Button, e.Clicks))
                                              If e.Button = MouseButtons.Left AndAlso Editable AndAlso c IsNot Nothing AndAlso c.OptionsColumn.AllowEdit AndAlso g.CurrentCell IsNot Nothing Then
@@ -1044,7 +1044,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler g.MouseUp, Sub(s, e) If EsPrincipal(g) AndAlso e.Button = MouseButtons.Right AndAlso Not MenuImagenCelda(g, e.Location) Then AlPedirMenu(EnRejilla(e.Button, 1).Location)
             AddHandler g.KeyDown, Sub(s, e) If EsPrincipal(g) Then LanzarTecla(e)
             AddHandler g.DoubleClick, Sub(s, e) If EsPrincipal(g) Then LanzarDobleClic(EnRejilla(If(TryCast(e, MouseEventArgs)?.Button, MouseButtons.Left), 2))
-            AddHandler g.Click, Sub(s, e) If EsPrincipal(g) Then LanzarClic(e)
+            AddHandler g.Click, Sub(s, e) If EsPrincipal(g) AndAlso Not DevExpress.Utils.DragDrop.DragDropBehavior.Arrastrado Then LanzarClic(e)
             AddHandler g.MouseDown, Sub(s, e)
                                         If Not EsPrincipal(g) Then Return
                                         ' Pulsar el indicador de una fila la enfoca, como una celda (Mono solo la selecciona).
@@ -1053,8 +1053,11 @@ Namespace DevExpress.XtraGrid.Views.Base
                                             If Not OptionsSelection.MultiSelect Then lSeleccion.Clear()
                                             CambiarFoco(ht.RowIndex)
                                         End If
-                                        LanzarRatonAbajo(EnRejilla(e.Button, e.Clicks))
+                                        LanzarRatonAbajo(New MouseEventArgs(e.Button, e.Clicks, e.X + g.Left, e.Y + g.Top, e.Delta))
+                                        DevExpress.Utils.DragDrop.DragDropBehavior.AlPulsar(Me, g, e)
                                     End Sub
+            AddHandler g.MouseMove, Sub(s, e) DevExpress.Utils.DragDrop.DragDropBehavior.AlMover(g, e)
+            AddHandler g.MouseUp, Sub(s, e) DevExpress.Utils.DragDrop.DragDropBehavior.AlSoltar()
             AddHandler g.Enter, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(True)
             AddHandler g.Leave, Sub(s, e) If EsPrincipal(g) Then LanzarFoco(False)
         End Sub
