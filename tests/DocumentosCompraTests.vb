@@ -215,6 +215,25 @@ Public Class DocumentosCompraTests
         Assert.Equal(nStock + 5D, StockSilla())
     End Sub
 
+    ' Con el foco en una línea del albarán, un clic en el indicador de la otra y Supr (Sí) borran la pulsada, la que nombra la pregunta.
+    <Fact>
+    Public Sub SuprTrasPulsarElIndicadorBorraEsaLinea()
+        Dim frm As Object = NuevoDocumento("frmAlbaranesProve")
+        For Each sArticulo In {"SILLA", "MESA"}
+            Usuario(Puntero(Ctl(frm, "txtReferencia"), 10, 5) & " click 1", "type " & sArticulo, "key Return", "type 1", "key Return")
+            Usuario(Puntero(Ctl(frm, "btnOK"), 5, 5) & " click 1")
+        Next
+        Dim vista = Ctl(frm, "gridDetallesView")
+        Dim dgv = Rejilla(Ctl(frm, "gridDetalles"))
+        Dim nClic = If(vista.FocusedRowHandle = 0, 1, 0)
+        Dim sRef = vista.GetRowCellValue(nClic, "strReferencia")
+        Dim rFila = dgv.GetRowDisplayRectangle(nClic, False)
+        Usuario(Puntero(dgv, 5, rFila.Y + rFila.Height \ 2) & " click 1", "key Delete")
+        Assert.Equal(1, vista.RowCount)
+        Assert.NotEqual(sRef, vista.GetRowCellValue(0, "strReferencia"))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+    End Sub
+
     Private Function StockSilla() As Decimal
         Return CDec(If(Fila("SELECT numStock FROM Almacen1 WHERE IdArticulo='SILLA'")?(0), 0))
     End Function

@@ -1047,10 +1047,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler g.Click, Sub(s, e) If EsPrincipal(g) Then LanzarClic(e)
             AddHandler g.MouseDown, Sub(s, e)
                                         If Not EsPrincipal(g) Then Return
-                                        ' Pulsar el indicador de una fila la enfoca, como una celda (Mono solo la selecciona).
+                                        ' Pulsar el indicador de una fila la enfoca, como una celda (Mono solo la selecciona); sin Ctrl ni
+                                        ' Mayús queda también como la única seleccionada (GetSelectedRows), como la marca la rejilla.
                                         Dim ht = g.HitTest(e.X, e.Y)
                                         If ht.Type = DataGridViewHitTestType.RowHeader AndAlso ht.RowIndex >= 0 AndAlso ht.RowIndex <> nFoco Then
-                                            If Not OptionsSelection.MultiSelect Then lSeleccion.Clear()
+                                            If Not OptionsSelection.MultiSelect OrElse Control.ModifierKeys = Keys.None Then lSeleccion.Clear()
                                             CambiarFoco(ht.RowIndex)
                                         End If
                                         LanzarRatonAbajo(EnRejilla(e.Button, e.Clicks))
