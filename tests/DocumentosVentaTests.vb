@@ -314,6 +314,28 @@ Public Class DocumentosVentaTests
         Next
     End Sub
 
+    ' J92 Organizar Líneas con el ratón: una línea arrastrada arriba queda delante de la primera, y arrastrada a la mitad de abajo
+    ' de la última queda detrás; las líneas se renumeran en ese orden.
+    <Fact>
+    Public Sub OrganizarLineasArrastrandolas()
+        Dim ctlP = NuevoPresupuesto("1xSILLA", "2xMESA", "3xSILLA")
+        Dim sNum As String = Ctl(ctlP, "txtNumeroDoc")
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEditar")
+        Pulsar(ctlP, "cmdOrganizarlineas")
+        CType(ctlP, Control).FindForm().BringToFront()
+        Application.DoEvents()
+        Dim dgv = Rejilla(Ctl(ctlP, "gridDetalles"))
+        Dim vista = Ctl(ctlP, "gridDetallesView")
+        Dim Arrastrar = Sub(nDe As Integer, nA As Integer, nY As Integer)
+                            Dim rDe = dgv.GetRowDisplayRectangle(nDe, False), rA = dgv.GetRowDisplayRectangle(nA, False)
+                            Usuario(Puntero(dgv, 200, rDe.Y + rDe.Height \ 2) & " mousedown 1", Puntero(dgv, 200, rDe.Y + rDe.Height \ 2 + If(nA > nDe, 20, -20)), Puntero(dgv, 200, rA.Y + nY), "mouseup 1")
+                        End Sub
+        Arrastrar(2, 0, 3)
+        Assert.Equal({3D, 1D, 2D}, Enumerable.Range(0, 3).Select(Function(i) CDec(vista.GetRowCellValue(i, "numCantidad"))))
+        Arrastrar(0, 2, dgv.GetRowDisplayRectangle(2, False).Height - 3)
+        Assert.Equal({"1/1", "2/2", "3/3"}, programa.Funciones.ConsultarSql("SELECT nNumLineaDocumento, numCantidad FROM ConPreClientes WHERE strNumPresupuesto=@p0 ORDER BY nNumLineaDocumento", sNum).Rows.Cast(Of DataRow).Select(Function(r) r(0) & "/" & CInt(r(1))))
+    End Sub
+
     ' J69: Imprimir / E-mail de una factura: su formato de InformesNew sale en PDF con su número, líneas y total.
     <Fact>
     Public Sub FacturaImpresaSaleEnPdfConSuNumeroYTotal()

@@ -4,32 +4,12 @@ Imports DevExpress.XtraGrid.Views.Base
 
 Namespace DevExpress.Utils.DragDrop
 
-    Public Enum DragDropActions
-        None = 0
-        Copy = 1
-        Move = 2
-        Link = 4
-        All = 7
-    End Enum
-
-    Public Enum InsertType
-        None
-        Before
-        After
-        AsChild
-    End Enum
-
     Public Class DragDropEventArgs
         Inherits EventArgs
         ''' <summary>El puntero, en coordenadas de pantalla.</summary>
         Public Property Location As Point
         ''' <summary>Las filas arrastradas (sus row handles).</summary>
         Public Property Data As Object
-        Public Property Source As Object
-        Public Property Target As Object
-        Public Property Action As DragDropActions = DragDropActions.Move
-        Public Property InsertType As InsertType
-        Public Property Handled As Boolean
     End Class
 
     Public Class BeginDragDropEventArgs
@@ -40,19 +20,15 @@ Namespace DevExpress.Utils.DragDrop
         Inherits DragDropEventArgs
     End Class
 
-    Public Class DragOverEventArgs
-        Inherits DragDropEventArgs
-    End Class
-
     Public Class EndDragDropEventArgs
         Inherits DragDropEventArgs
     End Class
 
     ''' <summary>
     ''' Arrastre de filas entre las vistas que llevan el comportamiento: pulsar una fila y mover el ratón más allá de
-    ''' SystemInformation.DragSize lo empieza (BeginDragDrop en el origen); sobre cada vista con el comportamiento se lanzan
-    ''' DragEnter y DragOver; soltar encima lanza DragDrop en la de debajo y después EndDragDrop en el origen. Dentro de una
-    ''' misma vista, si DragDrop no lo maneja (Handled) ni deja Action en None, la fila se mueve al sitio donde se suelta.
+    ''' SystemInformation.DragSize lo empieza (BeginDragDrop en el origen); al entrar en cada vista con el comportamiento se
+    ''' lanza DragEnter; soltar encima lanza DragDrop en la de debajo y después EndDragDrop en el origen. Dentro de una misma
+    ''' vista la fila se mueve delante o detrás de la que queda debajo del puntero, según la mitad de esta.
     ''' </summary>
     Public Class DragDropBehavior
         Inherits Behaviors.Behavior
@@ -83,14 +59,8 @@ Namespace DevExpress.Utils.DragDrop
                 OrderBy(Function(b) If(b.oVista.GridControl.FindForm() Is origen.oVista.GridControl.FindForm(), 0, 1)).FirstOrDefault()
         End Function
 
-        Private Function Argumentos(Of T As {DragDropEventArgs, New})(origen As DragDropBehavior) As T
-            Dim e As New T With {.Location = ptRaton, .Data = aFilas, .Source = origen.oVista, .Target = oVista}
-            Dim hi = If(oVista.oRejilla Is Nothing, Nothing, oVista.PruebaPunto(oVista.GridControl.PointToClient(ptRaton)))
-            If hi IsNot Nothing AndAlso hi.RowIndex >= 0 Then
-                Dim r = oVista.oRejilla.GetRowDisplayRectangle(hi.RowIndex, False)
-                e.InsertType = If(oVista.GridControl.PointToClient(ptRaton).Y - oVista.oRejilla.Top < r.Top + r.Height \ 2, InsertType.Before, InsertType.After)
-            End If
-            Return e
+        Private Shared Function Argumentos(Of T As {DragDropEventArgs, New})() As T
+            Return New T With {.Location = ptRaton, .Data = aFilas}
         End Function
 
         ''' <summary>Si la pulsación en curso (o la última) ha sido un arrastre: su botón suelto no es un clic en la rejilla.</summary>
@@ -123,12 +93,11 @@ Namespace DevExpress.Utils.DragDrop
                 If zona.Contains(ptRaton) Then Return
                 bArrastrando = True
                 oDestino = Nothing
-                oPulsado.Events?.LanzarInicio(oPulsado, oPulsado.Argumentos(Of BeginDragDropEventArgs)(oPulsado))
+                oPulsado.Events?.LanzarInicio(oPulsado, Argumentos(Of BeginDragDropEventArgs)())
             End If
             Dim b = BajoPuntero(oPulsado)
-            If b IsNot oDestino AndAlso b IsNot Nothing Then b.Events?.LanzarEntrada(b, b.Argumentos(Of DragEnterEventArgs)(oPulsado))
+            If b IsNot oDestino AndAlso b IsNot Nothing Then b.Events?.LanzarEntrada(b, Argumentos(Of DragEnterEventArgs)())
             oDestino = b
-            If b IsNot Nothing Then b.Events?.LanzarEncima(b, b.Argumentos(Of DragOverEventArgs)(oPulsado))
         End Sub
 
         Friend Shared Sub AlSoltar()
@@ -138,23 +107,18 @@ Namespace DevExpress.Utils.DragDrop
             bArrastrando = False
             bSoltado = True
             Dim b = BajoPuntero(origen)
-            Dim accion = DragDropActions.None
-            If b IsNot Nothing Then
-                Dim ea = b.Argumentos(Of DragDropEventArgs)(origen)
-                b.Events?.LanzarSoltar(b, ea)
-                accion = ea.Action
-                If b Is origen AndAlso Not ea.Handled AndAlso accion <> DragDropActions.None Then b.MoverFilas(ea)
-            End If
-            Dim fin = origen.Argumentos(Of EndDragDropEventArgs)(origen)
-            fin.Target = b?.oVista
-            fin.Action = accion
-            origen.Events?.LanzarFin(origen, fin)
+            b?.Events?.LanzarSoltar(b, Argumentos(Of DragDropEventArgs)())
+            If b Is origen Then b.MoverFilas()
+            origen.Events?.LanzarFin(origen, Argumentos(Of EndDragDropEventArgs)())
         End Sub
 
         ''' <summary>Lo que hace la rejilla al soltar dentro de ella: las filas arrastradas pasan delante o detrás de la de debajo.</summary>
-        Private Sub MoverFilas(e As DragDropEventArgs)
-            Dim hDestino = oVista.PruebaPunto(oVista.GridControl.PointToClient(e.Location)).RowIndex
+        Private Sub MoverFilas()
+            Dim pt = oVista.GridControl.PointToClient(ptRaton)
+            Dim hDestino = oVista.PruebaPunto(pt).RowIndex
             Dim drDestino = oVista.GetDataRow(hDestino)
+            Dim r = If(hDestino < 0, Rectangle.Empty, oVista.oRejilla.GetRowDisplayRectangle(hDestino, False))
+            Dim nDetras = If(pt.Y - oVista.oRejilla.Top < r.Top + r.Height \ 2, 0, 1)
             Dim lFilas = aFilas.Select(Function(h) oVista.GetDataRow(h)).Where(Function(dr) dr IsNot Nothing AndAlso dr IsNot drDestino).ToList()
             If lFilas.Count = 0 Then Return
             Dim t = lFilas(0).Table
@@ -162,7 +126,7 @@ Namespace DevExpress.Utils.DragDrop
             For Each dr In lFilas
                 t.Rows.Remove(dr)
             Next
-            Dim n = If(drDestino Is Nothing, t.Rows.Count, t.Rows.IndexOf(drDestino) + If(e.InsertType = InsertType.After, 1, 0))
+            Dim n = If(drDestino Is Nothing, t.Rows.Count, t.Rows.IndexOf(drDestino) + nDetras)
             Dim nueva As DataRow = Nothing
             For Each valores In lValores
                 nueva = t.NewRow()
@@ -182,7 +146,6 @@ Namespace DevExpress.Utils.DragDrop
 
         Public Event BeginDragDrop As EventHandler(Of BeginDragDropEventArgs)
         Public Event DragEnter As EventHandler(Of DragEnterEventArgs)
-        Public Event DragOver As EventHandler(Of DragOverEventArgs)
         Public Event DragDrop As EventHandler(Of DragDropEventArgs)
         Public Event EndDragDrop As EventHandler(Of EndDragDropEventArgs)
 
@@ -197,9 +160,6 @@ Namespace DevExpress.Utils.DragDrop
         End Sub
         Friend Sub LanzarEntrada(sender As Object, e As DragEnterEventArgs)
             RaiseEvent DragEnter(sender, e)
-        End Sub
-        Friend Sub LanzarEncima(sender As Object, e As DragOverEventArgs)
-            RaiseEvent DragOver(sender, e)
         End Sub
         Friend Sub LanzarSoltar(sender As Object, e As DragDropEventArgs)
             RaiseEvent DragDrop(sender, e)
