@@ -11,7 +11,7 @@ Public Class AlquilerTests
         Me.programa = programa
         Dim f = programa.Funciones
         If f.ConsultarSql("SELECT strReferencia FROM Articulos WHERE strReferencia='SILLA'").Rows.Count > 0 Then Exit Sub
-        For Each a In {({"SILLA", "0", "10"}), ({"MESA", "0", "25"}), ({"CABLE", "1", "2"}), ({".", "0", "0"})}
+        For Each a In {({"SILLA", "0", "10"}), ({"MESA", "0", "25"}), ({"CABLE", "1", "2"})}
             f.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numCoste, bolConfirCantLaser, bolGenerico, bolInactivo, bolCompraVenta, nCdTipoEvento, " &
                                "bolNoPasarOrdenCarga, bolSubAlquiler, bolRevision) VALUES (@p0, @p0, @p1, @p2, 0, 0, 0, 0, 0, 0, 0)", a(0), CDbl(a(2)), a(1) = "1")
             f.EjecutarSqlParam("INSERT INTO Almacen1 (numIdAlmacen, IdArticulo, numStock, numAlquiladasVen, nDisponibleEans) VALUES (1, @p0, 3, 0, 3)", a(0))

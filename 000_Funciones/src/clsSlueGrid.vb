@@ -229,8 +229,10 @@ Public Class clsSlueGrid
         CargarCodigoNombre(objVista, objSlue, "Zonas", "numCdZona", "Zona")
     End Sub
 
+    ''' <summary>Cajas; el combo queda sin caja elegida, que las pantallas leen como 0 (las que la necesitan la ponen después).</summary>
     Public Sub Cajas(ByVal objVista As GridView, ByVal objSlue As SearchLookUpEdit)
         CargarCodigoNombre(objVista, objSlue, "Cajas", "numCodigo", "Caja")
+        objSlue.EditValue = Nothing
     End Sub
 
     ''' <summary>Tipos de IVA: guarda el código y enseña el porcentaje.</summary>

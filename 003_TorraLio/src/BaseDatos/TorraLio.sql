@@ -6461,6 +6461,8 @@ INSERT INTO [dbo].[TiposIva] ([numCodigo], [strDescripcion], [numTpcIva], [numTp
 (3, N'SUPERREDUCIDO 4%', 4, 0.5),
 (4, N'EXENTO', 0, 0)
 GO
+INSERT INTO [dbo].[Articulos] ([strReferencia], [numCdTipoIva]) VALUES (N'.', 1)
+GO
 INSERT INTO [dbo].[FormasPago] ([numCdFormaPago], [strNombre], [numVtos], [num1erVto], [numInterVtos]) VALUES (1, N'CONTADO', 1, 0, 0),
 (2, N'TRANSFERENCIA 30 DIAS', 1, 30, 0)
 GO
