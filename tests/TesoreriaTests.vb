@@ -222,7 +222,7 @@ Public Class TesoreriaTests
         Llamar(frm, "cbrYear_LostFocus", frm, EventArgs.Empty)
         Assert.Equal(Now.Year, CInt(Ctl(frm, "txtAño").EditValue))
         Ctl(frm, "txtAño").EditValue = 2025
-        Llamar(frm, "nbVentas_ElementClick", Nothing, Nothing)
+        Llamar(Ctl(frm, "nbVentas"), "Pulsar")
         Assert.Equal(315.0, CDbl(Ctl(frm, "txtIvaVen0").EditValue))
         Assert.Equal(84.0, CDbl(Ctl(frm, "txtIvaCom0").EditValue))
         Assert.Equal(231.0, CDbl(Ctl(frm, "txtPagarIva0").EditValue))
@@ -418,7 +418,7 @@ Public Class TesoreriaTests
         frm.Show()
         Application.DoEvents()
         Ctl(frm, "txtAño").EditValue = 2023
-        Llamar(frm, "nbVentas_ElementClick", Nothing, Nothing)
+        Llamar(Ctl(frm, "nbVentas"), "Pulsar")
         Dim dt = Filas("SELECT numCodigo, numTotal, num1Tr, num2Tr, num3Tr, strTipo FROM Modelo347")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal(801, CInt(dt.Rows(0)("numCodigo")))
@@ -483,40 +483,44 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
-    ' IVA de caja de la caja 1 con todas las cajas, del día dDesde al dHasta.
+    ' IVA de caja sin caja elegida y "Incluir Todas las Cajas" marcado con el ratón, del día dDesde al dHasta.
     Private Function AbrirIvaCaja(dDesde As Date, dHasta As Date) As Object
         Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmIvaCaja"))
         frm.Show()
         Application.DoEvents()
-        Ctl(frm, "slueCajas").EditValue = 1
-        Ctl(frm, "chkTodasCajas").Checked = True
+        Clic(CType(frm, Control), CentroVisible(CType(Ctl(frm, "chkTodasCajas"), Control)))
+        Assert.True(CBool(Ctl(frm, "chkTodasCajas").Checked))
         Ctl(frm, "dtDeFecha").EditValue = dDesde
         Ctl(frm, "dtAFecha").EditValue = dHasta
         Return frm
     End Function
 
     ' IVA de caja (frmMain.btnIvaCaja_ItemClick): cobros de caja del periodo con el IVA que contienen; exento a cero; fechas al revés avisan.
+    ' Sin caja elegida y con todas las cajas salen los cobros de las dos cajas (J153).
     <Fact>
     Public Sub IvaCajaDeLosCobrosDelPeriodo()
-        For Each o In {New Object() {"I-0001", 121.0, 21.0, "General", 9001}, New Object() {"I-0002", 50.0, 0.0, "Exento", 9002}}
+        For Each o In {New Object() {"I-0001", 121.0, 21.0, "General", 9001, 1}, New Object() {"I-0002", 50.0, 0.0, "Exento", 9002, 2}}
             programa.Funciones.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura, numCdCliente, strNomCliente, fecFecha, numTotalImporte, numTotalIva, numTotalFactura, strRegiIva) VALUES (@p0, 801, 'TALLERES SUR', @p5, @p1 - @p2, @p2, @p1, @p3)", o(0), o(1), o(2), o(3), o(4), New Date(2022, 4, 1))
             programa.Funciones.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, numImporteVto, bolCobrado) VALUES (@p0, @p0, 801, @p1, 1)", o(0), o(1))
-            programa.Funciones.EjecutarSqlParam("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, strNumRecibo, fecFechaCaja, fecFechaDoc, numImporte, bolCobro, strFormaPago) VALUES (@p0, 1, 1, @p1, @p2, @p2, @p3, 1, 'Efectivo')", o(4), o(0), New Date(2022, 4, 20), o(1))
+            programa.Funciones.EjecutarSqlParam("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, strNumRecibo, fecFechaCaja, fecFechaDoc, numImporte, bolCobro, strFormaPago) VALUES (@p0, 1, @p4, @p1, @p2, @p2, @p3, 1, 'Efectivo')", o(4), o(0), New Date(2022, 4, 20), o(1), o(5))
         Next
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
         Dim frm = AbrirIvaCaja(New Date(2022, 4, 30), New Date(2022, 4, 1))
-        Llamar(frm, "nbVentas_ElementClick", Nothing, Nothing)
+        Llamar(Ctl(frm, "nbVentas"), "Pulsar")
         Assert.Contains(lstMensajes, Function(s) s.Contains("Revise el Rango de Fechas"))
         Ctl(frm, "dtDeFecha").EditValue = New Date(2022, 4, 1)
         Ctl(frm, "dtAFecha").EditValue = New Date(2022, 4, 30)
-        Llamar(frm, "nbVentas_ElementClick", Nothing, Nothing)
+        Llamar(Ctl(frm, "nbVentas"), "Pulsar")
         tmr.Stop()
         Dim vista = Ctl(frm, "grdMovimientosView")
         Assert.Equal(2, CInt(vista.RowCount))
         Dim nIva = 0.0
+        Dim lstCajas As New List(Of Integer)
         For i = 0 To 1
             nIva += CDbl(vista.GetRowCellValue(i, "nIVA"))
+            lstCajas.Add(CInt(vista.GetRowCellValue(i, "strCdCaja")))
         Next
+        Assert.Equal({1, 2}, lstCajas.OrderBy(Function(n) n))
         Assert.Equal(21.0, Math.Round(nIva, 2))
         frm.Close()
     End Sub
