@@ -222,7 +222,7 @@ Public Class TesoreriaTests
         Llamar(frm, "cbrYear_LostFocus", frm, EventArgs.Empty)
         Assert.Equal(Now.Year, CInt(Ctl(frm, "txtAño").EditValue))
         Ctl(frm, "txtAño").EditValue = 2025
-        Llamar(Ctl(frm, "nbVentas"), "Pulsar")
+        Llamar(frm, "nbVentas_ElementClick", Nothing, Nothing)
         Assert.Equal(315.0, CDbl(Ctl(frm, "txtIvaVen0").EditValue))
         Assert.Equal(84.0, CDbl(Ctl(frm, "txtIvaCom0").EditValue))
         Assert.Equal(231.0, CDbl(Ctl(frm, "txtPagarIva0").EditValue))
@@ -418,7 +418,7 @@ Public Class TesoreriaTests
         frm.Show()
         Application.DoEvents()
         Ctl(frm, "txtAño").EditValue = 2023
-        Llamar(Ctl(frm, "nbVentas"), "Pulsar")
+        Llamar(frm, "nbVentas_ElementClick", Nothing, Nothing)
         Dim dt = Filas("SELECT numCodigo, numTotal, num1Tr, num2Tr, num3Tr, strTipo FROM Modelo347")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal(801, CInt(dt.Rows(0)("numCodigo")))
