@@ -155,11 +155,17 @@ Partial Class ArticulosTests
         Dim frm As New frmLotes()
         frm.Show()
         frm.CargarLote("L1")
+        ' La pestaña Composición, como la enseña el clic en el lote de la lista.
+        Miembro(frm, "TabComposicion").PageVisible = True
+        Miembro(frm, "TabCabecera").SelectedPageIndex = 1
         Poner(frm, "slueRef=C1;slueAlmacen=1;txtCantidad=2;txtPrecio=10;txtPorDto=0;txtImporte=20;txtCoste=0")
         Pulsar(frm, "cmdAceptar_Click")
         Dim dt = programa.Funciones.ConsultarSql("SELECT strReferencia, numCantidad, numImporte FROM Lotes WHERE strLote='L1'")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal(20.0, CDbl(dt.Rows(0)("numImporte")))
+        ' Añadir Anotación: la línea "." del lote (el artículo "." viene en la base de datos).
+        Responder(DialogResult.OK, Sub() Pulsar(frm, "cmdAnotacion_ElementClick"))
+        Assert.Equal(1, Filas("Lotes WHERE strLote='L1' AND strReferencia='.'"))
         frm.Close()
         Dim frmArt = AltaArticulos()
         frmArt.txtReferencia.Text = "L1"
