@@ -164,7 +164,7 @@ Partial Class ArticulosTests
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal(20.0, CDbl(dt.Rows(0)("numImporte")))
         ' Añadir Anotación: la línea "." del lote (el artículo "." viene en la base de datos).
-        Responder(DialogResult.OK, Sub() Pulsar(frm, "cmdAnotacion_ElementClick"))
+        Responder(DialogResult.OK, Sub() CType(Ctl(Miembro(frm, "cmdAnotacion"), "Vista"), ToolStripItem).PerformClick())
         Assert.Equal(1, Filas("Lotes WHERE strLote='L1' AND strReferencia='.'"))
         frm.Close()
         Dim frmArt = AltaArticulos()
