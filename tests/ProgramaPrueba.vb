@@ -28,6 +28,9 @@ Public Class ProgramaPrueba
         Funciones.UsuarioNum = 1
         Invocar("modInicio", "CargarUsuario")
         Invocar("modInicio", "CargarConfiguracionGeneral")
+        ' Como Program.Main: los buscadores de las rejillas (GridFilterSubstitutor) filtran con RemoveDiacritics; sin ella
+        ' ninguna fila cumple el texto buscado.
+        DevExpress.Data.Filtering.CriteriaOperator.RegisterCustomFunction(New RemoveDiacriticsFunction())
     End Sub
 
     Public ReadOnly Property Funciones As clsFunciones
