@@ -212,7 +212,8 @@ Public Class clsBuscarGridSearchControl
         'Seleccionamos el Sender como GridControl
         objGridControl = sender.Client
         'Seleccionamos el GridView del Gridcontrol
-        objGridControlView = objGridControl.Views(0)
+        Me.objGridControlView = TryCast(objGridControl.Views(0), DevExpress.XtraGrid.Views.BandedGrid.BandedGridView)
+        Dim objGridControlView As DevExpress.XtraGrid.Views.Grid.GridView = objGridControl.Views(0)
 
         ' 1 toggles the filter row, 2 exports, 3 saves the layout, 4 resets it, 5 toggles cell
         ' merging and 6 clears filters. Other indexes do nothing.
