@@ -35,8 +35,8 @@ Public Class ctlBarraMtoFicheros
 
     ''' <summary>
     ''' Hides the buttons it manages, stores the mode, then shows only what that mode allows.
-    ''' aceGuardar, aceImprimir and aceInformes are never reset here, so they keep their last
-    ''' visibility; after "CONSULTAS", Informes stays shown in every later mode.
+    ''' aceGuardar and aceImprimir are never reset here, so they keep their last
+    ''' visibility.
     ''' </summary>
     Sub ControlModo(ByVal sModo As String)
         'Siempre visible al inicio del cambio de modo
@@ -52,6 +52,7 @@ Public Class ctlBarraMtoFicheros
         aceIncidencias.Visible = False
         aceAdjuntos.Visible = False
         aceConversaciones.Visible = False
+        aceInformes.Visible = False
 
         ' Must come before the Select, which branches on the stored value rather than on sModo.
         ModoBarra = sModo
