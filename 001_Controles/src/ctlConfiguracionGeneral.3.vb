@@ -122,7 +122,7 @@ Partial Public Class ctlConfiguracionGeneral
 
         objFunciones.ExecuteSql(SQL)
 
-        SeleccionarContador()
+        SeleccionarContador(Me.slueSerie.Text)
     End Sub
 
     Private Function EsColumnaContador(ByVal sSerie As String) As Boolean

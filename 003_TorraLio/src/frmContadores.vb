@@ -127,7 +127,7 @@ Public Class frmContadores
                                 strSQL = "UPDATE Contadores SET [" & Replace(Me.slueSerie.Text, "]", "]]") & "]=" & Me.txtContador.EditValue & " WHERE NomTabla='FACTURA" & strTabla & Replace(CStr(Me.txtAño.EditValue), "'", "''") & "'"
                         End Select
                         objFunciones.ExecuteSql(strSQL, False, Nothing)
-                        SeleccionarContador()
+                        SeleccionarContador(Me.slueSerie.Text)
                     End If
                 End If
 
