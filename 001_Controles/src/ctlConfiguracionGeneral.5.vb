@@ -113,7 +113,7 @@ Partial Public Class ctlConfiguracionGeneral
             slueSerieFacP.Refresh()
 
             slueFormaPagoP.EditValue = objFunciones.QuitarNuloN(oRow("numFormaPagoP"))
-            slueFormaPagoC.Refresh()
+            slueFormaPagoP.Refresh()
             slueRepresentanteP.EditValue = objFunciones.QuitarNuloN(oRow("numRepresentanteP"))
             slueRepresentanteP.Refresh()
             slueTransportistaP.EditValue = objFunciones.QuitarNuloN(oRow("numTransportistaP"))
