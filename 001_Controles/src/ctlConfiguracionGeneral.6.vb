@@ -287,7 +287,7 @@ Partial Public Class ctlConfiguracionGeneral
     Dim strCaden As String
     strCaden = ""
     strCaden = "----------------------------------------------------------------------------" & vbCrLf
-    strCaden = strCaden & " INFORME DE HUECOS DE NUMERACION "
+    strCaden = strCaden & " INFORME DE HUECOS DE NUMERACION " & vbCrLf
 
     strCaden = strCaden & "----------------------------------------------------------------------------" & vbCrLf
     strCaden = strCaden & vbCrLf
