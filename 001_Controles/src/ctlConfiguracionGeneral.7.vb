@@ -117,14 +117,15 @@ Partial Public Class ctlConfiguracionGeneral
             ", bolUsarGesinproWEB=" & CLng(chkGesinproWeb.Checked) & ", bMarcaModeloGD=" & CLng(chkMarcaModeloGD.Checked) & ", strCambioGruposPedido='" & CStr(objFunciones.QuitarNulo(slueCambioGrupos.Text)).Replace("'", "''") &
             "', strEtapaAvisoEmail='" & CStr(objFunciones.QuitarNulo(slueEtapaAvisoEmail.Text)).Replace("'", "''") & "',bolCalGoogleTipoEvento=" & CLng(chkCalgoogleTipEvento.Checked) & ",strCodEmpA3='" & CStr(objFunciones.QuitarNulo(txtCodEmpA3.Text)).Replace("'", "''") &
             "', bUsaCkeckListCrm=" & CLng(chkCheckList.Checked) & ", bNoBodas=" & CLng(chkNoBodas.Checked) & ",sLatitudGPS='" & txtLatitudGPS.Text.Replace("'", "''") & "', sLongitudGPS='" & txtLongitudGPS.Text.Replace("'", "''") & "', bolTagsRfid=" & CLng(chkTagsRfid.Checked) &
-            ", bMultiAlmacen =" & CLng(chkMultiAlmacen.Checked) & " ,bEanVencom =" & CLng(chkEanVenCom.Checked) & ", nCambioEtapaCobrado =" & slueCambioEtapaCobrado.EditValue &
-            ", bCalendarioNotas =" & CLng(chkCalendarioNotas.Checked) & ", nEtapaCalenNotas =" & slueEtapaCalenNotas.EditValue & ", nEventoCalenNotas =" & slueEventoCalenNotas.EditValue
+            ", bMultiAlmacen =" & CLng(chkMultiAlmacen.Checked) & " ,bEanVencom =" & CLng(chkEanVenCom.Checked) & ", nCambioEtapaCobrado =" & objFunciones.QuitarNuloN(slueCambioEtapaCobrado.EditValue) &
+            ", bCalendarioNotas =" & CLng(chkCalendarioNotas.Checked) & ", nEtapaCalenNotas =" & objFunciones.QuitarNuloN(slueEtapaCalenNotas.EditValue) & ", nEventoCalenNotas =" & objFunciones.QuitarNuloN(slueEventoCalenNotas.EditValue)
 
         'Con sql
 
         objFunciones.ExecuteSql(SQL)
-        ' Zero is replaced with 8 before the value is copied into the configuration. This holds
-        ' even if the range check above never ran.
+        ' The range check runs here too, as the box may still have the focus and so not have been
+        ' validated. Zero is replaced with 8 before the value is copied into the configuration.
+        txtDigitosConta_TextChanged(txtDigitosConta, EventArgs.Empty)
         If txtDigitosConta.EditValue = 0 Then
             txtDigitosConta.EditValue = 8
         End If
@@ -167,10 +168,10 @@ Partial Public Class ctlConfiguracionGeneral
 
     ''' <summary>
     ''' Keeps the number of accounting digits between 7 and 12. Any value outside that range, for
-    ''' example 5 or 13, is reset to 8. Setting EditValue raises TextChanged again, but 8 is in
-    ''' range, so it stops after one pass.
+    ''' example 5 or 13, is reset to 8. The check runs once the box has been validated, so
+    ''' two-digit values can be typed in full.
     ''' </summary>
-    Private Sub txtDigitosConta_TextChanged(sender As Object, e As EventArgs) Handles txtDigitosConta.TextChanged
+    Private Sub txtDigitosConta_TextChanged(sender As Object, e As EventArgs) Handles txtDigitosConta.Validated
         If txtDigitosConta.EditValue < 7 Or txtDigitosConta.EditValue > 12 Then
             txtDigitosConta.EditValue = 8
         End If
