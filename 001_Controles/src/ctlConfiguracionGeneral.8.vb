@@ -111,9 +111,9 @@ Partial Public Class ctlConfiguracionGeneral
             strSql = "Update CRM_Eventos SET bolArchivado = 1 WHERE fFechaEvento < '" & Format(dtFechaCRM.EditValue, "dd/MM/yyyy") & "'"
             objFunciones.ExecuteSql(strSql)
         Else
-            ' The stage id comes from the focused row of the lookup's grid view, not from the
-            ' editor's EditValue.
-            strSql = "Update CRM_Eventos SET bolArchivado = 1 WHERE fFechaEvento < '" & Format(dtFechaCRM.EditValue, "dd/MM/yyyy") & "' AND IdEtapa=" & slueEtapasArchivarView.GetFocusedRowCellValue("IdEtapa")
+            ' The stage id comes from the editor's EditValue, not from the focused row of the
+            ' lookup's grid view.
+            strSql = "Update CRM_Eventos SET bolArchivado = 1 WHERE fFechaEvento < '" & Format(dtFechaCRM.EditValue, "dd/MM/yyyy") & "' AND IdEtapa=" & slueEtapasArchivar.EditValue
             objFunciones.ExecuteSql(strSql)
         End If
         ' The events window does not refresh by itself, so the user must reopen it to see the

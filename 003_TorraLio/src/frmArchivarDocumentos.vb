@@ -116,14 +116,14 @@ Public Class frmArchivarDocumentos
     End Sub
     Private Sub btnArchivarCRM_Click(sender As Object, e As EventArgs) Handles btnArchivarCRM.Click
         ' An empty stage archives events of every stage. Otherwise the stage is taken from the
-        ' focused row of the popup view, not from the editor's value.
+        ' editor's value, not from the focused row of the popup view.
         If slueEtapasArchivar.Text = "" Then
             ' This uses a strict "<" on the date, unlike the inclusive range used for documents,
             ' and runs without a confirmation prompt.
             objFunciones.ExecuteSql("Update CRM_Eventos SET bolArchivado = 1 WHERE fFechaEvento < '" & Format$(dtFechaCRM.EditValue, "dd/MM/yyyy") & "'", False, Nothing)
         Else
             objFunciones.ExecuteSql("Update CRM_Eventos SET bolArchivado = 1 WHERE fFechaEvento < '" & Format$(dtFechaCRM.EditValue, "dd/MM/yyyy") & "' AND IdEtapa=" &
-                                    slueEtapasArchivarView.GetFocusedRowCellValue("IdEtapa"), False, Nothing)
+                                    slueEtapasArchivar.EditValue, False, Nothing)
         End If
 
         objMsgBoxVoz.Show("Reinicie la Ventana de Eventos del C.R.M.", False, False, False, "", "")
