@@ -28,14 +28,10 @@ Public Class ctlGraficoRef
 
         '***** Limpiamos las series de la gráfica antes de cargar nuevos datos
         If ChartControl1.Series(0).Points.Count > 0 Then
-            For Each punto As SeriesPoint In ChartControl1.Series(0).Points
-                ChartControl1.Series(0).Points.Remove(punto)
-            Next
+            ChartControl1.Series(0).Points.Clear()
         End If
         If ChartControl1.Series(1).Points.Count > 0 Then
-            For Each punto As SeriesPoint In ChartControl1.Series(1).Points
-                ChartControl1.Series(1).Points.Remove(punto)
-            Next
+            ChartControl1.Series(1).Points.Clear()
         End If
 
         ChartControl1.Visible = True : seAño.Visible = True : seAño.Text = sAño
@@ -106,9 +102,7 @@ Public Class ctlGraficoRef
 
         '***** Limpiamos las series de la gráfica antes de cargar nuevos datos
         If ChartControl1.Series(0).Points.Count > 0 Then
-            For Each punto As SeriesPoint In ChartControl1.Series(0).Points
-                ChartControl1.Series(0).Points.Remove(punto)
-            Next
+            ChartControl1.Series(0).Points.Clear()
         End If
 
         ' These fields are kept so that changing the year can rerun the same query.
@@ -179,6 +173,7 @@ Public Class ctlGraficoRef
     End Sub
     Private Sub seAño_KeyDown(sender As Object, e As KeyEventArgs) Handles seAño.KeyDown
         If e.KeyCode = Keys.Enter Then
+            If seAño.Text = "" Then Exit Sub
             nAño = seAño.Text
             Select Case nOpcion
                 Case 1 : ComprasVentasRef(sReferencia, nAño, bVentas, nOpcion)
