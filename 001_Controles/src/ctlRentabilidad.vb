@@ -63,7 +63,7 @@ Public Class ctlRentabilidad
 
         Dim sAño As String()
         Dim i As Integer
-        Dim nImporte As Single
+        Dim nImporte As Double
 
         ' This runs one query per year, from the first to the last invoice year, and adds 12
         ' points per year. Invoices from 2019 to 2021 give 36 bars, and months with no invoices
@@ -194,7 +194,7 @@ Public Class ctlRentabilidad
 
         Dim sAño As String()
         Dim i As Integer
-        Dim nImporte As Single
+        Dim nImporte As Double
         Dim sSQLDatos As String
 
         While nAño <= nAñoMax
@@ -329,7 +329,7 @@ Public Class ctlRentabilidad
 
         Dim sAño As String()
         Dim i As Integer
-        Dim nImporte As Single
+        Dim nImporte As Double
         Dim sSQLDatos As String
 
         While nAño <= nAñoMax
@@ -440,7 +440,7 @@ Public Class ctlRentabilidad
 
         Dim sAño As String()
         Dim i As Integer
-        Dim nImporte As Single
+        Dim nImporte As Double
         Dim sSQLDatos As String
 
         While nAño <= nAñoMax
