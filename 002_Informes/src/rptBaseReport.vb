@@ -96,27 +96,27 @@ Public Class rptBaseReport
                                 End If
                             End If
 
-                            Select Case cr.TextFormatString
+                            Select Case cr2.TextFormatString
                                 Case "{0:n2}"
 
-                                    cr.TextFormatString = "{0:#,#0.00;;""}"
+                                    cr2.TextFormatString = "{0:#,#0.00;;""}"
 
                                 Case "{0:n3}"
-                                    cr.TextFormatString = "{0:#,#0.000;;""}"
+                                    cr2.TextFormatString = "{0:#,#0.000;;""}"
                                 Case "{0:n4}"
-                                    cr.TextFormatString = "{0:#,#0.0000;;""}"
+                                    cr2.TextFormatString = "{0:#,#0.0000;;""}"
                                 Case "{0:C2}"
-                                    cr.TextFormatString = "{0:#,##0.00 €;;""}"
+                                    cr2.TextFormatString = "{0:#,##0.00 €;;""}"
                                 Case "{0:c2}"
-                                    cr.TextFormatString = "{0:#,##0.00 €;;""}"
+                                    cr2.TextFormatString = "{0:#,##0.00 €;;""}"
                                 Case "{0}"
-                                    cr.TextFormatString = "{0:#,##0;;""}"
+                                    cr2.TextFormatString = "{0:#,##0;;""}"
                                 Case "{0:0.00%}" 'Porcentajes
-                                    cr.TextFormatString = "{0:#,##0.00'%'}"
+                                    cr2.TextFormatString = "{0:#,##0.00'%'}"
                                 Case "{0:n1}"
-                                    cr.TextFormatString = "{0:#,##0.0;;""}"
+                                    cr2.TextFormatString = "{0:#,##0.0;;""}"
                                 Case "{0:#.00}"
-                                    cr.TextFormatString = "{0:#,##0.00;;""}"
+                                    cr2.TextFormatString = "{0:#,##0.00;;""}"
 
                             End Select
                         Catch ex As Exception
@@ -183,9 +183,8 @@ Public Class rptBaseReport
                 writer.WriteLine(objFunciones.QuitarNulo(rRowsHijo("sTodoEntero")))
             End Using
             ' Each matching row overwrites the layout file and the query, so the last row wins.
-            sSql = rRowsHijo("sSql").ToString + " " + sWhere + "  " + rRowsHijo("sGroupBy").ToString + " " + rRowsHijo("sOrderBy").ToString
             ' Stored queries use "´" in place of apostrophes, and it is turned back here.
-            sSql = Replace(sSql, "´", "'")
+            sSql = Replace(rRowsHijo("sSql").ToString, "´", "'") + " " + sWhere + "  " + Replace(rRowsHijo("sGroupBy").ToString, "´", "'") + " " + Replace(rRowsHijo("sOrderBy").ToString, "´", "'")
         Next
 
         Try
