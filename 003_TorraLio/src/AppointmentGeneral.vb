@@ -97,9 +97,9 @@ Public Class AppointmentGeneral
         If txtId.EditValue = 0 Then
             chkTodoElDia.Checked = True
             dtFecha.EditValue = apt.Start
-            dtFechaFin.EditValue = apt.End.AddDays(-1)
+            dtFechaFin.EditValue = If(apt.End.AddDays(-1) < apt.Start, apt.End, apt.End.AddDays(-1))
             deHoraIni.EditValue = apt.Start
-            deHoraFin.EditValue = apt.End.AddDays(-1)
+            deHoraFin.EditValue = If(apt.End.AddDays(-1) < apt.Start, apt.End, apt.End.AddDays(-1))
             cmdAceptar.Visible = True
             cmdEliminar.Visible = False
 
@@ -127,6 +127,7 @@ Public Class AppointmentGeneral
                 deHoraFin.EditValue = apt.End
                 txtTitulo.Text = apt.Subject
                 txtDescripcion.Text = apt.Description
+                slueAsistencias.EditValue = apt.CustomFields("CdAsistencia")
                 cmdAceptar.Visible = True
                 cmdEliminar.Visible = True
             End If
@@ -154,6 +155,10 @@ Public Class AppointmentGeneral
         sNombre = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", nCdOperario, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
         sApellidos = objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", nCdOperario, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
         txtNombre.Text = UCase(sNombre & " " & sApellidos)
+        Dim sSufijo As String = " (" & txtNombre.Text & ")"
+        If txtTitulo.Text.TrimEnd().EndsWith(sSufijo, StringComparison.OrdinalIgnoreCase) Then
+            txtTitulo.Text = txtTitulo.Text.TrimEnd().Substring(0, txtTitulo.Text.TrimEnd().Length - sSufijo.Length)
+        End If
     End Sub
 
     Private Sub Alta()
@@ -170,8 +175,8 @@ Public Class AppointmentGeneral
             dFechaIni = Format(dtFecha.EditValue, "dd/MM/yyyy")
             dFechaFin = Format(dtFechaFin.EditValue, "dd/MM/yyyy")
             If chkTodoElDia.Checked = False Then
-                dFechaIni = dtFecha.DateTime + deHoraIni.Time.TimeOfDay
-                dFechaFin = dtFechaFin.DateTime + deHoraFin.Time.TimeOfDay
+                dFechaIni = dtFecha.DateTime.Date + deHoraIni.Time.TimeOfDay
+                dFechaFin = dtFechaFin.DateTime.Date + deHoraFin.Time.TimeOfDay
             End If
         End If
         If nDias >= 1 Then
@@ -314,7 +319,7 @@ Public Class AppointmentGeneral
                 deHoraFin.ShowPopup()
                 Exit Sub
             End If
-            If deHoraIni.EditValue > deHoraFin.EditValue Then
+            If deHoraIni.Time.TimeOfDay > deHoraFin.Time.TimeOfDay Then
                 objMsgBoxVoz.Show("La Hora de Inicio no puede ser mayor que la de Fin", False, False, False, "", "")
                 deHoraIni.ShowPopup()
                 Exit Sub
