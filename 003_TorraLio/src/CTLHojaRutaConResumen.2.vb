@@ -89,8 +89,8 @@ Partial Public Class ctlHojaRutaConResumen
     End Sub
 
     ''' <summary>
-    ''' Adds to lstDiaEvento without clearing it first. With no matching rows the list is left as it
-    ''' was.
+    ''' Adds to lstDiaEvento without clearing it first, skipping days already listed. With no
+    ''' matching rows the list is left as it was.
     ''' </summary>
     Public Sub CargaHojasDiaTrabajo(ByVal IdEvento As Long, bSoloDias As Boolean)
         'Para cargas los días de trabajo. Días que se envían personal a Trabajar
@@ -112,7 +112,8 @@ Partial Public Class ctlHojaRutaConResumen
             drHojaRutaDiaTrabajo = dtHojasRutaDiaTrabajo.Rows(0)
 
             For Each drHojaRutaDiaTrabajo In dtHojasRutaDiaTrabajo.Rows
-                lstDiaEvento.Items.Add(Format(drHojaRutaDiaTrabajo("fecDiaEvento"), "dd/MM/yyyy"))
+                Dim sDia As String = Format(drHojaRutaDiaTrabajo("fecDiaEvento"), "dd/MM/yyyy")
+                If lstDiaEvento.FindStringExact(sDia) < 0 Then lstDiaEvento.Items.Add(sDia)
                 Application.DoEvents()
             Next
         End If
