@@ -14,9 +14,9 @@ Module CommonBAS
         cod1 = 0
 Repetir:
         Randomize()
-        cod3 = Int(Rnd() * 45 + 1)
-        ' Positions 30 to 45 lie past the 29-character alphabet, where Mid returns an empty string
-        ' and the round adds no letter.
+        cod3 = Int(Rnd() * Len(abc) + 1)
+        ' Positions 1 to Len(abc) cover the whole alphabet, so Mid always returns a character
+        ' and every round adds a letter.
         cod = vDataSeed & Mid(abc, CInt(cod3), 1)
         vDataSeed = cod & CStr(Int(Rnd() * 23 + 6))
 
