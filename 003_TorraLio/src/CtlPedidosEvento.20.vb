@@ -69,8 +69,10 @@ Partial Public Class ctlPedidosEvento
         Dim nAlmacen As Integer
 
         ' The warehouse comes from the focused row of the popup, which is the one just picked.
-        nAlmacen = slueViewAlmacen.GetFocusedRowCellValue("numCdAlmacen")
-        CtlDisponibilidad1.AnalizarDisponibilidadReferencia(txtReferencia.Text, CDate(dtInicio.EditValue), CDate(dtFin.EditValue), txtCantidad.EditValue, nAlmacen)
+        If e.CloseMode = PopupCloseMode.Normal AndAlso IsDate(dtInicio.EditValue) AndAlso IsDate(dtFin.EditValue) AndAlso txtReferencia.Text <> "" AndAlso Not IsNothing(CtlBarraMtoGestion1.ModoBarra) AndAlso CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
+            nAlmacen = slueViewAlmacen.GetFocusedRowCellValue("numCdAlmacen")
+            CtlDisponibilidad1.AnalizarDisponibilidadReferencia(txtReferencia.Text, CDate(dtInicio.EditValue), CDate(dtFin.EditValue), txtCantidad.EditValue, nAlmacen)
+        End If
         txtCantidad.Focus()
     End Sub
 
@@ -278,12 +280,13 @@ Partial Public Class ctlPedidosEvento
                 If IsDate(dtFechaDevol.EditValue) = False Then dtFechaDevol.EditValue = dtFecha.EditValue
             End If
         End If
-        ' Runs on every call in ALTAS, so the return date moves again each time a rental series is
-        ' picked. With DiasDuraEvento = 3 and a return date of the 10th, it becomes the 13th.
+        ' Runs in ALTAS only while the return date is still the order's date, so picking a rental
+        ' series again does not move it further. With DiasDuraEvento = 3 and both dates on the 10th,
+        ' the return date becomes the 13th.
         If objConfiguracion.struConfiGeneral.DiasDuraEvento > 1 Then
             If chkAlquiler.Checked = True Then
                 If IsDate(dtFechaDevol.EditValue) Then
-                    If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
+                    If CtlBarraMtoGestion1.ModoBarra = "ALTAS" AndAlso IsDate(dtFecha.EditValue) AndAlso CDate(dtFechaDevol.EditValue).Date = CDate(dtFecha.EditValue).Date Then
                         Dim fechaDevolucion As Date = CDate(dtFechaDevol.EditValue)
                         fechaDevolucion = fechaDevolucion.AddDays(objConfiguracion.struConfiGeneral.DiasDuraEvento)
                         dtFechaDevol.EditValue = fechaDevolucion
