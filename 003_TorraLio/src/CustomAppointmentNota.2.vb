@@ -293,6 +293,7 @@ Partial Public Class CustomAppointmentNota
     Protected Overridable Sub BindControllerToIcon()
         Dim binding As System.Windows.Forms.Binding = New System.Windows.Forms.Binding("Icon", Me.controller_Renamed, "AppointmentType")
         AddHandler binding.Format, AddressOf AppointmentTypeToIconConverter
+        DataBindings.Add(binding)
     End Sub
     Protected Overridable Sub ObjectToStringConverter(ByVal o As Object, ByVal e As ConvertEventArgs)
         e.Value = e.Value.ToString
@@ -478,6 +479,8 @@ Partial Public Class CustomAppointmentNota
     End Function
 
 
+    Private bFechaFinAjustada As Boolean
+
     Friend Sub OnAppointmentFormActivated(sender As Object, e As EventArgs) Handles Me.Activated
         If openRecurrenceForm_Renamed Then
             ' The flag is cleared before the recurrence dialog opens, so reactivating this form
@@ -491,7 +494,7 @@ Partial Public Class CustomAppointmentNota
         txtLugar.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
         txtNombre.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
 
-        ' This runs on every activation, not only the first. When the end date is later than the
+        ' The end date adjustment runs only on the first activation. When the end date is later than the
         ' start, it is moved back one day. For example, a start of day 10 and an end of day 12
         ' shows an end of day 11.
         If dtFechaFin.EditValue = dtFecha.EditValue Then
@@ -501,7 +504,7 @@ Partial Public Class CustomAppointmentNota
                 Me.cmdConver.Visible = False : txtNombre.Focus()
             End If
         Else
-            If dtFecha.EditValue < dtFechaFin.EditValue Then
+            If Not bFechaFinAjustada AndAlso dtFecha.EditValue < dtFechaFin.EditValue Then
                 dtFechaFin.EditValue = DateAdd(DateInterval.Day, -1, dtFechaFin.EditValue)
             End If
 
@@ -509,6 +512,7 @@ Partial Public Class CustomAppointmentNota
                 Me.cmdConver.Visible = False : txtNombre.Focus()
             End If
         End If
+        bFechaFinAjustada = True
 
     End Sub
 
