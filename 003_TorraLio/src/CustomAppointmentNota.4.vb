@@ -39,7 +39,7 @@ Partial Public Class CustomAppointmentNota
         End If
 
         'Update Actualiza Evento
-        strCondicion = "nCdCliente=" & slueCliente.EditValue
+        strCondicion = "nCdCliente=" & objFunciones.QuitarNuloN(slueCliente.EditValue)
         strCondicion = strCondicion & ",numIdUsuario=" & objFunciones.QuitarNuloN(slueUsuario.EditValue)
         strCondicion = strCondicion & ",nCdEvento=" & objFunciones.QuitarNuloN(slueEvento.EditValue)
         strCondicion = strCondicion & ",numIdDomEnvio=" & objFunciones.QuitarNuloN(slueDomiEnvio.EditValue)
@@ -79,11 +79,11 @@ Partial Public Class CustomAppointmentNota
 
         If IsDate(dtFecAviso.EditValue) Then strCondicion = strCondicion & ",fecFechaAviso='" & Format(dtFecAviso.EditValue, "dd/MM/yyyy") & "'"
         If Not IsDate(txtHoraCalendario.EditValue) Then
-            txtHoraCalendario.EditValue = CDate("#1/1/0001 12:00:00 PM#")
+            txtHoraCalendario.EditValue = #1/1/0001 12:00:00 PM#
             strCondicion = strCondicion & ",HoraCalendario='" & objFunciones.CaracterNoValido(txtHoraCalendario.EditValue) & "'"
         End If
         If Not IsDate(txtHoraCalendarioFin.EditValue) Then
-            txtHoraCalendarioFin.EditValue = CDate("#1/1/0001 12:00:00 PM#")
+            txtHoraCalendarioFin.EditValue = #1/1/0001 12:00:00 PM#
             strCondicion = strCondicion & ",HoraCalendarioFin='" & objFunciones.CaracterNoValido(txtHoraCalendarioFin.EditValue) & "'"
         End If
         'Comprobamos que si el Grupo cambia de etapa se envie Email de Confirmación

@@ -37,7 +37,7 @@ Partial Public Class frmAltaEventoCRM
             End If
             Application.DoEvents()
         End If
-        strSq = "nCdCliente=" & slueCliente.EditValue
+        strSq = "nCdCliente=" & CStr(objFunciones.QuitarNuloN(slueCliente.EditValue))
         strSq = strSq & ",numIdUsuario=" & CStr(objFunciones.QuitarNuloN(slueUsuario.EditValue))
         strSq = strSq & ",nCdEvento=" & CStr(objFunciones.QuitarNuloN(slueTipoEvento.EditValue))
         strSq = strSq & ",numIdDomEnvio=" & CStr(objFunciones.QuitarNuloN(slueDomiEnvio.EditValue))
