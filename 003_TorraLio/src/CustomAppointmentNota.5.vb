@@ -132,13 +132,13 @@ Partial Public Class CustomAppointmentNota
                 End If
 
                 ' The previous customer's VAT type and regime are compared with the new
-                ' customer's. This method only ever shows the warning label and never hides it, so
-                ' it stays visible after a later pick whose settings match.
+                ' customer's. The warning label is shown when either differs and hidden when both
+                ' match.
                 Dim nCdTipoIvaCabe As Integer = CInt(objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nIdClienteReal, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing))
                 Dim strCdRegiIvaCabe As String = objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nIdClienteReal, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 Dim nCdTipoIvaDomi As Integer = CInt(objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nIdClienteNuevo, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing))
                 Dim strCdRegiIvaDomi As String = objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nIdClienteNuevo, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
-                If nCdTipoIvaCabe <> nCdTipoIvaDomi Then lblInfoTipoIvaDistinto.Visible = True
+                lblInfoTipoIvaDistinto.Visible = (nCdTipoIvaCabe <> nCdTipoIvaDomi)
                 If strCdRegiIvaCabe <> strCdRegiIvaDomi Then lblInfoTipoIvaDistinto.Visible = True
 
                 ' Exit Sub skips the e-mail and phone filling at the end of the method, so for an

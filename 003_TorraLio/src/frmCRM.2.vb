@@ -91,9 +91,8 @@ Partial Public Class frmCRM
             Dim strTipoIvaEvento As String = objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nCdClientePrevio, Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
             Dim nTipoIvaCliente As Integer = CInt(objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Num_Largo, "", False, Nothing))
             Dim strTipoIvaCliente As String = objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nCdCliente, Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
-            ' The label is only ever turned on here. Choosing a client with matching VAT
-            ' afterwards leaves it visible.
-            If nTipoIvaEvento <> nTipoIvaCliente Then lblInfoTipoIvaDistinto.Visible = True
+            ' The label is shown when either differs and hidden when both match.
+            lblInfoTipoIvaDistinto.Visible = (nTipoIvaEvento <> nTipoIvaCliente)
             If strTipoIvaEvento <> strTipoIvaCliente Then lblInfoTipoIvaDistinto.Visible = True
             hccVincularDocs.Visible = True
 
