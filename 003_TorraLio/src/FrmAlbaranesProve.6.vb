@@ -316,6 +316,10 @@ Partial Public Class frmAlbaranesProve
                 txtNumero.EditValue = 0
                 txtNumero.EditValue = objFunciones.Contador("ALBARANESCOMPRAS" &
                                         txtAño.EditValue, slueSerie.EditValue)
+                If txtNumero.EditValue = 0 Then
+                    bNoCerrar = False
+                    Exit Sub
+                End If
 
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
