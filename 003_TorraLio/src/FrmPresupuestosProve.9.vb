@@ -43,7 +43,7 @@ Partial Public Class frmPresupuestosProve
                 If Format(dr("fecFecha"), "dd/MM/yyyy") <> Format(dtFecha.EditValue, "dd/MM/yyyy") Then strCadena = strCadena & "      Cambio de la Fecha del Presupuesto: " & Format(dr("fecFecha"), "dd/MM/yyyy") & " por  " & Format(dtFecha.EditValue, "dd/MM/yyyy") & vbCrLf
             Else
                 strCadenaVa = strCadenaVa & ",fecFecha=null"
-                If IsDate(dtFecha.EditValue) = True Then strCadena = strCadena & "      Se Eliminó la Fecha del Presupuesto (" & Format(dr("fecFecha"), "dd/MM/yyyy") & ")" & vbCrLf
+                If IsDate(dr("fecFecha")) = True Then strCadena = strCadena & "      Se Eliminó la Fecha del Presupuesto (" & Format(dr("fecFecha"), "dd/MM/yyyy") & ")" & vbCrLf
             End If
             Dim dFechaV As Date = objFunciones.QuitarNuloFecha(dr("fecFechaSolicitud"))
             If IsDate(dtFechaInicio.EditValue) = True Then
@@ -51,7 +51,7 @@ Partial Public Class frmPresupuestosProve
                 If Format(dFechaV, "dd/MM/yyyy") <> Format(dtFechaInicio.EditValue, "dd/MM/yyyy") Then strCadena = strCadena & "      Cambio de la Fecha de Inicio del Evento: " & Format(dFechaV, "dd/MM/yyyy") & " por  " & Format(dtFechaInicio.EditValue, "dd/MM/yyyy") & vbCrLf
             Else
                 strCadenaVa = strCadenaVa & ",fecFechaSolicitud=null"
-                If IsDate(dtFechaInicio.EditValue) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Inicio del Evento" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
+                If IsDate(dr("fecFechaSolicitud")) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Inicio del Evento" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
             End If
             dFechaV = objFunciones.QuitarNuloFecha(dr("fecFechaEntrega"))
             If IsDate(dtFechaDevol.EditValue) = True Then
@@ -59,7 +59,7 @@ Partial Public Class frmPresupuestosProve
                 If Format(dFechaV, "dd/MM/yyyy") <> Format(dtFechaDevol.EditValue, "dd/MM/yyyy") Then strCadena = strCadena & "      Cambio de la Fecha de Entrega: " & Format(dFechaV, "dd/MM/yyyy") & " por  " & Format(dtFechaDevol.EditValue, "dd/MM/yyyy") & vbCrLf
             Else
                 strCadenaVa = strCadenaVa & ",fecFechaEntrega=null"
-                If IsDate(dtFechaDevol.EditValue) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Entrega" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
+                If IsDate(dr("fecFechaEntrega")) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Entrega" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
             End If
 
 
@@ -71,7 +71,7 @@ Partial Public Class frmPresupuestosProve
                     If Format(dFechaV, "dd/MM/yyyy") <> Format(dtFechaMontaje.EditValue, "dd/MM/yyyy") Then strCadena = strCadena & "      Cambio de la Fecha de Montaje: " & Format(dFechaV, "dd/MM/yyyy") & " por  " & Format(dtFechaMontaje.EditValue, "dd/MM/yyyy") & vbCrLf
                 Else
                     strCadenaVa = strCadenaVa & ",fecFechaMontaje=null"
-                    If IsDate(dtFechaMontaje.EditValue) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Montaje" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
+                    If IsDate(dr("fecFechaMontaje")) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Montaje" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
                 dFechaV = objFunciones.QuitarNuloFecha(dr("fecFechaDesMontaje"))
                 If IsDate(dtFechaDesmontaje.EditValue) = True Then
@@ -79,7 +79,7 @@ Partial Public Class frmPresupuestosProve
                     If Format(dFechaV, "dd/MM/yyyy") <> Format(dtFechaDesmontaje.EditValue, "dd/MM/yyyy") Then strCadena = strCadena & "      Cambio de la Fecha de Desmontaje: " & Format(dFechaV, "dd/MM/yyyy") & " por  " & Format(dtFechaDesmontaje.EditValue, "dd/MM/yyyy") & vbCrLf
                 Else
                     strCadenaVa = strCadenaVa & ",fecFechaDesMontaje=null"
-                    If IsDate(dtFechaDesmontaje.EditValue) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Desmontaje" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
+                    If IsDate(dr("fecFechaDesMontaje")) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Desmontaje" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
                 dFechaV = objFunciones.QuitarNuloFecha(dr("fecFechaRecogida"))
                 If IsDate(deFRecogida.EditValue) = True Then
@@ -87,7 +87,7 @@ Partial Public Class frmPresupuestosProve
                     If Format(dFechaV, "dd/MM/yyyy") <> Format(deFRecogida.EditValue, "dd/MM/yyyy") Then strCadena = strCadena & "      Cambio de la Fecha de Recogida: " & Format(dFechaV, "dd/MM/yyyy") & " por  " & Format(deFRecogida.EditValue, "dd/MM/yyyy") & vbCrLf
                 Else
                     strCadenaVa = strCadenaVa & ",fecFechaRecogida=null"
-                    If IsDate(deFRecogida.EditValue) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Recogida" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
+                    If IsDate(dr("fecFechaRecogida")) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Recogida" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
                 dFechaV = objFunciones.QuitarNuloFecha(dr("fecFechaDevolucion"))
                 If IsDate(deFDevolucion.EditValue) = True Then
@@ -95,7 +95,7 @@ Partial Public Class frmPresupuestosProve
                     If Format(dFechaV, "dd/MM/yyyy") <> Format(deFDevolucion.EditValue, "dd/MM/yyyy") Then strCadena = strCadena & "      Cambio de la Fecha de Devolución: " & Format(dFechaV, "dd/MM/yyyy") & " por  " & Format(deFDevolucion.EditValue, "dd/MM/yyyy") & vbCrLf
                 Else
                     strCadenaVa = strCadenaVa & ",fecFechaDevolucion=null"
-                    If IsDate(deFDevolucion.EditValue) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Devolución" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
+                    If IsDate(dr("fecFechaDevolucion")) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Devolución" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
             End If
 
@@ -106,7 +106,7 @@ Partial Public Class frmPresupuestosProve
                 If Format(dFechaV, "dd/MM/yyyy") <> Format(dtFContratoFirmado.EditValue, "dd/MM/yyyy") Then strCadena = strCadena & "      Cambio de la Fecha de Contrato Firmado: " & Format(dFechaV, "dd/MM/yyyy") & " por  " & Format(dtFContratoFirmado.EditValue, "dd/MM/yyyy") & vbCrLf
             Else
                 strCadenaVa = strCadenaVa & ",FContratoFirmado=null"
-                If IsDate(dtFContratoFirmado.EditValue) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Contrato Firmado" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
+                If IsDate(dr("FContratoFirmado")) = True Then strCadena = strCadena & "      Se Eliminó la Fecha de Contrato Firmado" & Format(dFechaV, "dd/MM/yyyy") & ")" & vbCrLf
             End If
 
             strCadenaVa = strCadenaVa & ",strDomicilio='" & objFunciones.CaracterNoValido(txtInfoDomicilio.Text) & "'"
@@ -201,10 +201,6 @@ Partial Public Class frmPresupuestosProve
             strCadenaVa = strCadenaVa & ",strInfo='" & objFunciones.CaracterNoValido(memNotasInfo.Text) & "'"
             If objFunciones.QuitarNulo(dr("strInfo")) <> memNotasInfo.Text Then strCadena = strCadena & "      Cambio de Información: " & dr("strInfo") & " por " & memNotasInfo.Text & vbCrLf
 
-            objFunciones.ExecuteSql("UPDATE PreProveedores SET " & strCadenaVa & " WHERE strNumPresupuesto='" & txtNumeroDoc & "'", False, Nothing)
-            strCadena = Replace(strCadena, " 01/01/0001", " (sin fecha)")
-
-
             If txtRealizadoPor.Text <> "" And txtHora.Text = "" Then
 
 
@@ -212,6 +208,9 @@ Partial Public Class frmPresupuestosProve
                 txtHora.Text = Format(Now(), "HH:mm")
 
             End If
+
+            objFunciones.ExecuteSql("UPDATE PreProveedores SET " & strCadenaVa & " WHERE strNumPresupuesto='" & txtNumeroDoc & "'", False, Nothing)
+            strCadena = Replace(strCadena, " 01/01/0001", " (sin fecha)")
 
             objControlcambios.GuardaIncidencianEW(objFunciones.Usuario, "PRESUPUESTOS COMPRAS", txtNumeroDoc, "Editar", strCadena)
         End If
