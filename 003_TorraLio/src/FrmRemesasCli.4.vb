@@ -290,9 +290,9 @@ Partial Public Class frmRemesasCli
         Dim sCtaBancaria As String
         Dim sNomBanco As String
         Dim dFecFechaRemesa As Date
-        Dim Debe As Single
-        Dim Haber As Single
-        Dim nImporteRemesa As Single
+        Dim Debe As Decimal
+        Dim Haber As Decimal
+        Dim nImporteRemesa As Decimal
         Dim sSubConcepto As String
         Dim dFecFechaVto As Date
         Dim sConceptoApunte2 As String
