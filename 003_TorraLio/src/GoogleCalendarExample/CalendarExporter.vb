@@ -37,8 +37,8 @@ Namespace GoogleCalendarExample
 
         Public Sub New(ByVal calendarService As CalendarService, ByVal calendarEntry As CalendarListEntry)
             MyBase.New()
-            Me.CalendarService = CalendarService1
-            Me.CalendarEntry = calendarEntry1
+            Me.CalendarService = calendarService
+            Me.CalendarEntry = calendarEntry
 
             calendarService = calendarService
             calendarEntry = calendarEntry
@@ -130,6 +130,7 @@ Namespace GoogleCalendarExample
             Select Case apt.Type
                 Case AppointmentType.Pattern
                     EnsurePatternId(apt, nColor)
+                    Exit Sub
                 Case AppointmentType.Occurrence, AppointmentType.ChangedOccurrence, AppointmentType.DeletedOccurrence
                     Dim sId As String = EnsurePatternId(apt.RecurrencePattern, nColor)
                     Debug.Assert(Not String.IsNullOrEmpty(sId))
@@ -406,7 +407,7 @@ Namespace GoogleCalendarExample
                              .DateTime = start
                           },
                           .[End] = New EventDateTime() With {
-                             .DateTime = start.Value.AddHours(12)
+                             .DateTime = If([end], start.Value.AddHours(12))
                           },
                           .Recurrence = New List(Of String)()
                        }
@@ -459,9 +460,7 @@ Namespace GoogleCalendarExample
                     Dim resultCalendar As CalendarListEntry =
                    calendarList.Items.SingleOrDefault(Function(c) c.Summary = summary)
                     If resultCalendar IsNot Nothing Then
-                        Dim request As EventsResource.ListRequest = calendarService.Events.List(calendarEntry1.Id)
-                        Dim events As Events = request.Execute()
-                        Dim instance As [Event] = events.Items.FirstOrDefault(Function(x) x.Id = eventId)
+                        Dim instance As [Event] = calendarService.Events.Get(calendarEntry1.Id, eventId).Execute()
                         If instance IsNot Nothing Then
                             instance.Summary = apt.Subject
                             instance.Location = apt.Location
@@ -477,9 +476,11 @@ Namespace GoogleCalendarExample
                            .DateTime = apt.End
                         }
 
-                            ' Update sends the whole event, so the empty Recurrence list stores
-                            ' the event with no recurrence rule.
-                            instance.Recurrence = New List(Of String)()
+                            ' Update sends the whole event, so for a non-recurring appointment the
+                            ' empty Recurrence list stores the event with no recurrence rule.
+                            If apt.Type <> AppointmentType.Pattern Then
+                                instance.Recurrence = New List(Of String)()
+                            End If
                         End If
 
                         Dim updateRequest As EventsResource.UpdateRequest = calendarService.Events.Update(instance,
@@ -548,6 +549,9 @@ Namespace GoogleCalendarExample
             If Not String.IsNullOrEmpty(nombre) Then
 
                 UpdateCalenderEvents(strReresh, "", calendarEntry1.Summary, Date.Now, Date.Now.AddDays(1), nombre, error_, apt, nColor)
+                If Not String.IsNullOrEmpty(error_) Then
+                    Throw New Exception(error_)
+                End If
 
             End If
 
@@ -574,6 +578,9 @@ Namespace GoogleCalendarExample
             If Not String.IsNullOrEmpty(nombre) Then
 
                 DeletCalendarEvents(strReresh, "", calendarEntry1.Summary, nombre, error_)
+                If Not String.IsNullOrEmpty(error_) Then
+                    Throw New Exception(error_)
+                End If
 
             End If
 
