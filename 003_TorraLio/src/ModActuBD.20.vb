@@ -35,12 +35,12 @@ Partial Module modActuBD
         objFunciones.ExecuteSql("ALTER TABLE dbo.CRM_Eventos_Info DROP COLUMN strDistanciaCamerino ")
 
         ' This table is recreated by CreaCRM_Eventos_Escenarios at 205 and given numIdProyecto at
-        ' 222, then dropped again at 292. Any rows written to it in between are lost.
-        objFunciones.ExecuteSql("DROP TABLE CRM_Eventos_Escenarios")
+        ' 222. It is only dropped while it lacks numIdProyecto, so its rows are kept after that.
+        objFunciones.ExecuteSql("IF COL_LENGTH('CRM_Eventos_Escenarios','numIdProyecto') IS NULL DROP TABLE CRM_Eventos_Escenarios")
 
-        objFunciones.ExecuteSql("ALTER TABLE dbo.CRM_Eventos_Contactos DROP CONSTRAINT DF_CRM_Eventos_Contactos_strCargo")
-        ' strCargo is re-added at 255 and dropped again at 295 in the same run.
-        objFunciones.ExecuteSql("ALTER TABLE dbo.CRM_Eventos_Contactos DROP COLUMN strCargo ")
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='CRM_Eventos_Contactos' AND COLUMN_NAME='strCargo' AND NOT (DATA_TYPE='nvarchar' AND CHARACTER_MAXIMUM_LENGTH=150)) ALTER TABLE dbo.CRM_Eventos_Contactos DROP CONSTRAINT DF_CRM_Eventos_Contactos_strCargo")
+        ' strCargo is only dropped while it is not nvarchar(150); 255 then re-adds it at that size.
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='CRM_Eventos_Contactos' AND COLUMN_NAME='strCargo' AND NOT (DATA_TYPE='nvarchar' AND CHARACTER_MAXIMUM_LENGTH=150)) ALTER TABLE dbo.CRM_Eventos_Contactos DROP COLUMN strCargo ")
 
         objFunciones.ExecuteSql("ALTER TABLE dbo.ConfiguracionUsuarios DROP CONSTRAINT DF_ConfiguracionUsuarios_sOrdenDetailDoc")
         objFunciones.ExecuteSql("ALTER TABLE dbo.ConfiguracionUsuarios DROP COLUMN sOrdenDetailDoc ")
@@ -232,9 +232,9 @@ Partial Module modActuBD
         AñadirCampoNumero("ControlHorario", "nCdEventoEntradaDe", True, 0, "int")
         AñadirCampoNumero("ControlHorario", "nCdEventoSalidaDe", True, 0, "int")
 
-        ' There is no WHERE clause, so every startup clears bDiaCompletado on every route sheet
-        ' row.
-        objFunciones.ExecuteSql("UPDATE CRM_HojasRuta SET bDiaCompletado=0")
+        ' Only route sheet rows with no bDiaCompletado value are set to 0; stored completion
+        ' state is kept.
+        objFunciones.ExecuteSql("UPDATE CRM_HojasRuta SET bDiaCompletado=0 WHERE bDiaCompletado IS NULL")
 
         ' These create calls come before the numIdProyecto adds at 217-227, which need the tables
         ' to exist.
@@ -285,10 +285,10 @@ Partial Module modActuBD
         AñadirCampoNumero("ConfiguracionUsuarios", "bMostrarPreciosHR", True, 1, "bit")
 
 
-        ' Dropping and re-adding bCopiarEan discards the stored values on every run. After 248,
-        ' each row's value comes from the new default of 0.
-        objFunciones.ExecuteSql("ALTER TABLE ConfiguracionUsuarios DROP CONSTRAINT DF_ConfiguracionUsuarios_bCopiarEan")
-        objFunciones.ExecuteSql("ALTER TABLE ConfiguracionUsuarios DROP COLUMN bCopiarEan ")
+        ' bCopiarEan is dropped and re-added only while it is not a bit column. When re-added at
+        ' 248, each row's value comes from the new default of 0.
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='ConfiguracionUsuarios' AND COLUMN_NAME='bCopiarEan' AND DATA_TYPE<>'bit') ALTER TABLE ConfiguracionUsuarios DROP CONSTRAINT DF_ConfiguracionUsuarios_bCopiarEan")
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='ConfiguracionUsuarios' AND COLUMN_NAME='bCopiarEan' AND DATA_TYPE<>'bit') ALTER TABLE ConfiguracionUsuarios DROP COLUMN bCopiarEan ")
 
         AñadirCampoNumero("ConfiguracionUsuarios", "bCopiarEan", True, "0", "bit")
 
@@ -297,7 +297,7 @@ Partial Module modActuBD
         AñadirCampoTexto("CRM_Espacios", "strUbicacion", "", , , "nText")
 
 
-        ' strCargo returns here with 150 characters, and 294-295 drop it again later in this run.
+        ' strCargo returns here with 150 characters when the earlier drop has removed it.
         AñadirCampoTexto("CRM_Eventos_Contactos", "strCargo", "150", , , "nvarchar")
         AñadirCampoTexto("CRM_Eventos_Contactos", "strEmail", "150", , , "nvarchar")
         AñadirCampoTexto("CRM_Eventos_Contactos", "memNotas", "", , , "nText")
@@ -339,10 +339,10 @@ Partial Module modActuBD
         objFunciones.ExecuteSql("ALTER TABLE dbo.CRM_Eventos_Info DROP CONSTRAINT DF_CRM_Eventos_Info_strDistanciaCamerino")
         objFunciones.ExecuteSql("ALTER TABLE dbo.CRM_Eventos_Info DROP COLUMN strDistanciaCamerino ")
 
-        objFunciones.ExecuteSql("DROP TABLE CRM_Eventos_Escenarios")
+        objFunciones.ExecuteSql("IF COL_LENGTH('CRM_Eventos_Escenarios','numIdProyecto') IS NULL DROP TABLE CRM_Eventos_Escenarios")
 
-        objFunciones.ExecuteSql("ALTER TABLE dbo.CRM_Eventos_Contactos DROP CONSTRAINT DF_CRM_Eventos_Contactos_strCargo")
-        objFunciones.ExecuteSql("ALTER TABLE dbo.CRM_Eventos_Contactos DROP COLUMN strCargo ")
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='CRM_Eventos_Contactos' AND COLUMN_NAME='strCargo' AND NOT (DATA_TYPE='nvarchar' AND CHARACTER_MAXIMUM_LENGTH=150)) ALTER TABLE dbo.CRM_Eventos_Contactos DROP CONSTRAINT DF_CRM_Eventos_Contactos_strCargo")
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='CRM_Eventos_Contactos' AND COLUMN_NAME='strCargo' AND NOT (DATA_TYPE='nvarchar' AND CHARACTER_MAXIMUM_LENGTH=150)) ALTER TABLE dbo.CRM_Eventos_Contactos DROP COLUMN strCargo ")
 
         objFunciones.ExecuteSql("ALTER TABLE dbo.ConfiguracionUsuarios DROP CONSTRAINT DF_ConfiguracionUsuarios_sOrdenDetailDoc")
         objFunciones.ExecuteSql("ALTER TABLE dbo.ConfiguracionUsuarios DROP COLUMN sOrdenDetailDoc ")
