@@ -6,7 +6,7 @@ Public Class RenumerarProveedores
         ' Every new code must lie above every existing code. Rows are renumbered one at a time, so
         ' a lower new code could match a supplier not yet processed, and the two would then be
         ' merged. Equal is allowed because the first new code is start + 1.
-        If (txtCodigo.EditValue < txtCodigoMasAlto.EditValue) Then
+        If Not IsDBNull(txtCodigoMasAlto.EditValue) AndAlso (txtCodigo.EditValue < txtCodigoMasAlto.EditValue) Then
             objMsgBoxVoz.Show("El Código Inicial Debe ser Mayor que el Código Más Alto", False)
             txtCodigo.Focus()
         Else
@@ -57,7 +57,7 @@ Public Class RenumerarProveedores
                 txt.Text = ""
 
                 objFunciones.ExecuteSql("UPDATE AlbProveedores SET numCdProvedor=" & CodigoViejo & " WHERE numCdProvedor=" & Codigo)
-                objFunciones.ExecuteSql("UPDATE BancosProveedores SET numCPRTA=" & CodigoViejo & " WHERE numCPRTA=" & Codigo)
+                objFunciones.ExecuteSql("UPDATE BancosProveedores SET numCPRTA=" & CodigoViejo & " WHERE numCPRTA=" & Codigo & " AND strTipo='Proveedor'")
                 objFunciones.ExecuteSql("UPDATE Caja_Docu SET numCodigo=" & CodigoViejo & " WHERE numCodigo=" & Codigo & " AND strTipo='Pago'")
                 ' Only payment movements are touched, and they take the new ledger account as well
                 ' as the new code.
@@ -89,8 +89,8 @@ Public Class RenumerarProveedores
         objMsgBoxVoz.Show("Proceso realizado con éxito", False)
     End Sub
     ''' <summary>
-    ''' The account is the padded prefix built from txtCodigoNuevo, converted to a number, with
-    ''' Codigo then added arithmetically. For example, with txtCodigoNuevo at 0 and DigitosConta 8,
+    ''' The account is the padded prefix built from zero, converted to a number, with
+    ''' Codigo then added arithmetically. For example, with DigitosConta 8,
     ''' the prefix is 40000000, and Codigo 503 gives 40000503. strEpigrafe takes the first two
     ''' characters of Codigo.
     ''' </summary>
@@ -101,9 +101,9 @@ Public Class RenumerarProveedores
 
         txt.Text = ""
         If bAcreedor = True Then
-            txt.Text = "41" & txt.Text.PadRight((objConfiguracion.struConfiGeneral.DigitosConta - 1) - Len(Str(txtCodigoNuevo.EditValue)), "0"c) & txtCodigoNuevo.EditValue
+            txt.Text = "41" & txt.Text.PadRight((objConfiguracion.struConfiGeneral.DigitosConta - 1) - Len(Str(0)), "0"c) & 0
         Else
-            txt.Text = "40" & txt.Text.PadRight((objConfiguracion.struConfiGeneral.DigitosConta - 1) - Len(Str(txtCodigoNuevo.EditValue)), "0"c) & txtCodigoNuevo.EditValue
+            txt.Text = "40" & txt.Text.PadRight((objConfiguracion.struConfiGeneral.DigitosConta - 1) - Len(Str(0)), "0"c) & 0
         End If
         lCodigo = txt.Text
         lCodigo += Codigo
@@ -227,11 +227,16 @@ Public Class RenumerarProveedores
 
     Private Sub nbRenumerar_Click(sender As Object, e As EventArgs) Handles nbRenumerar.Click
         ' Page 0 renumbers every supplier, and any other page renumbers the selected one.
-        If TabPane.SelectedPageIndex = 0 Then
-            Cambiar()
-        Else
-            Renumerar()
-        End If
+        nbRenumerar.Enabled = False
+        Try
+            If TabPane.SelectedPageIndex = 0 Then
+                Cambiar()
+            Else
+                Renumerar()
+            End If
+        Finally
+            nbRenumerar.Enabled = True
+        End Try
     End Sub
 
     Private Sub RenumerarProveedores_Closed(sender As Object, e As EventArgs) Handles Me.Closed
