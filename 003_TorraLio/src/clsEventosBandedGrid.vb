@@ -23,6 +23,8 @@ Public Class clsEventosBANDEDGRID
     Dim _View As GridView
     Dim bolNoColorearGrupo As Boolean
     Dim tooltipGrid As New DevExpress.Utils.ToolTipController()
+    Dim imgToolTipCache As Image
+    Dim sClaveToolTipCache As String
 
     Sub New(view As GridView, Optional bNoColorearGrupo As Boolean = False)
         bolNoColorearGrupo = bNoColorearGrupo
@@ -75,24 +77,35 @@ Public Class clsEventosBANDEDGRID
                         ' Nothing is what gets passed as the lookup key.
                         Dim sReferencia As String = TryCast(view.GetRowCellValue(hi.RowHandle, "strReferencia"), String)
 
-                        ' TryCast gives Nothing when the lookup returns anything but an Image,
-                        ' which selects the blank fallback below.
-                        Dim imageRes As Image = TryCast(objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", sReferencia, NumTipoDato.TipoCadena, NumTipoDato.TipoImagen), Image)
-                        ' The blank fallback is shown at its own size; only a found photo is
-                        ' scaled.
-                        Dim imageResize As Image = If(imageRes, My.Resources.BLANCO)
+                        ' The key names the view, row, column and reference, so each image cell
+                        ' has its own key.
+                        Dim sClave As String = view.GetHashCode() & " - " & hi.RowHandle & " - " & dataColumn.FieldName & " - " & sReferencia
 
-                        If imageRes IsNot Nothing Then
-                            ' Always a 300 x 300 square, so a 600 x 300 photo is squeezed to half
-                            ' its width while keeping its height.
-                            imageResize = ResizeImage(imageRes, 300, 300)
+                        ' The photo is loaded again only when the key changes, and the previous
+                        ' one is released then.
+                        If imgToolTipCache Is Nothing OrElse sClave <> sClaveToolTipCache Then
+                            ' TryCast gives Nothing when the lookup returns anything but an Image,
+                            ' which selects the blank fallback below.
+                            Dim imageRes As Image = TryCast(objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", sReferencia, NumTipoDato.TipoCadena, NumTipoDato.TipoImagen), Image)
+                            ' The blank fallback is shown at its own size; only a found photo is
+                            ' scaled.
+                            Dim imageResize As Image = If(imageRes, My.Resources.BLANCO)
+
+                            If imageRes IsNot Nothing Then
+                                ' Always a 300 x 300 square, so a 600 x 300 photo is squeezed to half
+                                ' its width while keeping its height.
+                                imageResize = ResizeImage(imageRes, 300, 300)
+                                imageRes.Dispose()
+                            End If
+
+                            If imgToolTipCache IsNot Nothing Then imgToolTipCache.Dispose()
+                            imgToolTipCache = imageResize
+                            sClaveToolTipCache = sClave
                         End If
 
-                        superTip.Items.Add(New ToolTipItem() With {.Image = imageResize})
+                        superTip.Items.Add(New ToolTipItem() With {.Image = imgToolTipCache})
 
-                        ' The key object is the hit-test kind, so every image cell shares the same
-                        ' key.
-                        info = New DevExpress.Utils.ToolTipControlInfo(hi.HitTest, "")
+                        info = New DevExpress.Utils.ToolTipControlInfo(sClave, "")
                         info.SuperTip = superTip
 
                         e.Info = info
@@ -725,15 +738,14 @@ Public Class clsEventosBANDEDGRID
                 End If
 
                 If e.Column.FieldName = "imgVto" Then
-                    ' Only an untouched receipt, with pending equal to the full amount, gets the
-                    ' NoDisponibles icon. Any part payment shows as done: 40 pending of 100 shows
-                    ' Completado.
-                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) = view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numImporteVto")) Then 'Todavía no se ha entregado
+                    ' Any receipt with an amount still pending gets the NoDisponibles icon; only
+                    ' a settled one shows Completado.
+                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) <> 0 Then 'Todavía no se ha entregado
                         Dim img As Image = My.Resources.NoDisponibles
                         e.Value = ByteImageConverter.ToByteArray(img, System.Drawing.Imaging.ImageFormat.Gif)
                         Exit Sub
                     End If
-                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) <> view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numImporteVto")) Then
+                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) = 0 Then
                         e.Value = My.Resources.Completado
                     End If
 

@@ -702,17 +702,15 @@ Public Class clsEventosGRIDVIEW
                 End If
 
                 If e.Column.FieldName = "imgVto" Then
-                    ' A pending amount equal to the full amount means nothing has been collected
-                    ' yet. Any difference, partial payments included, gives Completado. Example:
-                    ' 100 pending of 100 shows NoDisponibles, and 40 pending of 100 shows
-                    ' Completado.
-                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) = view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numImporteVto")) Then
+                    ' Any receipt with an amount still pending gets the NoDisponibles icon; only
+                    ' a settled one shows Completado.
+                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) <> 0 Then
                         Dim imgServir As Image = My.Resources.NoDisponibles
                         e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imgServir, System.Drawing.Imaging.ImageFormat.Gif)
                         Exit Sub
                     End If
 
-                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) <> view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numImporteVto")) Then
+                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) = 0 Then
                         e.Value = My.Resources.Completado
                     End If
                 End If
