@@ -102,10 +102,10 @@ Public Class clsEventosGRIDVIEW
                 End If
             End If
 
-            ' This info is built for every hit, so outside the image columns the SuperTip has no
-            ' items. If an exception is thrown earlier, the Finally block assigns whatever info
-            ' exists then, which may be Nothing.
-            info = New ToolTipControlInfo(hi.HitTest, "")
+            ' An info keyed on the hit kind is built for every other hit, so outside the image
+            ' columns the SuperTip has no items. If an exception is thrown earlier, the Finally
+            ' block assigns whatever info exists then, which may be Nothing.
+            If info Is Nothing Then info = New ToolTipControlInfo(hi.HitTest, "")
             info.SuperTip = superTip1
 
         Finally
@@ -295,15 +295,15 @@ Public Class clsEventosGRIDVIEW
                     End If
 
                 Case "sNumPresupuesto"
-                    If IsDBNull(view.GetRowCellValue(view.FocusedRowHandle, "strNumPresupuesto")) Then Exit Sub
+                    If IsDBNull(view.GetRowCellValue(view.FocusedRowHandle, "sNumPresupuesto")) Then Exit Sub
                     If view.Tag = "PedClientes" Or view.Tag = "ConPedClientes" Then
-                        AbrirPresupuestoVenta(view.GetRowCellValue(view.FocusedRowHandle, "strNumPresupuesto"))
+                        AbrirPresupuestoVenta(view.GetRowCellValue(view.FocusedRowHandle, "sNumPresupuesto"))
                     Else
-                        AbrirPresupuestoCompra(view.GetRowCellValue(view.FocusedRowHandle, "strNumPresupuesto"))
+                        AbrirPresupuestoCompra(view.GetRowCellValue(view.FocusedRowHandle, "sNumPresupuesto"))
                     End If
 
                 Case "strNumPedido"
-                    If IsDBNull(view.GetRowCellValue(view.FocusedRowHandle, "sNumPedido")) Then Exit Sub
+                    If IsDBNull(view.GetRowCellValue(view.FocusedRowHandle, "strNumPedido")) Then Exit Sub
                     If view.Tag = "PedClientes" Or view.Tag = "OrdenesCargaEAN_Historico" Or
                        view.Tag = "OrdenesCargaEAN" Or view.Tag = "ConPedClientes" Then
                         AbrirPedidoVenta(view.GetRowCellValue(view.FocusedRowHandle, "strNumPedido"))
@@ -483,7 +483,7 @@ Public Class clsEventosGRIDVIEW
                     AbrirFichaCliente(view.GetRowCellValue(view.FocusedRowHandle, "numCdCliente"))
 
                 Case "numCdProveedor"
-                    AbrirFichaProveedor(view.GetRowCellValue(view.FocusedRowHandle, "numCdProvedor"))
+                    AbrirFichaProveedor(view.GetRowCellValue(view.FocusedRowHandle, "numCdProveedor"))
 
                 Case "numCdProvedor"
                     AbrirFichaProveedor(view.GetRowCellValue(view.FocusedRowHandle, "numCdProvedor"))
