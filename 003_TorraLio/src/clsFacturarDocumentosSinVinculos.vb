@@ -35,6 +35,7 @@ Public Class clsFacturarDocumentosSinVinculos
     Private sNomTablaConViene As String
     Private sNombreIdLinViene As String
     Private sNombreDocViene As String
+    Private nPrimeraLineaCon As Long
 
     ''' <summary>
     ''' Maps the target type name to its tables, columns and counter name. Only the two sales types
@@ -132,6 +133,8 @@ Public Class clsFacturarDocumentosSinVinculos
         Dim drPresL As DataRow
 
         '************** Insertamos lineas de Información *******************
+        sNFactura = Nothing
+        nPrimeraLineaCon = 0
         sSql = "SELECT * FROM " & sNomTablaConViene & " WHERE " & sNombreCampoDocViene & "='" & Replace(sNumDocEnviado, "'", "''") & "' ORDER BY nNumLineaDocumento"
         ' Lines are written before the header on purpose: they are parked under
         ' objFunciones.UsuarioNum because the real number is only drawn in CrearCabeceraFactura,
@@ -157,8 +160,8 @@ Public Class clsFacturarDocumentosSinVinculos
         sSql = "SELECT * FROM " & sNomTablaViene & " WHERE " & sNombreCampoDocViene & "='" & Replace(sNumDocEnviado, "'", "''") & "'"
         dtPres = objFunciones.LlenarDataTable(sSql, False, Nothing)
         ' If the source header is not found, no number is drawn and the copied lines stay under
-        ' the placeholder. RecalcularPrecios and the return value then use whatever sNFactura the
-        ' instance last held, which is Nothing on first use.
+        ' the placeholder. RecalcularPrecios and the return value then use sNFactura, which is
+        ' Nothing.
         If dtPres.Rows.Count > 0 Then
             drPres = dtPres.Rows(0)
             CrearCabeceraFactura(drPres, sSerie, sNumDocEnviado)
@@ -223,6 +226,7 @@ Public Class clsFacturarDocumentosSinVinculos
         ' The same counter value is used as line id and as nNumLineaDocumento. It is drawn before
         ' any detail line, so as long as the counter only grows the information line sorts first.
         nValor = objFunciones.Contador("ContadorLineasDocs", "A")
+        nPrimeraLineaCon = nValor
         sCampoValor = sCampoValor & "," & nValor
 
         sCampoNombre = sCampoNombre & ",nNumLineaDocumento"
@@ -730,10 +734,11 @@ Public Class clsFacturarDocumentosSinVinculos
             Case "FacProveedores"
                 strSQL = "UPDATE ConFacProveedores SET strNumFactura='" & sNFactura & "' WHERE strNumFactura='" & objFunciones.UsuarioNum & "'"
         End Select
-        ' Moves every row in the lines table that still carries the UsuarioNum placeholder onto
-        ' the number just drawn. This covers the information line and the copied lines, and also
-        ' any older rows left under that same value, which join the new document.
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        strSQL = strSQL & " AND " & struCmposDocu.sIdLineaCon & ">=" & nPrimeraLineaCon
+        ' Moves the rows in the lines table that carry the UsuarioNum placeholder and were drawn
+        ' in this run onto the number just drawn. This covers the information line and the copied
+        ' lines; older rows left under that same value keep it.
+        If nPrimeraLineaCon > 0 Then objFunciones.ExecuteSql(strSQL, False, Nothing)
     End Sub
 
     ''' <summary>
