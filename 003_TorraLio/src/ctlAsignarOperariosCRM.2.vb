@@ -342,6 +342,7 @@ Partial Public Class ctlAsignarOperariosCRM
         End If
 
         contGr = 0
+        If String.IsNullOrEmpty(sCondGr) Then sCondGr = "1=0"
         sSql = " SELECT CRM_Eventos.strNombreCliente, CRM_HojasRuta.strNumHojaRuta, CRM_HojasRuta.fecDiaEvento, CRM_HojasRuta.memObservaciones, CRM_HojasRuta.nIdEvento
                     FROM CRM_HojasRuta LEFT OUTER JOIN CRM_Eventos ON CRM_HojasRuta.nIdEvento = CRM_Eventos.numID WHERE " & sCondGr
 
