@@ -45,9 +45,7 @@ Partial Public Class ctlAsignarOperariosCRM
 
             EscribirTecnicosGrid()
 
-            If TileViewOperarios.RowCount > 0 Then
-                CargarOperarios()
-            End If
+            CargarOperarios()
 
             If RowFoco >= 0 Then TileViewOperarios.MoveBy(RowFoco)
 
