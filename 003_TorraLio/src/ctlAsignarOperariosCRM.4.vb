@@ -123,11 +123,11 @@ Partial Public Class ctlAsignarOperariosCRM
 
             For Each rowOperarios In tblOperarios.Rows
 
-                ' Only entries that start on or after Monday and end on or before Sunday are
-                ' returned. Both bounds are sent as day-first text literals with no time part.
+                ' Only entries that start on or after Monday and end before the following Monday
+                ' are returned. Both bounds are sent as yyyyMMdd text literals with no time part.
                 sql = "SELECT CalendarioGeneral.numId, CalendarioGeneral.fFechaIni, CalendarioGeneral.fFechaFin, CalendarioGeneral.numCdOperario, CalendarioGeneral.strTitulo, 
                          CalendarioGeneral.strDescripcion, CalendarioGeneral.bTodoDiaCalendario, CalendarioGeneral.sTipoCita, CalendarioGeneral.nColor, CalendarioGeneral.nColorF, CalendarioGeneral.nIdDocumento, CalendarioGeneral.numCdAsistencia, Tecnicos.strDescripcion AS sTecnico FROM Tecnicos RIGHT OUTER JOIN
-                         Operarios ON Tecnicos.numCdTecnico = Operarios.numCdTecnico RIGHT OUTER JOIN CalendarioGeneral ON Operarios.numCodigo = CalendarioGeneral.numCdOperario WHERE numCdOperario =" & rowOperarios("numCodigo") & " AND fFechaIni >= '" & Format(FechaIni, "dd/MM/yyyy") & "' AND fFechaFin <= '" & Format(FechaFin, "dd/MM/yyyy") & "' ORDER BY fFechaIni"
+                         Operarios ON Tecnicos.numCdTecnico = Operarios.numCdTecnico RIGHT OUTER JOIN CalendarioGeneral ON Operarios.numCodigo = CalendarioGeneral.numCdOperario WHERE numCdOperario =" & rowOperarios("numCodigo") & " AND fFechaIni >= '" & Format(FechaIni, "yyyyMMdd") & "' AND fFechaFin < '" & Format(FechaFin.AddDays(1), "yyyyMMdd") & "' ORDER BY fFechaIni"
                 tblCalendario = objFunciones.LlenarDataTable(sql, False, Nothing)
 
                 If tblCalendario.Rows.Count > 0 Then
