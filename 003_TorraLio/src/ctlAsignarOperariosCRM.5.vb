@@ -201,7 +201,7 @@ Partial Public Class ctlAsignarOperariosCRM
 
         Dim Dato As Long = objFunciones.QuitarNuloN(gridOperariosHRView.GetRowCellValue(hi.RowHandle, "numID"))
 
-        If gridOperariosHRView.GetRowCellValue(hi.RowHandle, "numCdOperario") <> 0 Then
+        If Not hi.InDataRow OrElse gridOperariosHRView.GetRowCellValue(hi.RowHandle, "numCdOperario") <> 0 Then
             Exit Sub
         End If
         Dim sNomOperario As String

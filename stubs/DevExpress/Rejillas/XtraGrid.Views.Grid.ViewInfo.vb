@@ -25,6 +25,12 @@ Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
             End Get
         End Property
 
+        Public ReadOnly Property InDataRow As Boolean
+            Get
+                Return InRow
+            End Get
+        End Property
+
         Public ReadOnly Property InRowCell As Boolean
             Get
                 Return HitTest = GridHitTest.RowCell
