@@ -240,7 +240,9 @@ Public Class ctlBarraCrm
             ' Recorrer los controles y actualizar cada uno
             For Each htmlControl As HtmlContentControl In Me.PanelCabecera.Controls.OfType(Of HtmlContentControl)()
                 ' Buscar la fila correspondiente a la etapa guardada en el Tag
-                row = dtEtapas.Select("IdEtapa = " & htmlControl.Tag)(0)
+                Dim rowsEtapa = dtEtapas.Select("IdEtapa = " & htmlControl.Tag)
+                If rowsEtapa.Length = 0 Then Continue For
+                row = rowsEtapa(0)
                 img = objFunciones.Vinculo("CRM", "imgFoto", "ID", row("ID"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Imagen, "", False, Nothing)
                 ' Actualizar el nombre de la etapa y la cantidad de registros
                 Dim sSQL2 = EjecutarConsulta(row("IdEtapa"))
@@ -271,9 +273,11 @@ Public Class ctlBarraCrm
                 ' refresh.
                 If row("bNoMostrarTexto") = True Then
                     htmlControl.FindElementById("img").Hidden = False
+                    htmlControl.FindElementById("Titulo").Hidden = True
                     htmlControl.FindElementById("img2").Hidden = True
                 Else
                     htmlControl.FindElementById("Titulo").Hidden = False
+                    htmlControl.FindElementById("img").Hidden = True
                     htmlControl.FindElementById("img2").Hidden = True
                 End If
 
