@@ -72,8 +72,9 @@ Public Class ctlBarraMtoGestion
                 aceCancelar.Visible = True
                 aceValidar.Visible = True
             Case "EDITAR"
-                ' Editing offers Validar and Imprimir but no Cancelar.
+                ' Editing offers Cancelar, Validar and Imprimir.
                 aceNuevo.Visible = False
+                aceCancelar.Visible = True
                 aceValidar.Visible = True
                 aceImprimir.Visible = True
             Case "CONSULTAS"
