@@ -86,7 +86,9 @@ Public Class ctlBuscarArticulos
 
                         ' Convertir los bytes a imagen
                         Using ms As New System.IO.MemoryStream(imageBytes)
-                            img = Image.FromStream(ms)
+                            Using imgTemp As Image = Image.FromStream(ms)
+                                img = New Bitmap(imgTemp)
+                            End Using
                         End Using
 
                         If img IsNot Nothing Then
@@ -126,7 +128,12 @@ Public Class ctlBuscarArticulos
 
             If String.IsNullOrEmpty(strConsulta) Then
             Else
-                objFunciones.ExecuteSql(strConsulta)
+                If Not objFunciones.ExecuteSql(strConsulta) Then
+                    bCanceloCambio = True
+                    grdBuscarView.SetRowCellValue(e.RowHandle, e.Column, If(Respuesta, DBNull.Value))
+                    bCanceloCambio = False
+                    Exit Sub
+                End If
                 If Not CellExists(grdBuscarView.GetDataSourceRowIndex(e.RowHandle), e.Column) Then
                     modifiedCells.Add(New DevExpress.XtraGrid.Views.Base.GridCell(grdBuscarView.GetDataSourceRowIndex(e.RowHandle), e.Column))
                 End If
