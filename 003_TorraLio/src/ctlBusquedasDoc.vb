@@ -122,10 +122,10 @@ Public Class ctlBusquedasDoc
 
             ' Objeto para almacenar los resultados
             Dim numIdComercialLista As New List(Of Integer)
-            Dim cmd As New SqlClient.SqlCommand(query, Conexion)
+            Using cmd As New SqlClient.SqlCommand(query, Conexion)
             ' Runs on the shared connection. The reader is closed straight after the loop so that
             ' the next command on Conexion can execute.
-            Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
+            Using reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
 
             ' Leer todos los valores de numIdComercial y agregarlos a la lista
             While reader.Read()
@@ -133,7 +133,8 @@ Public Class ctlBusquedasDoc
                 ' load.
                 numIdComercialLista.Add(CInt(reader("numIdComercial")))
             End While
-            reader.Close()
+            End Using
+            End Using
 
             ' Construir el filtro adicional para el SQL principal
             If numIdComercialLista.Count > 0 Then
@@ -220,14 +221,15 @@ Public Class ctlBusquedasDoc
 
             ' Objeto para almacenar los resultados
             Dim numIdComercialLista As New List(Of Integer)
-            Dim cmd As New SqlClient.SqlCommand(query, Conexion)
-            Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
+            Using cmd As New SqlClient.SqlCommand(query, Conexion)
+            Using reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
 
             ' Leer todos los valores de numIdComercial y agregarlos a la lista
             While reader.Read()
                 numIdComercialLista.Add(CInt(reader("numIdComercial")))
             End While
-            reader.Close()
+            End Using
+            End Using
 
             ' Construir el filtro adicional para el SQL principal
             If numIdComercialLista.Count > 0 Then
@@ -296,14 +298,15 @@ Public Class ctlBusquedasDoc
 
             ' Objeto para almacenar los resultados
             Dim numIdComercialLista As New List(Of Integer)
-            Dim cmd As New SqlClient.SqlCommand(query, Conexion)
-            Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
+            Using cmd As New SqlClient.SqlCommand(query, Conexion)
+            Using reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
 
             ' Leer todos los valores de numIdComercial y agregarlos a la lista
             While reader.Read()
                 numIdComercialLista.Add(CInt(reader("numIdComercial")))
             End While
-            reader.Close()
+            End Using
+            End Using
 
             ' Construir el filtro adicional para el SQL principal
             If numIdComercialLista.Count > 0 Then
@@ -373,14 +376,15 @@ Public Class ctlBusquedasDoc
 
             ' Objeto para almacenar los resultados
             Dim numIdComercialLista As New List(Of Integer)
-            Dim cmd As New SqlClient.SqlCommand(query, Conexion)
-            Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
+            Using cmd As New SqlClient.SqlCommand(query, Conexion)
+            Using reader As SqlClient.SqlDataReader = cmd.ExecuteReader()
 
             ' Leer todos los valores de numIdComercial y agregarlos a la lista
             While reader.Read()
                 numIdComercialLista.Add(CInt(reader("numIdComercial")))
             End While
-            reader.Close()
+            End Using
+            End Using
 
             ' Construir el filtro adicional para el SQL principal
             If numIdComercialLista.Count > 0 Then
@@ -694,7 +698,7 @@ Public Class ctlBusquedasDoc
   {"Forma Pago", "numCdFormaPago", "150", "Entero"},
   {"Usuario", "strIdOperario", "150", "Texto"},
   {"Imp. Pendiente", "ImpPend", "100", "Importe"},
-  {"Domicilio", "numIdDomEnvio", "120", "Entero"}}
+  {"Domicilio", "numIdDomReco", "120", "Entero"}}
         End If
         Dim sSQL As String = "SELECT DISTINCT PreProveedores.strEstadoContrato, PreProveedores.strInfo, PreProveedores.numIdDomReco, PreProveedores.bolArchivado, PreProveedores.strNumPresupuesto, " &
  "PreProveedores.strSuDocumento, PreProveedores.strSerie, PreProveedores.bolEnviado, PreProveedores.strNomSolicita, PreProveedores.numCdProvedor, PreProveedores.fecFecha, PreProveedores.fecFechaSolicitud, " &
@@ -795,7 +799,7 @@ Public Class ctlBusquedasDoc
  {"Forma Pago", "numCdFormaPago", "150", "Entero"},
  {"Usuario", "strIdOperario", "150", "Texto"},
  {"Imp. Pendiente", "ImpPend", "100", "Importe"},
- {"Domicilio", "numIdDomEnvio", "120", "Entero"}}
+ {"Domicilio", "numIdDomReco", "120", "Entero"}}
         End If
         Dim sSQL As String = "SELECT DISTINCT PedProveedores.strInfo, PedProveedores.numIdDomReco, PedProveedores.bolArchivado, PedProveedores.strNumPedido, " &
  "PedProveedores.strSuDocumento, PedProveedores.strSerie, PedProveedores.bolEnviado, PedProveedores.strNomSolicita, PedProveedores.numCdProvedor, PedProveedores.fecFecha, " &
@@ -888,7 +892,7 @@ Public Class ctlBusquedasDoc
  {"Forma Pago", "numCdFormaPago", "150", "Entero"},
  {"Usuario", "strIdOperario", "150", "Texto"},
  {"Imp. Pendiente", "ImpPend", "100", "Importe"},
- {"Domicilio", "numIdDomEnvio", "120", "Entero"}}
+ {"Domicilio", "numIdDomReco", "120", "Entero"}}
         End If
         Dim sSQL As String = "SELECT DISTINCT AlbProveedores.strInfo, AlbProveedores.numIdDomReco, AlbProveedores.bolArchivado, AlbProveedores.strNumAlbaran, " &
  "AlbProveedores.strSuDocumento, AlbProveedores.strSerie, AlbProveedores.bolEnviado, AlbProveedores.strNomSolicita, AlbProveedores.numCdProvedor, AlbProveedores.fecFecha, " &
