@@ -18,8 +18,9 @@ Public Class ctlCalenOperCRM
     ''' mappings are added only on the first call, so a reload after editing doesn't add them twice.
     ''' </summary>
     Sub CargarCalendario()
-        Dim Sql As String = "SELECT * FROM CalendarioGeneral ORDER BY sTipoCita"
+        Dim Sql As String = "SELECT * FROM CalendarioGeneral WHERE numCdOperario = @nCdOperario ORDER BY sTipoCita"
         Dim cmd As New SqlCommand(Sql, Conexion)
+        cmd.Parameters.AddWithValue("@nCdOperario", nCdOperario)
 
         dataSet = New DataSet
         dataAdapter = New SqlDataAdapter(cmd)
