@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports DevExpress.Utils.Html
 Imports DevExpress.XtraEditors
 Imports DevExpress.Utils
@@ -46,7 +47,7 @@ Public Class ctlCheckList
                 hccTile.HtmlTemplate.Styles = Me.hccTile.HtmlTemplate.Styles
 
                 hccTile.Tag = rst("nIdCheckList")
-                ' EliminarBarra finds cards by this Name, and a blank description stops its loop.
+                ' The card's Name holds its description. EliminarBarra removes cards whatever their Name.
                 hccTile.Name = rst("sDescriCheckList")
 
                 resultado = New List(Of Etapa)
@@ -267,14 +268,11 @@ Public Class ctlCheckList
                 Exit Sub
             End If
 
-            For Each control In PanelCabecera.Controls
-                If control.Name = "" Then
-                    Exit Sub
-                Else
-                    If TryCast(control, HtmlContentControl) Is Nothing Then Continue For
-                    PanelCabecera.Controls.RemoveByKey(control.Name)
-                    Application.DoEvents()
-                End If
+            For Each control In PanelCabecera.Controls.Cast(Of Control)().ToList()
+                If TryCast(control, HtmlContentControl) Is Nothing Then Continue For
+                PanelCabecera.Controls.Remove(control)
+                If control IsNot Me.hccTile Then control.Dispose()
+                Application.DoEvents()
             Next
 
             If PanelCabecera.Controls.Count > 0 Then
