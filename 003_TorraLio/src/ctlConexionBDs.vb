@@ -98,6 +98,7 @@ Public Class ctlConexionBDs
             Me.nbConectar.Visible = False
             RaiseEvent CambioConexion()
         Catch ex As SqlException
+            bOtraBD = False
             objMsgBoxVoz.Show(ex.Message, False, False, False, "", "")
         End Try
     End Sub
