@@ -392,9 +392,9 @@ Public Class ctlDispoInfoDocus
             Try
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO" Then
-                        Dim imagen As System.Drawing.Image
-                        imagen = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        Using imagen As System.Drawing.Image = My.Resources.NoDisponibles
+                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        End Using
                     End If
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI" Then
                         Dim imagen As System.Drawing.Image
@@ -416,9 +416,9 @@ Public Class ctlDispoInfoDocus
             Try
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO" Then
-                        Dim imagen As System.Drawing.Image
-                        imagen = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        Using imagen As System.Drawing.Image = My.Resources.NoDisponibles
+                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        End Using
                     End If
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI" Then
                         Dim imagen As System.Drawing.Image
@@ -440,9 +440,9 @@ Public Class ctlDispoInfoDocus
             Try
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO" Then
-                        Dim imagen As System.Drawing.Image
-                        imagen = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        Using imagen As System.Drawing.Image = My.Resources.NoDisponibles
+                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        End Using
                     End If
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI" Then
                         Dim imagen As System.Drawing.Image
@@ -464,9 +464,9 @@ Public Class ctlDispoInfoDocus
             Try
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO" Then
-                        Dim imagen As System.Drawing.Image
-                        imagen = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        Using imagen As System.Drawing.Image = My.Resources.NoDisponibles
+                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        End Using
                     End If
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI" Then
                         Dim imagen As System.Drawing.Image
@@ -488,9 +488,9 @@ Public Class ctlDispoInfoDocus
             Try
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO" Then
-                        Dim imagen As System.Drawing.Image
-                        imagen = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        Using imagen As System.Drawing.Image = My.Resources.NoDisponibles
+                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        End Using
                     End If
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI" Then
                         Dim imagen As System.Drawing.Image
