@@ -108,13 +108,14 @@ Public Class ctlDisponibilidad
                             End If
                         End If
                         ' Zero still counts as available. Only a negative figure gets the
-                        ' not-available image.
+                        ' not-available image, and the function then returns True.
                         If nNumDispoReal >= 0 Then
                             ' Values are added by position and must follow the column order in
                             ' CrearColumnnasDisponibilidadReferencia. Repairs fill the nSat column
                             ' and pending jobs fill the nPerdidas column.
                             dtDispo.Rows.Add(EstaRow("fecFecha"), nStock, My.Resources.Resources.Completado, nNumDispoReal, EstaRow("nPre"), EstaRow("nPed"), EstaRow("nAlq"), EstaRow("nPedProv"), EstaRow("nAlqProv"), nNumReparaciones, nAgendaPend, EstaRow("nIdAlmacen"))
                         Else
+                            AnalizarDisponibilidadReferencia = True
                             dtDispo.Rows.Add(EstaRow("fecFecha"), nStock, My.Resources.Resources.NoDisponibles, nNumDispoReal, EstaRow("nPre"), EstaRow("nPed"), EstaRow("nAlq"), EstaRow("nPedProv"), EstaRow("nAlqProv"), nNumReparaciones, nAgendaPend, EstaRow("nIdAlmacen"))
                         End If
                     Else
