@@ -104,7 +104,7 @@ Partial Public Class ctlDocumentosII
                        "ConAlbProveedores.numDiasAlq, ConAlbProveedores.numCoeficiente, ConAlbProveedores.fecFechaInicio, " &
                        "ConAlbProveedores.fecFechaFin, ConAlbProveedores.strGrupoRef, ConAlbProveedores.strSubGrupoRef, ConAlbProveedores.nIdConAlbProve " &
                         "FROM ConAlbProveedores RIGHT OUTER JOIN " &
-                        "AlbProveedores ON ConAlbProveedores.strNumAlbaran = AlbProveedores.strNumAlbaran " & sFiltroDetalles
+                        "AlbProveedores ON ConAlbProveedores.strNumAlbaran = AlbProveedores.strNumAlbaran " & sFiltroArchivadoDetalles
 
             Me.BandedGridView2.DetailHeight = 1000
 
