@@ -136,6 +136,7 @@ Partial Public Class ctlEnviarMaterialAlquilado
             frmEspacios.nbConversa.Visible = False
             frmEspacios.nbIncidencias.Visible = False
             frmEspacios.ShowDialog()
+            frmEspacios.Dispose()
             objSlueGrid.CargarEspaciosCustom(slueEspacioView, slueEspacio)
         End If
     End Sub
@@ -249,6 +250,7 @@ Partial Public Class ctlEnviarMaterialAlquilado
         frm.Text = "Evento: " & grdEventosView.GetFocusedRowCellValue("sLugar")
         frm.MostrarSeguimiento(nId, "CRM")
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     Private Sub OnEvento(sender As Object, args As DevExpress.XtraGrid.Views.Tile.TileViewHtmlElementMouseEventArgs)
         Dim nId As Long = grdEventosView.GetFocusedRowCellValue("numID")
@@ -280,11 +282,10 @@ Partial Public Class ctlEnviarMaterialAlquilado
         ' Cards without a valid event date keep the default bar colour.
         If Not IsDate(grdEventosView.GetRowCellValue(e.RowHandle, "fFechaEvento")) Then Exit Sub
         FechaEvento = CDate(grdEventosView.GetRowCellValue(e.RowHandle, "fFechaEvento"))
-        ' Formatting Now to day/month/year drops the time of day. An event dated today at 00:00
-        ' then compares equal, giving Gold rather than Red.
-        If FechaEvento < Format(Now, "dd/MM/yyyy") Then elementBarra.Style.SetBackgroundColor(Color.Red)
-        If FechaEvento = Format(Now, "dd/MM/yyyy") Then elementBarra.Style.SetBackgroundColor(Color.Gold)
-        If FechaEvento > Format(Now, "dd/MM/yyyy") Then elementBarra.Style.SetBackgroundColor(Color.LightGreen)
+        ' Only the date parts are compared, so an event dated today at any time gives Gold.
+        If FechaEvento.Date < Date.Today Then elementBarra.Style.SetBackgroundColor(Color.Red)
+        If FechaEvento.Date = Date.Today Then elementBarra.Style.SetBackgroundColor(Color.Gold)
+        If FechaEvento.Date > Date.Today Then elementBarra.Style.SetBackgroundColor(Color.LightGreen)
     End Sub
 
     ''' <summary>
