@@ -31,6 +31,7 @@ Partial Public Class ctlEnviarMaterialAlquilado
 
     Private Sub GridAlquiladoView_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles GridAlquiladoView.CellValueChanged
         Dim nunResto As Integer
+        If e.Column.FieldName <> "numSalidas" Then Exit Sub
         ' The rented amount for the focused row's numID is both the upper cap and the fallback
         ' value.
         nunResto = objFunciones.Vinculo("OrdenesCargaEAN", "numSalidas", "numID", GridAlquiladoView.GetFocusedRowCellValue("numID"))
