@@ -58,9 +58,9 @@ Partial Public Class ctlEstrategiaComercial
 	Private Sub grdEstrategiaView_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles grdEstrategiaView.CellValueChanged
 
 		Dim sSql As String
-		Dim newTot As Single
-		Dim newBene As Single
-		Dim newTotVenta As Single
+		Dim newTot As Double
+		Dim newBene As Double
+		Dim newTotVenta As Double
 
 		If e.Column.Name = "colnumTotalBene" Then Exit Sub
 		If e.Column.Name = "colnumTotalVenta" Then Exit Sub
@@ -69,7 +69,7 @@ Partial Public Class ctlEstrategiaComercial
 			Case System.Type.GetType("System.String"), System.Type.GetType("System.DateTime")
 				sSql = "UPDATE EstrategiaComercial Set " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & grdEstrategiaView.GetRowCellValue(e.RowHandle, "numID")
 			Case System.Type.GetType("System.Decimal"), System.Type.GetType("System.Int32"), System.Type.GetType("System.Double")
-				sSql = "UPDATE EstrategiaComercial SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(objFunciones.QuitarNuloN(e.Value))) & " WHERE numID =" & grdEstrategiaView.GetRowCellValue(e.RowHandle, "numID")
+				sSql = "UPDATE EstrategiaComercial SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDbl(objFunciones.QuitarNuloN(e.Value))) & " WHERE numID =" & grdEstrategiaView.GetRowCellValue(e.RowHandle, "numID")
 			Case System.Type.GetType("System.Boolean")
 				sSql = "UPDATE EstrategiaComercial SET " & e.Column.FieldName & "=" & CLng(e.Value) & " WHERE numID =" & grdEstrategiaView.GetRowCellValue(e.RowHandle, "numID")
 		End Select
