@@ -25,6 +25,7 @@ Partial Public Class ctlEstrategiaComercial
     Inherits DevExpress.XtraEditors.XtraUserControl
 
 #Region "DECLARACIONES"
+    Private repEstado As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
 
 #End Region
 
@@ -153,6 +154,12 @@ Partial Public Class ctlEstrategiaComercial
         ' owns it.
         grdPresupuestos.RepositoryItems.Add(data)
         grdPresupuestosView.Columns("strEstado").ColumnEdit = data
+        ' The editor from the previous click is no longer used, so it is taken off the grid.
+        If repEstado IsNot Nothing AndAlso repEstado IsNot data Then
+            grdPresupuestos.RepositoryItems.Remove(repEstado)
+            repEstado.Dispose()
+        End If
+        repEstado = data
         ' From here on CrearColumnasGrid receives True for every later click on this control.
         bPrima = True
         ' The view is read-only, so the state editor only displays values and no change reaches
