@@ -77,21 +77,21 @@ Partial Public Class ctlEstrategiaComercial
         If drObjetivos Is Nothing Then Exit Sub
         ' Percentage of the target reached. For example, target 2000 and achieved 1500 give (100 /
         ' 2000) * 1500 = 75. Achieved 2500 gives 125, so the value is not capped at 100.
-        Dim d1 As Single = (100 / drObjetivos("numEne")) * drMB_CONSEGUIDO("numEne")
-        Dim d2 As Single = (100 / drObjetivos("numFeb")) * drMB_CONSEGUIDO("numFeb")
-        Dim d3 As Single = (100 / drObjetivos("numMar")) * drMB_CONSEGUIDO("numMar")
-        Dim d4 As Single = (100 / drObjetivos("numAbr")) * drMB_CONSEGUIDO("numAbr")
-        Dim d5 As Single = (100 / drObjetivos("numMay")) * drMB_CONSEGUIDO("numMay")
-        Dim d6 As Single = (100 / drObjetivos("numJun")) * drMB_CONSEGUIDO("numJun")
-        Dim d7 As Single = (100 / drObjetivos("numJul")) * drMB_CONSEGUIDO("numJul")
-        Dim d8 As Single = (100 / drObjetivos("numAgo")) * drMB_CONSEGUIDO("numAgo")
-        Dim d9 As Single = (100 / drObjetivos("numSep")) * drMB_CONSEGUIDO("numSep")
-        Dim d10 As Single = (100 / drObjetivos("numOct")) * drMB_CONSEGUIDO("numOct")
-        Dim d11 As Single = (100 / drObjetivos("numNov")) * drMB_CONSEGUIDO("numNov")
-        Dim d12 As Single = (100 / drObjetivos("numDic")) * drMB_CONSEGUIDO("numDic")
+        Dim d1 As Single = Porcentaje(drObjetivos("numEne"), drMB_CONSEGUIDO("numEne"))
+        Dim d2 As Single = Porcentaje(drObjetivos("numFeb"), drMB_CONSEGUIDO("numFeb"))
+        Dim d3 As Single = Porcentaje(drObjetivos("numMar"), drMB_CONSEGUIDO("numMar"))
+        Dim d4 As Single = Porcentaje(drObjetivos("numAbr"), drMB_CONSEGUIDO("numAbr"))
+        Dim d5 As Single = Porcentaje(drObjetivos("numMay"), drMB_CONSEGUIDO("numMay"))
+        Dim d6 As Single = Porcentaje(drObjetivos("numJun"), drMB_CONSEGUIDO("numJun"))
+        Dim d7 As Single = Porcentaje(drObjetivos("numJul"), drMB_CONSEGUIDO("numJul"))
+        Dim d8 As Single = Porcentaje(drObjetivos("numAgo"), drMB_CONSEGUIDO("numAgo"))
+        Dim d9 As Single = Porcentaje(drObjetivos("numSep"), drMB_CONSEGUIDO("numSep"))
+        Dim d10 As Single = Porcentaje(drObjetivos("numOct"), drMB_CONSEGUIDO("numOct"))
+        Dim d11 As Single = Porcentaje(drObjetivos("numNov"), drMB_CONSEGUIDO("numNov"))
+        Dim d12 As Single = Porcentaje(drObjetivos("numDic"), drMB_CONSEGUIDO("numDic"))
         ' The yearly figure uses the numTotalObjetivo column of both rows, where the achieved row
         ' keeps its yearly total. It is not an average of the twelve monthly percentages.
-        Dim d13 As Single = (100 / drObjetivos("numTotalObjetivo")) * drMB_CONSEGUIDO("numTotalObjetivo")
+        Dim d13 As Single = Porcentaje(drObjetivos("numTotalObjetivo"), drMB_CONSEGUIDO("numTotalObjetivo"))
         sSQL = "UPDATE EstrategiaComercial_Anual SET numEne=" & objFunciones.PuntosXComas(d1, False) _
                 & ", numFeb=" & objFunciones.PuntosXComas(d2, False) _
                 & ", numMar=" & objFunciones.PuntosXComas(d3, False) _
@@ -212,7 +212,7 @@ Partial Public Class ctlEstrategiaComercial
         Else
             f12 = drObjetivos("numDic")
         End If
-        Dim f13 As Single
+        Dim f13 As Decimal
         If drMB_CONSEGUIDO("numTotalObjetivo") > 0 Then
             If (drObjetivos("numTotalObjetivo") - drMB_CONSEGUIDO("numTotalObjetivo")) >= 0 Then
                 f13 = drObjetivos("numTotalObjetivo") - drMB_CONSEGUIDO("numTotalObjetivo")
@@ -314,5 +314,11 @@ Partial Public Class ctlEstrategiaComercial
                 & " WHERE numAño=" & sAñoElegido & " AND strTipo='OBJETIVOS MARGEN BRUTO SUPERADOS'"
         objFunciones.ExecuteSql(sSQL, False, Nothing)
     End Sub
+
+    Private Function Porcentaje(ByVal objetivo As Object, ByVal conseguido As Object) As Single
+        If IsDBNull(objetivo) OrElse IsDBNull(conseguido) Then Return 0
+        If CDec(objetivo) = 0 Then Return 0
+        Return (100 / objetivo) * conseguido
+    End Function
 
 End Class
