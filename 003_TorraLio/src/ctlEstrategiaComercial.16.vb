@@ -153,7 +153,11 @@ Partial Public Class ctlEstrategiaComercial
             Case System.Type.GetType("System.String"), System.Type.GetType("System.DateTime")
                 sSql = "UPDATE PreClientes SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE strNumPresupuesto ='" & grdPresupuestosView.GetRowCellValue(e.RowHandle, "strNumPresupuesto") & "'"
             Case System.Type.GetType("System.Decimal"), System.Type.GetType("System.Int32"), System.Type.GetType("System.Double")
-                sSql = "UPDATE PreClientes SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE strNumPresupuesto ='" & grdPresupuestosView.GetRowCellValue(e.RowHandle, "strNumPresupuesto") & "' "
+                sSql = "UPDATE PreClientes SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDec(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE strNumPresupuesto ='" & grdPresupuestosView.GetRowCellValue(e.RowHandle, "strNumPresupuesto") & "' "
+            Case System.Type.GetType("System.Boolean")
+                sSql = "UPDATE PreClientes SET " & e.Column.FieldName & "=" & If(e.Value IsNot Nothing AndAlso Not IsDBNull(e.Value) AndAlso CBool(e.Value), "1", "0") & " WHERE strNumPresupuesto ='" & grdPresupuestosView.GetRowCellValue(e.RowHandle, "strNumPresupuesto") & "' "
+            Case Else
+                Exit Sub
         End Select
 
         If grdPresupuestosView.GetRowCellValue(e.RowHandle, "strEstado") = "Rechazado" Or grdPresupuestosView.GetRowCellValue(e.RowHandle, "strEstado") = "Pendiente" Then
