@@ -110,8 +110,11 @@ Partial Public Class ctlEstrategiaComercial
                 RegEst = Ds.Rows(0)
 
                 ' With no salespeople flagged, this exits before the division. The per-salesperson
-                ' fields stay 0 and lblEquipo is not updated.
-                If objFunciones.QuitarNuloN(RegEst.Item("Repre")) = 0 Then Exit Sub
+                ' fields stay 0 and lblEquipo shows a head count of 0.
+                If objFunciones.QuitarNuloN(RegEst.Item("Repre")) = 0 Then
+                    lblEquipo.Text = "EQUIPO COMPUESTO POR 0 COMERCIALES"
+                    Exit Sub
+                End If
 
                 ' The monthly target per salesperson is the team monthly target divided by the
                 ' head count, e.g. 10,000 / 4 = 2,500, which makes 30,000 a year.
@@ -154,8 +157,8 @@ Partial Public Class ctlEstrategiaComercial
             dtsDatos = objFunciones.LlenarDataTable(sSQL, False, Nothing)
 
             If dtsDatos.Rows.Count > 0 Then
-                sSQL = "UPDATE EstrategiaComercial_Anual SET numEne=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) & ", numFeb=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) & ", numMar=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) & ", numAbr=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) & ", numMay=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) & ", numJun=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) & ", numJul=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) &
-                            ", numAgo=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) & ", numSep=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) & ", numOct=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) & ", numNov=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) & ", numDic=" & objFunciones.PuntosXComas(RegEst.Item("Venta") / 12, False) & ", numTotalObjetivo=" & objFunciones.PuntosXComas(RegEst.Item("Venta"), False) & " WHERE numAño=" & sAñoElegido & " AND strTipo='" & Replace(sTipo, "'", "''") & "'"
+                sSQL = "UPDATE EstrategiaComercial_Anual SET numEne=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) & ", numFeb=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) & ", numMar=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) & ", numAbr=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) & ", numMay=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) & ", numJun=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) & ", numJul=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) &
+                            ", numAgo=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) & ", numSep=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) & ", numOct=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) & ", numNov=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) & ", numDic=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")) / 12, False) & ", numTotalObjetivo=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(RegEst.Item("Venta")), False) & " WHERE numAño=" & sAñoElegido & " AND strTipo='" & Replace(sTipo, "'", "''") & "'"
                 objFunciones.ExecuteSql(sSQL, False, Nothing)
             Else
                 ' The new row's numID comes from objFunciones.Contador.
