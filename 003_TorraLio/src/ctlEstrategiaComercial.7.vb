@@ -112,6 +112,8 @@ Partial Public Class ctlEstrategiaComercial
         dt3 = objFunciones.LlenarDataTable(sSql, False, Nothing)
 
         ' When several target rows match the year and type, only the first is used.
+        If dt3.Rows.Count = 0 Then Exit Sub
+
         If dt3.Rows.Count > 0 Then dr = dt3.Rows(0)
 
         ' Achieved row with the same column layout. Each month is compared only with the same
@@ -145,19 +147,19 @@ Partial Public Class ctlEstrategiaComercial
         ' Percentage of target reached. For example, target 2000 and achieved 1500 gives (100 /
         ' 2000) * 1500 = 75. Going over target gives more than 100, so 2500 gives 125. Results are
         ' Single, which keeps about 7 significant digits.
-        sngPorEne = (100 / dr.Item("numEne")) * dr2.Item("numEne")
-        sngPorFeb = (100 / dr.Item("numFeb")) * dr2.Item("numFeb")
-        sngPorMar = (100 / dr.Item("numMar")) * dr2.Item("numMar")
-        sngPorAbr = (100 / dr.Item("numAbr")) * dr2.Item("numAbr")
-        sngPorMay = (100 / dr.Item("numMay")) * dr2.Item("numMay")
-        sngPorJun = (100 / dr.Item("numJun")) * dr2.Item("numJun")
-        sngPorJul = (100 / dr.Item("numJul")) * dr2.Item("numJul")
-        sngPorAgo = (100 / dr.Item("numAgo")) * dr2.Item("numAgo")
-        sngPorSep = (100 / dr.Item("numSep")) * dr2.Item("numSep")
-        sngPorOct = (100 / dr.Item("numOct")) * dr2.Item("numOct")
-        sngPorNov = (100 / dr.Item("numNov")) * dr2.Item("numNov")
-        sngPorDic = (100 / dr.Item("numDic")) * dr2.Item("numDic")
-        sngPorTotalObjetivo = (100 / dr.Item("numTotalObjetivo")) * dr2.Item("numTotalObjetivo")
+        sngPorEne = Porcentaje(dr.Item("numEne"), dr2.Item("numEne"))
+        sngPorFeb = Porcentaje(dr.Item("numFeb"), dr2.Item("numFeb"))
+        sngPorMar = Porcentaje(dr.Item("numMar"), dr2.Item("numMar"))
+        sngPorAbr = Porcentaje(dr.Item("numAbr"), dr2.Item("numAbr"))
+        sngPorMay = Porcentaje(dr.Item("numMay"), dr2.Item("numMay"))
+        sngPorJun = Porcentaje(dr.Item("numJun"), dr2.Item("numJun"))
+        sngPorJul = Porcentaje(dr.Item("numJul"), dr2.Item("numJul"))
+        sngPorAgo = Porcentaje(dr.Item("numAgo"), dr2.Item("numAgo"))
+        sngPorSep = Porcentaje(dr.Item("numSep"), dr2.Item("numSep"))
+        sngPorOct = Porcentaje(dr.Item("numOct"), dr2.Item("numOct"))
+        sngPorNov = Porcentaje(dr.Item("numNov"), dr2.Item("numNov"))
+        sngPorDic = Porcentaje(dr.Item("numDic"), dr2.Item("numDic"))
+        sngPorTotalObjetivo = Porcentaje(dr.Item("numTotalObjetivo"), dr2.Item("numTotalObjetivo"))
 
         ' Rows are matched by year and type only. If the row is absent, the UPDATE changes nothing
         ' and no error follows from the SQL itself.
