@@ -63,7 +63,7 @@ Partial Public Class ctlFacturasEvento
                 slueSerie.Text = "A"
             End If
 
-            If objConfiguracion.struConfiUsuarios.SerieVentas <> "" Then
+            If CtlBarraMtoGestion1.ModoBarra = "ALTAS" AndAlso objConfiguracion.struConfiUsuarios.SerieVentas <> "" Then
                 slueSerie.Text = objConfiguracion.struConfiUsuarios.SerieVentas
             End If
             ControlCheckAlquiler(slueSerie.Text)
