@@ -49,7 +49,11 @@ Partial Public Class ctlFacturasEvento
         If gridDetallesView.RowCount > 40 Then AbrirFrmEspere()
         ' Every line of the invoice is first set to 0, so any line not visible in the grid ends up
         ' with 0. The visible rows then get 1 to N in grid order.
-        sQuery = "UPDATE ConFacClientes Set nNumLineaDocumento=0 WHERE strNumFactura='" & Replace(txtNumeroDoc, "'", "''") & "'"
+        If txtNumeroDoc <> "" Then
+            sQuery = "UPDATE ConFacClientes Set nNumLineaDocumento=0 WHERE strNumFactura='" & Replace(txtNumeroDoc, "'", "''") & "'"
+        Else
+            sQuery = "UPDATE ConFacClientes Set nNumLineaDocumento=0 WHERE strNumFactura='" & objFunciones.UsuarioNum & "'"
+        End If
         objFunciones.ExecuteSql(sQuery)
         For nNum = 0 To gridDetallesView.RowCount - 1
             ' The value is read through the focused row, so focus is moved row by row and ends on
