@@ -51,7 +51,7 @@ Partial Public Class ctlFacturasEvento
             strNumDoc = If(txtNumeroDoc <> "", txtNumeroDoc, CStr(objFunciones.UsuarioNum))
             For i = 0 To .RowCount - 1
                 ' Rows whose reference is null or "." are skipped.
-                If objFunciones.QuitarNulo(.GetRowCellValue(i, "strReferencia")) IsNot Nothing Then
+                If objFunciones.QuitarNulo(.GetRowCellValue(i, "strReferencia")) <> "" Then
                     If objFunciones.QuitarNulo(.GetRowCellValue(i, "strReferencia")) <> "." Then
                         lngCodigoArticulo = objFunciones.QuitarNuloN(.GetRowCellValue(i, "nIdConFacCliente"))
                         strRef = objFunciones.QuitarNulo(.GetRowCellValue(i, "strReferencia"))
