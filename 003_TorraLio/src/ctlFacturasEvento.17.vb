@@ -100,12 +100,16 @@ Partial Public Class ctlFacturasEvento
             HistoricoAlmacen(slueAlmacen.EditValue, txtReferencia.Text)
             ' The stored thumbnail takes priority. The file path in the article record is only
             ' tried when there is none.
+            Dim imgAnterior As Image = picImage.Image
             picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Binario, "", False, Nothing)
+            If imgAnterior IsNot Nothing AndAlso imgAnterior IsNot picImage.Image Then imgAnterior.Dispose()
 
             If picImage.Image Is Nothing Then
                 If objFunciones.QuitarNulo(drElement("strRutaImagen")) <> "" Then
                     If System.IO.File.Exists(drElement("strRutaImagen")) = True Then
-                        picImage.Image = Image.FromFile(objFunciones.QuitarNulo(drElement("strRutaImagen")))
+                        Using imgArchivo As Image = Image.FromFile(objFunciones.QuitarNulo(drElement("strRutaImagen")))
+                            picImage.Image = New Bitmap(imgArchivo)
+                        End Using
                         picImage.Visible = True
                         ' The file image is moved into ArticulosImagen only when the article has
                         ' no row there yet. Its path is then cleared, so later loads use the
