@@ -271,14 +271,15 @@ Partial Public Class ctlFacturasEvento
                         slueCoeficientes.EditValue = 1
 
                     End If
-                    strValores += "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
-                End If
-                If slueCoeficientes.EditValue = 0 Then
-                    sSql = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
-                    Dim dtCF As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
-                    If dtCF.Rows.Count > 0 Then
-                        Dim drCF As DataRow = dtCF.Rows(0)
-                        strValores += "," & objFunciones.PuntosXComas(drCF!Coef, False)
+                    If slueCoeficientes.EditValue = 0 Then
+                        sSql = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
+                        Dim dtCF As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
+                        If dtCF.Rows.Count > 0 Then
+                            Dim drCF As DataRow = dtCF.Rows(0)
+                            strValores += "," & objFunciones.PuntosXComas(drCF!Coef, False)
+                        End If
+                    Else
+                        strValores += "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
                     End If
                 End If
 
