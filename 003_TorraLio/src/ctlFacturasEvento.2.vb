@@ -186,7 +186,7 @@ Partial Public Class ctlFacturasEvento
                 e.Appearance.Font = New Font(CStr(view.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(view.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
 
-            If CInt(view.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then 'si es algo quiere decir que lo ha usado
+            If CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then 'si es algo quiere decir que lo ha usado
                 Dim nColor As Long = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFuente"))
                 Select Case nColor
                     ' For -16777220 the colour is only set in the Calmness and Sharpness palettes.
@@ -210,7 +210,7 @@ Partial Public Class ctlFacturasEvento
 
             ' A zero background means none was chosen. Otherwise the stored value is used for both
             ' gradient colours.
-            If CInt(view.GetRowCellValue(e.RowHandle, "numColorFondo")) <> 0 Then 'si es algo quiere decir que lo ha usado
+            If CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFondo"))) <> 0 Then 'si es algo quiere decir que lo ha usado
                 Dim nColor As Integer = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFondo"))
                 Select Case nColor
                     Case Is <> 0 'indica que ha usado el negro de windows
