@@ -214,7 +214,7 @@ Partial Public Class ctlFacturasEvento
         nId = gridDetallesView.GetFocusedRowCellValue("nIdConFacCliente")
 
         Dim frm As New frmFormulaDto()
-        frm.ShowDialog()
+        If frm.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         ' The formula text is stored directly in the table. The resulting discount goes only
         ' through the grid cell below.
