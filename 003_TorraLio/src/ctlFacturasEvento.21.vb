@@ -58,6 +58,7 @@ Partial Public Class ctlFacturasEvento
         Forms.BandedGridView1.OptionsBehavior.Editable = False
         Forms.Width = 500 : Forms.Height = 600
         Forms.ShowDialog()
+        If Forms.sDescriTecnico = "" Then Exit Sub
 
         Dim nPorIva, nPorRe As Single
         Dim nCoe As Integer
@@ -244,12 +245,14 @@ Partial Public Class ctlFacturasEvento
         Forms.sTablaCon = "ConFacClientes" : Forms.sNombreCampoDoc = "strNumFactura" : Forms.sIdLineaCon = "nIdConFacCliente"
         Forms.sNumero = sNumDocumento
         Forms.sRegimen = cboRegiIva.Text : Forms.nAlma = slueAlmacen.EditValue : Forms.bAlquiler = chkAlquiler.Checked
-        ' The pack dialog gets the same inclusive day count, e.g. the 1st to the 3rd gives 3.
-        Forms.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
-        ' The coefficient lookup is set to the day count, and that value is what the dialog
-        ' receives as its coefficient.
-        slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
-        Forms.numCoeficiente = slueCoeficientes.EditValue
+        If chkAlquiler.Checked And IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+            ' The pack dialog gets the same inclusive day count, e.g. the 1st to the 3rd gives 3.
+            Forms.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+            ' The coefficient lookup is set to the day count, and that value is what the dialog
+            ' receives as its coefficient.
+            slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+        End If
+        Forms.numCoeficiente = objFunciones.QuitarNuloN(slueCoeficientes.EditValue)
         Forms.fecFechaInicio = dtFechaInicio.EditValue : Forms.fecFechaFin = dtFechaDevol.EditValue
         Forms.ShowDialog()
 
