@@ -169,7 +169,7 @@ Partial Public Class ctlFacturasEvento
         pregunta = objMsgBoxVoz.Show("¿Desea Actualizar el Du Nº de Documento?", False, True, False, "", "")
         If pregunta = MsgBoxResult.No Then Exit Sub
 
-        objFunciones.ExecuteSql("UPDATE FacClientes SET strSuDocumento=' " & objFunciones.CaracterNoValido(txtSuDocumento.Text) & "' WHERE strNumFactura='" & txtNumeroDoc & "'", False, Nothing)
+        objFunciones.ExecuteSql("UPDATE FacClientes SET strSuDocumento='" & objFunciones.CaracterNoValido(txtSuDocumento.Text) & "' WHERE strNumFactura='" & txtNumeroDoc & "'", False, Nothing)
     End Sub
 
     Private Sub nbInfo_ElementClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbInfo.ElementClick
