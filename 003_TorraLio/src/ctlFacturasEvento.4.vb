@@ -198,7 +198,12 @@ Partial Public Class ctlFacturasEvento
         gridDetallesView.MoveLast()
         ' The value comes from the last row's handle, not from the stored line numbers. With 5
         ' rows the last handle is 4, so the value is 5.
-        nNumLineaDocumento = gridDetallesView.FocusedRowHandle + 1
+        ' With no rows there is no valid handle, so the value is 1.
+        If gridDetallesView.FocusedRowHandle = DevExpress.XtraGrid.GridControl.InvalidRowHandle Then
+            nNumLineaDocumento = 1
+        Else
+            nNumLineaDocumento = gridDetallesView.FocusedRowHandle + 1
+        End If
 
 
     End Sub
