@@ -41,7 +41,7 @@ Partial Public Class ctlFacturasEvento
 
             ' Barcode records are only re-created when bEanVencom is configured. Otherwise
             ' bBorrarAlb only affects the stock movement below.
-            If objConfiguracion.struConfiGeneral.bEanVencom Then
+            If objConfiguracion.struConfiGeneral.bEanVencom AndAlso sAlbaran <> "" Then
 
                 Dim sNums() As String = Split(sAlbaran, "#")
 
@@ -120,7 +120,7 @@ Partial Public Class ctlFacturasEvento
         Dim nPrecio As Single = objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numPrecio"))
         Dim nIdConFacCliente As Long = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "nIdConFacCliente"))
         Dim sNumSerie As String = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumAlbaran"))
-        Dim nIdConAlbCliente As Long = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "nIdConAlbCliente"))
+        Dim nIdConAlbCliente As Long = objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdConAlbCliente"))
         Dim nDto As Single = objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numDto"))
         Dim nImporte As Single = objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numImporte"))
 
@@ -365,7 +365,7 @@ Partial Public Class ctlFacturasEvento
 
                     If result = MsgBoxResult.Yes Then
 
-                        For i As Integer = 0 To Me.gridDetallesView.RowCount
+                        For i As Integer = 0 To Me.gridDetallesView.RowCount - 1
 
                             ' Lines whose reference is "." are skipped.
                             If objFunciones.QuitarNulo(Me.gridDetallesView.GetRowCellValue(i, "strReferencia")) <> "." Then
