@@ -166,13 +166,13 @@ Partial Public Class ctlFacturasEvento
         End Select
 
         VisualizacionBotonesBarra("CANCELAR")
-        txtNumeroDoc = ""
 
         nbModoBarra.Caption = "CONSULTAS"
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
 
         objBloqueos.EliminaBloqueo("FacClientes", txtNumeroDoc, objFunciones.UsuarioNum)
+        txtNumeroDoc = ""
 
         BorrarDatos()
         BorrarPantalla()
@@ -325,7 +325,7 @@ Partial Public Class ctlFacturasEvento
             If sNumSeries <> "" Then blnCompraVenta = True
 
             If blnCompraVenta = True Then
-                If objConfiguracion.struConfiGeneral.bEanVencom = True Then
+                If objConfiguracion.struConfiGeneral.bEanVencom = True AndAlso sNumSeries <> "" Then
                     Dim ArrayEan = Split(sNumSeries, "#")
                     Dim intNum As Integer
                     intNum = ArrayEan.Count - 1
@@ -381,6 +381,8 @@ Partial Public Class ctlFacturasEvento
             objFunciones.ExecuteSql("UPDATE OrdenReparacion SET strNumFactura='' WHERE strNumOrden='" & Replace(txtOrdenRep.Text, "'", "''") & "'")
             objFunciones.ExecuteSql("UPDATE SAT_Clientes SET strNumFactura='' WHERE strNumOrdenCli='" & Replace(txtOrdenRep.Text, "'", "''") & "'")
         End If
+
+        objBloqueos.EliminaBloqueo("FacClientes", txtNumeroDoc, objFunciones.UsuarioNum)
 
         BorrarPantalla()
 
