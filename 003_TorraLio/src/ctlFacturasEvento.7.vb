@@ -215,6 +215,10 @@ Partial Public Class ctlFacturasEvento
                 ' A change of series always draws a new counter value for the year and series,
                 ' replacing any number already entered.
                 Me.txtNumero.EditValue = objFunciones.Contador("FACTURAVENTAS" & CInt(Me.txtAño.EditValue), Me.slueSerie.EditValue)
+                If CInt(Me.txtNumero.EditValue) = 0 Then
+                    Me.bNoCerrar = False
+                    Exit Sub
+                End If
 
                 Me.txtNumeroDoc = objFunciones.ComponerNumeroDoc(Me.slueSerie.EditValue, Me.txtAño.EditValue, Me.txtNumero.EditValue)
                 CambiarSerie(sNumeroDocAntiguo, Me.txtNumeroDoc, "FacClientes", "ConFacClientes", "strNumFactura", "Fac Ven")
