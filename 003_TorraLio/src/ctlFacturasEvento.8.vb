@@ -196,7 +196,7 @@ Partial Class ctlFacturasEvento
             Dim bCompraVentaItem As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(nRow, "strReferencia"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
             If bCompraVentaItem = False Then
 
-                strSql = "SELECT strEan FROM Articulos_Ean WHERE strReferencia='" & gridDetallesView.GetRowCellValue(nRow, "strReferencia") & "' AND numCdAlmacen=" & slueAlmacen.EditValue
+                strSql = "SELECT strEan FROM Articulos_Ean WHERE strReferencia='" & Replace(objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "strReferencia")), "'", "''") & "' AND numCdAlmacen=" & slueAlmacen.EditValue
                 dt = objFunciones.LlenarDataTable(strSql, False, Nothing)
                 Dim strEan As String
 
