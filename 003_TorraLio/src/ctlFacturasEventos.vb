@@ -130,7 +130,7 @@ Partial Public Class ctlFacturasEvento
 
             numCantidadSinServir = objFunciones.Vinculo("ConFacClientes", "numCantidad", "nIdConFacCliente", nIdConPreCliente, 0, 0, , False)
 
-            If dtFechaInicio > dtFechaFin Then
+            If dtFechaFin <> Date.MinValue AndAlso dtFechaInicio > dtFechaFin Then
                 objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False)
                 MostrarDetalles()
                 objGrid.FocusedRowHandle = nRowMultiple
