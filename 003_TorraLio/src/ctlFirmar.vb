@@ -87,7 +87,9 @@ Public Class ctlFirmar
         End Using
 
         'Nuevo Bmp como imagen en el pictureEdit
+        Dim oldImage As Image = pictureEdit.Image
         pictureEdit.Image = newBitmap
+        If oldImage IsNot Nothing AndAlso oldImage IsNot bitmap Then oldImage.Dispose()
         pictureEdit.Invalidate()
         pictureEdit.Refresh()
 
@@ -120,16 +122,22 @@ Public Class ctlFirmar
 
             ' A size mismatch replaces the canvas, so the scale becomes 1 again.
             If drawingBitmap Is Nothing OrElse drawingBitmap.Width <> controlWidth OrElse drawingBitmap.Height <> controlHeight Then
+                Dim oldBitmap As Bitmap = drawingBitmap
+                Dim oldGraphics As Graphics = drawingGraphics
                 drawingBitmap = New Bitmap(controlWidth, controlHeight)
                 drawingGraphics = Graphics.FromImage(drawingBitmap)
                 drawingGraphics.Clear(Color.White)
+                If oldGraphics IsNot Nothing Then oldGraphics.Dispose()
+                If oldBitmap IsNot Nothing Then oldBitmap.Dispose()
             End If
 
             ' Also clears when the existing bitmap is reused.
             drawingGraphics.Clear(Color.White)
 
             ' Puts the drawing bitmap back in place of the last copy shown.
+            Dim shownImage As Image = PicFirma.Image
             PicFirma.Image = drawingBitmap
+            If shownImage IsNot Nothing AndAlso shownImage IsNot drawingBitmap Then shownImage.Dispose()
             PicFirma.Refresh()
 
         Catch ex As Exception
