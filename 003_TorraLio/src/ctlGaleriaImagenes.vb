@@ -14,6 +14,7 @@ Public Class ctlGaleriaImagenes
     Public sTipoDoc, sNumDocumento As String
     Dim sFiltroP As String
     Public nCantiImagenes As Integer
+    Private lstImagenes As New List(Of Image)()
 
     Public Sub New()
         ' Llamada necesaria para el diseñador.
@@ -30,6 +31,10 @@ Public Class ctlGaleriaImagenes
     Public Sub CargaImagenes(sFiltro As String)
         sFiltroP = sFiltro
         group1.Items.Clear()
+        For Each imgAnterior As Image In lstImagenes
+            imgAnterior.Dispose()
+        Next
+        lstImagenes.Clear()
         ' The filter is appended verbatim after the table name, so it must be a whole clause such
         ' as WHERE. It is kept in sFiltroP so adding and deleting reload the same set.
         Dim sSql As String = "SELECT * FROM ImagenesLineasDoc " & sFiltro
@@ -44,9 +49,10 @@ Public Class ctlGaleriaImagenes
                     Dim arrDatosImagen() As Byte = CType(drImagen("imgFoto"), Byte())
                     Dim imgNueva As Image
                     Using ms = New MemoryStream(arrDatosImagen)
-                        Dim bitmap As New Bitmap(ms)
-
-                        imgNueva = bitmap
+                        Using bitmap As New Bitmap(ms)
+                            imgNueva = New Bitmap(bitmap)
+                        End Using
+                        lstImagenes.Add(imgNueva)
                     End Using
                     Dim dr As GalleryItem
                     dr = New GalleryItem(imgNueva, imgNueva, "", "", drImagen("nID"), drImagen("nID"))
@@ -112,7 +118,7 @@ Public Class ctlGaleriaImagenes
 
     Public Sub OpenImage(strRefe As String, nIdLinea As Integer, sTipoDoc As String, sNumDocumento As String)
 
-        Dim img As Image
+        Dim img As Image = Nothing
         Using OpenFileDialog As New OpenFileDialog()
             Dim image_filter As String
             image_filter = "*.jpg: JPEG Image |*.jpg|"
@@ -155,6 +161,8 @@ Public Class ctlGaleriaImagenes
                     ' Any failure, whether reading the file or running the SQL, shows this same
                     ' message.
                     objMsgBoxVoz.Show("Archivo Incorrecto")
+                Finally
+                    If img IsNot Nothing Then img.Dispose()
                 End Try
             End If
         End Using
