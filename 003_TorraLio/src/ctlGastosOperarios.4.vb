@@ -88,7 +88,13 @@ Partial Public Class ctlGastosOperarios
                     sNomOperaro = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.cadena, Funciones.NumTipoDato.numero, "", False, Nothing)
                     sNomOperaro = sNomOperaro & " " & objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.cadena, Funciones.NumTipoDato.numero, "", False, Nothing)
 
-                    sql = "UPDATE CRM_HojasRuta_Operarios SET strNomOperario ='" & sNomOperaro & "' WHERE numId=" & nId
+                    sql = "UPDATE CRM_HojasRuta_Operarios SET strNomOperario ='" & objFunciones.CaracterNoValido(sNomOperaro) & "' WHERE numId=" & nId
+                    objFunciones.ExecuteSql(sql, False, Nothing)
+
+                    sql = "DELETE FROM CRM_GastosEvento WHERE numIdHROperario=" & nId
+                    objFunciones.ExecuteSql(sql, False, Nothing)
+
+                    sql = "DELETE FROM CalendarioGeneral WHERE sTipoCita='OPERARIO EVENTO' AND nIdDocumento=" & nId
                     objFunciones.ExecuteSql(sql, False, Nothing)
 
 
@@ -116,7 +122,7 @@ Partial Public Class ctlGastosOperarios
                     sCampos = sCampos & ",strConcepto"
                     Dim sCategoria As String 'Se pone igual q el tecnico. Esto se desglosa en excel con varios datos
                     sCategoria = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", GridTecnicoslView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.numero, Funciones.NumTipoDato.cadena, "", False, Nothing)
-                    sValores = sValores & ",'" & sCategoria & "'"
+                    sValores = sValores & ",'" & objFunciones.CaracterNoValido(sCategoria) & "'"
 
                     sCampos = sCampos & ",strNotas"
                     sValores = sValores & ",''"
@@ -156,7 +162,7 @@ Partial Public Class ctlGastosOperarios
                     sValores = sValores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(sNomOperaro)) & "'"
 
                     sCampos = sCampos & ",strDescripcion"
-                    sValores = sValores & ",'" & objFunciones.QuitarNulo(sNombreEvento) & " '"
+                    sValores = sValores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(sNombreEvento)) & " '"
 
                     sCampos = sCampos & ",bTodoDiaCalendario"
                     sValores = sValores & ",1"
@@ -231,7 +237,7 @@ Partial Public Class ctlGastosOperarios
             Dim sCategoria As String
             sCategoria = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", GridTecnicoslView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.numero, Funciones.NumTipoDato.cadena, "", False, Nothing)
 
-            sql = "UPDATE CRM_GastosEvento SET strConcepto='" & sCategoria & "' WHERE numIdHROperario=" & nId
+            sql = "UPDATE CRM_GastosEvento SET strConcepto='" & objFunciones.CaracterNoValido(sCategoria) & "' WHERE numIdHROperario=" & nId
             objFunciones.ExecuteSql(sql, False, Nothing)
         End If
 
