@@ -71,6 +71,8 @@ Public Class ctlGoogleDrive
                     ResumeFromError = False
 
                     UploadFiles()
+                Else
+                    CerrarFrmEspere()
                 End If
             End If
         End If
@@ -419,7 +421,9 @@ Public Class ctlGoogleDrive
 
             Case e.Modifiers = Keys.Control And e.KeyCode = Keys.V
 
-                verifyHash1()
+                If FilesListBox.SelectedIndex <> -1 Then
+                    verifyHash1()
+                End If
 
                 e.SuppressKeyPress = True
 
@@ -562,9 +566,14 @@ Public Class ctlGoogleDrive
 
             If IsFile = True Then
 
-                ' The request is started but not awaited, so the loop and the database updates
-                ' below don't wait for Drive to finish.
-                objGoogleDrive.service.Files.Delete(objGoogleDrive.FileListID(FilesListBox.Items.IndexOf(item))).ExecuteAsync()
+                ' The request runs to completion here, so the database updates below follow
+                ' Drive's change; a failure is shown and the item is left as it is.
+                Try
+                    objGoogleDrive.service.Files.Update(metaData, objGoogleDrive.FileListID(FilesListBox.Items.IndexOf(item))).Execute()
+                Catch ex As Exception
+                    objMsgBoxVoz.Show(ex.Message, False, False, False, "", "")
+                    Continue For
+                End Try
 
                 Dim s As String = item
                 Dim bcontiene As Boolean
@@ -593,7 +602,7 @@ Public Class ctlGoogleDrive
 
         Next item
 
-        ' Gives the un-awaited Drive requests time to land before the folder is re-read. The
+        ' Gives Drive time to reflect the changes before the folder is re-read. The
         ' listing can still show an item if Drive is slower.
         Thread.Sleep(1000)
 
@@ -761,12 +770,19 @@ Public Class ctlGoogleDrive
         MaxFileSize = Convert.ToDouble(FileSize)
 
         Dim stream As New FileStream(Location, FileMode.Create, FileAccess.Write)
+        Dim progress As IDownloadProgress = Nothing
+        Try
+            Dim request As FilesResource.GetRequest = objGoogleDrive.service.Files.Get(FileName)
 
-        Dim request As FilesResource.GetRequest = objGoogleDrive.service.Files.Get(FileName)
+            progress = Await request.DownloadAsync(stream)
 
-        Await request.DownloadAsync(stream)
-
-        stream.Close()
+        Finally
+            stream.Close()
+        End Try
+        If progress.Status = DownloadStatus.Failed Then
+            File.Delete(Location)
+            Throw If(progress.Exception, New IOException("Descarga fallida"))
+        End If
         ' Set after Close, so closing the stream can't overwrite the Drive modification time
         ' copied here.
         File.SetLastWriteTime(Location, ModifiedTime.Value)
@@ -874,9 +890,10 @@ Public Class ctlGoogleDrive
 
         Dim request As WebRequest = WebRequest.Create("https://www.googleapis.com/drive/v3/files/" & ID & "?alt=media&access_token=" & Await objGoogleDrive.credential.GetAccessTokenForRequestAsync())
 
-        Dim response As WebResponse = request.GetResponse()
+        Using response As WebResponse = request.GetResponse()
 
-        Return response.ResponseUri.OriginalString
+            Return response.ResponseUri.OriginalString
+        End Using
 
     End Function
 
@@ -904,6 +921,7 @@ Public Class ctlGoogleDrive
         Dim bEncontrado As Boolean = False
         Do While UploadsListBox.Items.Count > 0
             UploadsListBox.SelectedIndex = 0
+            UploadFailed = False
 
             Try
                 GetFile = UploadsListBox.Items(0).ToString
@@ -939,6 +957,7 @@ Public Class ctlGoogleDrive
                     metaData.Parents = Parents
 
                     Dim stream As New FileStream(GetFile, FileMode.Open, FileAccess.Read)
+                    Try
                     Dim insertRequiest As FilesResource.CreateMediaUpload = Nothing
                     Dim UploadFailed As Boolean = False
 
@@ -976,21 +995,28 @@ Public Class ctlGoogleDrive
 
                     starttime = DateTime.Now
 
+                    Dim progress As IUploadProgress = Nothing
                     If (Not (newSessionUri Is Nothing)) Then
 
                         'Begin restart from previous failed upload with session Uri
-                        Await insertRequiest.ResumeAsync(newSessionUri, UploadCancellationToken)
+                        progress = Await insertRequiest.ResumeAsync(newSessionUri, UploadCancellationToken)
 
                     Else
 
                         'Normal upload
-                        Await insertRequiest.UploadAsync(UploadCancellationToken)
+                        progress = Await insertRequiest.UploadAsync(UploadCancellationToken)
+                    End If
+                    If progress.Status = UploadStatus.Failed Then
+                        Throw If(progress.Exception, New IOException("Subida fallida"))
                     End If
 
                     If (UploadFailed = False) Then
                         stream.Dispose()
                         stream.Close()
                     End If
+                    Finally
+                        stream.Close()
+                    End Try
 
                 Else
 
@@ -1036,6 +1062,8 @@ Public Class ctlGoogleDrive
             Catch ex As Exception
 
                 UploadFailed = True
+                MsgBox(ex.Message)
+                Exit Do
 
             End Try
 
