@@ -44,9 +44,7 @@ Public Class ctlGraficoRef
         ' Existing points are cleared first. Otherwise each year change would append another
         ' twelve bars after the old ones.
         If ChartControl1.Series(0).Points.Count > 0 Then
-            For Each graphPoint As DevExpress.XtraCharts.SeriesPoint In ChartControl1.Series(0).Points
-                ChartControl1.Series(0).Points.Remove(graphPoint)
-            Next
+            ChartControl1.Series(0).Points.Clear()
         End If
 
         If ChartControl1.Series(1).Points.Count > 0 Then
@@ -165,9 +163,7 @@ Public Class ctlGraficoRef
         End If
 
         If ChartControl1.Series(0).Points.Count > 0 Then
-            For Each graphPoint As DevExpress.XtraCharts.SeriesPoint In ChartControl1.Series(0).Points
-                ChartControl1.Series(0).Points.Remove(graphPoint)
-            Next
+            ChartControl1.Series(0).Points.Clear()
         End If
 
         seAño.Text = sAño
