@@ -64,7 +64,7 @@ Partial Public Class ctlHojaRutaConResumen
         Else
             Dim existe As Boolean
 
-            existe = File.Exists(BandedGridView2.GetFocusedRowCellValue("numID"))
+            existe = File.Exists(sNombreArchivo)
             If existe Then
                 objFunciones.GuardarArchivo(BandedGridView2.GetFocusedRowCellValue("numID"), sNombreArchivo)
             Else
@@ -72,7 +72,7 @@ Partial Public Class ctlHojaRutaConResumen
                 Exit Sub
             End If
 
-            sSql = "SELECT memFichero FROM Docu_Fotos WHERE numID=" & BandedGridView2.GetFocusedRowCellValue("numID")
+            sSql = "SELECT memFichero, strRutaImagen FROM Docu_Fotos WHERE numID=" & BandedGridView2.GetFocusedRowCellValue("numID")
             dtFoto = objFunciones.LlenarDataTable(sSql, False, Nothing)
             If dtFoto.Rows.Count > 0 Then
                 drFoto = dtFoto.Rows(0)
@@ -80,7 +80,7 @@ Partial Public Class ctlHojaRutaConResumen
             End If
         End If
 
-        If objFunciones.QuitarNulo(drFoto("strRutaImagen")) <> "" Then
+        If drFoto IsNot Nothing AndAlso objFunciones.QuitarNulo(drFoto("strRutaImagen")) <> "" Then
             sNombreArchivo = objFunciones.QuitarNulo(drFoto("strRutaImagen"))
         End If
 
