@@ -46,7 +46,7 @@ Partial Public Class ctlHojaRutaConResumen
                 sValores &= ",'" & objFunciones.CaracterNoValido(txtOperario.Text) & "'"
 
                 sCampos &= ",numCdCalidad"
-                sValores &= "," & slueTecnicos.EditValue
+                sValores &= "," & objFunciones.QuitarNuloN(slueTecnicos.EditValue)
 
                 sCampos &= ",strHoraInicio"
                 sValores &= ",'" & objFunciones.CaracterNoValido(txtHoraInicio.Text) & "'"
@@ -225,10 +225,12 @@ Partial Public Class ctlHojaRutaConResumen
 
         'Para Turnos:
         Dim comboTurnos As DevExpress.XtraEditors.Repository.RepositoryItemComboBox = New RepositoryItemComboBox()
-        comboTurnos.Items.AddRange(New String() {"Primero", "Segundo", "Tercero", "Cuarto"})
-        comboTurnos.TextEditStyle = TextEditStyles.HideTextEditor
-        grdDocumentos.RepositoryItems.Add(comboTurnos)
-        GridTecnicoslView.Columns("strTurno").ColumnEdit = comboTurnos
+        If bSoloUnaVez = False Then
+            comboTurnos.Items.AddRange(New String() {"Primero", "Segundo", "Tercero", "Cuarto"})
+            comboTurnos.TextEditStyle = TextEditStyles.HideTextEditor
+            grdDocumentos.RepositoryItems.Add(comboTurnos)
+            GridTecnicoslView.Columns("strTurno").ColumnEdit = comboTurnos
+        End If
 
         'Para Categorías:
         Dim cboCategorias As DevExpress.XtraEditors.Repository.RepositoryItemComboBox = New RepositoryItemComboBox()
