@@ -83,12 +83,15 @@ Partial Public Class ctlHojaRutaConResumen
                 objFunciones.ExecuteSql(sSql, False, Nothing)
 
             Case Is = Type.GetType("System.Single"), Is = Type.GetType("System.Decimal"), Is = Type.GetType("System.Int32")
-                If e.Column.FieldName = "numCdOperario" And e.Value > 0 Then
+                If e.Column.FieldName = "numCdOperario" AndAlso e.Value > 0 Then
                     Dim sNombreOper As String = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
                     sNombreOper = sNombreOper & " " & objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
 
                     sSql = "UPDATE CRM_HojasRuta_Operarios SET strNomOperario ='" & Replace(sNombreOper, "'", "''") & "' WHERE numId=" & numCodigo
                     objFunciones.ExecuteSql(sSql, False, Nothing)
+
+                    objFunciones.ExecuteSql("DELETE FROM CRM_GastosEvento WHERE numIdHROperario=" & numCodigo, False, Nothing)
+                    objFunciones.ExecuteSql("DELETE FROM CalendarioGeneral WHERE sTipoCita='OPERARIO EVENTO' AND nIdDocumento=" & numCodigo, False, Nothing)
 
                     Dim sCadenaValores, sCadenaCampos As String
 
@@ -168,7 +171,7 @@ Partial Public Class ctlHojaRutaConResumen
                 End If
 
 
-                If e.Column.FieldName = "numCdCalidad" And e.Value > 0 Then
+                If e.Column.FieldName = "numCdCalidad" AndAlso e.Value > 0 Then
                     sSql = "UPDATE CRM_HojasRuta_Operarios SET " & e.Column.FieldName & "='" & objFunciones.QuitarNulo(e.Value) & "' WHERE numId=" & numCodigo
                     objFunciones.ExecuteSql(sSql, False, Nothing)
                 End If
