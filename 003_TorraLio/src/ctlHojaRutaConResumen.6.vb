@@ -75,7 +75,7 @@ Partial Public Class ctlHojaRutaConResumen
 
 
         If view.FocusedColumn.FieldName = "numCdOperario" Then
-            Dim frmOper As New frmSeleccionarOperario
+            Using frmOper As New frmSeleccionarOperario
             frmOper.ShowDialog()
 
             If frmOper.nCdOper > 0 Then
@@ -115,6 +115,7 @@ Partial Public Class ctlHojaRutaConResumen
 
 
             End If
+            End Using
 
         End If
 
@@ -314,7 +315,7 @@ Partial Public Class ctlHojaRutaConResumen
         sql = sql & ", memProducContactos='" & objFunciones.CaracterNoValido(memProducContactos.Text) & "' "
         sql = sql & ", memLogistica='" & objFunciones.CaracterNoValido(memLogistica.Text) & "' "
 
-        sql = "UPDATE CRM_HojasRuta SET " & sql & " WHERE strNumHojaRuta='" & txtNumHojaRuta.Text & "' AND fecDiaEvento='" & CDate(lstDiaEvento.Text) & "'"
+        sql = "UPDATE CRM_HojasRuta SET " & sql & " WHERE strNumHojaRuta='" & txtNumHojaRuta.Text.Replace("'", "''") & "' AND fecDiaEvento='" & CDate(lstDiaEvento.Text) & "'"
         objFunciones.ExecuteSql(sql, False, Nothing)
 
     End Sub
@@ -325,7 +326,7 @@ Partial Public Class ctlHojaRutaConResumen
 
         'Cargo técnicos
         objSlueGrid.CargarTecnicos(slueViewTecnicos, slueTecnicos)
-        sql = "SELECT * FROM CRM_HojasRuta WHERE strNumHojaRuta='" & txtNumHojaRuta.Text & "' AND fecDiaEvento='" & CDate(lstDiaEvento.Text) & "'"
+        sql = "SELECT * FROM CRM_HojasRuta WHERE strNumHojaRuta='" & txtNumHojaRuta.Text.Replace("'", "''") & "' AND fecDiaEvento='" & CDate(lstDiaEvento.Text) & "'"
         Dim RsDatos As DataTable = objFunciones.LlenarDataTable(sql, False, Nothing)
 
         If RsDatos.Rows.Count > 0 Then
