@@ -34,7 +34,7 @@ Partial Public Class ctlHojaRutaConResumen
 
         ' If no operator row was found, the rate kept from before decides the focus. A zero rate
         ' sends the user to type one in.
-        If txtImporteDia.EditValue <> 0 Then
+        If Not IsDBNull(txtImporteDia.EditValue) AndAlso txtImporteDia.EditValue <> 0 Then
             cmdAceptarOper.Focus()
         Else
             txtImporteDia.Focus()
@@ -141,12 +141,11 @@ Partial Public Class ctlHojaRutaConResumen
                                 For Each sdrFtos In sdtFtos.Rows
                                     Dim bytArr() As Byte
                                     bytArr = sdrFtos("memFichero")
-                                    ' Stored attachments are written under their stored name in
-                                    ' C:/Temp, so two attachments with the same name end in one
-                                    ' file. They are rewritten again for each operator in the
-                                    ' loop.
-                                    objFunciones.BytesAArchivo(bytArr, "C:/Temp/" & sdrFtos("strNombreArchivo"))
-                                    objEnviarEmails.AdjuntarArchivo("C:/Temp/" & sdrFtos("strNombreArchivo"))
+                                    ' Stored attachments are written in C:/Temp under their stored
+                                    ' name prefixed with their ID, so each keeps its own file. They
+                                    ' are rewritten again for each operator in the loop.
+                                    objFunciones.BytesAArchivo(bytArr, "C:/Temp/" & sdrFtos("numID") & "-" & sdrFtos("strNombreArchivo"))
+                                    objEnviarEmails.AdjuntarArchivo("C:/Temp/" & sdrFtos("numID") & "-" & sdrFtos("strNombreArchivo"))
                                 Next
                             End If
                         End If
@@ -245,8 +244,8 @@ Partial Public Class ctlHojaRutaConResumen
                             For Each sdrFtos In sdtFtos.Rows
                                 Dim bytArr() As Byte
                                 bytArr = sdrFtos("memFichero")
-                                objFunciones.BytesAArchivo(bytArr, "C:/Temp/" & sdrFtos("strNombreArchivo"))
-                                objEnviarEmails.AdjuntarArchivo("C:/Temp/" & sdrFtos("strNombreArchivo"))
+                                objFunciones.BytesAArchivo(bytArr, "C:/Temp/" & sdrFtos("numID") & "-" & sdrFtos("strNombreArchivo"))
+                                objEnviarEmails.AdjuntarArchivo("C:/Temp/" & sdrFtos("numID") & "-" & sdrFtos("strNombreArchivo"))
                             Next
                         End If
                     End If
@@ -291,11 +290,12 @@ Partial Public Class ctlHojaRutaConResumen
             nbAdjuntosHR.Appearance.ForeColor = Color.White
             nbAdjuntosHR.Caption = "(" & dtAdj.Rows.Count & ")"
 
-            ' The attachment grid is reloaded only when attachments exist. With none, it keeps its
-            ' earlier contents.
+            ' The attachment grid is reloaded here and also when no attachments exist, so it never
+            ' keeps earlier contents.
             CargarAdjuntos()
 
         Else
+            CargarAdjuntos()
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 nbAdjuntosHR.Appearance.BackColor = Color.Transparent
                 nbAdjuntosHR.Appearance.ForeColor = Color.Black
