@@ -8,6 +8,8 @@ Imports Funciones
 Partial Public Class ctlHojaRutaConResumen
     Inherits DevExpress.XtraEditors.XtraUserControl
 
+    Private gridEditTimeHoras As RepositoryItemTimeEdit
+
     Private Sub cmdAceptaVehiculo_Click(sender As System.Object, e As System.EventArgs) Handles cmdAceptaVehiculo.Click
         If slueVehiculo.Text = "" Then
             objMsgBoxVoz.Show("Seleccione un Vehículo")
@@ -24,9 +26,8 @@ Partial Public Class ctlHojaRutaConResumen
                 If lstDiaEvento.Items(nCont).CheckState = CheckState.Checked Then
 
                     dr = objFunciones.Vinculo("CRM_HojasRuta", "strNumHojaRuta", "nIdEvento", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Texto, " AND fecDiaEvento='" & CType(lstDiaEvento.Text, Date) & "'")
-                    If Not dr = "" Then
-                        txtNumHojaRuta.Text = dr
-                    End If
+                    If dr = "" Then Continue For
+                    txtNumHojaRuta.Text = dr
                     nContadorHV = objFunciones.Contador("HOJASRUTAVEHICULOS" & Year(Now), "A")
                     sCampos = "numID"
                     sValores = nContadorHV
@@ -114,7 +115,7 @@ Partial Public Class ctlHojaRutaConResumen
         DBCampos = New DiseñoGrid
         sSelect = "SELECT strMatricula, strTipo, numID," & _
                   "strHoraIni, strHoraFin, strMarca,strHorario, fDia, numImporteVehiculo, strNotas " & _
-                  "FROM CRM_HojasRuta_Vehiculos WHERE strNumHojaRuta='" & sNumHojaRuta & "'"
+                  "FROM CRM_HojasRuta_Vehiculos WHERE strNumHojaRuta='" & Replace(sNumHojaRuta, "'", "''") & "'"
         DBCampos.sDatosGridView = {{"Matrícula", "strMatricula", "85", "Texto"},
                                    {"Día", "fDia", "70", "Texto"},
                                    {"Marca", "strMarca", "80", "Texto"},
@@ -132,8 +133,11 @@ Partial Public Class ctlHojaRutaConResumen
                                                     False, bPrimeraVezVeh, False, False)
         BandedGridView1.OptionsView.ShowViewCaption = False
         If BandedGridView1.RowCount > 0 Then
-            Dim gridEditTime As RepositoryItemTimeEdit = New DevExpress.XtraEditors.Repository.RepositoryItemTimeEdit()
-            GridControl1.RepositoryItems.Add(gridEditTime)
+            If gridEditTimeHoras Is Nothing Then
+                gridEditTimeHoras = New DevExpress.XtraEditors.Repository.RepositoryItemTimeEdit()
+                GridControl1.RepositoryItems.Add(gridEditTimeHoras)
+            End If
+            Dim gridEditTime As RepositoryItemTimeEdit = gridEditTimeHoras
             gridEditTime.EditMask = "HH:mm"
             gridEditTime.TimeEditStyle = TimeEditStyle.TouchUI
 
@@ -248,13 +252,13 @@ Partial Public Class ctlHojaRutaConResumen
                                      & "!ATENCION!" & Chr(13) & Chr(10) _
                                      & "Si la Hoja de Ruta esta Incluída como Día de Trabajo esta se Eliminará", False, True)
         If result = MsgBoxResult.Yes Then
-            sSql = "DELETE FROM CRM_HojasRuta_Operarios WHERE strNumHojaRuta='" & txtNumHojaRuta.Text & "'"
+            sSql = "DELETE FROM CRM_HojasRuta_Operarios WHERE strNumHojaRuta='" & Replace(txtNumHojaRuta.Text, "'", "''") & "'"
             objFunciones.ExecuteSql(sSql)
-            sSql = "DELETE FROM CRM_GastosEvento WHERE strNumHojaRuta='" & txtNumHojaRuta.Text & "'"
+            sSql = "DELETE FROM CRM_GastosEvento WHERE strNumHojaRuta='" & Replace(txtNumHojaRuta.Text, "'", "''") & "'"
             objFunciones.ExecuteSql(sSql)
-            sSql = "DELETE FROM CRM_HojasRuta WHERE strNumHojaRuta='" & txtNumHojaRuta.Text & "'"
+            sSql = "DELETE FROM CRM_HojasRuta WHERE strNumHojaRuta='" & Replace(txtNumHojaRuta.Text, "'", "''") & "'"
             objFunciones.ExecuteSql(sSql)
-            sSql = "DELETE FROM CRM_HojasRuta_Vehiculos WHERE strNumHojaRuta='" & txtNumHojaRuta.Text & "'"
+            sSql = "DELETE FROM CRM_HojasRuta_Vehiculos WHERE strNumHojaRuta='" & Replace(txtNumHojaRuta.Text, "'", "''") & "'"
             objFunciones.ExecuteSql(sSql)
 
             CargaHojas(txtIdEvento.EditValue)
