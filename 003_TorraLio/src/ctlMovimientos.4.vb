@@ -28,7 +28,7 @@ Partial Public Class ctlMovimientos
         '**** Presupuestos   *****
         '*************************
 
-        ConCab = MovimientosGrid("Presupuesto", "strNumPresupuesto", "numCdProvedor", "strNomProve", "numPrecio")
+        ConCab = MovimientosGrid("Presupuesto", "strNumPresupuesto", "numCdProvedor", "strNomProve", "numCoste")
 
         ' Builds the top-level columns before any data is loaded. The data query below has to
         ' return the field names this layout uses.
