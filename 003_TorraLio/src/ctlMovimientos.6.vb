@@ -83,11 +83,10 @@ Partial Public Class ctlMovimientos
             ' Tables are looked up by TableName, and Tables.Add throws on a duplicate name, so
             ' each level's table needs a distinct name.
             dsxRef.Tables.Add(dt_3)
-            ' Relations.Add with two columns also creates constraints. The parent column must hold
-            ' unique values, and every non-null child value must exist in the parent, or the call
-            ' throws. The parent here is the fixed invoice query, so sIdLineaAlb must name one of
-            ' its columns.
-            dsxRef.Relations.Add("Level2", dsxRef.Tables(dt.TableName).Columns(IniCtlDoc.sIdLineaAlb), dsxRef.Tables(dt_3.TableName).Columns(IniCtlDoc.sIdLineaAlb))
+            ' Relations.Add is called without constraints, so parent values need not be unique and
+            ' child rows without a parent are allowed. The parent here is the fixed invoice query,
+            ' so sIdLineaAlb must name one of its columns.
+            dsxRef.Relations.Add("Level2", dsxRef.Tables(dt.TableName).Columns(IniCtlDoc.sIdLineaAlb), dsxRef.Tables(dt_3.TableName).Columns(IniCtlDoc.sIdLineaAlb), False)
 
             sSql = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
             objDesignerGridBand.LlenarSlueEnGrid(sSql, BandedGridView2, "numCdAlmacen", "Código", 80, "strNomAlmacen", "Almacén", 150, "numCdAlmacen")
@@ -107,7 +106,7 @@ Partial Public Class ctlMovimientos
 
             ' The chain continues from the delivery-note table, whose query selects sIdLineaPed,
             ' so orders hang under delivery notes rather than under invoice lines.
-            dsxRef.Relations.Add("Level3", dsxRef.Tables(dt_3.TableName).Columns(IniCtlDoc.sIdLineaPed), dsxRef.Tables(dt_4.TableName).Columns(IniCtlDoc.sIdLineaPed))
+            dsxRef.Relations.Add("Level3", dsxRef.Tables(dt_3.TableName).Columns(IniCtlDoc.sIdLineaPed), dsxRef.Tables(dt_4.TableName).Columns(IniCtlDoc.sIdLineaPed), False)
 
             sSql = "SELECT " & IniCtlDoc.sTablaPre & "." & IniCtlDoc.sNombreCampoCliPro & ", " & IniCtlDoc.sTablaConPre & ".strNumPresupuesto, " & IniCtlDoc.sTablaConPre & ".strReferencia, " & IniCtlDoc.sTablaConPre & ".strDescripcion, " & IniCtlDoc.sTablaConPre & ".numCdAlmacen, " & IniCtlDoc.sTablaConPre & ".numDto, " & IniCtlDoc.sTablaConPre & ".numCantidad, " & IniCtlDoc.sTablaConPre & ".numServidas, " & IniCtlDoc.sTablaConPre & ".numImporte, " & IniCtlDoc.sTablaConPre & "." & IniCtlDoc.sNombrePrecio & ", " & IniCtlDoc.sIdLineaPre & ", " & IniCtlDoc.sTablaPre & ".fecFecha, " & IniCtlDoc.sTablaPre & "." & IniCtlDoc.sNombreCampoCdCliPro & ", " & IniCtlDoc.sTablaConPre & ".numDiasAlq," & IniCtlDoc.sTablaConPre & ".numCoeficiente, " & IniCtlDoc.sTablaConPre & ".fecFechaInicio, " & IniCtlDoc.sTablaConPre & ".fecFechaFin,   " & IniCtlDoc.sTablaConPre & ".strGrupoRef, " & IniCtlDoc.sTablaConPre & ".strSubGrupoRef FROM " & IniCtlDoc.sTablaConPre & " INNER JOIN " & IniCtlDoc.sTablaPre & " ON " & IniCtlDoc.sTablaConPre & ".strNumPresupuesto = " & IniCtlDoc.sTablaPre & ".strNumPresupuesto "
             oDis = MovimientosGrid("Presupuestos", "strNumPresupuesto", IniCtlDoc.sNombreCampoCdCliPro, IniCtlDoc.sNombreCampoCliPro, IniCtlDoc.sNombrePrecio)
@@ -118,7 +117,7 @@ Partial Public Class ctlMovimientos
             dsxRef.Tables.Add(dt_5)
 
             ' The order query selects sIdLineaPre, which links quotes under orders.
-            dsxRef.Relations.Add("Level4", dsxRef.Tables(dt_4.TableName).Columns(IniCtlDoc.sIdLineaPre), dsxRef.Tables(dt_5.TableName).Columns(IniCtlDoc.sIdLineaPre))
+            dsxRef.Relations.Add("Level4", dsxRef.Tables(dt_4.TableName).Columns(IniCtlDoc.sIdLineaPre), dsxRef.Tables(dt_5.TableName).Columns(IniCtlDoc.sIdLineaPre), False)
 
             sSql = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
             objDesignerGridBand.LlenarSlueEnGrid(sSql, BandedGridView4, "numCdAlmacen", "Código", 80, "strNomAlmacen", "Almacén", 150, "numCdAlmacen")
@@ -151,7 +150,7 @@ Partial Public Class ctlMovimientos
 
             ' Receipts and journal entries hang directly from the invoice line table, next to
             ' delivery notes, not below them.
-            dsxRef.Relations.Add("Level9", dsxRef.Tables(dt.TableName).Columns("strNumFactura"), dsxRef.Tables(dt_6.TableName).Columns("strNumFactura"))
+            dsxRef.Relations.Add("Level9", dsxRef.Tables(dt.TableName).Columns("strNumFactura"), dsxRef.Tables(dt_6.TableName).Columns("strNumFactura"), False)
 
             sSql = "SELECT ASIEN, FECHA, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, BOLTRAS, BASEEURO, IVA, RECEQUIV, sDOCUMENTO, sCLAVE, DOCUMENTO, TABLA
                 FROM XDiario "
@@ -169,7 +168,7 @@ Partial Public Class ctlMovimientos
             BandedGridView10.OptionsView.ShowFooter = True
             dsxRef.Tables.Add(dt_7)
 
-            dsxRef.Relations.Add("Level10", dsxRef.Tables(dt.TableName).Columns("strNumFactura"), dsxRef.Tables(dt_7.TableName).Columns("sDOCUMENTO"))
+            dsxRef.Relations.Add("Level10", dsxRef.Tables(dt.TableName).Columns("strNumFactura"), dsxRef.Tables(dt_7.TableName).Columns("sDOCUMENTO"), False)
 
         End If
 
