@@ -174,7 +174,7 @@ Partial Public Class ctlMovimientos
         GridControl.DataSource = Nothing
 
 
-        ssTipoComprasVentas = "Ventas"
+        ssTipoComprasVentas = "Compras"
         sTipoDoc = "Albaranes"
 
 
