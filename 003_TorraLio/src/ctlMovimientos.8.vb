@@ -186,6 +186,7 @@ Partial Public Class ctlMovimientos
 
     Private Sub nbPreV_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbPreV.ElementClick
         RaiseEvent ClickPreV()
+        ControlBotones(1)
 
     End Sub
 
