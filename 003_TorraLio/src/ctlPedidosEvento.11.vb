@@ -230,7 +230,7 @@ Partial Public Class ctlPedidosEvento
                 strInfoCambio = strInfoCambio & "      Cambio del Operario que Prepara: " & objFila.Item("strIdOperarioPrep") & " por " &
                                 sluePreparadoPor.Text & vbCrLf
             End If
-            If sluePreparadoPor.Text <> "" Then
+            If sluePreparadoPor.Text <> "" And (txtHoraPrep.Text = "" Or objFunciones.QuitarNulo(objFila.Item("strIdOperarioPrep")) <> sluePreparadoPor.Text) Then
                 txtHoraPrep.Text = Format(Now, "HH:mm")
                 strSet = strSet & ",HoraPrep='" & Format(Now, "HH:mm") & "'"
             End If
