@@ -194,7 +194,7 @@ Partial Public Class ctlPedidosEvento
 
                     strValues = strValues & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
                 End If
-                If slueCoeficientes.EditValue = 0 Then
+                If slueCoeficientes.EditValue = 0 And struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False And slueCoeficientes.Text = "" Then
                     'Estas dos lineas es porque cuando viaje de un pedido a una ficha al insertar la primera linea en la ficha no hay prácticamente datos
                     strSql = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     Dim dtsCoeficientes As DataTable = objFunciones.LlenarDataTable(strSql, False, Nothing)
@@ -317,6 +317,7 @@ Partial Public Class ctlPedidosEvento
                         Dim frmAuxPresu As New frmSelecPresuPedido
                         frmAuxPresu.sNumPedido = txtNumeroDoc
                         frmAuxPresu.ShowDialog()
+                        frmAuxPresu.Dispose()
                         InsertarLineaPresupuesto(txtNumeroDoc, nIdLinea, sNumPresuIgualar, chkAlquiler.Checked)
                     End If
                 End If
