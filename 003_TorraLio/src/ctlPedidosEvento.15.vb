@@ -192,6 +192,7 @@ Partial Public Class ctlPedidosEvento
 
             txtPorDto.EditValue = vfrmFormulaDto.txtDtoReal.EditValue
             sFormulaDto = vfrmFormulaDto.txtFormula.Text
+            vfrmFormulaDto.Dispose()
         End If
     End Sub
     Private Sub txtPrecio_KeyDown(sender As Object, e As KeyEventArgs) Handles txtPrecio.KeyDown
@@ -256,7 +257,7 @@ Partial Public Class ctlPedidosEvento
 
             txtPrecio.Focus()
         Catch ex As Exception
-
+            objMsgBoxVoz.Show(ex.Message)
         End Try
 
     End Sub
