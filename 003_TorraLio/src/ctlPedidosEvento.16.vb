@@ -97,6 +97,7 @@ Partial Public Class ctlPedidosEvento
 
         ' An empty number means no delivery note was created, so nothing after this point runs.
         If strNumDocu = "" Then
+            CerrarFrmEspere()
             Exit Sub
         End If
 
