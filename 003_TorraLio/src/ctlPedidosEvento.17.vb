@@ -24,6 +24,8 @@ Partial Public Class ctlPedidosEvento
                 If objConfiguracion.struConfiGeneral.BloquearPreDispo Then
                     objMsgBoxVoz.Show("No se Puede Añadir esta Referencia", False, False, False, "Consulte la Disponibilidad del Material para las Fechas Solicitadas", "")
                     btnOK.Visible = False
+                    btnOK.Enabled = True
+                    Exit Sub
                 End If
             End If
         End If
@@ -102,6 +104,10 @@ Partial Public Class ctlPedidosEvento
         objFrmAux.Width = 500
         objFrmAux.Height = 600
         objFrmAux.ShowDialog()
+        If objFrmAux.sDescriTecnico = "" Then
+            objFrmAux.Dispose()
+            Exit Sub
+        End If
 
         ' Until the order has a number, its lines are filed under objFunciones.UsuarioNum. The
         ' same key is used for the INSERT and for the recalculation SELECT.
@@ -218,6 +224,7 @@ Partial Public Class ctlPedidosEvento
         End If
 
         gridDetallesView.FocusedRowHandle = rowSelected
+        objFrmAux.Dispose()
     End Sub
 
     Private Sub nbAddTransporte_ElementClick(sender As Object, e As NavElementEventArgs) Handles nbAddTransporte.ElementClick
@@ -235,6 +242,7 @@ Partial Public Class ctlPedidosEvento
         frmSelector.ShowDialog()
         ' An empty name means no vehicle was chosen, so no line is added.
         If frmSelector.sNombre = "" Then
+            frmSelector.Dispose()
             Exit Sub
         End If
 
@@ -339,6 +347,7 @@ Partial Public Class ctlPedidosEvento
         gridDetallesView.FocusedRowHandle = rowSelected
         ' The selector's name is cleared after use.
         frmSelector.sNombre = ""
+        frmSelector.Dispose()
 
     End Sub
     Private Sub cmdAddPack_ElementClick(sender As Object, e As NavElementEventArgs) Handles cmdAddPack.ElementClick
@@ -370,6 +379,7 @@ Partial Public Class ctlPedidosEvento
         objfrm.fecFechaInicio = dtFechaInicio.EditValue
         objfrm.fecFechaFin = dtFechaDevol.EditValue
         objfrm.ShowDialog()
+        objfrm.Dispose()
 
         ' The whole document is repriced after the dialog closes, whether or not a pack was added.
         sSql = "SELECT * FROM ConPedClientes WHERE strNumPedido='" & Replace(sDocumentoActual, "'", "''") & "'"
