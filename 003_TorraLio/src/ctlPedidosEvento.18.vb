@@ -215,8 +215,8 @@ Partial Public Class ctlPedidosEvento
                     AltasLineasDetalle("")
 
                     ' CLng(True) gives -1 in VB, so the style flags are written as -1 or 0.
-                    Lote = "UPDATE ConPedClientes SET fecFechaInicio='" & TextoLiteralSQL(.GetRowCellValue(i, "fecFechaInicio")) & "', fecFechaFin='" & TextoLiteralSQL(.GetRowCellValue(i, "fecFechaFin")) &
-                        "', bolNegrita=" & CLng(.GetRowCellValue(i, "bolNegrita")) & ", bolItalica=" & CLng(.GetRowCellValue(i, "bolItalica")) &
+                    Lote = "UPDATE ConPedClientes SET fecFechaInicio=" & FechaLiteralSQL(.GetRowCellValue(i, "fecFechaInicio")) & ", fecFechaFin=" & FechaLiteralSQL(.GetRowCellValue(i, "fecFechaFin")) &
+                        ", bolNegrita=" & CLng(.GetRowCellValue(i, "bolNegrita")) & ", bolItalica=" & CLng(.GetRowCellValue(i, "bolItalica")) &
                         ", bolTachado=" & CLng(.GetRowCellValue(i, "bolTachado")) & ", bolSubRayado=" & CLng(.GetRowCellValue(i, "bolSubRayado")) &
                         ", strFuenteDescri='" & TextoLiteralSQL(.GetRowCellValue(i, "strFuenteDescri")) & "', numFuenteSize=" & objFunciones.PuntosXComas(.GetRowCellValue(i, "numFuenteSize")) &
                         ", numColorFuente=" & objFunciones.PuntosXComas(.GetRowCellValue(i, "numColorFuente")) & ", numColorFondo=" & objFunciones.PuntosXComas(.GetRowCellValue(i, "numColorFondo")) &
@@ -262,6 +262,17 @@ Partial Public Class ctlPedidosEvento
         End If
 
         Return Replace(CStr(valor), "'", "''")
+    End Function
+
+    ''' <summary>
+    ''' An empty date becomes NULL. Any other value becomes a quoted SQL literal.
+    ''' </summary>
+    Private Function FechaLiteralSQL(valor As Object) As String
+        If valor Is Nothing OrElse IsDBNull(valor) OrElse CStr(valor) = "" Then
+            Return "NULL"
+        End If
+
+        Return "'" & TextoLiteralSQL(valor) & "'"
     End Function
 
     Private Sub cmdOrganizarlineas_ElementClick(sender As Object, e As NavElementEventArgs) Handles cmdOrganizarlineas.ElementClick
@@ -425,9 +436,13 @@ Partial Public Class ctlPedidosEvento
                     Valores = Valores & ",1"
 
                 Else
-                    txtDiasAlq.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
-                    Tarifa = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue)
-                    Valores = Valores & "," & objFunciones.PuntosXComas(Tarifa)
+                    If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+                        txtDiasAlq.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+                        Tarifa = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue)
+                        Valores = Valores & "," & objFunciones.PuntosXComas(Tarifa)
+                    Else
+                        Valores = Valores & ",1"
+                    End If
                 End If
 
             End If
