@@ -34,6 +34,7 @@ Partial Public Class ctlPedidosEvento
         ' closes it.
         CerrarFrmEspere()
         frmPertenencias.ShowDialog()
+        frmPertenencias.Dispose()
     End Sub
 
     Private Sub nbConversa_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbConversa.ElementClick
@@ -125,8 +126,9 @@ Partial Public Class ctlPedidosEvento
                     ' "NO" shows the not-available image and reveals the availability check
                     ' button. Nothing here hides that button again.
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO" Then
-                        Dim imagen As Image = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        Using imagen As Image = My.Resources.NoDisponibles
+                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        End Using
                         cmdComprobarDispo.Visible = True
                     End If
                     ' "SI" shows the completed image. Any other value leaves the cell empty.
