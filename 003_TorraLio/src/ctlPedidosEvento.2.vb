@@ -275,7 +275,7 @@ Partial Public Class ctlPedidosEvento
                 e.Appearance.Font = New Font(CStr(view.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(view.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
 
-            If CInt(view.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 ' One stored value is not used as an ARGB colour. It becomes black or white to
                 ' match the Calmness or Sharpness palette.
                 Select Case CLng(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFuente")))
@@ -287,7 +287,7 @@ Partial Public Class ctlPedidosEvento
                 End Select
             End If
 
-            If CInt(view.GetRowCellValue(e.RowHandle, "numColorFondo")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFondo"))) <> 0 Then
                 Select Case CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFondo")))
                     Case 0
                         If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then e.Appearance.BackColor = Color.Black
