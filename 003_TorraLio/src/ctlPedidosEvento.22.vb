@@ -88,10 +88,10 @@ Partial Public Class ctlPedidosEvento
             If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
                 Me.slueSerie.EditValue = objFunciones.QuitarNulo(drCliente.Item("strSeriePed"))
             End If
-            ' The fallback is series "A". A series configured for the user then replaces both that
-            ' fallback and the customer's series.
+            ' The fallback is series "A". When adding, a series configured for the user then
+            ' replaces both that fallback and the customer's series.
             If Me.slueSerie.Text = "" Then Me.slueSerie.Text = "A"
-            If objConfiguracion.struConfiUsuarios.SerieVentas <> "" Then Me.slueSerie.Text = objConfiguracion.struConfiUsuarios.SerieVentas
+            If CtlBarraMtoGestion1.ModoBarra = "ALTAS" AndAlso objConfiguracion.struConfiUsuarios.SerieVentas <> "" Then Me.slueSerie.Text = objConfiguracion.struConfiUsuarios.SerieVentas
             ' This runs only after the series is final, so the rental check follows the series
             ' that is actually used.
             ControlCheckAlquiler(Me.slueSerie.Text)
