@@ -266,12 +266,14 @@ Partial Public Class ctlPedidosEvento
                         If e.Column.FieldName = "numCantidad" Then
                             ' Only the increase over the stored quantity is checked. For example,
                             ' stored 10 and new 14 checks 4 units. When BloquearPedDispo blocks
-                            ' it, nothing is written, although the grid keeps the typed value.
+                            ' it, nothing is written and the grid goes back to the stored value.
                             If objFunciones.QuitarNuloN(numCantidadDispoInicial) < objFunciones.QuitarNuloN(e.Value) Then
                                 nCantidadSuper = numCantidadDispoInicial
                                 If CtlDisponibilidad1.AnalizarDisponibilidadReferencia(strReferencia, fecFechaInicio, fecFechaFin, objFunciones.QuitarNuloN(e.Value) - objFunciones.QuitarNuloN(numCantidadDispoInicial), nNumCdAlmacen) Then
                                     If objConfiguracion.struConfiGeneral.BloquearPedDispo Then
                                         objMsgBoxVoz.Show("ATENCIÓN: No se puede aumentar la cantidad de esta referencia. Por favor, consulte la disponibilidad del material para las fechas solicitadas.")
+                                        bNoPasar = True
+                                        Vista.SetRowCellValue(e.RowHandle, "numCantidad", numCantidadDispoInicial)
                                         Exit Sub
                                     End If
                                 End If
