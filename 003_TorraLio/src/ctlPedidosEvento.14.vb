@@ -67,7 +67,7 @@ Partial Public Class ctlPedidosEvento
         strValues = strValues & ",'" & TextoSql(strNumPedido) & "'"
         'NumLinea documento, sino existe Es Igual Num Linea Grid, si no No Es Igual
         strInto = strInto & ",nNumLineaDocumento"
-        If gridDetallesView.FocusedRowHandle <> 0 Then nNumLineaDocumento = gridDetallesView.FocusedRowHandle + 1
+        If gridDetallesView.FocusedRowHandle > 0 Then nNumLineaDocumento = gridDetallesView.FocusedRowHandle + 1
         ' With bIntrRefPosicion the line number follows the grid position. Otherwise it reuses the
         ' counter id, which keeps numbers growing.
         If bIntrRefPosicion = True Then

@@ -61,12 +61,18 @@ Partial Public Class ctlPedidosEvento
     ''' </summary>
     Private Sub cboRegiIva_QueryCloseUp(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboRegiIva.QueryCloseUp
         If Me.CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
-            Me.CalcularIva()
-            CalcularPreciosEspeciales()
+            ' Deferred until the popup has committed the selected regime.
+            Me.BeginInvoke(New Action(Sub()
+                                          Me.CalcularIva()
+                                          CalcularPreciosEspeciales()
+                                      End Sub))
         Else
-            cboRegiIva.Text = objFunciones.Vinculo("PedClientes", "strRegiIva", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoCadena, NumTipoDato.TextoCadena, "", False, Nothing)
-
-            objMsgBoxVoz.Show("Para Cambiar el Régimen de IVA No Puede estar en MODO Consultas", False, False, False, "", "")
+            ' Deferred so the stored regime is restored after the popup commits its value. The
+            ' message is deferred too, as its dialog would run the restore before that commit.
+            Me.BeginInvoke(New Action(Sub()
+                                          cboRegiIva.Text = objFunciones.Vinculo("PedClientes", "strRegiIva", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoCadena, NumTipoDato.TextoCadena, "", False, Nothing)
+                                          objMsgBoxVoz.Show("Para Cambiar el Régimen de IVA No Puede estar en MODO Consultas", False, False, False, "", "")
+                                      End Sub))
         End If
     End Sub
 
@@ -381,9 +387,14 @@ Partial Public Class ctlPedidosEvento
         'Nos vamos a la última fila para que podamos añadir el siguiente
         gridDetallesView.MoveLast()
 
-        ' After MoveLast this is one past the last row's handle, which is the number for the next
-        ' line. For example, with 5 lines the last handle is 4, so the next line is 5.
-        nNumLineaDocumento = gridDetallesView.FocusedRowHandle + 1
+        ' The next line number is one past the highest line number in the grid. With no lines the
+        ' next line is 0.
+        Dim nMaxLinea As Integer = -1
+        For i As Integer = 0 To gridDetallesView.RowCount - 1
+            Dim oLinea As Object = gridDetallesView.GetRowCellValue(i, "nNumLineaDocumento")
+            If oLinea IsNot Nothing AndAlso Not IsDBNull(oLinea) AndAlso CInt(oLinea) > nMaxLinea Then nMaxLinea = CInt(oLinea)
+        Next
+        nNumLineaDocumento = nMaxLinea + 1
 
     End Sub
 
