@@ -37,8 +37,8 @@ Partial Public Class ctlPedidosEvento
 
                     'Coger el Incremento y el Descuento del Presupuesto para poder Calcularlos en la Línea del Pedido nueva
                     Sql = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, numPrecio, numDto, numCoeficiente, numDiasAlq, numPrecioCoste, numPorBene FROM ConPreClientes" &
-                          " WHERE nIdConPreCliente=" & CInt(gridDetallesView.GetFocusedRowCellValue("nIdConPreCliente")) &
-                          " AND strNumPresupuesto='" & TextoSql(gridDetallesView.GetFocusedRowCellValue("sNumPresupuesto")) & "'"
+                          " WHERE nIdConPreCliente=" & CInt(gridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente")) &
+                          " AND strNumPresupuesto='" & TextoSql(gridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto")) & "'"
                     RecalcularPrecios(Sql, "strNumPresupuesto", "nIdConPreCliente", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto")), "ConPreClientes",
                                       chkAlquiler.Checked, "numPrecio", chkGastosGenerales.Checked)
                 End If
@@ -102,7 +102,7 @@ Partial Public Class ctlPedidosEvento
         Dim numPrecio As Single = objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numPrecio"))
         Dim nIdConPedCliente As Long = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "nIdConPedCliente"))
         Dim sNumPresupuesto As String = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto"))
-        Dim nIdConPreCliente As Long = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente"))
+        Dim nIdConPreCliente As Long = CLng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente")))
         Dim numDto As Single = objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numDto"))
         Dim numImporte As Single = objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numImporte"))
 
@@ -292,7 +292,7 @@ Partial Public Class ctlPedidosEvento
                         Dim nFilas As Integer
                         Dim sReferencia As String
 
-                        For nFilas = 0 To gridDetallesView.RowCount
+                        For nFilas = 0 To gridDetallesView.RowCount - 1
                             sReferencia = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nFilas, "strReferencia"))
                             If sReferencia <> "." Then
                                 ' Every line is checked before anything is written. One line with
