@@ -123,11 +123,11 @@ Partial Public Class ctlPedidosEvento
 
         VisualizacionBotonesBarra("CANCELAR")
 
+        objBloqueos.EliminaBloqueo("PedClientes", txtNumeroDoc, objFunciones.UsuarioNum)
         txtNumeroDoc = ""
         nbModoBarra.Caption = "CONSULTAS"
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
-        objBloqueos.EliminaBloqueo("PedClientes", txtNumeroDoc, objFunciones.UsuarioNum)
 
         BorrarDatos()
         TabPaneMedio.SelectedPageIndex = 0
@@ -262,6 +262,7 @@ Partial Public Class ctlPedidosEvento
                     End If
 
                     objAvisosAlquiler.PedidosClientes(txtNumeroDoc, True)
+                    objBloqueos.EliminaBloqueo("PedClientes", txtNumeroDoc, objFunciones.UsuarioNum)
 
                     BorrarPantalla()
                     slueSerie.EditValue = "A"
