@@ -222,7 +222,18 @@ Partial Public Class ctlPedidosEvento
                 ' A new counter value is always taken here, even if a number was typed. The old
                 ' number is still needed for the rename, the lock release and removing its alerts.
                 txtNumero.EditValue = objFunciones.Contador("PedidoSVENTAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                If CInt(txtNumero.EditValue) = 0 Then
+                    bNoCerrar = False
+                    Exit Sub
+                End If
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
+                bObtenido = objFunciones.ExisteRegistro("PedClientes", "strNumPedido", txtNumeroDoc, 1)
+                If bObtenido Then
+                    objMsgBoxVoz.Show("El Número para Cambiar de Serie ya existe", False, False, False, "", "")
+                    txtNumeroDoc = sNumDoc
+                    bNoCerrar = False
+                    Exit Sub
+                End If
                 CambiarSerie(sNumDoc, txtNumeroDoc, "PedClientes", "ConPedClientes", "strNumPedido", "Ped Ven")
                 sDatosCabecera = "CAMBIO SERIE" & vbNewLine & "Pedido Venta Nº: " & sNumDoc & " por: " & txtNumeroDoc
                 objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "PEDIDOS VENTAS", txtNumeroDoc, sDatosCabecera)
