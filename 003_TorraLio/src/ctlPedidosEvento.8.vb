@@ -175,7 +175,7 @@ Partial Public Class ctlPedidosEvento
                 Return False
             End If
         Else
-            sSql = "UPDATE ConPreClientes SET numServidas=numServidas+(" & objFunciones.PuntosXComas(cantModif) & ") WHERE strReferencia='" & gridDetallesView.GetRowCellValue(nRow, "strReferencia") & "' AND strNumPresupuesto='" & objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto")) & "' AND " & "nIdConPreCliente" & "=" & objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente"))
+            sSql = "UPDATE ConPreClientes SET numServidas=numServidas+(" & objFunciones.PuntosXComas(cantModif) & ") WHERE strReferencia='" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "strReferencia"))) & "' AND strNumPresupuesto='" & objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto")) & "' AND " & "nIdConPreCliente" & "=" & objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente"))
             objFunciones.ExecuteSql(sSql)
             Return True
         End If
