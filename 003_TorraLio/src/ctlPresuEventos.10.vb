@@ -104,7 +104,7 @@ Partial Public Class ctlPresuEventos
             Else
                 strCadena = strCadena & ",fecFechaSolicitud=null"
                 If IsDate(odrData.Item("fecFechaSolicitud")) Then
-                    strInfo = strInfo + "      Se Eliminó la Fecha de Inicio del Evento" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
+                    strInfo = strInfo + "      Se Eliminó la Fecha de Inicio del Evento (" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
             End If
 
@@ -120,7 +120,7 @@ Partial Public Class ctlPresuEventos
             Else
                 strCadena = strCadena & ",fecFechaEntrega=null"
                 If IsDate(odrData.Item("fecFechaEntrega")) Then
-                    strInfo = strInfo + "      Se Eliminó la Fecha de Entrega" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
+                    strInfo = strInfo + "      Se Eliminó la Fecha de Entrega (" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
             End If
 
@@ -134,7 +134,7 @@ Partial Public Class ctlPresuEventos
             Else
                 strCadena = strCadena & ",fecFecAux=null"
                 If IsDate(odrData.Item("fecFecAux")) Then
-                    strInfo = strInfo + "      Se Eliminó la Fecha del Evento" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
+                    strInfo = strInfo + "      Se Eliminó la Fecha del Evento (" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
             End If
 
@@ -152,7 +152,7 @@ Partial Public Class ctlPresuEventos
                 Else
                     strCadena = strCadena & ",fecFechaMontaje=null"
                     If IsDate(odrData.Item("fecFechaMontaje")) Then
-                        strInfo = strInfo + "      Se Eliminó la Fecha de Montaje" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
+                        strInfo = strInfo + "      Se Eliminó la Fecha de Montaje (" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
                     End If
                 End If
 
@@ -166,7 +166,7 @@ Partial Public Class ctlPresuEventos
                 Else
                     strCadena = strCadena & ",fecFechaDesMontaje=null"
                     If IsDate(odrData.Item("fecFechaDesMontaje")) Then
-                        strInfo = strInfo + "      Se Eliminó la Fecha de Desmontaje" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
+                        strInfo = strInfo + "      Se Eliminó la Fecha de Desmontaje (" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
                     End If
                 End If
 
@@ -181,7 +181,7 @@ Partial Public Class ctlPresuEventos
                 Else
                     strCadena = strCadena & ",fecFechaRecogida=null"
                     If IsDate(odrData.Item("fecFechaRecogida")) Then
-                        strInfo = strInfo + "      Se Eliminó la Fecha de Recogida" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
+                        strInfo = strInfo + "      Se Eliminó la Fecha de Recogida (" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
                     End If
                 End If
 
@@ -194,7 +194,7 @@ Partial Public Class ctlPresuEventos
                 Else
                     strCadena = strCadena & ",fecFechaDevolucion=null"
                     If IsDate(odrData.Item("fecFechaDevolucion")) Then
-                        strInfo = strInfo + "      Se Eliminó la Fecha de Devolución" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
+                        strInfo = strInfo + "      Se Eliminó la Fecha de Devolución (" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
                     End If
                 End If
             End If
@@ -209,7 +209,7 @@ Partial Public Class ctlPresuEventos
             Else
                 strCadena = strCadena & ",fecFechaConfirmado=null"
                 If IsDate(odrData.Item("fecFechaConfirmado")) Then
-                    strInfo = strInfo + "      Se Eliminó la Fecha de Confirmado" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
+                    strInfo = strInfo + "      Se Eliminó la Fecha de Confirmado (" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
             End If
 
@@ -222,7 +222,7 @@ Partial Public Class ctlPresuEventos
             Else
                 strCadena = strCadena & ",FContratoFirmado=null"
                 If IsDate(odrData.Item("FContratoFirmado")) Then
-                    strInfo = strInfo + "      Se Eliminó la Fecha de Contrato Firmado" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
+                    strInfo = strInfo + "      Se Eliminó la Fecha de Contrato Firmado (" & Format(fecAux, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
             End If
 
