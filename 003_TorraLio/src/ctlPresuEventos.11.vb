@@ -93,10 +93,10 @@ Partial Public Class ctlPresuEventos
         If aDatos.Rows.Count > 0 Then
             aDato = aDatos.Rows(0)
             For Each aDato In aDatos.Rows
-                ' Formatting to a date-only string drops the time of day, so the loop steps from
+                ' Taking only the date part drops the time of day, so the loop steps from
                 ' midnight.
-                Dim fechaIni As Date = Format(aDato("fecFechaInicio"), "dd/MM/yyyy")
-                Dim fechaFin As Date = Format(aDato("fecFechaFin"), "dd/MM/yyyy")
+                Dim fechaIni As Date = CDate(aDato("fecFechaInicio")).Date
+                Dim fechaFin As Date = CDate(aDato("fecFechaFin")).Date
 
                 Dim fechaInicial As Date = fechaIni
                 Dim fechaFinal As Date = fechaFin
