@@ -36,6 +36,9 @@ Partial Public Class ctlPresuEventos
 
         Dim dr As DataRow
 
+        Dim imgAnterior As System.Drawing.Image = picImage.Image
+        picImage.Image = Nothing
+        If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
         BorrarDatos()
         ' A quantity of 0 defaults to 1.
         If txtCantidad.EditValue = 0 Then txtCantidad.EditValue = 1.0#
