@@ -110,9 +110,9 @@ Partial Public Class ctlPresuEventos
 
         sCampos = sCampos & ",nNumLineaDocumento"
 
-        ' Row handles count from 0, so the focused row 4 becomes line number 5. When row 0 is
-        ' focused, the previous nNumLineaDocumento is kept.
-        If gridDetallesView.FocusedRowHandle <> 0 Then
+        ' Row handles count from 0, so the focused row 4 becomes line number 5. When no data row
+        ' is focused, the previous nNumLineaDocumento is kept.
+        If gridDetallesView.FocusedRowHandle >= 0 Then
             nNumLineaDocumento = gridDetallesView.FocusedRowHandle + 1
         End If
 
@@ -269,12 +269,14 @@ Partial Public Class ctlPresuEventos
                     End If
 
 
-                    sValores = sValores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    If slueCoeficientes.EditValue <> 0 Then
+                        sValores = sValores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    End If
                 End If
 
 
                 'Si no Hay valor en el lookup de coeficientes
-                If slueCoeficientes.EditValue = 0 Then
+                If struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False And slueCoeficientes.EditValue = 0 Then
                     Dim DatosCoef As DataTable
                     Dim DatosRowCoef As DataRow
 
@@ -372,7 +374,7 @@ Partial Public Class ctlPresuEventos
 
         'Se crea la variable destino si existe este cliente
         If objConfiguracion.struConfiGeneral.ControlDisponibilidad = True And chkAlquiler.Checked = True And txtReferencia.Text <> "." Then
-            objDisponibilidad.CrearDisponibilidad("Presupuesto", txtNumeroDoc, txtReferencia.Text, nIdLinea, slueAlmacen.EditValue, dtInicio.EditValue, dtFin.EditValue, txtCantidad.EditValue, "CREAR", "")
+            objDisponibilidad.CrearDisponibilidad("Presupuesto", sNumPresupuesto, txtReferencia.Text, nIdLinea, slueAlmacen.EditValue, dtInicio.EditValue, dtFin.EditValue, txtCantidad.EditValue, "CREAR", "")
         End If
 
 
