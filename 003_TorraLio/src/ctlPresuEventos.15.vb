@@ -115,6 +115,7 @@ Partial Public Class ctlPresuEventos
             NewFrm.ShowDialog()
             txtPorDto.EditValue = NewFrm.txtDtoReal.EditValue
             sFormulaDto = NewFrm.txtFormula.Text
+            NewFrm.Dispose()
         End If
     End Sub
 
@@ -247,6 +248,7 @@ Partial Public Class ctlPresuEventos
                             NewForm.frm = Me
                             NewForm.scBuscarAltas.Text = txtReferencia.Text
                             NewForm.ShowDialog()
+                            NewForm.Dispose()
                             Call MostrarDetalles()
                             Call MostrarTotales()
                             txtCantidad.Focus()
@@ -310,6 +312,7 @@ Partial Public Class ctlPresuEventos
                             NewForm.frm = Me
                             NewForm.scBuscarAltas.Text = txtReferencia.Text
                             NewForm.ShowDialog()
+                            NewForm.Dispose()
                             Call MostrarDetalles()
                             Call MostrarTotales()
                             txtCantidad.Focus()
@@ -334,6 +337,7 @@ Partial Public Class ctlPresuEventos
                 frmSelec.sAlias = txtReferencia.Text
                 frmSelec.txtReferencia = txtReferencia 'aquí le mando informacion para rellenar en la propia referencia
                 frmSelec.ShowDialog()
+                frmSelec.Dispose()
                 InformacionRef(txtReferencia.Text, False)
                 Exit Sub
             Else
