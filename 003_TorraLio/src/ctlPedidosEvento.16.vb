@@ -305,7 +305,7 @@ Partial Public Class ctlPedidosEvento
             nId = CInt(gridDetallesView.GetFocusedRowCellValue("nIdConPedCliente"))
 
             Dim frm As New frmFormulaDto
-            frm.ShowDialog()
+            If frm.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             ' The formula is saved to the database at once. The resulting discount is only set in
             ' the grid row.

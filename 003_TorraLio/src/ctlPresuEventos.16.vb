@@ -55,6 +55,7 @@ Partial Public Class ctlPresuEventos
                 frm.lblCli.Text = slueNombre.Text
                 frm.nCdCli = txtCodigo.EditValue
                 frm.ShowDialog()
+                frm.Dispose()
             End If
             ' Any invoice that already points to this quote blocks full invoicing. Partial
             ' invoices go through the other create-invoice button.
@@ -84,6 +85,7 @@ Partial Public Class ctlPresuEventos
                 Application.DoEvents()
                 ' An empty number means no invoice was created, so the quote is left unchanged.
                 If strNumDocu = "" Then
+                    CerrarFrmEspere()
                     Exit Sub
                 End If
                 ' The new state is read from the row with Id 1 of ConfiguracionGeneral.
@@ -157,11 +159,13 @@ Partial Public Class ctlPresuEventos
             End If
             AbrirFrmEspere()
             Dim strNumDocu As String = CrearDocumento("Presupuesto Venta", txtNumeroDoc,,, False, chkSeleccionLineas.Checked)
-            ' This runs before the empty-number check, so confirmation notices are sent even when
-            ' no order is returned.
-            objAvisosAlquiler.PresupuestosConfirmados(txtNumeroDoc, True)
             ' An empty number means no order was created. Every later step needs the order number.
-            If strNumDocu = "" Then Exit Sub
+            If strNumDocu = "" Then
+                CerrarFrmEspere()
+                Exit Sub
+            End If
+            ' Confirmation notices are sent only once the order exists.
+            objAvisosAlquiler.PresupuestosConfirmados(txtNumeroDoc, True)
             ' Conversations attached to the quote are carried over to the new order.
             PasarConversacionesDocNew(txtNumeroDoc, strNumDocu)
             If objConfiguracion.struConfiGeneral.UtilEan Then
@@ -291,6 +295,7 @@ Partial Public Class ctlPresuEventos
             memEspeciales.Text = frm.memEspeciales.Text
             memAdicionales.Text = frm.memAdicionales.Text
             memGenerales.Text = frm.memGenerales.Text
+            frm.Dispose()
         End If
     End Sub
 
@@ -335,7 +340,7 @@ Partial Public Class ctlPresuEventos
         If Resp = MsgBoxResult.Yes Then
             Frm.bUsarFechasDocActual = True
         End If
-        Frm.strNumeroDoc = txtNumeroDoc
+        Frm.strNumeroDoc = NumDoc
         Frm.sTabla = "PreClientes"
         Frm.sNombreCampoDocu = "strNumPresupuesto"
         Frm.sIdLineaCon = "nIdConPreCliente"
@@ -352,6 +357,7 @@ Partial Public Class ctlPresuEventos
             Frm.nCoef = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
         End If
         Frm.ShowDialog()
+        Frm.Dispose()
         ' Prices are recalculated for every line of the document, not only the imported ones.
         sSql = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, numPrecio, numDto, " &
                "numCoeficiente, numDiasAlq, numPrecioCoste, numPorBene " &
@@ -375,12 +381,16 @@ Partial Public Class ctlPresuEventos
         nRow = gridDetallesView.FocusedRowHandle
         nIdCon = gridDetallesView.GetFocusedRowCellValue("nIdConPreCliente")
         FrmDto = New frmFormulaDto
-        FrmDto.ShowDialog()
+        If FrmDto.ShowDialog() <> DialogResult.OK Then
+            FrmDto.Dispose()
+            Exit Sub
+        End If
         ' The formula is written straight to the table. The resulting discount is only set in the
         ' grid row.
         objFunciones.ExecuteSql("UPDATE ConPreClientes SET strFormulaDto='" & FrmDto.txtFormula.Text.Replace("'", "''") & "' WHERE nIdConPreCliente=" & nIdCon)
         gridDetallesView.SetRowCellValue(gridDetallesView.FocusedRowHandle, "numDto", FrmDto.txtDtoReal.EditValue)
         gridDetallesView.SetRowCellValue(gridDetallesView.FocusedRowHandle, "strFormulaDto", FrmDto.txtFormula.Text)
+        FrmDto.Dispose()
         gridDetallesView.FocusedRowHandle = nRow
     End Sub
 End Class

@@ -299,7 +299,7 @@ Partial Public Class frmAlbaranesClientes
         ' updated with the new discount and formula, and the focus is restored.
         nIdLinea = gridDetallesView.GetFocusedRowCellValue("nIdConAlbCliente")
         frmDto = New frmFormulaDto
-        frmDto.ShowDialog()
+        If frmDto.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         objFunciones.ExecuteSql("UPDATE ConAlbClientes SET strFormulaDto='" & Replace(frmDto.txtFormula.Text, "'", "''") & "' WHERE nIdConAlbCliente=" & nIdLinea)
         gridDetallesView.SetRowCellValue(gridDetallesView.FocusedRowHandle, "numDto", frmDto.txtDtoReal.EditValue)

@@ -87,6 +87,7 @@ Public Class frmFormulaDto
         ' Recalculates once more so both outputs match the fields as they stand when the form
         ' closes.
         EjecutaFormula()
+        Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
 

@@ -267,7 +267,7 @@ Partial Public Class frmPresupuestosProve
             nIdLinea = gridDetallesView.GetFocusedRowCellValue("nIdConPreProve")
 
             Dim frm As New frmFormulaDto
-            frm.ShowDialog()
+            If frm.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             objFunciones.ExecuteSql("UPDATE ConPreProveedores" & " SET strFormulaDto='" & Replace(frm.txtFormula.Text, "'", "''") & "'" & " WHERE nIdConPreProve=" & nIdLinea, False, Nothing)
 
