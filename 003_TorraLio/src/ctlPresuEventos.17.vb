@@ -82,6 +82,8 @@ Partial Public Class ctlPresuEventos
                 End With
             End If
 
+            ' This is captured while txtNumeroDoc and the date still describe the source quote.
+            sCambiosAntiguos = txtNumeroDoc & "  (" & slueNombre.Text & "   Fecha:  " & objFunciones.QuitarNulo(dtFecha.EditValue) & ")"
             ' The copy is always dated now, which overrides the stored date just loaded.
             dtFecha.EditValue = Now
             resp = objMsgBoxVoz.Show("¿Desea Utilizar el Año Actual del Presupuesto?", False, True, False, "NOTA:", "Cuando se Active el MODO DUPLICAR Antes de Validar puede cambiar El Año y la Serie, Cliente, Forma de Pago, etc...")
@@ -98,8 +100,6 @@ Partial Public Class ctlPresuEventos
             bMoverLineasActivado = True
             RenumerarLineas(False)
 
-            ' This is captured while txtNumeroDoc still names the source quote.
-            sCambiosAntiguos = txtNumeroDoc & "  (" & slueNombre.Text & "   Fecha:  " & objFunciones.QuitarNulo(dtFecha.EditValue) & ")"
             'Los botones de Siguiente y Anterior deberían dejar de estar disponibles
             CtlBarraMtoGestion1.ControlModo("DUPLICAR")
             nbModoBarra.Caption = "DUPLICAR"
@@ -213,6 +213,8 @@ Partial Public Class ctlPresuEventos
                     objMsgBoxVoz.Show("No se Puede Añadir esta Referencia", False, False, False, "Consulte la Disponibilidad del Material para las Fechas Solicitadas")
                     ' With blocking on, an unavailable reference hides the OK button.
                     btnOK.Visible = False
+                    btnOK.Enabled = True
+                    Exit Sub
                 End If
             End If
         End If
@@ -275,6 +277,7 @@ Partial Public Class ctlPresuEventos
         frmBnc.Width = 500
         frmBnc.Height = 600
         frmBnc.ShowDialog()
+        If frmBnc.sDescriTecnico = "" Then Exit Sub
 
         Dim sDocumento As String
         Dim nIva, nRe As Single
