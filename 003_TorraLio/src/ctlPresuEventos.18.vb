@@ -255,6 +255,8 @@ Partial Public Class ctlPresuEventos
             If Response = MsgBoxResult.No Then Exit Sub
             sSql = "UPDATE ConPreClientes SET numDto =0  WHERE strNumPresupuesto = '" & txtNumeroDoc & "' AND numPrecio<>0"
             objFunciones.ExecuteSql(sSql, False, Nothing)
+            txtImpDtoComercial.EditValue = 0
+            txtPorDtoComerial.EditValue = 0
 
             MostrarDetalles()
             MostrarTotales()
@@ -276,10 +278,10 @@ Partial Public Class ctlPresuEventos
 
         If dDTOAux.Rows.Count > 0 Then
             dRow = dDTOAux.Rows(0)
-            oFrm.nArtiConDto = dRow("bi")
-            oFrm.nArtiSinDto = txtBaseImponible.EditValue - dRow("bi")
+            oFrm.nArtiConDto = objFunciones.QuitarNuloN(dRow("bi"))
+            oFrm.nArtiSinDto = txtBaseImponible.EditValue - objFunciones.QuitarNuloN(dRow("bi"))
 
-            oFrm.txtBI.EditValue = dRow("bi")
+            oFrm.txtBI.EditValue = objFunciones.QuitarNuloN(dRow("bi"))
 
             oFrm.nBaseImpoReal = txtBaseImponible.EditValue
 
@@ -483,10 +485,10 @@ Partial Public Class ctlPresuEventos
 
         End If
 
+        If sCodPedido = "" Then Exit Sub
+
         objFunciones.ExecuteSql("UPDATE PreClientes SET strEstado='Finalizado' WHERE strNumPresupuesto='" & txtNumeroDoc & "'", False, Nothing)
         cboEstado.Text = "Finalizado"
-
-        If sCodPedido = "" Then Exit Sub
 
         objMsgBoxVoz.Show("Se han Creado los siguientes Pedidos: ", False, False, False, sConPedidos, "")
         AbrirPedidoVenta(sCodPedido)
