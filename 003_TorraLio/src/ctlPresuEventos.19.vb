@@ -263,9 +263,10 @@ Partial Public Class ctlPresuEventos
                     sValores &= ",1"
                 Else
 
-                    ' CDate throws here if either date is not a valid date. The IsDate checks
-                    ' further down do not protect this line.
-                    txtDiasAlq.EditValue = DateAndTime.DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+                    ' The day count is recalculated only when both dates are valid.
+                    If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+                        txtDiasAlq.EditValue = DateAndTime.DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+                    End If
                     ' The coefficient is looked up by number of days. For example, 3 rental days
                     ' reads the Coeficientes row with numDia = 3.
                     Dim nCoefArticulo As Single = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
