@@ -244,11 +244,11 @@ Partial Public Class ctlPresuEventos
         End If
         ' When the configured event length is over one day, a rental in ALTAS moves the return
         ' date forward by that many days. For example, a return on the 1st with DiasDuraEvento = 3
-        ' becomes the 4th. The days are added on every call, so each series close-up in ALTAS
-        ' moves the date again.
+        ' becomes the 4th. The days are added only while the return date is still the document
+        ' date, so later series close-ups do not move it again.
         If objConfiguracion.struConfiGeneral.DiasDuraEvento > 1 Then
             If chkAlquiler.Checked Then
-                If IsDate(dtFechaDevol.EditValue) Then
+                If IsDate(dtFechaDevol.EditValue) AndAlso IsDate(dtFecha.EditValue) AndAlso CDate(dtFechaDevol.EditValue).Date = CDate(dtFecha.EditValue).Date Then
                     If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
 
                         Dim dFechaDevol As Date = dtFechaDevol.EditValue
