@@ -84,8 +84,8 @@ Partial Public Class ctlPresuEventos
         Dim dtRes As ctlResumenIva
 
         lCdCliente = objFunciones.Vinculo("Clientes", "numCdCliente", "strNombre", slueNombre1.Text, Funciones.NumTipoDato.TdCadena, Funciones.NumTipoDato.TdNumerico)
-        sNumFac = objFunciones.Contador("FACTURAVENTAS" & Year(Now), sSerie)
-        sNumFac = objFunciones.ComponerNumeroDoc(sSerie, Year(Now), sNumFac)
+        sNumFac = objFunciones.Contador("FACTURAVENTAS" & Year(Fecha), sSerie)
+        sNumFac = objFunciones.ComponerNumeroDoc(sSerie, Year(Fecha), sNumFac)
 
         If chkIncluirDetaFac.Checked Then
             sSelect = "SELECT * FROM ConPreClientes WHERE strNumPresupuesto='" & Replace(txtNumeroDoc, "'", "''") & "'"
