@@ -108,6 +108,7 @@ Partial Public Class ctlPresuEventos
                 frm.bAlquiler = chkAlquiler.Checked
 
                 frm.ShowDialog()
+                frm.Dispose()
 
                 ' Lines are reloaded after the returns dialog closes so returned quantities show
                 ' at once.
@@ -143,6 +144,7 @@ Partial Public Class ctlPresuEventos
                                                                             gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "fecFechaFin"),
                                                                             0)
                 DisponibilidadMultiAlmacen.ShowDialog()
+                DisponibilidadMultiAlmacen.Dispose()
 
         End Select
 
@@ -278,7 +280,7 @@ Partial Public Class ctlPresuEventos
             If objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then
                 e.Appearance.Font = New Font(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
-            If CInt(View.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 Dim nColorFuente As Long = CLng(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente")))
                 Select Case nColorFuente
                     ' This stored value is a special case. It becomes black text under Calmness
@@ -299,7 +301,7 @@ Partial Public Class ctlPresuEventos
             End If
 
             ' A zero background leaves the colours set by the earlier blocks.
-            If CInt(View.GetRowCellValue(e.RowHandle, "numColorFondo")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFondo"))) <> 0 Then
                 Dim nColorFondo As Integer = CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFondo")))
                 Select Case nColorFondo
                     Case 0
