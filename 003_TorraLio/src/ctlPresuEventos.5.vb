@@ -449,7 +449,11 @@ Partial Public Class ctlPresuEventos
         ' The counter is taken from the last row's handle. For example, with 5 lines the last
         ' handle is 4, so nNumLineaDocumento becomes 5.
         Me.gridDetallesView.MoveLast()
-        nNumLineaDocumento = Me.gridDetallesView.FocusedRowHandle + 1
+        If Me.gridDetallesView.IsValidRowHandle(Me.gridDetallesView.FocusedRowHandle) Then
+            nNumLineaDocumento = Me.gridDetallesView.FocusedRowHandle + 1
+        Else
+            nNumLineaDocumento = 0
+        End If
     End Sub
 
     ''' <summary>

@@ -431,7 +431,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
-        Friend Function IsValidRowHandle(rowHandle As Integer) As Boolean
+        Public Function IsValidRowHandle(rowHandle As Integer) As Boolean
             Return rowHandle >= 0 AndAlso rowHandle < RowCount
         End Function
 
