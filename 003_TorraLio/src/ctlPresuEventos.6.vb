@@ -299,8 +299,19 @@ Partial Public Class ctlPresuEventos
                 txtNumero.EditValue = 0
                 ' A series change always takes a new counter value, even if a number was typed.
                 txtNumero.EditValue = objFunciones.Contador("PRESUPUESTOSVENTAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                If CInt(txtNumero.EditValue) = 0 Then
+                    bNoCerrar = False
+                    Exit Sub
+                End If
 
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
+
+                If objFunciones.ExisteRegistro("PreClientes", "strNumPresupuesto", txtNumeroDoc) Then
+                    objMsgBoxVoz.Show("El Número para Cambiar la Serie ya existe", False, False, False, "")
+                    txtNumeroDoc = sPresu
+                    bNoCerrar = False
+                    Exit Sub
+                End If
 
                 CambiarSerie(sPresu, txtNumeroDoc, "PreClientes", "ConPreClientes", "strNumPresupuesto", "Pre Ven")
 
