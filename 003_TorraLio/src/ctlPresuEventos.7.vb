@@ -266,7 +266,7 @@ Partial Public Class ctlPresuEventos
                 End If
                 objFunciones.ExecuteSql(StrSQL, False, Nothing)
             Next
-            If gridDetallesView.RowCount > 20 Then
+            If gridDetallesView.RowCount > 40 Then
                 modInicio.CerrarFrmEspere()
             End If
         End With
