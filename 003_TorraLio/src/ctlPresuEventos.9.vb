@@ -17,7 +17,7 @@ Partial Public Class ctlPresuEventos
         strValores = strValores & ",'" & objFunciones.CaracterNoValido(slueSerie.Text) & "'"
 
         strCampos = strCampos & ",numCdCliente"
-        strValores = strValores & "," & txtCodigo.EditValue
+        strValores = strValores & "," & objFunciones.QuitarNuloN(txtCodigo.EditValue)
         strCampos = strCampos & ",strNomCliente"
         strValores = strValores & ",'" & objFunciones.CaracterNoValido(slueNombre.Text) & "'"
 
