@@ -368,7 +368,7 @@ Public Class ctlRemesa
 
                 If sPrimerNumFactura <> GridVtosViewT.GetRowCellValue(i, "strNumFactura") Then
                     bAgruparPorFacturas = True
-                Else
+                ElseIf numCuenta = 1 Then
                     bAgruparPorFacturas = False
                 End If
             End If
@@ -453,7 +453,7 @@ Public Class ctlRemesa
         sCampos = sCampos & ",fecFechaVto" : sValores = sValores & ",'" & Format(Now, "dd/MM/yyyy") & "'"
         sCampos = sCampos & ",numImporteVto" : sValores = sValores & "," & objFunciones.PuntosXComas(nImpAgruPlazo, False)
         sCampos = sCampos & ",numPendienteVto" : sValores = sValores & "," & objFunciones.PuntosXComas(nImpAgruPlazo, False)
-        sCampos = sCampos & ",strConcepto" : sValores = sValores & ",'Fra.Nº " & TextoSql(sNumFactura) & " de " & Format(Now, "dd/MM/yyyy") & "-" & TextoSql(sNombre) & "'"
+        sCampos = sCampos & ",strConcepto" : sValores = sValores & ",'Fra.Nº " & TextoSql(sPrimerNumFactura) & " de " & Format(Now, "dd/MM/yyyy") & "-" & TextoSql(sNombre) & "'"
         sCampos = sCampos & ",bolPendiente" : sValores = sValores & ",1"
         sCampos = sCampos & ",strNumFactura" : sValores = sValores & ",'" & TextoSql(sPrimerNumFactura) & "'"
         sCampos = sCampos & ",fecFechaFactura" : sValores = sValores & ",'" & dFechaFra & "'"
@@ -464,7 +464,7 @@ Public Class ctlRemesa
         sCampos = sCampos & ",numCdCtaBancaria" : sValores = sValores & "," & objFunciones.QuitarNulo(nCdCuentaAGRU)
         sCampos = sCampos & ",strControl" : sValores = sValores & ",'" & TextoSql(objFunciones.QuitarNulo(sControl)) & "'"
 
-        numNvoIdVto = objFunciones.Contador(sTablaVtos & Year(Now), Strings.Left(sNvoNumRec, 1))
+        numNvoIdVto = objFunciones.Contador(sTablaVtos & Year(Now), Strings.Left(sNumNvoRec, 1))
         sCampos = sCampos & ",numIdVencimiento" : sValores = sValores & "," & objFunciones.QuitarNuloN(numNvoIdVto)
 
         lSql = "INSERT INTO " & sTablaVtos & " (" & sCampos & ") VALUES (" & sValores & ")"
