@@ -28,7 +28,7 @@ Public Class ctlRentabilidad
         ChartControl1.Series.Clear()
 
         Dim sq As String,
-            fTotalAño As Single
+            fTotalAño As Decimal
 
         Dim seVentas As New DevExpress.XtraCharts.Series("Ventas", DevExpress.XtraCharts.ViewType.Bar)
         Me.ChartControl1.Series.Add(seVentas)
@@ -397,13 +397,13 @@ Public Class ctlRentabilidad
 
         For nAño = nPrimerAño To nUltimoAño
 
-            ' numPortes is a header column, summed over the header rows produced by the join with
-            ' the invoice lines.
+            ' numPortes is a header column, summed once per invoice header that has invoice lines.
             sq = "SELECT  YEAR(FacClientes.fecFecha) AS Año, DATEPART(mm, FacClientes.fecFecha) AS Mes, " &
                               "SUM(FacClientes.numPortes) AS Suma " &
-                              "FROM FacClientes INNER JOIN   ConFacClientes ON FacClientes.strNumFactura = ConFacClientes.strNumFactura " &
+                              "FROM FacClientes " &
                               "WHERE FacClientes.fecFecha >='01/01/" & nAño & "' AND FacClientes.fecFecha <='31/12/" & nAño & "' " &
                                     "AND (FacClientes.numCdTransportista = " & nCodigo & ") " &
+                                    "AND EXISTS (SELECT 1 FROM ConFacClientes WHERE ConFacClientes.strNumFactura = FacClientes.strNumFactura) " &
                               "GROUP BY YEAR(FacClientes.fecFecha), DATEPART(mm, FacClientes.fecFecha) " &
                               "ORDER BY Año, Mes"
 
