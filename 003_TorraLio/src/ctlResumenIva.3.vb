@@ -208,6 +208,11 @@ Partial Public Class ctlResumenIva
             txtPorIrpf.EditValue = nPorIrpf
             txtImporteIrpf.EditValue = objFunciones.Redondear(txtTotalBI.EditValue * nPorIrpf / 100, nDecimales)
         End If
+        If nPorGastosGestion <> 0 Then
+            txtGastosGestion.EditValue = objFunciones.Redondear(txtTotalBI.EditValue * nPorGastosGestion / 100, nDecimales)
+            If txtGastosGestion.EditValue < nMinGC Then txtGastosGestion.EditValue = nMinGC
+            If nMaxGC <> 0 AndAlso txtGastosGestion.EditValue > nMaxGC Then txtGastosGestion.EditValue = nMaxGC
+        End If
 
         ' Financing is added, while retention and income tax are subtracted from the total with
         ' VAT.
