@@ -455,16 +455,16 @@ Partial Public Class ctlAsignarOperariosCRM
         If objFunciones.QuitarNuloN(dr.numID) = 0 Then Exit Sub
         frmSubEventos = New frmAltaEventoCRM
 
-        frmAltaEventoCRM.nIdEvento = dr.numID
+        frmSubEventos.nIdEvento = dr.numID
 
-        frmAltaEventoCRM.ShowDialog()
+        frmSubEventos.ShowDialog()
 
-        If frmAltaEventoCRM.bEditar = True Then
+        If frmSubEventos.bEditar = True Then
             CargaEventos()
         End If
 
-        objFunciones.DisposeAll(frmAltaEventoCRM)
-        frmAltaEventoCRM.Dispose()
+        objFunciones.DisposeAll(frmSubEventos)
+        frmSubEventos.Dispose()
     End Sub
 
 End Class

@@ -173,14 +173,15 @@ Public Class ctlSelectorEventos
 
         If objFunciones.QuitarNuloN(cPro.numID) = 0 Then Return
 
-        With New frmAltaEventoCRM
-            frmAltaEventoCRM.nIdEvento = cPro.numID
-            frmAltaEventoCRM.ShowDialog()
-            If frmAltaEventoCRM.bEditar Then
+        Dim frmAlta As New frmAltaEventoCRM
+        With frmAlta
+            .nIdEvento = cPro.numID
+            .ShowDialog()
+            If .bEditar Then
                 CargaEventos()
             End If
-            objFunciones.DisposeAll(frmAltaEventoCRM)
-            frmAltaEventoCRM.Dispose()
+            objFunciones.DisposeAll(frmAlta)
+            .Dispose()
         End With
     End Sub
 
@@ -192,7 +193,7 @@ Public Class ctlSelectorEventos
 
         ' Red means the event starts before the range or ends after it. Without partial overlap,
         ' this can still happen, because only the start date is filtered.
-        If CDate(cPro.fFechaEvento) < FechaIni Or CDate(cPro.fFechaEventoFin) > FechaFin Then
+        If CDate(cPro.fFechaEvento) < FechaIni Or (cPro.fFechaEventoFin <> "" AndAlso CDate(cPro.fFechaEventoFin) > FechaFin) Then
             strip.Style.SetBackgroundColor(Color.Red)
         Else
             strip.Style.SetBackgroundColor(Color.LimeGreen)
