@@ -250,7 +250,8 @@ Public Class ctlSubAlquilar
     ''' </summary>
     Private Sub DDArticulo_DragDrop(ByVal sender As Object, ByVal e As DragDropEventArgs) Handles DDArticulo.DragDrop
         If nCdProve = 0 Then
-            MsgBox(nCdProve)
+            objMsgBoxVoz.Show("Debe Seleccionar un Proveedor")
+            Exit Sub
         End If
         Dim sSql As String
 
@@ -483,7 +484,7 @@ Public Class ctlSubAlquilar
         sValores += ",'" + TextoSql(objFunciones.QuitarNulo(drProveedor.Item("strNombre"))) + "'"
 
         sCampos += ",numIdDomReco"
-        sValores += "," + objFunciones.QuitarNulo(drProveedor.Item("numCdDomiReco"))
+        sValores += "," & objFunciones.QuitarNuloN(drProveedor.Item("numCdDomiReco"))
 
         sCampos += ",Hora"
         sValores += ",'" + Format(Now, "HH:mm") + "'"
@@ -800,7 +801,9 @@ Public Class ctlSubAlquilar
                 nReparacion = objFunciones.Vinculo("Almacen" & nAlma, "nReparaciones", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.NumEnt)
                 nAgendaPend = objFunciones.Vinculo("Almacen" & nAlma, "nAgendaPend", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.NumEnt) 'OT0001463
                 nDiferenciaUnidades = nDisponibles - nReparacion - nAgendaPend - nCanti
-                dtDispo.Rows.Add(sRef, sDescri, actual, nDisponibles, My.Resources.Completado, nDiferenciaUnidades, 0, 0, 0, 0, 0, nAlma)
+                If bUtilizarRejilla = True Then
+                    dtDispo.Rows.Add(sRef, sDescri, actual, nDisponibles, If(nDiferenciaUnidades >= 0, My.Resources.Completado, My.Resources.NoDisponibles), nDiferenciaUnidades, 0, 0, 0, 0, 0, nAlma)
+                End If
 
                 If nDiferenciaUnidades < 0 Then
                     bPerdida = True
