@@ -9,11 +9,11 @@ Partial Public Class ctlVencimientosII
 	Public Sub CompruebaDocSelec(Optional bImpreso As Boolean = False)
 
 		If nbTodos.Appearance.BackColor = Color.Gold Then
-			Vencimientos("", "Vencimientos", False, False)
+			Vencimientos(" WHERE " & sTablaVtos & ".bolDevolucion=0 ", "Vencimientos", False, False)
 			SeñalarBoton("Mostrar Todos")
 			EditarColumnas(False)
 		ElseIf nbPendientes.Appearance.BackColor = Color.Gold Then
-			Vencimientos(" WHERE " & sTablaVtos & ".numPendienteVto<>0  ", "Vencimientos Pendientes", True, False)
+			Vencimientos(" WHERE " & sTablaVtos & ".numPendienteVto<>0  AND " & sTablaVtos & ".bolDevolucion=0 ", "Vencimientos Pendientes", True, False)
 			SeñalarBoton(nbPendientes.Caption)
 			EditarColumnas(True)
 		ElseIf nbRemesados.Appearance.BackColor = Color.Gold Then
