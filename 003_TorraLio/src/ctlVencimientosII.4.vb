@@ -199,7 +199,7 @@ Partial Public Class ctlVencimientosII
                 objDesignerGridBand.LlenarSlueEnGrid(sConsultaVentana, GridRemesaViewT, "numID", "Banco", 80, "strIBAN", "IBAN", 150, "numCdCtaBancariaCli", False, False, False, "", "", 0, False, Nothing)
 
                 sConsultaVentana = "SELECT numCdFormaPago, strNombre FROM FormasPago"
-                objDesignerGridBand.LlenarSlueEnGrid(sConsultaVentana, GridVtosViewT, "numCdFormaPago", "Forma de Pago", 80, "strNombre", "Nombre", 150, "numCdFormaPago", False, False, False, "", "", 0, False, Nothing)
+                objDesignerGridBand.LlenarSlueEnGrid(sConsultaVentana, GridRemesaViewT, "numCdFormaPago", "Forma de Pago", 80, "strNombre", "Nombre", 150, "numCdFormaPago", False, False, False, "", "", 0, False, Nothing)
 
                 GridRemesaViewT.OptionsView.ShowViewCaption = False
             End If
@@ -251,6 +251,8 @@ Partial Public Class ctlVencimientosII
             Dim dtCargarDatos5 As DataTable = objDesignerGridBand.CrearColumnasGrid(GridTesoreria, GridAgrupacionesViewT, "Recibos Incluídos             Seleccione un Recibo y Pulse la Tecla SUPR para Excluirlo de la Agrupación",
                                                 oDiseñoGrid.sDatosGridView, "Composición Agrupación", sTablaAgruVtos, sConsultaVentana, False, False, False, False, False, Nothing)
 
+            GridAgrupacionesViewT.Columns("numImporteVto").Summary.Clear()
+            GridAgrupacionesViewT.Columns("numPendienteVto").Summary.Clear()
             GridAgrupacionesViewT.Columns("numImporteVto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numImporteVto", "{0:c2}")})
             GridAgrupacionesViewT.Columns("numPendienteVto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numPendienteVto", "{0:c2}")})
 
