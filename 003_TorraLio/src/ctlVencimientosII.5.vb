@@ -91,7 +91,7 @@ Partial Public Class ctlVencimientosII
                 nPosicionRow = GridVtosViewT.FocusedRowHandle + 1
 
                 'Vamos a partir la Factura Obteniendo el Menor Numero de Recibo Para esa Factura
-                PartirVencimiento(GridVtosViewT.GetFocusedDisplayText, sAntiguoValor, e, GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), GridVtosViewT.GetFocusedRowCellValue("strNumFactura"), GridVtosViewT.GetFocusedRowCellValue("fecFechaVto"), GridVtosViewT.GetFocusedRowCellValue(sNombreCdCliPro), GridVtosViewT.GetFocusedRowCellValue("numCdCtaBancaria"), GridVtosViewT.GetFocusedRowCellValue("strNombre"), GridVtosViewT.GetFocusedRowCellValue("fecFechaFactura"), GridVtosViewT.GetFocusedRowCellValue("numCdFormaPago"), objFunciones.QuitarNulo(GridVtosViewT.GetFocusedRowCellValue("strControl")))
+                PartirVencimiento(GridVtosViewT.GetFocusedDisplayText, sAntiguoValor, e, GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), GridVtosViewT.GetFocusedRowCellValue("strNumFactura"), GridVtosViewT.GetFocusedRowCellValue("fecFechaVto"), GridVtosViewT.GetFocusedRowCellValue(sNombreCdCliPro), objFunciones.QuitarNuloN(GridVtosViewT.GetFocusedRowCellValue("numCdCtaBancaria")), GridVtosViewT.GetFocusedRowCellValue("strNombre"), GridVtosViewT.GetFocusedRowCellValue("fecFechaFactura"), objFunciones.QuitarNuloN(GridVtosViewT.GetFocusedRowCellValue("numCdFormaPago")), objFunciones.QuitarNulo(GridVtosViewT.GetFocusedRowCellValue("strControl")))
 
 
                 sResumen = "Se Ha Generado un Recibo Nuevo del Vencimiento..... " & GridVtosViewT.GetFocusedRowCellValue("strNumRecibo") & "..... Dejando un Valor Pendiente de: " & GridVtosViewT.GetFocusedDisplayText
