@@ -28,7 +28,7 @@ Partial Public Class ctlVencimientosII
                         Exit Sub
                     End If
                 End If
-                If sPrimerNumFactura <> Me.GridVtosViewT.GetRowCellValue(i, "strNumFactura") Then
+                If bol OrElse sPrimerNumFactura <> Me.GridVtosViewT.GetRowCellValue(i, "strNumFactura") Then
                     'no es el mismo
                     bol = True
                 Else
@@ -65,7 +65,7 @@ Partial Public Class ctlVencimientosII
     ''' event.
     ''' </summary>
     Private Sub AgruparVtosFactura()
-        Dim nImporteAgrupado As Single
+        Dim nImporteAgrupado, nPendienteAgrupado As Single
         Dim sCampos, sValores, sNumAgrupa, sRecibo As String
         Dim nCtaVto As Long
         Dim dFechaFactura As Date
@@ -77,6 +77,7 @@ Partial Public Class ctlVencimientosII
         For i = 0 To Me.GridVtosViewT.RowCount
             If Me.GridVtosViewT.GetRowCellValue(i, "bolSeleccionTMP") = True Then
                 nImporteAgrupado = nImporteAgrupado + Me.GridVtosViewT.GetRowCellValue(i, "numImporteVto")
+                nPendienteAgrupado = nPendienteAgrupado + Me.GridVtosViewT.GetRowCellValue(i, "numPendienteVto")
                 ' Invoice date, payment form, bank account and control are overwritten on each
                 ' ticked row, so the last ticked row supplies them.
                 dFechaFactura = Me.GridVtosViewT.GetRowCellValue(i, "fecFechaFactura")
@@ -137,7 +138,7 @@ Partial Public Class ctlVencimientosII
         sCampos = sCampos & ",numImporteVto"
         sValores = sValores & "," & objFunciones.PuntosXComas(nImporteAgrupado, False)
         sCampos = sCampos & ",numPendienteVto"
-        sValores = sValores & "," & objFunciones.PuntosXComas(nImporteAgrupado, False)
+        sValores = sValores & "," & objFunciones.PuntosXComas(nPendienteAgrupado, False)
         sCampos = sCampos & ",strConcepto"
         sValores = sValores & ",'Fra.Nº " & TextoSql(sNumFactura) & " de " & Format(Now, "dd/MM/yyyy") & "-" & TextoSql(sNombre) & "'"
         sCampos = sCampos & ",bolPendiente"
@@ -277,9 +278,8 @@ Partial Public Class ctlVencimientosII
                 sValores = sValores & objFunciones.QuitarNuloN(nPrimerCodigo)
                 ' sControl ends up with the last ticked row's value.
                 sControl = objFunciones.QuitarNulo(Me.GridVtosViewT.GetRowCellValue(i, "strControl"))
-                ' This adds numImporteVto, the full amounts, while the button caption showed the
-                ' pending amounts.
-                nImporteAgrupacion = nImporteAgrupacion + Me.GridVtosViewT.GetRowCellValue(i, "numImporteVto")
+                ' This adds numPendienteVto, the pending amounts, as the button caption showed.
+                nImporteAgrupacion = nImporteAgrupacion + Me.GridVtosViewT.GetRowCellValue(i, "numPendienteVto")
                 ' The new instalment's concept lists the grouped receipt numbers, separated by two
                 ' spaces.
                 sNumAgrupaTipoCliPro = sNumAgrupaTipoCliPro & Me.GridVtosViewT.GetRowCellValue(i, "strNumRecibo") & "  "
