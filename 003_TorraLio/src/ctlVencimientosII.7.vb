@@ -73,7 +73,7 @@ Partial Public Class ctlVencimientosII
                 Else
                     sNombreEvento = objFunciones.Vinculo("FacClientes", "strObserva", "strNumFactura", Strings.Left(sNumRecibo, 11), NumTipoDato.G_CADENA, NumTipoDato.G_CADENA)
                 End If
-                sDatos &= ",'IMPORTE: " & nImportePend & "€ (Recibo Nº " & sNumRecibo & vbNewLine & "Evento:" & vbNewLine & sNombreEvento & " '"
+                sDatos &= ",'IMPORTE: " & nImportePend & "€ (Recibo Nº " & sNumRecibo & vbNewLine & "Evento:" & vbNewLine & objFunciones.CaracterNoValido(sNombreEvento) & " '"
                 sCampos &= ",bTodoDiaCalendario"
                 sDatos &= "," & 1
                 sCampos &= ",sTipoCita"
@@ -119,6 +119,7 @@ Partial Public Class ctlVencimientosII
     Private Sub GridAgrupacionesViewT_KeyDown(sender As Object, e As KeyEventArgs) Handles GridAgrupacionesViewT.KeyDown
         If e.KeyCode = Keys.Delete Then
             Dim GridViewAgrupaciones As BandedGridView = TryCast(GridTesoreria.FocusedView, BandedGridView)
+            If GridViewAgrupaciones Is Nothing OrElse GridViewAgrupaciones.GetDataRow(GridViewAgrupaciones.FocusedRowHandle) Is Nothing Then Exit Sub
 
             DesagruparVto(GridViewAgrupaciones.GetDataRow(GridViewAgrupaciones.FocusedRowHandle)("strNumRecibo").ToString,
                           GridViewAgrupaciones.GetDataRow(GridViewAgrupaciones.FocusedRowHandle)("strNumAgrupacion").ToString,
