@@ -154,12 +154,12 @@ Public Class frm2FactuPresu
         'Comenzamos con las Facturas
         If Panel1.Enabled Then
             ' CrearCabeceraFactura reads the client from nNumCdCli, so it must be set from the
-            ' focused row before each call.
-            nNumCdCli = Me.slueNombre1View.GetFocusedRowCellValue("numCdCliente")
+            ' selected value before each call.
+            nNumCdCli = Me.slueNombre1.EditValue
             CrearCabeceraFactura(dtFecha1.EditValue, txtLineaDetalle1.Text, txtBi1.EditValue, slueSerie1.Text)
         End If
 
-        nNumCdCli = Me.slueNombre2View.GetFocusedRowCellValue("numCdCliente")
+        nNumCdCli = Me.slueNombre2.EditValue
         CrearCabeceraFactura(dtFecha2.EditValue, txtLineaDetalle2.Text, txtBi2.EditValue, slueSerie2.Text)
 
         Me.Close()
@@ -172,7 +172,7 @@ Public Class frm2FactuPresu
     ''' summary read the rows inserted above by sNFactura. The due dates and the entry use the
     ''' summary's totals.
     ''' </summary>
-    Private Sub CrearCabeceraFactura(ByVal Fecha As Date, sDescri As String, ByVal nPrecio As Single, ByVal sSerie As String)
+    Private Sub CrearCabeceraFactura(ByVal Fecha As Date, sDescri As String, ByVal nPrecio As Decimal, ByVal sSerie As String)
 
         ' The counter and the year in the number come from the current date, not from Fecha.
         sNFactura = objFunciones.Contador("FACTURAVENTAS" & Year(Now), sSerie)
@@ -296,8 +296,8 @@ Public Class frm2FactuPresu
         sListaCab += ",strObserva"
         sValCab += ",'" + objFunciones.CaracterNoValido(Me.memObservaciones.Text) + "'"
 
-        sLista += ",numIdEvento"
-        sVal = sVal & "," & objFunciones.QuitarNuloN(nIdEvento)
+        sListaCab += ",numIdEvento"
+        sValCab = sValCab & "," & objFunciones.QuitarNuloN(nIdEvento)
 
         sSQL = "SELECT * FROM Clientes WHERE numCdCliente=" & nNumCdCli
         Dim dt3 As DataTable = objFunciones.LlenarDataTable(sSQL)
