@@ -126,9 +126,9 @@ Public Class frmAñadirPacks
     End Sub
 
     Private Sub InsertarPack()
-        ' Components are read by pack reference only, not by warehouse. Every inserted line is
-        ' still written with nAlma.
-        Dim sSql As String = "SELECT strReferencia, strDescripcion, numCoste, numCdAlmacen, numCantidad, numDto, numPrecio, numImporte, numPrecioLote, numStock, strEan, strGrupoRef, strSubGrupoRef, bolNegrita, bolSubRayado, bolItalica, bolTachado, numFuenteSize, numColorFuente, numColorFondo, strFuenteDescri FROM Lotes WHERE strLote='" & Replace(sLote, "'", "''") & "' ORDER BY nNumLineaDocumento"
+        ' Components are read by pack reference and by warehouse nAlma. Every inserted line is
+        ' written with nAlma.
+        Dim sSql As String = "SELECT strReferencia, strDescripcion, numCoste, numCdAlmacen, numCantidad, numDto, numPrecio, numImporte, numPrecioLote, numStock, strEan, strGrupoRef, strSubGrupoRef, bolNegrita, bolSubRayado, bolItalica, bolTachado, numFuenteSize, numColorFuente, numColorFondo, strFuenteDescri FROM Lotes WHERE strLote='" & Replace(sLote, "'", "''") & "' AND numCdAlmacen=" & nAlma & " ORDER BY nNumLineaDocumento"
         Dim blLineas As Long
 
         Dim dtbDetalle As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
