@@ -49,9 +49,11 @@ Public Class frmAgendaDev
         grdAgendaDevView.Columns("Id").Visible = False
         grdAgendaDevView.Columns("IdEvento").Visible = False
         grdAgendaDevView.Columns("numCdCliente").Visible = False
-        ' Groups by description on load, matching chkAgrupar being checked at start.
-        objFunciones.CrearGrupoGRID(grdAgendaDev, grdAgendaDevView, "strDescripcion", False, 1)
-        grdAgendaDevView.ExpandAllGroups()
+        ' Groups by description on load while chkAgrupar is checked.
+        If chkAgrupar.Checked Then
+            objFunciones.CrearGrupoGRID(grdAgendaDev, grdAgendaDevView, "strDescripcion", False, 1)
+            grdAgendaDevView.ExpandAllGroups()
+        End If
 
         sConsulta = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
         objDesignerGridBand.LlenarSlueEnGrid(sConsulta, grdAgendaDevView, "numCdAlmacen", "Almacén", 60, "strNomAlmacen", "Almacen", 150, "numCdAlmacen", False, False, False, "", "", 0, False, Nothing)
@@ -164,7 +166,6 @@ Public Class frmAgendaDev
                     nbEliminar.Visible = True
                     nbDevolverAlma.Visible = True
                 End If
-                nbFacturar.Visible = True
                 nbEliminar.Visible = True
                 nbDevolverAlma.Visible = True
             End If
@@ -200,6 +201,10 @@ Public Class frmAgendaDev
         ' This must run first, because it fills sNFactura, which the invoice line and
         ' AbrirFacturaVenta use.
         CrearCabeceraFactura()
+        If sNFactura = "" Then
+            objMsgBoxVoz.Show("No se ha Encontrado el Cliente", False, False, False, "", "")
+            Exit Sub
+        End If
 
         ' The row is flagged as removed instead of deleted, so it still appears under "Sólo
         ' Artículos Eliminados".
@@ -252,7 +257,7 @@ Public Class frmAgendaDev
 
             strAnoFactura = Year(Now())
 
-            sSerieFactura = drCabecera("strSerieFac")
+            sSerieFactura = Convert.ToString(drCabecera("strSerieFac"))
             ' A client with no series of its own is invoiced under series "A".
             If sSerieFactura = "" Then sSerieFactura = "A"
             ' The counter key includes the current year, so numbering is separate per year and per
