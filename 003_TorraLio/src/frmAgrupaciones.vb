@@ -250,7 +250,7 @@ Public Class frmAgrupaciones
             ' A quantity is required only for barcodes whose article confirms quantity. Otherwise
             ' bolConfirCantLaser and nCantiAgrupacion are left out of the INSERT and take the
             ' table defaults.
-            If drListado("bolConfirCantLaser") = True Then
+            If grdEanLibresView.GetFocusedRowCellValue("bolConfirCantLaser") = True Then
                 If txtCantidad.EditValue = 0 Then
                     txtCantidad.Focus()
                     objMsgBoxVoz.Show("Introduzca la Cantidad", False, False, False, "", "")
