@@ -37,7 +37,7 @@ Partial Public Class frmAlbaranesClientes
                 End If
             Else
                 where = where & ",fecFecha=null"
-                If IsDate(dtFecha.EditValue) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha del Albarán (" & Format(dtRAlb.Item("fecFecha"), "dd/MM/yyyy") & ")" & vbCrLf
+                If IsDate(dtRAlb.Item("fecFecha")) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha del Albarán (" & Format(dtRAlb.Item("fecFecha"), "dd/MM/yyyy") & ")" & vbCrLf
             End If
             Dim fechaEvento As Date = objFunciones.QuitarNuloFecha(dtRAlb.Item("fecFechaSolicitud"))
             If IsDate(dtFechaInicio.EditValue) Then
@@ -47,7 +47,7 @@ Partial Public Class frmAlbaranesClientes
                 End If
             Else
                 where = where & ",fecFechaSolicitud=null"
-                If IsDate(dtFechaInicio.EditValue) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Inicio del Evento" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
+                If IsDate(dtRAlb.Item("fecFechaSolicitud")) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Inicio del Evento" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
             End If
 
             fechaEvento = objFunciones.QuitarNuloFecha(dtRAlb.Item("fecFechaEntrega"))
@@ -59,7 +59,7 @@ Partial Public Class frmAlbaranesClientes
                 End If
             Else
                 where = where & ",fecFechaEntrega=null"
-                If IsDate(dtFechaDevol.EditValue) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Entrega" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
+                If IsDate(dtRAlb.Item("fecFechaEntrega")) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Entrega" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
             End If
 
             fechaEvento = objFunciones.QuitarNuloFecha(dtRAlb.Item("fecFecAux"))
@@ -71,7 +71,7 @@ Partial Public Class frmAlbaranesClientes
                 End If
             Else
                 where = where & ",fecFecAux=null"
-                If IsDate(dtFechaAux.EditValue) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha del Evento" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
+                If IsDate(dtRAlb.Item("fecFecAux")) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha del Evento" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
             End If
 
             If chkAlquiler.Checked Then
@@ -84,7 +84,7 @@ Partial Public Class frmAlbaranesClientes
                     End If
                 Else
                     where = where & ",fecFechaMontaje=null"
-                    If IsDate(dtFechaMontaje.EditValue) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Montaje" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
+                    If IsDate(dtRAlb.Item("fecFechaMontaje")) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Montaje" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
 
                 fechaEvento = objFunciones.QuitarNuloFecha(dtRAlb.Item("fecFechaDesMontaje"))
@@ -96,7 +96,7 @@ Partial Public Class frmAlbaranesClientes
                     End If
                 Else
                     where = where & ",fecFechaDesMontaje=null"
-                    If IsDate(dtFechaDesmontaje.EditValue) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Desmontaje" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
+                    If IsDate(dtRAlb.Item("fecFechaDesMontaje")) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Desmontaje" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
 
                 fechaEvento = objFunciones.QuitarNuloFecha(dtRAlb.Item("fecFechaRecogida"))
@@ -108,7 +108,7 @@ Partial Public Class frmAlbaranesClientes
                     End If
                 Else
                     where = where & ",fecFechaRecogida=null"
-                    If IsDate(deFRecogida.EditValue) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Recogida" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
+                    If IsDate(dtRAlb.Item("fecFechaRecogida")) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Recogida" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
 
                 fechaEvento = objFunciones.QuitarNuloFecha(dtRAlb.Item("fecFechaDevolucion"))
@@ -120,7 +120,7 @@ Partial Public Class frmAlbaranesClientes
                     End If
                 Else
                     where = where & ",fecFechaDevolucion=null"
-                    If IsDate(deFDevolucion.EditValue) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Devolución" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
+                    If IsDate(dtRAlb.Item("fecFechaDevolucion")) Then Cambio_id = Cambio_id + "      Se Eliminó la Fecha de Devolución" & Format(fechaEvento, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
 
             End If
@@ -170,7 +170,7 @@ Partial Public Class frmAlbaranesClientes
             If objFunciones.QuitarNulo(dtRAlb.Item("strIdOperarioPrep")) <> sluePreparadoPor.Text Then
                 Cambio_id = Cambio_id + "      Cambio del Operario que Prepara: " & dtRAlb.Item("strIdOperarioPrep") & " por " & sluePreparadoPor.Text & vbCrLf
             End If
-            If sluePreparadoPor.Text <> "" Then
+            If sluePreparadoPor.Text <> "" And txtHoraPrep.Text = "" Then
                 txtHoraPrep.Text = Format(Now, "HH:mm")
                 where = where & ",HoraPrep='" & Format(Now, "HH:mm") & "'"
             End If
