@@ -259,10 +259,12 @@ Partial Public Class frmAlbaranesClientes
                         slueCoeficientes.EditValue = 1
                     End If
 
-                    sValores = sValores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    If slueCoeficientes.EditValue <> 0 Then
+                        sValores = sValores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    End If
                 End If
 
-                If slueCoeficientes.EditValue = 0 Then
+                If struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False And slueCoeficientes.EditValue = 0 Then
                     sSql = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
 
                     dtTemp = objFunciones.LlenarDataTable(sSql, False, Nothing)
