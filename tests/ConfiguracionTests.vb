@@ -182,7 +182,7 @@ Public Class ConfiguracionTests
         For Each n In {1, 3}
             programa.Funciones.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura) VALUES (@p0)", "A" & sAño & Format(n, "000000"))
         Next
-        Dim lstHuecos As New List(Of String), lstSi As New List(Of String)
+        Dim lstHuecos As New List(Of String), lstSi As New List(Of String), nMostrado = 0
         Modal("frmContadores", Sub(f)
                                      Ctl(f, "cboTipo").Text = "FACTURA"
                                      Assert.Equal(3, CInt(Ctl(f, "txtNumero").EditValue))
@@ -191,6 +191,7 @@ Public Class ConfiguracionTests
                                      lstSi.AddRange(CType(Ctl(f, "lstSi"), ListBox).Items.Cast(Of Object)().Select(Function(x) CStr(x)))
                                      Ctl(f, "txtContador").EditValue = 9
                                      CType(Ctl(f, "cmdActuContador"), Button).PerformClick()
+                                     nMostrado = CInt(Ctl(f, "txtNumero").EditValue)
                                  End Sub)
         Using frm As New frmContadores
             frm.ShowDialog()
@@ -199,6 +200,7 @@ Public Class ConfiguracionTests
         Assert.Equal({"A" & sAño & "000002"}, lstHuecos)
         Assert.Equal(2, lstSi.Count)
         Assert.Equal(9, CInt(Valor("SELECT A FROM Contadores WHERE NomTabla=@p0", "FACTURAVENTAS" & sAño)))
+        Assert.Equal(9, nMostrado)
     End Sub
 
     <Fact>

@@ -540,7 +540,10 @@ Public Class TesoreriaTests
         Esperar()
         Clic(CType(frm, Control), CentroVisible(CType(Ctl(frm, "cmdAgruparTipoIva"), Control)))
         Esperar()
+        ' El botón 3 del buscador de esta rejilla (una GridView sencilla) guarda su disposición.
+        Ctl(frm, "scCompras").PerformClick(Ctl(frm, "scCompras").Properties.Buttons(3))
         tmr.Stop()
+        Assert.Equal(1, CInt(f.ConsultarSql("SELECT COUNT(*) FROM Configuracion_ColsGrid WHERE sNombreGrid='grdCompras'").Rows(0)(0)))
         Dim g = Rejilla(Ctl(frm, "grdCompras"))
         Assert.Equal(0, CInt(Ctl(frm, "grdComprasView").Columns("Iva1").GroupIndex))
         Assert.Equal(2 * g.RowTemplate.Height, g.Rows(0).Height)
