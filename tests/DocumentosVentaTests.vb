@@ -188,6 +188,19 @@ Public Class DocumentosVentaTests
         Assert.Single(programa.Funciones.ConsultarSql("SELECT strNumFactura FROM FacClientes WHERE strNumPresupuesto=@p0", sPresu).Rows)
     End Sub
 
+    ' La factura directa de un presupuesto no se lleva las líneas de una factura nueva que se está haciendo sin validar.
+    <Fact>
+    Public Sub FacturaDirectaDeUnPresupuestoNoSeLlevaLasLineasDeOtraFacturaSinValidar()
+        Dim ctlP = NuevoPresupuesto("2xSILLA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Dim ctlF = AbrirNuevo(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1")
+        AñadirLinea(ctlF, "1xMESA")
+        Pulsar(ctlP, "cmdCrearFacDePresu")
+        Dim sFactura As String = Fila("SELECT strNumFactura FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0)
+        Assert.Empty(programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacClientes WHERE strNumFactura=@p0 AND strReferencia='MESA'", sFactura).Rows)
+        Pulsar(Ctl(ctlF, "CtlBarraMtoGestion1"), "aceCancelar")
+    End Sub
+
     <Fact>
     Public Sub PedidoNuevoConLineas()
         Dim sNum As String = Ctl(NuevoDocumento(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1", "4xSILLA"), "txtNumeroDoc")
