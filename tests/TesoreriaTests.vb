@@ -739,4 +739,29 @@ Public Class TesoreriaTests
         Assert.Equal(90.0, CDbl(Filas("SELECT numPendienteVto FROM VtosClientes WHERE strNumRecibo='A-0004/1/D' AND bolPendiente=1").Rows(0)(0)))
         Assert.Equal(6.0, CDbl(Filas("SELECT numPendienteVto FROM VtosClientes WHERE strNumRecibo='A-0004/1/G'").Rows(0)(0)))
     End Sub
+
+    ' Tesorería Clientes, Pendientes: dos recibos de un cliente marcados, uno cobrado en parte, se agrupan con su botón;
+    ' el recibo agrupado queda pendiente por lo que faltaba por cobrar de los dos.
+    <Fact>
+    Public Sub AgrupacionDeRecibosCobradosEnParteQuedaPendientePorLoQueFalta()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strNif) VALUES (805, 'FERIAS OESTE', 'B44444444')")
+        For Each o In {New Object() {"A-0805/1", 100.0, 100.0}, New Object() {"A-0806/1", 80.0, 30.0}}
+            programa.Funciones.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, numImporteVto, numPendienteVto, fecFechaVto, fecFechaFactura, strConcepto, bolPendiente, numCdFormaPago) VALUES (@p0, @p0, 805, 'FERIAS OESTE', @p1, @p2, @p3, @p3, 'FACTURA ' + @p0, 1, 1)", o(0), o(1), o(2), New Date(2026, 6, 1))
+        Next
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmTesoreria"))
+        Dim ctlV As Object = Ctl(frm, "CtlVencimientosII1")
+        ctlV.CargarVariablesPublicas("VtosClientes", "numCdCliente", "BancosClientes", "strNomCliente", "FacClientes", "Cliente", "VtosAgruCli", "Tesorería", "Clientes", False)
+        frm.Show()
+        Application.DoEvents()
+        Llamar(ctlV, "nbPendientes_ElementClick", Nothing, Nothing)
+        For Each sRecibo In {"A-0805/1", "A-0806/1"}
+            ctlV.GridVtosViewT.SetRowCellValue(Recibos(ctlV).IndexOf(sRecibo), "bolSeleccionTMP", True)
+        Next
+        Assert.True(CBool(ctlV.btnAgruVtosCliPro.Visible))
+        Llamar(ctlV, "btnAgruVtosCliPro_ElementClick", Nothing, Nothing)
+        tmr.Stop()
+        frm.Close()
+        Assert.Equal(130.0, CDbl(Filas("SELECT numPendienteVto FROM VtosClientes WHERE numCdCliente=805 AND strNumRecibo LIKE 'AG/%'").Rows(0)(0)))
+    End Sub
 End Class
