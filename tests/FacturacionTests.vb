@@ -217,4 +217,23 @@ Partial Public Class DocumentosVentaTests
         Assert.True(bCerrada)
         Assert.Equal(0.0, CDbl(Fila("SELECT SUM(numUltimasDev) FROM OrdenesCargaEAN WHERE strNumPedido=@p0", sPedido)(0)))
     End Sub
+
+    ' Aplicar Descuentos de la línea de la factura: la fórmula aceptada (10 %) queda en la línea; el cuadro cerrado sin fórmula
+    ' no la toca.
+    <Fact>
+    Public Sub DescuentoPorFormulaEnLaLineaDeLaFactura()
+        Dim ctlF = NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA")
+        Dim vista = Ctl(ctlF, "gridDetallesView")
+        Dim Linea = Function() CDbl(vista.GetFocusedRowCellValue("numDto")) & "|" & CStr(Fila("SELECT strFormulaDto FROM ConFacClientes WHERE nIdConFacCliente=@p0", CLng(vista.GetFocusedRowCellValue("nIdConFacCliente")))(0)).Trim()
+        EnDialogo("frmFormulaDto", Sub(frm)
+                                       Ctl(frm, "txtPorDto0").EditValue = 10
+                                       Ctl(frm, "cmdAceptar").PerformClick()
+                                   End Sub)
+        Pulsar(ctlF, "cmdDescuentos")
+        Assert.Null(exDialogo)
+        Assert.Equal("10|+ 10%", Linea())
+        EnDialogo("frmFormulaDto", Sub(frm) Exit Sub)
+        Pulsar(ctlF, "cmdDescuentos")
+        Assert.Equal("10|+ 10%", Linea())
+    End Sub
 End Class
