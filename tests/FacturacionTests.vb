@@ -236,4 +236,22 @@ Partial Public Class DocumentosVentaTests
         Pulsar(ctlF, "cmdDescuentos")
         Assert.Equal("10|+ 10%", Linea())
     End Sub
+
+    ' Cambio de Serie cancelado y Eliminar: la factura no queda bloqueada por el usuario (los demás podrían no abrirla).
+    <Fact>
+    Public Sub CambioDeSerieCanceladoYFacturaEliminadaNoQuedanBloqueadas()
+        Dim Bloqueada = Function(sNum As String) Fila("SELECT strRegistro FROM Bloqueos WHERE strTabla='FacClientes' AND strRegistro=@p0", sNum) IsNot Nothing
+        Dim ctlF = NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA")
+        Dim sFactura As String = Ctl(ctlF, "txtNumeroDoc")
+        Llamar(ctlF, "btnCambiarSerie_ElementClick", Nothing, Nothing)
+        Ctl(ctlF, "slueSerie").ClosePopup()
+        Assert.True(Bloqueada(sFactura))
+        Pulsar(Ctl(ctlF, "CtlBarraMtoGestion1"), "aceCancelar")
+        Assert.False(Bloqueada(sFactura))
+        ctlF = NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA")
+        sFactura = Ctl(ctlF, "txtNumeroDoc")
+        Pulsar(Ctl(ctlF, "CtlBarraMtoGestion1"), "aceEliminar")
+        Assert.Null(Fila("SELECT strNumFactura FROM FacClientes WHERE strNumFactura=@p0", sFactura))
+        Assert.False(Bloqueada(sFactura))
+    End Sub
 End Class
