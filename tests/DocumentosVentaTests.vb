@@ -208,6 +208,24 @@ Public Class DocumentosVentaTests
         Assert.Equal(4D, CDec(Fila("SELECT numCantidad FROM ConPedClientes WHERE strNumPedido=@p0", sNum)(0)))
     End Sub
 
+    ' Pedido nuevo de la serie de alquiler con eventos de 3 días: la devolución pasa de la fecha del pedido a 3 días después, y volver a elegir la serie no la mueve más.
+    <Fact>
+    Public Sub PedidoDeAlquilerNoMueveLaDevolucionAlVolverAElegirLaSerie()
+        Dim objConfi = CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones)
+        Dim nDias = objConfi.struConfiGeneral.DiasDuraEvento
+        objConfi.struConfiGeneral.DiasDuraEvento = 3
+        Try
+            Dim ctlPed = AbrirNuevo(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1")
+            Ctl(ctlPed, "TabCabecera").SelectedPageIndex = 0
+            Elegir(ctlPed, "slueSerie", "slueViewSerie", "sIdSerie", "L")
+            Elegir(ctlPed, "slueSerie", "slueViewSerie", "sIdSerie", "L")
+            Assert.Equal(CDate(Ctl(ctlPed, "dtFecha").EditValue).Date.AddDays(3), CDate(Ctl(ctlPed, "dtFechaDevol").EditValue).Date)
+            Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceCancelar")
+        Finally
+            objConfi.struConfiGeneral.DiasDuraEvento = nDias
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AlbaranNuevoConLineas()
         Dim sNum As String = Ctl(NuevoDocumento(FormDefecto("frmAlbaranesClientes"), "", "1xMESA"), "txtNumeroDoc")
