@@ -226,6 +226,28 @@ Public Class DocumentosVentaTests
         End Try
     End Sub
 
+    ' Cambio de serie de un pedido: si otro pedido ya tiene el número que da el contador de la nueva serie, se avisa y no se juntan.
+    <Fact>
+    Public Sub CambioDeSerieANumeroExistenteNoJuntaDosPedidos()
+        Dim ctlPed = NuevoDocumento(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1", "1xMESA")
+        Dim sNum As String = Ctl(ctlPed, "txtNumeroDoc")
+        Dim sAño As String = Mid(sNum, 2, 4)
+        ' Un pedido de la serie B con el siguiente número de su contador, escrito a mano.
+        Dim dtContador = programa.Funciones.ConsultarSql("SELECT * FROM Contadores WHERE NomTabla=@p0", "PedidoSVENTAS" & sAño)
+        Dim nSiguiente As Long = If(dtContador.Rows.Count > 0 AndAlso dtContador.Columns.Contains("B"), CLng(programa.Funciones.QuitarNuloN(dtContador.Rows(0)("B"))), 0) + 1
+        Dim sExiste As String = "B" & sAño & Format(nSiguiente, "000000")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO PedClientes (strNumPedido, strSerie, numCdCliente, strNomCliente, fecFecha) VALUES (@p0, 'B', 1, 'CLIENTE UNO', @p1)", sExiste, Today)
+        lstMensajes.Clear()
+        Ctl(ctlPed, "TabCabecera").SelectedPageIndex = 0
+        Llamar(ctlPed, "btnCambiarSerie_ItemClick", Nothing, Nothing)
+        Elegir(ctlPed, "slueSerie", "slueViewSerie", "sIdSerie", "B")
+        Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("El Número para Cambiar de Serie ya existe"))
+        Assert.NotNull(Fila("SELECT strNumPedido FROM PedClientes WHERE strNumPedido=@p0", sNum))
+        Assert.Single(programa.Funciones.ConsultarSql("SELECT strNumPedido FROM PedClientes WHERE strNumPedido=@p0", sExiste).Rows)
+        Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceCancelar")
+    End Sub
+
     <Fact>
     Public Sub AlbaranNuevoConLineas()
         Dim sNum As String = Ctl(NuevoDocumento(FormDefecto("frmAlbaranesClientes"), "", "1xMESA"), "txtNumeroDoc")
