@@ -690,6 +690,20 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
+    ' Antigua Hojas de Ruta (J116): la lista de días tiene cada día del evento una vez, también el que ya es día de trabajo.
+    <Fact>
+    Public Sub HojasDeRutaAntiguasListanCadaDiaUnaVez()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        EventoConOperarios(917, "CONCIERTO917", New Date(2027, 2, 12))
+        Dim frm = AbrirFicha(917)
+        Dim lstDias As New List(Of String)
+        AlAbrir("frmHojaRutaCRM", Sub(f) lstDias.AddRange(CType(Ctl(Ctl(f, "CtlHojaRutaConResumen1"), "lstDiaEvento").Items, IEnumerable).Cast(Of Object)().Select(Function(o) o.ToString())))
+        Llamar(frm, "cmdHojaRuta_Click", frm, EventArgs.Empty)
+        Assert.Equal({"12/02/2027", "13/02/2027"}, lstDias)
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
     ' Importar Eventos Excel (J118): cada fila con tipo de evento pasa al CRM; la que no lo tiene queda marcada en la hoja.
     <Fact>
     Public Sub EventosSeImportanDesdeLaHojaExcel()
