@@ -66,6 +66,9 @@ Partial Public Class DocumentosVentaTests
         Dim g = Rejilla(Ctl(ctlM, "GridControl"))
         Dim Celda = Function(r As DataGridViewRow, sCampo As String) CStr(r.Cells(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = sCampo).Index).FormattedValue)
         Assert.Equal({"MESA", "SILLA"}, g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Celda(r, "strNumFactura") = sFactura).Select(Function(r) Celda(r, "strReferencia")).OrderBy(Function(x) x))
+        ' Con los documentos vinculados, las mismas líneas (la factura tiene dos).
+        Pulsar(ctlM, "cmdIncluirVinculos")
+        Assert.Equal({"MESA", "SILLA"}, g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Celda(r, "strNumFactura") = sFactura).Select(Function(r) Celda(r, "strReferencia")).OrderBy(Function(x) x))
         frm.Close()
     End Sub
 
