@@ -59,6 +59,24 @@ Public Class DisponibilidadTests
         Assert.Equal("SI", Dispo("MESA", fec3))
     End Sub
 
+    ' La disponibilidad de una línea (ctlDisponibilidad de las pantallas de documentos): True, que estas leen como "no
+    ' disponible", sólo si algún día de sus fechas falta.
+    <Fact>
+    Public Sub LaDisponibilidadDeUnaLineaAvisaSoloSiFaltaAlgunDia()
+        ReservarDosPedidos("PALET")
+        Dim objConfi = CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones)
+        Dim bControl = objConfi.struConfiGeneral.ControlDisponibilidad
+        objConfi.struConfiGeneral.ControlDisponibilidad = True
+        Try
+            Dim ctlD As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("ctlDisponibilidad"))
+            ctlD.CrearColumnnasDisponibilidadReferencia()
+            Assert.False(CBool(ctlD.AnalizarDisponibilidadReferencia("PALET", fec1, fec1, 0)))
+            Assert.True(CBool(ctlD.AnalizarDisponibilidadReferencia("PALET", fec1, fec4, 0)))
+        Finally
+            objConfi.struConfiGeneral.ControlDisponibilidad = bControl
+        End Try
+    End Sub
+
     ' Dos pedidos de alquiler con cabecera (evento BODA) que el día 3 piden 6 de un stock de 5, y la pantalla que abre la cinta.
     Private Function FaltaEnPedidos(sRef As String, sBoton As String) As Form
         objF.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES (@p0, @p0)", sRef)
