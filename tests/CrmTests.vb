@@ -664,6 +664,23 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
+    ' Pestaña Operarios: cambiar el operario de una fila (uno con apóstrofo en el apellido) deja su nombre y un solo gasto y una cita, del nuevo.
+    <Fact>
+    Public Sub OperarioCambiadoDejaUnSoloGastoYUnaCita()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        EventoConOperarios(917, "GALA917", New Date(2027, 2, 10))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre, strApellidos) VALUES (917, 'MARIA', 'O''NEIL')")
+        Dim frm = AbrirFicha(917)
+        IrAPestaña(frm, 6)
+        Dim vista = Ctl(Ctl(frm, "CtlGastosOperarios1"), "GridTecnicoslView")
+        vista.SetRowCellValue(Enumerable.Range(0, vista.DataRowCount).First(Function(i) CInt(vista.GetRowCellValue(i, "numCdOperario")) = 1), "numCdOperario", 917)
+        Assert.Equal("MARIA O'NEIL", CStr(Filas("SELECT strNomOperario FROM CRM_HojasRuta_Operarios WHERE numId=9171").Rows(0)(0)))
+        Assert.Equal({"917"}, Filas("SELECT numCdOperario FROM CRM_GastosEvento WHERE numIdHROperario=9171").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+        Assert.Equal(1, Filas("SELECT numId FROM CalendarioGeneral WHERE sTipoCita='OPERARIO EVENTO' AND nIdDocumento=9171").Rows.Count)
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
     ' Antigua Hojas de Ruta (J116): no sin fecha de inicio; crea la hoja de cada día del evento y Guardar HR graba su cabecera.
     <Fact>
     Public Sub HojasDeRutaAntiguasSeCreanYSeGuardan()
