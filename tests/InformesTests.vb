@@ -671,6 +671,11 @@ Public Class InformesTests
         Assert.Equal("Seleccione un Grupo", lstMensajes.First())
         Assert.Equal("Sólo se Pueden Modificar Presupuestos si el Estado es Confirmado o Finalizado", lstMensajes.Last())
         Assert.Equal(300.0, CDbl(Filas("SELECT numGastosDirectosR FROM EstrategiaComercial_Resumen WHERE numAño=@p0", nAño).Rows(0)(0)))
+        ' Un precio de venta de seis cifras con céntimos se guarda entero en la rejilla de conceptos, y con él la facturación del concepto.
+        Dim vistaEstr = Ctl(ctlEstr, "grdEstrategiaView")
+        vistaEstr.SetRowCellValue(FilaCon(vistaEstr, "strConcepto", "BODAS"), "numVenta", 123456.78D)
+        Dim drBodas = Filas("SELECT numVenta, numTotalVenta FROM EstrategiaComercial WHERE strConcepto='BODAS'").Rows(0)
+        Assert.Equal({123456.78, 1234567.8}, {CDbl(drBodas(0)), CDbl(drBodas(1))})
     End Sub
     ' J167: al abrir la estrategia comercial, el clic en la casilla de grupos despliega los que hay y el doble clic elige uno,
     ' con el que se guarda el concepto.
