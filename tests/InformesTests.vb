@@ -570,7 +570,8 @@ Public Class InformesTests
         Assert.Equal({"08:30", "14:45", "06:15"}, {CDate(dr("sHoraEntrada")).ToString("HH:mm"), CDate(dr("sHoraSalida")).ToString("HH:mm"), CDate(dr("fHorasPeriodo")).ToString("HH:mm")})
     End Sub
     ' J171: calendario general del operario del usuario (sin operario vinculado no se abre): Reiniciar cobros pendientes los
-    ' pone como citas del día de su vencimiento; una cita nueva (con las fechas al revés se avisa) se guarda y se elimina.
+    ' pone como citas del día de su vencimiento; una cita nueva (con las fechas al revés se avisa) se guarda, se guarda otra vez
+    ' sin que su título crezca y se elimina.
     <Fact>
     Public Sub CalendarioGeneralConCobrosYCitas()
         Dim f = programa.Funciones
@@ -610,8 +611,17 @@ Public Class InformesTests
         Assert.Equal(Today.AddDays(3), CDate(dr("fFechaIni")))
         Assert.Equal(3, citas.Count)
         Dim lista = CType(Ctl(agenda, "lista"), ListView)
-        lista.SelectedItems.Clear()
-        lista.Items.Cast(Of ListViewItem)().First(Function(i) CStr(CType(i.Tag, DevExpress.XtraScheduler.Appointment).Subject).StartsWith("REUNION")).Selected = True
+        Dim Elegir = Sub()
+                         lista.SelectedItems.Clear()
+                         lista.Items.Cast(Of ListViewItem)().First(Function(i) CStr(CType(i.Tag, DevExpress.XtraScheduler.Appointment).Subject).StartsWith("REUNION")).Selected = True
+                     End Sub
+        ' Guardada otra vez sin cambios, el título no repite el nombre del operario.
+        Elegir()
+        tmrCita = EnDialogo("AppointmentGeneral", Sub(frmCita) Pulsar(frmCita, "cmdAceptar"))
+        Llamar(agenda, "EditarCita")
+        tmrCita.Stop()
+        Assert.Equal("REUNION (LUIS MORA)", CStr(Filas("SELECT strTitulo FROM CalendarioGeneral WHERE sTipoCita='CITAS'").Rows(0)(0)).TrimEnd())
+        Elegir()
         tmrCita = EnDialogo("AppointmentGeneral", Sub(frmCita) Pulsar(frmCita, "cmdEliminar"))
         Llamar(agenda, "EditarCita")
         tmrCita.Stop()
