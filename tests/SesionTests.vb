@@ -308,6 +308,22 @@ Public Class SesionTests
         Assert.True(programa.Funciones.existeCampo("AvisosAlquiler", "bolEnviamos"))
     End Sub
 
+    ' Actualizar toda la base (utilidades del acceso) deja los escenarios, el cargo de los contactos, los días completados de
+    ' las hojas de ruta y la opción de copiar EAN de cada usuario como estaban.
+    <Fact>
+    Public Sub ActualizarTodaLaBaseConservaLosDatos()
+        Dim f = programa.Funciones
+        f.ExecuteSql("INSERT INTO CRM_Eventos_Escenarios (numID, numIdEvento, strNombreEscen) VALUES (9801, 9801, 'ESCENARIO A')")
+        f.ExecuteSql("INSERT INTO CRM_Eventos_Contactos (numID, numIdEvento, strCargo) VALUES (9801, 9801, 'JEFE DE SALA')")
+        f.ExecuteSql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, bDiaCompletado) VALUES ('HR9801', 9801, 1)")
+        f.ExecuteSql("UPDATE ConfiguracionUsuarios SET bCopiarEan=1 WHERE numIdUsuario=1")
+        Llamar(New frmUtilidades, "cmdActuTodaBD_Click", Nothing, Nothing)
+        Assert.Equal("ESCENARIO A", Valor("SELECT strNombreEscen FROM CRM_Eventos_Escenarios WHERE numID=9801"))
+        Assert.Equal("JEFE DE SALA", Valor("SELECT strCargo FROM CRM_Eventos_Contactos WHERE numID=9801"))
+        Assert.True(CBool(Valor("SELECT bDiaCompletado FROM CRM_HojasRuta WHERE strNumHojaRuta='HR9801'")))
+        Assert.True(CBool(Valor("SELECT bCopiarEan FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
+    End Sub
+
     <Fact>
     Public Sub CerrarTodasLasVentanasCierraLasQueTienenNombre()
         Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
