@@ -359,8 +359,8 @@ Public Class AlquilerTests
         End Try
     End Sub
 
-    ' J137: 'Material Perdido': devolver al almacén deja la unidad disponible; facturar pide cliente y, con él, crea la factura del
-    ' artículo y lo saca del stock; eliminar lo quita de la lista.
+    ' J137: 'Material Perdido': devolver al almacén deja la unidad disponible; facturar pide cliente (uno que está en la ficha) y,
+    ' con él, crea la factura del artículo y lo saca del stock; eliminar lo quita de la lista.
     <Fact>
     Public Sub ElMaterialPerdidoSeDevuelveSeFacturaOSeElimina()
         Dim f = programa.Funciones
@@ -371,6 +371,8 @@ Public Class AlquilerTests
             f.EjecutarSqlParam("INSERT INTO AgendaPendienteDev (Id, fecPrevistaDevo, strNumAlbaran, numCdCliente, strNombre, strReferencia, strDescripcion, strEan, numCantidad, numCdAlmacen) " &
                                "VALUES (@p0, @p1, 'AV-PER', @p2, 'PERDIDAS SL', @p3, @p3, @p4, 1, 1)", f.ContadorPorMaximo("AgendaPendienteDev", "Id"), Today, o(2), o(0), o(1))
         Next
+        f.EjecutarSqlParam("INSERT INTO AgendaPendienteDev (Id, fecPrevistaDevo, strNumAlbaran, numCdCliente, strNombre, strReferencia, strDescripcion, strEan, numCantidad, numCdAlmacen) " &
+                           "VALUES (@p0, @p1, 'AV-BAJA', 902, 'CLIENTE DE BAJA', 'MESA', 'MESA', '', 1, 1)", f.ContadorPorMaximo("AgendaPendienteDev", "Id"), Today)
         Dim Almacen = Function(sRef As String, sCampo As String) CDbl(f.ConsultarSql("SELECT " & sCampo & " FROM Almacen1 WHERE IdArticulo=@p0", sRef).Rows(0)(0))
         Dim nDispoSilla = Almacen("SILLA", "nDisponibleEans"), nStockMesa = Almacen("MESA", "numStock")
         Dim lstMensajes As New List(Of String)
@@ -380,6 +382,11 @@ Public Class AlquilerTests
         Llamar(frmP, "cmdAgendPend_ItemClick", Nothing, Nothing)
         Dim frmA = frmP.MdiChildren.OfType(Of frmAgendaDev)().Single()
         Dim vista = CType(Miembro(frmA, "grdAgendaDevView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        ' Con un cliente que ya no está en la ficha, facturar avisa y no anula la línea (ni toca el stock); se elimina de la lista.
+        vista.FocusedRowHandle = vista.LocateByValue("strNumAlbaran", "AV-BAJA")
+        Llamar(frmA, "nbFacturar_ElementClick", Nothing, Nothing)
+        Assert.False(CBool(f.ConsultarSql("SELECT bAnulado FROM AgendaPendienteDev WHERE strNumAlbaran='AV-BAJA'").Rows(0)(0)))
+        Llamar(frmA, "nbEliminar_ElementClick", Nothing, Nothing)
         For Each o In {({"SILLA", "nbDevolverAlma_ElementClick"}), ({"CABLE", "nbFacturar_ElementClick"}), ({"MESA", "nbFacturar_ElementClick"}), ({"CABLE", "nbEliminar_ElementClick"})}
             vista.FocusedRowHandle = vista.LocateByValue("strReferencia", o(0))
             Llamar(frmA, o(1), Nothing, Nothing)
