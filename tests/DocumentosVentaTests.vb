@@ -344,6 +344,39 @@ Public Class DocumentosVentaTests
         Assert.Equal(56D, CDec(Fila("SELECT numTotalImporte FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0)))
     End Sub
 
+    ' Fórmula de descuento de una línea: Aceptar la guarda en la línea; cerrar la ventana sin aceptar deja la línea como estaba.
+    <Fact>
+    Public Sub FormulaDeDescuentoDeUnaLinea()
+        Dim ctlP = NuevoPresupuesto("2xSILLA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEditar")
+        Dim vista = Ctl(ctlP, "gridDetallesView")
+        vista.GetType().GetMethod("AlPulsarCelda", Todo).Invoke(vista, {0, vista.Columns("strReferencia"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0), False})
+        dicDialogos("frmFormulaDto") = Sub(f)
+                                           Ctl(f, "txtPorDto0").EditValue = 10
+                                           Ctl(f, "cmdAceptar").PerformClick()
+                                       End Sub
+        Llamar(ctlP, "cmdDescuentos_ElementClick", Nothing, Nothing)
+        Assert.Equal(" + 10%", Fila("SELECT strFormulaDto FROM ConPreClientes WHERE strNumPresupuesto=@p0", sPresu)(0))
+        dicDialogos("frmFormulaDto") = Sub(f) f.Close()
+        Llamar(ctlP, "cmdDescuentos_ElementClick", Nothing, Nothing)
+        dicDialogos.Remove("frmFormulaDto")
+        Assert.Equal(" + 10%", Fila("SELECT strFormulaDto FROM ConPreClientes WHERE strNumPresupuesto=@p0", sPresu)(0))
+    End Sub
+
+    ' Borrar la fecha de entrega de un presupuesto y validar anota en su historial la fecha que tenía, entre paréntesis.
+    <Fact>
+    Public Sub BorrarUnaFechaLaAnotaEnElHistorial()
+        Dim ctlP = NuevoPresupuesto("1xSILLA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Dim fecEntrega = CDate(Fila("SELECT fecFechaEntrega FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0))
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEditar")
+        Ctl(ctlP, "dtFechaDevol").EditValue = Nothing
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceValidar")
+        Dim lstHistorial = programa.Funciones.ConsultarSql("SELECT strDatos FROM Inciden WHERE nNumDocumento=@p0", sPresu).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))
+        Assert.Contains(lstHistorial, Function(s) s.Contains("Se Eliminó la Fecha de Entrega (" & Format(fecEntrega, "dd/MM/yyyy") & ")"))
+    End Sub
+
     ' Un formulario del programa abierto por la cinta de frmMain (su manejador) como hijo de la ventana principal.
     Private Function Cinta(sManejador As String, Optional sForm As String = "") As Form
         Llamar(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), sManejador, Nothing, Nothing)
