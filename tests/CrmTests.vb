@@ -664,6 +664,23 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
+    ' Pestaña Operarios: cambiar el operario de una fila (uno con apóstrofo en el apellido) deja su nombre y un solo gasto y una cita, del nuevo.
+    <Fact>
+    Public Sub OperarioCambiadoDejaUnSoloGastoYUnaCita()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        EventoConOperarios(917, "GALA917", New Date(2027, 2, 10))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre, strApellidos) VALUES (917, 'MARIA', 'O''NEIL')")
+        Dim frm = AbrirFicha(917)
+        IrAPestaña(frm, 6)
+        Dim vista = Ctl(Ctl(frm, "CtlGastosOperarios1"), "GridTecnicoslView")
+        vista.SetRowCellValue(Enumerable.Range(0, vista.DataRowCount).First(Function(i) CInt(vista.GetRowCellValue(i, "numCdOperario")) = 1), "numCdOperario", 917)
+        Assert.Equal("MARIA O'NEIL", CStr(Filas("SELECT strNomOperario FROM CRM_HojasRuta_Operarios WHERE numId=9171").Rows(0)(0)))
+        Assert.Equal({"917"}, Filas("SELECT numCdOperario FROM CRM_GastosEvento WHERE numIdHROperario=9171").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+        Assert.Equal(1, Filas("SELECT numId FROM CalendarioGeneral WHERE sTipoCita='OPERARIO EVENTO' AND nIdDocumento=9171").Rows.Count)
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
     ' Antigua Hojas de Ruta (J116): no sin fecha de inicio; crea la hoja de cada día del evento y Guardar HR graba su cabecera.
     <Fact>
     Public Sub HojasDeRutaAntiguasSeCreanYSeGuardan()
@@ -686,6 +703,20 @@ Public Class CrmTests
         Dim dt = Filas("SELECT fecDiaEvento, memIncidencias, strEvento FROM CRM_HojasRuta WHERE nIdEvento=916 ORDER BY fecDiaEvento")
         Assert.Equal(2, dt.Rows.Count)
         Assert.Equal({"FALTA ESCENARIO", "CONCIERTO916"}, {CStr(dt.Rows(0)(1)), CStr(dt.Rows(0)(2))})
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
+    ' Antigua Hojas de Ruta (J116): la lista de días tiene cada día del evento una vez, también el que ya es día de trabajo.
+    <Fact>
+    Public Sub HojasDeRutaAntiguasListanCadaDiaUnaVez()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        EventoConOperarios(917, "CONCIERTO917", New Date(2027, 2, 12))
+        Dim frm = AbrirFicha(917)
+        Dim lstDias As New List(Of String)
+        AlAbrir("frmHojaRutaCRM", Sub(f) lstDias.AddRange(CType(Ctl(Ctl(f, "CtlHojaRutaConResumen1"), "lstDiaEvento").Items, IEnumerable).Cast(Of Object)().Select(Function(o) o.ToString())))
+        Llamar(frm, "cmdHojaRuta_Click", frm, EventArgs.Empty)
+        Assert.Equal({"12/02/2027", "13/02/2027"}, lstDias)
         CerrarFicha(frm)
         tmr.Stop()
     End Sub

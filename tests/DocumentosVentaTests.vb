@@ -188,11 +188,64 @@ Public Class DocumentosVentaTests
         Assert.Single(programa.Funciones.ConsultarSql("SELECT strNumFactura FROM FacClientes WHERE strNumPresupuesto=@p0", sPresu).Rows)
     End Sub
 
+    ' La factura directa de un presupuesto no se lleva las líneas de una factura nueva que se está haciendo sin validar.
+    <Fact>
+    Public Sub FacturaDirectaDeUnPresupuestoNoSeLlevaLasLineasDeOtraFacturaSinValidar()
+        Dim ctlP = NuevoPresupuesto("2xSILLA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Dim ctlF = AbrirNuevo(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1")
+        AñadirLinea(ctlF, "1xMESA")
+        Pulsar(ctlP, "cmdCrearFacDePresu")
+        Dim sFactura As String = Fila("SELECT strNumFactura FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0)
+        Assert.Empty(programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacClientes WHERE strNumFactura=@p0 AND strReferencia='MESA'", sFactura).Rows)
+        Pulsar(Ctl(ctlF, "CtlBarraMtoGestion1"), "aceCancelar")
+    End Sub
+
     <Fact>
     Public Sub PedidoNuevoConLineas()
         Dim sNum As String = Ctl(NuevoDocumento(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1", "4xSILLA"), "txtNumeroDoc")
         Assert.Equal(48.4D, CDec(Fila("SELECT numTotalPedido FROM PedClientes WHERE strNumPedido=@p0", sNum)(0)))
         Assert.Equal(4D, CDec(Fila("SELECT numCantidad FROM ConPedClientes WHERE strNumPedido=@p0", sNum)(0)))
+    End Sub
+
+    ' Pedido nuevo de la serie de alquiler con eventos de 3 días: la devolución pasa de la fecha del pedido a 3 días después, y volver a elegir la serie no la mueve más.
+    <Fact>
+    Public Sub PedidoDeAlquilerNoMueveLaDevolucionAlVolverAElegirLaSerie()
+        Dim objConfi = CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones)
+        Dim nDias = objConfi.struConfiGeneral.DiasDuraEvento
+        objConfi.struConfiGeneral.DiasDuraEvento = 3
+        Try
+            Dim ctlPed = AbrirNuevo(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1")
+            Ctl(ctlPed, "TabCabecera").SelectedPageIndex = 0
+            Elegir(ctlPed, "slueSerie", "slueViewSerie", "sIdSerie", "L")
+            Elegir(ctlPed, "slueSerie", "slueViewSerie", "sIdSerie", "L")
+            Assert.Equal(CDate(Ctl(ctlPed, "dtFecha").EditValue).Date.AddDays(3), CDate(Ctl(ctlPed, "dtFechaDevol").EditValue).Date)
+            Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceCancelar")
+        Finally
+            objConfi.struConfiGeneral.DiasDuraEvento = nDias
+        End Try
+    End Sub
+
+    ' Cambio de serie de un pedido: si otro pedido ya tiene el número que da el contador de la nueva serie, se avisa y no se juntan.
+    <Fact>
+    Public Sub CambioDeSerieANumeroExistenteNoJuntaDosPedidos()
+        Dim ctlPed = NuevoDocumento(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1", "1xMESA")
+        Dim sNum As String = Ctl(ctlPed, "txtNumeroDoc")
+        Dim sAño As String = Mid(sNum, 2, 4)
+        ' Un pedido de la serie B con el siguiente número de su contador, escrito a mano.
+        Dim dtContador = programa.Funciones.ConsultarSql("SELECT * FROM Contadores WHERE NomTabla=@p0", "PedidoSVENTAS" & sAño)
+        Dim nSiguiente As Long = If(dtContador.Rows.Count > 0 AndAlso dtContador.Columns.Contains("B"), CLng(programa.Funciones.QuitarNuloN(dtContador.Rows(0)("B"))), 0) + 1
+        Dim sExiste As String = "B" & sAño & Format(nSiguiente, "000000")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO PedClientes (strNumPedido, strSerie, numCdCliente, strNomCliente, fecFecha) VALUES (@p0, 'B', 1, 'CLIENTE UNO', @p1)", sExiste, Today)
+        lstMensajes.Clear()
+        Ctl(ctlPed, "TabCabecera").SelectedPageIndex = 0
+        Llamar(ctlPed, "btnCambiarSerie_ItemClick", Nothing, Nothing)
+        Elegir(ctlPed, "slueSerie", "slueViewSerie", "sIdSerie", "B")
+        Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("El Número para Cambiar de Serie ya existe"))
+        Assert.NotNull(Fila("SELECT strNumPedido FROM PedClientes WHERE strNumPedido=@p0", sNum))
+        Assert.Single(programa.Funciones.ConsultarSql("SELECT strNumPedido FROM PedClientes WHERE strNumPedido=@p0", sExiste).Rows)
+        Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceCancelar")
     End Sub
 
     <Fact>
@@ -289,6 +342,39 @@ Public Class DocumentosVentaTests
         Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceValidar")
         Assert.Equal({20D, 20D}, programa.Funciones.ConsultarSql("SELECT numDto FROM ConPreClientes WHERE strNumPresupuesto=@p0", sPresu).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
         Assert.Equal(56D, CDec(Fila("SELECT numTotalImporte FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0)))
+    End Sub
+
+    ' Fórmula de descuento de una línea: Aceptar la guarda en la línea; cerrar la ventana sin aceptar deja la línea como estaba.
+    <Fact>
+    Public Sub FormulaDeDescuentoDeUnaLinea()
+        Dim ctlP = NuevoPresupuesto("2xSILLA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEditar")
+        Dim vista = Ctl(ctlP, "gridDetallesView")
+        vista.GetType().GetMethod("AlPulsarCelda", Todo).Invoke(vista, {0, vista.Columns("strReferencia"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0), False})
+        dicDialogos("frmFormulaDto") = Sub(f)
+                                           Ctl(f, "txtPorDto0").EditValue = 10
+                                           Ctl(f, "cmdAceptar").PerformClick()
+                                       End Sub
+        Llamar(ctlP, "cmdDescuentos_ElementClick", Nothing, Nothing)
+        Assert.Equal(" + 10%", Fila("SELECT strFormulaDto FROM ConPreClientes WHERE strNumPresupuesto=@p0", sPresu)(0))
+        dicDialogos("frmFormulaDto") = Sub(f) f.Close()
+        Llamar(ctlP, "cmdDescuentos_ElementClick", Nothing, Nothing)
+        dicDialogos.Remove("frmFormulaDto")
+        Assert.Equal(" + 10%", Fila("SELECT strFormulaDto FROM ConPreClientes WHERE strNumPresupuesto=@p0", sPresu)(0))
+    End Sub
+
+    ' Borrar la fecha de entrega de un presupuesto y validar anota en su historial la fecha que tenía, entre paréntesis.
+    <Fact>
+    Public Sub BorrarUnaFechaLaAnotaEnElHistorial()
+        Dim ctlP = NuevoPresupuesto("1xSILLA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Dim fecEntrega = CDate(Fila("SELECT fecFechaEntrega FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0))
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEditar")
+        Ctl(ctlP, "dtFechaDevol").EditValue = Nothing
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceValidar")
+        Dim lstHistorial = programa.Funciones.ConsultarSql("SELECT strDatos FROM Inciden WHERE nNumDocumento=@p0", sPresu).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))
+        Assert.Contains(lstHistorial, Function(s) s.Contains("Se Eliminó la Fecha de Entrega (" & Format(fecEntrega, "dd/MM/yyyy") & ")"))
     End Sub
 
     ' Un formulario del programa abierto por la cinta de frmMain (su manejador) como hijo de la ventana principal.

@@ -66,6 +66,9 @@ Partial Public Class DocumentosVentaTests
         Dim g = Rejilla(Ctl(ctlM, "GridControl"))
         Dim Celda = Function(r As DataGridViewRow, sCampo As String) CStr(r.Cells(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = sCampo).Index).FormattedValue)
         Assert.Equal({"MESA", "SILLA"}, g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Celda(r, "strNumFactura") = sFactura).Select(Function(r) Celda(r, "strReferencia")).OrderBy(Function(x) x))
+        ' Con los documentos vinculados, las mismas líneas (la factura tiene dos).
+        Pulsar(ctlM, "cmdIncluirVinculos")
+        Assert.Equal({"MESA", "SILLA"}, g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Celda(r, "strNumFactura") = sFactura).Select(Function(r) Celda(r, "strReferencia")).OrderBy(Function(x) x))
         frm.Close()
     End Sub
 
@@ -216,5 +219,42 @@ Partial Public Class DocumentosVentaTests
         Assert.Contains("(SILLA)", sContenido)
         Assert.True(bCerrada)
         Assert.Equal(0.0, CDbl(Fila("SELECT SUM(numUltimasDev) FROM OrdenesCargaEAN WHERE strNumPedido=@p0", sPedido)(0)))
+    End Sub
+
+    ' Aplicar Descuentos de la línea de la factura: la fórmula aceptada (10 %) queda en la línea; el cuadro cerrado sin fórmula
+    ' no la toca.
+    <Fact>
+    Public Sub DescuentoPorFormulaEnLaLineaDeLaFactura()
+        Dim ctlF = NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA")
+        Dim vista = Ctl(ctlF, "gridDetallesView")
+        Dim Linea = Function() CDbl(vista.GetFocusedRowCellValue("numDto")) & "|" & CStr(Fila("SELECT strFormulaDto FROM ConFacClientes WHERE nIdConFacCliente=@p0", CLng(vista.GetFocusedRowCellValue("nIdConFacCliente")))(0)).Trim()
+        EnDialogo("frmFormulaDto", Sub(frm)
+                                       Ctl(frm, "txtPorDto0").EditValue = 10
+                                       Ctl(frm, "cmdAceptar").PerformClick()
+                                   End Sub)
+        Pulsar(ctlF, "cmdDescuentos")
+        Assert.Null(exDialogo)
+        Assert.Equal("10|+ 10%", Linea())
+        EnDialogo("frmFormulaDto", Sub(frm) Exit Sub)
+        Pulsar(ctlF, "cmdDescuentos")
+        Assert.Equal("10|+ 10%", Linea())
+    End Sub
+
+    ' Cambio de Serie cancelado y Eliminar: la factura no queda bloqueada por el usuario (los demás podrían no abrirla).
+    <Fact>
+    Public Sub CambioDeSerieCanceladoYFacturaEliminadaNoQuedanBloqueadas()
+        Dim Bloqueada = Function(sNum As String) Fila("SELECT strRegistro FROM Bloqueos WHERE strTabla='FacClientes' AND strRegistro=@p0", sNum) IsNot Nothing
+        Dim ctlF = NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA")
+        Dim sFactura As String = Ctl(ctlF, "txtNumeroDoc")
+        Llamar(ctlF, "btnCambiarSerie_ElementClick", Nothing, Nothing)
+        Ctl(ctlF, "slueSerie").ClosePopup()
+        Assert.True(Bloqueada(sFactura))
+        Pulsar(Ctl(ctlF, "CtlBarraMtoGestion1"), "aceCancelar")
+        Assert.False(Bloqueada(sFactura))
+        ctlF = NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA")
+        sFactura = Ctl(ctlF, "txtNumeroDoc")
+        Pulsar(Ctl(ctlF, "CtlBarraMtoGestion1"), "aceEliminar")
+        Assert.Null(Fila("SELECT strNumFactura FROM FacClientes WHERE strNumFactura=@p0", sFactura))
+        Assert.False(Bloqueada(sFactura))
     End Sub
 End Class

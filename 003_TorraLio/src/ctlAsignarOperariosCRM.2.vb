@@ -342,6 +342,7 @@ Partial Public Class ctlAsignarOperariosCRM
         End If
 
         contGr = 0
+        If String.IsNullOrEmpty(sCondGr) Then sCondGr = "1=0"
         sSql = " SELECT CRM_Eventos.strNombreCliente, CRM_HojasRuta.strNumHojaRuta, CRM_HojasRuta.fecDiaEvento, CRM_HojasRuta.memObservaciones, CRM_HojasRuta.nIdEvento
                     FROM CRM_HojasRuta LEFT OUTER JOIN CRM_Eventos ON CRM_HojasRuta.nIdEvento = CRM_Eventos.numID WHERE " & sCondGr
 
@@ -454,16 +455,16 @@ Partial Public Class ctlAsignarOperariosCRM
         If objFunciones.QuitarNuloN(dr.numID) = 0 Then Exit Sub
         frmSubEventos = New frmAltaEventoCRM
 
-        frmAltaEventoCRM.nIdEvento = dr.numID
+        frmSubEventos.nIdEvento = dr.numID
 
-        frmAltaEventoCRM.ShowDialog()
+        frmSubEventos.ShowDialog()
 
-        If frmAltaEventoCRM.bEditar = True Then
+        If frmSubEventos.bEditar = True Then
             CargaEventos()
         End If
 
-        objFunciones.DisposeAll(frmAltaEventoCRM)
-        frmAltaEventoCRM.Dispose()
+        objFunciones.DisposeAll(frmSubEventos)
+        frmSubEventos.Dispose()
     End Sub
 
 End Class
