@@ -136,7 +136,6 @@ Partial Public Class ctlEnviarMaterialAlquilado
             frmEspacios.nbConversa.Visible = False
             frmEspacios.nbIncidencias.Visible = False
             frmEspacios.ShowDialog()
-            frmEspacios.Dispose()
             objSlueGrid.CargarEspaciosCustom(slueEspacioView, slueEspacio)
         End If
     End Sub
@@ -250,7 +249,6 @@ Partial Public Class ctlEnviarMaterialAlquilado
         frm.Text = "Evento: " & grdEventosView.GetFocusedRowCellValue("sLugar")
         frm.MostrarSeguimiento(nId, "CRM")
         frm.ShowDialog()
-        frm.Dispose()
     End Sub
     Private Sub OnEvento(sender As Object, args As DevExpress.XtraGrid.Views.Tile.TileViewHtmlElementMouseEventArgs)
         Dim nId As Long = grdEventosView.GetFocusedRowCellValue("numID")

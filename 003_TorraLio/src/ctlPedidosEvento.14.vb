@@ -317,7 +317,6 @@ Partial Public Class ctlPedidosEvento
                         Dim frmAuxPresu As New frmSelecPresuPedido
                         frmAuxPresu.sNumPedido = txtNumeroDoc
                         frmAuxPresu.ShowDialog()
-                        frmAuxPresu.Dispose()
                         InsertarLineaPresupuesto(txtNumeroDoc, nIdLinea, sNumPresuIgualar, chkAlquiler.Checked)
                     End If
                 End If

@@ -192,7 +192,6 @@ Partial Public Class ctlPedidosEvento
 
             txtPorDto.EditValue = vfrmFormulaDto.txtDtoReal.EditValue
             sFormulaDto = vfrmFormulaDto.txtFormula.Text
-            vfrmFormulaDto.Dispose()
         End If
     End Sub
     Private Sub txtPrecio_KeyDown(sender As Object, e As KeyEventArgs) Handles txtPrecio.KeyDown

@@ -34,7 +34,6 @@ Partial Public Class ctlPedidosEvento
         ' closes it.
         CerrarFrmEspere()
         frmPertenencias.ShowDialog()
-        frmPertenencias.Dispose()
     End Sub
 
     Private Sub nbConversa_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbConversa.ElementClick

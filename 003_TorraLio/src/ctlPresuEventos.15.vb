@@ -115,7 +115,6 @@ Partial Public Class ctlPresuEventos
             NewFrm.ShowDialog()
             txtPorDto.EditValue = NewFrm.txtDtoReal.EditValue
             sFormulaDto = NewFrm.txtFormula.Text
-            NewFrm.Dispose()
         End If
     End Sub
 
@@ -248,7 +247,6 @@ Partial Public Class ctlPresuEventos
                             NewForm.frm = Me
                             NewForm.scBuscarAltas.Text = txtReferencia.Text
                             NewForm.ShowDialog()
-                            NewForm.Dispose()
                             Call MostrarDetalles()
                             Call MostrarTotales()
                             txtCantidad.Focus()
@@ -312,7 +310,6 @@ Partial Public Class ctlPresuEventos
                             NewForm.frm = Me
                             NewForm.scBuscarAltas.Text = txtReferencia.Text
                             NewForm.ShowDialog()
-                            NewForm.Dispose()
                             Call MostrarDetalles()
                             Call MostrarTotales()
                             txtCantidad.Focus()

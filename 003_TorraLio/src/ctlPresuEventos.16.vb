@@ -55,7 +55,6 @@ Partial Public Class ctlPresuEventos
                 frm.lblCli.Text = slueNombre.Text
                 frm.nCdCli = txtCodigo.EditValue
                 frm.ShowDialog()
-                frm.Dispose()
             End If
             ' Any invoice that already points to this quote blocks full invoicing. Partial
             ' invoices go through the other create-invoice button.
@@ -357,7 +356,6 @@ Partial Public Class ctlPresuEventos
             Frm.nCoef = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
         End If
         Frm.ShowDialog()
-        Frm.Dispose()
         ' Prices are recalculated for every line of the document, not only the imported ones.
         sSql = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, numPrecio, numDto, " &
                "numCoeficiente, numDiasAlq, numPrecioCoste, numPorBene " &
@@ -381,16 +379,12 @@ Partial Public Class ctlPresuEventos
         nRow = gridDetallesView.FocusedRowHandle
         nIdCon = gridDetallesView.GetFocusedRowCellValue("nIdConPreCliente")
         FrmDto = New frmFormulaDto
-        If FrmDto.ShowDialog() <> DialogResult.OK Then
-            FrmDto.Dispose()
-            Exit Sub
-        End If
+        If FrmDto.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' The formula is written straight to the table. The resulting discount is only set in the
         ' grid row.
         objFunciones.ExecuteSql("UPDATE ConPreClientes SET strFormulaDto='" & FrmDto.txtFormula.Text.Replace("'", "''") & "' WHERE nIdConPreCliente=" & nIdCon)
         gridDetallesView.SetRowCellValue(gridDetallesView.FocusedRowHandle, "numDto", FrmDto.txtDtoReal.EditValue)
         gridDetallesView.SetRowCellValue(gridDetallesView.FocusedRowHandle, "strFormulaDto", FrmDto.txtFormula.Text)
-        FrmDto.Dispose()
         gridDetallesView.FocusedRowHandle = nRow
     End Sub
 End Class

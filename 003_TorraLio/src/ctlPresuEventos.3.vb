@@ -108,7 +108,6 @@ Partial Public Class ctlPresuEventos
                 frm.bAlquiler = chkAlquiler.Checked
 
                 frm.ShowDialog()
-                frm.Dispose()
 
                 ' Lines are reloaded after the returns dialog closes so returned quantities show
                 ' at once.
@@ -144,7 +143,6 @@ Partial Public Class ctlPresuEventos
                                                                             gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "fecFechaFin"),
                                                                             0)
                 DisponibilidadMultiAlmacen.ShowDialog()
-                DisponibilidadMultiAlmacen.Dispose()
 
         End Select
 
