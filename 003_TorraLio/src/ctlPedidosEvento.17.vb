@@ -367,15 +367,17 @@ Partial Public Class ctlPedidosEvento
         objfrm.sRegimen = cboRegiIva.Text
         objfrm.nAlma = slueAlmacen.EditValue
         objfrm.bAlquiler = chkAlquiler.Checked
-        ' For packs the day count is computed without the IsDate check used by the technician and
-        ' transport handlers, and it does not depend on chkAlquiler.
-        objfrm.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue,
+        ' The day count needs both dates, as in the technician and transport handlers; it does
+        ' not depend on chkAlquiler.
+        If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+            objfrm.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue,
                                        dtFechaDevol.EditValue) + 1
-        ' The coefficient lookup is set to the day count, and that value is handed to the pack
-        ' dialog.
-        slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue,
+            ' The coefficient lookup is set to the day count, and that value is handed to the pack
+            ' dialog.
+            slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue,
                                        dtFechaDevol.EditValue) + 1
-        objfrm.numCoeficiente = slueCoeficientes.EditValue
+        End If
+        objfrm.numCoeficiente = objFunciones.QuitarNuloN(slueCoeficientes.EditValue)
         objfrm.fecFechaInicio = dtFechaInicio.EditValue
         objfrm.fecFechaFin = dtFechaDevol.EditValue
         objfrm.ShowDialog()

@@ -162,9 +162,11 @@ Partial Public Class ctlPresuEventos
         oFrm.nAlma = slueAlmacen.EditValue
         oFrm.bAlquiler = chkAlquiler.Checked
 
-        oFrm.numDiasAlq = CLng(DateDiff("d", dtFechaInicio.EditValue, dtFechaDevol.EditValue)) + 1
-        slueCoeficientes.EditValue = CLng(DateDiff("d", dtFechaInicio.EditValue, dtFechaDevol.EditValue)) + 1
-        oFrm.numCoeficiente = slueCoeficientes.EditValue
+        If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+            oFrm.numDiasAlq = CLng(DateDiff("d", dtFechaInicio.EditValue, dtFechaDevol.EditValue)) + 1
+            slueCoeficientes.EditValue = CLng(DateDiff("d", dtFechaInicio.EditValue, dtFechaDevol.EditValue)) + 1
+        End If
+        oFrm.numCoeficiente = objFunciones.QuitarNuloN(slueCoeficientes.EditValue)
         oFrm.fecFechaInicio = dtFechaInicio.EditValue
         oFrm.fecFechaFin = dtFechaDevol.EditValue
 

@@ -67,7 +67,9 @@ Partial Public Class frmAlbaranesClientes
             If CtlDisponibilidad1.AnalizarDisponibilidadReferencia(txtReferencia.Text, dtInicio.EditValue, dtFin.EditValue, txtCantidad.EditValue, slueAlmacen.EditValue) Then 'no puede reservar
                 If objConfiguracion.struConfiGeneral.BloquearPreDispo Then
                     objMsgBoxVoz.Show("No se Puede Añadir esta Referencia", False, False, False, "Consulte la Disponibilidad del Material para las Fechas Solicitadas", "")
-                    btnOK.Visible = False
+                    btnOK.Enabled = True
+                    txtReferencia.Focus()
+                    Exit Sub
                 End If
             End If
         End If
@@ -128,6 +130,7 @@ Partial Public Class frmAlbaranesClientes
         objTecnicosAuxiliares.Width = 500
         objTecnicosAuxiliares.Height = 600
         objTecnicosAuxiliares.ShowDialog()
+        If objTecnicosAuxiliares.sDescriTecnico = "" Then Exit Sub
 
         Dim sSQL As String
         Dim sSqlB As String
@@ -386,9 +389,11 @@ Partial Public Class frmAlbaranesClientes
         objNewFrm.sRegimen = cboRegiIva.Text
         objNewFrm.nAlma = slueAlmacen.EditValue
         objNewFrm.bAlquiler = chkAlquiler.Checked
-        objNewFrm.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
-        slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
-        objNewFrm.numCoeficiente = slueCoeficientes.EditValue
+        If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+            objNewFrm.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+            slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+        End If
+        objNewFrm.numCoeficiente = objFunciones.QuitarNuloN(slueCoeficientes.EditValue)
         objNewFrm.fecFechaInicio = dtFechaInicio.EditValue
         objNewFrm.fecFechaFin = dtFechaDevol.EditValue
 
