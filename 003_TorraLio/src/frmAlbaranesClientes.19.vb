@@ -460,6 +460,15 @@ btnActuFechas.Click
         RenumerarLineas(True)
         MostrarDetalles()
 
+        If bIntrRefPosicion = False Then
+            For nFila As Integer = 0 To gridDetallesView.RowCount - 1
+                If objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nFila, "nIdConAlbCliente")) = Contador Then
+                    nRowInser = nFila
+                    Exit For
+                End If
+            Next
+        End If
+
         gridDetallesView.FocusedRowHandle = nRowInser
 
     End Sub
