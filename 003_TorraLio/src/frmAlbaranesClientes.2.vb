@@ -277,7 +277,7 @@ Partial Public Class frmAlbaranesClientes
                 e.Appearance.Font = New Font(CStr(view.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(view.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
 
-            If CInt(view.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 Dim lcolor As Long = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFuente"))
 
                 ' Only this one value skips Color.FromArgb. It gets a fixed colour for the

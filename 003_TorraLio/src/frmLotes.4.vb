@@ -149,7 +149,7 @@ Partial Public Class frmLotes
             If objFunciones.QuitarNulo(grdVentanaGrid.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then
                 e.Appearance.Font = New Drawing.Font(CStr(grdVentanaGrid.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
-            If CInt(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 Dim nColor As Long = objFunciones.QuitarNuloN(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numColorFuente"))
                 If nColor <> -16777220 Then
                     e.Appearance.ForeColor = Color.FromArgb(nColor)
