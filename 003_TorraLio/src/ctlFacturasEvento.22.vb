@@ -346,11 +346,11 @@ Partial Public Class ctlFacturasEvento
 
         frmVentana.CtlDocumentosVinculos.tnpDocCliente.Visible = False
         frmVentana.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
-        frmVentana.CtlDocumentosVinculos.nCodCliPro = txtCodigo.EditValue
+        frmVentana.CtlDocumentosVinculos.nCodCliPro = objFunciones.QuitarNuloN(txtCodigo.EditValue)
         frmVentana.CtlDocumentosVinculos.sFiltro = " WHERE FacClientes.strNumFactura='" & Replace(txtNumeroDoc, "'", "''") & "'"
         frmVentana.CtlDocumentosVinculos.sFiltroDetalles = " WHERE ConAlbClientes.numCantidad<>ConAlbClientes.numServidas AND AlbClientes.numCdCliente=" & txtCodigo.EditValue
         frmVentana.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
-        frmVentana.CtlDocumentosVinculos.nCodCliPro = txtCodigo.EditValue
+        frmVentana.CtlDocumentosVinculos.nCodCliPro = objFunciones.QuitarNuloN(txtCodigo.EditValue)
         frmVentana.CtlDocumentosVinculos.chkArchivados.Checked = False
         frmVentana.CtlDocumentosVinculos.FacturaV()
         frmVentana.CtlDocumentosVinculos.BandedGridView1.OptionsBehavior.Editable = False

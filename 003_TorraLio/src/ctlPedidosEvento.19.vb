@@ -25,7 +25,7 @@ Partial Public Class ctlPedidosEvento
         ' string literal.
         frmPertenencias.CtlDocumentosVinculos.sFiltro = " WHERE PedClientes.strNumPedido='" & Replace(txtNumeroDoc, "'", "''") & "'"
         frmPertenencias.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
-        frmPertenencias.CtlDocumentosVinculos.nCodCliPro = CLng(txtCodigo.EditValue)
+        frmPertenencias.CtlDocumentosVinculos.nCodCliPro = CLng(objFunciones.QuitarNuloN(txtCodigo.EditValue))
         frmPertenencias.CtlDocumentosVinculos.InicializaRejillaPedidoV()
         frmPertenencias.CtlDocumentosVinculos.BandedGridView1.OptionsBehavior.Editable = False
         frmPertenencias.CtlDocumentosVinculos.cmdSoloPend.Visible = False

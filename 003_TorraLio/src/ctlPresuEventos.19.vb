@@ -385,7 +385,7 @@ Partial Public Class ctlPresuEventos
 
             frmDocVincuP.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
 
-            frmDocVincuP.CtlDocumentosVinculos.nCodCliPro = txtCodigo.EditValue
+            frmDocVincuP.CtlDocumentosVinculos.nCodCliPro = objFunciones.QuitarNuloN(txtCodigo.EditValue)
 
             frmDocVincuP.CtlDocumentosVinculos.InicializaRejillaPresupuestosV()
 

@@ -27,8 +27,8 @@ Partial Public Class frmAlbaranesClientes
         VinculosPresupuesto.CtlDocumentosVinculos.tnpDocCliente.Visible = False
 
         VinculosPresupuesto.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
-        ' txtCodigo must hold a number. An empty text or DBNull makes CLng throw.
-        VinculosPresupuesto.CtlDocumentosVinculos.nCodCliPro = CLng(txtCodigo.EditValue)
+        ' An empty customer code counts as 0, so the wait form above is always closed below.
+        VinculosPresupuesto.CtlDocumentosVinculos.nCodCliPro = CLng(objFunciones.QuitarNuloN(txtCodigo.EditValue))
         ' Apostrophes are doubled so the number stays a single SQL string literal.
         VinculosPresupuesto.CtlDocumentosVinculos.sFiltro = " WHERE AlbClientes.strNumAlbaran='" & Replace(txtNumeroDoc, "'", "''") & "'"
         VinculosPresupuesto.CtlDocumentosVinculos.InicializaRejillaAlbaranV()

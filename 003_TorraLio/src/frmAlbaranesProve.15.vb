@@ -30,7 +30,7 @@ Partial Public Class frmAlbaranesProve
         f.CtlDocumentosVinculos.cmdIncluirVinculos.Appearance.ForeColor = Color.White
         f.CtlDocumentosVinculos.tnpDocCliente.Visible = False
         f.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
-        f.CtlDocumentosVinculos.nCodCliPro = txtCodigo.EditValue
+        f.CtlDocumentosVinculos.nCodCliPro = ModInicio.objFunciones.QuitarNuloN(txtCodigo.EditValue)
         ' Single quotes in the document number are doubled so the number stays one SQL string
         ' literal inside the filter.
         f.CtlDocumentosVinculos.sFiltro = " WHERE AlbProveedores.strNumAlbaran='" & Replace(txtNumeroDoc, "'", "''") & "'"

@@ -227,7 +227,7 @@ Partial Public Class frmFacturasProve
         frmDoc.CtlDocumentosVinculos.cmdIncluirVinculos.Appearance.BackColor = Color.LimeGreen
         frmDoc.CtlDocumentosVinculos.cmdIncluirVinculos.Appearance.ForeColor = Color.White
         frmDoc.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
-        frmDoc.CtlDocumentosVinculos.nCodCliPro = txtCodigo.EditValue
+        frmDoc.CtlDocumentosVinculos.nCodCliPro = objFunciones.QuitarNuloN(txtCodigo.EditValue)
         frmDoc.CtlDocumentosVinculos.sFiltro = " WHERE FacProveedores.strNumFactura='" & Replace(txtNumeroDoc, "'", "''") & "'"
         frmDoc.CtlDocumentosVinculos.FacturaC()
         frmDoc.CtlDocumentosVinculos.BandedGridView1.OptionsBehavior.Editable = False

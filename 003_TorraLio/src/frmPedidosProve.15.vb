@@ -461,7 +461,7 @@ Partial Public Class frmPedidosProve
             frm.CtlDocumentosVinculos.tnpDocCliente.Visible = False
             ' The link grid is filtered to this order only and opened read-only.
             frm.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
-            frm.CtlDocumentosVinculos.nCodCliPro = txtCodigo.EditValue
+            frm.CtlDocumentosVinculos.nCodCliPro = objFunciones.QuitarNuloN(txtCodigo.EditValue)
             frm.CtlDocumentosVinculos.sFiltro = " WHERE PedProveedores.strNumPedido='" & Replace(txtNumeroDoc, "'", "''") & "'"
 
             frm.CtlDocumentosVinculos.InicializaRejillaPedidoC()

@@ -337,7 +337,7 @@ Partial Public Class frmPresupuestosProve
         frm.CtlDocumentosVinculos.cmdIncluirVinculos.Appearance.BackColor = Color.LimeGreen
         frm.CtlDocumentosVinculos.cmdIncluirVinculos.Appearance.ForeColor = Color.White
         frm.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
-        frm.CtlDocumentosVinculos.nCodCliPro = txtCodigo.EditValue
+        frm.CtlDocumentosVinculos.nCodCliPro = objFunciones.QuitarNuloN(txtCodigo.EditValue)
         ' The filter limits the linked-documents grid to this quote.
         frm.CtlDocumentosVinculos.sFiltro = " WHERE PreProveedores.strNumPresupuesto='" & Replace(txtNumeroDoc, "'", "''") & "'"
         frm.CtlDocumentosVinculos.InicializaRejillaPresupuestosC()
