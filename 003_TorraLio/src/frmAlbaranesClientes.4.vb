@@ -315,15 +315,13 @@ Partial Public Class frmAlbaranesClientes
 
         ' This repeats the expense-column visibility on every load, because the block above runs
         ' only once and chkGastosGenerales can change afterwards.
-        If chkGastosGenerales.Checked Then
-            If Not objConfiguracion.struConfiUsuarios.bNoVerPrecios Then
-                If chkGastosGenerales.Checked Then
-                    Me.gridDetallesView.Columns("numPorDtoGasto1").Visible = True
-                    Me.gridDetallesView.Columns("numPorDtoGasto2").Visible = True
-                Else
-                    Me.gridDetallesView.Columns("numPorDtoGasto1").Visible = False
-                    Me.gridDetallesView.Columns("numPorDtoGasto2").Visible = False
-                End If
+        If Not objConfiguracion.struConfiUsuarios.bNoVerPrecios Then
+            If chkGastosGenerales.Checked Then
+                Me.gridDetallesView.Columns("numPorDtoGasto1").Visible = True
+                Me.gridDetallesView.Columns("numPorDtoGasto2").Visible = True
+            Else
+                Me.gridDetallesView.Columns("numPorDtoGasto1").Visible = False
+                Me.gridDetallesView.Columns("numPorDtoGasto2").Visible = False
             End If
         End If
 
@@ -332,7 +330,11 @@ Partial Public Class frmAlbaranesClientes
         ' The next line number comes from the last row handle, not from the stored
         ' nNumLineaDocumento values. With 5 rows the last handle is 4, so the next number is 5.
         ' The sort is cleared at the start of the load, so the rows stay in the query's order.
-        nNumLineaDocumento = gridDetallesView.FocusedRowHandle + 1
+        If gridDetallesView.IsValidRowHandle(gridDetallesView.FocusedRowHandle) Then
+            nNumLineaDocumento = gridDetallesView.FocusedRowHandle + 1
+        Else
+            nNumLineaDocumento = gridDetallesView.RowCount
+        End If
     End Sub
 
     ''' <summary>
