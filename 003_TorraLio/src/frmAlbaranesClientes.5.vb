@@ -83,7 +83,7 @@ Partial Public Class frmAlbaranesClientes
         nPrecio = objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numPrecio"))
         nIdAlbaran = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "nIdConAlbCliente"))
         cNumPedido = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPedido"))
-        nIdPedido = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "nIdConPedCliente"))
+        nIdPedido = objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdConPedCliente"))
         fDto = objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numDto"))
         fImporte = objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numImporte"))
 
@@ -145,8 +145,8 @@ Partial Public Class frmAlbaranesClientes
                 If .GetSelectedRows(Contador) >= 0 Then
                     nFila = .GetSelectedRows(Contador)
                     Dim strReferencia As String = objFunciones.QuitarNulo(.GetRowCellValue(nFila, "strReferencia"))
-                    Dim numLeidas As Integer = .GetRowCellValue(nFila, "numLeidas")
-                    Dim numServidas As Integer = .GetRowCellValue(nFila, "numServidas")
+                    Dim numLeidas As Integer = objFunciones.QuitarNuloN(.GetRowCellValue(nFila, "numLeidas"))
+                    Dim numServidas As Integer = objFunciones.QuitarNuloN(.GetRowCellValue(nFila, "numServidas"))
                     Dim strDescripcion As String = objFunciones.QuitarNulo(.GetRowCellValue(nFila, "strDescripcion"))
                     Dim bolControlFacturacion As Boolean = True
                     If strReferencia = "." Then
