@@ -237,6 +237,10 @@ Partial Public Class frmAlbaranesClientes
                 txtNumero.EditValue = 0
 
                 txtNumero.EditValue = objFunciones.Contador("ALBARANESVENTAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                If CInt(txtNumero.EditValue) = 0 Then
+                    bNoCerrar = False
+                    Exit Sub
+                End If
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), txtNumero.EditValue)
 
                 Call CambiarSerie(sAntiguo, txtNumeroDoc, "AlbClientes", "ConAlbClientes", "strNumAlbaran", "Alb Ven")
