@@ -108,7 +108,7 @@ Partial Public Class ctlPresuEventos
     Public Sub ComprobarBotonDoc()
         Dim i As Integer
         For i = 0 To gridDetallesView.RowCount
-            If CSng(gridDetallesView.GetRowCellValue(i, "numServidas")) <> CSng(gridDetallesView.GetRowCellValue(i, "numCantidad")) Then
+            If CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(i, "numServidas"))) <> CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(i, "numCantidad"))) Then
                 nbCrearVariosPed.Visible = True
                 cmdFacturarDoc.Visible = True
                 cmdCrearFacDePresu.Visible = True

@@ -72,7 +72,7 @@ Partial Public Class frmAlbaranesClientes
         For n = 0 To nRow
             ' The invoice button stays visible as soon as one line has a served quantity different
             ' from its quantity.
-            If CSng(gridDetallesView.GetRowCellValue(n, "numServidas")) <> CSng(gridDetallesView.GetRowCellValue(n, "numCantidad")) Then
+            If CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(n, "numServidas"))) <> CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(n, "numCantidad"))) Then
                 cmdFacturarDoc.Visible = True
                 cmdFacturarDoc.Caption = "Crear Factura"
                 Exit For

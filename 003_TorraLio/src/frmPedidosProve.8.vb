@@ -13,7 +13,7 @@ Partial Public Class frmPedidosProve
         ' The button shows as soon as one line has numServidas different from numCantidad, and it
         ' stays hidden only when every checked line matches.
         For i = 0 To n
-            If CSng(gridDetallesView.GetRowCellValue(i, "numServidas")) <> CSng(gridDetallesView.GetRowCellValue(i, "numCantidad")) Then
+            If CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(i, "numServidas"))) <> CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(i, "numCantidad"))) Then
                 cmdFacturarDoc.Visible = True
                 Exit For
             Else

@@ -400,7 +400,7 @@ Partial Public Class frmPresupuestosProve
         ' The invoice button ends visible as soon as a row has a served quantity different from
         ' its ordered quantity. If every compared row matches, it ends hidden.
         For icount As Integer = 0 To iNumRows
-            If CSng(gridDetallesView.GetRowCellValue(icount, "numServidas")) <> CSng(gridDetallesView.GetRowCellValue(icount, "numCantidad")) Then
+            If CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(icount, "numServidas"))) <> CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(icount, "numCantidad"))) Then
                 cmdFacturarDoc.Visible = True
                 Exit For
             Else
