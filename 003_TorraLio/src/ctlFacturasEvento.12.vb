@@ -66,7 +66,7 @@ Partial Public Class ctlFacturasEvento
             End If
             objFunciones.ExecuteSql(sQuery)
         Next
-        If gridDetallesView.RowCount > 20 Then CerrarFrmEspere()
+        If gridDetallesView.RowCount > 40 Then CerrarFrmEspere()
         ' Passing True keeps line-moving mode and drag settings as they are.
         If Not bNoSalirModo Then
             bMoverLineasActivado = False

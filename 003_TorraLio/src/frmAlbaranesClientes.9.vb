@@ -41,9 +41,9 @@ Partial Public Class frmAlbaranesClientes
                     objDisponibilidad.CrearDisponibilidad("Pedido", drPed.Item("strNumPedido"), drPed.Item("strReferencia"), drPed.Item("nIdConPedCliente"),
                     drPed.Item("numCdAlmacen"), drPed.Item("fecFechaInicio"), drPed.Item("fecFechaFin"), drPed.Item("numCantidad") - drPed.Item("numServidas"), "CREAR")
                 End If
-                ' These quantities come from the row read before the UPDATE above.
+                ' The served quantity comes from the row read before the UPDATE above.
                 objDisponibilidad.CrearDisponibilidad("Albarán", txtNumeroDoc, dr.Item("strReferencia"), dr.Item("nIdConAlbCliente"),
-                dr.Item("numCdAlmacen"), dr.Item("fecFechaInicio"), dr.Item("fecFechaFin"), dr.Item("numCantidad") - dr.Item("numServidas"), "MODIFICAR")
+                dr.Item("numCdAlmacen"), dr.Item("fecFechaInicio"), dr.Item("fecFechaFin"), nCantidad - dr.Item("numServidas"), "MODIFICAR")
 
                 sSql = "SELECT  strReferencia, numCantidad, numServidas, numCdAlmacen, fecFechaInicio, fecFechaFin, strNumPedido, nIdConPedCliente " &
                     "FROM ConPedClientes WHERE strNumPedido = '" & TextoSql(dr.Item("sNumPedido")) & "' AND nIdConPedCliente=" & dr.Item("nIdConPedCliente")
@@ -88,7 +88,7 @@ Partial Public Class frmAlbaranesClientes
         Next nPos
         If bNoSalirModo = False Then
         End If
-        If gridDetallesView.RowCount > 20 Then CerrarFrmEspere()
+        If gridDetallesView.RowCount > 40 Then CerrarFrmEspere()
         ' With bNoSalirModo set, move-lines mode stays active after renumbering.
         If bNoSalirModo = False Then
             bMoverLineasActivado = False
