@@ -122,7 +122,7 @@ Partial Public Class ctlPedidosEvento
                     ' ArticulosImagen, but only when that table has no row for the reference yet.
                     ' Its path is then cleared, so later loads take the image from the table.
                     If File.Exists(dr.Item("strRutaImagen")) = True Then
-                        picImage.Image = Image.FromFile(objFunciones.QuitarNulo(dr.Item("strRutaImagen")))
+                        picImage.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(objFunciones.QuitarNulo(dr.Item("strRutaImagen")))))
                         picImage.Visible = True
                         Dim sReferencia As String
                         sReferencia = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1)

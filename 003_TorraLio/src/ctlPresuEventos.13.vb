@@ -131,7 +131,7 @@ Partial Public Class ctlPresuEventos
                 bExiste = File.Exists(dr.Item("strRutaImagen"))
                 If bExiste = True Then
                     ' Image.FromFile keeps the file locked until the image is disposed.
-                    picImage.Image = System.Drawing.Image.FromFile(objFunciones.QuitarNulo(dr.Item("strRutaImagen")))
+                    picImage.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(objFunciones.QuitarNulo(dr.Item("strRutaImagen")))))
                     picImage.Visible = True
                     Dim sRefNula As String
                     sRefNula = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text)

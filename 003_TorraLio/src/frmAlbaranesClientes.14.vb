@@ -162,7 +162,7 @@ Partial Public Class frmAlbaranesClientes
                 If objFunciones.QuitarNulo(dr("strRutaImagen")) <> "" Then
 
                     If File.Exists(dr("strRutaImagen")) Then
-                        picImage.Image = System.Drawing.Image.FromFile(objFunciones.QuitarNulo(dr("strRutaImagen")))
+                        picImage.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(objFunciones.QuitarNulo(dr("strRutaImagen")))))
                         picImage.Visible = True
                         Dim sRefImg As String
                         sRefImg = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text)

@@ -103,7 +103,7 @@ Partial Public Class frmAlbaranesProve
                 If objFunciones.QuitarNulo(row.Item("strRutaImagen")) <> "" Then
                     Dim bFichero As Boolean = System.IO.File.Exists(row.Item("strRutaImagen"))
                     If bFichero = True Then
-                        Me.picImage.Image = Image.FromFile(objFunciones.QuitarNulo(row.Item("strRutaImagen")))
+                        Me.picImage.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(objFunciones.QuitarNulo(row.Item("strRutaImagen")))))
                         Me.picImage.Visible = True
                         Dim sReferencia As String = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1)
                         ' The image moves from the file into ArticulosImagen only when no row

@@ -114,7 +114,7 @@ Partial Public Class frmPedidosProve
                 Dim bExiste As Boolean = File.Exists(dr("strRutaImagen"))
 
                 If bExiste = True Then
-                    picImage.Image = Image.FromFile(objFunciones.QuitarNulo(dr("strRutaImagen")))
+                    picImage.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(objFunciones.QuitarNulo(dr("strRutaImagen")))))
                     picImage.Visible = True
                     Dim sIDImagen As String = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
                     ' With no ArticulosImagen row, the file image is copied into a new row and the

@@ -235,7 +235,7 @@ Partial Class frmPresupuestosProve
             If picImage.Image Is Nothing Then
                 If objFunciones.QuitarNulo(row("strRutaImagen")) <> "" Then
                     If System.IO.File.Exists(row("strRutaImagen")) Then
-                        picImage.Image = System.Drawing.Image.FromFile(objFunciones.QuitarNulo(row("strRutaImagen")))
+                        picImage.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(objFunciones.QuitarNulo(row("strRutaImagen")))))
                         picImage.Visible = True
                         Dim sRefImg As String
                         sRefImg = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
