@@ -185,9 +185,9 @@ Partial Public Class frmAlbaranesProve
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    sValores = sValores & "," & modInicio.objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    If slueCoeficientes.EditValue <> 0 Then sValores = sValores & "," & modInicio.objFunciones.PuntosXComas(slueCoeficientes.Text, False)
                 End If
-                If slueCoeficientes.EditValue = 0 Then
+                If struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False And slueCoeficientes.EditValue = 0 Then
                     Dim objDatoTable As DataTable
                     sSQL = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     objDatoTable = modInicio.objFunciones.LlenarDataTable(sSQL, False, Nothing)
