@@ -429,12 +429,12 @@ Partial Public Class ctlFacturasEvento
             sSql = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strRefProve'"
             tablaBusquedas = objFunciones.LlenarDataTable(sSql, False, Nothing)
 
-            If tablaBusquedas.Rows.Count > 0 Then
+            If tablaBusquedas.Rows.Count > 0 AndAlso tablaBusquedas.Rows(0)("bActivo") = True Then
                 rowBusquedas = tablaBusquedas.Rows(0)
 
-                ' This stage runs whenever its Busquedas row exists, and bActivo is not read. In
-                ' exact mode the supplier code is tried before the model. In contains mode, more
-                ' than one match falls through to the description search.
+                ' This stage runs when its Busquedas row is active. In exact mode the supplier code is
+                ' tried before the model. In contains mode, more than one match falls through to the
+                ' description search.
                 If rowBusquedas("sContiene") = False Then
 
                     sReferencia = objFunciones.Vinculo("Articulos", "strReferencia", rowBusquedas("sCampo"), txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)

@@ -362,10 +362,9 @@ Partial Public Class ctlPedidosEvento
                         End If
                     End If
                 End If
-                ' This step does not check bActivo.
                 strSQL = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strRefProve'"
                 dtBusquedas = objFunciones.LlenarDataTable(strSQL)
-                If dtBusquedas.Rows.Count > 0 Then
+                If dtBusquedas.Rows.Count > 0 AndAlso dtBusquedas.Rows(0).Item("bActivo") = True Then
                     drBusquedas = dtBusquedas.Rows(0)
                     ' For an exact search, the supplier code is tried first, then the model.
                     If drBusquedas.Item("sContiene") = False Then

@@ -257,8 +257,7 @@ Partial Public Class ctlPresuEventos
             End If
             sSelect = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strRefProve'"
             dtBusqueda = objFunciones.LlenarDataTable(sSelect)
-            ' This step does not look at bActivo.
-            If dtBusqueda.Rows.Count > 0 Then
+            If dtBusqueda.Rows.Count > 0 AndAlso dtBusqueda.Rows(0)!bActivo = True Then
                 Dim rFilaBusqueda As DataRow = dtBusqueda.Rows(0)
                 ' Without sContiene, the field named in sCampo and then strModelo must match the
                 ' text exactly.

@@ -382,11 +382,11 @@ Partial Public Class frmAlbaranesClientes
             ''INSERTA LA INFORMACION DE LA Referencia
             sSql = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strRefProve'"
             dtBusquedaRef = objFunciones.LlenarDataTable(sSql, False)
-            If dtBusquedaRef.Rows.Count > 0 Then
+            If dtBusquedaRef.Rows.Count > 0 AndAlso dtBusquedaRef.Rows(0).Item("bActivo") = True Then
                 drRef = dtBusquedaRef.Rows(0)
 
-                ' The supplier search ignores bActivo. Without sContiene it tries an exact match
-                ' on the configured field, then an exact match on strModelo.
+                ' Without sContiene the supplier search tries an exact match on the configured
+                ' field, then an exact match on strModelo.
                 If drRef.Item("sContiene") = False Then
                     strRef = objFunciones.Vinculo("Articulos", "strReferencia", drRef.Item("sCampo"), txtReferencia.Text, 1, 1, , , )
                     If strRef <> "" Then

@@ -105,7 +105,7 @@ Partial Public Class frmAlbaranesProve
             '//// En Referencia de Proveedor /////
             sSql = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strRefProve'"
             dtRResul = objFunciones.LlenarDataTable(sSql, False, Nothing)
-            If dtRResul.Rows.Count > 0 Then
+            If dtRResul.Rows.Count > 0 AndAlso dtRResul.Rows(0).Item("bActivo") = True Then
                 Registro = dtRResul.Rows(0)
 
                 '//// Busqueda exacta del Campo "strRefProve"
@@ -265,6 +265,7 @@ Partial Public Class frmAlbaranesProve
             Application.DoEvents()
             sNumFra = CrearDocumento("Albaran Compra", txtNumeroDoc, Nothing, "", False, False)
             If sNumFra = "" Then
+                CerrarFrmEspere()
                 Exit Sub
             Else
                 PasarConversacionesDocNew(txtNumeroDoc, sNumFra)
@@ -444,6 +445,8 @@ Partial Public Class frmAlbaranesProve
                     If objConfiguracion.struConfiGeneral.BloquearPreDispo Then
                         objMsgBoxVoz.Show("No se Puede Añadir esta Referencia", False, False, False, "Consulte la Disponibilidad del Material para las Fechas Solicitadas", "")
                         btnOK.Visible = False
+                        btnOK.Enabled = True
+                        Exit Sub
                     End If
                 End If
             End If

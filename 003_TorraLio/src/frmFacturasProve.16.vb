@@ -76,12 +76,12 @@ Partial Public Class frmFacturasProve
                 End If
             End If
 
-            ' This stage does not check bActivo. When sContiene is False, it looks up the field
+            ' This stage runs when active. When sContiene is False, it looks up the field
             ' named in the Busquedas row and then strModelo. When True, it matches strRefProve by
             ' contains or strModelo exactly.
             sSql = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strRefProve'"
             dtb0 = objFunciones.LlenarDataTable(sSql)
-            If dtb0.Rows.Count > 0 Then
+            If dtb0.Rows.Count > 0 AndAlso dtb0.Rows(0)("bActivo") = True Then
                 drw0 = dtb0.Rows(0)
                 If drw0("sContiene") = False Then
                     strCodigo = objFunciones.Vinculo("Articulos", "strReferencia", drw0("sCampo"), txtReferencia.Text, 1, 1)

@@ -109,10 +109,10 @@ Partial Public Class frmPedidosProve
             'Búsqueda por Referencia del Proveedor y Modelo
             sConsulta = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strRefProve'"
             dtT = objFunciones.LlenarDataTable(sConsulta)
-            If dtT.Rows.Count > 0 Then
+            If dtT.Rows.Count > 0 AndAlso dtT.Rows(0)("bActivo") = True Then
                 drT = dtT.Rows(0)
                 ' Exact lookups through Vinculo, first on the field named in the row
-                ' (strRefProve), then on strModelo. bActivo is not read in this step.
+                ' (strRefProve), then on strModelo.
                 If drT("sContiene") = False Then
                     sRef = objFunciones.Vinculo("Articulos", "strReferencia", drT("sCampo"), txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
                     If sRef <> "" Then

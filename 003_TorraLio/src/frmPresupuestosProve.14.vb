@@ -63,7 +63,7 @@ Partial Public Class frmPresupuestosProve
             str = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strRefProve'"
             dts = objFunciones.LlenarDataTable(str, False, Nothing)
 
-            If dts.Rows.Count > 0 Then
+            If dts.Rows.Count > 0 AndAlso dts.Rows(0)("bActivo") = True Then
                 dtrs = dts.Rows(0)
                 If dtrs("sContiene") = False Then
                     strNum = objFunciones.Vinculo("Articulos", "strReferencia", dtrs("sCampo"), txtReferencia.Text, NumTipoDato.CodigoTexto, NumTipoDato.CodigoTexto, "", False, Nothing)
