@@ -56,7 +56,6 @@ Partial Public Class frmAlbaranesProve
             If f.bHayCambios Then
                 If chkAlquiler.Checked Then
                     ModInicio.objAvisosAlquiler.DevolPendientesProve(txtNumeroDoc, False)
-                    ModInicio.objAvisosAlquiler.DevolPendientesProve(txtNumeroDoc, False)
                     ModCrearDocumentoAuto.InsertarLineaControlAlquiler(txtNumeroDoc, "Albarán Compra", ModInicio.objFunciones.Usuario, CtlBarraMtoGestion1.ModoBarra)
                 End If
             End If
