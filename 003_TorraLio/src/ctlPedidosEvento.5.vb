@@ -200,8 +200,8 @@ Partial Public Class ctlPedidosEvento
                 sReferencia = objFunciones.QuitarNulo(vistaDetalles.GetRowCellValue(nFila, "strReferencia"))
                 Dim numLeidas As Integer
                 numLeidas = CInt(vistaDetalles.GetRowCellValue(nFila, "numLeidas"))
-                Dim numServidas As Integer
-                numServidas = CInt(vistaDetalles.GetRowCellValue(nFila, "numServidas"))
+                Dim numServidas As Single
+                numServidas = CSng(vistaDetalles.GetRowCellValue(nFila, "numServidas"))
                 Dim sDescripcion As String
                 sDescripcion = objFunciones.QuitarNulo(vistaDetalles.GetRowCellValue(nFila, "strDescripcion"))
                 Dim bEliminar As Boolean

@@ -146,7 +146,7 @@ Partial Public Class frmAlbaranesClientes
                     nFila = .GetSelectedRows(Contador)
                     Dim strReferencia As String = objFunciones.QuitarNulo(.GetRowCellValue(nFila, "strReferencia"))
                     Dim numLeidas As Integer = objFunciones.QuitarNuloN(.GetRowCellValue(nFila, "numLeidas"))
-                    Dim numServidas As Integer = objFunciones.QuitarNuloN(.GetRowCellValue(nFila, "numServidas"))
+                    Dim numServidas As Single = objFunciones.QuitarNuloN(.GetRowCellValue(nFila, "numServidas"))
                     Dim strDescripcion As String = objFunciones.QuitarNulo(.GetRowCellValue(nFila, "strDescripcion"))
                     Dim bolControlFacturacion As Boolean = True
                     If strReferencia = "." Then

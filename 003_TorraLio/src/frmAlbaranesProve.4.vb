@@ -347,7 +347,7 @@ Partial Public Class frmAlbaranesProve
         Dim sReferencia As String
         Dim sDescripcion As String
         Dim numLeidas As Integer
-        Dim numServidas As Integer
+        Dim numServidas As Single
         Dim bEliminar As Boolean
         Dim sMensaje As String
         Dim sConsulta As String
