@@ -137,7 +137,7 @@ Partial Public Class frmAlbaranesProve
 
         For icont As Integer = numInicio To numfin
 
-            If CSng(gridDetallesView.GetRowCellValue(icont, "numServidas")) = CSng(gridDetallesView.GetRowCellValue(icont, "numCantidad")) Then
+            If CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(icont, "numServidas"))) = CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(icont, "numCantidad"))) Then
                 cmdFacturarDoc.Visible = False
             Else
                 cmdFacturarDoc.Visible = True
