@@ -22,7 +22,7 @@ Partial Public Class frmAlbaranesProve
                     If Format(.Item("fecFecha"), "dd/MM/yyyy") <> Format(dtFecha.EditValue, "dd/MM/yyyy") Then sqlTxt &= "      Cambio de la Fecha del Albarán: " & Format(.Item("fecFecha"), "dd/MM/yyyy") & " por  " & Format(dtFecha.EditValue, "dd/MM/yyyy") & vbCrLf
                 Else
                     sqlCB &= ",fecFecha=null"
-                    If IsDate(dtFecha.EditValue) Then sqlTxt &= "      Se Eliminó la Fecha del Albarán (" & Format(.Item("fecFecha"), "dd/MM/yyyy") & ")" & vbCrLf
+                    If IsDate(.Item("fecFecha")) Then sqlTxt &= "      Se Eliminó la Fecha del Albarán (" & Format(.Item("fecFecha"), "dd/MM/yyyy") & ")" & vbCrLf
                 End If
 
                 Dim fechas As Date = objFunciones.QuitarNuloFecha(.Item("fecFechaSolicitud"))
@@ -31,7 +31,7 @@ Partial Public Class frmAlbaranesProve
                     If Format(fechas, "dd/MM/yyyy") <> Format(dtFechaInicio.EditValue, "dd/MM/yyyy") Then sqlTxt &= "      Cambio de la Fecha de Inicio del Evento: " & Format(fechas, "dd/MM/yyyy") & " por  " & Format(dtFechaInicio.EditValue, "dd/MM/yyyy") & vbCrLf
                 Else
                     sqlCB &= ",fecFechaSolicitud=null"
-                    If IsDate(dtFechaInicio.EditValue) Then sqlTxt &= "      Se Eliminó la Fecha de Inicio del Evento" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
+                    If IsDate(.Item("fecFechaSolicitud")) Then sqlTxt &= "      Se Eliminó la Fecha de Inicio del Evento" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
                 fechas = objFunciones.QuitarNuloFecha(.Item("fecFechaEntrega"))
                 If IsDate(dtFechaDevol.EditValue) Then
@@ -39,7 +39,7 @@ Partial Public Class frmAlbaranesProve
                     If Format(fechas, "dd/MM/yyyy") <> Format(dtFechaDevol.EditValue, "dd/MM/yyyy") Then sqlTxt &= "      Cambio de la Fecha de Entrega: " & Format(fechas, "dd/MM/yyyy") & " por  " & Format(dtFechaDevol.EditValue, "dd/MM/yyyy") & vbCrLf
                 Else
                     sqlCB &= ",fecFechaEntrega=null"
-                    If IsDate(dtFechaDevol.EditValue) Then sqlTxt &= "      Se Eliminó la Fecha de Entrega" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
+                    If IsDate(.Item("fecFechaEntrega")) Then sqlTxt &= "      Se Eliminó la Fecha de Entrega" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
 
                 If chkAlquiler.Checked Then
@@ -49,7 +49,7 @@ Partial Public Class frmAlbaranesProve
                         If Format(fechas, "dd/MM/yyyy") <> Format(dtFechaMontaje.EditValue, "dd/MM/yyyy") Then sqlTxt &= "      Cambio de la Fecha de Montaje: " & Format(fechas, "dd/MM/yyyy") & " por  " & Format(dtFechaMontaje.EditValue, "dd/MM/yyyy") & vbCrLf
                     Else
                         sqlCB &= ",fecFechaMontaje=null"
-                        If IsDate(dtFechaMontaje.EditValue) Then sqlTxt &= "      Se Eliminó la Fecha de Montaje" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
+                        If IsDate(.Item("fecFechaMontaje")) Then sqlTxt &= "      Se Eliminó la Fecha de Montaje" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
                     End If
 
                     fechas = objFunciones.QuitarNuloFecha(.Item("fecFechaDesMontaje"))
@@ -58,7 +58,7 @@ Partial Public Class frmAlbaranesProve
                         If Format(fechas, "dd/MM/yyyy") <> Format(dtFechaDesmontaje.EditValue, "dd/MM/yyyy") Then sqlTxt &= "      Cambio de la Fecha de Desmontaje: " & Format(fechas, "dd/MM/yyyy") & " por  " & Format(dtFechaDesmontaje.EditValue, "dd/MM/yyyy") & vbCrLf
                     Else
                         sqlCB &= ",fecFechaDesMontaje=null"
-                        If IsDate(dtFechaDesmontaje.EditValue) Then sqlTxt &= "      Se Eliminó la Fecha de Desmontaje" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
+                        If IsDate(.Item("fecFechaDesMontaje")) Then sqlTxt &= "      Se Eliminó la Fecha de Desmontaje" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
                     End If
 
                     fechas = objFunciones.QuitarNuloFecha(.Item("fecFechaRecogida"))
@@ -67,7 +67,7 @@ Partial Public Class frmAlbaranesProve
                         If Format(fechas, "dd/MM/yyyy") <> Format(deFRecogida.EditValue, "dd/MM/yyyy") Then sqlTxt &= "      Cambio de la Fecha de Recogida: " & Format(fechas, "dd/MM/yyyy") & " por  " & Format(deFRecogida.EditValue, "dd/MM/yyyy") & vbCrLf
                     Else
                         sqlCB &= ",fecFechaRecogida=null"
-                        If IsDate(deFRecogida.EditValue) Then sqlTxt &= "      Se Eliminó la Fecha de Recogida" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
+                        If IsDate(.Item("fecFechaRecogida")) Then sqlTxt &= "      Se Eliminó la Fecha de Recogida" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
                     End If
                     fechas = objFunciones.QuitarNuloFecha(.Item("fecFechaDevolucion"))
                     If IsDate(deFDevolucion.EditValue) Then
@@ -75,7 +75,7 @@ Partial Public Class frmAlbaranesProve
                         If Format(fechas, "dd/MM/yyyy") <> Format(deFDevolucion.EditValue, "dd/MM/yyyy") Then sqlTxt &= "      Cambio de la Fecha de Devolución: " & Format(fechas, "dd/MM/yyyy") & " por  " & Format(deFDevolucion.EditValue, "dd/MM/yyyy") & vbCrLf
                     Else
                         sqlCB &= ",fecFechaDevolucion=null"
-                        If IsDate(deFDevolucion.EditValue) Then sqlTxt &= "      Se Eliminó la Fecha de Devolución" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
+                        If IsDate(.Item("fecFechaDevolucion")) Then sqlTxt &= "      Se Eliminó la Fecha de Devolución" & Format(fechas, "dd/MM/yyyy") & ")" & vbCrLf
                     End If
                 End If
 
