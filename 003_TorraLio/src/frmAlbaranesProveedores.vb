@@ -261,7 +261,7 @@ Partial Public Class frmAlbaranesProve
             If objFunciones.QuitarNulo(gridview.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(gridview.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then
                 e.Appearance.Font = New Font(CStr(gridview.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(gridview.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
-            If CInt(gridview.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(gridview.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 Dim nColor As Long = CLng(objFunciones.QuitarNuloN(gridview.GetRowCellValue(e.RowHandle, "numColorFuente")))
                 ' Any stored colour other than this one value is used directly as an ARGB colour.
                 ' This one value instead falls back to black under the Calmness palette, to white
