@@ -80,7 +80,7 @@ Partial Public Class frmAlmacen
         If chkVinculos.Checked Then
             ' This query keeps only fully returned lines, where the returned quantity equals the
             ' delivered quantity.
-            sSql = "SELECT ConAlbClientes.numCantidad - ConAlbClientes.numDevAlq AS nPend, ConAlbClientes.numDevAlq, AlbClientes.fecFecha, ConAlbClientes.numCantidad, ConAlbClientes.numServidas, ConAlbClientes.numPrecio, AlbClientes.numCdCliente, AlbClientes.strNomCliente, ConAlbClientes.numCdAlmacen, AlbClientes.strNumAlbaran, ConAlbClientes.strReferencia, ConAlbClientes.strDescripcion FROM ConAlbClientes INNER JOIN AlbClientes ON ConAlbClientes.strNumAlbaran = AlbClientes.strNumAlbaran  WHERE ConAlbClientes.numCantidad =ConAlbClientes.numDevAlq  AND AlbClientes.bolAlquiler = 1 AND ConAlbClientes.numCdAlmacen=1 ORDER BY AlbClientes.fecFecha DESC "
+            sSql = "SELECT ConAlbClientes.numCantidad - ConAlbClientes.numDevAlq AS nPend, ConAlbClientes.numDevAlq, AlbClientes.fecFecha, ConAlbClientes.numCantidad, ConAlbClientes.numServidas, ConAlbClientes.numPrecio, AlbClientes.numCdCliente, AlbClientes.strNomCliente, ConAlbClientes.numCdAlmacen, AlbClientes.strNumAlbaran, ConAlbClientes.strReferencia, ConAlbClientes.strDescripcion FROM ConAlbClientes INNER JOIN AlbClientes ON ConAlbClientes.strNumAlbaran = AlbClientes.strNumAlbaran  WHERE ConAlbClientes.numCantidad =ConAlbClientes.numDevAlq  AND AlbClientes.bolAlquiler = 1 AND ConAlbClientes.numCdAlmacen=" & nAlma & " ORDER BY AlbClientes.fecFecha DESC "
             objDesignerGrid.sDatosGridView = {{"Referencia", "strReferencia", "120", "Texto"}, {"Descripción", "strDescripcion", "250", "Texto"}, {"Almacén", "numCdAlmacen", "100", "Entero"}, {"Cantidad", "numCantidad", "100", "Cantidad"}, {"Devueltas", "numDevAlq", "90", "Cantidad"}, {" ", "imgDevAlq", "25", "Object"}, {"Faltan...", "nPend", "100", "Cantidad"}, {"Cliente", "strNomCliente", "250", "Texto"}, {"Nº Albarán", "strNumAlbaran", "120", "Texto"}, {"Fecha Albarán", "fecFecha", "95", "Fecha"}}
             dtRow = objDesignerGridBand.CrearColumnasGrid(grdArticulos, grdHisto, "Histórico", objDesignerGrid.sDatosGridView, "Histórico", "ConAlbClientes", sSql)
             dSet.Tables.Add(dtRow)
@@ -91,11 +91,11 @@ Partial Public Class frmAlmacen
             dSet.Relations.Add("Histo", dSet.Tables(dtArticulos.TableName).Columns("strReferencia"), dSet.Tables(dtRow.TableName).Columns("strReferencia"), False)
 
             sSql = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
-            objDesignerGridBand.LlenarSlueEnGrid(sSql, grdAlqui, "numCdAlmacen", "Código", 80, "strNomAlmacen", "Almacén", 150, "numCdAlmacen")
+            objDesignerGridBand.LlenarSlueEnGrid(sSql, grdHisto, "numCdAlmacen", "Código", 80, "strNomAlmacen", "Almacén", 150, "numCdAlmacen")
 
             ' This query keeps only lines still out, where the delivered quantity exceeds the
             ' returned quantity.
-            sSql = "SELECT ConAlbClientes.numCantidad - ConAlbClientes.numDevAlq AS nPend, ConAlbClientes.numDevAlq, AlbClientes.fecFecha, ConAlbClientes.numCantidad, ConAlbClientes.numServidas, ConAlbClientes.numPrecio, AlbClientes.numCdCliente, AlbClientes.strNomCliente, ConAlbClientes.numCdAlmacen, AlbClientes.strNumAlbaran, ConAlbClientes.strReferencia, ConAlbClientes.strDescripcion FROM ConAlbClientes INNER JOIN AlbClientes ON ConAlbClientes.strNumAlbaran = AlbClientes.strNumAlbaran  WHERE ConAlbClientes.numCantidad - ConAlbClientes.numDevAlq > 0 AND AlbClientes.bolAlquiler = 1 AND ConAlbClientes.numCdAlmacen=1 ORDER BY AlbClientes.fecFecha DESC "
+            sSql = "SELECT ConAlbClientes.numCantidad - ConAlbClientes.numDevAlq AS nPend, ConAlbClientes.numDevAlq, AlbClientes.fecFecha, ConAlbClientes.numCantidad, ConAlbClientes.numServidas, ConAlbClientes.numPrecio, AlbClientes.numCdCliente, AlbClientes.strNomCliente, ConAlbClientes.numCdAlmacen, AlbClientes.strNumAlbaran, ConAlbClientes.strReferencia, ConAlbClientes.strDescripcion FROM ConAlbClientes INNER JOIN AlbClientes ON ConAlbClientes.strNumAlbaran = AlbClientes.strNumAlbaran  WHERE ConAlbClientes.numCantidad - ConAlbClientes.numDevAlq > 0 AND AlbClientes.bolAlquiler = 1 AND ConAlbClientes.numCdAlmacen=" & nAlma & " ORDER BY AlbClientes.fecFecha DESC "
             objDesignerGrid.sDatosGridView = {{"Referencia", "strReferencia", "120", "Texto"}, {"Descripción", "strDescripcion", "250", "Texto"}, {"Almacén", "numCdAlmacen", "100", "Entero"}, {"Cantidad", "numCantidad", "100", "Cantidad"}, {"Devueltas", "numDevAlq", "90", "Cantidad"}, {" ", "imgDevAlq", "25", "Object"}, {"Faltan...", "nPend", "100", "Cantidad"}, {"Cliente", "strNomCliente", "250", "Texto"}, {"Nº Albarán", "strNumAlbaran", "120", "Texto"}, {"Fecha Albarán", "fecFecha", "95", "Fecha"}}
             dtRow = objDesignerGridBand.CrearColumnasGrid(grdArticulos, grdAlqui, "Referencias Alquiladas a Clientes", objDesignerGrid.sDatosGridView, "Pendientes Devolución", "AlbClientes", sSql)
             dSet.Tables.Add(dtRow)
@@ -185,11 +185,11 @@ Partial Public Class frmAlmacen
         Dim dt As DataTable
         ' nPend is the sum per reference of delivered minus returned quantities on rental delivery
         ' notes. For example, 5 out and 2 back gives 3.
-        sSql = "SELECT SUM(ConAlbClientes.numCantidad - ConAlbClientes.numDevAlq) AS nPend, ConAlbClientes.strReferencia FROM ConAlbClientes INNER JOIN AlbClientes ON ConAlbClientes.strNumAlbaran = AlbClientes.strNumAlbaran WHERE ConAlbClientes.numCdAlmacen=1 AND AlbClientes.bolAlquiler = 1 GROUP BY ConAlbClientes.strReferencia "
+        sSql = "SELECT SUM(ConAlbClientes.numCantidad - ConAlbClientes.numDevAlq) AS nPend, ConAlbClientes.strReferencia FROM ConAlbClientes INNER JOIN AlbClientes ON ConAlbClientes.strNumAlbaran = AlbClientes.strNumAlbaran WHERE ConAlbClientes.numCdAlmacen=" & nAlma & " AND AlbClientes.bolAlquiler = 1 GROUP BY ConAlbClientes.strReferencia "
         dt = objFunciones.LlenarDataTable(sSql)
         If dt.Rows.Count > 0 Then
             For Each r In dt.Rows
-                objFunciones.AltaAlmacen(1, r("strReferencia"))
+                objFunciones.AltaAlmacen(nAlma, r("strReferencia"))
                 If r("strReferencia") <> "." Then
                     ' Single quotes in the reference are doubled so the SQL literal stays closed.
                     sSql = "UPDATE " & sTablaAlma & " SET numAlquiladasVen=numAlquiladasVen+(" & objFunciones.PuntosXComas(r("nPend")) & ") WHERE IdArticulo='" & Replace(objFunciones.QuitarNulo(r("strReferencia")), "'", "''") & "'"
@@ -199,7 +199,7 @@ Partial Public Class frmAlmacen
         End If
 
         'Agenda 
-        sSql = "SELECT strReferencia, strEan, strDescripcion, numCantidad FROM AgendaPendienteDev"
+        sSql = "SELECT strReferencia, strEan, strDescripcion, numCantidad FROM AgendaPendienteDev WHERE numCdAlmacen=" & nAlma
         dtArti = objFunciones.LlenarDataTable(sSql)
         If dtArti.Rows.Count > 0 Then
             For Each dRow In dtArti.Rows
@@ -209,11 +209,11 @@ Partial Public Class frmAlmacen
         End If
 
         'Ordenes de reparación
-        sSql = "SELECT * FROM OrdenReparacion WHERE strEstado<>'Realizado'"
+        sSql = "SELECT * FROM OrdenReparacion WHERE strEstado<>'Realizado' AND numCdAlmacen=" & nAlma
         dtArti = objFunciones.LlenarDataTable(sSql)
         If dtArti.Rows.Count > 0 Then
             For Each dRow In dtArti.Rows
-                If Not IsDBNull(dRow("strEan")) Then
+                If Not IsDBNull(dRow("strReferencia")) Then
                     sSql = "UPDATE " & sTablaAlma & " SET nReparaciones=nReparaciones+1 WHERE IdArticulo='" & Replace(objFunciones.QuitarNulo(dRow("strReferencia")), "'", "''") & "'"
                     objFunciones.ExecuteSql(sSql)
                 End If
@@ -400,17 +400,21 @@ Partial Public Class frmAlmacen
             sFrase = " WHERE " & sTablaAlma & ".numStock<>0 AND " & sTablaAlma & ".IdArticulo<>'.'"
         End If
 
-        Dim sSql As String = "SELECT " & sTablaAlma & ".numAlquiladasVen, " & sTablaAlma & ".numStock, Articulos.strCodFamilia, Articulos.strCodSubFamilia, Articulos.strReferencia, Articulos.strDescripcion, " & sTablaAlma & ".nReparaciones, " & sTablaAlma & ".nAgendaPend, " & sTablaAlma & ".numStock - " & sTablaAlma & ".numAlquiladasVen - " & sTablaAlma & ".nReparaciones - " & sTablaAlma & ".nAgendaPend AS nDisponibles, Articulos.numCoste, " & sTablaAlma & ".numStock * Articulos.numCoste AS nTotal FROM " & sTablaAlma & " INNER JOIN Articulos ON " & sTablaAlma & ".IdArticulo = Articulos.strReferencia " & sFrase
+        Dim sSql As String = "SELECT " & sTablaAlma & ".numAlquiladasVen, " & sTablaAlma & ".numStock, Articulos.strCodFamilia, Articulos.strCodSubFamilia, Articulos.strReferencia, Articulos.strDescripcion, " & sTablaAlma & ".nReparaciones, " & sTablaAlma & ".nAgendaPend, " & sTablaAlma & ".numStock - " & sTablaAlma & ".numAlquiladasVen - " & sTablaAlma & ".nReparaciones - " & sTablaAlma & ".nAgendaPend AS nDisponibles, Articulos.numCoste, " & sTablaAlma & ".numStock * Articulos.numCoste AS nTotal FROM " & sTablaAlma & " INNER JOIN Articulos ON " & sTablaAlma & ".IdArticulo = Articulos.strReferencia " & sFrase & " ORDER BY " & sTablaAlma & ".IdArticulo"
 
         If dt IsNot Nothing Then
             dt.Dispose()
             dt = Nothing
         End If
 
-        ' Only the article table is bound here, without the DataSet relations built in
-        ' CargarArticulos. There is also no ORDER BY, unlike CargarArticulos.
-        dt = objFunciones.LlenarDataTable(sSql)
-        grdArticulos.DataSource = dt
+        ' With linked details on, CargarArticulos rebuilds the DataSet relations. Otherwise only
+        ' the article table is bound here, in the same order as CargarArticulos.
+        If chkVinculos.Checked Then
+            CargarArticulos()
+        Else
+            dt = objFunciones.LlenarDataTable(sSql)
+            grdArticulos.DataSource = dt
+        End If
 
         grdArtiView.FocusedRowHandle = nFocused
         grdArtiView.TopRowIndex = nRowTop
@@ -424,6 +428,9 @@ Partial Public Class frmAlmacen
         ' Query notifications require two-part names (dbo.Table) and an explicit column list
         ' rather than SELECT *. Otherwise the subscription is rejected or fires at once.
         Dim sSql As String = "SELECT dbo.[" & sTablaAlma & "].numStock FROM dbo.[" & sTablaAlma & "] INNER JOIN dbo.[Articulos] ON dbo.[" & sTablaAlma & "].IdArticulo = dbo.[Articulos].strReferencia"
+        If dep IsNot Nothing Then
+            RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
+        End If
         dep = ExecuteSqlConSqlDependency(sSql)
         AddHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
     End Sub
@@ -432,16 +439,16 @@ Partial Public Class frmAlmacen
         ' A notification that arrives after dep was cleared is ignored, so one change never queues
         ' two refreshes.
         If dep Is Nothing Then Return
-        ' SqlDependency raises OnChange on a worker thread, so the refresh is marshalled to the
-        ' grid's UI thread. When the handler already runs on the UI thread, no refresh is queued.
-        If InvokeRequired Then
-            grdArticulos.BeginInvoke(New MethodInvoker(AddressOf RefrescaGrid))
-        End If
         ' A SqlDependency fires only once. The handler is detached and dep cleared here, and
         ' CrearDependencia must register a new one: RefrescaGrid and the Activated handler both do
         ' so.
         RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
         dep = Nothing
+        ' SqlDependency raises OnChange on a worker thread, so the refresh is marshalled to the
+        ' grid's UI thread. When the handler already runs on the UI thread, no refresh is queued.
+        If InvokeRequired Then
+            grdArticulos.BeginInvoke(New MethodInvoker(AddressOf RefrescaGrid))
+        End If
     End Sub
 
     Private Sub frmAlmacen_Activated(sender As Object, e As EventArgs) Handles Me.Activated
@@ -454,6 +461,7 @@ Partial Public Class frmAlmacen
         ' Every query names the per-warehouse table, so sTablaAlma must be rebuilt before
         ' reloading.
         sTablaAlma = "Almacen" & nAlma
+        CrearDependencia()
         CargarArticulos()
     End Sub
 
