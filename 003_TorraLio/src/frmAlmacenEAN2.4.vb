@@ -239,7 +239,7 @@ Partial Public Class frmAlmacenEAN2
         objFunciones.ExecuteSql("INSERT INTO OrdenReparacion (" & sCamposInsert & ") VALUES (" & sValoresInsert & ")")
         objFunciones.ExecuteSql("UPDATE " & sTablaAlma & " SET nReparaciones=nReparaciones+1 WHERE IdArticulo='" & Replace(objFunciones.QuitarNulo(varView.GetRowCellValue(varView.FocusedRowHandle, "strReferencia")), "'", "''") & "'")
         objFunciones.ExecuteSql("UPDATE Articulos_Ean SET nReparaciones=nReparaciones+1 WHERE strReferencia='" & Replace(objFunciones.QuitarNulo(varView.GetRowCellValue(varView.FocusedRowHandle, "strReferencia")), "'", "''") & "' AND strEan='" & Replace(objFunciones.QuitarNulo(varView.GetRowCellValue(varView.FocusedRowHandle, "strEan")), "'", "''") & "' AND numCdAlmacen=" & varView.GetRowCellValue(varView.FocusedRowHandle, "numCdAlmacen"))
-        varView.SetRowCellValue(varView.FocusedRowHandle, varView.Columns.Item("nReparaciones").FieldName, 1)
+        varView.SetRowCellValue(varView.FocusedRowHandle, varView.Columns.Item("nReparaciones").FieldName, objFunciones.QuitarNuloN(varView.GetRowCellValue(varView.FocusedRowHandle, "nReparaciones")) + 1)
         objFunciones.ExecuteSql("UPDATE " & sTablaAlma & " SET nDisponibleEans = nDisponibleEans - 1 WHERE IdArticulo='" & Replace(objFunciones.QuitarNulo(varView.GetRowCellValue(varView.FocusedRowHandle, "strReferencia")), "'", "''") & "'")
 
         bDocAbierto = GetOpenFormTitles("ORDENES DE REPARACIÓN")
