@@ -241,6 +241,7 @@ Partial Public Class frmAlmacenEAN2
                     sValores = sValores & ",'" & ValorSql(objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", oTRow("STRREF"), Funciones.NumTipoDato.Texto)) & "'"
 
                     sCampos = sCampos & ",strNumSerie"
+                    k = 1
                     sValores = sValores & ",'" & ValorSql(oTRow("STRREF")) & "-" & ValorSql(sFamilia) & "-" & ValorSql(sSubFamilia) & "-" & "/" & k & "'"
 
                     sCampos = sCampos & ",strCodFamilia"
