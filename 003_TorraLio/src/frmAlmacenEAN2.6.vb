@@ -98,7 +98,7 @@ Partial Public Class frmAlmacenEAN2
                     strSql = "UPDATE " & sTablaAlma & " SET numStock=" & objFunciones.PuntosXComas(datRow("nEans"), False) & " WHERE IdArticulo='" & TextoSql(datRow("strReferencia")) & "'"
                     ' Sets numStock to 0 on the unconfirmed EAN rows. The last statement of this
                     ' method sets them back to 1, so the two steps must stay paired.
-                    objFunciones.ExecuteSql("UPDATE Articulos_Ean SET bolConfirCantLaser=0, numStock=0 WHERE strReferencia='" & TextoSql(datRow("strReferencia")) & "' AND numCdAlmacen=" & slueAlmacen.EditValue, False, Nothing)
+                    objFunciones.ExecuteSql("UPDATE Articulos_Ean SET bolConfirCantLaser=0, numStock=0 WHERE strReferencia='" & TextoSql(datRow("strReferencia")) & "' AND numCdAlmacen=" & slueAlmacen.EditValue & " AND bolConfirCantLaser=0", False, Nothing)
                 Else
                     strSql = "UPDATE " & sTablaAlma & " SET numStock=" & objFunciones.PuntosXComas(datRow("numStock"), False) & " WHERE IdArticulo='" & TextoSql(datRow("strReferencia")) & "'"
                 End If
