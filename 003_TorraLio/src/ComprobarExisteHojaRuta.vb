@@ -14,10 +14,7 @@ Module ComprobarExisteHojaRuta
         Dim fechaDia As Date
         Dim strFechaDia As String
         Dim dtDias As DataTable
-        ' Each step adds one day of ticks, so every day keeps FechaIni's time of day; if
-        ' FechaFin's time is earlier, its day is skipped, e.g. 5th 10:00 to 7th 09:00 gives only
-        ' the 5th and 6th.
-        For i As Long = FechaIni.Ticks To FechaFin.Ticks Step lSegPorDia
+        For i As Long = FechaIni.Date.Ticks To FechaFin.Date.Ticks Step lSegPorDia
             fechaDia = New Date(i)
             strFechaDia = String.Format("SELECT DISTINCT fecDiaEvento FROM CRM_HojasRuta WHERE nIdEvento={0} AND fecDiaEvento='{1:dd/MM/yyyy}'", nIdEvento, fechaDia)
             dtDias = objFunciones.LlenarDataTable(strFechaDia, False, Nothing)

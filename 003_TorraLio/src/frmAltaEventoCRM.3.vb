@@ -78,6 +78,7 @@ Partial Public Class frmAltaEventoCRM
 
         If nIdEvento = 0 Then
             AltaEvento()
+            If nIdEvento = 0 Then Return False
         Else
             EditaEvento()
         End If
@@ -98,7 +99,7 @@ Partial Public Class frmAltaEventoCRM
         Dim dFechaInicio As DateTime = dtFechaInicio.EditValue
         Dim dFechaFin As DateTime = dtFechaFin.EditValue
 
-        For i As Long = dFechaInicio.Ticks To dFechaFin.Ticks Step dFechaInicio.AddDays(1).Ticks - dFechaInicio.Ticks
+        For i As Long = dFechaInicio.Date.Ticks To dFechaFin.Date.Ticks Step dFechaInicio.AddDays(1).Ticks - dFechaInicio.Ticks
             Fech = New DateTime(i)
 
             StrSql = "SELECT fFechaIni FROM CalendarioGeneral " & _
