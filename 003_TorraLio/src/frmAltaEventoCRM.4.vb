@@ -182,7 +182,7 @@ Partial Public Class frmAltaEventoCRM
                 txtInfoDomicilio.Text = objFunciones.QuitarNulo(row.Item("strDomicilio"))
                 slueTipoEvento.EditValue = row.Item("nCdEvento")
                 CargarPlantillaControles()
-                lblColorTipoEvento.BackColor = Color.FromArgb(CInt(row.Item("nColorEvento")))
+                lblColorTipoEvento.BackColor = Color.FromArgb(CInt(objFunciones.QuitarNuloN(row.Item("nColorEvento"))))
                 slueEspacio.EditValue = objFunciones.QuitarNuloN(row.Item("numIdEspacio"))
                 txtNotasEspacio.Text = objFunciones.Vinculo("CRM_Espacios", "memNotas", "numIdEspacio", objFunciones.QuitarNuloN(row.Item("numIdEspacio")), NumTipoDato.NumEntero, NumTipoDato.NumDecimal, "", False, Nothing)
                 picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", row.Item("numIdEspacio"), NumTipoDato.NumEntero, NumTipoDato.Tipo_Imagen, "", False, Nothing)
