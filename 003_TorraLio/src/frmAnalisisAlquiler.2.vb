@@ -111,7 +111,7 @@ Partial Public Class frmAnalisisAlquiler
 
                     ' Rows that start before the selected year are not counted. They still move
                     ' nAño forward, so the year totals stay in step.
-                    If nAño >= seAño.EditValue Then
+                    If nAño >= seAño.EditValue AndAlso IsDBNull(Reg("fecFechaFin")) = False Then
                         ' The step is the length of one day in ticks, 864,000,000,000. Each date
                         ' is a start date plus whole days, so it keeps the start's time of day.
                         Dim lcIniMes As Long = Reg("fecFechaInicio").Ticks
@@ -192,13 +192,12 @@ Partial Public Class frmAnalisisAlquiler
         ' The total for the last year is not written inside the loop, because no later year change
         ' comes after it. When no rows are found, nAño stays 0 and this is skipped.
         If nAño > 0 Then 'Hay que volcar el resumen del último año procesado
-            sSql = "SELECT SUM(nImporte) AS Importe, strReferencia, sTipoDoc, numAño FROM Analisis_Alquiler_Docs WHERE strReferencia = '" & sRefReg & "' AND sTipoDoc = '" & sInfoDoc & "' AND numAño =" & nAño & " GROUP BY strReferencia, sTipoDoc, numAño"
+            sSql = "SELECT SUM(nImporte) AS Importe, strReferencia, sTipoDoc, numAño FROM Analisis_Alquiler_Docs WHERE strReferencia = '" & sRefReg & "' AND sTipoDoc = '" & sInfoDoc & "' AND numAño >=" & nAño & " GROUP BY strReferencia, sTipoDoc, numAño"
             dtHco = objFunciones.LlenarDataTable(sSql, False, Nothing)
-            If dtHco.Rows.Count > 0 Then
-                RegHco = dtHco.Rows(0)
-                sSql = "UPDATE Analisis_Alquiler SET numImporteAnual=" & objFunciones.PuntosXComas(RegHco("Importe"), False) & " WHERE strReferencia = '" & sRefReg & "' AND sTipoDoc = '" & sInfoDoc & "' AND numAño =" & nAño
+            For Each RegHco In dtHco.Rows
+                sSql = "UPDATE Analisis_Alquiler SET numImporteAnual=" & objFunciones.PuntosXComas(RegHco("Importe"), False) & " WHERE strReferencia = '" & sRefReg & "' AND sTipoDoc = '" & sInfoDoc & "' AND numAño =" & RegHco("numAño")
                 objFunciones.ExecuteSql(sSql, False, Nothing)
-            End If
+            Next
         End If
 
 
