@@ -40,7 +40,7 @@ Partial Public Class frmAnalisisAlquiler
         ChartComparativa.Series.Clear()
 
         ' Cargo la primera fila para sacar los datos necesarios
-        lSql = "SELECT numAño, numCdAlmacen, sTipoDoc FROM Analisis_Alquiler WHERE strReferencia='" & Replace(sReferencia, "'", "''") & "' ORDER BY  numAño DESC"
+        lSql = "SELECT DISTINCT numAño, numCdAlmacen, sTipoDoc FROM Analisis_Alquiler WHERE strReferencia='" & Replace(sReferencia, "'", "''") & "' ORDER BY  numAño DESC"
         dtAnalisis = objFunciones.LlenarDataTable(lSql, False, Nothing)
         If dtAnalisis.Rows.Count > 0 Then
             drAnalisis = dtAnalisis.Rows(0)
@@ -128,10 +128,9 @@ Partial Public Class frmAnalisisAlquiler
                 ChartComparativa.Series(i).Points.Add(New SeriesPoint("Dic", objFunciones.RedondearDec(fImporte(12), 2)))
 
                 ChartComparativa.Series(i).LabelsVisibility = True
-                ' Registro is the last row read from dtMeses. Its warehouse and document type
-                ' equal iCdAlmacen and sTipoDoc because the query filters on both. The warehouse
+                ' The legend uses iCdAlmacen and sTipoDoc of the current combination. The warehouse
                 ' code is shown as its name from the Almacenes table.
-                ChartComparativa.Series(i).LegendText = "Año: " & iAno & " " & objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", Registro("numCdAlmacen"), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing) & " " & Registro("sTipoDoc")
+                ChartComparativa.Series(i).LegendText = "Año: " & iAno & " " & objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", iCdAlmacen, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing) & " " & sTipoDoc
                 i += 1
             Next
         Else
