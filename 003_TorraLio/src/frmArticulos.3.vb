@@ -372,13 +372,14 @@ Partial Public Class frmArticulos
                 objFunciones.Modificar_Registro(Me, "Articulos", "strReferencia", txtReferencia.Text, "'")
 
                 If gstrImage = "" Then
-                Else
                     If picImage.Image Is Nothing = False Then
                         objFunciones.ExecuteSql("INSERT INTO ArticulosImagen (strReferencia) VALUES ('" & Replace(txtReferencia.Text, "'", "''") & "')", False, Nothing)
                         objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI", 1, picImage.Image, txtReferencia.Text, picImage.ToolTipTitle)
                     Else
                         objFunciones.ExecuteSql("DELETE FROM ArticulosImagen WHERE strReferencia='" & Replace(txtReferencia.Text, "'", "''") & "'", False, Nothing)
                     End If
+                Else
+                    objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI", 1, picImage.Image, txtReferencia.Text, picImage.ToolTipTitle)
                 End If
 
                 ' The new description is copied to the EAN rows and to the lot row that shares
