@@ -59,7 +59,7 @@ Partial Public Class frmArticulos
                 dlote = objFunciones.Contador("Lotes", "A")
                 strCampos += ",nIdlote" : strvalores += "," & dlote
                 strCampos += ",strDescriLote" : strvalores += ",'" & Replace(txtDescripcion.Text, "'", "''") & "'"
-                strCampos += ",strReferencia" : strvalores += ",'" & CStr(drFila("strReferencia")) & "'"
+                strCampos += ",strReferencia" : strvalores += ",'" & Replace(CStr(drFila("strReferencia")), "'", "''") & "'"
                 strCampos += ",strDescripcion" : strvalores += ",'" & objFunciones.CaracterNoValido(drFila("strDescripcion")) & "'"
                 strCampos += ",numCdAlmacen" : strvalores += "," & CInt(drFila("numCdAlmacen"))
                 ' Quantities and prices pass through CSng, so they are limited to Single
@@ -464,7 +464,10 @@ Partial Public Class frmArticulos
             If txtReferencia.Text <> "" Then
                 If CtlBarraMtoArticulos1.ModoBarra = "CONSULTAS" Then
 
+                    Dim imgAnterior As Image = picImage.Image
                     picImage.Image = Nothing
+                    If picImagenZoom.Image Is imgAnterior Then picImagenZoom.Image = Nothing
+                    If imgAnterior IsNot Nothing AndAlso imgAnterior IsNot picImage.Properties.InitialImage Then imgAnterior.Dispose()
                     obRegistros = objFunciones.ConsultarRegistroNew("Articulos", txtReferencia.Tag, txtReferencia.Text, 1)
                     If Not obRegistros.dsDatos Is Nothing Then
                         'Cargamos los Datos en el Formulario
@@ -475,7 +478,7 @@ Partial Public Class frmArticulos
                         If txtRutaImagen.Text <> "" Then
                             Dim blnExiste As Boolean = System.IO.File.Exists(txtRutaImagen.Text)
                             If blnExiste Then
-                                picImage.Image = Image.FromFile(txtRutaImagen.Text)
+                                picImage.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(txtRutaImagen.Text)))
 
                                 'Desde aquí añadimos el campo a la tabla de Imágenes de Artículos
                                 Dim sRef As String = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto)
