@@ -184,69 +184,71 @@ Partial Public Class frmArticulos
     End Sub
 
     Private Async Function ConversarConAPI(texto As String) As Task(Of String)
-        Dim httpClient As New HttpClient()
-        httpClient.DefaultRequestHeaders.Add("Authorization", "Bearer " & apiKey)
+        Using httpClient As New HttpClient()
+            httpClient.DefaultRequestHeaders.Add("Authorization", "Bearer " & apiKey)
 
-        Dim apiEndpoint As String = My.Settings.UrlApiOpenAI & "chat/completions"
+            Dim apiEndpoint As String = My.Settings.UrlApiOpenAI & "chat/completions"
 
-        ' Añadir el nuevo input del usuario al historial de la conversación
-        conversationHistory.Add(New JObject(
-            New JProperty("role", "user"),
-            New JProperty("content", texto)
-        ))
+            ' Añadir el nuevo input del usuario al historial de la conversación
+            conversationHistory.Add(New JObject(
+                New JProperty("role", "user"),
+                New JProperty("content", texto)
+            ))
 
-        ' Construir el cuerpo de la solicitud con el historial de la conversación
-        Dim jsonRequest As New JObject(
-            New JProperty("model", "gpt-4"),
-            New JProperty("messages", conversationHistory)
-        )
+            ' Construir el cuerpo de la solicitud con el historial de la conversación
+            Dim jsonRequest As New JObject(
+                New JProperty("model", "gpt-4"),
+                New JProperty("messages", conversationHistory)
+            )
 
-        Dim jsonString As String = jsonRequest.ToString()
+            Dim jsonString As String = jsonRequest.ToString()
 
-        Dim retryCount As Integer = 0
-        Dim maxRetries As Integer = 5
-        Dim initialDelay As Integer = 6000 ' 6 segundos entre reintentos por ejemplo
+            Dim retryCount As Integer = 0
+            Dim maxRetries As Integer = 5
+            Dim initialDelay As Integer = 6000 ' 6 segundos entre reintentos por ejemplo
 
-        Do While retryCount < maxRetries
-            Dim content As New StringContent(jsonString, Encoding.UTF8, "application/json")
-            Dim response As HttpResponseMessage = Await httpClient.PostAsync(apiEndpoint, content)
+            Do While retryCount < maxRetries
+                Dim content As New StringContent(jsonString, Encoding.UTF8, "application/json")
+                Using response As HttpResponseMessage = Await httpClient.PostAsync(apiEndpoint, content)
 
-            If response.IsSuccessStatusCode Then
-                Dim responseData As String = Await response.Content.ReadAsStringAsync()
-                Dim responseObject As JObject = JObject.Parse(responseData)
-                Dim respuesta As String = responseObject("choices")(0)("message")("content").ToString()
+                    If response.IsSuccessStatusCode Then
+                        Dim responseData As String = Await response.Content.ReadAsStringAsync()
+                        Dim responseObject As JObject = JObject.Parse(responseData)
+                        Dim respuesta As String = responseObject("choices")(0)("message")("content").ToString()
 
-                ' Añadir la respuesta del asistente al historial de la conversación
-                conversationHistory.Add(New JObject(
-                    New JProperty("role", "assistant"),
-                    New JProperty("content", respuesta)
-                ))
+                        ' Añadir la respuesta del asistente al historial de la conversación
+                        conversationHistory.Add(New JObject(
+                            New JProperty("role", "assistant"),
+                            New JProperty("content", respuesta)
+                        ))
 
-                Return respuesta
-            Else
-                Dim errorResponse As String = Await response.Content.ReadAsStringAsync()
-                If errorResponse.Contains("rate_limit_exceeded") Then
-                    retryCount += 1
-                    Await Task.Delay(initialDelay) ' Retraso antes de reintentar
-                Else
-                    Dim msgError As String
-
-                    If errorResponse.Contains("insufficient_quota") Then
-                        msgError = "Has excedido tu cuota actual. Verifica tu plan y los detalles de facturación en OpenAI."
-                        objMsgBoxVoz.Show(msgError, False, False, False, "", "")
-                        Return ""
+                        Return respuesta
                     Else
-                        msgError = "Para utilizar los servicios de inteligencia artificial de OpenAI, debes crear una cuenta e introducir tu clave API. Solicita información en Fentetec99."
-                        objMsgBoxVoz.Show(msgError, False, False, False, "", "")
-                        Return ""
+                        Dim errorResponse As String = Await response.Content.ReadAsStringAsync()
+                        If errorResponse.Contains("rate_limit_exceeded") Then
+                            retryCount += 1
+                            Await Task.Delay(initialDelay) ' Retraso antes de reintentar
+                        Else
+                            Dim msgError As String
 
+                            If errorResponse.Contains("insufficient_quota") Then
+                                msgError = "Has excedido tu cuota actual. Verifica tu plan y los detalles de facturación en OpenAI."
+                                objMsgBoxVoz.Show(msgError, False, False, False, "", "")
+                                Return ""
+                            Else
+                                msgError = "Para utilizar los servicios de inteligencia artificial de OpenAI, debes crear una cuenta e introducir tu clave API. Solicita información en Fentetec99."
+                                objMsgBoxVoz.Show(msgError, False, False, False, "", "")
+                                Return ""
+
+                            End If
+
+                        End If
                     End If
+                End Using
+            Loop
 
-                End If
-            End If
-        Loop
-
-        objMsgBoxVoz.Show("Límite de reintentos alcanzado al intentar conectar con la API.", False, False, False, "", "")
+            objMsgBoxVoz.Show("Límite de reintentos alcanzado al intentar conectar con la API.", False, False, False, "", "")
+        End Using
     End Function
 
 #End Region
