@@ -69,11 +69,12 @@ Public Class frmAsientosManual
 
         sCampos = sCampos & ",numAsiento"
         Dim iNumAsiento As Long
-        ' Zero in txtNumAsiento means a new entry. The number is then taken from the XDiario.ASIEN
-        ' counter and written back to the box, so every later line keyed before validation shares
+        ' Zero in txtNumAsiento means a new entry. The number is then taken from the higher of the
+        ' XDiario.ASIEN and Asientos_tmp.numAsiento counters
+        ' and written back to the box, so every later line keyed before validation shares
         ' it. A non-zero value appends the line to that entry.
         If txtNumAsiento.EditValue = 0 Then
-            iNumAsiento = objFunciones.ContadorPorMaximo("XDiario", "ASIEN")
+            iNumAsiento = Math.Max(objFunciones.ContadorPorMaximo("XDiario", "ASIEN"), objFunciones.ContadorPorMaximo("Asientos_tmp", "numAsiento"))
             txtNumAsiento.EditValue = iNumAsiento
         Else
             iNumAsiento = txtNumAsiento.EditValue
@@ -208,6 +209,7 @@ Public Class frmAsientosManual
         ' Y eliminamos los registros en el Diario
         sSQL = "DELETE FROM XDiario WHERE ASIEN=" & CLng(BandedGridView2.GetFocusedRowCellValue("numAsiento"))
         objFunciones.ExecuteSql(sSQL, False, Nothing)
+        objFunciones.EjecutarSqlParam("DELETE FROM XsubCta WHERE ASIEN=@p0", CLng(BandedGridView2.GetFocusedRowCellValue("numAsiento")))
 
         ' Mandamos al grid los datos del asiento
         sSQL = "SELECT * FROM Asientos_tmp WHERE numAsiento=" & CLng(txtNumAsiento.EditValue)
@@ -405,7 +407,7 @@ Public Class frmAsientosManual
         End If
 
         ' Si el asiento está pasado al Diario de la Empresa no lo podremos editar, Sólo borrar y volver a introducir
-        If objFunciones.Vinculo("XDIARIO", "BOLTRAS", "ASIEN", BandedGridView2.GetFocusedRowCellValue("numAsiento"), 0, 3, "", False, Nothing) Then
+        If e.KeyCode = Keys.Delete AndAlso objFunciones.Vinculo("XDIARIO", "BOLTRAS", "ASIEN", BandedGridView2.GetFocusedRowCellValue("numAsiento"), 0, 3, "", False, Nothing) Then
             objMsgBoxVoz.Show("Asiento contabilizado, No se puede eliminar", False, False, False, "", "")
             Exit Sub
         End If
@@ -419,6 +421,7 @@ Public Class frmAsientosManual
                 ' Eliminamos el Asiento en el Diario
                 sSQL = "DELETE FROM XDiario WHERE ASIEN=" & CLng(BandedGridView2.GetFocusedRowCellValue("numAsiento"))
                 objFunciones.ExecuteSql(sSQL, False, Nothing)
+                objFunciones.EjecutarSqlParam("DELETE FROM XsubCta WHERE ASIEN=@p0", CLng(BandedGridView2.GetFocusedRowCellValue("numAsiento")))
 
                 CargarRejillaPas()
             End If
