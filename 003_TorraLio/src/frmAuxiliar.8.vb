@@ -378,6 +378,7 @@ Partial Public Class frmAuxiliar
     Private Sub aceDuplicar_Click(sender As Object, e As EventArgs) Handles aceDuplicar.Click
         ' The copy gets a new id from ContadorPorMaximo on numId; every other value comes from the
         ' focused grid row. The row must be focused, or GetFocusedDataRow has no row to read.
+        If BandedGridView1.GetFocusedDataRow() Is Nothing Then Exit Sub
         txtIdFE.EditValue = objFunciones.ContadorPorMaximo(sTabla, "numId")
         Dim ValEst As String
         ValEst = txtIdFE.EditValue
