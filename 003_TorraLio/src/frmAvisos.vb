@@ -56,9 +56,9 @@ Public Class frmAvisos
         If dt.Rows.Count > 0 Then
             drVehiculos = dt.Rows(0)
             For Each drVehiculos In dt.Rows
-                ' Now carries the time of day and the stored date is compared against it. The +1
+                ' Today carries no time of day and the stored date is compared against it. The +1
                 ' makes a date due today show 1 day left rather than 0.
-                dif = DateDiff(DateInterval.Day, Now, CType(drVehiculos.Item("fecFechaHasSeg"), Date)) + 1
+                dif = DateDiff(DateInterval.Day, Today, CType(drVehiculos.Item("fecFechaHasSeg"), Date)) + 1
                 sAviso = "Finaliza el Seguro del Vehículo: " & drVehiculos.Item("strTipoCV") & " " &
                          "Marca: " & drVehiculos.Item("strMarca") & " " &
                          "Matrícula: " & UCase(drVehiculos.Item("strMatricula")) & "      " &
@@ -76,7 +76,7 @@ Public Class frmAvisos
         If dt.Rows.Count > 0 Then
             drVehiculos = dt.Rows(0)
             For Each drVehiculos In dt.Rows
-                dif = DateDiff(DateInterval.Day, Now, CType(drVehiculos.Item("fecProximaRev"), Date)) + 1
+                dif = DateDiff(DateInterval.Day, Today, CType(drVehiculos.Item("fecProximaRev"), Date)) + 1
                 sAviso = "Próxima Fecha Revisión del Vehículo: " & drVehiculos.Item("strTipoCV") & " " &
                          "Marca: " & drVehiculos.Item("strMarca") & " " &
                          "Matrícula: " & UCase(drVehiculos.Item("strMatricula")) & "      " &
@@ -93,7 +93,7 @@ Public Class frmAvisos
         If dt.Rows.Count > 0 Then
             drVehiculos = dt.Rows(0)
             For Each drVehiculos In dt.Rows
-                dif = DateDiff(DateInterval.Day, Now, CType(drVehiculos.Item("fecFechaITV"), Date)) + 1
+                dif = DateDiff(DateInterval.Day, Today, CType(drVehiculos.Item("fecFechaITV"), Date)) + 1
                 sAviso = "Próxima Fecha I.T.V. del Vehículo: " & drVehiculos.Item("strTipoCV") & " " &
                          "Marca: " & drVehiculos.Item("strMarca") & " " &
                          "Matrícula: " & UCase(drVehiculos.Item("strMatricula")) & "      " &
@@ -110,7 +110,7 @@ Public Class frmAvisos
         If dt.Rows.Count > 0 Then
             drArticulos = dt.Rows(0)
             For Each drArticulos In dt.Rows
-                dif = DateDiff(DateInterval.Day, Now, CType(drArticulos.Item("fecFechaRevision"), Date)) + 1
+                dif = DateDiff(DateInterval.Day, Today, CType(drArticulos.Item("fecFechaRevision"), Date)) + 1
                 sAviso = "Próxima Revisión del Articulo: " & drArticulos.Item("strReferencia") & " " & drArticulos.Item("strDescripcion") & " - Código de Barras: " & drArticulos.Item("strEan") & "      " &
                          "FALTAN: " & dif & " Días"
                 dtDispo.Rows.Add(drArticulos.Item("fecFechaRevision"), dif, sAviso, "REVISIÓN ARTÍCULOS")
@@ -132,7 +132,7 @@ Public Class frmAvisos
         If dt.Rows.Count > 0 Then
             drOperarios = dt.Rows(0)
             For Each drOperarios In dt.Rows
-                dif = DateDiff(DateInterval.Day, Now, CType(drOperarios.Item("fecFecha"), Date)) + 1
+                dif = DateDiff(DateInterval.Day, Today, CType(drOperarios.Item("fecFecha"), Date)) + 1
                 sAviso = drOperarios.Item("strNombre") & drOperarios.Item("strApellidos") & " Aviso: " & drOperarios.Item("strRevision") & " " & drOperarios.Item("fecFecha") & " " & drOperarios.Item("strNotas") & "      " &
             "FALTAN: " & dif & " Días"
                 dtDispo.Rows.Add(drOperarios.Item("fecFecha"), dif, sAviso, "REVISIÓN OPERARIOS")
