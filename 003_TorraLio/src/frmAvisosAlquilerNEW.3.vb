@@ -264,9 +264,9 @@ Partial Public Class frmAvisosAlquilerNEW
     End Sub
 
     Private Sub frmAvisosAlquilerNEW_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        RefrescaGrid()
-
         If bNoActivatedForm = True Then Return
+
+        RefrescaGrid()
 
     End Sub
 
