@@ -329,7 +329,7 @@ Partial Public Class frmAvisosAlquilerNEW
             ' alert on this tick.
             If oTabla.Rows.Count > 0 Then
 
-                sSql = "SELECT sNumDocumento FROM ControlAlquiler WHERE sAccion='IMPRIMIR ALBARÁN'"
+                sSql = "SELECT numId, sNumDocumento FROM ControlAlquiler WHERE sAccion='IMPRIMIR ALBARÁN'"
                 oTablaImprimir = objFunciones.LlenarDataTable(sSql, False, Nothing)
 
                 If oTablaImprimir.Rows.Count > 0 Then
@@ -338,12 +338,14 @@ Partial Public Class frmAvisosAlquilerNEW
 
                     ImprimirAlbaran(DtImprimir.Item("sNumDocumento"))
 
+                    objFunciones.EjecutarSqlParam("DELETE FROM ControlAlquiler WHERE numId=@p0", DtImprimir.Item("numId"))
+
                 End If
 
 
-                ' This clears every control row, not only the one printed. Any request beyond the
-                ' first print row is handled only by this refresh and alert.
-                objFunciones.ExecuteSql("DELETE FROM ControlAlquiler", False, Nothing)
+                ' This clears every control row that is not a print request. Remaining print
+                ' requests stay queued for the next polls.
+                objFunciones.ExecuteSql("DELETE FROM ControlAlquiler WHERE sAccion IS NULL OR sAccion<>'IMPRIMIR ALBARÁN'", False, Nothing)
 
                 CargarAvisos("")
 
