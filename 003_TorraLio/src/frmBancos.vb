@@ -156,14 +156,16 @@ Public Class frmBancos
 
     Private Sub Cancelar()
 
-        ' EDITAR does not clear the screen, because CargarDocumento below reloads the record
-        ' anyway.
+        ' EDITAR clears the screen only when nId is 0, because otherwise CargarDocumento below
+        ' reloads the record anyway.
         Select Case Me.CtlBarraMto.ModoBarra
             Case "ALTAS"
                 Me.CtlBarraMto.ControlModo("CANCELAR")
                 objFunciones.BorrarPantalla(Me)
             Case "EDITAR"
                 Me.CtlBarraMto.ControlModo("CONSULTAS")
+                txtnId.Enabled = True
+                If nId = 0 Then objFunciones.BorrarPantalla(Me)
 
             Case "CONSULTAS"
                 objFunciones.BorrarPantalla(Me)
