@@ -109,7 +109,12 @@ Public Class frmBloqueoAlmacen
         If e.KeyCode = 13 Then
             ' This relies on txtCodBarras still holding the code from the scan that showed the
             ' quantity field.
-            InsertarLinea(Me.txtCodBarras.Text, CInt(Me.txtCantidad.EditValue))
+            Dim dCanti As Double
+            If Not Double.TryParse(Convert.ToString(Me.txtCantidad.EditValue), dCanti) Then
+                Me.txtCantidad.Focus()
+                Exit Sub
+            End If
+            InsertarLinea(Me.txtCodBarras.Text, CInt(dCanti))
             Me.lblAvisoRef.Visible = False
             Me.txtCantidad.Visible = False
             Me.cmdCancel.Visible = False
