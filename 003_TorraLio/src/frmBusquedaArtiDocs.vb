@@ -45,12 +45,15 @@ Public Class frmBusquedaArtiDocs
     Private bPrim As Boolean
     Private bBuscarMultiItem As Boolean
     Public bRefrescarDoc As Boolean
+    Private nAlmacenCargado As Integer
 
     ''' <summary>
     ''' The stock table and the availability check both depend on the warehouse. Any preselection is
     ''' therefore dropped and the list is reloaded from the new warehouse table.
     ''' </summary>
     Private Sub slueAlmacen_Closed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ClosedEventArgs) Handles slueAlmacen.Closed
+        If CInt(slueAlmacen.EditValue) = nAlmacenCargado Then Exit Sub
+        nAlmacenCargado = CInt(slueAlmacen.EditValue)
         modInicio.objMsgBoxVoz.Show("El Cambio de Almacén CANCELA los Artículos Seleccionados", False, False, False, "", "")
         SplitSeleccion.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
         GridCheckGroup.ClearSelection()
@@ -59,6 +62,7 @@ Public Class frmBusquedaArtiDocs
         ' MultiSelect, which is enabled on this view.
         gridBuscarSeleccionView.DeleteSelectedRows()
         gridBuscarSeleccionView.UpdateCurrentRow()
+        modifiedCells.Clear()
         CargaReferencias("")
     End Sub
 
@@ -79,6 +83,7 @@ Public Class frmBusquedaArtiDocs
         ' entry.
         modInicio.objSlueGrid.CargarAlmacen(slueViewAlmacen, slueAlmacen, "")
         slueAlmacen.EditValue = nAlmacen
+        nAlmacenCargado = nAlmacen
 
         clsControlscBuscar.VincularControlBuscar(GridBuscar, GridBuscarView, Me.Name, scBuscarAltas, True)
         modInicio.objFunciones.InicializaForm(Me, "")
@@ -229,10 +234,10 @@ Public Class frmBusquedaArtiDocs
     Private Sub gridBuscarSeleccionView_RowClick(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowClickEventArgs) Handles gridBuscarSeleccionView.RowClick
         gridBuscarSeleccionView.OptionsBehavior.Editable = True
 
-        ' Availability is re-checked only for rental documents. Here the warehouse argument is the
-        ' literal 1, not slueAlmacen.
+        ' Availability is re-checked only for rental documents, against the warehouse selected
+        ' here.
         If frm.chkAlquiler.Checked = True Then
-            Dim bNoDisponible As Boolean = CtlDisponibilidad1.AnalizarDisponibilidadReferencia(CStr(gridBuscarSeleccionView.GetRowCellValue(e.RowHandle, "strReferencia")), CDate(frm.dtInicio.EditValue), CDate(frm.dtFin.EditValue), CSng(gridBuscarSeleccionView.GetRowCellValue(e.RowHandle, "nCantiTemp")), 1)
+            Dim bNoDisponible As Boolean = CtlDisponibilidad1.AnalizarDisponibilidadReferencia(CStr(gridBuscarSeleccionView.GetRowCellValue(e.RowHandle, "strReferencia")), CDate(frm.dtInicio.EditValue), CDate(frm.dtFin.EditValue), CSng(gridBuscarSeleccionView.GetRowCellValue(e.RowHandle, "nCantiTemp")), CInt(slueAlmacen.EditValue))
             If bNoDisponible Then
                 gridBuscarSeleccionView.SetRowCellValue(e.RowHandle, "imgNoDisponibles", My.Resources.NoDisponibles)
             Else
@@ -280,6 +285,11 @@ Public Class frmBusquedaArtiDocs
         Return existingCellKey IsNot Nothing
     End Function
 
+    Private Sub QuitarCeldasModificadas(ByVal aFilas As List(Of Integer))
+        ' Drops the marks of the removed data-source rows and shifts the later ones down.
+        modifiedCells = modifiedCells.Where(Function(c) Not aFilas.Contains(c.RowHandle)).Select(Function(c) New DevExpress.XtraGrid.Views.Base.GridCell(c.RowHandle - aFilas.Where(Function(f) f < c.RowHandle).Count(), c.Column)).ToList()
+    End Sub
+
     ''' <summary>
     ''' After leaving the quantity cell, availability is recomputed with the new quantity of row
     ''' eRowH.
@@ -288,7 +298,7 @@ Public Class frmBusquedaArtiDocs
         If gridBuscarSeleccionView.GetRowCellValue(eRowH, "strReferencia") = "" Then Exit Sub
 
         If frm.chkAlquiler.Checked = True Then
-            Dim bNoDisponible As Boolean = CtlDisponibilidad1.AnalizarDisponibilidadReferencia(CStr(gridBuscarSeleccionView.GetRowCellValue(eRowH, "strReferencia")), CDate(frm.dtInicio.EditValue), CDate(frm.dtFin.EditValue), CSng(gridBuscarSeleccionView.GetRowCellValue(eRowH, "nCantiTemp")), 1)
+            Dim bNoDisponible As Boolean = CtlDisponibilidad1.AnalizarDisponibilidadReferencia(CStr(gridBuscarSeleccionView.GetRowCellValue(eRowH, "strReferencia")), CDate(frm.dtInicio.EditValue), CDate(frm.dtFin.EditValue), CSng(gridBuscarSeleccionView.GetRowCellValue(eRowH, "nCantiTemp")), CInt(slueAlmacen.EditValue))
             If bNoDisponible Then
                 gridBuscarSeleccionView.SetRowCellValue(eRowH, "imgNoDisponibles", My.Resources.NoDisponibles)
             Else
@@ -336,13 +346,16 @@ Public Class frmBusquedaArtiDocs
         gridBuscarSeleccionView.SelectAll()
         gridBuscarSeleccionView.DeleteSelectedRows()
         gridBuscarSeleccionView.UpdateCurrentRow()
+        modifiedCells.Clear()
     End Sub
 
     Private Sub gridBuscarSeleccionView_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles gridBuscarSeleccionView.KeyDown
-        ' Deleting can leave zero rows, in which case the caption is not updated.
+        ' Deleting can leave zero rows, in which case the caption shows no count.
         If e.KeyCode = Keys.Delete Then
+            QuitarCeldasModificadas(gridBuscarSeleccionView.GetSelectedRows().Select(Function(h) gridBuscarSeleccionView.GetDataSourceRowIndex(h)).ToList())
             gridBuscarSeleccionView.DeleteSelectedRows()
             gridBuscarSeleccionView.UpdateCurrentRow()
+            If gridBuscarSeleccionView.RowCount = 0 Then gridBuscarSeleccionView.ViewCaption = "ARTICULOS PRESELECCIONADOS"
             If gridBuscarSeleccionView.RowCount = 1 Then gridBuscarSeleccionView.ViewCaption = gridBuscarSeleccionView.RowCount & " ARTICULO PRESELECCIONADO"
             If gridBuscarSeleccionView.RowCount > 1 Then gridBuscarSeleccionView.ViewCaption = gridBuscarSeleccionView.RowCount & " ARTICULOS PRESELECCIONADOS"
         End If
