@@ -62,6 +62,7 @@ Partial Public Class frmCRM
     End Sub
 
     Private Sub GridConversacionesView_DoubleClick(sender As Object, e As System.EventArgs) Handles GridConversacionesView.DoubleClick
+        If String.IsNullOrEmpty(GridConversacionesView.GetFocusedRowCellValue("strComentariosSeg") & "") Then Return
         Dim nResp As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Copiar el contenido de esta Conversación?", False, True, False, "", "")
         If nResp = vbNo Then Return
         txtConversacion.Text = GridConversacionesView.GetFocusedRowCellValue("strComentariosSeg")
@@ -73,6 +74,7 @@ Partial Public Class frmCRM
         Dim nOpcion As MsgBoxResult
         If e.KeyCode <> Keys.Delete Then Return
         If GridConversacionesView.RowCount = 0 Then Return
+        If GridConversacionesView.IsGroupRow(GridConversacionesView.FocusedRowHandle) Then Return
         nOpcion = objMsgBoxVoz.Show("¿Desea eliminar el Registro seleccionado?", False, True, False, "", "")
         If nOpcion = vbYes Then
             sSql = "DELETE FROM Documentos_Seg WHERE numId=" & GridConversacionesView.GetFocusedRowCellValue("numId")

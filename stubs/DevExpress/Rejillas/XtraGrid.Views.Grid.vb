@@ -180,6 +180,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Next
         End Sub
 
+        ''' <summary>Las filas de grupo tienen manejadores negativos, por encima de los especiales (no válida, nueva, filtro).</summary>
+        Public Function IsGroupRow(rowHandle As Integer) As Boolean
+            Return rowHandle < 0 AndAlso rowHandle > DevExpress.XtraGrid.GridControl.AutoFilterRowHandle
+        End Function
+
         Public Function GetGroupRowDisplayText(rowHandle As Integer) As String
             Return ""
         End Function
