@@ -230,7 +230,7 @@ Partial Public Class frmCRM
 
             objDt.Dispose()
 
-            If rImpTotalImporte <> 0 Or rImpGastosOpe <> 0 Or rImpGastosCompras <> 0 Then
+            If rImpTotalImporte <> 0 Then
                 rImpBeneficio = (rImpTotalImporte - rImpGastosOpe - rImpGastosCompras) * 100 / rImpTotalImporte
                 If rImpBeneficio < nPorBeneCrm1 Then
                     lblInfoBeneficio.BackColor = Color.Red
