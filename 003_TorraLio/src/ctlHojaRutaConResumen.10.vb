@@ -24,6 +24,7 @@ Partial Public Class ctlHojaRutaConResumen
     ''' the row has them and a file on disk otherwise.
     ''' </summary>
     Private Sub BandedGridView2_DoubleClick(sender As Object, e As EventArgs) Handles BandedGridView2.DoubleClick
+        If BandedGridView2.GetFocusedDataRow() Is Nothing Then Exit Sub
         Dim sEXT As String = objFunciones.QuitarNulo(BandedGridView2.GetFocusedDataRow().Item("strEXT"))
         Dim numIdFoto As Long = objFunciones.QuitarNulo(BandedGridView2.GetFocusedDataRow().Item("numID"))
 

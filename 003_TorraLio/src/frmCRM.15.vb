@@ -2,6 +2,7 @@ Partial Public Class frmCRM
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private Sub grdAdjuntosView_DoubleClick(sender As Object, e As EventArgs) Handles grdAdjuntosView.DoubleClick
+        If grdAdjuntosView.GetFocusedDataRow Is Nothing Then Exit Sub
         Dim sTipoDoc As String = objFunciones.QuitarNulo(grdAdjuntosView.GetFocusedDataRow.Item("strEXT"))
         Dim numID As Long = CLng(objFunciones.QuitarNulo(grdAdjuntosView.GetFocusedDataRow.Item("numID")))
         Dim sRuta As String = objConfiguracion.struConfiUsuarios.RutaPDF & "\" & objFunciones.QuitarNulo(grdAdjuntosView.GetFocusedDataRow.Item("strNombreArchivo"))
@@ -29,7 +30,7 @@ Partial Public Class frmCRM
                     End If
                 End If
             Else
-                bExiste = System.IO.File.Exists(grdAdjuntosView.GetFocusedRowCellValue("numID").ToString)
+                bExiste = System.IO.File.Exists(sRuta)
                 If bExiste Then
                     objFunciones.GuardarArchivo(CLng(grdAdjuntosView.GetFocusedRowCellValue("numID")), sRuta)
                 Else
@@ -248,8 +249,40 @@ Partial Public Class frmCRM
         Campos = Campos & ",memObservacionesApto"
         Valores = Valores & ",'" & objFunciones.CaracterNoValido(memObservacionesApto.Text) & "'"
 
+        Campos = Campos & ",strDniCli"
+        Valores = Valores & ",'" & objFunciones.CaracterNoValido(txtDniCli.Text) & "'"
+
+        Campos = Campos & ",strNombreCli"
+        Valores = Valores & ",'" & objFunciones.CaracterNoValido(txtNombreCli.Text) & "'"
+
+        Campos = Campos & ",strEmpresaInsta"
+        Valores = Valores & ",'" & objFunciones.CaracterNoValido(txtEmpresaInsta.Text) & "'"
+
+        Campos = Campos & ",strcifEmpresaInsta"
+        Valores = Valores & ",'" & objFunciones.CaracterNoValido(txtcifEmpresaInsta.Text) & "'"
+
+        Campos = Campos & ",strDniOper"
+        Valores = Valores & ",'" & objFunciones.CaracterNoValido(txtDniOper.Text) & "'"
+
+        Campos = Campos & ",strNombreOper"
+        Valores = Valores & ",'" & objFunciones.CaracterNoValido(txtNombreOper.Text) & "'"
+
+        Campos = Campos & ",memNotasInstal"
+        Valores = Valores & ",'" & objFunciones.CaracterNoValido(memNotasInstal.Text) & "'"
+
+        Campos = Campos & ",fFecInstalacion"
+        If Not IsDate(fFecInstala.EditValue) Then
+            Valores = Valores & ",'" & Format(Now, "dd/MM/yyyy") & "'"
+            fFecInstala.EditValue = Now
+        Else
+            Valores = Valores & ",'" & Format(fFecInstala.EditValue, "dd/MM/yyyy") & "'"
+        End If
+
         strSql = "INSERT INTO CRM_Eventos_Info (" & Campos & ") VALUES (" & Valores & ")"
         objFunciones.ExecuteSql(strSql, False, Nothing)
+
+        objFunciones.GuardarImagen("CRM_Eventos_Info", "numIdEvento", "PicFirmaOper", 0, ctlPicFirmaOper.PicFirma.Image, CStr(nIdEvento), " AND numIdProyecto=" & txtIdProyecto)
+        objFunciones.GuardarImagen("CRM_Eventos_Info", "numIdEvento", "PicFirmaCliente", 0, ctlPicFirmaCliente.PicFirma.Image, CStr(nIdEvento), " AND numIdProyecto=" & txtIdProyecto)
 
     End Sub
 
