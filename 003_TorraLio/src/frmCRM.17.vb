@@ -19,6 +19,11 @@ Partial Public Class frmCRM
             txtTituloHorario.Focus()
             Exit Sub
         End If
+        If Not IsDate(deHoraIniHorario.EditValue) Then
+            objMsgBoxVoz.Show("Introduzca la Hora de Inicio", False, False, False, "", "")
+            deHoraIniHorario.Focus()
+            Exit Sub
+        End If
         If Not ControlSelecciondia() Then Exit Sub
         Dim sSql As String
         Dim sCampos As String
@@ -78,8 +83,11 @@ Partial Public Class frmCRM
         grdHorarios.DataSource = objDesignerGridBand.CrearColumnasGrid(grdHorarios, grdHorariosView, "Operarios", objDiseño.sDatosGridView, "HORARIOS", "CRM_Eventos_Horarios", sSql, False, bRejillasHorariosHR, False, False, False, Nothing)
         grdHorariosView.OptionsView.ShowViewCaption = True
         grdHorariosView.Columns.Item("numID").Visible = False
-        Dim TimeEdit1 As New DevExpress.XtraEditors.Repository.RepositoryItemTimeEdit
-        grdHorarios.RepositoryItems.Add(TimeEdit1)
+        Static TimeEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTimeEdit
+        If TimeEdit1 Is Nothing Then
+            TimeEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemTimeEdit
+            grdHorarios.RepositoryItems.Add(TimeEdit1)
+        End If
         TimeEdit1.EditMask = "HH:mm"
         TimeEdit1.TimeEditStyle = TimeEditStyle.TouchUI
         grdHorariosView.Columns.Item("HoraIni").ColumnEdit = TimeEdit1

@@ -142,8 +142,11 @@ Partial Public Class frmCRM
         grdVehiculosView.OptionsView.ShowViewCaption = True
 
         '--- Hora Salida
-        Dim EditorHoraS As New RepositoryItemTimeEdit
-        grdVehiculos.RepositoryItems.Add(EditorHoraS)
+        Static EditorHoraS As RepositoryItemTimeEdit
+        If EditorHoraS Is Nothing Then
+            EditorHoraS = New RepositoryItemTimeEdit
+            grdVehiculos.RepositoryItems.Add(EditorHoraS)
+        End If
         EditorHoraS.EditMask = "HH:mm"
         EditorHoraS.TimeEditStyle = TimeEditStyle.TouchUI
         grdVehiculosView.Columns("strHoraIni").ColumnEdit = EditorHoraS

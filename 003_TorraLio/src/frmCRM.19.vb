@@ -181,8 +181,11 @@ Partial Public Class frmCRM
 
         grdAlojaView.Columns("numID").Visible = False
 
-        Dim habita As New RepositoryItemTimeEdit
-        grdAloja.RepositoryItems.Add(habita)
+        Static habita As RepositoryItemTimeEdit
+        If habita Is Nothing Then
+            habita = New RepositoryItemTimeEdit
+            grdAloja.RepositoryItems.Add(habita)
+        End If
         habita.EditMask = "HH:mm"
         habita.TimeEditStyle = TimeEditStyle.TouchUI
         grdAlojaView.Columns("strHoraEntrada").ColumnEdit = habita
