@@ -182,6 +182,7 @@ Partial Public Class frmCRM
         Dim sSql As String = ""
 
         If e.KeyCode = Keys.Delete Then
+            If grdVehiculosView.IsGroupRow(grdVehiculosView.FocusedRowHandle) Then Exit Sub
             Result = objMsgBoxVoz.Show("¿Desea Eliminar este Vehículo?" & vbCrLf & vbCrLf &
                                        grdVehiculosView.GetFocusedRowCellValue("strTipo") & "   " & grdVehiculosView.GetFocusedRowCellValue("strMatricula"), False, True)
             If Result <> MsgBoxResult.Yes Then Exit Sub
@@ -347,6 +348,7 @@ Partial Public Class frmCRM
         Dim sSql As String = ""
 
         If e.KeyCode = Keys.Delete Then
+            If grdEmpresasExtView.IsGroupRow(grdEmpresasExtView.FocusedRowHandle) Then Exit Sub
             Result = objMsgBoxVoz.Show("¿Desea Eliminar la Empresa Externa?", False, True)
             If Result <> MsgBoxResult.Yes Then Exit Sub
             sSql = "DELETE FROM CRM_Eventos_EmpresasExt WHERE numID=" & grdEmpresasExtView.GetFocusedRowCellValue("numID")

@@ -133,6 +133,7 @@ Partial Public Class frmCRM
         Dim sSql As String = ""
 
         If e.KeyCode = Keys.Delete Then
+            If grdAlojaView.IsGroupRow(grdAlojaView.FocusedRowHandle) Then Exit Sub
 
             Desea = objMsgBoxVoz.Show("¿Desea Eliminar este Hotel?", False, True, False, "", "")
 
@@ -452,6 +453,7 @@ Partial Public Class frmCRM
         Dim sSql As String
 
         If e.KeyCode = Keys.Delete Then
+            If grdAptoView.IsGroupRow(grdAptoView.FocusedRowHandle) Then Exit Sub
 
             Desea = objMsgBoxVoz.Show("¿Desea Eliminar este Vehículo?", False, True, False, "", "")
 
