@@ -186,6 +186,7 @@ Partial Public Class frmCRM
 
     '30/04/2021 
     Private Sub grdAdjuntosPDFView_DoubleClick(sender As Object, e As EventArgs) Handles grdAdjuntosPDFView.DoubleClick
+        If grdAdjuntosPDFView.GetFocusedDataRow() Is Nothing Then Exit Sub
         Dim sTipoArchivo As String = objFunciones.QuitarNulo(grdAdjuntosPDFView.GetFocusedDataRow().Item("strEXT")) ' "pdf"
         Dim nIdFoto As Long = objFunciones.QuitarNulo(grdAdjuntosPDFView.GetFocusedDataRow().Item("numID")) ' "805"
         ' This configured path is used only when the query below returns no row for numID.
@@ -214,6 +215,10 @@ Partial Public Class frmCRM
                         ' The attachment insert stores the text of txtArchivoAdjunto, the path the
                         ' file was read from, so this name is that same path.
                         sNombreArchivo = objFunciones.QuitarNulo(.Item("strNombreArchivo"))
+                        If sNombreArchivo <> "" Then
+                            sNombreArchivo = Path.Combine(Path.GetTempPath(), Path.GetFileName(sNombreArchivo))
+                            File.WriteAllBytes(sNombreArchivo, fotoBytes)
+                        End If
                     End If
                 End With
             Else
@@ -253,6 +258,7 @@ Partial Public Class frmCRM
 
     '30/04/2021 
     Private Sub grdPdfEventoView_DoubleClick(sender As Object, e As EventArgs) Handles grdPdfEventoView.DoubleClick
+        If grdPdfEventoView.GetFocusedDataRow() Is Nothing Then Exit Sub
         Dim sTipoArchivo As String = objFunciones.QuitarNulo(grdPdfEventoView.GetFocusedDataRow().Item("strEXT")) ' "pdf"
         Dim nIdFoto As Long = objFunciones.QuitarNulo(grdPdfEventoView.GetFocusedDataRow().Item("numID")) ' "805"
         Dim sNombreArchivo As String = $"{objConfiguracion.struConfiUsuarios.RutaPDF}\{objFunciones.QuitarNulo(grdPdfEventoView.GetFocusedDataRow().Item("strNombreArchivo"))}" '"ficha cliente fichero.pdf"
@@ -273,6 +279,10 @@ Partial Public Class frmCRM
                         ' Si el fichero binario no es nulo, cargar los bytes del archivo
                         fotoBytes = DirectCast(.Item("memFichero"), Byte())
                         sNombreArchivo = objFunciones.QuitarNulo(.Item("strNombreArchivo"))
+                        If sNombreArchivo <> "" Then
+                            sNombreArchivo = Path.Combine(Path.GetTempPath(), Path.GetFileName(sNombreArchivo))
+                            File.WriteAllBytes(sNombreArchivo, fotoBytes)
+                        End If
                     End If
                 End With
             Else
