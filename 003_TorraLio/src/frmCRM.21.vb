@@ -97,9 +97,11 @@ Partial Public Class frmCRM
                     ' Rows without a stored file are skipped.
                     If CBool(drDocsOperExt.Item("bArchivo")) = True Then
                         Dim imgData() As Byte = CType(drDocsOperExt.Item("memArchivo"), Byte())
-                        ' The file name is the revision name plus strExt. Two rows of the same
-                        ' revision for one operator map to the same path.
-                        objFunciones.BytesAArchivo(imgData, CStr("C:\Temp\" & txtNombreEvento.Text & "\" & sNombreCarpeta & "\" & drDocsOperExt("strRevision") & drDocsOperExt("strExt")))
+                        ' The file name is the revision name plus strExt. If that path is already
+                        ' taken by another row, numID is appended to keep both documents.
+                        Dim sRutaDoc As String = CStr("C:\Temp\" & txtNombreEvento.Text & "\" & sNombreCarpeta & "\" & drDocsOperExt("strRevision"))
+                        If File.Exists(clsFunciones.RutaLocal(CStr(sRutaDoc & drDocsOperExt("strExt")))) Then sRutaDoc = CStr(sRutaDoc & "_" & drDocsOperExt("numID"))
+                        objFunciones.BytesAArchivo(imgData, CStr(sRutaDoc & drDocsOperExt("strExt")))
                         bOperTieneDoc = True
                     End If
                 Next
@@ -385,6 +387,7 @@ Partial Public Class frmCRM
             frmHoja.CtlHojaRutaConResumen1.bIrAOperario = False
             frmOperarios.Focus()
         End If
+        frmHoja.Dispose()
     End Sub
 
     ''' <summary>
