@@ -36,14 +36,15 @@ Partial Public Class frmCRM
                 ' number.
                 Dim Sql As String = "UPDATE PreClientes SET numIdEvento=0, bNoCambiaCliDesdeCRM=0 WHERE numIdEvento=" & GridView1.GetFocusedRowCellValue("numIdEvento") & " AND strNumPresupuesto='" & objFunciones.QuitarNulo(GridView1.GetFocusedRowCellValue("strNumPresupuesto")).Replace("'", "''") & "'"
                 objFunciones.ExecuteSql(Sql, False, Nothing)
+                Dim oNoCambiaCli As Object = GridView1.GetFocusedRowCellValue("bNoCambiaCliDesdeCRM")
                 GridView1.DeleteSelectedRows()
                 GridView1.UpdateCurrentRow()
 
                 ' The flag picks which pending-documents list is reloaded for the current client.
-                If GridView1.GetFocusedRowCellValue("bNoCambiaCliDesdeCRM") = False Then
+                If oNoCambiaCli = False Then
                     CargarDocPendientes("Presupuesto", slueCliente.EditValue)
                 Else
-                    CargarDocPendientes("Presupuesto Otros Clientes", slueCliente.EditValue)
+                    CargarDocPendientes("Presupuestos Otros Clientes", slueCliente.EditValue)
                 End If
                 CargarDocumentosEvento()
                 CargarControlGastos()
