@@ -78,9 +78,9 @@ Partial Public Class frmCRM
             Case Type.GetType("System.String")
                 ' Only string columns are written back here. The grid field name is used as the
                 ' FacProveedores column name, so bound field names must match table columns. The
-                ' WHERE filters on strNumFactura alone, so every invoice row with that number is
-                ' updated, whichever event it is linked to.
-                sSql = "UPDATE FacProveedores SET " & e.Column.FieldName & "='" & Replace(objFunciones.QuitarNulo(e.Value), "'", "''") & "' WHERE strNumFactura ='" & Replace(gv.GetRowCellValue(e.RowHandle, "strNumFactura") & "", "'", "''") & "'"
+                ' WHERE filters on numIdEvento and strNumFactura, so only the invoice row with that
+                ' number linked to this event is updated.
+                sSql = "UPDATE FacProveedores SET " & e.Column.FieldName & "='" & Replace(objFunciones.QuitarNulo(e.Value), "'", "''") & "' WHERE numIdEvento=" & gv.GetRowCellValue(e.RowHandle, "numIdEvento") & " AND strNumFactura ='" & Replace(gv.GetRowCellValue(e.RowHandle, "strNumFactura") & "", "'", "''") & "'"
                 objFunciones.ExecuteSql(sSql)
 
         End Select
@@ -89,15 +89,16 @@ Partial Public Class frmCRM
     End Sub
 
     Private Sub GridViewFacC_CellValueChanging(sender As Object, e As CellValueChangedEventArgs) Handles GridViewFacC.CellValueChanging
+        Dim gv As BandedGridView = TryCast(sender, BandedGridView)
         Try
-            ' This handler reads GridViewPreV, not the sender grid. If reading fails,
+            ' This handler reads the sender grid. If reading fails,
             ' sAntiguoValor keeps its previous value.
-            sAntiguoValor = GridViewPreV.GetFocusedDisplayText()
+            sAntiguoValor = gv.GetFocusedDisplayText()
         Catch ex As Exception
 
         End Try
 
-        If GridViewPreV.OptionsView.ShowAutoFilterRow = True Then
+        If gv.OptionsView.ShowAutoFilterRow = True Then
 
         Else
 
@@ -105,7 +106,7 @@ Partial Public Class frmCRM
                 ' A column with no ColumnEdit throws here, and the empty Catch skips it. ENTER is
                 ' sent only for ComboBoxEdit columns, and never while the auto-filter row is
                 ' shown.
-                If GridViewPreV.Columns(e.Column.FieldName).ColumnEdit.EditorTypeName = "ComboBoxEdit" Then
+                If gv.Columns(e.Column.FieldName).ColumnEdit.EditorTypeName = "ComboBoxEdit" Then
                     SendKeys.Send("{ENTER}")
 
                 End If
@@ -266,7 +267,7 @@ Partial Public Class frmCRM
 
                 CargarPlantillaControles()
 
-                lblColorTipoEvento.BackColor = Color.FromArgb(dr("nColorEvento"))
+                lblColorTipoEvento.BackColor = Color.FromArgb(CInt(objFunciones.QuitarNuloN(dr("nColorEvento"))))
 
                 slueEspacio.EditValue = objFunciones.QuitarNuloN(dr("numIdEspacio"))
                 txtNotasEspacio.Text = objFunciones.Vinculo("CRM_Espacios", "memNotas", "numIdEspacio", objFunciones.QuitarNuloN(dr("numIdEspacio")), , NumTipoDato.numtdString)
@@ -370,11 +371,12 @@ Partial Public Class frmCRM
                     If cNotas.Trim().StartsWith("{\rtf") Then
 
                         ' Crear un RichTextBox temporal para interpretar el RTF
-                        Dim rtbTemp As New RichTextBox()
-                        rtbTemp.Rtf = cNotas
+                        Using rtbTemp As New RichTextBox()
+                            rtbTemp.Rtf = cNotas
 
-                        ' Mostrar solo el texto sin formato en memAnotaciones
-                        memAnotaciones.rceControl.HtmlText = rtbTemp.Text
+                            ' Mostrar solo el texto sin formato en memAnotaciones
+                            memAnotaciones.rceControl.HtmlText = rtbTemp.Text.Replace(vbLf, "<br>")
+                        End Using
 
                     Else
                         ' No es RTF
