@@ -116,7 +116,11 @@ Partial Public Class frmCRM
         GridViewPreV.Columns("numCdCliente").Visible = False
         GridViewPreV.Columns("bNoCambiaCliDesdeCRM").Visible = False
 
+        QuitarComboRepositorioPre("RepositoryItemComboBoxPre")
+        QuitarComboRepositorioPre("RepositoryItemComboBoxPreCont")
+
         Dim RepositoryItemComboBoxPre As New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
+        RepositoryItemComboBoxPre.Name = "RepositoryItemComboBoxPre"
         RepositoryItemComboBoxPre.Items.AddRange(New String() {"Confirmado", "Pendiente", "Rechazado", "Finalizado"})
         ' Typing is disabled, so only the listed values can be chosen. The button is removed, so
         ' the list opens from the text area.
@@ -127,6 +131,7 @@ Partial Public Class frmCRM
         GridViewPreV.Columns("strEstado").ColumnEdit = RepositoryItemComboBoxPre
 
         Dim RepositoryItemComboBoxPreCont As New DevExpress.XtraEditors.Repository.RepositoryItemComboBox()
+        RepositoryItemComboBoxPreCont.Name = "RepositoryItemComboBoxPreCont"
         RepositoryItemComboBoxPreCont.Items.AddRange(New String() {"Pendiente", "Enviado", "Firmado / Recibido", "Rechazado"})
         RepositoryItemComboBoxPreCont.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
         RepositoryItemComboBoxPreCont.Buttons.Clear()
@@ -148,6 +153,17 @@ Partial Public Class frmCRM
         ' The tab is shown only when the event has at least one quote.
         TabPresupuestos.PageVisible = (GridViewPreV.RowCount > 0)
 
+    End Sub
+
+
+    Private Sub QuitarComboRepositorioPre(nombre As String)
+        For i As Integer = GridPresupuestos.RepositoryItems.Count - 1 To 0 Step -1
+            Dim ri As DevExpress.XtraEditors.Repository.RepositoryItemComboBox = TryCast(GridPresupuestos.RepositoryItems(i), DevExpress.XtraEditors.Repository.RepositoryItemComboBox)
+            If ri IsNot Nothing AndAlso ri.Name = nombre Then
+                RemoveHandler ri.Popup, AddressOf OnComboBoxPopup
+                GridPresupuestos.RepositoryItems.RemoveAt(i)
+            End If
+        Next
     End Sub
 
 
