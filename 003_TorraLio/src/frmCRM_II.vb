@@ -433,7 +433,7 @@ Public Class frmCRM_II
             Dim cellValue As Object = view.GetRowCellValue(info.RowHandle, info.Column)
 
             If colName = "sTelefono1" OrElse colName = "sTelefono2" Then
-                If Not String.IsNullOrWhiteSpace(cellValue) Then
+                If Not IsDBNull(cellValue) AndAlso Not String.IsNullOrWhiteSpace(cellValue) Then
                     EnviarWhatsappWeb(cellValue)
                 End If
             Else
@@ -769,6 +769,7 @@ Public Class frmCRM_II
             'cuando vuelve del form si grabo modificamos el modelo para que esté la ultima Etapa donde se ha creado el evento
 
             CtlBarraCrm1.SeleccionarTile(FrmEdicionEventoCRM.slueEtapa.EditValue)
+            nIdEtapa = FrmEdicionEventoCRM.slueEtapa.EditValue
             LlenaGridGrupos(" AND CRM_Eventos.IdEtapa=" & FrmEdicionEventoCRM.slueEtapa.EditValue)
 
             RefrescaGrid()
@@ -1013,9 +1014,8 @@ Public Class frmCRM_II
 
         If tDt = Type.GetType("System.String") OrElse tDt = Type.GetType("System.DateTime") Then  'Cadena o Fecha
             sSql = "UPDATE CRM_Eventos SET " & e.Column.FieldName & "=@valor WHERE numID=@id"
-            ' A cleared text or date is sent as an empty string; for a datetime column SQL Server
-            ' reads that as 1900-01-01.
-            vValor = If(e.Value Is Nothing OrElse IsDBNull(e.Value), "", e.Value)
+            ' A cleared text is sent as an empty string and a cleared date as NULL.
+            vValor = If(e.Value Is Nothing OrElse IsDBNull(e.Value), If(tDt = Type.GetType("System.DateTime"), DBNull.Value, CObj("")), e.Value)
         ElseIf tDt = Type.GetType("System.Single") OrElse tDt = Type.GetType("System.Decimal") OrElse tDt = Type.GetType("System.Int32") Then  'Numeros
             sSql = "UPDATE CRM_Eventos SET " & e.Column.FieldName & "=@valor WHERE numID=@id"
             vValor = If(e.Value Is Nothing OrElse IsDBNull(e.Value), DBNull.Value, e.Value)
@@ -1169,8 +1169,9 @@ Public Class frmCRM_II
 
         ' With dep cleared, notifications that arrive before the next CrearDependencia return at
         ' the guard above.
-        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
-        dep = Nothing
+        Dim depRecibida As SqlDependency = DirectCast(sender, SqlDependency)
+        RemoveHandler depRecibida.OnChange, AddressOf EventoRecibeDependenciaSQL
+        System.Threading.Interlocked.CompareExchange(dep, Nothing, depRecibida)
     End Sub
 
     ''' <summary>

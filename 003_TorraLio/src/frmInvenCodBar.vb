@@ -785,8 +785,9 @@ Public Class frmInvenCodBar
             GridListado.BeginInvoke(New MethodInvoker(AddressOf RefrescaGrid))
         End If
         ' No genere más eventos
-        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
-        dep = Nothing
+        Dim depRecibida As SqlDependency = DirectCast(sender, SqlDependency)
+        RemoveHandler depRecibida.OnChange, AddressOf EventoRecibeDependenciaSQL
+        System.Threading.Interlocked.CompareExchange(dep, Nothing, depRecibida)
     End Sub
 
     ''' <summary>

@@ -162,8 +162,9 @@ Partial Public Class frmOrdenCargaEANEntrada
             GridAlquilado.BeginInvoke(New MethodInvoker(AddressOf RefrescaGrid))
         End If
         ' This subscription is finished; RefrescaGrid registers the next one.
-        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
-        dep = Nothing
+        Dim depRecibida As SqlDependency = DirectCast(sender, SqlDependency)
+        RemoveHandler depRecibida.OnChange, AddressOf EventoRecibeDependenciaSQL
+        System.Threading.Interlocked.CompareExchange(dep, Nothing, depRecibida)
 
     End Sub
     Private Sub cmdAutoDevol_Click(sender As Object, e As EventArgs) Handles cmdAutoDevol.Click

@@ -867,8 +867,9 @@ Public Class frmOrdenCargaEANRevision
 
         ' A SqlDependency raises OnChange at most once, so the handler is detached here and the
         ' dependency dropped. RefrescaGrid registers a new one through CrearDependencia.
-        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
-        dep = Nothing
+        Dim depRecibida As SqlDependency = DirectCast(sender, SqlDependency)
+        RemoveHandler depRecibida.OnChange, AddressOf EventoRecibeDependenciaSQL
+        System.Threading.Interlocked.CompareExchange(dep, Nothing, depRecibida)
 
 
     End Sub

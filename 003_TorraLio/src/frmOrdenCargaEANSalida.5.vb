@@ -306,8 +306,9 @@ Partial Public Class frmOrdenCargaEANSalida
         End If
         ' A dependency fires once. The handler is detached and dep cleared here. RefrescaGrid then
         ' calls CrearDependencia to subscribe again.
-        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
-        dep = Nothing
+        Dim depRecibida As SqlDependency = DirectCast(sender, SqlDependency)
+        RemoveHandler depRecibida.OnChange, AddressOf EventoRecibeDependenciaSQL
+        System.Threading.Interlocked.CompareExchange(dep, Nothing, depRecibida)
     End Sub
 #End Region
 
