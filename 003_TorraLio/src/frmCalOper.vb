@@ -223,21 +223,20 @@ Public Class frmCalOper
             For Each dsFila In dtTmp.Rows
 
                 ' sNum starts as Nothing, which VB's = treats as equal to "", so the first row
-                ' seeds the header fields. These come from the LEFT JOINed CRM_Eventos; assigning
-                ' DBNull to a String or Long raises InvalidCastException, so each row needs a
-                ' matching event.
+                ' seeds the header fields. Client and venue come from the LEFT JOINed CRM_Eventos
+                ' and may be DBNull, which ToString turns into "".
                 If sNum = "" Then
                     sNum = dsFila("strNumHojaRuta")
                     dFecha = dsFila("fecFechaDia")
-                    sCliente = dsFila("strNombreCliente")
-                    sLugar = dsFila("sLugar")
+                    sCliente = dsFila("strNombreCliente").ToString()
+                    sLugar = dsFila("sLugar").ToString()
                     lIdEvento = dsFila("numIdEvento")
                 End If
 
-                ' A change of route sheet number flushes the finished sheet as one grid row before
-                ' the current row is counted; the date, client, venue and event ID shown are those
-                ' of the sheet's first row.
-                If sNum <> dsFila("strNumHojaRuta") Then
+                ' A change of route sheet number or of date flushes the finished sheet as one grid
+                ' row before the current row is counted; the date, client, venue and event ID shown
+                ' are those of the sheet's first row.
+                If sNum <> dsFila("strNumHojaRuta") Or dFecha.Date <> CDate(dsFila("fecFechaDia")).Date Then
 
                     ' Weekday name in the current culture with its first letter capitalised.
                     sTituloDia = System.Globalization.CultureInfo.CurrentCulture.TextInfo.ToTitleCase(Format(dFecha, "dddd"))
@@ -293,8 +292,8 @@ Public Class frmCalOper
                 If sNum = "" Then
                     sNum = dsFila("strNumHojaRuta")
                     dFecha = dsFila("fecFechaDia")
-                    sCliente = dsFila("strNombreCliente")
-                    sLugar = dsFila("sLugar")
+                    sCliente = dsFila("strNombreCliente").ToString()
+                    sLugar = dsFila("sLugar").ToString()
                     lIdEvento = dsFila("numIdEvento")
                 End If
 
