@@ -326,7 +326,7 @@ Public Class frmCalendarioGeneral
 
                 dTotalDias = DateDiff(DateInterval.Day, fFechaIni, fFechaFin)
 
-                If dTotalDias > 1 Then
+                If dTotalDias > 1 OrElse (dTotalDias = 1 AndAlso fFechaFin.TimeOfDay = TimeSpan.Zero) Then
                     fFechaFin = fFechaFin.AddDays(-1)
                 End If
 
@@ -837,6 +837,11 @@ Public Class frmCalendarioGeneral
 
                 sCampos += ",nColorF"
                 sValores += "," & dtRow("nColorF")
+
+                Using cmdBorrar As New SqlClient.SqlCommand("DELETE FROM CalendarioGeneral WHERE sTipoCita='CITAS' AND nIdDocumento=@nIdDocumento", Conexion)
+                    cmdBorrar.Parameters.AddWithValue("@nIdDocumento", CStr(dtRow("nIdHojaRutaOper")))
+                    cmdBorrar.ExecuteNonQuery()
+                End Using
 
                 sCampos += ",nIdDocumento"
                 sValores += ",'" & dtRow("nIdHojaRutaOper") & "'"
