@@ -41,6 +41,12 @@ Public Class frmCambiarCodCliPro
             Exit Sub
         End If
 
+        If Object.Equals(slueNombre.EditValue, slueNombreEliminar.EditValue) Then
+            objMsgBoxVoz.Show("Seleccione un " & sNum & " distinto del que se Eliminará", False, False, False, "", "")
+            slueNombre.ShowPopup()
+            Exit Sub
+        End If
+
         ' Only Yes goes on; any other answer leaves the form open with both selections.
         iResult = objMsgBoxVoz.Show("¿Desea Realizar el Cambio?", False, True, False, "", "")
 
@@ -168,9 +174,10 @@ Public Class frmCambiarCodCliPro
         objFunciones.ExecuteSql("UPDATE AlbProveedores SET numCdProvedor=" & lNumProvePrevalece & ",strNomProve='" & sNombre & "', strNifCif='" & sNif & "' WHERE numCdProvedor=" & lNumProveEliminar, False, Nothing)
         objFunciones.ExecuteSql("UPDATE Anulaciones_Docu SET numCodCliPro=" & lNumProvePrevalece & " WHERE numCodCliPro=" & lNumProveEliminar & " AND (strTipoDocu='Ped_Compra' OR strTipoDocu='Pre_Compra')", False, Nothing)
         objFunciones.ExecuteSql("UPDATE Arti_Prove SET numCdProve=" & lNumProvePrevalece & " WHERE numCdProve=" & lNumProveEliminar, False, Nothing)
-        ' Articles supplied by the removed supplier get the kept code as both supplier and
-        ' manufacturer; the filter does not look at the manufacturer column.
-        objFunciones.ExecuteSql("UPDATE Articulos SET numCdProveedor=" & lNumProvePrevalece & ", numCdFabricante=" & lNumProvePrevalece & " WHERE numCdProveedor=" & lNumProveEliminar, False, Nothing)
+        ' Articles supplied by the removed supplier get the kept code as supplier; the
+        ' manufacturer column is moved only where it names the removed supplier.
+        objFunciones.ExecuteSql("UPDATE Articulos SET numCdProveedor=" & lNumProvePrevalece & " WHERE numCdProveedor=" & lNumProveEliminar, False, Nothing)
+        objFunciones.ExecuteSql("UPDATE Articulos SET numCdFabricante=" & lNumProvePrevalece & " WHERE numCdFabricante=" & lNumProveEliminar, False, Nothing)
         objFunciones.ExecuteSql("UPDATE BancosProveedores SET numCPRTA=" & lNumProvePrevalece & " WHERE numCPRTA=" & lNumProveEliminar & " AND strTipo='Proveedor'", False, Nothing)
         objFunciones.ExecuteSql("UPDATE Caja_Docu SET numCodigo=" & lNumProvePrevalece & " WHERE numCodigo=" & lNumProveEliminar & " AND strTipo='Pago'", False, Nothing)
         objFunciones.ExecuteSql("UPDATE CajaMovi SET numCodigo=" & lNumProvePrevalece & ", strCuentaConta='" & sCuentaConta & "' WHERE numCodigo=" & lNumProveEliminar & " AND bolPago=1", False, Nothing)
