@@ -252,6 +252,15 @@ Public Class frmCambiarTarifas
       Case lblT4.Text
         strTarifaAfectada = "numTarifa4"
     End Select
+    If String.IsNullOrEmpty(strTarifaBase) OrElse String.IsNullOrEmpty(strTarifaAfectada) Then
+      objMsgBoxVoz.Show("Debe Seleccionar las tarifas", False, False, False, "", "")
+      If String.IsNullOrEmpty(strTarifaBase) Then
+        cboTarifaBase.ShowPopup()
+      Else
+        cboTarifaAfectada.ShowPopup()
+      End If
+      Return
+    End If
 
     ' The affected list's current value is kept in its Ultimo column before anything overwrites
     ' it. This must run before the copy below, or the previous price is lost.
