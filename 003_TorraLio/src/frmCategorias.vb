@@ -93,6 +93,7 @@ Public Class frmCategorias
         strValores = strValores & "," & objFunciones.PuntosXComas(txtPorGastos2.EditValue, False)
         strCampos = strCampos & ",numPrecio"
         strValores = strValores & "," & objFunciones.PuntosXComas(txtPrecio.EditValue, False)
+        txtImporte.EditValue = objFunciones.CalculaImporte(txtPrecio.EditValue, txtCantidad.EditValue, 0)
         strCampos = strCampos & ",numImporte"
         strValores = strValores & "," & objFunciones.PuntosXComas(txtImporte.EditValue, False)
 
@@ -254,6 +255,7 @@ Public Class frmCategorias
         If grdCategoriasView.RowCount = 0 Then Exit Sub
 
         If e.KeyCode = Keys.Delete Then
+            If grdCategoriasView.IsGroupRow(grdCategoriasView.FocusedRowHandle) Then Exit Sub
 
             Dim result As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Eliminar la Línea?", False, True, False, "", "")
             If result <> MsgBoxResult.Yes Then Exit Sub
