@@ -14,9 +14,9 @@ Partial Public Class frmClientes
     End Sub
 
     Private Sub slueBancoCobro_QueryCloseUp(sender As Object, e As ComponentModel.CancelEventArgs) Handles slueBancoCobro.QueryCloseUp
-        ' Jumps to the VAT type only in CONSULTAS mode; in create or edit mode focus stays where
+        ' Jumps to the VAT type in create or edit mode; in CONSULTAS mode focus stays where
         ' the user left it.
-        If CtlBarraMto.ModoBarra = "CONSULTAS" Then slueTipoIva.Focus()
+        If CtlBarraMto.ModoBarra <> "CONSULTAS" Then slueTipoIva.Focus()
     End Sub
 
 #End Region

@@ -413,8 +413,8 @@ Partial Public Class frmProveedores
     End Sub
 
     Private Sub slueBancoCobro_QueryCloseUp(sender As Object, e As CancelEventArgs) Handles slueBancoCobro.QueryCloseUp
-        ' Focus jumps to the tax type after choosing a bank only while browsing.
-        If CtlBarraMto.ModoBarra = "CONSULTAS" Then
+        ' Focus jumps to the tax type after choosing a bank while creating or editing.
+        If CtlBarraMto.ModoBarra <> "CONSULTAS" Then
             slueTipoIva.Focus()
         End If
     End Sub
