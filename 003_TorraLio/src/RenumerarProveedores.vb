@@ -92,7 +92,7 @@ Public Class RenumerarProveedores
     ''' The account is the padded prefix built from zero, converted to a number, with
     ''' Codigo then added arithmetically. For example, with DigitosConta 8,
     ''' the prefix is 40000000, and Codigo 503 gives 40000503. strEpigrafe takes the first two
-    ''' characters of Codigo.
+    ''' characters of the account.
     ''' </summary>
     Public Sub AltaSubCuentaProveedor(Codigo As String, Titulo As String, bAcreedor As Boolean)
         Dim Cuenta As String
@@ -110,7 +110,7 @@ Public Class RenumerarProveedores
         Cuenta = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) " & _
                                 "VALUES ('" & lCodigo & _
                                 "','" & objFunciones.CaracterNoValido(Titulo) & _
-                                "',1,'" & Strings.Left(Codigo, 2) & "')"
+                                "',1,'" & Strings.Left(lCodigo, 2) & "')"
         objFunciones.ExecuteSql(Cuenta)
 
     End Sub

@@ -262,7 +262,7 @@ Partial Public Class frmClientes
         ' subaccount row.
         lSql = "DELETE FROM SubCuentas WHERE strCodigo='" & txtCtaContable.Text & "'"
         objFunciones.ExecuteSql(lSql)
-        lSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Strings.Left(Codigo, 2) & "')"
+        lSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Strings.Left(txtCtaContable.Text, 2) & "')"
         objFunciones.ExecuteSql(lSql)
 
     End Sub

@@ -59,8 +59,8 @@ Partial Public Class frmRepresentantes
         objFunciones.ExecuteSql(lSql)
 
         ' The row is stored as not editable (bolNoEditar 1), and its epigraph is the first two
-        ' characters of Codigo.
-        lSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & objFunciones.QuitarNulo(txtCtaContable.Text).Replace("'", "''") & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & objFunciones.QuitarNulo(Strings.Left(Codigo, 2)).Replace("'", "''") & "')"
+        ' characters of the account.
+        lSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & objFunciones.QuitarNulo(txtCtaContable.Text).Replace("'", "''") & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & objFunciones.QuitarNulo(Strings.Left(txtCtaContable.Text, 2)).Replace("'", "''") & "')"
         objFunciones.ExecuteSql(lSql)
     End Sub
 
