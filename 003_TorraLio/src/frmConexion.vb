@@ -246,8 +246,8 @@ Public Class frmConexion
                 sNewClave = InputBox("Introduzca su Contraseña", "Proceso de Desbloqueo")
                 If sNewClave = sClave Then
                     ' Desbloqueamos sistema
-                    objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios Set bolConectado=0, strOrdenador ='' WHERE numIdUsuario=" & objFunciones.UsuarioNum)
-                    users.Item(nIndice).bConectado = False
+                    objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios Set bolConectado=0, strOrdenador ='' WHERE numIdUsuario=" & users.Item(e.Index).idUsuario)
+                    users.Item(e.Index).bConectado = False
                     txtClave.Text = sClave
                     Conectar()
                 Else
@@ -725,6 +725,7 @@ Public Class frmConexion
 
             Select Case sqlex.Number
                 Case 4060
+                    objMsgBoxVoz.Show(sqlex.Message)
                 Case Else
                     ' Error con la Consulta
                     CargaUsuarios()
