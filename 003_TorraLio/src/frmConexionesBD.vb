@@ -323,6 +323,7 @@ Public Class frmConexionesBD
             MessageBox.Show(ex.Message, "Error de conexión", _
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            cnn.Dispose()
         End Try
     End Sub
 
