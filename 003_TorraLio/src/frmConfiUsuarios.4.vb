@@ -16,15 +16,21 @@ Partial Public Class frmConfiUsuarios
 
     Public Class IconExtractor
         Private Declare Unicode Function ExtractIconEx Lib "Shell32.dll" Alias "ExtractIconExW" (ByVal sFile As String, ByVal iIndex As Integer, ByRef piLargeVersion As IntPtr, ByRef piSmallVersion As IntPtr, ByVal amountIcons As Integer) As Integer
+        Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
 
         Public Shared Function Extract(ByVal file As String, ByVal number As Integer, ByVal largeIcon As Boolean) As Icon
             Dim large As IntPtr
             Dim small As IntPtr
             ExtractIconEx(file, number, large, small, 1)
             Try
-                Return Icon.FromHandle(If(largeIcon, large, small))
+                Using ico As Icon = Icon.FromHandle(If(largeIcon, large, small))
+                    Return CType(ico.Clone(), Icon)
+                End Using
             Catch
                 Return Nothing
+            Finally
+                If large <> IntPtr.Zero Then DestroyIcon(large)
+                If small <> IntPtr.Zero Then DestroyIcon(small)
             End Try
 
         End Function
@@ -173,7 +179,7 @@ Partial Public Class frmConfiUsuarios
             strCampos = strCampos & ",bSilenciar=" & CLng(chkSilenciar.Checked)
             strCampos = strCampos & ",bIntrRefPosicion=" & CLng(chkIntrRefPosicion.Checked)
             strCampos = strCampos & ",bTextoMayusculas=" & CLng(chkTextoMayusculas.Checked)
-            strCampos = strCampos & ",numTiempoMensajes=" & txtTiempoMensajes.EditValue
+            strCampos = strCampos & ",numTiempoMensajes=" & objFunciones.QuitarNuloN(txtTiempoMensajes.EditValue)
             strCampos = strCampos & ",numCdCaja=" & objFunciones.QuitarNuloN(txtCdCaja.EditValue)
             strCampos = strCampos & ",strFormaPago='" & objFunciones.CaracterNoValido(cboFormaPagoCli.Text) & "'"
             strCampos = strCampos & ",strFormaPagoPro='" & objFunciones.CaracterNoValido(cboFormaPagoPro.Text) & "'"
