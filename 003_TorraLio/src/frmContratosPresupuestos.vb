@@ -86,6 +86,7 @@ Public Class frmContratosPresupuestos
 
             strSql = "INSERT INTO ContratosPresupuestos" & " (" & strCampos & ") VALUES (" & strDatos & ")"
             objFunciones.ExecuteSql(strSql, False, Nothing)
+            txtId.EditValue = numID
 
         Else
 
