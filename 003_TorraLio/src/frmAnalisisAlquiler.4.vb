@@ -360,32 +360,34 @@ Partial Public Class frmAnalisisAlquiler
     ''' numTotal get an icon drawn at their left edge. The new-item row is skipped.
     ''' </summary>
     Private Sub BandedGridViewComparativa_CustomDrawCell(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowCellCustomDrawEventArgs) Handles BandedGridViewComparativa.CustomDrawCell
-        Dim ImagenAncho As Integer = My.Resources.Presupuesto.Width
-        Dim ImagenLargo As Integer = My.Resources.Presupuesto.Height
+        Using imgPresupuesto As Bitmap = My.Resources.Presupuesto
+            Dim ImagenAncho As Integer = imgPresupuesto.Width
+            Dim ImagenLargo As Integer = imgPresupuesto.Height
 
-        For i = 1 To 12 Step 1
-            If e.RowHandle <> GridControl.NewItemRowHandle AndAlso e.Column.FieldName = "numMes" & i AndAlso e.CellValue.ToString() <> "0" Then
-                ' The default content is drawn first so the icon is painted on top of it and is
-                ' not overwritten.
-                e.DefaultDraw()
-                Dim left As Integer = e.Bounds.X + 1
-                ' The icon is centred vertically. With a cell height of 20 and an image height of
-                ' 16, top = Y + (20 - 16) \ 2 = Y + 2.
-                Dim top As Integer = e.Bounds.Y + (e.Bounds.Height - ImagenLargo) \ 2
-                e.Cache.DrawImage(My.Resources.Presupuesto, left, top)
-            End If
-        Next
+            For i = 1 To 12 Step 1
+                If e.RowHandle <> GridControl.NewItemRowHandle AndAlso e.Column.FieldName = "numMes" & i AndAlso e.CellValue.ToString() <> "0" Then
+                    ' The default content is drawn first so the icon is painted on top of it and is
+                    ' not overwritten.
+                    e.DefaultDraw()
+                    Dim left As Integer = e.Bounds.X + 1
+                    ' The icon is centred vertically. With a cell height of 20 and an image height of
+                    ' 16, top = Y + (20 - 16) \ 2 = Y + 2.
+                    Dim top As Integer = e.Bounds.Y + (e.Bounds.Height - ImagenLargo) \ 2
+                    e.Cache.DrawImage(imgPresupuesto, left, top)
+                End If
+            Next
 
-        ' These two total columns use the same icon rule as the month columns.
-        Dim campo As String() = {"numImporteAnual", "numTotal"}
-        For Each sCampo As String In campo
-            If e.RowHandle <> GridControl.NewItemRowHandle AndAlso e.Column.FieldName = sCampo AndAlso e.CellValue.ToString() <> "0" Then
-                e.DefaultDraw()
-                Dim left As Integer = e.Bounds.X + 1
-                Dim top As Integer = e.Bounds.Y + (e.Bounds.Height - ImagenLargo) \ 2
-                e.Cache.DrawImage(My.Resources.Presupuesto, left, top)
-            End If
-        Next
+            ' These two total columns use the same icon rule as the month columns.
+            Dim campo As String() = {"numImporteAnual", "numTotal"}
+            For Each sCampo As String In campo
+                If e.RowHandle <> GridControl.NewItemRowHandle AndAlso e.Column.FieldName = sCampo AndAlso e.CellValue.ToString() <> "0" Then
+                    e.DefaultDraw()
+                    Dim left As Integer = e.Bounds.X + 1
+                    Dim top As Integer = e.Bounds.Y + (e.Bounds.Height - ImagenLargo) \ 2
+                    e.Cache.DrawImage(imgPresupuesto, left, top)
+                End If
+            Next
+        End Using
     End Sub
 
     Private Sub cmdSeleccion_Click(sender As Object, e As EventArgs) Handles cmdSeleccion.Click

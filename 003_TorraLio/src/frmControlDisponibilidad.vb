@@ -258,22 +258,24 @@ Public Class frmControlDisponibilidad
             End If
         End If
 
-        Dim imagenAncho As Integer = My.Resources.Presupuesto.Width
-        Dim imagenAlto As Integer = My.Resources.Presupuesto.Height
+        Using imgPresupuesto As Bitmap = My.Resources.Presupuesto
+            Dim imagenAncho As Integer = imgPresupuesto.Width
+            Dim imagenAlto As Integer = imgPresupuesto.Height
 
-        For i As Integer = 1 To 31
-            ' The new-item row never gets the icon.
-            If e.RowHandle <> GridControl.NewItemRowHandle Then
-                If e.Column.FieldName = "numDia" & i Then
-                    e.DefaultDraw()
+            For i As Integer = 1 To 31
+                ' The new-item row never gets the icon.
+                If e.RowHandle <> GridControl.NewItemRowHandle Then
+                    If e.Column.FieldName = "numDia" & i Then
+                        e.DefaultDraw()
 
-                    Dim posicionX As Integer = e.Bounds.X + 10
-                    Dim posicionY As Integer = e.Bounds.Y + (e.Bounds.Height - imagenAlto) \ 2
+                        Dim posicionX As Integer = e.Bounds.X + 10
+                        Dim posicionY As Integer = e.Bounds.Y + (e.Bounds.Height - imagenAlto) \ 2
 
-                    e.Cache.DrawImage(My.Resources.Presupuesto, posicionX, posicionY)
+                        e.Cache.DrawImage(imgPresupuesto, posicionX, posicionY)
+                    End If
                 End If
-            End If
-        Next
+            Next
+        End Using
 
     End Sub
 

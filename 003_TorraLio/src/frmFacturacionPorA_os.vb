@@ -486,20 +486,22 @@ Public Class frmFacturacionPorAños
             Exit Sub
         End If
 
-        Dim anchoImagen As Integer = My.Resources.Presupuesto.Width
-        Dim altoImagen As Integer = My.Resources.Presupuesto.Height
-        ' numCodigo and numTotal also start with "n", but the rest of their names is not numeric,
-        ' so only year cells pass this check.
-        If e.RowHandle <> GridControl.NewItemRowHandle AndAlso e.Column.FieldName.StartsWith("n") AndAlso IsNumeric(e.Column.FieldName.Substring(1)) Then
-            ' The default text is drawn first so the icon sits on top of it, 1 pixel from the left
-            ' edge.
-            e.DefaultDraw()
-            Dim x As Integer = e.Bounds.X + (1)
-            ' This centres the icon vertically. For example, a 20-pixel cell and a 16-pixel image
-            ' give an offset of 2.
-            Dim y As Integer = e.Bounds.Y + (e.Bounds.Height - altoImagen) \ 2
-            e.Cache.DrawImage(My.Resources.Presupuesto, x, y)
-        End If
+        Using imgPresupuesto As Bitmap = My.Resources.Presupuesto
+            Dim anchoImagen As Integer = imgPresupuesto.Width
+            Dim altoImagen As Integer = imgPresupuesto.Height
+            ' numCodigo and numTotal also start with "n", but the rest of their names is not numeric,
+            ' so only year cells pass this check.
+            If e.RowHandle <> GridControl.NewItemRowHandle AndAlso e.Column.FieldName.StartsWith("n") AndAlso IsNumeric(e.Column.FieldName.Substring(1)) Then
+                ' The default text is drawn first so the icon sits on top of it, 1 pixel from the left
+                ' edge.
+                e.DefaultDraw()
+                Dim x As Integer = e.Bounds.X + (1)
+                ' This centres the icon vertically. For example, a 20-pixel cell and a 16-pixel image
+                ' give an offset of 2.
+                Dim y As Integer = e.Bounds.Y + (e.Bounds.Height - altoImagen) \ 2
+                e.Cache.DrawImage(imgPresupuesto, x, y)
+            End If
+        End Using
     End Sub
     Private Sub spAaño_TextChanged(sender As Object, e As EventArgs) Handles spAaño.TextChanged
         ' This keeps the upper year within the n2010 to n2040 columns, which is tighter than the

@@ -620,26 +620,28 @@ Public Class frmMod347
             End If
 
             ' --- Tamaño Original de la imagen sin escalar
-            Dim imageWidth As Integer = My.Resources.Presupuesto.Width
-            Dim imageHeight As Integer = My.Resources.Presupuesto.Height
+            Using imgPresupuesto As Bitmap = My.Resources.Presupuesto
+                Dim imageWidth As Integer = imgPresupuesto.Width
+                Dim imageHeight As Integer = imgPresupuesto.Height
 
-            ' --- Listado de columnas a las que aplicar la imagen
-            Dim columnasSeleccionadas As String() = {"num1Tr", "num2Tr", "num3Tr", "num4Tr", "numTotal"}
+                ' --- Listado de columnas a las que aplicar la imagen
+                Dim columnasSeleccionadas As String() = {"num1Tr", "num2Tr", "num3Tr", "num4Tr", "numTotal"}
 
-            ' --- Bucle para recorrer las columnas y aplicar la imagen solo en ellas
-            For Each columnaValor As String In columnasSeleccionadas
-                If e.RowHandle <> DevExpress.XtraGrid.GridControl.AutoFilterRowHandle AndAlso e.Column.FieldName = columnaValor Then
-                    ' --- Dibujar el fondo estándar de la celda
-                    e.DefaultDraw()
+                ' --- Bucle para recorrer las columnas y aplicar la imagen solo en ellas
+                For Each columnaValor As String In columnasSeleccionadas
+                    If e.RowHandle <> DevExpress.XtraGrid.GridControl.AutoFilterRowHandle AndAlso e.Column.FieldName = columnaValor Then
+                        ' --- Dibujar el fondo estándar de la celda
+                        e.DefaultDraw()
 
-                    ' --- Cálculo de en que punto empieza a dibujar la imagen
-                    Dim startPointX As Integer = e.Bounds.X + 20 ' Punto de inicio de la imagen
-                    Dim startPointY As Integer = e.Bounds.Y + ((e.Bounds.Height - imageHeight) \ 2)
+                        ' --- Cálculo de en que punto empieza a dibujar la imagen
+                        Dim startPointX As Integer = e.Bounds.X + 20 ' Punto de inicio de la imagen
+                        Dim startPointY As Integer = e.Bounds.Y + ((e.Bounds.Height - imageHeight) \ 2)
 
-                    ' --- Dibujo del fondo de imagen
-                    e.Cache.DrawImage(My.Resources.Presupuesto, startPointX, startPointY)
-                End If
-            Next
+                        ' --- Dibujo del fondo de imagen
+                        e.Cache.DrawImage(imgPresupuesto, startPointX, startPointY)
+                    End If
+                Next
+            End Using
 
         Catch ex As Exception
             ' --- Mensaje para depuración en caso de error
