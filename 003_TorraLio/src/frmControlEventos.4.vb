@@ -183,7 +183,7 @@ Partial Public Class frmControlEventos
             sValores = sValores & "," & nIdLineaCon
 
             sCampos = sCampos & ",strReferencia"
-            sValores = sValores & ",'" & objFunciones.QuitarNulo(sReferencia) & "'"
+            sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(sReferencia), "'", "''") & "'"
 
             sCampos = sCampos & ",strDescripcion"
             sValores = sValores & ",'" & objFunciones.CaracterNoValido(sDescripcion) & "'"
@@ -332,7 +332,7 @@ Partial Public Class frmControlEventos
             ' recorded as served.
             If sNumAlba <> "" Then
                 sConsulta = "UPDATE ConPedClientes SET numServidas=numServidas+(" & objFunciones.PuntosXComas(nCantidadLeida, False) & ")" &
-                            ", numLeidas=numLeidas+(" & objFunciones.PuntosXComas(nCantidadLeida, False) & ") WHERE strReferencia='" & Replace(sReferencia, "'", "''") & "'" &
+                            " WHERE strReferencia='" & Replace(sReferencia, "'", "''") & "'" &
                             " AND nIdConPedCliente=" & nIdLineaCon & " AND numCdAlmacen=" & nAlma
                 objFunciones.ExecuteSql(sConsulta, False, Nothing)
             End If
@@ -345,13 +345,13 @@ Partial Public Class frmControlEventos
             If sNumAlba = "" Then
                 sConsulta = "UPDATE ConPedClientes SET numCantidad=numCantidad+(" & objFunciones.PuntosXComas(nCantidadLeida, False) & ")" &
                 "" & ", numLeidas=numLeidas+(" & objFunciones.PuntosXComas(nCantidadLeida, False) & ") WHERE strReferencia='" & Replace(dr("strReferencia").ToString, "'", "''") & "'" &
-                " AND nIdConPedCliente=" & dr("nIdConPedCliente") & " AND numCdAlmacen=" & nAlma
+                " AND nIdConPedCliente=" & dr("nIdConPedCliente")
                 objFunciones.ExecuteSql(sConsulta, False, Nothing)
             Else
                 sConsulta = "UPDATE ConPedClientes SET numServidas=numServidas+(" & objFunciones.PuntosXComas(nCantidadLeida, False) & ")" &
                 ", numCantidad=numCantidad+(" & objFunciones.PuntosXComas(nCantidadLeida, False) & ")" &
                 ", numLeidas=numLeidas+(" & objFunciones.PuntosXComas(nCantidadLeida, False) & ") WHERE strReferencia='" & Replace(dr("strReferencia").ToString, "'", "''") & "'" &
-                " AND nIdConPedCliente=" & dr("nIdConPedCliente") & " AND numCdAlmacen=" & nAlma
+                " AND nIdConPedCliente=" & dr("nIdConPedCliente")
                 objFunciones.ExecuteSql(sConsulta, False, Nothing)
             End If
         End If
