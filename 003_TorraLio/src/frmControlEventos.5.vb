@@ -91,11 +91,11 @@ Partial Public Class frmControlEventos
         objFunciones.ExecuteSql(sqlIns, False, Nothing)
 
         Dim sMensa As String
-        sMensa = "ALTA EVENTO: " + UCase(txtNombre.Text) & vbCrLf & _
+        sMensa = "ALTA EVENTO: " + UCase(CtlEnviarMaterialAlquilado1.txtNombre.Text) & vbCrLf & _
                  "Cliente: " & CtlEnviarMaterialAlquilado1.slueCliente.Text & vbCrLf & _
-                 "Tipo Evento: " & slueEvento.Text & vbCrLf & _
-                 "Lugar: " & txtLugar.Text & vbCrLf & _
-                 "Espacio: " & slueEspacio.Text
+                 "Tipo Evento: " & CtlEnviarMaterialAlquilado1.slueEvento.Text & vbCrLf & _
+                 "Lugar: " & CtlEnviarMaterialAlquilado1.txtEspacio.Text & vbCrLf & _
+                 "Espacio: " & CtlEnviarMaterialAlquilado1.slueEspacio.Text
         objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "EVENTO CRM", nId, sMensa)
         nIdEvento = nId
 
