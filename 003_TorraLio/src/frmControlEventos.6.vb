@@ -392,8 +392,9 @@ Partial Public Class frmControlEventos
                 Call CrearCabeceraPresupuesto()
 
             Else
-                ' With no reads, the order header and the event are removed and nIdEvento goes
+                ' With no reads, the order lines, the order header and the event are removed and nIdEvento goes
                 ' back to 0, so later steps see no event.
+                objFunciones.EjecutarSqlParam("DELETE FROM ConPedClientes WHERE strNumPedido=@p0", sNumPedido)
                 objFunciones.ExecuteSql("DELETE FROM PedClientes WHERE strNumPedido='" & sNumPedido & "'", False, Nothing)
                 objFunciones.ExecuteSql("DELETE FROM CRM_Eventos WHERE numID=" & nIdEvento, False, Nothing)
                 nIdEvento = 0
