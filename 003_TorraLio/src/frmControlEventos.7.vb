@@ -291,6 +291,7 @@ Partial Public Class frmControlEventos
             Completados("")
             Envios("")
             SinOrdenCarga("")
+            NavigationFrameMAIN.SelectedPageIndex = 0
         End If
         If nIdEvento > 0 Then
             NavigationFrameMAIN.SelectedPageIndex = 0
