@@ -9,7 +9,7 @@ Partial Public Class frmControlEventos
         Dim i As Integer
 
         i = CtlEnviarMaterialAlquilado1.GridAlquiladoView.RowCount
-        For j As Integer = 0 To i
+        For j As Integer = 0 To i - 1
             If CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(j, "bolSelected") = True Then
                 bMaterial = True
                 Exit For

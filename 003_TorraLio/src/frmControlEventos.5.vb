@@ -108,7 +108,7 @@ Partial Public Class frmControlEventos
         CtlEnviarMaterialAlquilado1.lblPED.Visible = True
         Application.DoEvents()
 
-        For nFila = 0 To CtlEnviarMaterialAlquilado1.GridAlquiladoView.RowCount
+        For nFila = 0 To CtlEnviarMaterialAlquilado1.GridAlquiladoView.RowCount - 1
             If CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "bolSelected") = True Then
                 ' INSERTAR LINEA PEDIDO DE COMPRA
                 InsertarLineaDetalle(sNumPedido, CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "strReferencia"), CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "strDescripcion"), CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "numSalidas"), False, "", CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "numCdAlmacen"))
@@ -161,7 +161,7 @@ Partial Public Class frmControlEventos
 
         Dim sNumAlbaran As String
 
-        For nFila = 0 To CtlEnviarMaterialAlquilado1.GridAlquiladoView.RowCount
+        For nFila = 0 To CtlEnviarMaterialAlquilado1.GridAlquiladoView.RowCount - 1
             If CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "bolSelected") = True Then
                 ' Comprobamos si el pedido de venta ya tiene albarán de venta
                 sNumAlbaran = objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", sNumPedido, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)

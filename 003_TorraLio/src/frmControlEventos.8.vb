@@ -497,7 +497,7 @@ Partial Public Class frmControlEventos
 
         Dim strReferencia As String
 
-        For i = 0 To GridDetallesView.RowCount
+        For i = 0 To GridDetallesView.RowCount - 1
 
             ' Only checked rows that carry a reference are cancelled.
             If GridDetallesView.GetRowCellValue(i, "bolSelected") = True Then
