@@ -9,6 +9,7 @@ Imports Funciones
 Public Class frmCopiaSeguridad
     Dim form As DevExpress.XtraEditors.DirectXForm = New DemoDirectXForm ' create a new form
     Dim copiaEnProgreso As Boolean = False
+    Dim copiaRealizada As Boolean = False
 
     Sub New()
         InitializeComponent()
@@ -46,8 +47,8 @@ Public Class frmCopiaSeguridad
                 objMsgBoxVoz.Show("El proceso de copia de seguridad está en progreso. No se puede cerrar esta ventana.", False, False, False, "", "")
                 Return ' No permitir el cierre si hay una copia en progreso
             End If
-            ' Registrar el cierre del formulario en el control de cambios
-            objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "COPIA SEGURIDAD", "", "Copia Realizada")
+            ' Registrar la copia realizada en el control de cambios
+            If copiaRealizada Then objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "COPIA SEGURIDAD", "", "Copia Realizada")
             ' Cerrar el formulario
             form.Close()
         End If
@@ -171,7 +172,7 @@ Public Class frmCopiaSeguridad
                 lstProcesos.Items.Add("Eliminando Archivo Comprimido de la Copia de Seguridad en este Ordenador...")
                 lstProcesos.SelectedIndex = lstProcesos.Items.Count - 1 : Application.DoEvents()
 
-                If File.Exists(archivoDestinoLocal) Then
+                If chkCopiaOrdenador.Checked AndAlso File.Exists(archivoDestinoLocal) Then
                     File.Delete(archivoDestinoLocal)
                 End If
                 If chkCopiaOrdenador.Checked Then
@@ -193,6 +194,7 @@ Public Class frmCopiaSeguridad
                     End Try
                 End If
             End Using
+            copiaRealizada = True
 
         Catch ex As Exception
             ' Manejo de errores generales
@@ -202,7 +204,10 @@ Public Class frmCopiaSeguridad
             ' Restablecer la variable de estado una vez completada la operación de copia de seguridad
             copiaEnProgreso = False
         End Try
-        form.Close()
+        If copiaRealizada Then
+            objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "COPIA SEGURIDAD", "", "Copia Realizada")
+            form.Close()
+        End If
     End Sub
 
     Private Sub cmdCopiaManual_Click(sender As Object, e As EventArgs) Handles cmdCopiaManual.Click
