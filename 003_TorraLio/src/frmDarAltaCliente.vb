@@ -93,7 +93,7 @@ Public Class frmDarAltaCliente
         txtCtaContable.Text = "43" & txtCtaContable.Text.PadRight(objConfiguracion.struConfiGeneral.DigitosConta - 2 - Len(Codigo), "0"c) & Codigo
         Sql = "DELETE FROM SubCuentas WHERE strCodigo='" & txtCtaContable.Text & "'"
         objFunciones.ExecuteSql(Sql, False, Nothing)
-        Sql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Strings.Left(Codigo, 2) & "')"
+        Sql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Strings.Left(txtCtaContable.Text, 2) & "')"
         objFunciones.ExecuteSql(Sql, False, Nothing)
 
     End Sub

@@ -124,8 +124,8 @@ Public Class frmRenumerarClientes
     End Sub
 
     ''' <summary>
-    ''' Inserts a non-editable sub-account. strEpigrafe takes the first two characters of Codigo,
-    ''' for example "50" for 501.
+    ''' Inserts a non-editable sub-account. strEpigrafe takes the first two characters of the
+    ''' account, "43".
     ''' </summary>
     Public Sub AltaSubCuenta(ByVal Codigo As String, ByVal Titulo As String)
 
@@ -141,7 +141,7 @@ Public Class frmRenumerarClientes
 
         Dim strSQL As String
         strSQL = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe)" &
-            " VALUES ('" & nCtaNueva & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Strings.Left(Codigo, 2) & "')"
+            " VALUES ('" & nCtaNueva & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Strings.Left(nCtaNueva, 2) & "')"
         objFunciones.ExecuteSql(strSQL)
     End Sub
 
