@@ -203,6 +203,14 @@ Public Class frmDevolArticulos
 
         Dim nCdAlma As Integer = CType(grdLineasView.GetFocusedRowCellValue("numCdAlmacen"), Integer)
 
+        Dim sTipoIncidencia As String
+
+        lblNumOrden.Text = ""
+        If chkReparacion.Checked Then
+            sTipoIncidencia = "REPARACIÓN"
+            CrearOrdenRep(sTipoIncidencia, sNumAlbaran, CType(grdLineasView.GetFocusedRowCellValue("strReferencia"), String), CType(grdLineasView.GetFocusedRowCellValue("strDescripcion"), String), CType(txtCantidadADevolver.EditValue, Single))
+        End If
+
         ' The last argument is what stays pending after this return. Example: 10 rented, 3 already
         ' returned, 4 returned now gives 3 pending. Every value is taken from the focused row
         ' only, not from checked rows.
@@ -212,13 +220,7 @@ Public Class frmDevolArticulos
 
         objAvisosAlquiler.DevolAlbaranVenta(sNumAlbaran)
 
-        Dim sTipoIncidencia As String
-
         If chkReparacion.Checked Then
-            If chkReparacion.Checked Then
-                sTipoIncidencia = "REPARACIÓN"
-                CrearOrdenRep(sTipoIncidencia, sNumAlbaran, CType(grdLineasView.GetFocusedRowCellValue("strReferencia"), String), CType(grdLineasView.GetFocusedRowCellValue("strDescripcion"), String), CType(txtCantidadADevolver.EditValue, Single))
-            End If
             If sTabla = "AlbClientes" Then
                 objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "DEVOLUCIONES CLIENTES", sNumAlbaran, sTipoIncidencia)
             Else
@@ -290,11 +292,12 @@ Public Class frmDevolArticulos
         sValores = sValores & ",'Pendiente'"
 
         objFunciones.ExecuteSql("INSERT INTO OrdenReparacion (" & sCampos & ") VALUES (" & sValores & ")")
+        lblNumOrden.Text = sNum
 
 
         ' The parentheses around each quantity keep a negative value from producing "--", which
-        ' SQL reads as a comment. This always updates Almacen1, whatever warehouse the line uses.
-        objFunciones.ExecuteSql("UPDATE Almacen1 SET nReparaciones=nReparaciones+(" & objFunciones.PuntosXComas(nCantidad) &
+        ' SQL reads as a comment. This updates the warehouse of the focused line.
+        objFunciones.ExecuteSql("UPDATE Almacen" & grdLineasView.GetFocusedRowCellValue("numCdAlmacen") & " SET nReparaciones=nReparaciones+(" & objFunciones.PuntosXComas(nCantidad) &
                                 "), nDisponibleEans=nDisponibleEans-(" & objFunciones.PuntosXComas(nCantidad) & ") WHERE IdArticulo='" & TextoSql(sRef) & "'")
     End Sub
     Private Sub cmdDevolParcial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDevolParcial.Click
@@ -515,7 +518,7 @@ Public Class frmDevolArticulos
                 sValores = sValores & "," & objFunciones.PuntosXComas(nCanti)
 
                 sCampos = sCampos & ",numCdAlmacen"
-                sValores = sValores & "," & grdLineasView.GetRowCellValue(grdLineasView.FocusedRowHandle, "numCdAlmacen")
+                sValores = sValores & "," & nCdAlma
 
                 Dim nIdEvento As Long = objFunciones.Vinculo("AlbClientes", "numIdEvento", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Numerico)
                 ' Event place, space and name are added only when the note is linked to an event
