@@ -172,8 +172,8 @@ Public Class frmDevolRecibo
     ''' </summary>
     Private Function CrearAsiento() As Long
         Dim strConcepto As String, lngAsiento As Long
-        Dim imDebe As Single
-        Dim imHaber As Single, strTitulo As String
+        Dim imDebe As Decimal
+        Dim imHaber As Decimal, strTitulo As String
 
         strConcepto = "Devolución Recibo Nº: " & lblRecibo.Text
         lngAsiento = objFunciones.ContadorPorMaximo("XDiario", "ASIEN")

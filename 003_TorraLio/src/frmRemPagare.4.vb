@@ -23,7 +23,7 @@ Partial Public Class frmRemPagare
         ssql = "DELETE FROM XSubCta WHERE sDOCUMENTO=" & "'" & sNumDocSql & "'" & " AND CLAVE=" & "'" & sClaveSql & "'"
         objFunciones.ExecuteSql(ssql, False, Nothing)
         ' Asiento holds each note's amount, not an entry number.
-        Dim Asiento, nImporte, Total As Single
+        Dim Asiento, nImporte, Total As Decimal
         Dim sCuenta, es, sConcepto, sCuentaContable, sDescripcion As String
         Dim dFecha, dFecVto As Date
 
