@@ -117,7 +117,7 @@ Public Class frmDiario
                         Or tpCol = Type.GetType("System.Double")
                 lSqlResp = "UPDATE XDiario" & _
                           " SET " & e.Column.FieldName & "=" & _
-                          objFunciones.PuntosXComas(CSng(objFunciones.QuitarNuloN(e.Value)), False) & _
+                          objFunciones.PuntosXComas(objFunciones.QuitarNuloN(e.Value), False) & _
                           " WHERE ASIEN =" & Me.grdAsientosView.GetRowCellValue(e.RowHandle, "ASIEN") & _
                           " AND SUBCTA='" & TextoSql(Me.grdAsientosView.GetRowCellValue(e.RowHandle, "SUBCTA")) & "'"
             Case tpCol = Type.GetType("System.Boolean")
