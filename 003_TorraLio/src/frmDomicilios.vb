@@ -132,6 +132,7 @@ Public Class frmDomicilios
             objControlcambios.IncidenciaDirecta(objFunciones.Usuario, sTipoDocInciden, Me.txtnId.EditValue, sBuscar)
             objFunciones.Eliminar_Registro(Me.sNomTabla, Me.nIdTabla, Me.txtnId.EditValue, "'", "", "")
             Call objFunciones.BorrarPantalla(Me)
+            Me.nbAsignar.Visible = False
             Me.CtlBarraMto.ControlModo("CANCELAR")
             nbModoBarra.Caption = "CONSULTAS"
             nbModoBarra.AppearanceDisabled.BackColor = System.Drawing.Color.LimeGreen
@@ -149,6 +150,7 @@ Public Class frmDomicilios
                 Call objFunciones.BorrarPantalla(Me)
             Case "EDITAR"
                 Me.CtlBarraMto.ControlModo("CONSULTAS")
+                Me.txtnId.Enabled = True
             Case "CONSULTAS"
                 Call objFunciones.BorrarPantalla(Me)
                 Me.CtlBarraMto.ControlModo("CANCELAR")
@@ -164,6 +166,7 @@ Public Class frmDomicilios
         Me.txtnId.EditValue = Me.nId
         Funciones.clsFunciones.sItemBuscarKeyDown = Me.txtnId.EditValue
         CargarDocumento()
+        Me.nbAsignar.Visible = False
         Me.grdAuxiliar.Enabled = True
         Me.txtNombre.Focus()
     End Sub
