@@ -104,8 +104,6 @@ Public Class frmDtoPrecioEspecial
                 If txtPrecio.EditValue <> 0 Then
                     sAccion = sAccion & " Precio Especial: " & txtPrecio.EditValue
                 End If
-                objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "DESCUENTOS ESPECIALES" & sTipo & numCodigo, numCodigo, sAccion)
-
                 If slueRef.Text = "" Then
                     sSql = "SELECT * FROM DtosEspeciales WHERE strSubFamilia='" & Replace(slueSubFamilias.Text, "'", "''") & "' AND numCodigo=" & numCodigo & " AND sTipo='" & Replace(sTipo, "'", "''") & "'"
                 Else
@@ -147,6 +145,7 @@ Public Class frmDtoPrecioEspecial
 
                     sSql = "INSERT INTO DtosEspeciales (" & sCampos & ") VALUES (" & sValores & ")"
                     objFunciones.ExecuteSql(sSql)
+                    objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "DESCUENTOS ESPECIALES" & sTipo & numCodigo, numCodigo, sAccion)
                     CargarRejilla(numCodigo)
                     LimpiarCampos()
                     Application.DoEvents()
