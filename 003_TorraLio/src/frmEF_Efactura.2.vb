@@ -118,7 +118,7 @@ Partial Public Class frmEF_Efactura
             Dim rowCabecera As DataRow = dtbCabecera.Rows(0)
             ' Only the first centre row is used. Each of the three centres is loaded separately,
             ' and a missing centre leaves only its own boxes empty.
-            sSql = "SELECT * FROM FE_CentrosAdmin WHERE numId=" & rowCabecera("numCdFiscal") & " ORDER BY strNumero ASC"
+            sSql = "SELECT * FROM FE_CentrosAdmin WHERE numId=" & objFunciones.QuitarNuloN(rowCabecera("numCdFiscal")) & " ORDER BY strNumero ASC"
             Dim dtbCentro As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
             If dtbCentro.Rows.Count > 0 Then
                 Dim rowDatosF As DataRow = dtbCentro.Rows(0)
@@ -133,7 +133,7 @@ Partial Public Class frmEF_Efactura
                 txtDirF.Text = Replace(txtDirF.Text, "º", "")
                 txtDirF.Text = Replace(txtDirF.Text, "Ñ", "N")
             End If
-            sSql = "SELECT * FROM FE_CentrosAdmin WHERE numId=" & rowCabecera("numCdPagador") & " ORDER BY strNumero ASC"
+            sSql = "SELECT * FROM FE_CentrosAdmin WHERE numId=" & objFunciones.QuitarNuloN(rowCabecera("numCdPagador")) & " ORDER BY strNumero ASC"
             dtbCentro = objFunciones.LlenarDataTable(sSql, False, Nothing)
             If dtbCentro.Rows.Count > 0 Then
                 Dim rowDatosP As DataRow = dtbCentro.Rows(0)
@@ -148,7 +148,7 @@ Partial Public Class frmEF_Efactura
                 txtDirP.Text = Replace(txtDirP.Text, "º", "")
                 txtDirP.Text = Replace(txtDirP.Text, "Ñ", "N")
             End If
-            sSql = "SELECT * FROM FE_CentrosAdmin WHERE numId=" & rowCabecera("numCdReceptor") & " ORDER BY strNumero ASC"
+            sSql = "SELECT * FROM FE_CentrosAdmin WHERE numId=" & objFunciones.QuitarNuloN(rowCabecera("numCdReceptor")) & " ORDER BY strNumero ASC"
             dtbCentro = objFunciones.LlenarDataTable(sSql, False, Nothing)
             If dtbCentro.Rows.Count > 0 Then
                 Dim rowDatosR As DataRow = dtbCentro.Rows(0)
