@@ -40,7 +40,7 @@ Public Class frmEliminarClientes
         If bMensaje = True Then AbrirFrmEspere()
 
         'Rellenamos columnas del Gridview de Clientes y obtenemos el DataTable del mismo  
-        Dim sSQL As String = "SELECT numCdCliente, strNombre, strNomComercial, strContacto, strNif, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strEmail, numTarifa, numCdAlmacen, strNotas, strUltvisita, fecFechaAl, numCdFormaPago, numCdRepresentante, numCdZona FROM Clientes ORDER BY numCdCliente"
+        Dim sSQL As String = "SELECT numCdCliente, strNombre, strNomComercial, strContacto, strNif, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strMovil, strEmail, numTarifa, numCdAlmacen, strNotas, strUltvisita, fecFechaAl, numCdFormaPago, numCdRepresentante, numCdZona FROM Clientes ORDER BY numCdCliente"
 
         ' Each row holds caption, field name, column width and data type, in that order.
         dtsGridCol.sDatosGridView = New String(,) {

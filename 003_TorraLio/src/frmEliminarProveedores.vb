@@ -42,7 +42,7 @@ Public Class frmEliminarProveedores
 
         'Datos del Grid Listado Proveedores
         strSQL = "SELECT numCdProveedor, strNombre, strNomComercial, strContacto, strNif, strDomici, strCodPos, strPoblaci, strProvinc, strPais, " _
-                        & "strTelefo, strEmail, strNotas, numCdFormaPago " _
+                        & "strTelefo, strMovil, strEmail, strNotas, numCdFormaPago " _
                         & "FROM Proveedores " _
                         & "ORDER BY numCdProveedor"
                                          
