@@ -82,7 +82,7 @@ Public Class frmEntradaEanSat
             If iContadorLeidos = 0 Then
                 objMsgBoxVoz.Show("El Código de Barras no está Pendiente de Devolución o no existe")
             ElseIf iContadorLeidos = 1 Then
-                sQuery = "UPDATE OrdenesCargaEAN SET bolAvisoEnvioSat=1 WHERE strEan='" & Replace(txtCodBarras.Text, "'", "''") & "' AND numSalidas=1"
+                sQuery = "UPDATE OrdenesCargaEAN SET bolAvisoEnvioSat=1 WHERE strEan='" & Replace(txtCodBarras.Text, "'", "''") & "' AND numSalidas>0"
                 objFunciones.ExecuteSql(sQuery)
 
                 ' The box is cleared before reloading so the next scan starts empty.
