@@ -271,9 +271,10 @@ Public Class frmEspaciosCRM
                 objFunciones.Crear_Registro(Me, "CRM_Espacios")
         End Select
 
-        ' This sits outside the Select, so F6 in any other mode still writes the picture for the
-        ' current code.
-        objFunciones.GuardarImagen("CRM_Espacios", "numIdEspacio", "imgFoto", 0, picFoto.Image, txtCodigo.EditValue, "")
+        ' The picture is written for the current code only after an edit or an addition.
+        If CtlBarraMto.ModoBarra = "EDITAR" OrElse CtlBarraMto.ModoBarra = "ALTAS" Then
+            objFunciones.GuardarImagen("CRM_Espacios", "numIdEspacio", "imgFoto", 0, picFoto.Image, txtCodigo.EditValue, "")
+        End If
 
         Application.DoEvents()
 

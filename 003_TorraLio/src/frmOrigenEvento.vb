@@ -228,7 +228,9 @@ Public Class frmOrigenEvento
 
         ' Runs for both add and edit, after the row is written, keyed by the code just saved or
         ' assigned.
-        objFunciones.GuardarImagen("Origenes", "numIdOrigen", "imgFoto", 0, Me.picFoto.Image, txtCodigo.EditValue, "")
+        If CtlBarraMto.ModoBarra = "EDITAR" OrElse CtlBarraMto.ModoBarra = "ALTAS" Then
+            objFunciones.GuardarImagen("Origenes", "numIdOrigen", "imgFoto", 0, Me.picFoto.Image, txtCodigo.EditValue, "")
+        End If
 
         CtlBarraMto.ControlModo("CONSULTAS")
         nbModoBarra.Caption = "CONSULTAS"
