@@ -299,7 +299,7 @@ Public Class frmEstadCliPro
                 " FROM Con" & sTablaFac & " INNER JOIN " & sTablaFac & " AS Movimientos ON Con" & sTablaFac & ".strNumFactura = Movimientos.strNumFactura WHERE (Year(Movimientos.fecFecha) = " & txtAño.EditValue & ")"
 
         dg.sDatosGridView = {{"Nº Factura", "strNumFactura", "95", "Texto"}, {"Fecha", "fecFecha", "95", "Fecha"}, {" ", "imgToolTip", "25", "Object"}, {" ", "imgEvolRefe", "25", "Object"}, {"Referencia", "strReferencia", "100", "Texto"},
-                {"Descripción", "strDescripcion", "400", "Memo"}, {"Cantidad", "numCantidad", "90", "Cantidad"}, {"Precio", "numPrecio", "95", "Precio"}, {"% Dto.", "numDto", "80", "Cantidad"}, {"Importe", "numImporte", "95", "Importe"},
+                {"Descripción", "strDescripcion", "400", "Memo"}, {"Cantidad", "numCantidad", "90", "Cantidad"}, {"Precio", sNombrePrecio, "95", "Precio"}, {"% Dto.", "numDto", "80", "Cantidad"}, {"Importe", "numImporte", "95", "Importe"},
                 {"Días Alquiler", "numDiasAlq", "60", "Entero"}, {"Coeficiente", "numCoeficiente", "70", "Cantidad"}, {"Fecha Inicio", "fecFechaInicio", "95", "Fecha"}, {"Fecha Fin", "fecFechaFin", "95", "Fecha"},
                {"Código", sTablaCampoCdFac, "70", "Entero"}, {"Comercial", "numCdRepresentante", "120", "Entero"}, {"Forma Pago", "numCdFormaPago", "150", "Entero"},
                {"Almacén", "numCdAlmacen", "100", "Entero"}}
@@ -326,7 +326,7 @@ Public Class frmEstadCliPro
         sSql = "SELECT numCdRepresentante, strNombre FROM Representantes"
         objDesignerGridBand.LlenarSlueEnGrid(sSql, grdMovimientosView, "numCdRepresentante", "Código", 80, "strNombre", "Comerciales", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
 
-        grdMovimientosView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Average, "numDto", "Total: ")})
+        grdMovimientosView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Average, "numDto", "Total: {0:n2}")})
 
         grdMovimientosView.Columns("numImporte").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numImporte", "{0:c2}")})
         grdMovimientosView.OptionsView.ShowFooter = True
@@ -343,7 +343,7 @@ Public Class frmEstadCliPro
                 " FROM Con" & sTablaAlb & " INNER JOIN " & sTablaAlb & " AS Movimientos ON Con" & sTablaAlb & ".strNumAlbaran = Movimientos.strNumAlbaran WHERE (Year(Movimientos.fecFecha) = " & txtAño.EditValue & ")" & " AND Con" & sTablaAlb & ".numCantidad<> Con" & sTablaAlb & ".numServidas"
 
         dg.sDatosGridView = {{"Nº Albarán", "strNumAlbaran", "95", "Texto"}, {"Fecha", "fecFecha", "95", "Fecha"}, {" ", "imgToolTip", "25", "Object"}, {" ", "imgEvolRefe", "25", "Object"}, {"Referencia", "strReferencia", "100", "Texto"},
-                {"Descripción", "strDescripcion", "400", "Memo"}, {"Cantidad", "numCantidad", "90", "Cantidad"}, {"Facturadas", "numServidas", "90", "Cantidad"}, {"Precio", "numPrecio", "95", "Precio"}, {"% Dto.", "numDto", "80", "Cantidad"},
+                {"Descripción", "strDescripcion", "400", "Memo"}, {"Cantidad", "numCantidad", "90", "Cantidad"}, {"Facturadas", "numServidas", "90", "Cantidad"}, {"Precio", sNombrePrecio, "95", "Precio"}, {"% Dto.", "numDto", "80", "Cantidad"},
                 {"Importe", "numImporte", "95", "Importe"}, {"Días Alquiler", "numDiasAlq", "60", "Entero"}, {"Coeficiente", "numCoeficiente", "70", "Cantidad"}, {"Fecha Inicio", "fecFechaInicio", "95", "Fecha"}, {"Fecha Fin", "fecFechaFin", "95", "Fecha"},
                {"Código", sTablaCampoCdFac, "70", "Entero"}, {"Comercial", "numCdRepresentante", "120", "Entero"}, {"Forma Pago", "numCdFormaPago", "150", "Entero"}, {"Almacén", "numCdAlmacen", "100", "Entero"}}
         dtEstad = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, grdAlbaranesView, "Albaranes Pendientes", dg.sDatosGridView, "Articulos en Albaranes Pendientes de Facturar", "Con" & sTablaAlb, sSql, False, False, False, False, False, Nothing)
@@ -361,7 +361,7 @@ Public Class frmEstadCliPro
         sSql = "SELECT numCdRepresentante, strNombre FROM Representantes"
         objDesignerGridBand.LlenarSlueEnGrid(sSql, grdAlbaranesView, "numCdRepresentante", "Código", 80, "strNombre", "Comerciales", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
 
-        grdAlbaranesView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Average, "numDto", "Total: ")})
+        grdAlbaranesView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Average, "numDto", "Total: {0:n2}")})
 
         grdAlbaranesView.Columns("numImporte").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numImporte", "{0:c2}")})
         grdAlbaranesView.OptionsView.ShowFooter = True
@@ -469,8 +469,9 @@ Public Class frmEstadCliPro
         nbVentas.Enabled = False
         nbCompras.Enabled = False
 
-        ' Only these two palettes restore the other button's colours. Under any other palette that
-        ' button keeps the colour it had, including LimeGreen from an earlier run.
+        ' The other button's back colour is cleared first; these two palettes then set its
+        ' colours explicitly.
+        nbCompras.Appearance.BackColor = Color.Empty
         If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
             nbCompras.Appearance.BackColor = Color.WhiteSmoke
             nbCompras.Appearance.ForeColor = Color.Black
@@ -506,6 +507,7 @@ Public Class frmEstadCliPro
         nbVentas.Enabled = False
         nbCompras.Enabled = False
 
+        nbVentas.Appearance.BackColor = Color.Empty
         If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
             nbVentas.Appearance.BackColor = Color.WhiteSmoke
             nbVentas.Appearance.ForeColor = Color.Black
