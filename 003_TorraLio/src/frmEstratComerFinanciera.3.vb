@@ -176,7 +176,7 @@ Partial Public Class frmEstratComerFinanciera
         sLineaAInsertar = sLineaAInsertar & ",'" & objFunciones.CaracterNoValido(txtConcepto.Text) & "'"
 
         sCampos = sCampos & ",numAnual"
-        sLineaAInsertar = sLineaAInsertar & "," & txtAnual.EditValue
+        sLineaAInsertar = sLineaAInsertar & "," & objFunciones.PuntosXComas(txtAnual.EditValue, False)
 
         sCampos = sCampos & ",numMensual"
         sLineaAInsertar = sLineaAInsertar & "," & objFunciones.PuntosXComas(txtAnual.EditValue / 12, False)
@@ -225,7 +225,7 @@ Partial Public Class frmEstratComerFinanciera
             Case Type.GetType("System.String"), Type.GetType("System.DateTime")
                 sUpdate = "UPDATE CierreGastosMensuales Set " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & grdLineasView.GetRowCellValue(e.RowHandle, "numID")
             Case Type.GetType("System.Decimal"), Type.GetType("System.Int32"), Type.GetType("System.Double")
-                sUpdate = "UPDATE CierreGastosMensuales SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE numID =" & grdLineasView.GetRowCellValue(e.RowHandle, "numID")
+                sUpdate = "UPDATE CierreGastosMensuales SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDec(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE numID =" & grdLineasView.GetRowCellValue(e.RowHandle, "numID")
             Case Type.GetType("System.Boolean")
                 sUpdate = "UPDATE CierreGastosMensuales SET " & e.Column.FieldName & "=" & CLng(e.Value) & " WHERE numID =" & grdLineasView.GetRowCellValue(e.RowHandle, "numID")
         End Select
