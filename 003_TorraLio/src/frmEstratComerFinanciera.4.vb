@@ -284,9 +284,9 @@ Partial Public Class frmEstratComerFinanciera
                 If e.Column.FieldName = "numDiciembre" Then
                     e.DefaultDraw()
 
-                    ' The flag read for December is "biciembreNotas", not "bDiciembreNotas" as the
-                    ' other months' pattern would give.
-                    If grdLineasView.GetRowCellValue(e.RowHandle, "biciembreNotas") = True Then
+                    ' The flag read for December is "bDiciembreNotas", following the other
+                    ' months' pattern.
+                    If grdLineasView.GetRowCellValue(e.RowHandle, "bDiciembreNotas") = True Then
                         e.Cache.DrawImage(My.Resources.Presupuesto, e.Bounds.X + 1, e.Bounds.Y + 5)
                     End If
 
