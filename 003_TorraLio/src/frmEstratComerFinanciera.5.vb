@@ -18,11 +18,11 @@ Partial Public Class frmEstratComerFinanciera
 
         sSql = "SELECT DISTINCT FacClientes.strSerie, FacClientes.numPorRetencion, FacClientes.numImpRectencion, FacClientes.strNumFactura, FacClientes.fecFecha, FacClientes.numImpBruto, " _
              & "FacClientes.numDtoTotal, FacClientes.numPorDtoPP, FacClientes.numDescuentoPP, FacClientes.numBIesp, FacClientes.numTotalImporte, FacClientes.numTotalIva, " _
-             & "FacClientes.numTotalRE, FacClientes.numTotalFactura, FacClientes.strNomCliente, FacClientes.numPortes, FacClientes.numCdFormaPago, FacClientes.numCdRepresentante, FacClientes.strObserva, FacClientes.memNotas, SUM(VtosClientes.numPendienteVto) AS ImpPend, VtosClientes.numPendienteVto " _
+             & "FacClientes.numTotalRE, FacClientes.numTotalFactura, FacClientes.strNomCliente, FacClientes.numPortes, FacClientes.numCdFormaPago, FacClientes.numCdRepresentante, FacClientes.strObserva, FacClientes.memNotas, FacClientes.fecFechaSolicitud, FacClientes.fecFechaEntrega, SUM(VtosClientes.numPendienteVto) AS ImpPend " _
              & "FROM FacClientes LEFT OUTER JOIN VtosClientes ON FacClientes.strNumFactura = VtosClientes.strNumFactura " _
              & "WHERE SUBSTRING(FacClientes.strNumFactura, 2, 4) = '" & seAño.EditValue & "' " _
              & "GROUP BY FacClientes.strSerie, FacClientes.numPorRetencion, FacClientes.numImpRectencion, FacClientes.strNumFactura, FacClientes.fecFecha, FacClientes.numImpBruto, FacClientes.numDtoTotal, FacClientes.numPorDtoPP, FacClientes.numDescuentoPP, " _
-             & "FacClientes.numBIesp, FacClientes.numTotalImporte, FacClientes.numTotalIva, FacClientes.numTotalRE, FacClientes.numTotalFactura, FacClientes.strNomCliente, FacClientes.numPortes, FacClientes.numCdFormaPago, FacClientes.numCdRepresentante, FacClientes.strObserva, FacClientes.memNotas, VtosClientes.numPendienteVto " _
+             & "FacClientes.numBIesp, FacClientes.numTotalImporte, FacClientes.numTotalIva, FacClientes.numTotalRE, FacClientes.numTotalFactura, FacClientes.strNomCliente, FacClientes.numPortes, FacClientes.numCdFormaPago, FacClientes.numCdRepresentante, FacClientes.strObserva, FacClientes.memNotas, FacClientes.fecFechaSolicitud, FacClientes.fecFechaEntrega " _
              & "HAVING SUM(VtosClientes.numPendienteVto) > 0"
 
         Select Case objConfiguracion.struConfiUsuarios.OrdenDocuRejilla
@@ -211,7 +211,7 @@ Partial Public Class frmEstratComerFinanciera
 
             Case Type.GetType("System.Decimal"), Type.GetType("System.Int32"), Type.GetType("System.Double")
 
-                sSql = "UPDATE Estrategia_Garantias SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CType(objFunciones.QuitarNuloN(e.Value), Single), False) & " " _
+                sSql = "UPDATE Estrategia_Garantias SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CType(objFunciones.QuitarNuloN(e.Value), Decimal), False) & " " _
              & "WHERE numID =" & grdGarantiasView.GetRowCellValue(e.RowHandle, "numID")
 
             Case Type.GetType("System.Boolean")
@@ -227,6 +227,8 @@ Partial Public Class frmEstratComerFinanciera
 
         Dim sSql As String
         If (e.KeyCode = Keys.Delete) Then
+
+            If grdGarantiasView.IsGroupRow(grdGarantiasView.FocusedRowHandle) Then Exit Sub
 
             Dim Result As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Eliminar el Registro?", False, True, False, "", "")
 
@@ -252,12 +254,12 @@ Partial Public Class frmEstratComerFinanciera
         sSql = "SELECT DISTINCT FacProveedores.numPorIrpf, FacProveedores.numImporteIrpf, FacProveedores.strSerie, FacProveedores.strNumFactura, FacProveedores.fecFecha, FacProveedores.numImpBruto, " _
             & "FacProveedores.numDtoTotal, FacProveedores.numPorDtoPP, FacProveedores.numDescuentoPP, FacProveedores.numBIesp, FacProveedores.numTotalImporte, FacProveedores.numTotalIva, " _
             & "FacProveedores.numTotalRE, FacProveedores.numTotalFactura, FacProveedores.strNomProve, FacProveedores.numPortes, FacProveedores.numCdFormaPago, " _
-            & "FacProveedores.numCdRepresentante, FacProveedores.strObserva, FacProveedores.memNotas, SUM(VtosProveedores.numPendienteVto) AS ImpPend, VtosProveedores.numPendienteVto " _
+            & "FacProveedores.numCdRepresentante, FacProveedores.strObserva, FacProveedores.memNotas, FacProveedores.fecFechaSolicitud, FacProveedores.fecFechaEntrega, SUM(VtosProveedores.numPendienteVto) AS ImpPend " _
             & "FROM FacProveedores LEFT OUTER JOIN VtosProveedores ON FacProveedores.strNumFactura = VtosProveedores.strNumFactura " _
             & "WHERE SUBSTRING(FacProveedores.strNumFactura, 2, 4) = '" & seAño.EditValue & "' " _
             & "GROUP BY FacProveedores.numPorIrpf, FacProveedores.numImporteIrpf, FacProveedores.strSerie, FacProveedores.strNumFactura, FacProveedores.fecFecha, FacProveedores.numImpBruto, FacProveedores.numDtoTotal, FacProveedores.numPorDtoPP, FacProveedores.numDescuentoPP, " _
             & "FacProveedores.numBIesp, FacProveedores.numTotalImporte, FacProveedores.numTotalIva, FacProveedores.numTotalRE, FacProveedores.numTotalFactura, FacProveedores.strNomProve, FacProveedores.numPortes, " _
-            & "FacProveedores.numCdFormaPago, FacProveedores.numCdRepresentante, FacProveedores.strObserva, FacProveedores.memNotas, VtosProveedores.numPendienteVto " _
+            & "FacProveedores.numCdFormaPago, FacProveedores.numCdRepresentante, FacProveedores.strObserva, FacProveedores.memNotas, FacProveedores.fecFechaSolicitud, FacProveedores.fecFechaEntrega " _
             & "HAVING SUM(VtosProveedores.numPendienteVto) <> 0"
 
 
@@ -295,7 +297,7 @@ Partial Public Class frmEstratComerFinanciera
 
         grdProPendView.OptionsView.ShowViewCaption = True
 
-        bPrimeFac = True
+        bPrimeFacPro = True
 
         objFunciones.CrearGrupoGRID(grdProPend, grdProPendView, "strSerie", True, 1)
 
