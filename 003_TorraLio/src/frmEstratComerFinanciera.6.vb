@@ -112,7 +112,7 @@ Partial Public Class frmEstratComerFinanciera
             Case Type.GetType("System.String"), Type.GetType("System.DateTime")
                 strSQL = "UPDATE Estrategia_Tasas Set " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & grdTasasView.GetRowCellValue(e.RowHandle, "numID")
             Case Type.GetType("System.Decimal"), Type.GetType("System.Int32"), Type.GetType("System.Double")
-                strSQL = "UPDATE Estrategia_Tasas SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(objFunciones.QuitarNuloN(e.Value))) & " WHERE numID =" & grdTasasView.GetRowCellValue(e.RowHandle, "numID")
+                strSQL = "UPDATE Estrategia_Tasas SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDec(objFunciones.QuitarNuloN(e.Value))) & " WHERE numID =" & grdTasasView.GetRowCellValue(e.RowHandle, "numID")
             Case Type.GetType("System.Boolean")
                 strSQL = "UPDATE Estrategia_Tasas SET " & e.Column.FieldName & "=" & CLng(e.Value) & " WHERE numID =" & grdTasasView.GetRowCellValue(e.RowHandle, "numID")
         End Select
