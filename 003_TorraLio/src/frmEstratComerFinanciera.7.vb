@@ -19,9 +19,9 @@ Partial Public Class frmEstratComerFinanciera
         Dim sValores As String
         Dim numID As Long
 
-        ' The DELETE filters only on sDescripcion, so FACTURACION rows of all years are removed,
-        ' not only those of the year in seAño.
-        sSQL = "DELETE FROM Estrategia_Principal WHERE sDescripcion='FACTURACION'"
+        ' The DELETE filters on sDescripcion and numAño, so only the FACTURACION row of the year
+        ' in seAño is removed.
+        sSQL = "DELETE FROM Estrategia_Principal WHERE sDescripcion='FACTURACION' AND numAño=" & seAño.EditValue
         objFunciones.ExecuteSql(sSQL, False, Nothing)
 
         sSQL = "SELECT DATEPART(mm, fecFecha) AS Mes, SUM(numTotalImporte) AS Total FROM FacClientes WHERE YEAR(fecFecha) = " & seAño.EditValue & " GROUP BY DATEPART(mm, fecFecha) "
@@ -116,9 +116,9 @@ Partial Public Class frmEstratComerFinanciera
         Dim sValores As String
         Dim numID As Long
 
-        ' As with FACTURACION, this removes the row of every year with this description, not just
-        ' the selected one.
-        sSQL = "DELETE FROM Estrategia_Principal WHERE sDescripcion='BENEFICIO ANTES DE GASTOS'"
+        ' As with FACTURACION, this removes only the row of the selected year with this
+        ' description.
+        sSQL = "DELETE FROM Estrategia_Principal WHERE sDescripcion='BENEFICIO ANTES DE GASTOS' AND numAño=" & seAño.EditValue
 
         objFunciones.ExecuteSql(sSQL, False, Nothing)
 
@@ -217,7 +217,7 @@ ORDER BY Mes"
         Dim sValores As String
         Dim numID As Long
 
-        sSQL = "DELETE FROM Estrategia_Principal WHERE sDescripcion='GASTOS FIJOS SIN CONTAR PRESTAMOS'"
+        sSQL = "DELETE FROM Estrategia_Principal WHERE sDescripcion='GASTOS FIJOS SIN CONTAR PRESTAMOS' AND numAño=" & seAño.EditValue
         objFunciones.ExecuteSql(sSQL, False, Nothing)
 
 
@@ -301,8 +301,8 @@ ORDER BY Mes"
         Dim sValores As String
         Dim numID As Long
 
-        ' The old RESULTADO rows of every year are removed even when no new row is inserted below.
-        sSQL = "DELETE FROM Estrategia_Principal WHERE sDescripcion='RESULTADO'"
+        ' The old RESULTADO row of the selected year is removed even when no new row is inserted below.
+        sSQL = "DELETE FROM Estrategia_Principal WHERE sDescripcion='RESULTADO' AND numAño=" & seAño.EditValue
         objFunciones.ExecuteSql(sSQL, False, Nothing)
 
         ' RESULTADO is built from the BENEFICIO ANTES DE GASTOS and GASTOS FIJOS SIN CONTAR
@@ -374,11 +374,10 @@ ORDER BY Mes"
             sSQL = "INSERT INTO Estrategia_Principal (" & sCampos & ") VALUES (" & sValores & ")"
 
             objFunciones.ExecuteSql(sSQL, False, Nothing)
-            ' This UPDATE has no WHERE, so it recomputes numTotalAnual for every row of every year
-            ' and description. It only runs when a RESULTADO row is written, so totals of rows
-            ' inserted by the other three methods stay unset until then.
-            objFunciones.ExecuteSql("UPDATE Estrategia_Principal SET numTotalAnual=Mes1 + Mes2 + Mes3 + Mes4 + Mes5 + Mes6 + Mes7 + Mes8 + Mes9 + Mes10 + Mes11 + Mes12", False, Nothing)
         End If
+        ' This UPDATE has no WHERE, so it recomputes numTotalAnual for every row of every year
+        ' and description. It runs whether or not a RESULTADO row is written.
+        objFunciones.ExecuteSql("UPDATE Estrategia_Principal SET numTotalAnual=Mes1 + Mes2 + Mes3 + Mes4 + Mes5 + Mes6 + Mes7 + Mes8 + Mes9 + Mes10 + Mes11 + Mes12", False, Nothing)
     End Sub
 
     Private Sub CargarRejillaPrincipal()
