@@ -89,7 +89,7 @@ Partial Public Class frmEstratComerFinanciera
             Case Type.GetType("System.String"), Type.GetType("System.DateTime")
                 sSql = "UPDATE Estrategia_Activos Set " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & grdActivosView.GetRowCellValue(e.RowHandle, "numID")
             Case Type.GetType("System.Decimal"), Type.GetType("System.Int32"), Type.GetType("System.Double")
-                sSql = "UPDATE Estrategia_Activos SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE numID =" & grdActivosView.GetRowCellValue(e.RowHandle, "numID")
+                sSql = "UPDATE Estrategia_Activos SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDbl(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE numID =" & grdActivosView.GetRowCellValue(e.RowHandle, "numID")
             Case Type.GetType("System.Boolean")
                 sSql = "UPDATE Estrategia_Activos SET " & e.Column.FieldName & "=" & CLng(e.Value) & " WHERE numID =" & grdActivosView.GetRowCellValue(e.RowHandle, "numID")
         End Select
@@ -137,6 +137,7 @@ Partial Public Class frmEstratComerFinanciera
         fAuxiliar.ShowDialog()
 
         objSlueGrid.CargarGruposCierreGastosMensuales(slueGruposView, slueGrupos)
+        objSlueGrid.CargarGruposCierreGastosMensuales(slueActivos.Properties.View, slueActivos)
     End Sub
 #End Region
 
