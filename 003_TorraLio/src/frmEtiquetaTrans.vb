@@ -17,6 +17,7 @@ Public Class frmEtiquetaTrans
 
         objFunciones.InicializaForm(Me, "")
 
+        txtCodUsuario.Text = objFunciones.UsuarioNum
         objFunciones.ExecuteSql("DELETE FROM EtiTranspo WHERE strCodUsuario='" & Replace(txtCodUsuario.Text, "'", "''") & "'", False, Nothing)
 
         objSlueGrid.CargarTransportistas(slueViewTransportista, slueTransportista)
@@ -90,7 +91,7 @@ Public Class frmEtiquetaTrans
 
             ' The summary is built only when empty, so an existing summary is kept.
             If txtInfoDomicilio.Text = "" Then
-                txtInfoDomicilio.Text = CType(rowDom, DataRowView).Row.ItemArray(1)
+                txtInfoDomicilio.Text = objFunciones.QuitarNulo(CType(rowDom, DataRowView).Row.ItemArray(1))
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(rowDom, DataRowView).Row.ItemArray(3)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(rowDom, DataRowView).Row.ItemArray(4)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(rowDom, DataRowView).Row.ItemArray(5)
@@ -100,14 +101,14 @@ Public Class frmEtiquetaTrans
         End If
         ' With no matching address, the detail fields keep their previous values.
         If rowDom Is Nothing Then Exit Sub
-        txtNombre.Text = CType(rowDom, DataRowView).Row.ItemArray(1)
-        txtDomicilio.Text = CType(rowDom, DataRowView).Row.ItemArray(3)
-        txtCodPos.Text = CType(rowDom, DataRowView).Row.ItemArray(4)
-        txtPoblacion.Text = CType(rowDom, DataRowView).Row.ItemArray(5)
-        txtProvincia.Text = CType(rowDom, DataRowView).Row.ItemArray(6)
-        txtPais.Text = CType(rowDom, DataRowView).Row.ItemArray(7)
-        txtTel.Text = CType(rowDom, DataRowView).Row.ItemArray(8)
-        txtNif.Text = CType(rowDom, DataRowView).Row.ItemArray(2)
+        txtNombre.Text = objFunciones.QuitarNulo(CType(rowDom, DataRowView).Row.ItemArray(1))
+        txtDomicilio.Text = objFunciones.QuitarNulo(CType(rowDom, DataRowView).Row.ItemArray(3))
+        txtCodPos.Text = objFunciones.QuitarNulo(CType(rowDom, DataRowView).Row.ItemArray(4))
+        txtPoblacion.Text = objFunciones.QuitarNulo(CType(rowDom, DataRowView).Row.ItemArray(5))
+        txtProvincia.Text = objFunciones.QuitarNulo(CType(rowDom, DataRowView).Row.ItemArray(6))
+        txtPais.Text = objFunciones.QuitarNulo(CType(rowDom, DataRowView).Row.ItemArray(7))
+        txtTel.Text = objFunciones.QuitarNulo(CType(rowDom, DataRowView).Row.ItemArray(8))
+        txtNif.Text = objFunciones.QuitarNulo(CType(rowDom, DataRowView).Row.ItemArray(2))
     End Sub
 
 #End Region
