@@ -74,7 +74,7 @@ Public Class frmEventosPorRef
 
         If cboEstado.Text = "" Then cboEstado.Text = "Confirmado"
 
-        sFiltro = " WHERE ConPreClientes.fecFechaInicio >= '" & Format$(dtFecha.EditValue, "dd/MM/yyyy") & "' " & "AND ConPreClientes.fecFechaInicio <= '" & Format$(dtFechaFin.EditValue, "dd/MM/yyyy") & "' AND ConPreClientes.strLote = '' AND strEstado = '" & cboEstado.Text.Replace("'", "''") & "' "
+        sFiltro = " WHERE ConPreClientes.fecFechaInicio >= '" & Format$(dtFecha.EditValue, "yyyyMMdd") & "' " & "AND ConPreClientes.fecFechaInicio <= '" & Format$(dtFechaFin.EditValue, "yyyyMMdd") & "' AND ConPreClientes.strLote = '' AND strEstado = '" & cboEstado.Text.Replace("'", "''") & "' "
 
         If slueGrupos.Text <> "" Then
             sFiltro += " AND CRM_Eventos.IdEtapa = " & slueGrupos.EditValue
