@@ -20,7 +20,7 @@ Public Class frmEvolucionRef
         ' This fills the reference and warehouse columns on the rows the four movement calls just
         ' wrote. EditValue is concatenated directly into the SQL, so it has to hold a numeric
         ' warehouse code by this point.
-        sSql = "UPDATE HistoRef_temp SET strReferencia='" & Replace(Me.txtReferencia.Text, "'", "''") & "',numCdAlmacen=" & Me.slueAlmacen.EditValue & ",strDescripcion='" & Replace(Me.txtReferencia.Text, "'", "''") & "'"
+        sSql = "UPDATE HistoRef_temp SET strReferencia='" & Replace(Me.txtReferencia.Text, "'", "''") & "',numCdAlmacen=" & Me.slueAlmacen.EditValue & ",strDescripcion='" & Replace(Me.txtReferencia.Text, "'", "''") & "' WHERE IDusuario=" & objFunciones.UsuarioNum
         objFunciones.ExecuteSql(sSql, False, Nothing)
         'FIN PASAR DATOS
 
@@ -83,12 +83,13 @@ Public Class frmEvolucionRef
     ''' moment.
     ''' </summary>
     Private Sub slueAlmacen_Closed(sender As Object, e As DevExpress.XtraEditors.Controls.ClosedEventArgs) Handles slueAlmacen.Closed
+        If Not IsNumeric(Me.slueAlmacen.EditValue) Then Exit Sub
         Evolucion()
         ' Evolucion must run first because it sets Me.Text, which CargarTodo uses as the caption
-        ' of the master view. The warehouse code here comes from the focused popup row, while
-        ' Evolucion and the master query in CargarTodo read slueAlmacen.EditValue; all of them
+        ' of the master view. The warehouse code here comes from slueAlmacen.EditValue, as do
+        ' Evolucion and the master query in CargarTodo; all of them
         ' must name the same warehouse or the master and detail rows will not match.
-        CargarTodo(CInt(Me.slueViewAlmacen.GetFocusedRowCellValue("numCdAlmacen")), txtReferencia.Text)
+        CargarTodo(CInt(Me.slueAlmacen.EditValue), txtReferencia.Text)
     End Sub
     Private Sub slueAlmacen_Popup(sender As Object, e As EventArgs) Handles slueAlmacen.Popup
         objFunciones.sluePopupIntro(sender, e)
@@ -156,9 +157,12 @@ Public Class frmEvolucionRef
         ' Every table added to MyDataSetAux needs a distinct TableName, or Tables.Add throws a
         ' DuplicateNameException.
         Dim MyDataTableAux2 As DataTable = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewAlbaranV, "Referencias (SALIDAS ALMACEN)", DiseñoRejilla.sDatosGridView, "Albaranes de Ventas", "ConAlbClientes", sSql, False, bPrimeraVez, False, False, False, Nothing)
-        Me.BandedGridViewAlbaranV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
-        Me.BandedGridViewAlbaranV.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:c2}")})
-        Me.BandedGridViewAlbaranV.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+        Me.BandedGridViewAlbaranV.Columns("numCantidad").Summary.Clear()
+        Me.BandedGridViewAlbaranV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
+        Me.BandedGridViewAlbaranV.Columns("numServidas").Summary.Clear()
+        Me.BandedGridViewAlbaranV.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:n2}")})
+        Me.BandedGridViewAlbaranV.Columns("nPend").Summary.Clear()
+        Me.BandedGridViewAlbaranV.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
         Me.BandedGridViewAlbaranV.OptionsView.ShowFooter = True
         Me.BandedGridViewAlbaranV.OptionsView.ShowViewCaption = False
         MyDataSetAux.Tables.Add(MyDataTableAux2)
@@ -186,7 +190,8 @@ Public Class frmEvolucionRef
                 {"Nº Factura", "strNumFactura", "90", "Texto"},
                 {"F. Factura", "fecFecha", "95", "Fecha"}}
         Dim MyDataTableAux3 As DataTable = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewFacturaV, "Referencias (SALIDAS ALMACEN)", DiseñoRejilla.sDatosGridView, "Facturas de Ventas Directas", "ConFacClientes", sSql, False, bPrimeraVez, False, False, False, Nothing)
-        Me.BandedGridViewFacturaV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
+        Me.BandedGridViewFacturaV.Columns("numCantidad").Summary.Clear()
+        Me.BandedGridViewFacturaV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
 
         Me.BandedGridViewFacturaV.OptionsView.ShowFooter = True
         Me.BandedGridViewFacturaV.OptionsView.ShowViewCaption = False
@@ -211,9 +216,12 @@ Public Class frmEvolucionRef
                 {"Nº Albarán", "strNumAlbaran", "90", "Texto"},
                 {"F. Albarán", "fecFecha", "95", "Fecha"}}
         Dim MyDataTableAux4 As DataTable = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewAlbaranC, "Referencias (ENTRADAS ALMACEN)", DiseñoRejilla.sDatosGridView, "Albaranes de Compras", "ConAlbProveedores", sSql, False, bPrimeraVez, False, False, False, Nothing)
-        Me.BandedGridViewAlbaranC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
-        Me.BandedGridViewAlbaranC.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:c2}")})
-        Me.BandedGridViewAlbaranC.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+        Me.BandedGridViewAlbaranC.Columns("numCantidad").Summary.Clear()
+        Me.BandedGridViewAlbaranC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
+        Me.BandedGridViewAlbaranC.Columns("numServidas").Summary.Clear()
+        Me.BandedGridViewAlbaranC.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:n2}")})
+        Me.BandedGridViewAlbaranC.Columns("nPend").Summary.Clear()
+        Me.BandedGridViewAlbaranC.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
         Me.BandedGridViewAlbaranC.OptionsView.ShowFooter = True
         Me.BandedGridViewAlbaranC.OptionsView.ShowViewCaption = False
         MyDataSetAux.Tables.Add(MyDataTableAux4)
@@ -235,7 +243,8 @@ Public Class frmEvolucionRef
                 {"Nº Factura", "strNumFactura", "90", "Texto"},
                 {"F. Factura", "fecFecha", "95", "Fecha"}}
         Dim MyDataTableAux5 As DataTable = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewFacturaC, "Referencias (ENTRADAS ALMACEN)", DiseñoRejilla.sDatosGridView, "Facturas de Compras Directas", "ConFacProveedores", sSql, False, bPrimeraVez, False, False, False, Nothing)
-        Me.BandedGridViewFacturaC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
+        Me.BandedGridViewFacturaC.Columns("numCantidad").Summary.Clear()
+        Me.BandedGridViewFacturaC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
         Me.BandedGridViewFacturaC.OptionsView.ShowFooter = True
         Me.BandedGridViewFacturaC.OptionsView.ShowViewCaption = False
         MyDataSetAux.Tables.Add(MyDataTableAux5)
@@ -259,9 +268,12 @@ Public Class frmEvolucionRef
                 {"Nº Pedido", "strNumPedido", "90", "Texto"},
                 {"F. Pedido", "fecFecha", "95", "Fecha"}}
         Dim MyDataTableAux6 As DataTable = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewPedidoC, "Referencias Pendientes de Entrar", DiseñoRejilla.sDatosGridView, "Pedidos de Compras", "ConPedProveedores", sSql, False, bPrimeraVez, False, False, False, Nothing)
-        Me.BandedGridViewPedidoC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
-        Me.BandedGridViewPedidoC.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:c2}")})
-        Me.BandedGridViewPedidoC.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+        Me.BandedGridViewPedidoC.Columns("numCantidad").Summary.Clear()
+        Me.BandedGridViewPedidoC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
+        Me.BandedGridViewPedidoC.Columns("numServidas").Summary.Clear()
+        Me.BandedGridViewPedidoC.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:n2}")})
+        Me.BandedGridViewPedidoC.Columns("nPend").Summary.Clear()
+        Me.BandedGridViewPedidoC.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
         Me.BandedGridViewPedidoC.OptionsView.ShowFooter = True
         Me.BandedGridViewPedidoC.OptionsView.ShowViewCaption = False
         MyDataSetAux.Tables.Add(MyDataTableAux6)
@@ -285,9 +297,12 @@ Public Class frmEvolucionRef
                 {"Nº Pedido", "strNumPedido", "90", "Texto"},
                 {"F. Pedido", "fecFecha", "95", "Fecha"}}
         Dim MyDataTableAux7 As DataTable = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewPedidoV, "Referencias Pendientes de Salir", DiseñoRejilla.sDatosGridView, "Pedidos de Ventas", "ConPedClientes", sSql, False, bPrimeraVez, False, False, False, Nothing)
-        Me.BandedGridViewPedidoV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
-        Me.BandedGridViewPedidoV.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:c2}")})
-        Me.BandedGridViewPedidoV.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+        Me.BandedGridViewPedidoV.Columns("numCantidad").Summary.Clear()
+        Me.BandedGridViewPedidoV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
+        Me.BandedGridViewPedidoV.Columns("numServidas").Summary.Clear()
+        Me.BandedGridViewPedidoV.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:n2}")})
+        Me.BandedGridViewPedidoV.Columns("nPend").Summary.Clear()
+        Me.BandedGridViewPedidoV.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
         Me.BandedGridViewPedidoV.OptionsView.ShowFooter = True
         Me.BandedGridViewPedidoV.OptionsView.ShowViewCaption = False
         MyDataSetAux.Tables.Add(MyDataTableAux7)
@@ -309,7 +324,8 @@ Public Class frmEvolucionRef
                 {"Nº Albarán", "strNumAlbaran", "90", "Texto"},
                 {"F. Albarán", "fecFecha", "95", "Fecha"}}
         Dim MyDataTableAux8 As DataTable = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewAlquilados, "Referencias Alquiladas a Clientes", DiseñoRejilla.sDatosGridView, "Alquileres Pendientes Devolución (Clientes)", "AlbClientes", sSql, False, bPrimeraVez, False, False, False, Nothing)
-        Me.BandedGridViewAlquilados.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+        Me.BandedGridViewAlquilados.Columns("nPend").Summary.Clear()
+        Me.BandedGridViewAlquilados.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
         Me.BandedGridViewAlquilados.OptionsView.ShowFooter = True
         Me.BandedGridViewAlquilados.OptionsView.ShowViewCaption = False
         MyDataSetAux.Tables.Add(MyDataTableAux8)
@@ -331,7 +347,8 @@ Public Class frmEvolucionRef
                 {"Nº Albarán", "strNumAlbaran", "90", "Texto"},
                 {"F. Albarán", "fecFecha", "95", "Fecha"}}
         Dim MyDataTableAuxAlqPro As DataTable = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewAlquiladosPro, "Referencias Alquiladas a Proveedores", DiseñoRejilla.sDatosGridView, "Alquileres Pendientes Devolución (Proveedores)", "AlbProveedores", sSql, False, bPrimeraVez, False, False, False, Nothing)
-        Me.BandedGridViewAlquiladosPro.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+        Me.BandedGridViewAlquiladosPro.Columns("nPend").Summary.Clear()
+        Me.BandedGridViewAlquiladosPro.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
         Me.BandedGridViewAlquiladosPro.OptionsView.ShowFooter = True
         Me.BandedGridViewAlquiladosPro.OptionsView.ShowViewCaption = False
         MyDataSetAux.Tables.Add(MyDataTableAuxAlqPro)
