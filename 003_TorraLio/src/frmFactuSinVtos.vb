@@ -185,7 +185,7 @@ Public Class frmFactuSinVtos
                 PanelControl1.Visible = False
                 CtlDocumentosII1.Visible = False
 
-                For i As Integer = 0 To CtlDocumentosII1.BandedGridView1.RowCount
+                For i As Integer = 0 To CtlDocumentosII1.BandedGridView1.DataRowCount - 1
 
                     If (CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "bolSelected") = True) Then
 
