@@ -453,7 +453,7 @@ Partial Class frmFacturacionPorAños
         Me.spDeAño.Location = New System.Drawing.Point(0, 0)
         Me.spDeAño.Name = "spDeAño"
         Me.spDeAño.Properties.AccessibleName = "Entero"
-        Me.spDeAño.Properties.AdvancedModeOptions.Label = "A Año:"
+        Me.spDeAño.Properties.AdvancedModeOptions.Label = "De Año:"
         Me.spDeAño.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.spDeAño.Properties.Appearance.Options.UseFont = True
         Me.spDeAño.Properties.AutoHeight = False
