@@ -150,7 +150,7 @@ Public Class frmFacturacionPorAños
         ' This has to run after the year loop. It replaces the provisional totals from
         ' AñadirRegistro with the sum of the chosen years.
         strSql = String.Format("UPDATE FacturacionPorAños SET numTotal={0}", strColums)
-        objFunciones.ExecuteSql(strSql)
+        If strColums <> String.Empty Then objFunciones.ExecuteSql(strSql)
         CargarRegistros("Clientes")
         grdFacturacionView.ViewCaption = "LISTADO DE CLIENTES"
     End Sub
@@ -193,7 +193,7 @@ Public Class frmFacturacionPorAños
             If Descripcion < Me.spAaño.Value Then strColums = strColums & "+"
         Next
         strSql = String.Format("UPDATE FacturacionPorAños SET numTotal={0}", strColums)
-        objFunciones.ExecuteSql(strSql)
+        If strColums <> String.Empty Then objFunciones.ExecuteSql(strSql)
         CargarRegistros("Proveedores")
         grdFacturacionView.ViewCaption = "LISTADO DE PROVEEDORES"
     End Sub
