@@ -73,36 +73,40 @@ Public Class frmFacturasAuto
         If Caliente <> vbYes Then Exit Sub
         If Caliente = vbYes Then
             AbrirFrmEspere()
-            System.Windows.Forms.Application.DoEvents()
-            nTotalReg = grdFacturasView.RowCount
-            For y = 0 To nTotalReg
-                If grdFacturasView.GetRowCellValue(y, "bolSelected") = True Then
-                    sSQL = "SELECT numID, numAño, bolAnual FROM ClientesArticulos WHERE numCdCliente = " & grdFacturasView.GetRowCellValue(y, "numCdCliente") & " AND bFacturada=0"
-                    Dim dt = objFunciones.LlenarDataTable(sSQL)
-                    If dt.Rows.Count > 0 Then
-                        Dim dr As DataRow
-                        dr = dt.Rows(0)
-                        If dr("bolAnual") = True Then
-                            If dr("numAño") <> Format(Now, "yyyy") Then
-                                For Each dr In dt.Rows
+            Try
+                System.Windows.Forms.Application.DoEvents()
+                nTotalReg = grdFacturasView.RowCount
+                For y = 0 To nTotalReg
+                    If grdFacturasView.GetRowCellValue(y, "bolSelected") = True Then
+                        sSQL = "SELECT numID, numAño, bolAnual FROM ClientesArticulos WHERE numCdCliente = " & grdFacturasView.GetRowCellValue(y, "numCdCliente") & " AND bFacturada=0"
+                        Dim dt = objFunciones.LlenarDataTable(sSQL)
+                        If dt.Rows.Count > 0 Then
+                            Dim dr As DataRow
+                            Dim bHayLineas As Boolean = False
+                            For Each dr In dt.Rows
+                                If dr("bolAnual") = True Then
+                                    If dr("numAño") <> Format(Now, "yyyy") Then
 
+                                        InsertarLineaDetalle(dr("numID"), dr("bolAnual"))
+                                        sSQL = "UPDATE ClientesArticulos SET numAño=" & Format(Now, "yyyy") & " WHERE numID=" & dr("numID")
+                                        objFunciones.ExecuteSql(sSQL)
+                                        bHayLineas = True
+                                    End If
+                                Else
+                                    'Crear Linea Detalle
                                     InsertarLineaDetalle(dr("numID"), dr("bolAnual"))
-                                    sSQL = "UPDATE ClientesArticulos SET numAño=" & Format(Now, "yyyy") & " WHERE numID=" & dr("numID")
-                                    objFunciones.ExecuteSql(sSQL)
-                                Next
+                                    bHayLineas = True
+                                End If
+                            Next
+                            If bHayLineas Then
                                 CrearCabeceraFactura(grdFacturasView.GetRowCellValue(y, "numCdCliente"))
                             End If
-                        Else
-                            For Each dr In dt.Rows
-                                'Crear Linea Detalle
-                                InsertarLineaDetalle(dr("numID"), dr("bolAnual"))
-                            Next
-                            CrearCabeceraFactura(grdFacturasView.GetRowCellValue(y, "numCdCliente"))
                         End If
                     End If
-                End If
-            Next
-            CerrarFrmEspere()
+                Next
+            Finally
+                CerrarFrmEspere()
+            End Try
 
             objMsgBoxVoz.Show("Proceso de Facturación Finalizado")
             Me.Close()
@@ -239,7 +243,7 @@ Public Class frmFacturasAuto
 
             sSQL = "INSERT INTO ConFacClientes (" & strCampos & ") VALUES (" & strValores & ")"
             objFunciones.ExecuteSql(sSQL)
-            If dr("strReferencia") = "FIANZA" Then
+            If objFunciones.QuitarNulo(dr("strReferencia")) = "FIANZA" Then
                 sSQL = "UPDATE ClientesArticulos SET bFacturada=1 WHERE numID=" & dr("numID")
                 objFunciones.ExecuteSql(sSQL)
             End If
