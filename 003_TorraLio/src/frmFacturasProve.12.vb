@@ -31,7 +31,7 @@ Partial Public Class frmFacturasProve
                     strCambio = strCambio & "      Cambio de la Fecha de la Factura: " & Format(objRegistro("fecFecha"), "dd/MM/yyyy") & " por  " & Format(dtFecha.EditValue, "dd/MM/yyyy") & vbCrLf
             Else
                 strChange = strChange & ",fecFecha=null"
-                If IsDate(dtFecha.EditValue) Then _
+                If IsDate(objRegistro("fecFecha")) Then _
                     strCambio = strCambio & "      Se Eliminó la Fecha de la Factura (" & Format(objRegistro("fecFecha"), "dd/MM/yyyy") & ")" & vbCrLf
             End If
             Dim Fecha As Date = objFunciones.QuitarNuloFecha(objRegistro("fecFechaSolicitud"))
@@ -41,7 +41,7 @@ Partial Public Class frmFacturasProve
                     strCambio = strCambio & "      Cambio de la Fecha de Inicio del Evento: " & Format(Fecha, "dd/MM/yyyy") & " por  " & Format(dtFechaInicio.EditValue, "dd/MM/yyyy") & vbCrLf
             Else
                 strChange = strChange & ",fecFechaSolicitud=null"
-                If IsDate(dtFechaInicio.EditValue) Then _
+                If IsDate(objRegistro("fecFechaSolicitud")) Then _
                     strCambio = strCambio & "      Se Eliminó la Fecha de Inicio del Evento" & Format(Fecha, "dd/MM/yyyy") & ")" & vbCrLf
             End If
             Fecha = objFunciones.QuitarNuloFecha(objRegistro("fecFechaEntrega"))
@@ -51,7 +51,7 @@ Partial Public Class frmFacturasProve
                     strCambio = strCambio & "      Cambio de la Fecha de Entrega: " & Format(Fecha, "dd/MM/yyyy") & " por  " & Format(dtFechaDevol.EditValue, "dd/MM/yyyy") & vbCrLf
             Else
                 strChange = strChange & ",fecFechaEntrega=null"
-                If IsDate(dtFechaDevol.EditValue) Then _
+                If IsDate(objRegistro("fecFechaEntrega")) Then _
                     strCambio = strCambio & "      Se Eliminó la Fecha de Entrega" & Format(Fecha, "dd/MM/yyyy") & ")" & vbCrLf
             End If
             If chkAlquiler.Checked Then
@@ -62,7 +62,7 @@ Partial Public Class frmFacturasProve
                         strCambio = strCambio & "      Cambio de la Fecha de Montaje: " & Format(Fecha, "dd/MM/yyyy") & " por  " & Format(dtFechaMontaje.EditValue, "dd/MM/yyyy") & vbCrLf
                 Else
                     strChange = strChange & ",fecFechaMontaje=null"
-                    If IsDate(dtFechaMontaje.EditValue) Then _
+                    If IsDate(objRegistro("fecFechaMontaje")) Then _
                         strCambio = strCambio & "      Se Eliminó la Fecha de Montaje" & Format(Fecha, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
                 Fecha = objFunciones.QuitarNuloFecha(objRegistro("fecFechaDesMontaje"))
@@ -72,7 +72,7 @@ Partial Public Class frmFacturasProve
                         strCambio = strCambio & "      Cambio de la Fecha de Desmontaje: " & Format(Fecha, "dd/MM/yyyy") & " por  " & Format(dtFechaDesmontaje.EditValue, "dd/MM/yyyy") & vbCrLf
                 Else
                     strChange = strChange & ",fecFechaDesMontaje=null"
-                    If IsDate(dtFechaDesmontaje.EditValue) Then _
+                    If IsDate(objRegistro("fecFechaDesMontaje")) Then _
                         strCambio = strCambio & "      Se Eliminó la Fecha de Desmontaje" & Format(Fecha, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
                 Fecha = objFunciones.QuitarNuloFecha(objRegistro("fecFechaRecogida"))
@@ -82,7 +82,7 @@ Partial Public Class frmFacturasProve
                         strCambio = strCambio & "      Cambio de la Fecha de Recogida: " & Format(Fecha, "dd/MM/yyyy") & " por  " & Format(deFRecogida.EditValue, "dd/MM/yyyy") & vbCrLf
                 Else
                     strChange = strChange & ",fecFechaRecogida=null"
-                    If IsDate(deFRecogida.EditValue) Then _
+                    If IsDate(objRegistro("fecFechaRecogida")) Then _
                         strCambio = strCambio & "      Se Eliminó la Fecha de Recogida" & Format(Fecha, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
                 Fecha = objFunciones.QuitarNuloFecha(objRegistro("fecFechaDevolucion"))
@@ -92,7 +92,7 @@ Partial Public Class frmFacturasProve
                         strCambio = strCambio & "      Cambio de la Fecha de Devolución: " & Format(Fecha, "dd/MM/yyyy") & " por  " & Format(deFDevolucion.EditValue, "dd/MM/yyyy") & vbCrLf
                 Else
                     strChange = strChange & ",fecFechaDevolucion=null"
-                    If IsDate(deFDevolucion.EditValue) Then _
+                    If IsDate(objRegistro("fecFechaDevolucion")) Then _
                         strCambio = strCambio & "      Se Eliminó la Fecha de Devolución" & Format(Fecha, "dd/MM/yyyy") & ")" & vbCrLf
                 End If
             End If
