@@ -104,7 +104,9 @@ Partial Public Class frmFacturasProve
             ' keeps it set here.
             If objFunciones.QuitarNulo(dr.Item("strRutaImagen")) <> "" Then
                 If System.IO.File.Exists(dr.Item("strRutaImagen")) Then
-                    picImage.Image = System.Drawing.Image.FromFile(objFunciones.QuitarNulo(dr.Item("strRutaImagen")))
+                    Using imgFichero As System.Drawing.Image = System.Drawing.Image.FromFile(objFunciones.QuitarNulo(dr.Item("strRutaImagen")))
+                        picImage.Image = New System.Drawing.Bitmap(imgFichero)
+                    End Using
                     picImage.Visible = True
 
                     Dim sReferencia As String
