@@ -30,7 +30,10 @@ Partial Public Class frmAlbaranesProve
     ''' statistics and, in EDITAR mode, logs the addition. Any abort happens before the INSERT, so
     ''' nothing is half written.
     ''' </summary>
+    Private bAltaLineaOk As Boolean
+
     Public Sub AltasLineasDetalle()
+        bAltaLineaOk = False
         Dim nTipoIva, nPorcenRE As Single
         Dim nCodIva As Integer
         Dim nCtaConta As String
@@ -223,6 +226,7 @@ Partial Public Class frmAlbaranesProve
         sSQLa = "INSERT INTO ConAlbProveedores (" & sInsertInicio & ") VALUES (" & sValores & ")"
         '************************************************************
         modInicio.objFunciones.ExecuteSql(sSQLa, False, Nothing)
+        bAltaLineaOk = True
 
         'Disponibilidad
         If objConfiguracion.struConfiGeneral.ControlDisponibilidad = True And chkAlquiler.Checked = True Then
@@ -363,6 +367,7 @@ Partial Public Class frmAlbaranesProve
         If txtNumeroDoc = "" Then sNumDocs = modInicio.objFunciones.UsuarioNum Else sNumDocs = txtNumeroDoc
 
         AltasLineasDetalle()
+        If Not bAltaLineaOk Then Exit Sub
 
         ' With bNoTotales True, the grid, totals and entry fields are left as they are.
         If bNoTotales = False Then

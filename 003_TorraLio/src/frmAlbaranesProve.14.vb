@@ -182,6 +182,7 @@ Partial Public Class frmAlbaranesProve
                     slueCoeficientes.EditValue = 1
                 End If
                 AltasLineasDetalle()
+                If Not bAltaLineaOk Then Continue For
 
                 sSql = "UPDATE ConAlbProveedores SET " & "fecFechaInicio='" & .GetRowCellValue(rowHandle, "fecFechaInicio") & "', " & "fecFechaFin='" & .GetRowCellValue(rowHandle, "fecFechaFin") & "', " & "bolNegrita=" & CLng(.GetRowCellValue(rowHandle, "bolNegrita")) & ", " & "bolItalica=" & CLng(.GetRowCellValue(rowHandle, "bolItalica")) & ", " & "bolTachado=" & CLng(.GetRowCellValue(rowHandle, "bolTachado")) & ", " & "bolSubRayado=" & CLng(.GetRowCellValue(rowHandle, "bolSubRayado")) & ", " & "strFuenteDescri='" & Replace(.GetRowCellValue(rowHandle, "strFuenteDescri") & "", "'", "''") & "', " & "numFuenteSize=" & objFunciones.PuntosXComas(.GetRowCellValue(rowHandle, "numFuenteSize"), False) & ", " & "numColorFuente=" & objFunciones.PuntosXComas(.GetRowCellValue(rowHandle, "numColorFuente"), False) & ", " & "numColorFondo=" & objFunciones.PuntosXComas(.GetRowCellValue(rowHandle, "numColorFondo"), False) & " WHERE nIdConAlbProve=" & nIdLineaUpdate
                 objFunciones.ExecuteSql(sSql, False, Nothing)

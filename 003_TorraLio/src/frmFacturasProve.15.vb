@@ -8,8 +8,11 @@ Partial Public Class frmFacturasProve
 
 #Region "ADD Líneas para recalcular"
 
+    Private bAltaLineaOk As Boolean
+
     Public Sub AltasLineasDetalle()
         Dim sSQL, sCampos, sValores, sCta As String
+        bAltaLineaOk = False
         Dim nTipoIva, nTipoRe As Single
         Dim lId As Long
         Dim bExiste As Boolean
@@ -131,6 +134,7 @@ Partial Public Class frmFacturasProve
 
 
             sCampos = sCampos + ",numCoeficiente"
+            Dim nLenCoef As Integer = sValores.Length
 
             If objConfiguracion.struConfiGeneral.bNoUsarCoef Then
                 sValores = sValores & ",1"
@@ -156,7 +160,7 @@ Partial Public Class frmFacturasProve
                     sValores = sValores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
                 End If
 
-                If slueCoeficientes.EditValue = 0 Then
+                If sValores.Length = nLenCoef AndAlso slueCoeficientes.EditValue = 0 Then
                     sSQL = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     Dim dtCoef As DataTable = objFunciones.LlenarDataTable(sSQL, False, Nothing)
                     If dtCoef.Rows.Count > 0 Then
@@ -187,6 +191,7 @@ Partial Public Class frmFacturasProve
         sSQL = "INSERT INTO ConFacProveedores (" & sCampos & ") VALUES (" & sValores & ")"
 
         objFunciones.ExecuteSql(sSQL, False, Nothing)
+        bAltaLineaOk = True
 
         'Actualizar Precios e Importes con Descuentos  y Total línea
         sSQL = "SELECT * FROM ConFacProveedores WHERE strNumFactura='" & LiteralSql(sFactura) & "'"
@@ -308,6 +313,7 @@ Partial Public Class frmFacturasProve
         Dim sNumProve As String = If(txtNumeroDoc <> "", txtNumeroDoc, objFunciones.UsuarioNum)
 
         AltasLineasDetalle()
+        If Not bAltaLineaOk Then Exit Sub
 
         If Not bNoTotales Then
             MostrarDetalles()

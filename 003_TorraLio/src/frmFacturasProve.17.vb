@@ -37,6 +37,7 @@ Partial Public Class frmFacturasProve
                     slueCoeficientes.EditValue = .GetRowCellValue(row, "numCoeficiente")
                     If slueCoeficientes.Text = "" Then slueCoeficientes.EditValue = 1
                     AltasLineasDetalle()
+                    If Not bAltaLineaOk Then Continue For
                     strsql = "UPDATE ConFacProveedores SET fecFechaInicio='" & .GetRowCellValue(row, "fecFechaInicio") & "', fecFechaFin='" & .GetRowCellValue(row, "fecFechaFin") & "', bolNegrita=" & CLng(.GetRowCellValue(row, "bolNegrita")) _
                   & ", bolItalica=" & CLng(.GetRowCellValue(row, "bolItalica")) _
                   & ", bolTachado=" & CLng(.GetRowCellValue(row, "bolTachado")) _

@@ -26,7 +26,10 @@ Partial Public Class frmPedidosProve
     ''' Adds the entered article as one new line of this order, then recalculates every line of the
     ''' order, updates statistics, and logs the addition when in edit mode.
     ''' </summary>
+    Private bAltaLineaOk As Boolean
+
     Public Sub AltasLineasDetalle()
+        bAltaLineaOk = False
 
         'Comprobamos que existe el Nº Pedido
 
@@ -204,6 +207,7 @@ Partial Public Class frmPedidosProve
             'COEFICIENTE
 
             sCampos = sCampos & ",numCoeficiente"
+            Dim nLenCoef As Integer = sValor.Length
 
             ' With bNoUsarCoef set, the coefficient is always 1, whatever the article flags say.
             If objConfiguracion.struConfiGeneral.bNoUsarCoef = True Then
@@ -234,7 +238,7 @@ Partial Public Class frmPedidosProve
                     sValor = sValor & "," & objFunciones.PuntosXComas(CDbl(slueCoeficientes.Text))
                 End If
 
-                If slueCoeficientes.EditValue = 0 Then
+                If sValor.Length = nLenCoef AndAlso slueCoeficientes.EditValue = 0 Then
                     sSql = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     Dim dt As DataTable = objFunciones.LlenarDataTable(sSql)
 
@@ -282,6 +286,7 @@ Partial Public Class frmPedidosProve
         sSql = "INSERT INTO ConPedProveedores (" & sCampos & ")"
         sSql = sSql & " VALUES (" & sValor & ")"
         objFunciones.ExecuteSql(sSql)
+        bAltaLineaOk = True
 
         ' Availability is recorded only when the setting is on and the line is a rental. A
         ' reference of "." never records availability.
@@ -459,6 +464,7 @@ Partial Public Class frmPedidosProve
 
 
         AltasLineasDetalle()
+        If Not bAltaLineaOk Then Exit Sub
 
         If bNoTotales = False Then
 

@@ -188,6 +188,7 @@ Partial Public Class frmPedidosProve
                     End If
 
                     Call AltasLineasDetalle()
+                    If Not bAltaLineaOk Then Continue For
 
                     Dim SqlDuplicarLineas As String
 

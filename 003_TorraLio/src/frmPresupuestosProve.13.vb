@@ -12,7 +12,10 @@ Imports System.ComponentModel
 Partial Public Class frmPresupuestosProve
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private bAltaLineaOk As Boolean
+
     Public Sub AltasLineasDetalle()
+        bAltaLineaOk = False
         Dim sSeriePresupuesto, sSqlInsert, sSqlValores, sSql As String
         Dim n As Long
         Dim nTasaIva As Integer
@@ -113,6 +116,7 @@ Partial Public Class frmPresupuestosProve
             sSqlValores = sSqlValores + "," + objFunciones.PuntosXComas(txtDiasAlq.EditValue, False)
 
             sSqlInsert = sSqlInsert + ",numCoeficiente"
+            Dim nLenCoef As Integer = sSqlValores.Length
             If objConfiguracion.struConfiGeneral.bNoUsarCoef = True Then
                 sSqlValores = sSqlValores + ",1"
             Else
@@ -133,7 +137,7 @@ Partial Public Class frmPresupuestosProve
                     sSqlValores = sSqlValores + "," + objFunciones.PuntosXComas(CDbl(slueCoeficientes.Text), False)
                 End If
 
-                If slueCoeficientes.EditValue = 0 Then
+                If sSqlValores.Length = nLenCoef AndAlso slueCoeficientes.EditValue = 0 Then
                     sSql = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     Dim TCoef As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
                     If TCoef.Rows.Count > 0 Then
@@ -159,6 +163,7 @@ Partial Public Class frmPresupuestosProve
 
         sSql = "INSERT INTO ConPreProveedores (" + sSqlInsert + ") VALUES (" + sSqlValores + ")"
         objFunciones.ExecuteSql(sSql, False, Nothing)
+        bAltaLineaOk = True
 
         sSql = "SELECT * FROM ConPreProveedores WHERE strNumPresupuesto='" & sSeriePresupuesto.Replace("'", "''") & "'"
         RecalcularPrecios(sSql, "strNumPresupuesto", "nIdConPreProve", sSeriePresupuesto, "ConPreProveedores", chkAlquiler.EditValue, "numCoste", False)
@@ -252,6 +257,7 @@ Partial Public Class frmPresupuestosProve
 
                 If txtNumeroDoc = "" Then txtNumeroDoc = objFunciones.UsuarioNum
                 AltasLineasDetalle()
+                If Not bAltaLineaOk Then Exit Sub
 
                 If bNoTotales = False Then
                     Me.MostrarDetalles()

@@ -136,6 +136,7 @@ Partial Public Class frmPresupuestosProve
                     ' A coefficient that does not resolve in the lookup falls back to 1.
                     If slueCoeficientes.Text = "" Then slueCoeficientes.EditValue = 1
                     AltasLineasDetalle()
+                    If Not bAltaLineaOk Then Continue For
                     ' The update targets nIdLineaUpdate, which must hold the id of the line
                     ' AltasLineasDetalle() has just added. Dates and font styling are copied from
                     ' the source row because the add only takes the text box values.
