@@ -281,6 +281,7 @@ Partial Public Class frmFacturasProve
                 txtNumero.Enabled = True
                 txtNumero.EditValue = 0
                 txtNumero.Focus()
+                frmdocs.Dispose()
                 Exit Sub
             End If
         End If
@@ -288,6 +289,7 @@ Partial Public Class frmFacturasProve
         If CInt(txtCodigo.EditValue) = 0 Then
             objMsgBoxVoz.Show("Seleccione un Proveedor.", False, False, False, "", "")
             slueNombre.Focus()
+            frmdocs.Dispose()
             Exit Sub
         End If
 
@@ -325,6 +327,7 @@ Partial Public Class frmFacturasProve
             MostrarDetalles()
             MostrarTotales()
         End If
+        frmdocs.Dispose()
 
     End Sub
 

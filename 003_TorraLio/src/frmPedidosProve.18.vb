@@ -153,6 +153,7 @@ Partial Public Class frmPedidosProve
                 txtNumero.Enabled = True
                 txtNumero.EditValue = 0
                 txtNumero.Focus()
+                frm.Dispose()
                 Exit Sub
             End If
         End If
@@ -161,6 +162,7 @@ Partial Public Class frmPedidosProve
         If CInt(txtCodigo.EditValue) = 0 Then
             objMsgBoxVoz.Show("Seleccione un Proveedor")
             slueNombre.Focus()
+            frm.Dispose()
             Exit Sub
         End If
 
@@ -201,6 +203,7 @@ Partial Public Class frmPedidosProve
             MostrarDetalles()
             MostrarTotales()
         End If
+        frm.Dispose()
 
     End Sub
 
