@@ -32,10 +32,6 @@ Partial Public Class frmFacturasProve
     ''' </summary>
     Private Sub EliminarLinea(ByVal nRow As Integer)
 
-        ' An empty document number is replaced here for the rest of the form's life, so later
-        ' empty-number checks in Imprimir and Editar see the replacement.
-        If txtNumeroDoc = "" Then txtNumeroDoc = objFunciones.UsuarioNum
-
         Dim sSQL As String
         Dim bAlquiler As Boolean
 
@@ -117,7 +113,7 @@ Partial Public Class frmFacturasProve
 
         nIdConFacProve = CLng(objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "nIdConFacProve")))
         sNumAlbaran = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumAlbaran"))
-        nIdConAlbProve = CLng(objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "nIdConAlbProve")))
+        nIdConAlbProve = CLng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdConAlbProve")))
         nDto = CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numDto")))
         nImporte = CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numImporte")))
 
