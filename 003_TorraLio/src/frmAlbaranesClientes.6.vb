@@ -176,6 +176,7 @@ Partial Public Class frmAlbaranesClientes
                 objFunciones.Eliminar_Registro("ResumenIva", "strNumDocumento", txtNumeroDoc, "'", "strTipoDocumento", "Alb Ven")
                 ' Only reminders still waiting for a return (bDevolPend=1) are removed.
                 objFunciones.ExecuteSql("DELETE FROM AvisosAlquiler WHERE strNumDocumento='" & Replace(txtNumeroDoc, "'", "''") & "' AND bDevolPend=1", False, Nothing)
+                objBloqueos.EliminaBloqueo("AlbClientes", txtNumeroDoc, objFunciones.UsuarioNum)
 
                 BorrarPantalla()
                 slueSerie.EditValue = "A"

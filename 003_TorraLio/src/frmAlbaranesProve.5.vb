@@ -352,6 +352,7 @@ Partial Public Class frmAlbaranesProve
 
             ' Only rental notices still awaiting return (bDevolPend=1) are deleted.
             objFunciones.ExecuteSql("DELETE FROM AvisosAlquiler WHERE strNumDocumento='" & Replace(txtNumeroDoc, "'", "''") & "' AND bDevolPend=1", False, Nothing)
+            objBloqueos.EliminaBloqueo("AlbProveedores", txtNumeroDoc, objFunciones.UsuarioNum)
 
             BorrarPantalla()
             slueSerie.EditValue = "A"

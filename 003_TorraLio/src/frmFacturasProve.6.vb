@@ -31,9 +31,11 @@ Partial Public Class frmFacturasProve
                     bCompraVenta = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", Me.gridDetallesView.GetRowCellValue(dr, "strReferencia"), Funciones.NumTipoDato.EsTexto,
                                                         Funciones.NumTipoDato.Resultado, "")
                     If bCompraVenta = True Then
-                        objFunciones.MoverAlmacenCompraVenta("SALIDA", objFunciones.QuitarNulo(Me.gridDetallesView.GetRowCellValue(dr, "strReferencia")),
-                                                             CStr(objFunciones.QuitarNuloN(Me.gridDetallesView.GetRowCellValue(dr, "numCdAlmacen"))),
-                                                             CStr(objFunciones.QuitarNuloN(Me.gridDetallesView.GetRowCellValue(dr, "numCantidad"))), 0)
+                        If objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(dr, "nIdConAlbProve")) = 0 Then
+                            objFunciones.MoverAlmacenCompraVenta("SALIDA", objFunciones.QuitarNulo(Me.gridDetallesView.GetRowCellValue(dr, "strReferencia")),
+                                                                 CStr(objFunciones.QuitarNuloN(Me.gridDetallesView.GetRowCellValue(dr, "numCdAlmacen"))),
+                                                                 CStr(objFunciones.QuitarNuloN(Me.gridDetallesView.GetRowCellValue(dr, "numCantidad"))), 0)
+                        End If
                     End If
 
                     ' Serial numbers are undone only for articles without bolCompraVenta, and only
@@ -253,6 +255,7 @@ Partial Public Class frmFacturasProve
                 ' This matches reminders whose nIdDocumento starts with the invoice number. It can
                 ' only match when txtNumeroDoc is exactly 11 characters long.
                 objFunciones.ExecuteSql("DELETE FROM CalendarioGeneral WHERE sTipoCita='PAGO PENDIENTE' AND LEFT(nIdDocumento, 11)='" & Replace(txtNumeroDoc, "'", "''") & "'")
+                objBloqueos.EliminaBloqueo("FacProveedores", Me.txtNumeroDoc, objFunciones.UsuarioNum)
 
                 BorrarPantalla()
                 slueSerie.EditValue = "A"

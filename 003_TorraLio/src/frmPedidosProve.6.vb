@@ -249,6 +249,7 @@ Partial Public Class frmPedidosProve
         ' ResumenIva rows are removed only for the document type "Ped Com".
         objFunciones.Eliminar_Registro("ResumenIva", "strNumDocumento", txtNumeroDoc, "'", "strTipoDocumento", "Ped Com")
         objAvisosAlquiler.SalidasPendientesProve(txtNumeroDoc, True)
+        objBloqueos.EliminaBloqueo("PedProveedores", txtNumeroDoc, objFunciones.UsuarioNum)
 
         BorrarPantalla()
         slueSerie.EditValue = "A"

@@ -255,6 +255,7 @@ Partial Public Class frmPresupuestosProve
             objFunciones.Eliminar_Registro("PreProveedores", "strNumPresupuesto", txtNumeroDoc)
             objFunciones.Eliminar_Registro("ConPreProveedores", "strNumPresupuesto", txtNumeroDoc)
             objFunciones.Eliminar_Registro("ResumenIva", "strNumDocumento", Me.txtNumeroDoc, "'", "strTipoDocumento", "Pre Com")
+            objBloqueos.EliminaBloqueo("PreProveedores", txtNumeroDoc, objFunciones.UsuarioNum)
 
             BorrarPantalla()
             slueSerie.EditValue = "A"
