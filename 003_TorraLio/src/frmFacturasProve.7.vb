@@ -233,6 +233,10 @@ Partial Public Class frmFacturasProve
                 ' A series change always takes a fresh counter value, whatever number was entered.
                 txtNumero.EditValue = 0
                 txtNumero.EditValue = objFunciones.Contador("FACTURACOMPRAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                If CInt(txtNumero.EditValue) = 0 Then
+                    bNoCerrar = False
+                    Exit Sub
+                End If
 
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), txtNumero.EditValue)
                 Call CambiarSerie(sNumAntiguo, txtNumeroDoc, "FacProveedores", "ConFacProveedores", "strNumFactura", "Fac Com")

@@ -195,6 +195,10 @@ Partial Public Class frmPedidosProve
                 iPos = 0
                 txtNumero.EditValue = 0
                 txtNumero.EditValue = objFunciones.Contador("PEDIDOSCOMPRAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                If CInt(txtNumero.EditValue) = 0 Then
+                    bNoCerrar = False
+                    Exit Sub
+                End If
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
                 'CAMBIAMOS LA SERIE EN TABLAS VINCULADAS

@@ -183,6 +183,10 @@ Partial Public Class frmPresupuestosProve
                         ' by the user is ignored.
                         txtNumero.EditValue = 0
                         txtNumero.EditValue = objFunciones.Contador("PRESUPUESTOSCOMPRAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                        If CInt(txtNumero.EditValue) = 0 Then
+                            bNoCerrar = False
+                            Exit Sub
+                        End If
 
                         txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
                         'Cambiamos el Nº del documento en todas las tablas que se guarda su nº de documento.
