@@ -170,12 +170,12 @@ Partial Public Class frmFacturasProve
                 If dtTabla.Rows.Count = 1 Then
                     Dim dtRowMod As DataRow = dtTabla.Rows(0)
                     sEanControlSerieMod = dtRowMod("strEan")
+                    ' Stock moves by the difference between the edited and saved quantities: edited 5
+                    ' and saved 3 take 2 off numStock.
+                    sCadena = "UPDATE Articulos_Ean SET numStock=numStock-(" & objFunciones.PuntosXComas(gridDetallesView.GetRowCellValue(nRow, "numCantidad") - CantidadVendida, False) & ") " _
+                                & "WHERE strEan='" & Replace(sEanControlSerieMod, "'", "''") & "'  "
+                    objFunciones.ExecuteSql(sCadena, False, Nothing)
                 End If
-                ' Stock moves by the difference between the edited and saved quantities: edited 5
-                ' and saved 3 take 2 off numStock.
-                sCadena = "UPDATE Articulos_Ean SET numStock=numStock-(" & objFunciones.PuntosXComas(gridDetallesView.GetRowCellValue(nRow, "numCantidad") - CantidadVendida, False) & ") " _
-                            & "WHERE strEan='" & Replace(sEanControlSerieMod, "'", "''") & "'  "
-                objFunciones.ExecuteSql(sCadena, False, Nothing)
             End If
 
         Else
@@ -213,7 +213,7 @@ Partial Public Class frmFacturasProve
 
             Case "CONSULTAS"
 
-                If txtIdEvento.EditValue > 0 Then
+                If objFunciones.QuitarNuloN(txtIdEvento.EditValue) > 0 Then
                     nbCrm.Visible = True
                 Else
                     nbCrm.Visible = False
