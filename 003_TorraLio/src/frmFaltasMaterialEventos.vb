@@ -111,8 +111,8 @@ Public Class frmFaltasMaterialEventos
          {"Evento", "strObserva", "550", "Texto"},
          {"Cliente", "strNomCliente", "350", "Texto"},
          {"Nº Presupuesto", "strNumPresupuesto", "130", "Texto"},
-         {"Inicio", "fecFechaEntrega", "80", "Fecha"},
-         {"Fin", "fecFechaSolicitud", "80", "Fecha"}
+         {"Inicio", "fecFechaSolicitud", "80", "Fecha"},
+         {"Fin", "fecFechaEntrega", "80", "Fecha"}
         }
 
         GridDetalles.DataSource = objDesignerGridBand.CrearColumnasGrid(GridDetalles, GridDetallesView, "", DiseñoGrid.sDatosGridView, "", "ControlDisponibles", sSql, True, False, False, False, False, Nothing)
