@@ -24,6 +24,7 @@ Public Class frmFicharNew
         If sLongitud = "" Or sLatitud = "" Then
             objMsgBoxVoz.Show("Introduzca las coordenadas GPS en la configuración general, en el apartado 'Datos de Empresa'.", False, False, False, "", "")
             Me.Close()
+            Exit Sub
         End If
 
         Dim numCodigo As Integer = objFunciones.Vinculo("Operarios", "numCodigo", "numCdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
@@ -141,6 +142,10 @@ Public Class frmFicharNew
         dtAbrir = objFunciones.LlenarDataTable(lSql, False, Nothing)
 
         If dtAbrir.Rows.Count < 1 Then
+            dtAbrir = objFunciones.ConsultarSql("SELECT sHoraEntrada, sHoraSalida FROM HorarioLaboral WHERE numCdOperario=@p0 AND ISDATE(sHoraEntrada)=1 AND ISDATE(sHoraSalida)=0 AND fDia=@p1", nCdOperario, CDate(dtFecha.EditValue).Date.AddDays(-1))
+        End If
+
+        If dtAbrir.Rows.Count < 1 Then
             btnSalida.Visible = False
             btnEntrada.Visible = True
             deHoraEntrada.Visible = False
@@ -198,6 +203,10 @@ Public Class frmFicharNew
         dtAbrir = objFunciones.LlenarDataTable(lSql, False, Nothing)
 
         If dtAbrir.Rows.Count < 1 Then
+            dtAbrir = objFunciones.ConsultarSql("SELECT sHoraEntrada, fDia FROM HorarioLaboral WHERE numCdOperario=@p0 AND ISDATE(sHoraSalida)=0 AND fDia=@p1", nCdOperario, CDate(dtFecha.EditValue).Date.AddDays(-1))
+        End If
+
+        If dtAbrir.Rows.Count < 1 Then
             Exit Sub
         End If
         Dim drAbrir As DataRow = dtAbrir.Rows(0)
@@ -235,6 +244,9 @@ Public Class frmFicharNew
                     "' AND ISDATE(sHoraSalida)=0 AND numCdOperario=" & nCdOperario
             objFunciones.ExecuteSql(lSql, False, Nothing)
 
+        Else
+            objMsgBoxVoz.Show("La hora de salida debe ser posterior a la hora de entrada.", False, False, False, "", "")
+            btnSalida.Visible = True
         End If
 
     End Sub
