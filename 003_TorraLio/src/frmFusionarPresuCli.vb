@@ -26,6 +26,10 @@ Public Class frmFusionarPresuCli
     Private Sub cmdAñadirPreCli_Click(sender As Object, e As EventArgs) Handles cmdAñadirPreCli.Click
         Dim sSelect As String
         Dim DatosGridView As Funciones.DiseñoGrid = New Funciones.DiseñoGrid
+        If sluePresuMain.Text = "" Then
+            objMsgBoxVoz.Show("Debe Seleccionar primero el Presupuesto Principal", False, False, False, "", "")
+            Exit Sub
+        End If
         ' sFiltro accumulates across clicks, so the grid shows every quote added so far. The first
         ' pick starts the WHERE and later picks add OR terms: picking A and then B gives " WHERE
         ' PreClientes.strNumPresupuesto ='A'  OR PreClientes.strNumPresupuesto ='B' ".
