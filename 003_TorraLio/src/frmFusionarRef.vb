@@ -292,7 +292,7 @@ Public Class frmFusionarRef
             Exit Sub
         End If
 
-        If slueRefPermanece.Text = slueRefEliminar.Text Then
+        If slueRefPermanece.Text = slueRefEliminar.Text OrElse lstRefEliminar.Items.Contains(slueRefPermanece.Text) Then
             objMsgBoxVoz.Show("No se puede fusionar la misma referencia")
 
             Exit Sub
