@@ -15,6 +15,7 @@ Public Class frmGaleriaImagenes
     Public sNumDocumento As String
     Private sFiltroP As String
     Private nId As Integer
+    Private bCargaFallida As Boolean = False
     ''' <summary>
     ''' Path of the file picked for the slot. The size buttons always rescale from this file, not
     ''' from the picture on screen, so repeated steps do not pile up quality loss.
@@ -74,6 +75,7 @@ Public Class frmGaleriaImagenes
                 End If
             End If
         Catch ex As Exception
+            bCargaFallida = True
 
         End Try
     End Sub
@@ -124,8 +126,8 @@ Public Class frmGaleriaImagenes
             Dim Str As IO.FileStream
             Str = New IO.FileStream("c:\temp\img.jpg", IO.FileMode.Open)
             Dim ImageLinea As Image = Image.FromStream(Str)
-            Str.Close()
             objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto", 0, ImageLinea, nId, "")
+            Str.Close()
         End If
 
         If picImage2.Image IsNot Nothing Then
@@ -135,8 +137,8 @@ Public Class frmGaleriaImagenes
             Dim Str As IO.FileStream
             Str = New IO.FileStream("c:\temp\img.jpg", IO.FileMode.Open)
             Dim ImageLinea As Image = Image.FromStream(Str)
-            Str.Close()
             objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto2", 0, ImageLinea, nId, "")
+            Str.Close()
         End If
 
         If picImage3.Image IsNot Nothing Then
@@ -146,8 +148,8 @@ Public Class frmGaleriaImagenes
             Dim Str As IO.FileStream
             Str = New IO.FileStream("c:\temp\img.jpg", IO.FileMode.Open)
             Dim ImageLinea As Image = Image.FromStream(Str)
-            Str.Close()
             objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto3", 0, ImageLinea, nId, "")
+            Str.Close()
         End If
 
         If picImage4.Image IsNot Nothing Then
@@ -157,8 +159,8 @@ Public Class frmGaleriaImagenes
             Dim Str As IO.FileStream
             Str = New IO.FileStream("c:\temp\img.jpg", IO.FileMode.Open)
             Dim ImageLinea As Image = Image.FromStream(Str)
-            Str.Close()
             objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto4", 0, ImageLinea, nId, "")
+            Str.Close()
         End If
         Try
             ' A failure to delete the temporary file is ignored, so saving still counts as
@@ -170,11 +172,11 @@ Public Class frmGaleriaImagenes
 
 
     ''' <summary>
-    ''' Saving happens on every close, whether or not anything changed. The form is disposed right
+    ''' Saving happens on every close unless loading failed, whether or not anything changed. The form is disposed right
     ''' after, so it cannot be shown again.
     ''' </summary>
     Private Sub frmGaleriaImagenes_Closed(sender As Object, e As EventArgs) Handles Me.Closed
-        GuardarImage(strReferencia, nIdLinea, sTipoDoc, sNumDocumento)
+        If Not bCargaFallida Then GuardarImage(strReferencia, nIdLinea, sTipoDoc, sNumDocumento)
         objFunciones.DisposeAll(Me)
         Me.Dispose()
     End Sub
@@ -233,6 +235,9 @@ Public Class frmGaleriaImagenes
         'Calculamos el alto y el ancho que tendrá la imagen redimensionada
         Dim iWidth As Integer = CInt(image.Width * SizeHorizontalPercent / 100)
         Dim iHeight As Integer = CInt(image.Height * SizeVerticalPercent / 100)
+        ' A percent that rounds to 0 (a tall picture at a small size) would give an empty bitmap.
+        If iWidth < 1 Then iWidth = 1
+        If iHeight < 1 Then iHeight = 1
 
         'Obtenemos la resolución
         Dim resolucion As Integer = Convert.ToInt32(image.HorizontalResolution)
@@ -337,6 +342,7 @@ Public Class frmGaleriaImagenes
     End Sub
 
     Private Sub cmdImage1menos_Click(sender As Object, e As EventArgs) Handles cmdImage1menos.Click
+        If sRuta1 = "" Then Exit Sub
         Dim ImageLinea As Image = Nothing
 
 
@@ -345,7 +351,7 @@ Public Class frmGaleriaImagenes
         ImageLinea = Image.FromFile(sRuta1)
         ' The size value changes before k is computed, so the first click already shows the new
         ' size. For example, 100 becomes 95, and a 500-pixel-high picture is redrawn at 19%.
-        nCoef1 = nCoef1 - 5
+        If nCoef1 > 5 Then nCoef1 = nCoef1 - 5
         Dim img As Image = Image.FromStream(FS)
         Dim h As Single = 0F
         Dim w As Single = 0F
@@ -363,6 +369,7 @@ Public Class frmGaleriaImagenes
     End Sub
 
     Private Sub cmdImage1mas_Click(sender As Object, e As EventArgs) Handles cmdImage1mas.Click
+        If sRuta1 = "" Then Exit Sub
         Dim ImageLinea As Image = Nothing
 
         Dim FS As System.IO.FileStream
@@ -422,12 +429,13 @@ Public Class frmGaleriaImagenes
     End Sub
 
     Private Sub cmdImage2menos_Click(sender As Object, e As EventArgs) Handles cmdImage2menos.Click
+        If sRuta2 = "" Then Exit Sub
         Dim ImageLinea As Image = Nothing
 
         Dim FS As System.IO.FileStream
         FS = New System.IO.FileStream(sRuta2, System.IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
         ImageLinea = Image.FromFile(sRuta2)
-        nCoef2 = nCoef2 - 5
+        If nCoef2 > 5 Then nCoef2 = nCoef2 - 5
         Dim img As Image = Image.FromStream(FS)
         Dim h As Single = 0F
         Dim w As Single = 0F
@@ -445,6 +453,7 @@ Public Class frmGaleriaImagenes
     End Sub
 
     Private Sub cmdImage2mas_Click(sender As Object, e As EventArgs) Handles cmdImage2mas.Click
+        If sRuta2 = "" Then Exit Sub
         Dim ImageLinea As Image = Nothing
 
         Dim FS As System.IO.FileStream
@@ -504,12 +513,13 @@ Public Class frmGaleriaImagenes
     End Sub
 
     Private Sub cmdImage3menos_Click(sender As Object, e As EventArgs) Handles cmdImage3menos.Click
+        If sRuta3 = "" Then Exit Sub
         Dim ImageLinea As Image = Nothing
 
         Dim FS As System.IO.FileStream
         FS = New System.IO.FileStream(sRuta3, System.IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
         ImageLinea = Image.FromFile(sRuta3)
-        nCoef3 = nCoef3 - 5
+        If nCoef3 > 5 Then nCoef3 = nCoef3 - 5
         Dim img As Image = Image.FromStream(FS)
         Dim h As Single = 0F
         Dim w As Single = 0F
@@ -527,6 +537,7 @@ Public Class frmGaleriaImagenes
     End Sub
 
     Private Sub cmdImage3mas_Click(sender As Object, e As EventArgs) Handles cmdImage3mas.Click
+        If sRuta3 = "" Then Exit Sub
         Dim ImageLinea As Image = Nothing
 
         Dim FS As System.IO.FileStream
@@ -585,12 +596,13 @@ Public Class frmGaleriaImagenes
     End Sub
 
     Private Sub cmdImage4menos_Click(sender As Object, e As EventArgs) Handles cmdImage4menos.Click
+        If sRuta4 = "" Then Exit Sub
         Dim ImageLinea As Image = Nothing
 
         Dim FS As System.IO.FileStream
         FS = New System.IO.FileStream(sRuta4, System.IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
         ImageLinea = Image.FromFile(sRuta4)
-        nCoef4 = nCoef4 - 5
+        If nCoef4 > 5 Then nCoef4 = nCoef4 - 5
         Dim img As Image = Image.FromStream(FS)
         Dim h As Single = 0F
         Dim w As Single = 0F
@@ -608,6 +620,7 @@ Public Class frmGaleriaImagenes
     End Sub
 
     Private Sub cmdImage4mas_Click(sender As Object, e As EventArgs) Handles cmdImage4mas.Click
+        If sRuta4 = "" Then Exit Sub
         Dim ImageLinea As Image = Nothing
 
         Dim FS As System.IO.FileStream
