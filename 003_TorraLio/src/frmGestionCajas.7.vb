@@ -17,7 +17,7 @@ Partial Public Class frmGestionCajas
         Dim nAsiento As Long
         Dim sSqlCajaMovi As String
         Dim drCajaMovi As DataRow
-        Dim numImporte, numHaber As Single
+        Dim numImporte, numHaber As Decimal
         Dim sCtaDebe, sCtaHaber, sDescrip As String
         Dim dtCajaMovi As DataTable
 
@@ -70,7 +70,7 @@ Partial Public Class frmGestionCajas
         Dim nAsiento As Long
         Dim sSqlCajaMovi As String
         Dim drCajaMovi As DataRow
-        Dim numImporte, numHaber As Single
+        Dim numImporte, numHaber As Decimal
         Dim sCtaDebe, sCtaHaber, sDescrip As String
         Dim dtCajaMovi As DataTable
 
@@ -277,8 +277,8 @@ Partial Public Class frmGestionCajas
         Dim asient As Long
         Dim numID As Long
         Dim sCta As String
-        Dim numImporte As Single
-        Dim numHaber As Single
+        Dim numImporte As Decimal
+        Dim numHaber As Decimal
 
 
         If slueCtaGastos.Text = "" Then

@@ -13,8 +13,8 @@ Partial Public Class frmGestionCajas
         Dim strCol As String
         Dim lMovimiento As Long
         Dim nAsiento As Long
-        Dim fHaber As Single = 0
-        Dim fDebe As Single = 0
+        Dim fHaber As Decimal = 0
+        Dim fDebe As Decimal = 0
         Dim strCta As String
 
 
