@@ -188,8 +188,8 @@ Public Class frmHojaRutaActuaciones
     End Sub
 
     ''' <summary>
-    ''' Replaces the whole sheet: the old row is deleted and a new one is inserted under a fresh
-    ''' numID. Nothing groups the steps, so if the INSERT fails the old sheet is already gone.
+    ''' Replaces the whole sheet: a new row is inserted under a fresh numID, and only once it
+    ''' exists are the old rows of the line deleted, so a failed INSERT keeps the old sheet.
     ''' </summary>
     Private Sub cmdGuardar_Click(sender As Object, e As EventArgs) Handles cmdGuardar.Click
 
@@ -197,8 +197,6 @@ Public Class frmHojaRutaActuaciones
         Dim strSQLInsertarValores As String
         Dim strSQLInsertarCampos As String
         Dim lngID As Long
-
-        objFunciones.ExecuteSql("DELETE FROM HojaRutaActuacion WHERE nIdConPreCliente=" & Me.txtIdLineaPresu.EditValue, False, Nothing)
 
         strSQLInsertarCampos = "numID"
         ' A new key on every save. The picture and any later load follow this value, not the
@@ -213,9 +211,12 @@ Public Class frmHojaRutaActuaciones
         strSQLInsertarValores = strSQLInsertarValores & ",'" & Replace(Me.txtEvento.Text, "'", "''") & "'"
 
         strSQLInsertarCampos = strSQLInsertarCampos & ",fecFechaActuacion"
-        ' The date is concatenated in its default string form, so its text depends on the current
-        ' culture. An empty editor gives ''.
-        strSQLInsertarValores = strSQLInsertarValores & ",'" & (Me.dtFechaActuacion.EditValue) & "'"
+        ' The date is written as yyyyMMdd whatever the current culture. An empty editor gives NULL.
+        If IsDate(Me.dtFechaActuacion.EditValue) Then
+            strSQLInsertarValores = strSQLInsertarValores & ",'" & CDate(Me.dtFechaActuacion.EditValue).ToString("yyyyMMdd", Globalization.CultureInfo.InvariantCulture) & "'"
+        Else
+            strSQLInsertarValores = strSQLInsertarValores & ",NULL"
+        End If
 
         strSQLInsertarCampos = strSQLInsertarCampos & ",strPoblacion"
         strSQLInsertarValores = strSQLInsertarValores & ",'" & Replace(Me.txtPoblacion.Text, "'", "''") & "'"
@@ -315,6 +316,10 @@ Public Class frmHojaRutaActuaciones
         strSQL = "INSERT INTO HojaRutaActuacion (" & strSQLInsertarCampos & ") VALUES (" & strSQLInsertarValores & ")"
 
         objFunciones.ExecuteSql(strSQL, False, Nothing)
+
+        If objFunciones.ConsultarSql("SELECT numID FROM HojaRutaActuacion WHERE numID=@p0", lngID).Rows.Count = 1 Then
+            objFunciones.ExecuteSql("DELETE FROM HojaRutaActuacion WHERE nIdConPreCliente=" & Me.txtIdLineaPresu.EditValue & " AND numID<>" & lngID, False, Nothing)
+        End If
 
         ' Must run after the INSERT and use lngID, so the picture goes to the row just created.
         objFunciones.GuardarImagen("HojaRutaActuacion", "numID", "imgFoto", 1, Me.picImage.Image, lngID, Me.picImage.ToolTipTitle)
