@@ -233,7 +233,7 @@ Partial Class frmImagenesArti
         Me.rgOpciones.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         Me.rgOpciones.Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.[Default]
         Me.rgOpciones.Properties.ItemHorzAlignment = DevExpress.XtraEditors.RadioItemHorzAlignment.Near
-        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(True, "Referencia", True, "todos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "Descripción", True, "traspasados"), New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "Referencia + Descripción", True, "pendientes")})
+        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(True, "Referencia", True, "todos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "Descripción", True, "traspasados"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Referencia + Descripción", True, "pendientes")})
         Me.rgOpciones.Size = New System.Drawing.Size(349, 26)
         Me.rgOpciones.TabIndex = 1485
         '
