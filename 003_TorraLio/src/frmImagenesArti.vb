@@ -186,9 +186,9 @@ Public Class frmImagenesArti
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
         AbrirFrmEspere()
 
-        ' imgMini Todos
-        Dim strSql As String = "UPDATE ArticulosImagen SET imgFotoMini = NULL"
-        objFunciones.ExecuteSql(strSql)
+        ' imgMini de las referencias marcadas
+        Dim strSql As String
+        Dim sErrores As String = ""
 
         imgMini.Properties.SizeMode = DevExpress.XtraEditors.Controls.PictureSizeMode.Squeeze
 
@@ -204,15 +204,22 @@ Public Class frmImagenesArti
                     imgMini.Image = objFunciones.Vinculo("ArticulosImagen", "imgFoto", "strReferencia", grdBuscarView.GetRowCellValue(x, "strReferencia"), NumTipoDato.DatoTexto, NumTipoDato.DatoImagen)
                     ' Lets imgMini repaint with the loaded picture before CrearImagenMINI uses it.
                     Application.DoEvents()
+                    strSql = "UPDATE ArticulosImagen SET imgFotoMini = NULL WHERE strReferencia = '" & Replace(grdBuscarView.GetRowCellValue(x, "strReferencia"), "'", "''") & "'"
+                    objFunciones.ExecuteSql(strSql)
                     objFunciones.CrearImagenMINI(grdBuscarView.GetRowCellValue(x, "strReferencia"), imgMini)
                 Catch ex As Exception
+                    sErrores &= grdBuscarView.GetRowCellValue(x, "strReferencia") & ": " & ex.Message & vbCrLf
 
                 End Try
             End If
         Next
 
         CerrarFrmEspere()
-        objMsgBoxVoz.Show("Proceso realizado con éxito", False, False, False, "", "")
+        If sErrores <> "" Then
+            objMsgBoxVoz.Show("No se pudieron crear estas miniaturas:" & vbCrLf & sErrores, False, False, False, "", "")
+        Else
+            objMsgBoxVoz.Show("Proceso realizado con éxito", False, False, False, "", "")
+        End If
     End Sub
 
     Private Sub frmImagenesArti_Closed(sender As Object, e As EventArgs) Handles Me.Closed
