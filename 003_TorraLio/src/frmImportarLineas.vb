@@ -143,7 +143,7 @@ Public Class frmImportarLineas
         sCampo = sCampo & "," & objFunciones.PuntosXComas(view.GetRowCellValue(row, "numCantidad"), False)
         sCamposD = sCamposD & "," & numPrecioDoc
         ' The target column name comes from numPrecioDoc, but the value is read from the lines
-        ' grid column named in sPrecos, which every document button sets to numPrecio.
+        ' grid column named in sPrecos, which each document button sets to that grid's price column.
         sCampo = sCampo & "," & objFunciones.PuntosXComas(view.GetRowCellValue(row, sPrecos), False)
         sCamposD = sCamposD & "," & "numDto"
         sCampo = sCampo & "," & objFunciones.PuntosXComas(view.GetRowCellValue(row, "numDto"), False)
@@ -164,9 +164,8 @@ Public Class frmImportarLineas
         sCamposD = sCamposD & "," & "strSubGrupoRef"
         sCampo = sCampo & "," & "'" & Replace(objFunciones.QuitarNulo(view.GetRowCellValue(row, "strSubGrupoRef")), "'", "''") & "'"
         sCamposD = sCamposD & "," & "bolLote"
-        ' CLng turns True into -1 and False into 0. A null cell here raises an
-        ' InvalidCastException before the INSERT is built.
-        sCampo = sCampo & "," & CLng(view.GetRowCellValue(row, "bolLote"))
+        ' CLng turns True into -1 and False into 0. A null cell is written as 0.
+        sCampo = sCampo & "," & CLng(If(IsDBNull(view.GetRowCellValue(row, "bolLote")), 0, view.GetRowCellValue(row, "bolLote")))
         sCamposD = sCamposD & "," & "strLote"
         sCampo = sCampo & "," & "'" & Replace(objFunciones.QuitarNulo(view.GetRowCellValue(row, "strLote")), "'", "''") & "'"
         sCamposD = sCamposD & "," & "nIdLoteCon"
@@ -191,26 +190,26 @@ Public Class frmImportarLineas
         If IsDate(view.GetRowCellValue(row, "fecFechaInicio")) Then
             sCamposD = sCamposD & "," & "fecFechaInicio"
             If bUsarFechasDocActual = False Then
-                ' The Date is written in its default text form, so the database must read dates in
-                ' the same format that this machine's culture produces.
-                sCampo = sCampo & "," & "'" & view.GetRowCellValue(row, "fecFechaInicio") & "'"
+                ' The Date is written in an invariant yyyyMMdd form, so the database reads it the
+                ' same way whatever this machine's culture is.
+                sCampo = sCampo & "," & "'" & CDate(view.GetRowCellValue(row, "fecFechaInicio")).ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                 ' dFechaInicioDet starts as fInicio and changes only here. The availability record
                 ' therefore uses the current document's start unless the source line's own date is
                 ' kept.
                 dFechaInicioDet = CDate(view.GetRowCellValue(row, "fecFechaInicio"))
             Else
-                sCampo = sCampo & ",'" & fInicio & "'"
+                sCampo = sCampo & ",'" & fInicio.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
             End If
         End If
         If IsDate(view.GetRowCellValue(row, "fecFechaFin")) Then
             sCamposD = sCamposD & "," & "fecFechaFin"
             If bUsarFechasDocActual = False Then
-                sCampo = sCampo & "," & "'" & view.GetRowCellValue(row, "fecFechaFin") & "'"
+                sCampo = sCampo & "," & "'" & CDate(view.GetRowCellValue(row, "fecFechaFin")).ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                 ' As with the start date, dFechaFinDet keeps ffin unless the source line's own end
                 ' date is copied.
                 dFechaFinDet = CDate(view.GetRowCellValue(row, "fecFechaFin"))
             Else
-                sCampo = sCampo & ",'" & ffin & "'"
+                sCampo = sCampo & ",'" & ffin.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
             End If
         End If
 
@@ -859,7 +858,7 @@ Public Class frmImportarLineas
                                     {"Orden Avisos Alquiler", "numOrdenAvisosAlq", "170", "Entero"}, _
                                     {"Usuario", "strIdOperario", "150", "Texto"}, _
                                                 {"Imp. Pendiente", "ImpPend", "130", "Importe"}, _
-                                                {"Domicilio", "numIdDomEnvio", "120", "Entero"}}
+                                                {"Domicilio", "numIdDomReco", "120", "Entero"}}
 
 
         objDesignerGridBand.CrearColumnasBandedGridView(GridControl, BandedGridView1, "Presupuestos (Proveedores)", tSeguridad.sDatosGridView, "Presupuestos (Proveedores)", "PreProveedores")
@@ -974,7 +973,7 @@ Public Class frmImportarLineas
                            {"Orden Avisos Alquiler", "numOrdenAvisosAlq", "170", "Entero"}, _
                            {"Usuario", "strIdOperario", "150", "Texto"}, _
                                        {"Imp. Pendiente", "ImpPend", "130", "Importe"}, _
-                                       {"Domicilio", "numIdDomEnvio", "120", "Entero"}}
+                                       {"Domicilio", "numIdDomReco", "120", "Entero"}}
 
         objDesignerGridBand.CrearColumnasBandedGridView(GridControl, BandedGridView1, "Pedidos (Proveedores)", tSeguridad.sDatosGridView, "Pedidos (Proveedores)", "PedProveedores")
 
@@ -1085,7 +1084,7 @@ Public Class frmImportarLineas
                                                     {"Orden Avisos Alquiler", "numOrdenAvisosAlq", "170", "Entero"}, _
                                                     {"Usuario", "strIdOperario", "150", "Texto"}, _
                                                     {"Imp. Pendiente", "ImpPend", "130", "Importe"}, _
-                                                    {"Domicilio", "numIdDomEnvio", "120", "Entero"}}
+                                                    {"Domicilio", "numIdDomReco", "120", "Entero"}}
 
         objDesignerGridBand.CrearColumnasBandedGridView(GridControl, BandedGridView1, "Albaranes (Proveedores)", tSeguridad.sDatosGridView, "Albaranes (Proveedores)", "AlbProveedores")
         'grid
@@ -1254,7 +1253,7 @@ Public Class frmImportarLineas
     End Sub
     ''' <summary>
     ''' Each document button reloads the header grid and then sets sPrecos. sPrecos is read only
-    ''' when importing, and all eight buttons set it to numPrecio.
+    ''' when importing. Client buttons set it to numPrecio and supplier buttons to numCoste.
     ''' </summary>
     Private Sub nbPreV_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbPreV.ElementClick
         PresupuestoV()
@@ -1278,22 +1277,22 @@ Public Class frmImportarLineas
 
     Private Sub nbPreC_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbPreC.ElementClick
         PresupuestoC()
-        sPrecos = "numPrecio"
+        sPrecos = "numCoste"
     End Sub
 
     Private Sub nbPedC_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbPedC.ElementClick
         PedidoC()
-        sPrecos = "numPrecio"
+        sPrecos = "numCoste"
     End Sub
 
     Private Sub nbAlbC_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbAlbC.ElementClick
         AlbaranC()
-        sPrecos = "numPrecio"
+        sPrecos = "numCoste"
     End Sub
 
     Private Sub nbFacC_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbFacC.ElementClick
         FacturaC()
-        sPrecos = "numPrecio"
+        sPrecos = "numCoste"
     End Sub
 
 
