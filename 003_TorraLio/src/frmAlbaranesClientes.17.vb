@@ -94,6 +94,7 @@ Partial Public Class frmAlbaranesClientes
         sNumDoc = modCrearDocumentoAuto.CrearDocumento("Albaran Venta", txtNumeroDoc)
         ' An empty number means no invoice was created, so nothing further is done.
         If sNumDoc = "" Then
+            CerrarFrmEspere()
             Exit Sub
         End If
         ' Conversations are moved to the new invoice number before it is opened.

@@ -187,6 +187,7 @@ Partial Public Class frmPresupuestosProve
             strNumPedido = CrearDocumento("Presupuesto Compra", txtNumeroDoc, Nothing, "", False, False)
             objAvisosAlquiler.PresupuestosConfirmados(txtNumeroDoc, True)
             If strNumPedido = "" Then
+                CerrarFrmEspere()
                 Exit Sub
             End If
 
