@@ -287,6 +287,26 @@ Partial Class ArticulosTests
         Assert.True(IO.File.Exists(IO.Path.Combine(sCarpeta, "IMG1-MINI.jpg")))
         frm.Close()
     End Sub
+
+    ' J49: Comprimir Imágenes rehace la miniatura de la referencia marcada y deja la de las demás.
+    <Fact>
+    Public Sub ComprimirImagenesDejaLaMiniaturaDeLasNoMarcadas()
+        Dim bytFoto As Byte()
+        Using bmp As New Bitmap(300, 200), ms As New IO.MemoryStream()
+            bmp.Save(ms, Drawing.Imaging.ImageFormat.Png)
+            bytFoto = ms.ToArray()
+        End Using
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('MIN1', 'Uno'), ('MIN2', 'Dos')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO ArticulosImagen (strReferencia, imgFoto, imgFotoMini) VALUES ('MIN1', @p0, @p0), ('MIN2', @p0, @p0)", bytFoto)
+        Dim frm As New frmImagenesArti()
+        frm.Show()
+        Pulsar(frm, "cmdRecargarRef_Click")
+        Dim v = CType(Miembro(frm, "grdBuscarView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        v.SetRowCellValue(v.LocateByValue("strReferencia", "MIN1"), "bolSelected", True)
+        Responder(DialogResult.OK, Sub() Pulsar(frm, "SimpleButton1_Click"))
+        frm.Close()
+        Assert.Equal(bytFoto, programa.Funciones.ConsultarSql("SELECT imgFotoMini FROM ArticulosImagen WHERE strReferencia='MIN2'").Rows(0)(0))
+    End Sub
 End Class
 
 Partial Class ArticulosTests
