@@ -181,6 +181,38 @@ Public Class DocumentosCompraTests
         Assert.Empty(programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConPedProveedores WHERE strNumPedido=@p0 AND numServidas<>numCantidad AND strReferencia<>'.'", sDocTraer).Rows)
     End Sub
 
+    ' J92 en compras: Importar Líneas de un pedido de compra pasa la línea marcada al albarán con su coste.
+    <Fact>
+    Public Sub AlbaranImportaLineaDeUnPedidoConSuCoste()
+        Dim sPedido As String = Ctl(NuevoDocumento("frmPedidosProve", "2xMESA"), "txtNumeroDoc")
+        programa.Funciones.EjecutarSqlParam("UPDATE ConPedProveedores SET numCoste=27.5 WHERE strNumPedido=@p0", sPedido)
+        Dim frm As Object = NuevoDocumento("frmAlbaranesProve", "1xSILLA")
+        Dim exImportar As Exception = Nothing
+        Dim tmr As New Timer With {.Interval = 200}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmI = Application.OpenForms.OfType(Of frmImportarLineas)().FirstOrDefault(Function(f) f.Visible)
+                                 If frmI Is Nothing Then Return
+                                 tmr.Stop()
+                                 Try
+                                     Pulsar(frmI, "nbPedC")
+                                     Dim vista = Ctl(frmI, "BandedGridView1")
+                                     vista.FocusedRowHandle = vista.LocateByValue("strNumPedido", sPedido)
+                                     vista.GetType().GetMethod("AlPulsarCelda", Todo).Invoke(vista, {vista.FocusedRowHandle, vista.Columns("strNumPedido"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0), False})
+                                     Dim vistaD = Ctl(frmI, "GridDetallesView")
+                                     vistaD.SetRowCellValue(vistaD.LocateByValue("strReferencia", "MESA"), "bolSelected", True)
+                                     Ctl(frmI, "cmdAdd").PerformClick()
+                                 Catch ex As Exception
+                                     exImportar = ex
+                                 End Try
+                                 If frmI.Visible Then frmI.Close()
+                             End Sub
+        tmr.Start()
+        Pulsar(frm, "cmdImportarLineas")
+        tmr.Stop()
+        Assert.Null(exImportar)
+        Assert.Equal(27.5D, CDec(Fila("SELECT numCoste FROM ConAlbProveedores WHERE strNumAlbaran=@p0 AND strReferencia='MESA'", CStr(Ctl(frm, "txtNumeroDoc")))(0)))
+    End Sub
+
     ' Material de un evento (frmCRM, botón derecho en la línea): proveedor vinculado al artículo, contrato y Crear Presupuesto.
     <Fact>
     Public Sub PresupuestoDeCompraDesdeElMaterialDeUnEvento()
