@@ -266,6 +266,21 @@ Public Class DocumentosCompraTests
         Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
     End Sub
 
+    ' Una línea con 0,4 unidades ya facturadas no se borra con Supr (Sí): la cantidad facturada se compara sin redondear.
+    <Fact>
+    Public Sub LineaConFraccionFacturadaNoSeBorra()
+        Dim frm As Object = NuevoDocumento("frmAlbaranesProve")
+        Usuario(Puntero(Ctl(frm, "txtReferencia"), 10, 5) & " click 1", "type SILLA", "key Return", "type 1", "key Return")
+        Usuario(Puntero(Ctl(frm, "btnOK"), 5, 5) & " click 1")
+        Dim vista = Ctl(frm, "gridDetallesView")
+        programa.Funciones.EjecutarSqlParam("UPDATE ConAlbProveedores SET numServidas=0.4 WHERE nIdConAlbProve=@p0", CInt(vista.GetRowCellValue(0, "nIdConAlbProve")))
+        frm.MostrarDetalles()
+        Dim rFila = Rejilla(Ctl(frm, "gridDetalles")).GetRowDisplayRectangle(0, False)
+        Usuario(Puntero(Rejilla(Ctl(frm, "gridDetalles")), 5, rFila.Y + rFila.Height \ 2) & " click 1", "key Delete")
+        Assert.Equal(1, vista.RowCount)
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+    End Sub
+
     Private Function StockSilla() As Decimal
         Return CDec(If(Fila("SELECT numStock FROM Almacen1 WHERE IdArticulo='SILLA'")?(0), 0))
     End Function
