@@ -693,6 +693,21 @@ Public Class DocumentosVentaTests
         Assert.Equal("Pago por adelantado", Fila("SELECT memGenerales FROM ContratosPresupuestos WHERE strNombre=@p0", "CONTRATO BODA")(0))
     End Sub
 
+    ' J77: el contrato recién creado se elimina con su botón Eliminar.
+    <Fact>
+    Public Sub ContratoNuevoSeElimina()
+        dicDialogos("frmContratosPresupuestos") = Sub(f)
+                                                      dicDialogos.Remove("frmContratosPresupuestos")
+                                                      Pulsar(f, "nbNuevo")
+                                                      Ctl(f, "txtNombre").Text = "CONTRATO ANULADO"
+                                                      Pulsar(f, "nbAceptar")
+                                                      Pulsar(f, "nbEliminar")
+                                                      f.Close()
+                                                  End Sub
+        Call New frmContratosPresupuestos().ShowDialog()
+        Assert.Equal(0, CInt(Fila("SELECT COUNT(*) FROM ContratosPresupuestos WHERE strNombre=@p0", "CONTRATO ANULADO")(0)))
+    End Sub
+
     ' J78: Resumen Costes y Beneficios: venta, coste y beneficio (venta - coste) de las líneas de los presupuestos del evento.
     <Fact>
     Public Sub ResumenCostesYBeneficiosDelEvento()
