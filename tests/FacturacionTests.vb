@@ -162,6 +162,23 @@ Partial Public Class DocumentosVentaTests
         Assert.Equal(3.0, CDbl(Fila("SELECT SUM(numCantidad) FROM ConAlbClientes_Dev WHERE strNumAlbaran=@p0 AND strReferencia='SILLA'", sAlbaran)(0)))
     End Sub
 
+    ' J88: la devolución a reparación queda unida a la orden de reparación que crea.
+    <Fact>
+    Public Sub DevolucionAReparacionApuntaSuOrden()
+        Dim frmAlb = FormDefecto("frmAlbaranesClientes")
+        Dim sAlbaran As String = Ctl(NuevoDocumento(frmAlb, "", "2xSILLA"), "txtNumeroDoc")
+        EnDialogo("frmDevolArticulos", Sub(frm)
+                                           Dim vista = Ctl(frm, "grdLineasView")
+                                           vista.FocusedRowHandle = vista.LocateByValue("strReferencia", "SILLA")
+                                           Ctl(frm, "chkReparacion").Checked = True
+                                           Ctl(frm, "txtCantidadADevolver").EditValue = 1
+                                           Ctl(frm, "cmdDevolParcial").PerformClick()
+                                       End Sub)
+        Pulsar(frmAlb, "nbDevolucionAlq")
+        Assert.Null(exDialogo)
+        Assert.Equal(1, CInt(Fila("SELECT COUNT(*) FROM OrdenReparacion WHERE strNumOrden=(SELECT strNumOrdenRep FROM ConAlbClientes_Dev WHERE strNumAlbaran=@p0)", sAlbaran)(0)))
+    End Sub
+
     ' Un pedido de alquiler con sus líneas y una unidad con código EAN por cada silla (almacén 1).
     Private Function PedidoDeAlquiler(ParamArray aEans() As String) As Object
         Dim f = programa.Funciones
