@@ -96,6 +96,19 @@ Public Class ArticulosTests
         frm.Close()
     End Sub
 
+    ' Al editar un artículo con foto y quitarla, la foto guardada se borra al validar.
+    <Fact>
+    Public Sub LaFotoQuitadaAlEditarUnArticuloSeBorra()
+        Dim frm = AltaArticulos("FOTO1")
+        For Each img In {New Drawing.Bitmap(4, 4), Nothing}
+            Llamar(frm, "CtlBarraMtoArticulos1_ClickEditar")
+            CType(Miembro(frm, "picImage"), DevExpress.XtraEditors.PictureEdit).Image = img
+            Responder(DialogResult.OK, Sub() Llamar(frm, "CtlBarraMtoArticulos1_ClickValidar"))
+        Next
+        Assert.Equal(0, Filas("ArticulosImagen WHERE strReferencia='FOTO1'"))
+        frm.Close()
+    End Sub
+
     Private Function Filas(sTabla As String) As Integer
         Return programa.Funciones.ConsultarSql("SELECT * FROM " & sTabla).Rows.Count
     End Function
