@@ -606,6 +606,18 @@ Public Class AlquilerTests
                                                                   "WHERE c.numIdEvento=@p0 AND c.strObserva='BODA GARCIA'", dr(0)(0)).Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1) & "|" & r(2)))
     End Sub
 
+    ' J147: Recalcular el almacén cuenta la orden de reparación pendiente que 'Enviar al S.A.T.' crea sin código EAN.
+    <Fact>
+    Public Sub RecalcularCuentaLaOrdenDeReparacionSinEan()
+        Dim f = programa.Funciones
+        f.ExecuteSql("INSERT INTO OrdenReparacion (strNumOrden, numCdAlmacen, strReferencia, strEstado) VALUES ('OR-CABLE', 1, 'CABLE', 'Pendiente')")
+        Using frm As New frmAlmacen
+            frm.Show()
+            Llamar(frm, "aceRecalcular_Click", frm, EventArgs.Empty)
+        End Using
+        Assert.Equal(1.0, CDbl(f.ConsultarSql("SELECT nReparaciones FROM Almacen1 WHERE IdArticulo='CABLE'").Rows(0)(0)))
+    End Sub
+
     ' J147: 'Enviar al S.A.T.' del almacén, contestando Sí, crea la orden de reparación pendiente, la cuenta en el almacén y la abre en el S.A.T.
     <Fact>
     Public Sub EnviarAlSatCreaLaOrdenDeReparacionYLaAbre()
