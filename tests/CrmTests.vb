@@ -161,6 +161,19 @@ Public Class CrmTests
         Return frm
     End Function
 
+    ' J108: un evento que acaba en un día bloqueado (hora de fin antes de la de inicio) no se da de alta y la ficha sigue abierta.
+    <Fact>
+    Public Sub EventoQueAcabaEnDiaBloqueadoNoSeDaDeAlta()
+        Dim fecDia = New Date(2027, 9, 14)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CalendarioGeneral (numId, bBloquearDia, fFechaIni) VALUES (9108, 1, @p0)", fecDia)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm = AltaEvento(1, 1, "FERIA BLOQUEADA", fecDia.AddHours(-14), fecDia)
+        tmr.Stop()
+        Assert.Equal(0, Filas("SELECT numID FROM CRM_Eventos WHERE strNombreCliente='FERIA BLOQUEADA'").Rows.Count)
+        Assert.True(CType(frm, Form).Visible)
+        frm.Close()
+    End Sub
+
     ' J108: en el alta del evento el cliente se elige con el ratón: el botón del desplegable (de tipo Default) lo abre y el doble
     ' clic en su fila lo pone; Guardar da de alta el evento con ese cliente.
     <Fact>
