@@ -263,7 +263,7 @@ Public Class InformesTests
         Dim dt = CType(Ctl(frm, "dtDispo"), DataTable)
         Assert.Equal({"REVISIÓN ARTÍCULOS", "REVISIÓN OPERARIOS", "REVISIÓN VEHÍCULO", "SEGURO VEHÍCULO"}, dt.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("sTipo"))).OrderBy(Function(x) x).ToArray())
         Dim drSeguro = dt.Select("sTipo='SEGURO VEHÍCULO'")(0)
-        Assert.Equal(3, CInt(drSeguro("nDias")))
+        Assert.Equal(4, CInt(drSeguro("nDias"))) ' FALTAN cuenta también el día de hoy
         Assert.Contains("Matrícula: 1234ABC", CStr(drSeguro("sAviso")))
         Assert.Contains("EVA SANZ Aviso: RECONOCIMIENTO MEDICO", CStr(dt.Select("sTipo='REVISIÓN OPERARIOS'")(0)("sAviso")))
         Ctl(frm, "txtDias").EditValue = 7
