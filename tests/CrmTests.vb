@@ -1084,6 +1084,22 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
+    ' La ficha de un evento sin tipo se abre; en sus facturas de proveedor, cambiar una nota cambia solo la de este evento, no
+    ' la de otra factura con el mismo número.
+    <Fact>
+    Public Sub EventoSinTipoSeAbreYSuFacturaDeProveedorSeEdita()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (935, 1, 1, 1, 0, 'FERIA SIN TIPO', 'RECINTO', @p0, @p0)", New Date(2027, 7, 1))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO FacProveedores (strNumFactura, numIdEvento, strNomProve, strObserva, fecFecha) VALUES ('FP935', 935, 'CARPAS SL', 'CARPA', @p0), ('FP935', 0, 'LUCES SL', 'FOCOS', @p0)", New Date(2027, 6, 1))
+        Dim frm = AbrirFicha(935)
+        Assert.Equal("FERIA SIN TIPO", frm.Text)
+        IrAPestaña(frm, 1)
+        Ctl(frm, "GridViewFacC").SetRowCellValue(0, "strObserva", "CARPA GRANDE")
+        Assert.Equal({"CARPA GRANDE", "FOCOS"}, Filas("SELECT strObserva FROM FacProveedores WHERE strNumFactura='FP935' ORDER BY numIdEvento DESC").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
     ' Evento nId con el presupuesto A2027000<nId>: dos artículos y una línea de nota (".").
     Private Sub PresupuestoDelEvento(nId As Long)
         With programa.Funciones
