@@ -49,7 +49,7 @@ Public Class DocumentosCompraTests
         Return CType(objForms.GetType().GetProperty(sNombre).GetValue(objForms), Form)
     End Function
 
-    ' Cinta Facturación > Documentos de Proveedores: Nuevo, proveedor, pestaña de artículos con sus líneas ("3xSILLA") y Validar.
+    ' Cinta Facturación > Documentos de Proveedores: Nuevo, proveedor, pestaña de artículos con sus líneas ("3xSILLA") y Validar (o Cancelar).
     Private Function NuevoDocumento(sForm As String, ParamArray aLineas() As String) As Object
         AlertasDeError().ForEach(Sub(f) f.Close())
         Dim frm As Object = FormDefecto(sForm)
@@ -64,14 +64,14 @@ Public Class DocumentosCompraTests
         Ctl(frm, "slueNombre").ClosePopup()
         Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
         Application.DoEvents()
-        For Each sLinea In aLineas.Where(Function(l) l <> "Incluir")
+        For Each sLinea In aLineas.Where(Function(l) l <> "Incluir" AndAlso l <> "Cancelar")
             Ctl(frm, "txtReferencia").Text = sLinea.Split("x"c)(1)
             frm.InformacionRef(sLinea.Split("x"c)(1))
             Ctl(frm, "txtCantidad").EditValue = CDbl(sLinea.Split("x"c)(0))
             Pulsar(frm, "btnOK")
         Next
         If aLineas.Contains("Incluir") Then Pulsar(frm, "bbDocDeDoc")
-        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), If(aLineas.Contains("Cancelar"), "aceCancelar", "aceValidar"))
         Assert.Empty(AlertasDeError())
         Return frm
     End Function
@@ -167,6 +167,15 @@ Public Class DocumentosCompraTests
         Assert.Equal("PROVEEDOR UNO", drVto(2))
         Dim drAsiento = Fila("SELECT SUM(EURODEBE), SUM(EUROHABER) FROM XDiario WHERE sDOCUMENTO=@p0 AND TABLA='FacProveedores'", sNum)
         Assert.Equal({9.68D, 9.68D}, {CDec(drAsiento(0)), CDec(drAsiento(1))})
+    End Sub
+
+    ' Cancelar una factura nueva con las líneas de un albarán no saca del almacén lo que dio de entrada el albarán.
+    <Fact>
+    Public Sub FacturaCanceladaConLineasDeAlbaranDejaElStock()
+        sDocTraer = Ctl(NuevoDocumento("frmAlbaranesProve", "3xSILLA"), "txtNumeroDoc")
+        Dim nStock = StockSilla()
+        NuevoDocumento("frmFacturasProve", "Incluir", "Cancelar")
+        Assert.Equal(nStock, StockSilla())
     End Sub
 
     ' Albarán nuevo > Incluir Pedidos: trae las líneas pendientes del pedido elegido, que quedan servidas.
