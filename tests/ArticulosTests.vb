@@ -162,6 +162,19 @@ Partial Class ArticulosTests
         frmFus.Close()
     End Sub
 
+    ' La referencia que permanece, elegida después de ponerla en la lista de las que se eliminan: Fusionar no la borra.
+    <Fact>
+    Public Sub FusionarNoBorraLaReferenciaQuePermanece()
+        AltaArticulos("F2").Close()
+        Dim frmFus As New frmFusionarRef()
+        frmFus.Show()
+        CType(Miembro(frmFus, "lstRefEliminar"), DevExpress.XtraEditors.ListBoxControl).Items.Add("F2")
+        Poner(frmFus, "slueRefPermanece=F2")
+        Responder(DialogResult.Yes, Sub() Pulsar(frmFus, "nbFusionar_Click"))
+        Assert.Equal(1, Filas("Articulos WHERE strReferencia='F2'"))
+        frmFus.Close()
+    End Sub
+
     <Fact>
     Public Sub ComposicionDeUnLote()
         AltaArticulos("L1", "C1").Close()
