@@ -545,7 +545,8 @@ Public Class DocumentosVentaTests
         Assert.Equal(1, CInt(Ctl(Ctl(frmAbierto, "CtlPresuEventos1"), "NavigationMAIN").SelectedPageIndex))
     End Sub
 
-    ' J81: Fusionar Presupuestos pasa las líneas de los marcados al que permanece y borra los otros.
+    ' J81: Fusionar Presupuestos pasa las líneas de los marcados al que permanece y borra los otros; sin elegir antes el que
+    ' permanece, Añadir avisa y no se borra nada.
     <Fact>
     Public Sub FusionarPresupuestos()
         Dim sMain As String = Ctl(NuevoPresupuesto("1xMESA"), "txtNumeroDoc")
@@ -555,6 +556,11 @@ Public Class DocumentosVentaTests
                                                  nPaso += 1
                                                  If nPaso > 1 Then Exit Sub
                                                  Elegir(f, "slueCliente", "slueClienteView", "numCdCliente", 1)
+                                                 ' Sin elegir antes el que permanece, Añadir avisa y no se fusiona nada.
+                                                 Elegir(f, "slueDocPendientes", "slueDocPendientesView", "strNumPresupuesto", sOtro)
+                                                 Ctl(f, "cmdAñadirPreCli").PerformClick()
+                                                 Marcar(Ctl(f, "grdPresupuestosView"), "strNumPresupuesto", sOtro)
+                                                 If Ctl(f, "cmdFusionar").Visible Then Ctl(f, "cmdFusionar").PerformClick()
                                                  Elegir(f, "sluePresuMain", "sluePresuMainView", "strNumPresupuesto", sMain)
                                                  Elegir(f, "slueDocPendientes", "slueDocPendientesView", "strNumPresupuesto", sOtro)
                                                  Ctl(f, "cmdAñadirPreCli").PerformClick()
@@ -564,6 +570,7 @@ Public Class DocumentosVentaTests
                                              End Sub
         lstMensajes.Clear()
         Cinta("nbFusionarPreCli_ItemClick")
+        Assert.Contains(lstMensajes, Function(s) s.StartsWith("Debe Seleccionar primero el Presupuesto Principal"))
         Assert.Contains(lstMensajes, Function(s) s.StartsWith("Debe Marcar al menos un Presupuesto"))
         Assert.Null(Fila("SELECT strNumPresupuesto FROM PreClientes WHERE strNumPresupuesto=@p0", sOtro))
         Assert.Equal(3, CInt(Fila("SELECT COUNT(*) FROM ConPreClientes WHERE strNumPresupuesto=@p0", sMain)(0)))
