@@ -776,6 +776,34 @@ Public Class InformesTests
         frm.Close()
         IO.File.Delete(sPlantilla)
     End Sub
+    ' J168: una factura pendiente con dos vencimientos es una fila con lo que queda de ambos; Recalcular rehace solo las filas del año elegido.
+    <Fact>
+    Public Sub EstrategiaFinancieraCuentaCadaFacturaUnaVezYRecalculaSoloSuAño()
+        Dim f = programa.Funciones
+        Dim sFactura = "A" & Year(Now) & "9168"
+        f.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura, strSerie, numCdCliente, fecFecha, numTotalImporte, numTotalFactura) VALUES (@p0, 'A', 0, @p1, 0, 150)", sFactura, Today)
+        f.EjecutarSqlParam("INSERT INTO VtosClientes (strNumFactura, numPendienteVto) VALUES (@p0, 100), (@p0, 50)", sFactura)
+        f.EjecutarSqlParam("INSERT INTO Estrategia_Principal (numID, numAño, sDescripcion, Mes1) VALUES (9168, @p0, 'FACTURACION', 700)", Year(Now) - 1)
+        f.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET bAccesoEstraFinan=1 WHERE numIdUsuario=1")
+        Dim sPlantilla = IO.Path.Combine(Application.StartupPath, "nuevo.xlsx")
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(ProgramaPrueba.Programa.Location), "nuevo.xlsx"), sPlantilla, True)
+        Dim tmr = Contestar(DialogResult.OK)
+        Dim frm = Cinta("btnCierreGastosMes").MdiChildren.OfType(Of frmEstratComerFinanciera)().Single()
+        Dim vista = Ctl(frm, "grdCliPendView")
+        Dim aPendiente = Enumerable.Range(0, CInt(vista.DataRowCount)).Select(Function(h) CDbl(vista.GetRowCellValue(h, "ImpPend"))).ToArray()
+        Pestaña(frm, "TabPane", "TabPrincipales")
+        Pulsar(frm, "cmdRecalcularPrincipal")
+        tmr.Stop()
+        frm.Close()
+        IO.File.Delete(sPlantilla)
+        Dim dt = Filas("SELECT Mes1 FROM Estrategia_Principal WHERE numID=9168")
+        f.EjecutarSqlParam("DELETE FROM Estrategia_Principal WHERE numID=9168 OR (sDescripcion='FACTURACION' AND numAño=@p0)", Year(Now))
+        f.EjecutarSqlParam("DELETE FROM FacClientes WHERE strNumFactura=@p0", sFactura)
+        f.EjecutarSqlParam("DELETE FROM VtosClientes WHERE strNumFactura=@p0", sFactura)
+        f.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET bAccesoEstraFinan=0 WHERE numIdUsuario=1")
+        Assert.Equal({150.0}, aPendiente)
+        Assert.Equal(700.0, CDbl(dt.Rows(0)(0)))
+    End Sub
     ' Un PDF con una página por texto.
     Private Shared Sub CrearPdf(sRuta As String, ParamArray aPaginas() As String)
         Dim doc As New iTextSharp.text.Document()
