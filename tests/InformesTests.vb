@@ -196,6 +196,19 @@ Public Class InformesTests
         Assert.Contains("LUIS", CStr(dt.Rows(0)("Name6")))
         frm.Close()
     End Sub
+    ' J170: una hoja sin evento (sin cliente ni lugar) se enseña, y la misma hoja en dos días da una fila por día.
+    <Fact>
+    Public Sub CalendarioHojasDeRutaSinEventoYEnDosDias()
+        Dim f = programa.Funciones
+        f.EjecutarSqlParam("INSERT INTO Tecnicos (numCdTecnico, strDescripcion) VALUES (93, 'TECNICO')")
+        f.EjecutarSqlParam("INSERT INTO CRM_HojasRuta_Operarios (numId, fecFechaDia, strNomOperario, numImporteDia, numIdEvento, numCdCalidad, strNumHojaRuta, numCdOperario, strTurno) VALUES " &
+                           "(65, @p0, 'EVA', 80, 0, 93, 'HR-9', 0, 'M'), (66, @p1, 'EVA', 80, 0, 93, 'HR-9', 0, 'M')", New Date(2025, 6, 10), New Date(2025, 6, 11))
+        Dim frm = AbrirCalOper(2025, 6, False)
+        Dim dt = CType(Ctl(frm, "_Tbl"), DataTable)
+        Assert.Equal({"10/06/2025", "11/06/2025"}, dt.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Name0"))).ToArray())
+        Assert.Equal("", dt.Rows(1)("Name1"))
+        frm.Close()
+    End Sub
     ' J166: facturación por años de los clientes: una fila por cliente con su importe de cada año elegido y el total;
     ' un año inicial anterior a 2010 (el primero que tiene columna) vuelve a 2010.
     <Fact>
