@@ -548,7 +548,8 @@ Public Class InformesTests
     End Sub
 
     ' J179: control horario: sin coordenadas GPS de la empresa no se abre; el operario elegido ficha con su clave (una clave
-    ' errónea se avisa) la entrada y después la salida, que guarda las horas del periodo.
+    ' errónea se avisa) la entrada y después la salida, que guarda las horas del periodo; una entrada de ayer sin salida se
+    ' cierra con la salida de hoy.
     <Fact>
     Public Sub FicharEntradaYSalidaDeUnOperario()
         Dim f = programa.Funciones
@@ -581,6 +582,9 @@ Public Class InformesTests
         Assert.Equal({"9901", "PEDRO GIL", "40.4168"}, {CStr(dr("numCdOperario")), CStr(dr("strNombre")), CStr(dr("sLatitudHoraEntrada"))})
         Assert.Equal(Today, CDate(dr("fDia")))
         Assert.Equal({"08:30", "14:45", "06:15"}, {CDate(dr("sHoraEntrada")).ToString("HH:mm"), CDate(dr("sHoraSalida")).ToString("HH:mm"), CDate(dr("fHorasPeriodo")).ToString("HH:mm")})
+        f.EjecutarSqlParam("INSERT INTO HorarioLaboral (numID, numCdOperario, strNombre, fDia, sHoraEntrada) VALUES (77, 9901, 'PEDRO GIL', @p0, '22:00')", Today.AddDays(-1))
+        Fichar("1234", Today.AddHours(6), "btnSalida")
+        Assert.Equal("06:00", CDate(Filas("SELECT sHoraSalida FROM HorarioLaboral WHERE numID=77").Rows(0)(0)).ToString("HH:mm"))
     End Sub
     ' J171: calendario general del operario del usuario (sin operario vinculado no se abre): Reiniciar cobros pendientes los
     ' pone como citas del día de su vencimiento; una cita nueva (con las fechas al revés se avisa) se guarda, se guarda otra vez
