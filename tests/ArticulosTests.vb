@@ -96,6 +96,19 @@ Public Class ArticulosTests
         frm.Close()
     End Sub
 
+    ' Al editar un artículo con foto y quitarla, la foto guardada se borra al validar.
+    <Fact>
+    Public Sub LaFotoQuitadaAlEditarUnArticuloSeBorra()
+        Dim frm = AltaArticulos("FOTO1")
+        For Each img In {New Drawing.Bitmap(4, 4), Nothing}
+            Llamar(frm, "CtlBarraMtoArticulos1_ClickEditar")
+            CType(Miembro(frm, "picImage"), DevExpress.XtraEditors.PictureEdit).Image = img
+            Responder(DialogResult.OK, Sub() Llamar(frm, "CtlBarraMtoArticulos1_ClickValidar"))
+        Next
+        Assert.Equal(0, Filas("ArticulosImagen WHERE strReferencia='FOTO1'"))
+        frm.Close()
+    End Sub
+
     Private Function Filas(sTabla As String) As Integer
         Return programa.Funciones.ConsultarSql("SELECT * FROM " & sTabla).Rows.Count
     End Function
@@ -146,6 +159,19 @@ Partial Class ArticulosTests
         Responder(DialogResult.Yes, Sub() Pulsar(frmFus, "nbFusionar_Click"))
         Assert.Equal(0, Filas("Articulos WHERE strReferencia='R2'"))
         Assert.Equal(1, Filas("Articulos WHERE strReferencia='R9'"))
+        frmFus.Close()
+    End Sub
+
+    ' La referencia que permanece, elegida después de ponerla en la lista de las que se eliminan: Fusionar no la borra.
+    <Fact>
+    Public Sub FusionarNoBorraLaReferenciaQuePermanece()
+        AltaArticulos("F2").Close()
+        Dim frmFus As New frmFusionarRef()
+        frmFus.Show()
+        CType(Miembro(frmFus, "lstRefEliminar"), DevExpress.XtraEditors.ListBoxControl).Items.Add("F2")
+        Poner(frmFus, "slueRefPermanece=F2")
+        Responder(DialogResult.Yes, Sub() Pulsar(frmFus, "nbFusionar_Click"))
+        Assert.Equal(1, Filas("Articulos WHERE strReferencia='F2'"))
         frmFus.Close()
     End Sub
 
@@ -286,6 +312,26 @@ Partial Class ArticulosTests
         Responder(DialogResult.Yes, Sub() Pulsar(frm, "cmdGuardar_Click"))
         Assert.True(IO.File.Exists(IO.Path.Combine(sCarpeta, "IMG1-MINI.jpg")))
         frm.Close()
+    End Sub
+
+    ' J49: Comprimir Imágenes rehace la miniatura de la referencia marcada y deja la de las demás.
+    <Fact>
+    Public Sub ComprimirImagenesDejaLaMiniaturaDeLasNoMarcadas()
+        Dim bytFoto As Byte()
+        Using bmp As New Bitmap(300, 200), ms As New IO.MemoryStream()
+            bmp.Save(ms, Drawing.Imaging.ImageFormat.Png)
+            bytFoto = ms.ToArray()
+        End Using
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('MIN1', 'Uno'), ('MIN2', 'Dos')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO ArticulosImagen (strReferencia, imgFoto, imgFotoMini) VALUES ('MIN1', @p0, @p0), ('MIN2', @p0, @p0)", bytFoto)
+        Dim frm As New frmImagenesArti()
+        frm.Show()
+        Pulsar(frm, "cmdRecargarRef_Click")
+        Dim v = CType(Miembro(frm, "grdBuscarView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        v.SetRowCellValue(v.LocateByValue("strReferencia", "MIN1"), "bolSelected", True)
+        Responder(DialogResult.OK, Sub() Pulsar(frm, "SimpleButton1_Click"))
+        frm.Close()
+        Assert.Equal(bytFoto, programa.Funciones.ConsultarSql("SELECT imgFotoMini FROM ArticulosImagen WHERE strReferencia='MIN2'").Rows(0)(0))
     End Sub
 End Class
 

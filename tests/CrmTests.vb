@@ -161,6 +161,19 @@ Public Class CrmTests
         Return frm
     End Function
 
+    ' J108: un evento que acaba en un día bloqueado (hora de fin antes de la de inicio) no se da de alta y la ficha sigue abierta.
+    <Fact>
+    Public Sub EventoQueAcabaEnDiaBloqueadoNoSeDaDeAlta()
+        Dim fecDia = New Date(2027, 9, 14)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CalendarioGeneral (numId, bBloquearDia, fFechaIni) VALUES (9108, 1, @p0)", fecDia)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm = AltaEvento(1, 1, "FERIA BLOQUEADA", fecDia.AddHours(-14), fecDia)
+        tmr.Stop()
+        Assert.Equal(0, Filas("SELECT numID FROM CRM_Eventos WHERE strNombreCliente='FERIA BLOQUEADA'").Rows.Count)
+        Assert.True(CType(frm, Form).Visible)
+        frm.Close()
+    End Sub
+
     ' J108: en el alta del evento el cliente se elige con el ratón: el botón del desplegable (de tipo Default) lo abre y el doble
     ' clic en su fila lo pone; Guardar da de alta el evento con ese cliente.
     <Fact>
@@ -1067,6 +1080,22 @@ Public Class CrmTests
         Usuario("mousemove " & pt.X & " " & pt.Y & " click --repeat 2 --delay 80 1")
         Assert.Equal("A2027000942", Ctl(frm, "CtlPresuEventos1").txtNumeroDoc)
         Assert.Equal(1, CInt(Ctl(frm, "NavigationFrameDoc").SelectedPageIndex))
+        CerrarFicha(frm)
+        tmr.Stop()
+    End Sub
+
+    ' La ficha de un evento sin tipo se abre; en sus facturas de proveedor, cambiar una nota cambia solo la de este evento, no
+    ' la de otra factura con el mismo número.
+    <Fact>
+    Public Sub EventoSinTipoSeAbreYSuFacturaDeProveedorSeEdita()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (935, 1, 1, 1, 0, 'FERIA SIN TIPO', 'RECINTO', @p0, @p0)", New Date(2027, 7, 1))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO FacProveedores (strNumFactura, numIdEvento, strNomProve, strObserva, fecFecha) VALUES ('FP935', 935, 'CARPAS SL', 'CARPA', @p0), ('FP935', 0, 'LUCES SL', 'FOCOS', @p0)", New Date(2027, 6, 1))
+        Dim frm = AbrirFicha(935)
+        Assert.Equal("FERIA SIN TIPO", frm.Text)
+        IrAPestaña(frm, 1)
+        Ctl(frm, "GridViewFacC").SetRowCellValue(0, "strObserva", "CARPA GRANDE")
+        Assert.Equal({"CARPA GRANDE", "FOCOS"}, Filas("SELECT strObserva FROM FacProveedores WHERE strNumFactura='FP935' ORDER BY numIdEvento DESC").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
         CerrarFicha(frm)
         tmr.Stop()
     End Sub

@@ -49,7 +49,7 @@ Public Class DocumentosCompraTests
         Return CType(objForms.GetType().GetProperty(sNombre).GetValue(objForms), Form)
     End Function
 
-    ' Cinta Facturación > Documentos de Proveedores: Nuevo, proveedor, pestaña de artículos con sus líneas ("3xSILLA") y Validar.
+    ' Cinta Facturación > Documentos de Proveedores: Nuevo, proveedor, pestaña de artículos con sus líneas ("3xSILLA") y Validar (o Cancelar).
     Private Function NuevoDocumento(sForm As String, ParamArray aLineas() As String) As Object
         AlertasDeError().ForEach(Sub(f) f.Close())
         Dim frm As Object = FormDefecto(sForm)
@@ -64,14 +64,14 @@ Public Class DocumentosCompraTests
         Ctl(frm, "slueNombre").ClosePopup()
         Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
         Application.DoEvents()
-        For Each sLinea In aLineas.Where(Function(l) l <> "Incluir")
+        For Each sLinea In aLineas.Where(Function(l) l <> "Incluir" AndAlso l <> "Cancelar")
             Ctl(frm, "txtReferencia").Text = sLinea.Split("x"c)(1)
             frm.InformacionRef(sLinea.Split("x"c)(1))
             Ctl(frm, "txtCantidad").EditValue = CDbl(sLinea.Split("x"c)(0))
             Pulsar(frm, "btnOK")
         Next
         If aLineas.Contains("Incluir") Then Pulsar(frm, "bbDocDeDoc")
-        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), If(aLineas.Contains("Cancelar"), "aceCancelar", "aceValidar"))
         Assert.Empty(AlertasDeError())
         Return frm
     End Function
@@ -169,6 +169,15 @@ Public Class DocumentosCompraTests
         Assert.Equal({9.68D, 9.68D}, {CDec(drAsiento(0)), CDec(drAsiento(1))})
     End Sub
 
+    ' Cancelar una factura nueva con las líneas de un albarán no saca del almacén lo que dio de entrada el albarán.
+    <Fact>
+    Public Sub FacturaCanceladaConLineasDeAlbaranDejaElStock()
+        sDocTraer = Ctl(NuevoDocumento("frmAlbaranesProve", "3xSILLA"), "txtNumeroDoc")
+        Dim nStock = StockSilla()
+        NuevoDocumento("frmFacturasProve", "Incluir", "Cancelar")
+        Assert.Equal(nStock, StockSilla())
+    End Sub
+
     ' Albarán nuevo > Incluir Pedidos: trae las líneas pendientes del pedido elegido, que quedan servidas.
     <Fact>
     Public Sub AlbaranIncluyeLineasDeUnPedido()
@@ -179,6 +188,38 @@ Public Class DocumentosCompraTests
         Assert.Equal({"MESA", "SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConAlbProveedores WHERE strNumAlbaran=@p0 AND sNumPedido=@p1 ORDER BY strReferencia", sAlbaran, sDocTraer).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
         Assert.Equal(64D, CDec(Fila("SELECT numTotalImporte FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlbaran)(0)))
         Assert.Empty(programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConPedProveedores WHERE strNumPedido=@p0 AND numServidas<>numCantidad AND strReferencia<>'.'", sDocTraer).Rows)
+    End Sub
+
+    ' J92 en compras: Importar Líneas de un pedido de compra pasa la línea marcada al albarán con su coste.
+    <Fact>
+    Public Sub AlbaranImportaLineaDeUnPedidoConSuCoste()
+        Dim sPedido As String = Ctl(NuevoDocumento("frmPedidosProve", "2xMESA"), "txtNumeroDoc")
+        programa.Funciones.EjecutarSqlParam("UPDATE ConPedProveedores SET numCoste=27.5 WHERE strNumPedido=@p0", sPedido)
+        Dim frm As Object = NuevoDocumento("frmAlbaranesProve", "1xSILLA")
+        Dim exImportar As Exception = Nothing
+        Dim tmr As New Timer With {.Interval = 200}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frmI = Application.OpenForms.OfType(Of frmImportarLineas)().FirstOrDefault(Function(f) f.Visible)
+                                 If frmI Is Nothing Then Return
+                                 tmr.Stop()
+                                 Try
+                                     Pulsar(frmI, "nbPedC")
+                                     Dim vista = Ctl(frmI, "BandedGridView1")
+                                     vista.FocusedRowHandle = vista.LocateByValue("strNumPedido", sPedido)
+                                     vista.GetType().GetMethod("AlPulsarCelda", Todo).Invoke(vista, {vista.FocusedRowHandle, vista.Columns("strNumPedido"), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0), False})
+                                     Dim vistaD = Ctl(frmI, "GridDetallesView")
+                                     vistaD.SetRowCellValue(vistaD.LocateByValue("strReferencia", "MESA"), "bolSelected", True)
+                                     Ctl(frmI, "cmdAdd").PerformClick()
+                                 Catch ex As Exception
+                                     exImportar = ex
+                                 End Try
+                                 If frmI.Visible Then frmI.Close()
+                             End Sub
+        tmr.Start()
+        Pulsar(frm, "cmdImportarLineas")
+        tmr.Stop()
+        Assert.Null(exImportar)
+        Assert.Equal(27.5D, CDec(Fila("SELECT numCoste FROM ConAlbProveedores WHERE strNumAlbaran=@p0 AND strReferencia='MESA'", CStr(Ctl(frm, "txtNumeroDoc")))(0)))
     End Sub
 
     ' Material de un evento (frmCRM, botón derecho en la línea): proveedor vinculado al artículo, contrato y Crear Presupuesto.
@@ -231,6 +272,21 @@ Public Class DocumentosCompraTests
         Usuario(Puntero(dgv, 5, rFila.Y + rFila.Height \ 2) & " click 1", "key Delete")
         Assert.Equal(1, vista.RowCount)
         Assert.NotEqual(sRef, vista.GetRowCellValue(0, "strReferencia"))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+    End Sub
+
+    ' Una línea con 0,4 unidades ya facturadas no se borra con Supr (Sí): la cantidad facturada se compara sin redondear.
+    <Fact>
+    Public Sub LineaConFraccionFacturadaNoSeBorra()
+        Dim frm As Object = NuevoDocumento("frmAlbaranesProve")
+        Usuario(Puntero(Ctl(frm, "txtReferencia"), 10, 5) & " click 1", "type SILLA", "key Return", "type 1", "key Return")
+        Usuario(Puntero(Ctl(frm, "btnOK"), 5, 5) & " click 1")
+        Dim vista = Ctl(frm, "gridDetallesView")
+        programa.Funciones.EjecutarSqlParam("UPDATE ConAlbProveedores SET numServidas=0.4 WHERE nIdConAlbProve=@p0", CInt(vista.GetRowCellValue(0, "nIdConAlbProve")))
+        frm.MostrarDetalles()
+        Dim rFila = Rejilla(Ctl(frm, "gridDetalles")).GetRowDisplayRectangle(0, False)
+        Usuario(Puntero(Rejilla(Ctl(frm, "gridDetalles")), 5, rFila.Y + rFila.Height \ 2) & " click 1", "key Delete")
+        Assert.Equal(1, vista.RowCount)
         Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
     End Sub
 

@@ -196,6 +196,19 @@ Public Class InformesTests
         Assert.Contains("LUIS", CStr(dt.Rows(0)("Name6")))
         frm.Close()
     End Sub
+    ' J170: una hoja sin evento (sin cliente ni lugar) se enseña, y la misma hoja en dos días da una fila por día.
+    <Fact>
+    Public Sub CalendarioHojasDeRutaSinEventoYEnDosDias()
+        Dim f = programa.Funciones
+        f.EjecutarSqlParam("INSERT INTO Tecnicos (numCdTecnico, strDescripcion) VALUES (93, 'TECNICO')")
+        f.EjecutarSqlParam("INSERT INTO CRM_HojasRuta_Operarios (numId, fecFechaDia, strNomOperario, numImporteDia, numIdEvento, numCdCalidad, strNumHojaRuta, numCdOperario, strTurno) VALUES " &
+                           "(65, @p0, 'EVA', 80, 0, 93, 'HR-9', 0, 'M'), (66, @p1, 'EVA', 80, 0, 93, 'HR-9', 0, 'M')", New Date(2025, 6, 10), New Date(2025, 6, 11))
+        Dim frm = AbrirCalOper(2025, 6, False)
+        Dim dt = CType(Ctl(frm, "_Tbl"), DataTable)
+        Assert.Equal({"10/06/2025", "11/06/2025"}, dt.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Name0"))).ToArray())
+        Assert.Equal("", dt.Rows(1)("Name1"))
+        frm.Close()
+    End Sub
     ' J166: facturación por años de los clientes: una fila por cliente con su importe de cada año elegido y el total;
     ' un año inicial anterior a 2010 (el primero que tiene columna) vuelve a 2010.
     <Fact>
@@ -263,7 +276,7 @@ Public Class InformesTests
         Dim dt = CType(Ctl(frm, "dtDispo"), DataTable)
         Assert.Equal({"REVISIÓN ARTÍCULOS", "REVISIÓN OPERARIOS", "REVISIÓN VEHÍCULO", "SEGURO VEHÍCULO"}, dt.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("sTipo"))).OrderBy(Function(x) x).ToArray())
         Dim drSeguro = dt.Select("sTipo='SEGURO VEHÍCULO'")(0)
-        Assert.Equal(3, CInt(drSeguro("nDias")))
+        Assert.Equal(4, CInt(drSeguro("nDias"))) ' FALTAN cuenta también el día de hoy
         Assert.Contains("Matrícula: 1234ABC", CStr(drSeguro("sAviso")))
         Assert.Contains("EVA SANZ Aviso: RECONOCIMIENTO MEDICO", CStr(dt.Select("sTipo='REVISIÓN OPERARIOS'")(0)("sAviso")))
         Ctl(frm, "txtDias").EditValue = 7
@@ -535,7 +548,8 @@ Public Class InformesTests
     End Sub
 
     ' J179: control horario: sin coordenadas GPS de la empresa no se abre; el operario elegido ficha con su clave (una clave
-    ' errónea se avisa) la entrada y después la salida, que guarda las horas del periodo.
+    ' errónea se avisa) la entrada y después la salida, que guarda las horas del periodo; una entrada de ayer sin salida se
+    ' cierra con la salida de hoy.
     <Fact>
     Public Sub FicharEntradaYSalidaDeUnOperario()
         Dim f = programa.Funciones
@@ -568,6 +582,9 @@ Public Class InformesTests
         Assert.Equal({"9901", "PEDRO GIL", "40.4168"}, {CStr(dr("numCdOperario")), CStr(dr("strNombre")), CStr(dr("sLatitudHoraEntrada"))})
         Assert.Equal(Today, CDate(dr("fDia")))
         Assert.Equal({"08:30", "14:45", "06:15"}, {CDate(dr("sHoraEntrada")).ToString("HH:mm"), CDate(dr("sHoraSalida")).ToString("HH:mm"), CDate(dr("fHorasPeriodo")).ToString("HH:mm")})
+        f.EjecutarSqlParam("INSERT INTO HorarioLaboral (numID, numCdOperario, strNombre, fDia, sHoraEntrada) VALUES (77, 9901, 'PEDRO GIL', @p0, '22:00')", Today.AddDays(-1))
+        Fichar("1234", Today.AddHours(6), "btnSalida")
+        Assert.Equal("06:00", CDate(Filas("SELECT sHoraSalida FROM HorarioLaboral WHERE numID=77").Rows(0)(0)).ToString("HH:mm"))
     End Sub
     ' J171: calendario general del operario del usuario (sin operario vinculado no se abre): Reiniciar cobros pendientes los
     ' pone como citas del día de su vencimiento; una cita nueva (con las fechas al revés se avisa) se guarda, se guarda otra vez
@@ -775,6 +792,34 @@ Public Class InformesTests
         Assert.Equal({"No tiene Permiso para Utilizar esta Opción", "Seleccione un Grupo"}, lstMensajes.ToArray())
         frm.Close()
         IO.File.Delete(sPlantilla)
+    End Sub
+    ' J168: una factura pendiente con dos vencimientos es una fila con lo que queda de ambos; Recalcular rehace solo las filas del año elegido.
+    <Fact>
+    Public Sub EstrategiaFinancieraCuentaCadaFacturaUnaVezYRecalculaSoloSuAño()
+        Dim f = programa.Funciones
+        Dim sFactura = "A" & Year(Now) & "9168"
+        f.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura, strSerie, numCdCliente, fecFecha, numTotalImporte, numTotalFactura) VALUES (@p0, 'A', 0, @p1, 0, 150)", sFactura, Today)
+        f.EjecutarSqlParam("INSERT INTO VtosClientes (strNumFactura, numPendienteVto) VALUES (@p0, 100), (@p0, 50)", sFactura)
+        f.EjecutarSqlParam("INSERT INTO Estrategia_Principal (numID, numAño, sDescripcion, Mes1) VALUES (9168, @p0, 'FACTURACION', 700)", Year(Now) - 1)
+        f.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET bAccesoEstraFinan=1 WHERE numIdUsuario=1")
+        Dim sPlantilla = IO.Path.Combine(Application.StartupPath, "nuevo.xlsx")
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(ProgramaPrueba.Programa.Location), "nuevo.xlsx"), sPlantilla, True)
+        Dim tmr = Contestar(DialogResult.OK)
+        Dim frm = Cinta("btnCierreGastosMes").MdiChildren.OfType(Of frmEstratComerFinanciera)().Single()
+        Dim vista = Ctl(frm, "grdCliPendView")
+        Dim aPendiente = Enumerable.Range(0, CInt(vista.DataRowCount)).Select(Function(h) CDbl(vista.GetRowCellValue(h, "ImpPend"))).ToArray()
+        Pestaña(frm, "TabPane", "TabPrincipales")
+        Pulsar(frm, "cmdRecalcularPrincipal")
+        tmr.Stop()
+        frm.Close()
+        IO.File.Delete(sPlantilla)
+        Dim dt = Filas("SELECT Mes1 FROM Estrategia_Principal WHERE numID=9168")
+        f.EjecutarSqlParam("DELETE FROM Estrategia_Principal WHERE numID=9168 OR (sDescripcion='FACTURACION' AND numAño=@p0)", Year(Now))
+        f.EjecutarSqlParam("DELETE FROM FacClientes WHERE strNumFactura=@p0", sFactura)
+        f.EjecutarSqlParam("DELETE FROM VtosClientes WHERE strNumFactura=@p0", sFactura)
+        f.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET bAccesoEstraFinan=0 WHERE numIdUsuario=1")
+        Assert.Equal({150.0}, aPendiente)
+        Assert.Equal(700.0, CDbl(dt.Rows(0)(0)))
     End Sub
     ' Un PDF con una página por texto.
     Private Shared Sub CrearPdf(sRuta As String, ParamArray aPaginas() As String)

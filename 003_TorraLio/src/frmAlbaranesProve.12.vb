@@ -30,7 +30,10 @@ Partial Public Class frmAlbaranesProve
     ''' statistics and, in EDITAR mode, logs the addition. Any abort happens before the INSERT, so
     ''' nothing is half written.
     ''' </summary>
+    Private bAltaLineaOk As Boolean
+
     Public Sub AltasLineasDetalle()
+        bAltaLineaOk = False
         Dim nTipoIva, nPorcenRE As Single
         Dim nCodIva As Integer
         Dim nCtaConta As String
@@ -185,9 +188,9 @@ Partial Public Class frmAlbaranesProve
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    sValores = sValores & "," & modInicio.objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    If slueCoeficientes.EditValue <> 0 Then sValores = sValores & "," & modInicio.objFunciones.PuntosXComas(slueCoeficientes.Text, False)
                 End If
-                If slueCoeficientes.EditValue = 0 Then
+                If struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False And slueCoeficientes.EditValue = 0 Then
                     Dim objDatoTable As DataTable
                     sSQL = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     objDatoTable = modInicio.objFunciones.LlenarDataTable(sSQL, False, Nothing)
@@ -223,6 +226,7 @@ Partial Public Class frmAlbaranesProve
         sSQLa = "INSERT INTO ConAlbProveedores (" & sInsertInicio & ") VALUES (" & sValores & ")"
         '************************************************************
         modInicio.objFunciones.ExecuteSql(sSQLa, False, Nothing)
+        bAltaLineaOk = True
 
         'Disponibilidad
         If objConfiguracion.struConfiGeneral.ControlDisponibilidad = True And chkAlquiler.Checked = True Then
@@ -363,6 +367,7 @@ Partial Public Class frmAlbaranesProve
         If txtNumeroDoc = "" Then sNumDocs = modInicio.objFunciones.UsuarioNum Else sNumDocs = txtNumeroDoc
 
         AltasLineasDetalle()
+        If Not bAltaLineaOk Then Exit Sub
 
         ' With bNoTotales True, the grid, totals and entry fields are left as they are.
         If bNoTotales = False Then

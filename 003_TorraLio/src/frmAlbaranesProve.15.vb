@@ -30,7 +30,7 @@ Partial Public Class frmAlbaranesProve
         f.CtlDocumentosVinculos.cmdIncluirVinculos.Appearance.ForeColor = Color.White
         f.CtlDocumentosVinculos.tnpDocCliente.Visible = False
         f.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
-        f.CtlDocumentosVinculos.nCodCliPro = txtCodigo.EditValue
+        f.CtlDocumentosVinculos.nCodCliPro = ModInicio.objFunciones.QuitarNuloN(txtCodigo.EditValue)
         ' Single quotes in the document number are doubled so the number stays one SQL string
         ' literal inside the filter.
         f.CtlDocumentosVinculos.sFiltro = " WHERE AlbProveedores.strNumAlbaran='" & Replace(txtNumeroDoc, "'", "''") & "'"
@@ -55,7 +55,6 @@ Partial Public Class frmAlbaranesProve
             ' the delivery note is a rental.
             If f.bHayCambios Then
                 If chkAlquiler.Checked Then
-                    ModInicio.objAvisosAlquiler.DevolPendientesProve(txtNumeroDoc, False)
                     ModInicio.objAvisosAlquiler.DevolPendientesProve(txtNumeroDoc, False)
                     ModCrearDocumentoAuto.InsertarLineaControlAlquiler(txtNumeroDoc, "Albarán Compra", ModInicio.objFunciones.Usuario, CtlBarraMtoGestion1.ModoBarra)
                 End If

@@ -40,7 +40,7 @@ Partial Public Class frmAnalisisAlquiler
         ChartComparativa.Series.Clear()
 
         ' Cargo la primera fila para sacar los datos necesarios
-        lSql = "SELECT numAño, numCdAlmacen, sTipoDoc FROM Analisis_Alquiler WHERE strReferencia='" & Replace(sReferencia, "'", "''") & "' ORDER BY  numAño DESC"
+        lSql = "SELECT DISTINCT numAño, numCdAlmacen, sTipoDoc FROM Analisis_Alquiler WHERE strReferencia='" & Replace(sReferencia, "'", "''") & "' ORDER BY  numAño DESC"
         dtAnalisis = objFunciones.LlenarDataTable(lSql, False, Nothing)
         If dtAnalisis.Rows.Count > 0 Then
             drAnalisis = dtAnalisis.Rows(0)
@@ -128,10 +128,9 @@ Partial Public Class frmAnalisisAlquiler
                 ChartComparativa.Series(i).Points.Add(New SeriesPoint("Dic", objFunciones.RedondearDec(fImporte(12), 2)))
 
                 ChartComparativa.Series(i).LabelsVisibility = True
-                ' Registro is the last row read from dtMeses. Its warehouse and document type
-                ' equal iCdAlmacen and sTipoDoc because the query filters on both. The warehouse
+                ' The legend uses iCdAlmacen and sTipoDoc of the current combination. The warehouse
                 ' code is shown as its name from the Almacenes table.
-                ChartComparativa.Series(i).LegendText = "Año: " & iAno & " " & objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", Registro("numCdAlmacen"), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing) & " " & Registro("sTipoDoc")
+                ChartComparativa.Series(i).LegendText = "Año: " & iAno & " " & objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", iCdAlmacen, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing) & " " & sTipoDoc
                 i += 1
             Next
         Else
@@ -361,32 +360,34 @@ Partial Public Class frmAnalisisAlquiler
     ''' numTotal get an icon drawn at their left edge. The new-item row is skipped.
     ''' </summary>
     Private Sub BandedGridViewComparativa_CustomDrawCell(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowCellCustomDrawEventArgs) Handles BandedGridViewComparativa.CustomDrawCell
-        Dim ImagenAncho As Integer = My.Resources.Presupuesto.Width
-        Dim ImagenLargo As Integer = My.Resources.Presupuesto.Height
+        Using imgPresupuesto As Bitmap = My.Resources.Presupuesto
+            Dim ImagenAncho As Integer = imgPresupuesto.Width
+            Dim ImagenLargo As Integer = imgPresupuesto.Height
 
-        For i = 1 To 12 Step 1
-            If e.RowHandle <> GridControl.NewItemRowHandle AndAlso e.Column.FieldName = "numMes" & i AndAlso e.CellValue.ToString() <> "0" Then
-                ' The default content is drawn first so the icon is painted on top of it and is
-                ' not overwritten.
-                e.DefaultDraw()
-                Dim left As Integer = e.Bounds.X + 1
-                ' The icon is centred vertically. With a cell height of 20 and an image height of
-                ' 16, top = Y + (20 - 16) \ 2 = Y + 2.
-                Dim top As Integer = e.Bounds.Y + (e.Bounds.Height - ImagenLargo) \ 2
-                e.Cache.DrawImage(My.Resources.Presupuesto, left, top)
-            End If
-        Next
+            For i = 1 To 12 Step 1
+                If e.RowHandle <> GridControl.NewItemRowHandle AndAlso e.Column.FieldName = "numMes" & i AndAlso e.CellValue.ToString() <> "0" Then
+                    ' The default content is drawn first so the icon is painted on top of it and is
+                    ' not overwritten.
+                    e.DefaultDraw()
+                    Dim left As Integer = e.Bounds.X + 1
+                    ' The icon is centred vertically. With a cell height of 20 and an image height of
+                    ' 16, top = Y + (20 - 16) \ 2 = Y + 2.
+                    Dim top As Integer = e.Bounds.Y + (e.Bounds.Height - ImagenLargo) \ 2
+                    e.Cache.DrawImage(imgPresupuesto, left, top)
+                End If
+            Next
 
-        ' These two total columns use the same icon rule as the month columns.
-        Dim campo As String() = {"numImporteAnual", "numTotal"}
-        For Each sCampo As String In campo
-            If e.RowHandle <> GridControl.NewItemRowHandle AndAlso e.Column.FieldName = sCampo AndAlso e.CellValue.ToString() <> "0" Then
-                e.DefaultDraw()
-                Dim left As Integer = e.Bounds.X + 1
-                Dim top As Integer = e.Bounds.Y + (e.Bounds.Height - ImagenLargo) \ 2
-                e.Cache.DrawImage(My.Resources.Presupuesto, left, top)
-            End If
-        Next
+            ' These two total columns use the same icon rule as the month columns.
+            Dim campo As String() = {"numImporteAnual", "numTotal"}
+            For Each sCampo As String In campo
+                If e.RowHandle <> GridControl.NewItemRowHandle AndAlso e.Column.FieldName = sCampo AndAlso e.CellValue.ToString() <> "0" Then
+                    e.DefaultDraw()
+                    Dim left As Integer = e.Bounds.X + 1
+                    Dim top As Integer = e.Bounds.Y + (e.Bounds.Height - ImagenLargo) \ 2
+                    e.Cache.DrawImage(imgPresupuesto, left, top)
+                End If
+            Next
+        End Using
     End Sub
 
     Private Sub cmdSeleccion_Click(sender As Object, e As EventArgs) Handles cmdSeleccion.Click

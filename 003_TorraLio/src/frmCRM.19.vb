@@ -133,6 +133,7 @@ Partial Public Class frmCRM
         Dim sSql As String = ""
 
         If e.KeyCode = Keys.Delete Then
+            If grdAlojaView.IsGroupRow(grdAlojaView.FocusedRowHandle) Then Exit Sub
 
             Desea = objMsgBoxVoz.Show("¿Desea Eliminar este Hotel?", False, True, False, "", "")
 
@@ -181,8 +182,11 @@ Partial Public Class frmCRM
 
         grdAlojaView.Columns("numID").Visible = False
 
-        Dim habita As New RepositoryItemTimeEdit
-        grdAloja.RepositoryItems.Add(habita)
+        Static habita As RepositoryItemTimeEdit
+        If habita Is Nothing Then
+            habita = New RepositoryItemTimeEdit
+            grdAloja.RepositoryItems.Add(habita)
+        End If
         habita.EditMask = "HH:mm"
         habita.TimeEditStyle = TimeEditStyle.TouchUI
         grdAlojaView.Columns("strHoraEntrada").ColumnEdit = habita
@@ -449,6 +453,7 @@ Partial Public Class frmCRM
         Dim sSql As String
 
         If e.KeyCode = Keys.Delete Then
+            If grdAptoView.IsGroupRow(grdAptoView.FocusedRowHandle) Then Exit Sub
 
             Desea = objMsgBoxVoz.Show("¿Desea Eliminar este Vehículo?", False, True, False, "", "")
 

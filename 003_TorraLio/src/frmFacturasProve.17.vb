@@ -37,6 +37,7 @@ Partial Public Class frmFacturasProve
                     slueCoeficientes.EditValue = .GetRowCellValue(row, "numCoeficiente")
                     If slueCoeficientes.Text = "" Then slueCoeficientes.EditValue = 1
                     AltasLineasDetalle()
+                    If Not bAltaLineaOk Then Continue For
                     strsql = "UPDATE ConFacProveedores SET fecFechaInicio='" & .GetRowCellValue(row, "fecFechaInicio") & "', fecFechaFin='" & .GetRowCellValue(row, "fecFechaFin") & "', bolNegrita=" & CLng(.GetRowCellValue(row, "bolNegrita")) _
                   & ", bolItalica=" & CLng(.GetRowCellValue(row, "bolItalica")) _
                   & ", bolTachado=" & CLng(.GetRowCellValue(row, "bolTachado")) _
@@ -227,7 +228,7 @@ Partial Public Class frmFacturasProve
         frmDoc.CtlDocumentosVinculos.cmdIncluirVinculos.Appearance.BackColor = Color.LimeGreen
         frmDoc.CtlDocumentosVinculos.cmdIncluirVinculos.Appearance.ForeColor = Color.White
         frmDoc.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
-        frmDoc.CtlDocumentosVinculos.nCodCliPro = txtCodigo.EditValue
+        frmDoc.CtlDocumentosVinculos.nCodCliPro = objFunciones.QuitarNuloN(txtCodigo.EditValue)
         frmDoc.CtlDocumentosVinculos.sFiltro = " WHERE FacProveedores.strNumFactura='" & Replace(txtNumeroDoc, "'", "''") & "'"
         frmDoc.CtlDocumentosVinculos.FacturaC()
         frmDoc.CtlDocumentosVinculos.BandedGridView1.OptionsBehavior.Editable = False
@@ -280,6 +281,7 @@ Partial Public Class frmFacturasProve
                 txtNumero.Enabled = True
                 txtNumero.EditValue = 0
                 txtNumero.Focus()
+                frmdocs.Dispose()
                 Exit Sub
             End If
         End If
@@ -287,6 +289,7 @@ Partial Public Class frmFacturasProve
         If CInt(txtCodigo.EditValue) = 0 Then
             objMsgBoxVoz.Show("Seleccione un Proveedor.", False, False, False, "", "")
             slueNombre.Focus()
+            frmdocs.Dispose()
             Exit Sub
         End If
 
@@ -324,6 +327,7 @@ Partial Public Class frmFacturasProve
             MostrarDetalles()
             MostrarTotales()
         End If
+        frmdocs.Dispose()
 
     End Sub
 

@@ -136,6 +136,7 @@ Partial Public Class frmPresupuestosProve
                     ' A coefficient that does not resolve in the lookup falls back to 1.
                     If slueCoeficientes.Text = "" Then slueCoeficientes.EditValue = 1
                     AltasLineasDetalle()
+                    If Not bAltaLineaOk Then Continue For
                     ' The update targets nIdLineaUpdate, which must hold the id of the line
                     ' AltasLineasDetalle() has just added. Dates and font styling are copied from
                     ' the source row because the add only takes the text box values.
@@ -337,7 +338,7 @@ Partial Public Class frmPresupuestosProve
         frm.CtlDocumentosVinculos.cmdIncluirVinculos.Appearance.BackColor = Color.LimeGreen
         frm.CtlDocumentosVinculos.cmdIncluirVinculos.Appearance.ForeColor = Color.White
         frm.CtlDocumentosVinculos.sNumDoc = txtNumeroDoc
-        frm.CtlDocumentosVinculos.nCodCliPro = txtCodigo.EditValue
+        frm.CtlDocumentosVinculos.nCodCliPro = objFunciones.QuitarNuloN(txtCodigo.EditValue)
         ' The filter limits the linked-documents grid to this quote.
         frm.CtlDocumentosVinculos.sFiltro = " WHERE PreProveedores.strNumPresupuesto='" & Replace(txtNumeroDoc, "'", "''") & "'"
         frm.CtlDocumentosVinculos.InicializaRejillaPresupuestosC()

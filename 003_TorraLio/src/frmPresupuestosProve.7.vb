@@ -183,6 +183,10 @@ Partial Public Class frmPresupuestosProve
                         ' by the user is ignored.
                         txtNumero.EditValue = 0
                         txtNumero.EditValue = objFunciones.Contador("PRESUPUESTOSCOMPRAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                        If CInt(txtNumero.EditValue) = 0 Then
+                            bNoCerrar = False
+                            Exit Sub
+                        End If
 
                         txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
                         'Cambiamos el Nº del documento en todas las tablas que se guarda su nº de documento.
@@ -400,7 +404,7 @@ Partial Public Class frmPresupuestosProve
         ' The invoice button ends visible as soon as a row has a served quantity different from
         ' its ordered quantity. If every compared row matches, it ends hidden.
         For icount As Integer = 0 To iNumRows
-            If CSng(gridDetallesView.GetRowCellValue(icount, "numServidas")) <> CSng(gridDetallesView.GetRowCellValue(icount, "numCantidad")) Then
+            If CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(icount, "numServidas"))) <> CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(icount, "numCantidad"))) Then
                 cmdFacturarDoc.Visible = True
                 Exit For
             Else
