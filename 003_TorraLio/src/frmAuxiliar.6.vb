@@ -283,7 +283,7 @@ Partial Public Class frmAuxiliar
                 If dtDias.Rows.Count > 0 Then
 
                     drDias = dtDias.Rows(0)
-                    txtDiasCoef.EditValue = If(IsDBNull(drDias.Item("nDia")), 0, drDias.Item("nDia")) + 1
+                    txtDiasCoef.EditValue = objFunciones.QuitarNuloN(drDias.Item("nDia")) + 1
 
                 End If
 

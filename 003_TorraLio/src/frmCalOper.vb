@@ -224,12 +224,12 @@ Public Class frmCalOper
 
                 ' sNum starts as Nothing, which VB's = treats as equal to "", so the first row
                 ' seeds the header fields. Client and venue come from the LEFT JOINed CRM_Eventos
-                ' and may be DBNull, which ToString turns into "".
+                ' and may be DBNull, which QuitarNulo turns into "".
                 If sNum = "" Then
                     sNum = dsFila("strNumHojaRuta")
                     dFecha = dsFila("fecFechaDia")
-                    sCliente = dsFila("strNombreCliente").ToString()
-                    sLugar = dsFila("sLugar").ToString()
+                    sCliente = objFunciones.QuitarNulo(dsFila("strNombreCliente"))
+                    sLugar = objFunciones.QuitarNulo(dsFila("sLugar"))
                     lIdEvento = dsFila("numIdEvento")
                 End If
 
@@ -292,8 +292,8 @@ Public Class frmCalOper
                 If sNum = "" Then
                     sNum = dsFila("strNumHojaRuta")
                     dFecha = dsFila("fecFechaDia")
-                    sCliente = dsFila("strNombreCliente").ToString()
-                    sLugar = dsFila("sLugar").ToString()
+                    sCliente = objFunciones.QuitarNulo(dsFila("strNombreCliente"))
+                    sLugar = objFunciones.QuitarNulo(dsFila("sLugar"))
                     lIdEvento = dsFila("numIdEvento")
                 End If
 

@@ -293,9 +293,6 @@ Partial Public Class frmControlEventos
             SinOrdenCarga("")
             NavigationFrameMAIN.SelectedPageIndex = 0
         End If
-        If nIdEvento > 0 Then
-            NavigationFrameMAIN.SelectedPageIndex = 0
-        End If
 
     End Sub
     Private Sub AltaEvento()

@@ -165,7 +165,7 @@ Public Class frmImportarLineas
         sCampo = sCampo & "," & "'" & Replace(objFunciones.QuitarNulo(view.GetRowCellValue(row, "strSubGrupoRef")), "'", "''") & "'"
         sCamposD = sCamposD & "," & "bolLote"
         ' CLng turns True into -1 and False into 0. A null cell is written as 0.
-        sCampo = sCampo & "," & CLng(If(IsDBNull(view.GetRowCellValue(row, "bolLote")), 0, view.GetRowCellValue(row, "bolLote")))
+        sCampo = sCampo & "," & CLng(objFunciones.QuitarNuloN(view.GetRowCellValue(row, "bolLote")))
         sCamposD = sCamposD & "," & "strLote"
         sCampo = sCampo & "," & "'" & Replace(objFunciones.QuitarNulo(view.GetRowCellValue(row, "strLote")), "'", "''") & "'"
         sCamposD = sCamposD & "," & "nIdLoteCon"
