@@ -217,57 +217,59 @@ Public Class frmImprimirFacturas
             objMsgBoxVoz.Show("Seleccione al menos un documento", False, False, False, "", "")
         Else
             AbrirFrmEspere()
-            For i As Integer = 0 To grdFacturasView.RowCount
-                If grdFacturasView.GetRowCellValue(i, "bolSelected") = True Then
-                    nCodCli = grdFacturasView.GetRowCellValue(i, "numCdCliente")
-                    If slueFormatoFac.Text = "" Then
-                        sFormatoFactura = objFunciones.Vinculo("Clientes", sFormatoFactura, "numCdCliente", nCodCli, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
-                    Else
-                        sFormatoFactura = slueFormatoFac.Text
+            Try
+                For i As Integer = 0 To grdFacturasView.RowCount
+                    If grdFacturasView.GetRowCellValue(i, "bolSelected") = True Then
+                        nCodCli = grdFacturasView.GetRowCellValue(i, "numCdCliente")
+                        If slueFormatoFac.Text = "" Then
+                            sFormatoFactura = objFunciones.Vinculo("Clientes", sFormatoFactura, "numCdCliente", nCodCli, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+                        Else
+                            sFormatoFactura = slueFormatoFac.Text
+                        End If
+                        sNumFac = grdFacturasView.GetRowCellValue(i, sNomCampoTabla)
+
+                        rpt = objInformes.DameRpt(sFormatoFactura, sGrupoDoc, " WHERE " & sNomTabla & "." & sNomCampoTabla & "='" & sNumFac & "'", True)
+
+                        objInformes.struDatosEnvioEmail.nCodigoCliPro = grdFacturasView.GetRowCellValue(i, "numCdCliente")
+                        objInformes.struDatosEnvioEmail.sNumDoc = grdFacturasView.GetRowCellValue(i, sNomCampoTabla)
+                        objInformes.struDatosEnvioEmail.sTablaDoc = sNomTabla
+                        objInformes.struDatosEnvioEmail.bAlquiler = objFunciones.Vinculo(sNomTabla, "bolAlquiler", sNomCampoTabla, grdFacturasView.GetRowCellValue(i, sNomCampoTabla), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
+
+                        ' Must run before Enviar, which sends the Asunto and richEditMensaje text that
+                        ' Body builds.
+                        Asunto = ""
+                        Call Body(objInformes.struDatosEnvioEmail.sTablaDoc, objInformes.struDatosEnvioEmail.nCodigoCliPro, objInformes.struDatosEnvioEmail.sNumDoc, objInformes.struDatosEnvioEmail.bAlquiler)
+
+                        ' The file is named by document number alone, for example "F001.pdf", so
+                        ' exporting the same number again replaces the earlier file.
+                        Dim ruta As String = objConfiguracion.struConfiUsuarios.RutaPDF & "\" & sNumFac & ".pdf"
+
+                        rpt.ExportToPdf(ruta)
+
+                        Call Enviar(nCodCli, ruta)
+
+                        ' bolEnviado is set only when Enviar reports a delivered message. Single quotes
+                        ' in the number are doubled for the SQL literal.
+                        If bEmailEnviado Then objFunciones.ExecuteSql("UPDATE " & sNomTabla & " SET bolEnviado=1 WHERE " & sNomCampoTabla & "='" & Replace(sNumFac, "'", "''") & "'", False, Nothing)
                     End If
-                    sNumFac = grdFacturasView.GetRowCellValue(i, sNomCampoTabla)
-
-                    rpt = objInformes.DameRpt(sFormatoFactura, sGrupoDoc, " WHERE " & sNomTabla & "." & sNomCampoTabla & "='" & sNumFac & "'", True)
-
-                    objInformes.struDatosEnvioEmail.nCodigoCliPro = grdFacturasView.GetRowCellValue(i, "numCdCliente")
-                    objInformes.struDatosEnvioEmail.sNumDoc = grdFacturasView.GetRowCellValue(i, sNomCampoTabla)
-                    objInformes.struDatosEnvioEmail.sTablaDoc = sNomTabla
-                    objInformes.struDatosEnvioEmail.bAlquiler = objFunciones.Vinculo(sNomTabla, "bolAlquiler", sNomCampoTabla, grdFacturasView.GetRowCellValue(i, sNomCampoTabla), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
-
-                    ' Must run before Enviar, which sends the Asunto and richEditMensaje text that
-                    ' Body builds.
-                    Call Body(objInformes.struDatosEnvioEmail.sTablaDoc, objInformes.struDatosEnvioEmail.nCodigoCliPro, objInformes.struDatosEnvioEmail.sNumDoc, objInformes.struDatosEnvioEmail.bAlquiler)
-
-                    ' The file is named by document number alone, for example "F001.pdf", so
-                    ' exporting the same number again replaces the earlier file.
-                    Dim ruta As String = objConfiguracion.struConfiUsuarios.RutaPDF & "\" & sNumFac & ".pdf"
-
-                    rpt.ExportToPdf(ruta)
-
-                    objEnviarEmails.AdjuntarArchivo(ruta)
-
-                    Call Enviar(nCodCli)
-
-                    ' bolEnviado is set once Enviar returns, including when Enviar stops for a
-                    ' missing address or reports a failed delivery. Single quotes in the number
-                    ' are doubled for the SQL literal.
-                    objFunciones.ExecuteSql("UPDATE " & sNomTabla & " SET bolEnviado=1 WHERE " & sNomCampoTabla & "='" & Replace(sNumFac, "'", "''") & "'", False, Nothing)
-                End If
-            Next
-            CerrarFrmEspere()
+                Next
+            Finally
+                CerrarFrmEspere()
+            End Try
             objMsgBoxVoz.Show("Proceso realizado con éxito", False, False, False, "", "")
         End If
 
     End Sub
     ''' <summary>
     ''' A customer code of 0 sends nothing. A blank strEmail on the customer record shows a message
-    ''' and sends nothing.
+    ''' and sends nothing. The PDF is attached only when it is sent, so it never goes to the next customer.
     ''' </summary>
-    Private Sub Enviar(ByVal nCodCli As Long)
+    Private Sub Enviar(ByVal nCodCli As Long, ByVal sRuta As String)
 
         Dim sCuentaEmailDest As String
         Dim bRet As Boolean
 
+        bEmailEnviado = False
         If nCodCli = 0 Then Exit Sub
 
         Try
@@ -278,10 +280,13 @@ Public Class frmImprimirFacturas
                 Exit Sub
             End If
 
+            objEnviarEmails.AdjuntarArchivo(sRuta)
+
             ' If Body left " Nº F001 ", the subject becomes "Documentos:  Nº F001 ".
             Asunto = "Documentos: " & Asunto
 
             bRet = objEnviarEmails.EnvioEmails(sCuentaEmailDest, Asunto, richEditMensaje.Text, Nothing, Nothing, False, False)
+            bEmailEnviado = bRet
 
             If bRet = False Then
                 objMsgBoxVoz.Alerta("Fallo en la Entrega de la cuenta de E-mail: " & sCuentaEmailDest, Nothing)
@@ -299,6 +304,7 @@ Public Class frmImprimirFacturas
     ''' never placed on the form and only holds the message text.
     ''' </summary>
     Dim Asunto As String
+    Dim bEmailEnviado As Boolean
     Dim richEditMensaje As New DevExpress.XtraRichEdit.RichEditControl
     ''' <summary>
     ''' Reads the current user's rows from ConfiguracionUsuarios. For each row it appends to Asunto
@@ -436,7 +442,7 @@ Public Class frmImprimirFacturas
                                 ' "F001.pdf".
                                 rpt = objInformes.DameRpt(sFormatoFactura, sGrupoDoc, " WHERE " & sNomTabla & "." & sNomCampoTabla & "='" & grdFacturasView.GetRowCellValue(i, sNomCampoTabla) & "'", True)
                                 rpt.ExportToPdf(sRuta & "\" & grdFacturasView.GetRowCellValue(i, sNomCampoTabla) & ".pdf")
-                            Case 2
+                            Case 2, 3
                                 ' Delivery notes are prefixed with the invoice number found in
                                 ' ConFacClientes. For example, invoice F001 and note A001 give
                                 ' "F001 - A001.pdf".
@@ -455,7 +461,7 @@ Public Class frmImprimirFacturas
 
     End Sub
     ''' <summary>
-    ''' Returns the folder chosen in the dialog.
+    ''' Returns the folder chosen in the dialog, or RutaPDF when the dialog is cancelled.
     ''' </summary>
     Private Function DameRuta() As String
 
@@ -464,7 +470,7 @@ Public Class frmImprimirFacturas
         If iFolderBrowser.ShowDialog() = Windows.Forms.DialogResult.OK Then
             DameRuta = iFolderBrowser.SelectedPath
         Else
-
+            DameRuta = objConfiguracion.struConfiUsuarios.RutaPDF
         End If
 
     End Function
