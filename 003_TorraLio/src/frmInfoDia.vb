@@ -78,9 +78,9 @@ Public Class frmInfoDia
         GridInfoDiaView.Columns.Add(strHora)
         GridInfoDiaView.Columns("strHora").Caption = "Hora"
 
-        ' This is the only numeric column, stored as Single. RowCellStyle colours it and
+        ' This is the only numeric column, stored as Decimal. RowCellStyle colours it and
         ' crearDataSource sums it per group.
-        dtTablas.Columns.Add("numBaseImpo", GetType(System.Single))
+        dtTablas.Columns.Add("numBaseImpo", GetType(System.Decimal))
         Dim numBaseImpo As GridColumn = GridInfoDiaView.Columns.AddVisible("numBaseImpo")
         numBaseImpo.UnboundType = DevExpress.Data.UnboundColumnType.Decimal
         GridInfoDiaView.Columns("numBaseImpo").Width = 130
@@ -160,7 +160,7 @@ Public Class frmInfoDia
         If dttPCli.Rows.Count > 0 Then
             For Each dtrPCli In dttPCli.Rows
                 If IsDate(dtrPCli("Hora")) Then
-                    strHora = Format(dtrPCli("Hora"), "hh:mm:ss")
+                    strHora = Format(dtrPCli("Hora"), "HH:mm:ss")
                 Else
                     strHora = ""
                 End If
@@ -179,7 +179,7 @@ Public Class frmInfoDia
         If dttPedCli.Rows.Count > 0 Then
             For Each dtrPedCli In dttPedCli.Rows
                 If IsDate(dtrPedCli("Hora")) Then
-                    strHora = Format(dtrPedCli("Hora"), "hh:mm:ss")
+                    strHora = Format(dtrPedCli("Hora"), "HH:mm:ss")
                 Else
                     strHora = ""
                 End If
@@ -196,7 +196,7 @@ Public Class frmInfoDia
         If dttAlbCli.Rows.Count > 0 Then
             For Each dtrAlbCli In dttAlbCli.Rows
                 If IsDate(dtrAlbCli("Hora")) Then
-                    strHora = Format(dtrAlbCli("Hora"), "hh:mm:ss")
+                    strHora = Format(dtrAlbCli("Hora"), "HH:mm:ss")
                 Else
                     strHora = ""
                 End If
@@ -212,7 +212,7 @@ Public Class frmInfoDia
         If dttFacCli.Rows.Count > 0 Then
             For Each dtrFacCli In dttFacCli.Rows
                 If IsDate(dtrFacCli("Hora")) Then
-                    strHora = Format(dtrFacCli("Hora"), "hh:mm:ss")
+                    strHora = Format(dtrFacCli("Hora"), "HH:mm:ss")
                 Else
                     strHora = ""
                 End If
@@ -228,7 +228,7 @@ Public Class frmInfoDia
         If dttPProv.Rows.Count > 0 Then
             For Each dtrPProv In dttPProv.Rows
                 If IsDate(dtrPProv("Hora")) Then
-                    strHora = Format(dtrPProv("Hora"), "hh:mm:ss")
+                    strHora = Format(dtrPProv("Hora"), "HH:mm:ss")
                 Else
                     strHora = ""
                 End If
@@ -245,7 +245,7 @@ Public Class frmInfoDia
         If dttPedProv.Rows.Count > 0 Then
             For Each dtrPedProv In dttPedProv.Rows
                 If IsDate(dtrPedProv("Hora")) Then
-                    strHora = Format(dtrPedProv("Hora"), "hh:mm:ss")
+                    strHora = Format(dtrPedProv("Hora"), "HH:mm:ss")
                 Else
                     strHora = ""
                 End If
@@ -262,7 +262,7 @@ Public Class frmInfoDia
         If dttAlbProv.Rows.Count > 0 Then
             For Each dtrAlbProv In dttAlbProv.Rows
                 If IsDate(dtrAlbProv("Hora")) Then
-                    strHora = Format(dtrAlbProv("Hora"), "hh:mm:ss")
+                    strHora = Format(dtrAlbProv("Hora"), "HH:mm:ss")
                 Else
                     strHora = ""
                 End If
@@ -278,7 +278,7 @@ Public Class frmInfoDia
         If dttFacProv.Rows.Count > 0 Then
             For Each dtrFacProv In dttFacProv.Rows
                 If IsDate(dtrFacProv("Hora")) Then
-                    strHora = Format(dtrFacProv("Hora"), "hh:mm:ss")
+                    strHora = Format(dtrFacProv("Hora"), "HH:mm:ss")
                 Else
                     strHora = ""
                 End If
@@ -311,8 +311,8 @@ Public Class frmInfoDia
                 ' bolCobro splits one cash table into two groups: true becomes "Cobros", anything
                 ' else becomes "Pagos".
                 If dtrFacCaja("bolCobro") = True Then
-                    ' Only eight values are passed here, so Notas stays null for receipts.
-                    dtTablas.Rows.Add("Cobros", dtrFacCaja("strNumRecibo"), dtrFacCaja("strNombre"), Format(dtrFacCaja("fecFechaCaja"), "dd/MM/yyyy"), dtrFacCaja("strConcepto"), dtrFacCaja("strOperario"), "", dtrFacCaja("numImporte"))
+                    ' Receipts carry their notes in the Notas column, as payments do.
+                    dtTablas.Rows.Add("Cobros", dtrFacCaja("strNumRecibo"), dtrFacCaja("strNombre"), Format(dtrFacCaja("fecFechaCaja"), "dd/MM/yyyy"), dtrFacCaja("strConcepto"), dtrFacCaja("strOperario"), "", dtrFacCaja("numImporte"), dtrFacCaja("strNotas"))
                 Else
                     dtTablas.Rows.Add("Pagos", dtrFacCaja("strNumRecibo"), dtrFacCaja("strNombre"), Format(dtrFacCaja("fecFechaCaja"), "dd/MM/yyyy"), dtrFacCaja("strConcepto"), dtrFacCaja("strOperario"), "", dtrFacCaja("numImporte"), dtrFacCaja("strNotas"))
                 End If
@@ -332,7 +332,7 @@ Public Class frmInfoDia
                 ' Operario column.
                 strUsuarioEvento = objFunciones.Vinculo("ConfiguracionUsuarios", "strUsuario", "numIdUsuario", dtrEventos("numIdUsuario"), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 ' The event place goes into Nombre and the client name into Evento. "0" becomes
-                ' Single 0, which RowCellStyle paints invisible.
+                ' Decimal 0, which RowCellStyle paints invisible.
                 dtTablas.Rows.Add("Eventos CRM", dtrEventos("numID"), dtrEventos("sLugar"), Format(dtrEventos("fFechaEvento"), "dd/MM/yyyy"), dtrEventos("strNombreCliente"), strUsuarioEvento, "", "0", dtrEventos("strObserva"))
             Next
         End If
