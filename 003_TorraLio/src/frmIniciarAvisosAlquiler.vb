@@ -117,6 +117,7 @@ Public Class frmIniciarAvisosAlquiler
       If dtTbl.Rows.Count > 0 Then
          lblInfo.Text = "Analizando Pedidos..."
          Application.DoEvents()
+         pbcDocus.Position = 0
          pbcDocus.Properties.Maximum = dtTbl.Rows.Count
          Dim drTrabajo As DataRow = dtTbl.Rows(0)
          For Each drTrabajo In dtTbl.Rows
@@ -149,6 +150,7 @@ Public Class frmIniciarAvisosAlquiler
          If dtTbl.Rows.Count > 0 Then
             lblInfo.Text = "Analizando Pedidos..."
             Application.DoEvents()
+            pbcDocus.Position = 0
             pbcDocus.Properties.Maximum = dtTbl.Rows.Count
             Dim drTrabajo As DataRow = dtTbl.Rows(0)
             For Each drTrabajo In dtTbl.Rows
@@ -170,6 +172,7 @@ Public Class frmIniciarAvisosAlquiler
          If dtTbl.Rows.Count > 0 Then
             lblInfo.Text = "Analizando Albaranes..."
             Application.DoEvents()
+            pbcDocus.Position = 0
             pbcDocus.Properties.Maximum = dtTbl.Rows.Count
             Dim drTrabajo As DataRow = dtTbl.Rows(0)
             For Each drTrabajo In dtTbl.Rows
@@ -187,6 +190,7 @@ Public Class frmIniciarAvisosAlquiler
       If dtTbl.Rows.Count > 0 Then
          lblInfo.Text = "Analizando Pedidos de Proveedores..."
          Application.DoEvents()
+         pbcDocus.Position = 0
          pbcDocus.Properties.Maximum = dtTbl.Rows.Count
          Dim drTrabajo As DataRow = dtTbl.Rows(0)
          For Each drTrabajo In dtTbl.Rows
@@ -202,6 +206,7 @@ Public Class frmIniciarAvisosAlquiler
       If dtTbl.Rows.Count > 0 Then
          lblInfo.Text = "Analizando Albaranes de Proveedores..."
          Application.DoEvents()
+         pbcDocus.Position = 0
          pbcDocus.Properties.Maximum = dtTbl.Rows.Count
          Dim drTrabajo As DataRow = dtTbl.Rows(0)
          For Each drTrabajo In dtTbl.Rows
@@ -216,6 +221,7 @@ Public Class frmIniciarAvisosAlquiler
       If dtTbl.Rows.Count > 0 Then
          lblInfo.Text = "Analizando Fechas de Recogida de Pedidos de Compra..."
          Application.DoEvents()
+         pbcDocus.Position = 0
          pbcDocus.Properties.Maximum = dtTbl.Rows.Count
          Dim drTrabajo As DataRow = dtTbl.Rows(0)
          For Each drTrabajo In dtTbl.Rows
@@ -230,6 +236,7 @@ Public Class frmIniciarAvisosAlquiler
       If dtTbl.Rows.Count > 0 Then
          lblInfo.Text = "Analizando Fechas de Recogida de Pedidos de Compra..."
          Application.DoEvents()
+         pbcDocus.Position = 0
          pbcDocus.Properties.Maximum = dtTbl.Rows.Count
          Dim drTrabajo As DataRow = dtTbl.Rows(0)
          For Each drTrabajo In dtTbl.Rows
