@@ -166,9 +166,9 @@ Public Class frmIntercambioAlma
         strValores = strValores & (",'" & dHoraActual & "'")
         'Cantidad
         strCampos = strCampos & (",numCantidad")
-        ' The saved quantity is whatever txtCantidad holds at this point, including a value left
-        ' from an earlier entry. Only 0 becomes 1, and the editor keeps that 1.
-        If txtCantidad.EditValue = 0 Then
+        ' A quantity move saves whatever txtCantidad holds at this point. A whole-code move or a
+        ' value of 0 becomes 1, and the editor keeps that 1.
+        If txtCantidad.EditValue = 0 Or bolConfirCantLaser = False Then
             txtCantidad.EditValue = 1
         End If
         strValores = strValores & (",") & txtCantidad.EditValue
@@ -312,6 +312,7 @@ Public Class frmIntercambioAlma
 
     Private Sub cmdTraspasar_Click(sender As Object, e As EventArgs) Handles cmdTraspasar.Click
         Dim q As MsgBoxResult, strSql As String, dt As DataTable, dr As DataRow
+        Dim bPendientes As Boolean = False
         ' The list is printed before the second question, so it can be printed and the transfer
         ' still cancelled.
         q = objMsgBoxVoz.Show("¿Desea Comenzar un Nuevo Traspaso de Códigos de Barras? NOTA: Se Eliminará el Actúal. Primero saldrá la opción de IMPRIMIR", False, True, False, "", "")
@@ -330,12 +331,16 @@ Public Class frmIntercambioAlma
         If dt.Rows.Count > 0 Then
             dr = dt.Rows(0)
             For Each dr In dt.Rows()
+                Dim bAplicar As Boolean = False
                 ' Whole-code rows reassign the EAN row to the destination. The update only matches
                 ' while that EAN is still in the origin warehouse.
                 If dr("bolConfirCantLaser") = False Then
                     ' Trae todos estos Eans con referencia en el Destino 
-                    strSql = "UPDATE Articulos_Ean SET numCdAlmacen=" & dr("numDestino") & "  WHERE strEan='" & Replace(dr("strEan").ToString(), "'", "''") & "' AND numCdAlmacen=" & dr("numOrigen")
-                    objFunciones.ExecuteSql(strSql, False, Nothing)
+                    If objFunciones.ConsultarSql("SELECT strEan FROM Articulos_Ean WHERE strEan=@p0 AND numCdAlmacen=@p1", dr("strEan"), dr("numOrigen")).Rows.Count > 0 Then
+                        strSql = "UPDATE Articulos_Ean SET numCdAlmacen=" & dr("numDestino") & "  WHERE strEan='" & Replace(dr("strEan").ToString(), "'", "''") & "' AND numCdAlmacen=" & dr("numOrigen")
+                        objFunciones.ExecuteSql(strSql, False, Nothing)
+                        bAplicar = True
+                    End If
                 Else
                     ' Sumar la Cantidad en el Almacen Destino y restar al Origen
                     strSql = "SELECT strEan FROM Articulos_Ean WHERE strReferencia='" & Replace(dr("strReferencia").ToString(), "'", "''") & "' AND numCdAlmacen=" & dr("numDestino")
@@ -349,19 +354,25 @@ Public Class frmIntercambioAlma
                         ' Resta al Almacen de Origen
                         strSql = "UPDATE Articulos_Ean SET numStock=numStock-(" & dr("numCantidad") & ")  WHERE strEan='" & Replace(dr("strEan").ToString(), "'", "''") & "' AND numCdAlmacen=" & dr("numOrigen")
                         objFunciones.ExecuteSql(strSql, False, Nothing)
+                        bAplicar = True
                     End If
                 End If
-                ' Restar a la Tabla Almacen Total del Origen 
-                strSql = "UPDATE Almacen" & dr("numOrigen") & " SET numStock=numStock-(" & dr("numCantidad") & "),nDisponibleEans=nDisponibleEans-(" & dr("numCantidad") & ")  WHERE IdArticulo='" & Replace(dr("strReferencia").ToString(), "'", "''") & "'"
-                objFunciones.ExecuteSql(strSql, False, Nothing)
-                ' Sumar a la Tabla Almacen Total del Destino
-                strSql = "UPDATE Almacen" & dr("numDestino") & " SET numStock=numStock+(" & dr("numCantidad") & "), nDisponibleEans=nDisponibleEans+(" & dr("numCantidad") & ")  WHERE IdArticulo='" & Replace(dr("strReferencia").ToString(), "'", "''") & "'"
-                objFunciones.ExecuteSql(strSql, False, Nothing)
+                If bAplicar Then
+                    ' Restar a la Tabla Almacen Total del Origen 
+                    strSql = "UPDATE Almacen" & dr("numOrigen") & " SET numStock=numStock-(" & dr("numCantidad") & "),nDisponibleEans=nDisponibleEans-(" & dr("numCantidad") & ")  WHERE IdArticulo='" & Replace(dr("strReferencia").ToString(), "'", "''") & "'"
+                    objFunciones.ExecuteSql(strSql, False, Nothing)
+                    ' Sumar a la Tabla Almacen Total del Destino
+                    strSql = "UPDATE Almacen" & dr("numDestino") & " SET numStock=numStock+(" & dr("numCantidad") & "), nDisponibleEans=nDisponibleEans+(" & dr("numCantidad") & ")  WHERE IdArticulo='" & Replace(dr("strReferencia").ToString(), "'", "''") & "'"
+                    objFunciones.ExecuteSql(strSql, False, Nothing)
+                    objFunciones.EjecutarSqlParam("DELETE FROM TraspasoAlmacenes_Info WHERE numID=@p0", dr("numID"))
+                Else
+                    bPendientes = True
+                End If
             Next
         End If
-        ' All pending rows are deleted after the loop, whether or not each update matched a row.
+        ' Each applied row is deleted in the loop; the rest are deleted here unless some could not be applied.
         strSql = "DELETE FROM TraspasoAlmacenes_Info WHERE nIdUsuario=" & objFunciones.UsuarioNum
-        objFunciones.ExecuteSql(strSql, False, Nothing)
+        If Not bPendientes Then objFunciones.ExecuteSql(strSql, False, Nothing)
 
         CargarRejilla()
         lstAvisosAuto.Items.Clear()
