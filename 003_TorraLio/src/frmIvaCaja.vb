@@ -66,12 +66,12 @@ Public Class frmIvaCaja
         End If
 
         AbrirFrmEspere()
-        ' nIVA is the VAT inside the collected amount at a 21% rate. For example, 121.00 collected
-        ' gives 121 - 121/1.21 = 21.00. Rows that are exempt or carry no invoice VAT are set to
-        ' zero after loading.
+        ' nIVA is the VAT inside the collected amount at the invoice's VAT to base ratio. For example,
+        ' 121.00 collected on a 21% invoice gives 121 - 121/1.21 = 21.00. Rows that are exempt or carry
+        ' no invoice VAT are set to zero after loading.
         sSql = "SELECT CajaMovi.numID, CajaMovi.numIdCaja, CajaMovi.strCdCaja, CajaMovi.fecFechaCaja, VtosClientes.strNumRecibo, " &
                "FacClientes.strNumFactura, FacClientes.fecFecha, FacClientes.numCdCliente, FacClientes.strNomCliente, FacClientes.numTotalImporte, FacClientes.numTotalIva, " &
-               "FacClientes.numTotalFactura, FacClientes.strRegiIva, CajaMovi.numImporte, CajaMovi.strFormaPago, CajaMovi.numImporte-(CajaMovi.numImporte/1.21) AS nIVA, " &
+               "FacClientes.numTotalFactura, FacClientes.strRegiIva, CajaMovi.numImporte, CajaMovi.strFormaPago, CajaMovi.numImporte-(CajaMovi.numImporte/(1+FacClientes.numTotalIva/NULLIF(FacClientes.numTotalImporte,0))) AS nIVA, " &
                "FacClientes.strNifCif  " &
                "FROM CajaMovi INNER JOIN" & vbCrLf &
                "          VtosClientes ON CajaMovi.strNumRecibo = VtosClientes.strNumRecibo INNER JOIN " &
@@ -149,7 +149,7 @@ Public Class frmIvaCaja
 
         ' The computed VAT is zeroed for invoices in the "Exento" regime and for invoices whose
         ' total VAT is 0. This keeps the nIVA footer limited to taxed collections.
-        For iLinea = 0 To grdMovimientosView.RowCount
+        For iLinea = 0 To grdMovimientosView.RowCount - 1
             If grdMovimientosView.GetRowCellValue(iLinea, "strRegiIva") = "Exento" Then
                 grdMovimientosView.SetRowCellValue(iLinea, "nIVA", 0)
             End If
@@ -334,8 +334,8 @@ Public Class frmIvaCaja
     Private Function Compras(Sql As String) As DataTable
         Dim dtTotalCajaMovi As DataTable
         Dim rwrImporte, rwrSuma As DataRow
-        ' Single precision: values are kept to about 7 significant digits.
-        Dim numIva As Single
+        ' Double precision: values are kept to about 15 significant digits.
+        Dim numIva As Double
 
         dtCompras.Clear()
         dtTotalCajaMovi = objFunciones.LlenarDataTable(Sql, False, Nothing)
@@ -373,6 +373,12 @@ Public Class frmIvaCaja
                         End If
                     Case 0
                         numIva = 0
+                    Case Else
+                        If rwrSuma("numImporteIrpf") = 0 Then
+                            numIva = rwrSuma("numImporte") - (rwrSuma("numImporte") / (1 + rwrSuma("Iva1") / 100))
+                        Else
+                            numIva = rwrSuma("numTotalIva")
+                        End If
                 End Select
 
                 ' Values are positional and follow the column order defined in Load.
