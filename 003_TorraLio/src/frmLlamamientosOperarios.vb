@@ -113,37 +113,40 @@ Public Class frmLlamamientosOperarios
 
         objFunciones.ExecuteSql("DELETE FROM Operarios_Llamamientos", False, Nothing)
         AbrirFrmEspere()
-        Dim bSended As Boolean
-        For nRw As Integer = 0 To grdOperariosView.RowCount
+        Try
+            Dim bSended As Boolean
+            For nRw As Integer = 0 To grdOperariosView.RowCount
 
-            If grdOperariosView.GetRowCellValue(nRw, "bolSelected") = True Then
-                InsertarRegistro(grdOperariosView.GetRowCellValue(nRw, "numCodigo"),
-                                 grdOperariosView.GetRowCellValue(nRw, "strNombre") & " " &
-                                 grdOperariosView.GetRowCellValue(nRw, "strApellidos"), grdOperariosView.GetRowCellValue(nRw, "strNif"), grdOperariosView.GetRowCellValue(nRw, "strSS"))
+                If grdOperariosView.GetRowCellValue(nRw, "bolSelected") = True Then
+                    InsertarRegistro(grdOperariosView.GetRowCellValue(nRw, "numCodigo"),
+                                     grdOperariosView.GetRowCellValue(nRw, "strNombre") & " " &
+                                     grdOperariosView.GetRowCellValue(nRw, "strApellidos"), grdOperariosView.GetRowCellValue(nRw, "strNif"), grdOperariosView.GetRowCellValue(nRw, "strSS"))
 
-                sCuenta = slueFormatos.Text
+                    sCuenta = slueFormatos.Text
 
-                RptImprimir = objInformes.DameRpt(sCuenta, "Llamamientos", " WHERE Operarios_Llamamientos.numID=" & IdLinea, True)
+                    RptImprimir = objInformes.DameRpt(sCuenta, "Llamamientos", " WHERE Operarios_Llamamientos.numID=" & IdLinea, True)
 
-                Dim strPathPdf As String = objConfiguracion.struConfiUsuarios.RutaPDF & "\" & grdOperariosView.GetRowCellValue(nRw, "numCodigo") & ".pdf"
-                RptImprimir.ExportToPdf(strPathPdf, Nothing)
+                    Dim strPathPdf As String = objConfiguracion.struConfiUsuarios.RutaPDF & "\" & grdOperariosView.GetRowCellValue(nRw, "numCodigo") & ".pdf"
+                    RptImprimir.ExportToPdf(strPathPdf, Nothing)
 
-                Asunto = "Llamamiento: "
+                    Asunto = "Llamamiento: "
 
-                richEditMensaje.Text = "Hola " & grdOperariosView.GetRowCellValue(nRw, "strNombre") & " " &
-                                        grdOperariosView.GetRowCellValue(nRw, "strApellidos") & "," & vbNewLine & vbNewLine &
-                                        txtBody.Text
-                objEnviarEmails.AdjuntarArchivo(strPathPdf)
+                    richEditMensaje.Text = "Hola " & grdOperariosView.GetRowCellValue(nRw, "strNombre") & " " &
+                                            grdOperariosView.GetRowCellValue(nRw, "strApellidos") & "," & vbNewLine & vbNewLine &
+                                            txtBody.Text
+                    objEnviarEmails.AdjuntarArchivo(strPathPdf)
 
-                bSended = objEnviarEmails.EnvioEmails(grdOperariosView.GetRowCellValue(nRw, "strEmail"), Asunto, richEditMensaje.Text, Nothing, Nothing, False, False)
+                    bSended = objEnviarEmails.EnvioEmails(grdOperariosView.GetRowCellValue(nRw, "strEmail"), Asunto, richEditMensaje.Text, Nothing, Nothing, False, False)
 
-                If bSended = False Then
-                    objMsgBoxVoz.Alerta("Fallo en la Entrega de la cuenta de E-mail: " & grdOperariosView.GetRowCellValue(nRw, "strEmail"), Nothing)
+                    If bSended = False Then
+                        objMsgBoxVoz.Alerta("Fallo en la Entrega de la cuenta de E-mail: " & grdOperariosView.GetRowCellValue(nRw, "strEmail"), Nothing)
+                    End If
+
                 End If
-
-            End If
-        Next
+            Next
+        Finally
         CerrarFrmEspere()
+        End Try
     End Sub
 
     Private Sub InsertarRegistro(ByVal nCodigo As Long, ByVal sNombre As String, ByVal strCif As String, ByVal strSS As String)
