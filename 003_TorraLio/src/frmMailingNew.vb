@@ -7,6 +7,7 @@ Public Class frmMailingNew
     Dim Asunto As String
     Dim edtAdjunto As String
     Dim m_arAttachment As New ArrayList 'Create nested ArrayList.
+    Dim bolEnvioOk As Boolean
 
     Public sCliPro As String
     Public GridCheckGroup As Funciones.GridCheckMarksSelection
@@ -61,7 +62,7 @@ Public Class frmMailingNew
         sDatosGrid(2, 3) = "Texto"
 
         sDatosGrid(3, 0) = "Domicilio"
-        sDatosGrid(3, 1) = "strDomici"
+        sDatosGrid(3, 1) = "strDireccion"
         sDatosGrid(3, 2) = "95"
         sDatosGrid(3, 3) = "Texto"
 
@@ -71,12 +72,12 @@ Public Class frmMailingNew
         sDatosGrid(4, 3) = "Texto"
 
         sDatosGrid(5, 0) = "Población"
-        sDatosGrid(5, 1) = "strPoblaci"
+        sDatosGrid(5, 1) = "strPoblacion"
         sDatosGrid(5, 2) = "95"
         sDatosGrid(5, 3) = "Texto"
 
         sDatosGrid(6, 0) = "Provincia"
-        sDatosGrid(6, 1) = "strProvinc"
+        sDatosGrid(6, 1) = "strProvincia"
         sDatosGrid(6, 2) = "95"
         sDatosGrid(6, 3) = "Texto"
 
@@ -105,7 +106,7 @@ Public Class frmMailingNew
         Dim sSQL As String
         Dim sDatosGrid(,) As String
 
-        sSQL = "SELECT numCdRepresentante, strNombre, strContacto, strNif, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strEmail FROM Representantes WHERE strEmail<>'' ORDER BY strNombre"
+        sSQL = "SELECT numCdRepresentante, strNombre, strContacto, strNif, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strMovil, strEmail FROM Representantes WHERE strEmail<>'' ORDER BY strNombre"
 
         ReDim sDatosGrid(10, 3)
         sDatosGrid(0, 0) = "Código"         'Nombre Columna en Grid
@@ -240,7 +241,7 @@ Public Class frmMailingNew
         Dim sSQL As String
         Dim sDatosGrid(,) As String
 
-        sSQL = "SELECT numCdCliente, strNombre, strContacto, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strEmail, strNotas, numCdRepresentante, numCdZona, numCdTipoCliente, numCdClasifica FROM Clientes WHERE strEmail<>'' ORDER BY strNombre"
+        sSQL = "SELECT numCdCliente, strNombre, strContacto, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strMovil, strEmail, strNotas, numCdRepresentante, numCdZona, numCdTipoCliente, numCdClasifica FROM Clientes WHERE strEmail<>'' ORDER BY strNombre"
 
         ReDim sDatosGrid(15, 3)
         sDatosGrid(0, 0) = "Código"         'Nombre Columna en Grid
@@ -385,7 +386,7 @@ Public Class frmMailingNew
         Dim sSQL As String
         Dim sDatosGrid(,) As String
 
-        sSQL = "SELECT numCdProveedor, strNombre, strContacto, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strEmail, strNotas  FROM Proveedores WHERE strEmail<>'' ORDER BY strNombre"
+        sSQL = "SELECT numCdProveedor, strNombre, strContacto, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strMovil, strEmail, strNotas  FROM Proveedores WHERE strEmail<>'' ORDER BY strNombre"
 
         ReDim sDatosGrid(11, 3)
         sDatosGrid(0, 0) = "Código"         'Nombre Columna en Grid
@@ -530,7 +531,7 @@ Public Class frmMailingNew
             Dim sPath As String = objConfiguracion.struConfiUsuarios.RutaPDF & "\" & "Documento" & ".pdf"
 
             CtlProcesadorTexto1.RichEditControl1.ExportToPdf(sPath)
-            ListBoxControl1.Items.Add(sPath)
+            If Not ListBoxControl1.Items.Contains(sPath) Then ListBoxControl1.Items.Add(sPath)
         End If
 
         ' Unchecked means the recipients come from the ticked grid rows. Checked means only the
@@ -549,8 +550,8 @@ Public Class frmMailingNew
             EnviaEmail(sCorreo)
         End If
 
-        ' Shown once EnviaEmail returns, including after a delivery alert.
-        objMsgBoxVoz.Show("Proceso realizado con éxito", False, False, False, "", "")
+        ' Shown once EnviaEmail returns, only when the send succeeded.
+        If bolEnvioOk Then objMsgBoxVoz.Show("Proceso realizado con éxito", False, False, False, "", "")
 
     End Sub
 
@@ -613,10 +614,11 @@ Public Class frmMailingNew
         Next
         objEnviarEmails.UtilizarClaseExport = True
 
-        ' A False result raises an alert that names the text in txtTo.
+        ' A False result raises an alert that names the main recipient.
         bolExiste = objEnviarEmails.EnvioEmails(sEmail, sAsunto, richEditMensaje.RichEditControl1.Text, lstBCC, richEditMensaje, False, True)
+        bolEnvioOk = bolExiste
         If bolExiste = False Then
-            objMsgBoxVoz.Alerta("Fallo en la Entrega de la cuenta de E-mail: " & txtTo.Text, Nothing)
+            objMsgBoxVoz.Alerta("Fallo en la Entrega de la cuenta de E-mail: " & sEmail, Nothing)
 
         End If
 
