@@ -194,9 +194,13 @@ Partial Public Class frmMod303
         If Me.txtAño.EditValue > Year Then
             Me.txtAño.EditValue = DateAndTime.Year(Now)
         End If
-        ' Sales are reloaded every time the year field loses focus, even when the year has not
-        ' changed.
-        Ventas()
+        ' The data for the selected view is reloaded every time the year field loses focus, even
+        ' when the year has not changed.
+        If Me.nbCompras.Appearance.BackColor = Color.Gold Then
+            Compras()
+        Else
+            Ventas()
+        End If
     End Sub
 
 
