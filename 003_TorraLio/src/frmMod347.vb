@@ -80,7 +80,7 @@ Public Class frmMod347
 
     End Sub
     Private Sub DesglosarTR()
-        Dim lTRIMESTRE As Single, dt As DataTable, dr As DataRow
+        Dim lTRIMESTRE As Decimal, dt As DataTable, dr As DataRow
         Dim lSql As String
         Dim dTRIMESTRE As DataTable, dDatos As DataRow
         Dim dTRIMESTRE_ As DataTable, dDatos_ As DataRow
@@ -177,7 +177,7 @@ Public Class frmMod347
         Dim sAño As String
         Dim dFacturacion As DataTable
         Dim dClientes As DataTable, dDatos_Clientes As DataRow
-        Dim lTOTAL As Single
+        Dim lTOTAL As Decimal
 
         iTipoFecha = 0
         sOperacion = "DELETE FROM Modelo347"
@@ -257,7 +257,7 @@ Public Class frmMod347
         Dim sAño As String
         Dim dFacturacion As DataTable
         Dim dProveedores As DataTable, dDatos_Proveedores As DataRow
-        Dim lTOTAL As Single
+        Dim lTOTAL As Decimal
 
         iTipoFecha = 0
         sOperacion = "DELETE FROM Modelo347"
