@@ -217,7 +217,7 @@ Public Class frmModeloRegistroFac
         Me.grdRelacionFacturasView.OptionsBehavior.Editable = True
 
         For Each oColumn As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn In Me.grdRelacionFacturasView.Columns
-            If oColumn.FieldName <> "numRiNo" Or oColumn.FieldName <> "numID" Then
+            If oColumn.FieldName <> "numRiNo" AndAlso oColumn.FieldName <> "numID" Then
                 oColumn.OptionsColumn.AllowEdit = True
             Else
                 oColumn.Visible = False
