@@ -152,7 +152,11 @@ Public Class frmMostrarIncidencias
         If iRes = vbNo Then
             Exit Sub
         End If
-        My.Computer.Clipboard.SetText(grdIncidenciasView.GetFocusedRowCellValue("strDatos"))
+        Dim sTexto As String = Convert.ToString(grdIncidenciasView.GetFocusedRowCellValue("strDatos"))
+        If sTexto = "" Then
+            Exit Sub
+        End If
+        My.Computer.Clipboard.SetText(sTexto)
     End Sub
 
     Private Sub grdIncidenciasView_RowCellStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles grdIncidenciasView.RowCellStyle
