@@ -215,7 +215,7 @@ Partial Class frmOperarios
         Me.chkTorista.Size = New System.Drawing.Size(125, 25)
         Me.chkTorista.TabIndex = 2668
         Me.chkTorista.Tag = "bolTorista"
-        Me.chkTorista.ToolTipTitle = "Turista"
+        Me.chkTorista.ToolTipTitle = "Torista"
         '
         'txtDomicilio
         '
