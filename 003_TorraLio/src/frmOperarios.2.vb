@@ -305,6 +305,8 @@ Partial Public Class frmOperarios
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
 
+        txtCodigo.Enabled = True
+
         EnciendeBotonesBarra(False)
 
         ComprobarControlesObligados(True)
