@@ -215,6 +215,8 @@ Partial Public Class frmOperarios
 
         Dim intResp As MsgBoxResult
 
+        If grdMuestrasView.RowCount = 0 Then Exit Sub
+
         If e.KeyCode = Keys.Delete Then
             intResp = objMsgBoxVoz.Show("¿Desea Eliminar la Muestra Entregada al Comercial?", False, True, False, "", "")
             If intResp = vbYes Then
