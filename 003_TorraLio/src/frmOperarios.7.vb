@@ -234,11 +234,11 @@ Partial Public Class frmOperarios
 
             ' The recalculation covers every row with the same route sheet number and worker, not
             ' only the edited row.
-            sContenidoSql = "UPDATE CRM_GastosEvento SET numTotalNomina= numImporteIRPF+numImporteTC1+numGastos, numTotIrpfTc1=numImporteIRPF+numImporteTC1 WHERE strNumHojaRuta =@strNumHojaRuta AND numCdOperario=@numCdOperario"
+            sContenidoSql = "UPDATE CRM_GastosEvento SET numTotalNomina= numImporteIRPF+numImporteTC1+numGastos, numTotIrpfTc1=numImporteIRPF+numImporteTC1 WHERE ISNULL(strNumHojaRuta,'') =@strNumHojaRuta AND numCdOperario=@numCdOperario"
             Using conn As New SqlConnection(sConexionString)
                 Using comm As New SqlCommand(sContenidoSql, conn)
-                    ' Convert.ToString turns a null route sheet number into "", so only rows
-                    ' holding an empty string match, not rows holding NULL.
+                    ' Convert.ToString turns a null route sheet number into "", and ISNULL treats
+                    ' stored NULL the same way, so rows holding NULL or an empty string both match.
                     comm.Parameters.AddWithValue("@strNumHojaRuta", Convert.ToString(grdNominasView.GetRowCellValue(e.RowHandle, "strNumHojaRuta")))
                     comm.Parameters.AddWithValue("@numCdOperario", If(grdNominasView.GetRowCellValue(e.RowHandle, "numCdOperario"), DBNull.Value))
                     conn.Open()
@@ -249,8 +249,8 @@ Partial Public Class frmOperarios
             ' Only the edited grid row is refreshed. Other rows sharing the route sheet show their
             ' old totals until the grid is reloaded. Setting these cells raises CellValueChanged
             ' again for each of them.
-            View.SetRowCellValue(e.RowHandle, "numTotalNomina", grdNominasView.GetRowCellValue(e.RowHandle, "numImporteIRPF") + grdNominasView.GetRowCellValue(e.RowHandle, "numImporteTC1") + grdNominasView.GetRowCellValue(e.RowHandle, "numGastos"))
-            View.SetRowCellValue(e.RowHandle, "numTotIrpfTc1", grdNominasView.GetRowCellValue(e.RowHandle, "numImporteIRPF") + grdNominasView.GetRowCellValue(e.RowHandle, "numImporteTC1"))
+            View.SetRowCellValue(e.RowHandle, "numTotalNomina", objFunciones.QuitarNuloN(grdNominasView.GetRowCellValue(e.RowHandle, "numImporteIRPF")) + objFunciones.QuitarNuloN(grdNominasView.GetRowCellValue(e.RowHandle, "numImporteTC1")) + objFunciones.QuitarNuloN(grdNominasView.GetRowCellValue(e.RowHandle, "numGastos")))
+            View.SetRowCellValue(e.RowHandle, "numTotIrpfTc1", objFunciones.QuitarNuloN(grdNominasView.GetRowCellValue(e.RowHandle, "numImporteIRPF")) + objFunciones.QuitarNuloN(grdNominasView.GetRowCellValue(e.RowHandle, "numImporteTC1")))
 
 
         End If
@@ -297,8 +297,8 @@ Partial Public Class frmOperarios
             lSql = "UPDATE Operarios_Llamamientos SET " & _
                                 e.Column.FieldName & "=" & sValor & " WHERE numID =" & grdLlamamientosView.GetRowCellValue(e.RowHandle, "numID")
 
+            objFunciones.ExecuteSql(lSql)
         End If
-        objFunciones.ExecuteSql(lSql)
 
     End Sub
     Private Sub grdLlamamientosView_CellValueChanging(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles grdLlamamientosView.CellValueChanging
@@ -411,6 +411,7 @@ Partial Public Class frmOperarios
 
         If dtlDatos.Rows.Count > 0 Then
             Dim sRow As DataRow = dtlDatos.Rows(0)
+            If IsDBNull(sRow("memFichero")) Then Exit Sub
             imginBytes = DirectCast(sRow("memFichero"), Byte())
         End If
 
@@ -512,7 +513,7 @@ Partial Public Class frmOperarios
             If Teclas = MsgBoxResult.Yes Then
                 ' The record is deleted in the database first, and then the row is removed from
                 ' the grid without a reload.
-                objFunciones.ExecuteSql("DELETE FROM CRM_HojasRuta_Operarios WHERE numId=" & grdCitasView.GetFocusedRowCellValue("numId"))
+                objFunciones.ExecuteSql("DELETE FROM CalendarioGeneral WHERE numId=" & grdCitasView.GetFocusedRowCellValue("numId"))
 
                 grdCitasView.DeleteSelectedRows()
                 grdCitasView.UpdateCurrentRow()
