@@ -81,7 +81,7 @@ Partial Public Class frmOrdenCargaEANEntrada
         CrearDependencia()
         FaltanPorleer()
 
-        bCopiarEan = objFunciones.Vinculo("ConfiguracionUsuarios", "bCopiarEan", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+        bCopiarEan = objFunciones.Vinculo("ConfiguracionUsuarios", "bCopiarEan", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Booleano, "", False, Nothing)
         ' This runs after the no-order branch has hidden cmdAutoDevol, so the user's copy setting
         ' can show the button even when no order number is set.
         If bCopiarEan Then
