@@ -91,6 +91,7 @@ Partial Public Class frmOrdenCargaEANEntrada
                             txtCantidad.EditValue = 1
                             txtCodBarras.Text = ""
                             txtCodBarras.Focus()
+                            Exit Sub
                         End If
                     End Using
 
@@ -258,7 +259,7 @@ Partial Public Class frmOrdenCargaEANEntrada
                                                                   drAlquilados.Item("numCdAlmacen"), TextoSql(drAlquilados.Item("strReferencia")))
                                                 objFunciones.ExecuteSql(sConsulta)
 
-                                                sConsulta = String.Format("UPDATE OrdenesCargaEAN SET numUltimasDev=numUltimasDev+1, numDevueltas=numDevueltas+1, numSalidas=numSalidas-1, numEnRevision=numEnRevision+1, " &
+                                                sConsulta = String.Format("UPDATE OrdenesCargaEAN SET numUltimasDev=numUltimasDev+1, numDevueltas=numDevueltas+1, numSalidas=numSalidas-1, numEnRevision=numEnRevision+1, bolRevision=1, " &
                                                     "strIdOperarioDev='{0}', fecFechaDev='{1}', HoraDev='{2}' " &
                                                     "WHERE strEan='{3}' AND strReferencia='{4}' AND strNumPedido='{5}' AND numID={6} AND numCdAlmacen={7}",
                                                     TextoSql(slueUsuario.Text), Format(Now, "dd/MM/yyyy"), Format(Now, "HH:mm"),
