@@ -122,9 +122,9 @@ Partial Public Class frmOrdenCargaEANEntrada
             AbrirFrmEspere()
 
 
-            ' The match is on the whole group barcode. If there are no detail rows, nothing is
+            ' The match is on the start of the group barcode. If there are no detail rows, nothing is
             ' searched and the text is left as scanned.
-            sSql = $"SELECT strEan, bolConfirCantLaser, nCantiAgrupacion FROM ArticulosAgrupacionEanDetail WHERE strCodBarrasAgrupacion='{Replace(txtCodBarras.Text, "'", "''")}'"
+            sSql = $"SELECT strEan, bolConfirCantLaser, nCantiAgrupacion FROM ArticulosAgrupacionEanDetail WHERE strCodBarrasAgrupacion LIKE '{Replace(txtCodBarras.Text, "'", "''")}%'"
             Using dt As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
                 If dt.Rows.Count > 0 Then
                     ' Hidden while its text is replaced by each member EAN in turn.
