@@ -28,18 +28,12 @@ Partial Public Class frmOrdenCargaEANEntrada
 
                 Dim vbRes As Integer = objMsgBoxVoz.Show("ATENCION" & vbNewLine & vbNewLine & "¿Desea Realizar la Devolución del Artículo: " & vbNewLine & GridAlquiladoViewS.GetRowCellValue(rowHandle, "strDescripcion") & "?" & vbNewLine & vbNewLine & "Artículo de SUBALQUILER", False, True, False, "", "")
                 If vbRes = MsgBoxResult.Yes Then
-                    ' In a custom format, "/" is replaced by the current culture's date separator.
-                    ' numCdAlmacen is concatenated unquoted, so it must be numeric.
-                    strSQLComp = "UPDATE OrdenesCargaEAN SET numDevueltas=numDevueltas+(1), numSalidas=numSalidas-(1), strIdOperarioDev='" & TextoSql(slueUsuario.Text) & "', fecFechaDev='" & Format(Now, "dd/MM/yyyy") & "', HoraDev='" & Format(Now, "HH:mm") & "',numCdAlmacen=" & slueAlmaDelegacion.EditValue & " WHERE numID=" & GridAlquiladoViewS.GetRowCellValue(rowHandle, "numID")
-                    objFunciones.ExecuteSql(strSQLComp, False, Nothing)
-
-                    ' strFiltroPedido is never assigned in this branch, so it adds nothing and the
-                    ' lookup spans every order.
-                    strSQLComp = "SELECT * FROM OrdenesCargaEAN WHERE strEan='" & TextoSql(GridAlquiladoViewS.GetRowCellValue(rowHandle, "strEan")) & "' AND numSalidas>0 " & strFiltroPedido
+                    ' strFiltroPedido is never assigned in this branch, so it adds nothing. Every
+                    ' sub-rental row shares this EAN, so the lookup is held to the clicked row.
+                    strSQLComp = "SELECT * FROM OrdenesCargaEAN WHERE strEan='" & TextoSql(GridAlquiladoViewS.GetRowCellValue(rowHandle, "strEan")) & "' AND numSalidas>0 " & strFiltroPedido & " AND numID=" & GridAlquiladoViewS.GetRowCellValue(rowHandle, "numID")
                     Dim dtCursor As DataTable = objFunciones.LlenarDataTable(strSQLComp, False, Nothing)
-                    ' Exactly one matching row is required. With zero or several matches nothing
-                    ' is logged and the grid row stays. This query runs after the UPDATE above, so
-                    ' a row whose numSalidas has just dropped to 0 is not matched.
+                    ' When the row has nothing left out, nothing is logged and the grid row stays.
+                    ' This query runs before the UPDATE below, so it reads the quantity still out.
                     If dtCursor.Rows.Count = 1 Then
                         Dim drFilaCursor As DataRow = dtCursor.Rows(0)
                         Dim nMaterialSubAlquiler As Single = 1
@@ -47,6 +41,11 @@ Partial Public Class frmOrdenCargaEANEntrada
                         ' less. For example, numSalidas 3 returns 1 and numSalidas 0.5 returns
                         ' 0.5.
                         If drFilaCursor("numSalidas") < nMaterialSubAlquiler Then nMaterialSubAlquiler = drFilaCursor("numSalidas")
+
+                        ' In a custom format, "/" is replaced by the current culture's date separator.
+                        ' numCdAlmacen is concatenated unquoted, so it must be numeric.
+                        strSQLComp = "UPDATE OrdenesCargaEAN SET numDevueltas=numDevueltas+(" & objFunciones.PuntosXComas(nMaterialSubAlquiler, False) & "), numSalidas=numSalidas-(" & objFunciones.PuntosXComas(nMaterialSubAlquiler, False) & "), strIdOperarioDev='" & TextoSql(slueUsuario.Text) & "', fecFechaDev='" & Format(Now, "dd/MM/yyyy") & "', HoraDev='" & Format(Now, "HH:mm") & "',numCdAlmacen=" & slueAlmaDelegacion.EditValue & " WHERE numID=" & GridAlquiladoViewS.GetRowCellValue(rowHandle, "numID")
+                        objFunciones.ExecuteSql(strSQLComp, False, Nothing)
 
                         Dim strObservaSubA As String = objFunciones.Vinculo("PedClientes", "strObserva", "strNumPedido", drFilaCursor("strNumPedido"), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "", False, Nothing)
 
