@@ -157,10 +157,10 @@ Partial Public Class frmOrdenCargaEANSalida
                     End Try
                 Else
                     Try
-                        ' Here the product is formed before QuitarNuloN, so a null weight or
-                        ' wattage reaches the multiplication and the Catch drops that row.
-                        pesoCalculado = pesoCalculado + objFunciones.QuitarNuloN(drPaquete("numPeso") * drPaquete("numSalidas"))
-                        vatiosCalculado = vatiosCalculado + objFunciones.QuitarNuloN(drPaquete("numVatios") * drPaquete("numSalidas"))
+                        ' Each factor passes through QuitarNuloN on its own, so a null weight or
+                        ' wattage counts as 0 and the row still adds its other value.
+                        pesoCalculado = pesoCalculado + objFunciones.QuitarNuloN(drPaquete("numPeso")) * objFunciones.QuitarNuloN(drPaquete("numSalidas"))
+                        vatiosCalculado = vatiosCalculado + objFunciones.QuitarNuloN(drPaquete("numVatios")) * objFunciones.QuitarNuloN(drPaquete("numSalidas"))
 
                     Catch ex As Exception
 
