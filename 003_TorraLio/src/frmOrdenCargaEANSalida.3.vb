@@ -38,7 +38,7 @@ Partial Public Class frmOrdenCargaEANSalida
             ' the scan carries on as a new read. Only with the setting off does it warn and block.
             If bDevolverCantidad Then
                 'Modificaciones Automaticas
-                sSql = "UPDATE Almacen" & nCdAlmaDelegacion & " SET numAlquiladasVen=numAlquiladasVen-1, nDisponibleEans=nDisponibleEans+1 WHERE IdArticulo='" & Replace(sReferencia, "'", "''") & "'"
+                sSql = "UPDATE Almacen" & DR("numCdAlmacen") & " SET numAlquiladasVen=numAlquiladasVen-1, nDisponibleEans=nDisponibleEans+1 WHERE IdArticulo='" & Replace(sReferencia, "'", "''") & "'"
                 objFunciones.ExecuteSql(sSql, False, Nothing)
 
                 sSql = "UPDATE OrdenesCargaEAN SET numDevueltas=numDevueltas+1, numSalidas=numSalidas-1 " &
