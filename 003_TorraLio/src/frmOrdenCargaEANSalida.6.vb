@@ -218,18 +218,19 @@ Partial Public Class frmOrdenCargaEANSalida
 
         'Quitamos la fila de la referencia para volver a añadirla con las cantidades actualizadas:
         Dim lRow As Integer
-        ' LocateByValue finds only the first matching row, so only one row per reference is
-        ' removed. If none is found (negative handle), nothing is deleted but a fresh row is still
-        ' added below.
+        ' LocateByValue finds only the first matching row, so it is repeated until every row of
+        ' the reference is removed. If none is found (negative handle), nothing is deleted but
+        ' fresh rows are still added below.
         lRow = GridOrdenView.LocateByValue("strReferencia", sReferencia)
-        If lRow >= 0 Then
+        Do While lRow >= 0
             ' Deleting through the view removes the row from dtTablas, the table bound to
             ' GridOrden.
             GridOrdenView.DeleteRow(lRow)
             ' DoEvents lets pending UI messages run before the new query. Other events on this
             ' form can fire while it runs.
             Application.DoEvents()
-        End If
+            lRow = GridOrdenView.LocateByValue("strReferencia", sReferencia)
+        Loop
         Application.DoEvents()
 
         Dim strSql As String = "SELECT DISTINCT OrdenesCargaEAN.strReferencia, Familias.strDescripcion AS Familia, SubFamilias.strDescripcion AS SubFamilia, Articulos.strDescripcion, OrdenesCargaEAN.bolConfirCantLaser, " & _
@@ -251,28 +252,28 @@ Partial Public Class frmOrdenCargaEANSalida
 
             Dim sRef As String = mRow("strReferencia")
 
-            ' Groups only by strReferencia, so this sums all order lines of the reference. For
-            ' example, lines with bAñadido True (3 units) and False (2 units) give 5 here, while
-            ' LLenarGrid shows them as two rows of 3 and 2.
-            strSql = "SELECT DISTINCT SUM(numCantidad) As nCanti, SUM(numLeidos) As nLeidas, SUM(numSalidas) As nSalidas, SUM(numDevueltas) As nDevueltas " & _
+            ' Groups by strReferencia and the three flags, as LLenarGrid does. For example, lines
+            ' with bAñadido True (3 units) and False (2 units) give two rows of 3 and 2.
+            strSql = "SELECT DISTINCT bAñadido, bolConfirCantLaser, bolRevision, SUM(numCantidad) As nCanti, SUM(numLeidos) As nLeidas, SUM(numSalidas) As nSalidas, SUM(numDevueltas) As nDevueltas " & _
               "FROM OrdenesCargaEAN " & _
               "WHERE (strNumPedido ='" & txtNumPedido.Text.Replace("'", "''") & "') AND strReferencia='" & sRef.Replace("'", "''") & "'  " & _
-              "GROUP BY strReferencia"
+              "GROUP BY strReferencia, bAñadido, bolConfirCantLaser, bolRevision"
 
             Dim dtAjuste As System.Data.DataTable = objFunciones.LlenarDataTable(strSql, False, Nothing)
 
             If dtAjuste.Rows.Count > 0 Then
-                Dim mRowAjuste As DataRow = dtAjuste.Rows(0)
-                numCanti = objFunciones.QuitarNuloN(mRowAjuste("nCanti"))
-                numLeidas = objFunciones.QuitarNuloN(mRowAjuste("nLeidas"))
-                numSalidas = objFunciones.QuitarNuloN(mRowAjuste("nSalidas"))
-                numDevueltas = objFunciones.QuitarNuloN(mRowAjuste("nDevueltas"))
+                For Each mRowAjuste As DataRow In dtAjuste.Rows
+                    numCanti = objFunciones.QuitarNuloN(mRowAjuste("nCanti"))
+                    numLeidas = objFunciones.QuitarNuloN(mRowAjuste("nLeidas"))
+                    numSalidas = objFunciones.QuitarNuloN(mRowAjuste("nSalidas"))
+                    numDevueltas = objFunciones.QuitarNuloN(mRowAjuste("nDevueltas"))
+
+                    ' Same positional order as in LLenarGrid. The flags and quantities come from
+                    ' each flag group, the descriptions from the first row of the first query.
+                    dtTablas.Rows.Add(mRowAjuste("bAñadido"), mRowAjuste("bolConfirCantLaser"), mRow("strReferencia"), mRow("strDescripcion"), numCanti, numLeidas, numSalidas, numDevueltas, mRowAjuste("bolRevision"), mRow("Familia"), mRow("SubFamilia"))
+                Next
             End If
 
-            ' Same positional order as in LLenarGrid. The flags come from the first row of the
-            ' first query, while the quantities are totals over every line of the reference,
-            ' whatever their flags.
-            dtTablas.Rows.Add(mRow("bAñadido"), mRow("bolConfirCantLaser"), mRow("strReferencia"), mRow("strDescripcion"), numCanti, numLeidas, numSalidas, numDevueltas, mRow("bolRevision"), mRow("Familia"), mRow("SubFamilia"))
             dtAjuste.Clear()
             dtAjuste.Dispose()
         End If
