@@ -61,7 +61,7 @@ Partial Public Class frmOrdenCargaEANSalida
                     drd2 = dtd2.Rows(0)
                     sSql = "UPDATE ConPedClientes SET numCantidad=numCantidad-(" & numCantidad & ") WHERE strReferencia='" & TextoSql(strReferencia) & "' AND strNumPedido='" & TextoSql(txtNumPedido.Text) & "' AND nIdConPedCliente=" & drd2("nIdConPedCliente") & " AND numCdAlmacen=" & nCdAlmaDelegacion
                     objFunciones.ExecuteSql(sSql, False, Nothing)
-                    sSql = "SELECT fecFecha, nIdLinPedido, numPedidas FROM ControlDisponibles WHERE strNumPedido = '" & TextoSql(txtNumPedido.Text) & "' AND strReferencia='" & TextoSql(strReferencia) & "'"
+                    sSql = "SELECT fecFecha, nIdLinPedido, numPedidas FROM ControlDisponibles WHERE strNumPedido = '" & TextoSql(txtNumPedido.Text) & "' AND strReferencia='" & TextoSql(strReferencia) & "' AND nIdLinPedido=" & drd2("nIdConPedCliente")
                     dtPadre = objFunciones.LlenarDataTable(sSql, False, Nothing)
                     Dim drPadre As DataRow
                     Dim nservidas As Integer
@@ -99,6 +99,13 @@ Partial Public Class frmOrdenCargaEANSalida
                         drd2 = dtd2.Rows(0)
                         sSql = "UPDATE ConPedClientes SET numCantidad=numCantidad-1 WHERE strReferencia='" & TextoSql(strReferencia) & "' AND strNumPedido='" & TextoSql(txtNumPedido.Text) & "' AND nIdConPedCliente=" & drd2("nIdConPedCliente") & " AND numCdAlmacen=" & nCdAlmaDelegacion
                         objFunciones.ExecuteSql(sSql, False, Nothing)
+                        If objFunciones.ConsultarSql("SELECT fecFecha FROM ControlDisponibles WHERE strNumPedido=@p0 AND strReferencia=@p1 AND nIdLinPedido=@p2", txtNumPedido.Text, strReferencia, drd2("nIdConPedCliente")).Rows.Count > 0 Then
+                            'Actualizar cantidades pedidas en tabla ControlDisponibles
+                            Dim nServLinea As Integer = objFunciones.Vinculo("ConPedClientes", "numServidas", "nIdConPedCliente", drd2("nIdConPedCliente"), 0, 0, "", False, Nothing)
+                            Dim dIniLinea As Date = objFunciones.Vinculo("ConPedClientes", "fecFechaInicio", "nIdConPedCliente", drd2("nIdConPedCliente"), 0, NumTipoDato.DCTfecha, "", False, Nothing)
+                            Dim dFinLinea As Date = objFunciones.Vinculo("ConPedClientes", "fecFechaFin", "nIdConPedCliente", drd2("nIdConPedCliente"), 0, NumTipoDato.DCTfecha, "", False, Nothing)
+                            objDisponibilidad.CrearDisponibilidad("Pedido", txtNumPedido.Text, strReferencia, drd2("nIdConPedCliente"), nCdAlmaDelegacion, dIniLinea, dFinLinea, drd2("numCantidad") - 1 - nServLinea, "MODIFICAR", "")
+                        End If
                         If objFunciones.QuitarNulo(drd2("sNumPresupuesto")) <> "" Then
                             sSql = "UPDATE ConPreClientes SET numServidas=numServidas-1 WHERE strReferencia='" & TextoSql(strReferencia) & "' AND strNumPresupuesto='" & TextoSql(drd2("sNumPresupuesto")) & "' AND nIdConPreCliente=" & drd2("nIdConPreCliente") & " AND numCdAlmacen=" & nCdAlmaDelegacion
                             objFunciones.ExecuteSql(sSql, False, Nothing)
