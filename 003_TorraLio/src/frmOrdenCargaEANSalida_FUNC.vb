@@ -21,7 +21,7 @@ Partial Public Class frmOrdenCargaEANSalida
 		If Not bPrimeraVez Then
 			clsControlCtlBuscarGrid1.CargarConfiguracionColumnasGrid()
 			GridDetallesView.OptionsView.ShowViewCaption = True
-			GridOrdenView.ViewCaption = "ARTICULOS DE LA ORDEN DE CARGA"
+			GridDetallesView.ViewCaption = "ARTICULOS DE LA ORDEN DE CARGA"
 			GridDetallesView.OptionsBehavior.Editable = True
 		End If
 
