@@ -638,7 +638,8 @@ Public Class frmOrigenEvento
     Private Sub EditarColumnas(bEditar As Boolean)
         CtlBusquedas1.grdBuscarView.OptionsBehavior.Editable = bEditar
 
-        CtlBusquedas1.grdBuscarView.Columns("numCdTecnico").OptionsColumn.AllowEdit = bEditar
+        Dim colTecnico = CtlBusquedas1.grdBuscarView.Columns("numCdTecnico")
+        If colTecnico IsNot Nothing Then colTecnico.OptionsColumn.AllowEdit = bEditar
     End Sub
 
     Private Sub CtlBusquedas1_EventoEditarRejilla() Handles CtlBusquedas1.EventoEditarRejilla
