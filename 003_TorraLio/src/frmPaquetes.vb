@@ -210,6 +210,7 @@ Public Class frmPaquetes
 
     Private Sub grdPaquetesView_KeyDown(sender As Object, e As KeyEventArgs) Handles grdPaquetesView.KeyDown
         If e.KeyCode = Keys.Delete Then
+            If grdPaquetesView.IsGroupRow(grdPaquetesView.FocusedRowHandle) Then Exit Sub
             Dim Registro As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Eliminar el Registro?", False, True, False, "", "")
             If Registro = vbNo Then
                 Exit Sub
