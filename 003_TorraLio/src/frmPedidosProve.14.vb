@@ -239,7 +239,7 @@ Partial Public Class frmPedidosProve
         'CREAR UNA NUEVA LINEA EN LOS CONTROL PARA EL DOCUMENTO DE PRESUPUESTO con el estado PRESUPUESTO Pedido
         'Insertamos la cabecera en el control de alquileres:
 
-        If chkAlquiler.EditValue = True Then
+        If chkAlquiler.EditValue = True AndAlso sDocNumInicial <> "" Then
             ' For rental orders, two control rows are written: this order as PRESUPUESTO PEDIDO
             ' and the new note as NUEVO PEDIDO.
             Call modCrearDocumentoAuto.InsertarLineaControlAlquiler(txtNumeroDoc, "Pedido Compra", objFunciones.Usuario, "PRESUPUESTO PEDIDO")
@@ -249,9 +249,11 @@ Partial Public Class frmPedidosProve
             Call modCrearDocumentoAuto.InsertarLineaControlAlquiler(sDocNumInicial, "Albarán Compra", objFunciones.Usuario, "NUEVO PEDIDO")
         End If
 
-        ' Everything below needs the new delivery-note number. The rental control rows above are
-        ' written before this check.
-        If sDocNumInicial = "" Then Exit Sub
+        ' Everything below needs the new delivery-note number.
+        If sDocNumInicial = "" Then
+            CerrarFrmEspere()
+            Exit Sub
+        End If
 
         sCadena = sDocNumInicial
         Funciones.clsFunciones.sItemBuscarKeyDown = sCadena
@@ -441,7 +443,9 @@ Partial Public Class frmPedidosProve
                 If CtlDisponibilidad1.AnalizarDisponibilidadReferencia(txtReferencia.Text, dtInicio.EditValue, dtFin.EditValue, txtCantidad.EditValue, slueAlmacen.EditValue) = True Then
                     If objConfiguracion.struConfiGeneral.BloquearPreDispo = True Then
                         objMsgBoxVoz.Show("No se Puede Añadir esta Referencia", , , , "Consulte la Disponibilidad del Material para las Fechas Solicitadas")
-                        btnOK.Visible = False
+                        btnOK.Enabled = True
+                        txtReferencia.Focus()
+                        Exit Sub
                     End If
                 End If
             End If
