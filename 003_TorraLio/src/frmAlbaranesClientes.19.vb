@@ -260,10 +260,10 @@ btnActuFechas.Click
 
                     AltasLineasDetalle("")
 
-                    strSql = "UPDATE ConAlbClientes SET fecFechaInicio='" & .GetRowCellValue(nFil, "fecFechaInicio") &
-                             "', fecFechaFin='" &
-                             .GetRowCellValue(nFil, "fecFechaFin") &
-                             "', bolNegrita=" &
+                    strSql = "UPDATE ConAlbClientes SET fecFechaInicio=" & If(IsDate(.GetRowCellValue(nFil, "fecFechaInicio")), "'" & .GetRowCellValue(nFil, "fecFechaInicio") & "'", "NULL") &
+                             ", fecFechaFin=" &
+                             If(IsDate(.GetRowCellValue(nFil, "fecFechaFin")), "'" & .GetRowCellValue(nFil, "fecFechaFin") & "'", "NULL") &
+                             ", bolNegrita=" &
                              CLng(.GetRowCellValue(nFil, "bolNegrita")) &
                              ", bolItalica=" & CLng(.GetRowCellValue(nFil, "bolItalica")) & ", bolTachado=" &
                              CLng(.GetRowCellValue(nFil, "bolTachado")) & ", bolSubRayado=" &

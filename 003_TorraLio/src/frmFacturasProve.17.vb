@@ -38,7 +38,7 @@ Partial Public Class frmFacturasProve
                     If slueCoeficientes.Text = "" Then slueCoeficientes.EditValue = 1
                     AltasLineasDetalle()
                     If Not bAltaLineaOk Then Continue For
-                    strsql = "UPDATE ConFacProveedores SET fecFechaInicio='" & .GetRowCellValue(row, "fecFechaInicio") & "', fecFechaFin='" & .GetRowCellValue(row, "fecFechaFin") & "', bolNegrita=" & CLng(.GetRowCellValue(row, "bolNegrita")) _
+                    strsql = "UPDATE ConFacProveedores SET fecFechaInicio=" & If(IsDate(.GetRowCellValue(row, "fecFechaInicio")), "'" & .GetRowCellValue(row, "fecFechaInicio") & "'", "NULL") & ", fecFechaFin=" & If(IsDate(.GetRowCellValue(row, "fecFechaFin")), "'" & .GetRowCellValue(row, "fecFechaFin") & "'", "NULL") & ", bolNegrita=" & CLng(.GetRowCellValue(row, "bolNegrita")) _
                   & ", bolItalica=" & CLng(.GetRowCellValue(row, "bolItalica")) _
                   & ", bolTachado=" & CLng(.GetRowCellValue(row, "bolTachado")) _
                   & ", bolSubRayado=" & CLng(.GetRowCellValue(row, "bolSubRayado")) _

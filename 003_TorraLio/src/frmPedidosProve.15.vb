@@ -195,9 +195,9 @@ Partial Public Class frmPedidosProve
                     ' This is keyed on nIdLineaUpdate, which must hold the id of the line
                     ' AltasLineasDetalle has just added. Otherwise the formatting lands on another
                     ' line.
-                    SqlDuplicarLineas = "UPDATE ConPedProveedores SET fecFechaInicio='" & .GetRowCellValue(row, "fecFechaInicio") _
-                    & "', fecFechaFin='" & .GetRowCellValue(row, "fecFechaFin") _
-                    & "', bolNegrita=" & CLng(.GetRowCellValue(row, "bolNegrita")) _
+                    SqlDuplicarLineas = "UPDATE ConPedProveedores SET fecFechaInicio=" & If(IsDate(.GetRowCellValue(row, "fecFechaInicio")), "'" & .GetRowCellValue(row, "fecFechaInicio") & "'", "NULL") _
+                    & ", fecFechaFin=" & If(IsDate(.GetRowCellValue(row, "fecFechaFin")), "'" & .GetRowCellValue(row, "fecFechaFin") & "'", "NULL") _
+                    & ", bolNegrita=" & CLng(.GetRowCellValue(row, "bolNegrita")) _
                     & ", bolItalica=" & CLng(.GetRowCellValue(row, "bolItalica")) _
                     & ", bolTachado=" & CLng(.GetRowCellValue(row, "bolTachado")) _
                     & ", bolSubRayado=" & CLng(.GetRowCellValue(row, "bolSubRayado")) _
