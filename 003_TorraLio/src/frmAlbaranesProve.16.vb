@@ -361,7 +361,7 @@ Partial Public Class frmAlbaranesProve
     End Sub
 
     Private Sub CargarSeries(Optional sFiltro As String = "")
-        objSlueGrid.CargarSeries("SeriesCli", slueViewSerie, Me.slueSerie, sFiltro)
+        objSlueGrid.CargarSeries("SeriesPro", slueViewSerie, Me.slueSerie, sFiltro)
     End Sub
 
     ''' <summary>

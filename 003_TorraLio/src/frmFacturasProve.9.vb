@@ -221,7 +221,7 @@ Partial Public Class frmFacturasProve
 
     Private Sub CargarSeries(Optional sFiltro As String = "")
 
-        objSlueGrid.CargarSeries("SeriesCli", slueViewSerie, slueSerie, sFiltro)
+        objSlueGrid.CargarSeries("SeriesPro", slueViewSerie, slueSerie, sFiltro)
 
     End Sub
 

@@ -397,7 +397,7 @@ Partial Public Class frmPedidosProve
     End Sub
 
     Private Sub CargarSeries(Optional sFiltro As String = "")
-        objSlueGrid.CargarSeries("SeriesCli", slueViewSerie, slueSerie, sFiltro)
+        objSlueGrid.CargarSeries("SeriesPro", slueViewSerie, slueSerie, sFiltro)
     End Sub
 
     Private Sub BloquearControlesCONSULTA(bBloquear As Boolean)
