@@ -145,7 +145,7 @@ Partial Public Class ctlPedidosEvento
 
                 ' Lines with reference "." are skipped, and availability is only checked for
                 ' rental orders.
-                If gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia") = "." Then
+                If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia")) = "." Then
 
                     Exit Sub
 

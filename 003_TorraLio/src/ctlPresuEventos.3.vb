@@ -133,7 +133,7 @@ Partial Public Class ctlPresuEventos
             Case "imgNoDisponibles"
                 ' Lines with reference "." get no availability dialog. They are also not greyed
                 ' for a zero amount.
-                If gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia") = "." Then Exit Sub
+                If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia")) = "." Then Exit Sub
                 ' Availability is checked only for rental documents.
                 If chkAlquiler.Checked = False Then Exit Sub
 

@@ -152,7 +152,7 @@ Partial Public Class frmAlbaranesClientes
                 End If
             Case "imgNoDisponibles"
                 ' Lines whose reference is "." are excluded from the availability check.
-                If gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia") = "." Then Exit Sub
+                If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia")) = "." Then Exit Sub
 
                 ' Availability by warehouse only applies to rental notes.
                 If Me.chkAlquiler.Checked = False Then Exit Sub

@@ -155,7 +155,7 @@ Partial Public Class frmAlbaranesProve
                 End If
             Case "imgNoDisponibles"
                 'Abriremos el Form con disponibilidad multi Almacen
-                If gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia") = "." Then Exit Sub
+                If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia")) = "." Then Exit Sub
 
                 ' Multi-warehouse availability is shown only for rental documents.
                 If chkAlquiler.Checked = False Then Exit Sub

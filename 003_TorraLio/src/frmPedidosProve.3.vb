@@ -103,7 +103,7 @@ Partial Public Class frmPedidosProve
                     frm.ShowDialog()
                 End If
             Case "imgNoDisponibles"
-          If gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia") = "." Then Exit Sub
+          If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia")) = "." Then Exit Sub
             ' Availability is analysed only for rental orders, using the line's start and end
             ' dates.
             If chkAlquiler.Checked = False Then Exit Sub
