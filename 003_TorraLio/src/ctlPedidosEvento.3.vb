@@ -132,7 +132,7 @@ Partial Public Class ctlPedidosEvento
                 ' An unset date stays Date.MinValue. So a start date with no end date fails this
                 ' check unless bNoControlFechasDispo is set.
                 If bNoControlFechasDispo = False Then
-                    If fecFechaInicio > fecFechaFin Then
+                    If fecFechaFin <> Date.MinValue AndAlso fecFechaInicio > fecFechaFin Then
                         objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin")
                         Me.MostrarDetalles()
                         Vista.FocusedRowHandle = nRow

@@ -89,7 +89,7 @@ Partial Public Class ctlPresuEventos
         Dim sNumPresuSql As String = objFunciones.CaracterNoValido(sNumPresu)
 
         If Not bNoControlFechasDispo Then
-            If dFIni > dFFin Then
+            If dFFin <> Date.MinValue AndAlso dFIni > dFFin Then
                 objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin")
 
                 MostrarDetalles()

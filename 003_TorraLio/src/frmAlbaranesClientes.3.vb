@@ -88,7 +88,7 @@ Partial Public Class frmAlbaranesClientes
         sLote = objFunciones.QuitarNulo(gridView.GetRowCellValue(e.RowHandle, "strLote"))
         fCantidadAnterior = objFunciones.Vinculo("ConAlbClientes", "numCantidad", "nIdConAlbCliente", lIdConAlbCliente, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         '*Control Fechas Inicio > Fecha Fin
-        If dFechaInicio > dFechaFin Then
+        If dFechaFin <> Date.MinValue AndAlso dFechaInicio > dFechaFin Then
             objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False, False, False, "", "")
             MostrarDetalles()
             gridView.FocusedRowHandle = nRowMultiple

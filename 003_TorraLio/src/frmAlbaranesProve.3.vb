@@ -84,7 +84,7 @@ Partial Class frmAlbaranesProve
         Dim nIdConPedProve As Long = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "nIdConPedProve"))
         Dim nCantidadAntes As Single = objFunciones.Vinculo("ConAlbProveedores", "numCantidad", "nIdConAlbProve", nIdConAlbProve, NumTipoDato.Entero, NumTipoDato.Entero, "", False, Nothing)
 
-        If fecFij1 > fecFij2 Then 'Control de Fechas de Inicio y Fin
+        If fecFij2 <> Date.MinValue AndAlso fecFij1 > fecFij2 Then 'Control de Fechas de Inicio y Fin
             objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False, False, False, "", "")
             MostrarDetalles()
             view.FocusedRowHandle = nRowMultiple

@@ -164,7 +164,7 @@ Partial Public Class frmFacturasProve
 
         Dim nCantFaltaFactura As Single = objFunciones.Vinculo("ConFacProveedores", "numCantidad", "nIdConFacProve", nIdConFacProve)
         ' The handler exits before any UPDATE, so the rejected date is not written.
-        If dFechaInicio > dFechaFin Then
+        If dFechaFin <> Date.MinValue AndAlso dFechaInicio > dFechaFin Then
             objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin")
             MostrarDetalles()
             view.FocusedRowHandle = nRowMultiple

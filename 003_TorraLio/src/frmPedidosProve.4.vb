@@ -100,7 +100,7 @@ Partial Public Class frmPedidosProve
         bSoloConsul = objFunciones.Vinculo("ConfiguracionGeneral", "bNoControlFechasDispo", "Id", 1, NumTipoDato.CuatroBytesN, NumTipoDato.UnByteN)
 
         If bSoloConsul = False Then
-            If (dFechaI > dFechaF) Then
+            If (dFechaF <> Date.MinValue And dFechaI > dFechaF) Then
                 objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False, False, False, "", "")
                 MostrarDetalles()
                 GridView1.FocusedRowHandle = nRow
@@ -187,7 +187,7 @@ Partial Public Class frmPedidosProve
             Or e.Column.FieldName = "fecFechaFin" Then
             If ControlModificarLineas(e.RowHandle) = False Then
                 bNoPasar = True
-                GridView1.SetRowCellValue(e.RowHandle, "numCantidad", sAntiguoValor)
+                GridView1.SetRowCellValue(e.RowHandle, e.Column.FieldName, sAntiguoValor)
                 Exit Sub
             End If
         End If
