@@ -218,7 +218,7 @@ Partial Public Class frmAlbaranesClientes
                     Dim nResul As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Actualizar las Nuevas Fechas de Inicio y Fin en Todas las Líneas?", , True)
                     If nResul = MsgBoxResult.Yes Then
                         '26/9/22 miramos si hay ya albaran en la fila
-                        For nRow = 0 To gridDetallesView.RowCount Step 1
+                        For nRow = 0 To gridDetallesView.RowCount - 1 Step 1
                             If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "strReferencia")) <> "." Then
                                 If objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numServidas")) > 0 Then
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que Tengan Albarán")

@@ -37,7 +37,7 @@ Partial Public Class frmAlbaranesProve
                     Dim respetarMessage As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Actualizar las Nuevas Fechas de Inicio y Fin en Todas las Líneas?", False, True, False, "", "")
                     If respetarMessage = MsgBoxResult.Yes Then
                         Dim IRec As Integer
-                        For IRec = 0 To gridDetallesView.RowCount
+                        For IRec = 0 To gridDetallesView.RowCount - 1
 
                             ' Lines whose reference is "." are not checked for served quantities.
                             If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(IRec, "strReferencia")) <> "." Then

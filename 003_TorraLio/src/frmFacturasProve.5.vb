@@ -245,7 +245,7 @@ Partial Public Class frmFacturasProve
 
                     If res = MsgBoxResult.Yes Then
 
-                        For n As Integer = 0 To gridDetallesView.RowCount
+                        For n As Integer = 0 To gridDetallesView.RowCount - 1
 
                             ' Rows whose reference is "." are not checked for delivery notes.
                             If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(n, "strReferencia")) <> "." Then

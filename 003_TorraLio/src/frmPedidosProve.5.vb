@@ -308,7 +308,7 @@ Partial Public Class frmPedidosProve
                     If msgRetorno = MsgBoxResult.Yes Then
                         ' If any line with delivered quantities is found, nothing is changed. The
                         ' header dates are reloaded from the values stored in PedProveedores.
-                        For nFila As Integer = 0 To gridDetallesView.RowCount
+                        For nFila As Integer = 0 To gridDetallesView.RowCount - 1
                             If Not objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nFila, "strReferencia")) = "." Then
                                 If objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nFila, "numServidas")) > 0 Then
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que Tengan Pedido", False, False, False, "", "")
