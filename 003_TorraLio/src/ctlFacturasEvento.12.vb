@@ -95,7 +95,7 @@ Partial Public Class ctlFacturasEvento
 
         dtPartidas = objFunciones.LlenarDataTable(sQuery)
 
-        ' With no lines, nothing is written and the text boxes keep their previous values.
+        ' With no lines, no category row is written and the totals are stored as zero.
         If dtPartidas.Rows.Count > 0 Then
             For Each dtRow As DataRow In dtPartidas.Rows
                 ' One PartEstad_Docu row per category for this 'Fac Ven' document: the row is
@@ -120,6 +120,7 @@ Partial Public Class ctlFacturasEvento
                 nTotVol += objFunciones.QuitarNuloN(dtRow("Volumen"))
                 nTotPallets += objFunciones.QuitarNuloN(dtRow("Pallets"))
             Next
+        End If
 
             ' Totals are rounded after summing the per-category values, which were already
             ' rounded.
@@ -140,7 +141,6 @@ Partial Public Class ctlFacturasEvento
 
             sQuery = "UPDATE FacClientes SET numVatios=" & objFunciones.PuntosXComas(nTotVatios) & ", numPeso=" & objFunciones.PuntosXComas(nTotUni) & ", numBultos=" & objFunciones.PuntosXComas(nTotPallets) & " WHERE strNumFactura='" & Replace(sNumero, "'", "''") & "'"
             objFunciones.ExecuteSql(sQuery)
-        End If
     End Sub
 
 End Class

@@ -192,7 +192,7 @@ Partial Public Class ctlPedidosEvento
                 " RIGHT OUTER JOIN ConPedClientes ON Articulos.strReferencia = ConPedClientes.strReferencia" & vbCrLf &
                 "           WHERE ConPedClientes.strNumPedido='" & TextoSql(txtNumeroDoc) & "' GROUP BY Articulos.strCdPartEstad,PartEstad.strDescripcion"
         dt = objFunciones.LlenarDataTable(cssql, False, Nothing)
-        ' An order with no lines saves nothing and leaves the screen totals as they were.
+        ' An order with no lines saves no category row and stores its totals as zero.
         If dt.Rows.Count > 0 Then
             For Each cr In dt.Rows
                 'Guardemos las partidas estadisticas
@@ -216,6 +216,7 @@ Partial Public Class ctlPedidosEvento
                 nVolumen = nVolumen + objFunciones.QuitarNuloN(cr!Volumen)
                 nPallets = nPallets + objFunciones.QuitarNuloN(cr!Pallets)
             Next
+        End If
             ' The sums are rounded again because adding Single values can leave extra decimals.
             nPeso = objFunciones.Redondear(nPeso, 2)
             nVatios = objFunciones.Redondear(nVatios, 2)
@@ -238,7 +239,6 @@ Partial Public Class ctlPedidosEvento
             'Guardamos en la cabecera los datos totales de peso, bultos y vatios
             cssql = "UPDATE PedClientes SET numVatios=" & objFunciones.PuntosXComas(nVatios, False) & ", numPeso=" & objFunciones.PuntosXComas(nPeso, False) & ", numBultos=" & objFunciones.PuntosXComas(nPallets, False) & " WHERE strNumPedido='" & TextoSql(sNumero) & "'"
             objFunciones.ExecuteSql(cssql, False, Nothing)
-        End If
     End Sub
 
 

@@ -38,8 +38,7 @@ Partial Public Class ctlPresuEventos
         sSql = "SELECT Articulos.strCdPartEstad, PartEstad.strDescripcion, ROUND(Sum(ConPreClientes.numImporte),2) AS Importe, ROUND(Sum(Articulos.numPeso*ConPreClientes.numCantidad),2) AS Peso, ROUND(Sum(Articulos.numVatios*ConPreClientes.numCantidad),2) AS Vatios, ROUND(Sum(ConPreClientes.numCantidad*Articulos.numVolumen),2) AS Volumen, ROUND(Sum(ConPreClientes.numCantidad * Articulos.numBultosPalets / (Articulos.numBultosPalets + 0.00001) / (Articulos.numBultosPalets + 0.00001)), 0) As Pallets FROM PartEstad RIGHT OUTER JOIN Articulos ON PartEstad.strCdPartEstad = Articulos.strCdPartEstad RIGHT OUTER JOIN ConPreClientes ON Articulos.strReferencia = ConPreClientes.strReferencia" & vbCrLf & "           WHERE ConPreClientes.strNumPresupuesto='" & sNumDoc & "' GROUP BY Articulos.strCdPartEstad,PartEstad.strDescripcion"
         tItems = objFunciones.LlenarDataTable(sSql, False, Nothing)
 
-        ' With no lines on the quote, the stored totals, header and on-screen figures keep their
-        ' previous values.
+        ' With no lines on the quote, no category row is written and the totals are stored as zero.
         If tItems.Rows.Count > 0 Then
 
             For Each oRow As DataRow In tItems.Rows
@@ -77,6 +76,7 @@ Partial Public Class ctlPresuEventos
                 numBultos = numBultos + objFunciones.QuitarNuloN(oRow.Item("Pallets"))
 
             Next
+        End If
 
             ' Each group was already rounded in SQL; this rounding removes drift from adding
             ' Single values.
@@ -97,7 +97,6 @@ Partial Public Class ctlPresuEventos
             sSql = "UPDATE PreClientes SET numVatios=" & objFunciones.PuntosXComas(numVatios, False) & ", numPeso=" & objFunciones.PuntosXComas(numPeso, False) & ", numBultos=" & objFunciones.PuntosXComas(numBultos, False) & " WHERE strNumPresupuesto='" & sNumDoc & "'"
             objFunciones.ExecuteSql(sSql, False, Nothing)
 
-        End If
 
     End Sub
 

@@ -116,8 +116,7 @@ Partial Public Class frmAlbaranesClientes
            WHERE ConAlbClientes.strNumAlbaran='" & TextoSql(txtNumeroDoc) & "' GROUP BY Articulos.strCdPartEstad,PartEstad.strDescripcion"
 
         dtPartEst = objFunciones.LlenarDataTable(sSql)
-        ' A note with no lines writes nothing and leaves the header totals and text boxes
-        ' unchanged.
+        ' A note with no lines writes no category row and stores its totals as zero.
         If dtPartEst.Rows.Count > 0 Then
             Dim dt As DataTable
             For Each dr As DataRow In dtPartEst.Rows
@@ -143,6 +142,7 @@ Partial Public Class frmAlbaranesClientes
                 nVolumen += objFunciones.QuitarNuloN(dr.Item("Volumen"))
                 nPallets += objFunciones.QuitarNuloN(dr.Item("Pallets"))
             Next
+        End If
 
             ' Group values are already rounded in SQL. Rounding again removes float drift from the
             ' Single sums.
@@ -162,7 +162,6 @@ Partial Public Class frmAlbaranesClientes
             txtTotVatios.EditValue = nVatios
             sSql = "UPDATE AlbClientes SET numVatios=" & objFunciones.PuntosXComas(nVatios, False) & ", numPeso=" & objFunciones.PuntosXComas(nPeso, False) & ", numBultos=" & objFunciones.PuntosXComas(nPallets, False) & " WHERE strNumAlbaran='" & TextoSql(sNumero) & "'"
             objFunciones.ExecuteSql(sSql)
-        End If
 
     End Sub
 

@@ -17,7 +17,6 @@ Partial Public Class frmAlbaranesProve
                "           WHERE ConAlbProveedores.strNumAlbaran='" & TextoSql(txtNumeroDoc) & "' " &
                "GROUP BY Articulos.strCdPartEstad,PartEstad.strDescripcion"
         Dim dtPartidas As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
-        If Not dtPartidas.Rows.Count > 0 Then Exit Sub
         For Each row As DataRow In dtPartidas.Rows
             sSql = "SELECT * FROM PartEstad_Docu WHERE strNumDocumento='" & TextoSql(sNumero) & "' " &
                    "AND sTipoDoc='Alb Com' AND strCdPartEstad='" & TextoSql(row.Item("strCdPartEstad")) & "'"

@@ -209,17 +209,16 @@ Partial Public Class frmFacturasProve
                                "           WHERE ConFacProveedores.strNumFactura='" & SqlTexto(txtNumeroDoc) & "' GROUP BY Articulos.strCdPartEstad,PartEstad.strDescripcion"
         Dim dtDato As DataTable = objFunciones.LlenarDataTable(sCadena)
 
-        ' When the invoice has no lines, nothing is written and the on-screen totals keep their
-        ' previous values.
+        Dim nPeso As Single
+        Dim nVolumen As Single
+        Dim nBultos As Single
+        Dim nVatios As Single
+        ' When the invoice has no lines, no category row is written and the totals are stored as zero.
         If dtDato.Rows.Count > 0 Then
             Dim drHojaDatos As DataRow
             Dim dtDatosDto As DataTable
             Dim sCampos As String
             Dim sValores As String
-            Dim nPeso As Single
-            Dim nVolumen As Single
-            Dim nBultos As Single
-            Dim nVatios As Single
 
             ' Each category is updated if a row already exists for this document and type, and
             ' inserted otherwise.
@@ -241,6 +240,7 @@ Partial Public Class frmFacturasProve
                 nVolumen += objFunciones.QuitarNuloN(drHojaDatos("Volumen"))
                 nBultos += objFunciones.QuitarNuloN(drHojaDatos("Pallets"))
             Next
+        End If
             ' The totals add up values already rounded per category, then round the sum again to 2
             ' decimals.
             nPeso = objFunciones.Redondear(nPeso, 2)
@@ -257,7 +257,6 @@ Partial Public Class frmFacturasProve
             txtTotVatios.EditValue = nVatios
             sCadena = "UPDATE FacProveedores SET numVatios=" & objFunciones.PuntosXComas(nVatios) & ", numPeso=" & objFunciones.PuntosXComas(nPeso) & ", numBultos=" & objFunciones.PuntosXComas(nBultos) & " WHERE strNumFactura='" & SqlTexto(sNumero) & "'"
             objFunciones.ExecuteSql(sCadena)
-        End If
 
     End Sub
 

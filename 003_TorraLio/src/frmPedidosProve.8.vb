@@ -12,7 +12,7 @@ Partial Public Class frmPedidosProve
 
         ' The button shows as soon as one line has numServidas different from numCantidad, and it
         ' stays hidden only when every checked line matches.
-        For i = 0 To n
+        For i = 0 To n - 1
             If CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(i, "numServidas"))) <> CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(i, "numCantidad"))) Then
                 cmdFacturarDoc.Visible = True
                 Exit For
@@ -199,8 +199,8 @@ Partial Public Class frmPedidosProve
                 "           WHERE ConPedProveedores.strNumPedido='" & Replace(txtNumeroDoc, "'", "''") & "' GROUP BY Articulos.strCdPartEstad,PartEstad.strDescripcion"
 
         dtvAuxiliar = objFunciones.LlenarDataTable(sSql, False, Nothing)
-        ' For an order with no lines, nothing is written and the weight, pallet and wattage boxes
-        ' keep their previous values.
+        ' For an order with no lines, no category row is written and the weight, pallet and
+        ' wattage totals are stored as zero.
         If dtvAuxiliar.Rows.Count > 0 Then
             For Each rowAux In dtvAuxiliar.Rows
                 ' Each category row is upserted by document number, 'Ped Com' and category code,
@@ -233,6 +233,7 @@ Partial Public Class frmPedidosProve
                 deImporte = deImporte + objFunciones.QuitarNuloN(rowAux("Pallets"))
 
             Next rowAux
+        End If
 
             'ACTUALIZAMOS LA TABLA DE TOTALES
             dePeso = objFunciones.Redondear(dePeso, 2)
@@ -257,7 +258,6 @@ Partial Public Class frmPedidosProve
                    ", numBultos=" & objFunciones.PuntosXComas(deImporte, False) & " WHERE strNumPedido='" & Replace(sNumero, "'", "''") & "'"
             objFunciones.ExecuteSql(sSql, False, Nothing)
 
-        End If
     End Sub
 
 End Class

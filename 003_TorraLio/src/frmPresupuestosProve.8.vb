@@ -58,8 +58,8 @@ Partial Public Class frmPresupuestosProve
            "           WHERE ConPreProveedores.strNumPresupuesto='" & Replace(txtNumeroDoc, "'", "''") & "' " &
            "GROUP BY Articulos.strCdPartEstad,PartEstad.strDescripcion"
         Dim objPartidas As DataTable = objFunciones.LlenarDataTable(strSQL, False, Nothing)
+        Dim nTotPeso, nTotVatios, nTotVolumen, nTotPallets As Single
         If objPartidas.Rows.Count > 0 Then
-            Dim nTotPeso, nTotVatios, nTotVolumen, nTotPallets As Single
             For Each row As DataRow In objPartidas.Rows
                 strSQL = "SELECT * FROM PartEstad_Docu WHERE strNumDocumento='" & Replace(txtNumeroDoc, "'", "''") & "' AND sTipoDoc='Pre Com' AND strCdPartEstad='" & Replace(objFunciones.QuitarNulo(row("strCdPartEstad")), "'", "''") & "'"
                 Dim objPartidasDocu As DataTable = objFunciones.LlenarDataTable(strSQL, False, Nothing)
@@ -92,6 +92,7 @@ Partial Public Class frmPresupuestosProve
                 nTotVolumen += objFunciones.QuitarNuloN(row("Volumen"))
                 nTotPallets += objFunciones.QuitarNuloN(row("Pallets"))
             Next
+        End If
 
             nTotPeso = objFunciones.Redondear(nTotPeso, 2)
             nTotVatios = objFunciones.Redondear(nTotVatios, 2)
@@ -114,7 +115,6 @@ Partial Public Class frmPresupuestosProve
                      ", numBultos=" & objFunciones.PuntosXComas(nTotPallets, False) &
                      " WHERE strNumPresupuesto='" & Replace(txtNumeroDoc, "'", "''") & "'"
             objFunciones.ExecuteSql(strSQL, False, Nothing)
-        End If
     End Sub
 
     Private Sub AltaCabecera()
