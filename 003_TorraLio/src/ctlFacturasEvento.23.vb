@@ -18,7 +18,7 @@ Partial Public Class ctlFacturasEvento
     End Sub
 
     Private Sub btnRecalcularIva_Click(sender As Object, e As EventArgs) Handles btnRecalcularIva.Click
-        If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then objMsgBoxVoz.Show("Para Cambiar el IVA debe estar en MODO Consultas", False, False, False, "", "") : Exit Sub
+        If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then objMsgBoxVoz.Show("Para Cambiar el IVA debe estar en MODO EDICION ó ALTAS", False, False, False, "", "") : Exit Sub
         Call CalcularPreciosEspeciales()
         Call CalcularIva()
     End Sub

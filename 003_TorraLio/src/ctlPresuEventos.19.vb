@@ -91,7 +91,7 @@ Partial Public Class ctlPresuEventos
                     Call AltasLineasDetalle("")
 
                     '//////////////////////ACTUALIZAMOS LOS DIAS DE ALQUILER Y COEFICIENTES
-                    sSql = "UPDATE ConPreClientes SET fecFechaInicio=" & If(IsDate(.GetRowCellValue(nfila, "fecFechaInicio")), "'" & .GetRowCellValue(nfila, "fecFechaInicio") & "'", "NULL") & ", fecFechaFin=" & If(IsDate(.GetRowCellValue(nfila, "fecFechaFin")), "'" & .GetRowCellValue(nfila, "fecFechaFin") & "'", "NULL") & ", bolNegrita=" & CLng(.GetRowCellValue(nfila, "bolNegrita")) &
+                    sSql = "UPDATE ConPreClientes SET fecFechaInicio=" & If(IsDate(.GetRowCellValue(nfila, "fecFechaInicio")), "'" & Replace(.GetRowCellValue(nfila, "fecFechaInicio") & "", "'", "''") & "'", "NULL") & ", fecFechaFin=" & If(IsDate(.GetRowCellValue(nfila, "fecFechaFin")), "'" & Replace(.GetRowCellValue(nfila, "fecFechaFin") & "", "'", "''") & "'", "NULL") & ", bolNegrita=" & CLng(.GetRowCellValue(nfila, "bolNegrita")) &
                         ", bolItalica=" & CLng(.GetRowCellValue(nfila, "bolItalica")) & ", bolTachado=" & CLng(.GetRowCellValue(nfila, "bolTachado")) & ", bolSubRayado=" & CLng(.GetRowCellValue(nfila, "bolSubRayado")) &
                         ", strFuenteDescri='" & Replace(.GetRowCellValue(nfila, "strFuenteDescri") & "", "'", "''") & "', numFuenteSize=" & objFunciones.PuntosXComas(.GetRowCellValue(nfila, "numFuenteSize"), False) &
                         ", numColorFuente=" & objFunciones.PuntosXComas(.GetRowCellValue(nfila, "numColorFuente"), False) & ", numColorFondo=" & objFunciones.PuntosXComas(.GetRowCellValue(nfila, "numColorFondo"), False) &

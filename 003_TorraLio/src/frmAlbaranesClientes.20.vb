@@ -68,7 +68,7 @@ Partial Public Class frmAlbaranesClientes
         ' VAT is recalculated only while editing or adding. Special prices are applied first, and
         ' then VAT is computed over the result.
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then
-            objMsgBoxVoz.Show("Para Cambiar el IVA debe estar en MODO Consultas", False, False, False, "", "")
+            objMsgBoxVoz.Show("Para Cambiar el IVA debe estar en MODO EDICION ó ALTAS", False, False, False, "", "")
             Exit Sub
         End If
         Call CalcularPreciosEspeciales()

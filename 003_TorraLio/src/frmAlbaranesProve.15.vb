@@ -74,7 +74,7 @@ Partial Public Class frmAlbaranesProve
     Private Sub btnRecalcularIva_Click(sender As Object, e As EventArgs) Handles btnRecalcularIva.Click
         ' Recalculation is refused while the bar is in CONSULTAS mode.
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then
-            ModInicio.objMsgBoxVoz.Show("Para Cambiar el IVA debe estar en MODO Consultas", False, False, False, "", "")
+            ModInicio.objMsgBoxVoz.Show("Para Cambiar el IVA debe estar en MODO EDICION ó ALTAS", False, False, False, "", "")
             Exit Sub
         End If
         CalcularIva()

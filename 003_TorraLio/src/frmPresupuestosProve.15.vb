@@ -140,8 +140,8 @@ Partial Public Class frmPresupuestosProve
                     ' The update targets nIdLineaUpdate, which must hold the id of the line
                     ' AltasLineasDetalle() has just added. Dates and font styling are copied from
                     ' the source row because the add only takes the text box values.
-                    sSql = "UPDATE ConPreProveedores SET fecFechaInicio='" & TextoSql(.GetRowCellValue(r, "fecFechaInicio")) & "', fecFechaFin='" & TextoSql(.GetRowCellValue(r, "fecFechaFin")) _
-                        & "', bolNegrita=" & CLng(.GetRowCellValue(r, "bolNegrita")) & ", bolItalica=" & CLng(.GetRowCellValue(r, "bolItalica")) & ", bolTachado=" & CLng(.GetRowCellValue(r, "bolTachado")) _
+                    sSql = "UPDATE ConPreProveedores SET fecFechaInicio=" & FechaSql(.GetRowCellValue(r, "fecFechaInicio")) & ", fecFechaFin=" & FechaSql(.GetRowCellValue(r, "fecFechaFin")) _
+                        & ", bolNegrita=" & CLng(.GetRowCellValue(r, "bolNegrita")) & ", bolItalica=" & CLng(.GetRowCellValue(r, "bolItalica")) & ", bolTachado=" & CLng(.GetRowCellValue(r, "bolTachado")) _
                         & ", bolSubRayado=" & CLng(.GetRowCellValue(r, "bolSubRayado")) & ", strFuenteDescri='" & TextoSql(.GetRowCellValue(r, "strFuenteDescri")) _
                         & "', numFuenteSize=" & objFunciones.PuntosXComas(.GetRowCellValue(r, "numFuenteSize"), False) _
                         & ", numColorFuente=" & objFunciones.PuntosXComas(.GetRowCellValue(r, "numColorFuente"), False) _
@@ -369,7 +369,7 @@ Partial Public Class frmPresupuestosProve
 
     Private Sub btnRecalcularIva_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles btnRecalcularIva.Click
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then
-            objMsgBoxVoz.Show("Para Cambiar el IVA debe estar en MODO Consultas")
+            objMsgBoxVoz.Show("Para Cambiar el IVA debe estar en MODO EDICION ó ALTAS")
             Exit Sub
         End If
         CalcularIva()
@@ -382,6 +382,14 @@ Partial Public Class frmPresupuestosProve
     Private Function TextoSql(ByVal valor As Object) As String
         If valor Is Nothing OrElse IsDBNull(valor) Then Return ""
         Return Replace(CStr(valor), "'", "''")
+    End Function
+
+    ''' <summary>
+    ''' Nothing and DBNull become NULL. Any other value becomes a quoted SQL literal.
+    ''' </summary>
+    Private Function FechaSql(ByVal valor As Object) As String
+        If valor Is Nothing OrElse IsDBNull(valor) Then Return "NULL"
+        Return "'" & TextoSql(valor) & "'"
     End Function
 
 
