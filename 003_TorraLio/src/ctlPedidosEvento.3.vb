@@ -129,8 +129,7 @@ Partial Public Class ctlPedidosEvento
                 Dim nCantidadSuper As Single
 
 
-                ' An unset date stays Date.MinValue. So a start date with no end date fails this
-                ' check unless bNoControlFechasDispo is set.
+                ' An unset date stays Date.MinValue, so a line with no end date passes this check.
                 If bNoControlFechasDispo = False Then
                     If fecFechaFin <> Date.MinValue AndAlso fecFechaInicio > fecFechaFin Then
                         objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin")

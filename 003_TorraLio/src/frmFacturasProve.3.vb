@@ -150,8 +150,7 @@ Partial Public Class frmFacturasProve
         sReferencia = objFunciones.QuitarNulo(view.GetRowCellValue(e.RowHandle, "strReferencia"))
         sDescripcion = objFunciones.QuitarNulo(view.GetRowCellValue(e.RowHandle, "strDescripcion"))
 
-        ' A missing date stays at the Date default, so a start date with no end date fails the
-        ' check below, while two missing dates pass.
+        ' A missing date stays at the Date default. A line with no end date passes the check below.
         If IsDate(view.GetRowCellValue(e.RowHandle, "fecFechaInicio")) Then dFechaInicio = view.GetRowCellValue(e.RowHandle, "fecFechaInicio")
         If IsDate(view.GetRowCellValue(e.RowHandle, "fecFechaFin")) Then dFechaFin = view.GetRowCellValue(e.RowHandle, "fecFechaFin")
 

@@ -72,7 +72,7 @@ Partial Public Class frmPresupuestosProve
         Dim sNumPresupuesto As String = objFunciones.QuitarNulo(Grupo.GetRowCellValue(e.RowHandle, "sNumPresupuesto"))
         Dim nCantidadAnt As Single
         nCantidadAnt = objFunciones.Vinculo("ConPreProveedores", "numCantidad", "nIdConPreProve", nidLinea, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
-        If dFechaInicio > dFechaFin Then
+        If dFechaFin <> Date.MinValue AndAlso dFechaInicio > dFechaFin Then
             objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False, False, False, "", "")
             Call MostrarDetalles()
             Grupo.FocusedRowHandle = nRow
