@@ -401,7 +401,7 @@ Partial Public Class frmPresupuestosProve
 
                     ' A line with an ordered quantity above zero is kept and named in the summary
                     ' shown after the loop.
-                    If CInt(GridViewLin.GetRowCellValue(i, "numServidas")) > 0 Then
+                    If CDbl(GridViewLin.GetRowCellValue(i, "numServidas")) > 0 Then
                         strMsg = strMsg & "No se puede Eliminar la Referencia " & GridViewLin.GetRowCellValue(i, "strDescripcion") & " con Cantidades Pedidas" & vbNewLine
                     Else
                         EliminarLinea(i)
