@@ -62,11 +62,11 @@ Partial Public Class frmAlbaranesClientes
                 CtlBarraMtoGestion1.ControlModo("CANCELAR")
         End Select
         VisualizacionBotonesBarra("CANCELAR")    'Cambiamos la Visualización de los Botones (Cambiaremos el Color de los Botones y Estado Habilitado)
+        objBloqueos.EliminaBloqueo("AlbClientes", txtNumeroDoc, objFunciones.UsuarioNum)
         txtNumeroDoc = ""
         nbModoBarra.Caption = "CONSULTAS"
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
-        objBloqueos.EliminaBloqueo("AlbClientes", txtNumeroDoc, objFunciones.UsuarioNum)
         BorrarDatos()
         TabPaneMedio.SelectedPageIndex = 0
         NavigationFramePie.SelectedPageIndex = 0

@@ -204,12 +204,12 @@ Partial Public Class frmAlbaranesProve
         End Select
 
         VisualizacionBotonesBarra("CANCELAR")
+        objBloqueos.EliminaBloqueo("AlbProveedores", txtNumeroDoc, objFunciones.UsuarioNum)
         txtNumeroDoc = ""
 
         nbModoBarra.Caption = "CONSULTAS"
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
-        objBloqueos.EliminaBloqueo("AlbProveedores", txtNumeroDoc, objFunciones.UsuarioNum)
         BorrarDatos()
         TabPaneMedio.SelectedPageIndex = 0
         BorrarPantalla()

@@ -82,12 +82,12 @@ Partial Public Class frmFacturasProve
         End Select
 
         VisualizacionBotonesBarra("CANCELAR")
+        objBloqueos.EliminaBloqueo("FacProveedores", Me.txtNumeroDoc, objFunciones.UsuarioNum)
         txtNumeroDoc = ""
         nbModoBarra.Caption = "CONSULTAS"
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
 
-        objBloqueos.EliminaBloqueo("FacProveedores", Me.txtNumeroDoc, objFunciones.UsuarioNum)
         BorrarDatos()
         Me.TabPaneMedio.SelectedPageIndex = 0
 

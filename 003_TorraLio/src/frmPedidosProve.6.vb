@@ -110,13 +110,13 @@ Partial Public Class frmPedidosProve
 
         VisualizacionBotonesBarra("CANCELAR")           'HAY QUE VISUALIZAR LOS BOTONES
 
+        objBloqueos.EliminaBloqueo("PedProveedores", txtNumeroDoc, objFunciones.UsuarioNum)          'AL SALIR DE INSERTAR HAY QUE DESBLOQUEAR EL REGISTRO
         txtNumeroDoc = ""       'PONGO A NULO EL NUMERO DE PEDIDO
 
         nbModoBarra.Caption = "CONSULTAS"
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
 
-        objBloqueos.EliminaBloqueo("PedProveedores", txtNumeroDoc, objFunciones.UsuarioNum)          'AL SALIR DE INSERTAR HAY QUE DESBLOQUEAR EL REGISTRO
         BorrarDatos()
         TabPaneMedio.SelectedPageIndex = 0
         BorrarPantalla()

@@ -167,11 +167,11 @@ Partial Public Class frmPresupuestosProve
         End Select
 
         VisualizacionBotonesBarra("CANCELAR")
+        objBloqueos.EliminaBloqueo("PreProveedores", txtNumeroDoc, objFunciones.UsuarioNum)
         txtNumeroDoc = ""
         nbModoBarra.Caption = "CONSULTAS"
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
-        objBloqueos.EliminaBloqueo("PreProveedores", txtNumeroDoc, objFunciones.UsuarioNum)
         BorrarDatos()
         TabPaneMedio.SelectedPageIndex = 0
         BorrarPantalla()
