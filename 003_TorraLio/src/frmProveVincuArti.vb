@@ -213,7 +213,7 @@ Public Class frmProveVincuArti
             sValores += ",'" & objFunciones.CaracterNoValido(memExtraordiarias.Text) & "'"
 
             sCampos += ",strEstadoContrato"
-            sValores += ",'" & cboEstadoContrato.Text & "'"
+            sValores += ",'" & objFunciones.CaracterNoValido(cboEstadoContrato.Text) & "'"
             If IsDate(dtFContratoFirmado.EditValue) Then
                 sCampos += ",FContratoFirmado"
                 sValores += ",'" & Format((dtFContratoFirmado.EditValue), "dd/MM/yyyy") & "'"
