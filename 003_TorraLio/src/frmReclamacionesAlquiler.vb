@@ -274,7 +274,7 @@ Public Class frmReclamacionesAlquiler
     Dim Diseño As Funciones.DiseñoGrid
 
     'Rellenamos el Primer Gris
-    strSQL = "SELECT DISTINCT AlbClientes.strNumAlbaran, AlbClientes.strNomCliente, AlbClientes.fecFechaSolicitud, AlbClientes.fecFechaEntrega, CRM_Eventos.sLugar, " &
+    strSQL = "SELECT DISTINCT AlbClientes.strNumAlbaran, AlbClientes.strNomCliente, AlbClientes.fecFechaSolicitud, AlbClientes.fecFechaEntrega, CRM_Eventos.sLugar, CRM_Eventos.strNombreCliente, " &
              "CRM_Eventos.fFechaEvento, Clientes.strEmail, CRM_Eventos.sEmail " &
              "FROM AlbClientes INNER JOIN " &
              "ConAlbClientes ON AlbClientes.strNumAlbaran = ConAlbClientes.strNumAlbaran INNER JOIN " &
