@@ -122,7 +122,7 @@ Public Class frmReclamacionesImpagados
         resp = objMsgBoxVoz.Show("¿Desea Enviar un E-mail a los Clientes Seleccionados?",,, True)
         If resp = MsgBoxResult.Yes Then
 
-            For i = 0 To GridVtosViewT.RowCount
+            For i = 0 To GridVtosViewT.DataRowCount - 1
 
                 If GridVtosViewT.GetRowCellValue(i, "bolSelected") = True Then
 
@@ -210,6 +210,7 @@ Public Class frmReclamacionesImpagados
         Me.GridVtosViewT.ClearGrouping()
 
         Me.GridVtosViewT.Columns("numCdCliente").SortOrder = DevExpress.Data.ColumnSortOrder.Ascending
+        Me.GridVtosViewT.Columns("numCdCliente").SortIndex = 0
 
         resp = objMsgBoxVoz.Show("¿Desea Enviar un E-mail a los Clientes Seleccionados?",,, True)
 

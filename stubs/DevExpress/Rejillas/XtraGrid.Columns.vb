@@ -174,6 +174,23 @@ Namespace DevExpress.XtraGrid.Columns
             End Set
         End Property
 
+        ''' <summary>El puesto de la columna entre las ordenadas (0 la primera); -1 si no ordena.</summary>
+        Public Property SortIndex As Integer
+            Get
+                Return If(bOrdenada AndAlso View IsNot Nothing, View.Columns.Cast(Of GridColumn).Where(Function(c) c.bOrdenada).OrderBy(Function(c) c.nOrdenIndice).ToList().IndexOf(Me), -1)
+            End Get
+            Set(value As Integer)
+                If View Is Nothing Then Return
+                Dim lOrdenadas = View.Columns.Cast(Of GridColumn).Where(Function(c) c.bOrdenada AndAlso c IsNot Me).OrderBy(Function(c) c.nOrdenIndice).ToList()
+                bOrdenada = value >= 0
+                If bOrdenada Then lOrdenadas.Insert(Math.Min(value, lOrdenadas.Count), Me)
+                For n = 0 To lOrdenadas.Count - 1
+                    lOrdenadas(n).nOrdenIndice = n
+                Next
+                View.AplicarFiltro()
+            End Set
+        End Property
+
         ''' <summary>El primer total de la columna.</summary>
         Public ReadOnly Property SummaryItem As GridColumnSummaryItem
             Get
