@@ -96,9 +96,9 @@ Partial Public Class frmRefSinMovimientos
 
     Private Sub cmdActualizar_Click(sender As Object, e As EventArgs) Handles cmdActualizar.Click
 
-        ' The date goes in as a dd/MM/yyyy text literal, so it is compared in whatever way the
-        ' database reads that text. Products registered after that date lose their mark.
-        objFunciones.ExecuteSql("UPDATE Articulos SET bolElimina=0 WHERE fecAlta>'" & Format(dtFechaAlta.EditValue, "dd/MM/yyyy") & "'", False, Nothing)
+        ' The date goes in as a yyyyMMdd text literal, which the database reads the same way
+        ' whatever its date format. Products registered after that date lose their mark.
+        objFunciones.ExecuteSql("UPDATE Articulos SET bolElimina=0 WHERE fecAlta>'" & Format(dtFechaAlta.EditValue, "yyyyMMdd") & "'", False, Nothing)
         LlenaGrid(True)
 
     End Sub
