@@ -89,7 +89,7 @@ Partial Public Class frmRemPagare
 
     Private Sub BandedGridView1_DoubleClick(sender As Object, e As EventArgs) Handles grdRemesaView.DoubleClick
 
-        If grdPagaresView.GetFocusedRowCellValue("bolDevolucion") = True And CtlBarraMto.ModoBarra = "CONSULTAS" Then
+        If grdRemesaView.GetFocusedRowCellValue("bolDevolucion") = True And CtlBarraMto.ModoBarra = "CONSULTAS" Then
             objMsgBoxVoz.Show("Este Pagaré ya consta como devuelto, Consulte el Histórico de Devoluciones", False, False, False, "", "")
         End If
 
@@ -335,9 +335,7 @@ Partial Public Class frmRemPagare
         If Me.txtNumeroDoc.Text = "" Then
             Exit Sub
         Else
-            ' Incidents for this screen are stored under the remittance number prefixed with
-            ' "CAJA".
-            MostrarIncidenciasDoc("CAJA" & Me.txtNumeroDoc.Text, "REMESAPAGARE", "Incidencias Remesa Nº: " & Me.txtNumeroDoc.Text, "", False)
+            MostrarIncidenciasDoc(Me.txtNumeroDoc.Text, "REMESAPAGARE", "Incidencias Remesa Nº: " & Me.txtNumeroDoc.Text, "", False)
         End If
 
     End Sub
