@@ -54,7 +54,7 @@ Partial Public Class frmRemesasCli
             ' remittance, nothing is deleted.
             Dim bloqueado As Boolean = objBloqueos.BloqueoDeRegistro("RemesasCli", txtNumeroDoc.EditValue)
             If bloqueado = True Then
-                objMsgBoxVoz.Show("Remesa Bloqueada por el Usuario " & objFunciones.Usuario)
+                objMsgBoxVoz.Show("Remesa Bloqueada por otro Usuario")
                 Exit Sub
             End If
 

@@ -73,7 +73,7 @@ Partial Public Class ctlFacturasEvento
         bBloqueoRegAdjunto = objBloqueos.BloqueoDeRegistro("FacClientes", txtNumeroDoc)
         If bBloqueoRegAdjunto = True Then
             bNoCambiar = True
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario)
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario")
             TabPaneMedio.SelectedPageIndex = 0
             Exit Sub
         End If
@@ -271,7 +271,7 @@ Partial Public Class ctlFacturasEvento
         '*BLOQUEO REGISTRO
         bBloqueoRegistro = objBloqueos.BloqueoDeRegistro("FacClientes", txtNumeroDoc)
         If bBloqueoRegistro = True Then
-            objMsgBoxVoz.Show("Factura Bloqueada por el Usuario " & objFunciones.Usuario)
+            objMsgBoxVoz.Show("Factura Bloqueada por otro Usuario")
             Exit Sub
         End If
         ' FIN BLOQUEO DE REGISTRO

@@ -43,7 +43,7 @@ Partial Public Class ctlPedidosEvento
         bBloqueo = objBloqueos.BloqueoDeRegistro("PedClientes", txtNumeroDoc)
         If bBloqueo = True Then
             bNoCambiar = True
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario)
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario")
             TabPaneMedio.SelectedPageIndex = 0
             Exit Sub
         End If
@@ -213,7 +213,7 @@ Partial Public Class ctlPedidosEvento
             bBloqueo = objBloqueos.BloqueoDeRegistro("PedClientes", txtNumeroDoc)
 
             If bBloqueo = True Then
-                objMsgBoxVoz.Show("Pedido Bloqueado por el Usuario " & objFunciones.Usuario)
+                objMsgBoxVoz.Show("Pedido Bloqueado por otro Usuario")
                 Exit Sub
             Else
                 CtlBarraMtoGestion1.ControlModo("ELIMINAR")

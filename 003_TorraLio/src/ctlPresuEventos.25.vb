@@ -38,7 +38,7 @@ Partial Public Class ctlPresuEventos
 
         If objBloqueos.BloqueoDeRegistro("PreClientes", txtNumeroDoc) = True Then
             bNoCambiar = True
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario", False, False, False, "", "")
             TabPaneMedio.SelectedPageIndex = 0
             Exit Sub
         End If
@@ -138,7 +138,7 @@ Partial Public Class ctlPresuEventos
         End If
 
         If objBloqueos.BloqueoDeRegistro("PreClientes", txtNumeroDoc) = True Then
-            objMsgBoxVoz.Show("Presupuesto Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Presupuesto Bloqueado por otro Usuario", False, False, False, "", "")
             Exit Sub
         End If
 

@@ -290,7 +290,7 @@ Partial Public Class frmAlbaranesClientes
         a = objBloqueos.BloqueoDeRegistro("AlbClientes", txtNumeroDoc)
         If a Then
             bNoCambiar = True
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario)
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario")
             TabPaneMedio.SelectedPageIndex = 0
         Else
             BloquearControlesCONSULTA(True)

@@ -132,7 +132,7 @@ Partial Public Class frmAlbaranesClientes
             ' True means the record is locked, so the note is left as it is.
             Bloqueo = objBloqueos.BloqueoDeRegistro("AlbClientes", txtNumeroDoc)
             If Bloqueo Then
-                objMsgBoxVoz.Show("Albarán Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Albarán Bloqueado por otro Usuario", False, False, False, "", "")
                 Exit Sub
             End If
             ' The mode switches before the question; on No it goes back to CONSULTAS and the lock

@@ -126,7 +126,7 @@ Partial Public Class frmAlbaranesProve
         bBloqueado = objBloqueos.BloqueoDeRegistro("AlbProveedores", txtNumeroDoc)
         If bBloqueado = True Then
             bNoCambiar = True
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario", False, False, False, "", "")
             TabPaneMedio.SelectedPageIndex = 0
         Else
             BloquearControlesCONSULTA(True)
@@ -266,7 +266,7 @@ Partial Public Class frmAlbaranesProve
         ' A locked note stops the deletion here, before the mode changes.
         bBloqueado = objBloqueos.BloqueoDeRegistro("AlbProveedores", txtNumeroDoc)
         If bBloqueado = True Then
-            objMsgBoxVoz.Show("Albarán Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Albarán Bloqueado por otro Usuario", False, False, False, "", "")
             Exit Sub
         End If
 

@@ -169,7 +169,7 @@ Partial Public Class frmArticulos
         gCbBloqueo = objBloqueos.BloqueoDeRegistro("Articulos", txtReferencia.Text)
 
         If gCbBloqueo Then
-            objMsgBoxVoz.Show("Referencia Bloqueada por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Referencia Bloqueada por otro Usuario", False, False, False, "", "")
         Else
             txtReferencia.Enabled = False
             CtlBarraMtoArticulos1.ControlModo("EDITAR")

@@ -246,7 +246,7 @@ Partial Public Class frmClientes
             ' and no lock is released here.
             Dim blok As Boolean = objBloqueos.BloqueoDeRegistro("Clientes", txtCodigo.EditValue)
             If blok = True Then
-                objMsgBoxVoz.Show("Cliente Bloqueado por el Usuario " + objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Cliente Bloqueado por otro Usuario", False, False, False, "", "")
             Else
 
                 CtlBarraMto.ControlModo("EDITAR")

@@ -68,7 +68,7 @@ Public Class frmDevolArticulos
 
         Dim bBloqueo As Boolean = objBloqueos.BloqueoDeRegistro(sTabla, sNumAlbaran)
         If bBloqueo Then
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario", False, False, False, "", "")
         End If
     End Sub
     Public Sub CargarInfoDevoluciones()

@@ -377,7 +377,7 @@ Partial Public Class frmFacturasProve
         If bBloqueo Then
 
             bNoCambiar = True
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario)
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario")
             TabPaneMedio.SelectedPageIndex = 0
 
             Exit Sub

@@ -181,7 +181,7 @@ Partial Public Class frmFacturasProve
             blnBloquear = objBloqueos.BloqueoDeRegistro("FacProveedores", Me.txtNumeroDoc)
             ' If the record is already locked, nothing is changed.
             If blnBloquear = True Then
-                objMsgBoxVoz.Show("Factura Bloqueada por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Factura Bloqueada por otro Usuario", False, False, False, "", "")
                 Exit Sub
             End If
             '''''BLOQUEO

@@ -39,7 +39,7 @@ Partial Public Class frmPedidosProve
         ' back to the first tab.
         If b Then
             bNoCambiar = True
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario", False, False, False, "", "")
             TabPaneMedio.SelectedPageIndex = 0
             Exit Sub
         End If
@@ -177,7 +177,7 @@ Partial Public Class frmPedidosProve
         Dim bBloqueo As Boolean = objBloqueos.BloqueoDeRegistro("PedProveedores", txtNumeroDoc)
 
         If bBloqueo Then
-            objMsgBoxVoz.Show("Pedido Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Pedido Bloqueado por otro Usuario", False, False, False, "", "")
             Exit Sub
         End If
 

@@ -104,7 +104,7 @@ Partial Public Class frmPresupuestosProve
         bBloqueo = objBloqueos.BloqueoDeRegistro("PreProveedores", txtNumeroDoc)
         If bBloqueo Then
             bNoCambiar = True
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario)
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario")
             TabPaneMedio.SelectedPageIndex = 0
             Exit Sub
         End If
@@ -223,7 +223,7 @@ Partial Public Class frmPresupuestosProve
         'COMPROBAR SI EL PRESUPUESTO ESTA BLOQUEADO
         bBloqueo = objBloqueos.BloqueoDeRegistro("PreProveedores", txtNumeroDoc)
         If bBloqueo Then
-            objMsgBoxVoz.Show("Presupuesto Bloqueado por el Usuario " & objFunciones.Usuario)
+            objMsgBoxVoz.Show("Presupuesto Bloqueado por otro Usuario")
             Exit Sub
         End If
 

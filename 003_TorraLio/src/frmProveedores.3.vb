@@ -121,7 +121,7 @@ Partial Public Class frmProveedores
             Dim BloqueoConsulta As Boolean
             BloqueoConsulta = objBloqueos.BloqueoDeRegistro("Proveedores", txtCodigo.EditValue)
             If BloqueoConsulta Then
-                objMsgBoxVoz.Show("Proveedor Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Proveedor Bloqueado por otro Usuario", False, False, False, "", "")
                 Return
             End If
             CtlBarraMto.ControlModo("EDITAR")

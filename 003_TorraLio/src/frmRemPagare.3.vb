@@ -244,7 +244,7 @@ Partial Public Class frmRemPagare
         bloqueo = objBloqueos.BloqueoDeRegistro("RemCliPagare", txtNumero.EditValue)
 
         If bloqueo = True Then
-            objMsgBoxVoz.Show("Pagaré Bloqueado por el Usuario " & objFunciones.Usuario)
+            objMsgBoxVoz.Show("Pagaré Bloqueado por otro Usuario")
             Exit Sub
         End If
 

@@ -44,7 +44,7 @@ Partial Public Class frmRepresentantes
             ' shows it but the bar is not switched to EDITAR.
             Dim bBloqueo As Boolean = objBloqueos.BloqueoDeRegistro("Representantes", txtCodigo.EditValue)
             If bBloqueo Then
-                objMsgBoxVoz.Show("Comercial Bloqueado por el Usuario " + objFunciones.Usuario, False, False, False)
+                objMsgBoxVoz.Show("Comercial Bloqueado por otro Usuario", False, False, False)
                 Exit Sub
             End If
 

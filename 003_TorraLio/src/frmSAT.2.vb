@@ -303,7 +303,7 @@ Partial Public Class frmSAT
                 objFunciones.CargarDatosNew(Me, sTabla, obRegistros.dsDatos, iPos)
                 bBloqueado = objBloqueos.BloqueoDeRegistro(sTabla, txtNumeroDoc.Text)
                 If bBloqueado Then
-                    objMsgBoxVoz.Show("Orden Bloqueada por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+                    objMsgBoxVoz.Show("Orden Bloqueada por otro Usuario", False, False, False, "", "")
                     Exit Sub
                 End If
                 CtlBarraMto.ControlModo("EDITAR")

@@ -34,7 +34,7 @@ Partial Public Class frmSAT
         ' screen in its current mode.
         bBloqueo = objBloqueos.BloqueoDeRegistro(sTabla, txtNumeroDoc.Text)       'Comprueba si esta bloqueado
         If bBloqueo = True Then
-            objMsgBoxVoz.Show("Orden Bloqueada por el Usuario " & objFunciones.Usuario, False)
+            objMsgBoxVoz.Show("Orden Bloqueada por otro Usuario", False)
             GoTo Salir
         End If
 

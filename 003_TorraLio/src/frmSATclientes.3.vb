@@ -180,7 +180,7 @@ Partial Public Class frmSATclientes
             ' screen but the bar stays in its current mode.
             bBloqueo = objBloqueos.BloqueoDeRegistro("SAT_Clientes", txtNumeroDoc.Text)
             If bBloqueo = True Then
-                objMsgBoxVoz.Show("Orden Bloqueada por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Orden Bloqueada por otro Usuario", False, False, False, "", "")
                 Exit Sub
             End If
             CtlBarraMto.ControlModo("EDITAR")
@@ -234,7 +234,7 @@ Partial Public Class frmSATclientes
         End If
         Dim bBloqueo As Boolean = objBloqueos.BloqueoDeRegistro("SAT_Clientes", txtNumeroDoc.Text)
         If bBloqueo = True Then
-            objMsgBoxVoz.Show("Orden Bloqueada por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Orden Bloqueada por otro Usuario", False, False, False, "", "")
             Exit Sub
         End If
         CtlBarraMto.ControlModo("ELIMINAR")

@@ -130,7 +130,7 @@ Partial Public Class frmTransportistas
             ' stays in its current mode and nothing else changes.
             seRegistro = objBloqueos.BloqueoDeRegistro("Transportistas", txtCodigo.EditValue)
             If seRegistro = True Then
-                objMsgBoxVoz.Show("Transportista Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Transportista Bloqueado por otro Usuario", False, False, False, "", "")
                 Exit Sub
             End If
 
