@@ -96,7 +96,7 @@ Partial Public Class frmRemesasCli
         Dim strCCC As String
         Dim strImporte As String
         Dim strCCCBenef As String
-        Dim dblTotalBase As Single
+        Dim dblTotalBase As Double
         Dim datFechaVto As DateTime
         Dim strQuery As String
         Dim dtBanRec As DataTable
@@ -115,9 +115,8 @@ Partial Public Class frmRemesasCli
 
         If txtNumeroDoc.Text = "" Then Exit Sub
 
-        ' Any runtime error from here on jumps to salir, whose Resume Next carries on at the
-        ' statement after the failing one, so the method keeps running and still reaches the
-        ' closing messages.
+        ' Any runtime error from here on jumps to salir, which reports it and leaves the method
+        ' without reaching the closing messages.
         On Error GoTo salir
 
         bolFaltan = False
@@ -129,8 +128,7 @@ Partial Public Class frmRemesasCli
             If intRes <> vbYes Then Exit Sub
         End If
 
-        ' If no bank row matches, nothing is written and the code falls through to the messages
-        ' below.
+        ' If no bank row matches, nothing is written and no message is shown.
         strQuery = "SELECT * FROM BancosRemesas WHERE numID=" & slueIdBanco.EditValue
         dtBanRec = objFunciones.LlenarDataTable(strQuery, False, Nothing)
 
@@ -210,6 +208,8 @@ Partial Public Class frmRemesasCli
 
             End Using
 
+        Else
+            Exit Sub
         End If
 
         If bolFaltan = True Then
@@ -222,7 +222,9 @@ Partial Public Class frmRemesasCli
         Exit Sub
 
 salir:
-        Resume Next
+        objMsgBoxVoz.Alerta("No se ha podido crear el archivo " & NombreArchivo & ": " & Err.Description, Nothing)
+        frmPrincipal.BarraProgresoMain.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+        Exit Sub
 
     End Sub
 

@@ -58,7 +58,7 @@ Module modDiscoRemesa
         End Try
     End Sub
 
-    Public Sub CrearLinea1914_IndividualObligatorio(ByVal strNif As String, ByVal strSufijo As String, ByVal strReferencia As String, ByVal strNombre As String, ByVal numImporte As Single, ByVal strConcepto As String, ByVal sIban As String, ByVal numCantReg As Long, ByVal sFecha As Date, sVersion As String, ByVal sw As StreamWriter)
+    Public Sub CrearLinea1914_IndividualObligatorio(ByVal strNif As String, ByVal strSufijo As String, ByVal strReferencia As String, ByVal strNombre As String, ByVal numImporte As Double, ByVal strConcepto As String, ByVal sIban As String, ByVal numCantReg As Long, ByVal sFecha As Date, sVersion As String, ByVal sw As StreamWriter)
 
         Dim strLinea As String
         Dim sNumId As String
@@ -179,7 +179,7 @@ Module modDiscoRemesa
         FicheroEscribirLinea(strLinea, sw)
     End Sub
 
-    Public Sub CrearLinea1914_TotalClienteOrdenante(ByVal strNif As String, ByVal strSufijo As String, ByVal numSuma As Single, ByVal numCreditosOrdenante As Long, ByVal numRegistrosOrdenante As Long, sIdenti As String, ByVal fecFecha As Date, ByVal sw As StreamWriter)
+    Public Sub CrearLinea1914_TotalClienteOrdenante(ByVal strNif As String, ByVal strSufijo As String, ByVal numSuma As Double, ByVal numCreditosOrdenante As Long, ByVal numRegistrosOrdenante As Long, sIdenti As String, ByVal fecFecha As Date, ByVal sw As StreamWriter)
         Dim strLinea As String
         Dim sNumSuma As String
 
@@ -211,7 +211,7 @@ Module modDiscoRemesa
         FicheroEscribirLinea(strLinea, sw)
     End Sub
 
-    Public Sub CrearLinea1914_TotalGeneral(ByVal strNif As String, ByVal strSufijo As String, ByVal numSuma As Single, ByVal numCreditos As Long, ByVal numRegistros As Long, sIdenti As String, ByVal sw As StreamWriter)
+    Public Sub CrearLinea1914_TotalGeneral(ByVal strNif As String, ByVal strSufijo As String, ByVal numSuma As Double, ByVal numCreditos As Long, ByVal numRegistros As Long, sIdenti As String, ByVal sw As StreamWriter)
         Dim strLinea As String
         Dim sSuma As String
 
@@ -240,7 +240,7 @@ Module modDiscoRemesa
         FicheroEscribirLinea(strLinea, sw)
     End Sub
 
-    Public Sub CrearLinea1914_TotalRegistroGeneral(ByVal strNif As String, ByVal strSufijo As String, ByVal numSuma As Single, ByVal numCreditos As Long, ByVal numRegistros As Long, ByVal sw As StreamWriter)
+    Public Sub CrearLinea1914_TotalRegistroGeneral(ByVal strNif As String, ByVal strSufijo As String, ByVal numSuma As Double, ByVal numCreditos As Long, ByVal numRegistros As Long, ByVal sw As StreamWriter)
         Dim strLinea As String
         Dim sSuma As String
 
