@@ -16,15 +16,14 @@ Partial Public Class frmRemesasCli
             If Resp <> vbYes Then Exit Sub
         End If
 
-        ' If the selected bank has no row here, no file is written, and the final message below is
-        ' still shown.
+        ' If the selected bank has no row here, no file is written and no message is shown.
         Dim Sql As String = "SELECT * FROM BancosRemesas WHERE numID=" & Me.slueIdBanco.EditValue
         Dim objDataSet As DataTable
         Dim objDataRowFecha As DataRow
         Dim objDataRowVencimiento As DataRow
         Dim objDataRowDom As DataRow
 
-        Dim dImportTotal As Single
+        Dim dImportTotal As Double
         Dim bolNoDomiciliados As Boolean
         Dim lNumRegistro As Long, lTotalRegistros As Long, lTotalPresentacion As Long
         Dim lNumRemesaOrd As Long, lTotalRemesasOrd As Long
@@ -221,6 +220,8 @@ Partial Public Class frmRemesasCli
 
             End Using
 
+        Else
+            Exit Sub
         End If
 
         ' The missing-bank-data message appears only if at least one address record was written.

@@ -292,7 +292,7 @@ Module modDiscoRemesa
 
     Public Sub CrearLinea58_IndividualObligatorio(ByVal strNif As String, ByVal strSufijo As String, ByVal strReferencia As String, _
 ByVal strNombre As String, ByVal numEntidad As Integer, ByVal numOficina As Integer, ByVal numDC As Integer, _
-ByVal numCuenta As Double, ByVal numImporte As Single, ByVal strCdDevol As String, ByVal strCdRefInterna As String, ByVal strConcepto As String, ByVal fecVencimiento As Date, ByVal sw As StreamWriter)
+ByVal numCuenta As Double, ByVal numImporte As Double, ByVal strCdDevol As String, ByVal strCdRefInterna As String, ByVal strConcepto As String, ByVal fecVencimiento As Date, ByVal sw As StreamWriter)
 
         Dim strLinea As String
 
@@ -381,7 +381,7 @@ ByVal numCuenta As Double, ByVal numImporte As Single, ByVal strCdDevol As Strin
         FicheroEscribirLinea(strLinea, sw)
     End Sub
 
-    Public Sub CrearLinea58_TotalClienteOrdenante(ByVal strNif As String, ByVal strSufijo As String, ByVal numSuma As Single, ByVal numCreditosOrdenante As Long, ByVal numRegistrosOrdenante As Long, ByVal sw As StreamWriter)
+    Public Sub CrearLinea58_TotalClienteOrdenante(ByVal strNif As String, ByVal strSufijo As String, ByVal numSuma As Double, ByVal numCreditosOrdenante As Long, ByVal numRegistrosOrdenante As Long, ByVal sw As StreamWriter)
 
         Dim strLinea As String
         Dim sNumSuma As String
@@ -413,7 +413,7 @@ ByVal numCuenta As Double, ByVal numImporte As Single, ByVal strCdDevol As Strin
         FicheroEscribirLinea(strLinea, sw)
     End Sub
 
-    Public Sub CrearLinea58_TotalGeneral(ByVal strNif As String, ByVal strSufijo As String, ByVal numSuma As Single, ByVal numCreditos As Long, ByVal numRegistros As Long, ByVal sw As StreamWriter)
+    Public Sub CrearLinea58_TotalGeneral(ByVal strNif As String, ByVal strSufijo As String, ByVal numSuma As Double, ByVal numCreditos As Long, ByVal numRegistros As Long, ByVal sw As StreamWriter)
         Dim strLinea As String
         Dim sNumSuma As String
         numSuma = objFunciones.Redondear(numSuma, 2)
