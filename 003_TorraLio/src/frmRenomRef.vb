@@ -26,6 +26,7 @@ Public Class frmRenomRef
     Private Sub Renombrar()
         ' The check result is read back from txtMensaje, so only the two literals written by
         ' ComprobarCodigo count.
+        If txtMensaje.Text = "*** CÓDIGO LIBRE ***" Then ComprobarCodigo()
         If txtMensaje.Text = "¡¡¡ EL CÓDIGO YA EXISTE ¡¡¡" Then
             Exit Sub
         End If
