@@ -335,8 +335,8 @@ Partial Public Class frmProveedores
                 txtInfoBanco.Text = ""
             Else
                 ' Positions 1 and 2 follow the column order returned by CargarBanco.
-                txtInfoBanco.Text = row.Row.ItemArray(1)
-                txtInfoBanco.Text = txtInfoBanco.Text & "   " & row.Row.ItemArray(2)
+                txtInfoBanco.Text = objFunciones.QuitarNulo(row.Row.ItemArray(1))
+                txtInfoBanco.Text = txtInfoBanco.Text & "   " & objFunciones.QuitarNulo(row.Row.ItemArray(2))
             End If
         End If
     End Sub

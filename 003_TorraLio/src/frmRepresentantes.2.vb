@@ -221,8 +221,8 @@ Partial Public Class frmRepresentantes
                 ' This reads the columns by position (1 and 2), so it depends on the column order
                 ' CargarBanco returns. The Closed handler reads strNomBan and strIBAN by name
                 ' instead.
-                txtInfoBanco.Text = CType(rowView, DataRowView).Row.ItemArray(1)
-                txtInfoBanco.Text = txtInfoBanco.Text & "   " & CStr(CType(rowView, DataRowView).Row.ItemArray(2))
+                txtInfoBanco.Text = objFunciones.QuitarNulo(CType(rowView, DataRowView).Row.ItemArray(1))
+                txtInfoBanco.Text = txtInfoBanco.Text & "   " & CStr(objFunciones.QuitarNulo(CType(rowView, DataRowView).Row.ItemArray(2)))
             End If
         End If
     End Sub

@@ -408,8 +408,8 @@ Partial Public Class frmTransportistas
             Else
                 ' Items 1 and 2 are the second and third columns of the selected row, so this
                 ' depends on the column order of the lookup source.
-                txtInfoBanco.Text = CType(oRow, DataRowView).Row.ItemArray(1)
-                txtInfoBanco.Text = txtInfoBanco.Text + "   " + CStr(CType(oRow, DataRowView).Row.ItemArray(2))
+                txtInfoBanco.Text = objFunciones.QuitarNulo(CType(oRow, DataRowView).Row.ItemArray(1))
+                txtInfoBanco.Text = txtInfoBanco.Text + "   " + CStr(objFunciones.QuitarNulo(CType(oRow, DataRowView).Row.ItemArray(2)))
             End If
         End If
     End Sub
