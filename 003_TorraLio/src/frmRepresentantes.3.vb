@@ -186,7 +186,7 @@ Partial Public Class frmRepresentantes
         CargarDatosVinculados()
     End Sub
 
-    Private Sub CtlBarraMto_ClickIncidencias() Handles CtlBarraMto.ClickSeguimiento
+    Private Sub CtlBarraMto_ClickIncidencias() Handles CtlBarraMto.ClickIncidencias
         Incidencias()
     End Sub
 
