@@ -266,10 +266,8 @@ Partial Public Class frmClientes
       CargarDocumento()
    End Sub
 
-   ''' <summary>
-   ''' This loads whatever code is currently in txtCodigo.
-   ''' </summary>
    Private Sub CtlBusquedas1_EventoKeyDowm() Handles CtlBusquedas1.EventoKeyDowm
+      txtCodigo.EditValue = CtlBusquedas1.grdBuscarView.GetFocusedRowCellValue("numCdCliente")
       CargarDocumento()
       NavigationMAIN.SelectedPageIndex = 1
    End Sub

@@ -478,7 +478,7 @@ Partial Public Class frmControlVehiculos
     End Sub
 
     Private Sub CtlBusquedas1_EventoKeyDowm() Handles CtlBusquedas1.EventoKeyDowm
-        ' Loads whatever id txtIdCV already holds, not the focused grid row.
+        txtIdCV.EditValue = CtlBusquedas1.grdBuscarView.GetFocusedRowCellValue("numId")
         CargarDocumento()
         NavigationMAIN.SelectedPageIndex = 1
     End Sub

@@ -638,6 +638,7 @@ Public Class frmEspaciosCRM
     End Sub
 
     Private Sub CtlBusquedas1_EventoKeyDowm() Handles CtlBusquedas1.EventoKeyDowm
+        txtCodigo.EditValue = CtlBusquedas1.grdBuscarView.GetFocusedRowCellValue("numIdEspacio")
         CargarDocumento()
         NavigationMAIN.SelectedPageIndex = 1
     End Sub

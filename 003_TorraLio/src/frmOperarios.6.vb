@@ -221,6 +221,7 @@ Partial Public Class frmOperarios
         CargarDocumento()
     End Sub
     Private Sub CtlBusquedas1_EventoKeyDowm() Handles CtlBusquedas1.EventoKeyDowm
+        Me.txtCodigo.EditValue = Me.CtlBusquedas1.grdBuscarView.GetFocusedRowCellValue("numCodigo")
         CargarDocumento()
         Me.NavigationMAIN.SelectedPageIndex = 1 'FOCO A DOCUMENTO
     End Sub

@@ -667,6 +667,7 @@ Public Class frmOrigenEvento
     End Sub
     Private Sub CtlBusquedas1_EventoKeyDowm() Handles CtlBusquedas1.EventoKeyDowm
 
+        txtCodigo.EditValue = CtlBusquedas1.grdBuscarView.GetFocusedRowCellValue("numIdOrigen")
         CargarDocumento()
 
         NavigationMAIN.SelectedPageIndex = 1

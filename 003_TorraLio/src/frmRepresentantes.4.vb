@@ -250,7 +250,7 @@ Partial Public Class frmRepresentantes
                 Exit Sub
             End If
             ' Removes only the focused row, identified by its numId.
-            objFunciones.ExecuteSql("DELETE FROM Repre_Muestras WHERE numId=" & grdMuestrasView.GetFocusedRowCellValue("numId"))
+            objFunciones.ExecuteSql("DELETE FROM Repre_Muestras WHERE numId=" & objFunciones.QuitarNuloN(grdMuestrasView.GetFocusedRowCellValue("numId")))
             Muestras()
         End If
     End Sub
@@ -385,7 +385,7 @@ Partial Public Class frmRepresentantes
         ' sFiltro is inserted as-is between FROM and ORDER BY, so it must be empty or a full WHERE
         ' clause.
         lSql = "SELECT numCdRepresentante, strNombre, strContacto, strNif, strDomici, strCodPos, strPoblaci, strProvinc, " _
-               & "strPais, strTelefo, strEmail FROM Representantes " & sFiltro & " ORDER BY numCdRepresentante"
+               & "strPais, strTelefo, strMovil, strEmail FROM Representantes " & sFiltro & " ORDER BY numCdRepresentante"
 
 
         tblDiseñoGrid.sDatosGridView = {{"Código", "numCdRepresentante", "90", "Entero"}, {"Nombre", "strNombre", "250", "Texto"}, {"Domicilio", "strDomici", "350", "Texto"},
@@ -416,6 +416,7 @@ Partial Public Class frmRepresentantes
         CargarDocumento()
     End Sub
     Private Sub CtlBusquedas1_EventoKeyDowm() Handles CtlBusquedas1.EventoKeyDowm
+        txtCodigo.EditValue = CtlBusquedas1.grdBuscarView.GetFocusedRowCellValue("numCdRepresentante")
         CargarDocumento()
         NavigationMAIN.SelectedPageIndex = 1
     End Sub

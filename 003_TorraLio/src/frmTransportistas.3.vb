@@ -281,7 +281,7 @@ Partial Public Class frmTransportistas
     End Sub
 
     Private Sub CtlBusquedas1_EventoKeyDowm() Handles CtlBusquedas1.EventoKeyDowm
-        ' Loads whatever code is currently in txtCodigo.
+        Me.txtCodigo.EditValue = Me.CtlBusquedas1.grdBuscarView.GetFocusedRowCellValue("numCdTransportista")
         CargarDocumento()
         Me.NavigationMAIN.SelectedPageIndex = 1
     End Sub
