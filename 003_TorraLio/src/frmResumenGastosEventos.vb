@@ -90,11 +90,11 @@ Public Class frmResumenGastosEventos
         ' both bounds are given.
         If dtDeFecha <> Nothing AndAlso dtAFecha <> Nothing Then
             Dim strFechaInicio = Format(dtDeFecha, "dd/MM/yyyy")
-            Dim strFechaFin = Format(dtAFecha, "dd/MM/yyyy")
+            Dim strFechaFin = Format(dtAFecha.AddDays(1), "dd/MM/yyyy")
             ' Style 103 reads the text as dd/mm/yyyy whatever the server language is, so it must
-            ' match the format used on the lines above. The end bound is midnight of the end day,
-            ' so an fFechaEvento with a later time that day falls outside the range.
-            strWHERE2 = $" AND CRM_Eventos.fFechaEvento >= CONVERT(datetime, '{strFechaInicio}', 103) AND CRM_Eventos.fFechaEvento <= CONVERT(datetime, '{strFechaFin}', 103)"
+            ' match the format used on the lines above. The end bound is midnight after the end day
+            ' and is excluded, so an fFechaEvento at any time of the end day falls inside the range.
+            strWHERE2 = $" AND CRM_Eventos.fFechaEvento >= CONVERT(datetime, '{strFechaInicio}', 103) AND CRM_Eventos.fFechaEvento < CONVERT(datetime, '{strFechaFin}', 103)"
         End If
         '-------------------------
 
@@ -141,11 +141,9 @@ Public Class frmResumenGastosEventos
         AbrirFrmEspere()
 
         'Borramos la tabla
-        strSQL = "DELETE FROM CRM_ResumenGastosEventos "
-        ' This DELETE has no WHERE, so it clears stored rows for every nIdUsuario, not only the
-        ' current one. CargarRejillaEventos then reads back only the rows whose nIdUsuario is the
-        ' current user.
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        ' This DELETE clears only the stored rows of the current nIdUsuario. CargarRejillaEventos
+        ' then reads back only the rows whose nIdUsuario is the current user.
+        objFunciones.EjecutarSqlParam("DELETE FROM CRM_ResumenGastosEventos WHERE nIdUsuario=@p0", objFunciones.UsuarioNum)
 
         ' An inverted date range is not rejected here; it just returns no events.
         strSQL = EjecutarConsulta("", CDate(dtDeFecha.EditValue), CDate(dtAFecha.EditValue))
@@ -170,11 +168,11 @@ Public Class frmResumenGastosEventos
                 ' Quotes are doubled because the value is placed inside a SQL string literal.
                 strDatos = strDatos & ",'" & Convert.ToString(drPresupuesto("strNombreCliente")).Replace("'", "''") & "'"
                 strCampos += ",fFecFechaInicio"
-                ' The date is turned into text by VB's default conversion, so its format follows
-                ' the current culture.
-                strDatos = strDatos & ",'" & drPresupuesto("fFechaEvento") & "'"
+                ' The date is sent as yyyyMMdd text, which SQL Server reads the same whatever its
+                ' date settings are.
+                strDatos = strDatos & ",'" & FechaSQL(drPresupuesto("fFechaEvento")) & "'"
                 strCampos += ",fFecFechaFin"
-                strDatos = strDatos & ",'" & drPresupuesto("fFechaEventoFin") & "'"
+                strDatos = strDatos & ",'" & FechaSQL(drPresupuesto("fFechaEventoFin")) & "'"
                 strCampos += ",strLugar"
                 strDatos = strDatos & ",'" & Convert.ToString(drPresupuesto("sLugar")).Replace("'", "''") & "'"
                 strCampos += ",strEspacio"
@@ -226,7 +224,7 @@ Public Class frmResumenGastosEventos
                 ' numComision is sent only for a positive rate. Otherwise the column gets whatever
                 ' the table default is. The value is profit * rate / 100, for example 4000 * 5 /
                 ' 100 = 200. A loss gives a negative commission.
-                If drPresupuesto("numPorComision") > 0 Then
+                If objFunciones.QuitarNuloN(drPresupuesto("numPorComision")) > 0 Then
                     strCampos += ",numComision"
                     strDatos = strDatos & "," & objFunciones.PuntosXComas(((nImporteCobrado - nImporteCompras - nImporteGastoVarios - nImporteGastoOperarios) * drPresupuesto("numPorComision")) / 100, False)
                 End If
@@ -242,6 +240,11 @@ Public Class frmResumenGastosEventos
         CerrarFrmEspere()
     End Sub
 
+    Private Function FechaSQL(ByVal vFecha As Object) As String
+        If IsDBNull(vFecha) OrElse vFecha Is Nothing Then Return ""
+        Return Format(CDate(vFecha), "yyyyMMdd HH:mm:ss")
+    End Function
+
 #End Region
 
 #Region "CARGAR DATOS"
@@ -254,7 +257,7 @@ Public Class frmResumenGastosEventos
         sqlConsulta = "SELECT * FROM CRM_ResumenGastosEventos WHERE nIdUsuario=" & objFunciones.UsuarioNum
         'DEFINICION DE BANDAS
         MATRIZCONT.sDatosGridView = {{"Evento", "strEvento", "225", "Texto"}, {"Comercial / Usuario", "nIdUsuarioEvento", "150", "Entero"},
-                                   {"F. Inicio", "fFecFechaInicio", "90", "Fecha"}, {"F. Inicio", "fFecFechaFin", "90", "Fecha"}, {"Lugar", "strLugar", "150", "Texto"},
+                                   {"F. Inicio", "fFecFechaInicio", "90", "Fecha"}, {"F. Fin", "fFecFechaFin", "90", "Fecha"}, {"Lugar", "strLugar", "150", "Texto"},
                                    {"Espacio", "strEspacio", "150", "Texto"}, {"Tipo Evento", "strTipoEvento", "130", "Texto"}, {"Etapa", "sNombreEtapa", "100", "Texto"},
                                    {"Gastos Personal", "numGastosPersonal", "100", "Importe"}, {"Gastos Varios", "numOtrosGastos", "100", "Importe"},
                                    {"Compras", "numCompras", "100", "Importe"},
@@ -551,10 +554,10 @@ Public Class frmResumenGastosEventos
             End If
         End If
 
-        ' These literals have no CONVERT style, so SQL Server reads them by the session's date
-        ' format. There is no user or archived filter here, so events of every user in the range
+        ' These literals use CONVERT style 103, so SQL Server reads them as dd/mm/yyyy whatever the
+        ' session's date format; the end bound is midnight after the end day. There is no user or archived filter here, so events of every user in the range
         ' are updated. Rows with a NULL rate do not match =0.
-        strSQL = "SELECT CRM_Eventos.numIdUsuario, CRM_Eventos.numID, CRM_Eventos.numPorComision FROM CRM_Eventos WHERE CRM_Eventos.fFechaEvento>='" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CRM_Eventos.fFechaEvento<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' " &
+        strSQL = "SELECT CRM_Eventos.numIdUsuario, CRM_Eventos.numID, CRM_Eventos.numPorComision FROM CRM_Eventos WHERE CRM_Eventos.fFechaEvento>=CONVERT(datetime, '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "', 103) AND CRM_Eventos.fFechaEvento<CONVERT(datetime, '" & Format(CDate(dtAFecha.EditValue).AddDays(1), "dd/MM/yyyy") & "', 103) " &
                     " AND CRM_Eventos.numPorComision=0 "
 
         dtResumen = objFunciones.LlenarDataTable(strSQL, False, Nothing)
