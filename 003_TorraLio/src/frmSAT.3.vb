@@ -51,12 +51,12 @@ Partial Public Class frmSAT
             ' by one.
             objFunciones.Eliminar_Registro(sTabla, sNombreCampoDoc, txtNumeroDoc.Text, "'")
             If objConfiguracion.struConfiGeneral.UtilEan = True Then
-                objFunciones.ExecuteSql("UPDATE Articulos_Ean SET nReparaciones=nReparaciones-1 WHERE strReferencia='" & Replace(slueRef.Text, "'", "''") & "' AND strEan='" & Replace(slueEan.Text, "'", "''") & "'")
+                objFunciones.ExecuteSql("UPDATE Articulos_Ean SET nReparaciones=nReparaciones-1 WHERE strReferencia='" & Replace(slueRef.Text, "'", "''") & "' AND strEan='" & Replace(slueEan.Text, "'", "''") & "' AND numCdAlmacen=" & slueAlmacen.EditValue)
                 ' The warehouse table name is built from the warehouse code: code 3 gives
                 ' Almacen3. With barcodes, one barcode is also returned to nDisponibleEans.
                 objFunciones.ExecuteSql("UPDATE Almacen" & slueAlmacen.EditValue & " SET nReparaciones=nReparaciones-1, nDisponibleEans=nDisponibleEans+1 WHERE IdArticulo='" & Replace(slueRef.Text, "'", "''") & "'")
             Else
-                objFunciones.ExecuteSql("UPDATE Almacen" & slueAlmacen.EditValue & " SET nReparaciones=nReparaciones-1 WHERE IdArticulo='" & Replace(slueRef.Text, "'", "''") & "'")
+                objFunciones.ExecuteSql("UPDATE Almacen" & slueAlmacen.EditValue & " SET nReparaciones=nReparaciones-1, nDisponibleEans=nDisponibleEans+1 WHERE IdArticulo='" & Replace(slueRef.Text, "'", "''") & "'")
             End If
 
             ' Resetting to series "A" and the current year leaves the form ready for a new order.
