@@ -46,8 +46,10 @@ Partial Public Class frmSAT
         ' number is cleared, because it belonged to the previous EAN.
         objSlueGrid.CargarEanReferencia(slueEanView, slueEan, slueRefView.GetFocusedRowCellValue("strReferencia"), "", slueAlmacen.EditValue)
         txtNumSerie.Text = ""
-        ' The EAN popup opens here even when EANs are disabled in the configuration.
-        slueEan.ShowPopup()
+        ' The EAN popup opens only when EANs are enabled in the configuration.
+        If objConfiguracion.struConfiGeneral.UtilEan = True Then
+            slueEan.ShowPopup()
+        End If
 
     End Sub
 
