@@ -177,10 +177,11 @@ Partial Public Class frmSAT
         If CtlBarraMto.ModoBarra = "CONSULTAS" Then
             ' The document number is read as one series character, then four year characters, then
             ' six number characters. For example, "B" + four year digits + "000123" gives series
-            ' "B" and number 123. CInt throws if the last six characters are not numeric.
+            ' "B" and number 123. If the last six characters are not numeric, the number is left as it is.
             slueSerie.EditValue = Strings.Left(txtNumeroDoc.Text, 1)
             txtAño.EditValue = Mid(txtNumeroDoc.Text, 2, 4)
-            txtNumero.EditValue = CInt(Strings.Right(txtNumeroDoc.Text, 6))
+            Dim iNumero As Integer
+            If Integer.TryParse(Strings.Right(txtNumeroDoc.Text, 6), iNumero) Then txtNumero.EditValue = iNumero
         End If
     End Sub
 

@@ -68,8 +68,9 @@ Partial Public Class frmSATclientes
             txtAño.EditValue = Mid(txtNumeroDoc.Text, 2, 4)
             ' The number is split by position: one character of serie, a four-digit year, then the
             ' last six characters as the order number. For example, "B", a year and "000042" give
-            ' serie B and number 42. If those six characters are not numeric, CInt throws.
-            txtNumero.EditValue = CInt(Microsoft.VisualBasic.Right(txtNumeroDoc.Text, 6))
+            ' serie B and number 42. If those six characters are not numeric, the number is left as it is.
+            Dim iNumero As Integer
+            If Integer.TryParse(Microsoft.VisualBasic.Right(txtNumeroDoc.Text, 6), iNumero) Then txtNumero.EditValue = iNumero
         End If
     End Sub
 
