@@ -287,7 +287,7 @@ Partial Public Class frmSATclientes
         sValues = sValues & ",'" & Format(Now, "dd/MM/yyyy") & "'"
 
         sInsert = sInsert & ",strSerie"
-        sValues = sValues & ",'" & Replace(slueSerie.Text, "'", "''") & "'"
+        sValues = sValues & ",'" & Replace(slueSerieFac.Text, "'", "''") & "'"
 
         sInsert = sInsert & ",strObserva"
         sValues = sValues & ",'" & modInicio.objFunciones.CaracterNoValido(memDiagnostico.Text) & "'"
@@ -330,7 +330,7 @@ Partial Public Class frmSATclientes
         sValues = sValues & ",'" & Replace(modInicio.objFunciones.QuitarNulo(drEmp("strNif")), "'", "''") & "'"
 
         sInsert = sInsert & ",numIdDomEnvio"
-        sValues = sValues & "," & drEmp("numCdDomiEnvio")
+        sValues = sValues & "," & modInicio.objFunciones.QuitarNuloN(drEmp("numCdDomiEnvio"))
 
         sInsert = sInsert & ",strIdOperario"
         sValues = sValues & ",'" & modInicio.objFunciones.QuitarNulo(modInicio.objFunciones.Usuario) & "'"
