@@ -203,10 +203,11 @@ Partial Public Class frmSATclientes
 
     End Sub
     ''' <summary>
-    ''' Leaving the serial field always reloads the history by serial and client, even if the button
-    ''' caption currently offers the article history.
+    ''' Leaving the serial field reloads the history by serial and client once a client code is set,
+    ''' even if the button caption currently offers the article history.
     ''' </summary>
     Private Sub txtNumSerie_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNumSerie.LostFocus
+        If objFunciones.QuitarNulo(txtCodigo.EditValue) = "" Then Exit Sub
         CargaReparacionesRef("SELECT * FROM SAT_Clientes WHERE strNumSerie='" & Replace(txtNumSerie.Text, "'", "''") & "' AND numCdCliente= " & txtCodigo.EditValue)
     End Sub
     ''' <summary>
