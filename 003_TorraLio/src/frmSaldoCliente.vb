@@ -99,7 +99,7 @@ Public Class frmSaldoCliente
                             & " WHERE numId=" & grdApuntesView.GetRowCellValue(e.RowHandle, "numId")
             Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Int32")
                 sSql = "UPDATE SaldoClientes" _
-                            & " SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(objFunciones.QuitarNuloN(e.Value)), False) _
+                            & " SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDec(objFunciones.QuitarNuloN(e.Value)), False) _
                             & " WHERE numId=" & grdApuntesView.GetRowCellValue(e.RowHandle, "numId")
         End Select
         objFunciones.ExecuteSql(sSql, False, Nothing)
@@ -112,6 +112,7 @@ Public Class frmSaldoCliente
             Select Case Result
                 Case 6
                     Dim Sql As String
+                    If IsNothing(grdApuntesView.GetFocusedRowCellValue("numId")) OrElse IsDBNull(grdApuntesView.GetFocusedRowCellValue("numId")) Then Exit Sub
                     Sql = "DELETE FROM SaldoClientes WHERE numId=" & grdApuntesView.GetFocusedRowCellValue("numId")
                     objFunciones.ExecuteSql(Sql, False, Nothing)
                     CargarSaldosCli()
