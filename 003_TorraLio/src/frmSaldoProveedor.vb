@@ -91,7 +91,7 @@ Public Class frmSaldoProveedor
                             " WHERE numId=" & grdApuntesView.GetRowCellValue(e.RowHandle, "numId")
 
             Case GetType(System.Single), GetType(Decimal), GetType(Int32)
-                sSql = "UPDATE SaldoProveedores SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE numId=" & grdApuntesView.GetRowCellValue(e.RowHandle, "numId")
+                sSql = "UPDATE SaldoProveedores SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDec(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE numId=" & grdApuntesView.GetRowCellValue(e.RowHandle, "numId")
 
         End Select
         objFunciones.ExecuteSql(sSql, False, Nothing)
@@ -99,7 +99,7 @@ Public Class frmSaldoProveedor
     End Sub
 
     Private Sub grdApuntesView_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles grdApuntesView.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso Not IsNothing(grdApuntesView.GetFocusedRowCellValue("numId")) AndAlso Not IsDBNull(grdApuntesView.GetFocusedRowCellValue("numId")) Then
             If objMsgBoxVoz.Show("¿Desea Eliminar el Apunte?", False, True, False, "", "") = DialogResult.Yes Then
                 Dim sSql As String
 
