@@ -57,11 +57,6 @@ Public Class frmEntradaArtCompras
         If dt.Rows.Count = 1 Then
             dr = dt.Rows(0)
             If dr("bolConfirCantLaser") = True Then
-                sSql = "UPDATE Almacen" & Me.slueAlmacen.EditValue _
-                        & " SET numStock=numStock+(" & objFunciones.PuntosXComas(Me.txtCantidad.EditValue) & ")," _
-                        & " nDisponibleEans=nDisponibleEans+(" & objFunciones.PuntosXComas(Me.txtCantidad.EditValue) & ")" _
-                        & " WHERE IdArticulo='" & Me.lblRef.Text & "'"
-                objFunciones.ExecuteSql(sSql)
                 sSql = "SELECT strEan FROM Articulos_Ean" _
                      & " WHERE strReferencia='" & Me.lblRef.Text & "'" _
                      & " AND numCdAlmacen=" & Me.slueAlmacen.EditValue
@@ -71,10 +66,15 @@ Public Class frmEntradaArtCompras
                 If dt.Rows.Count = 1 Then
                     dr2 = dt.Rows(0)
                     sc = dr2("strEan")
+                    sSql = "UPDATE Almacen" & Me.slueAlmacen.EditValue _
+                            & " SET numStock=numStock+(" & objFunciones.PuntosXComas(Me.txtCantidad.EditValue) & ")," _
+                            & " nDisponibleEans=nDisponibleEans+(" & objFunciones.PuntosXComas(Me.txtCantidad.EditValue) & ")" _
+                            & " WHERE IdArticulo='" & Me.lblRef.Text & "'"
+                    objFunciones.ExecuteSql(sSql)
+                    sSql = "UPDATE Articulos_Ean SET numStock=numStock+(" & objFunciones.PuntosXComas(Me.txtCantidad.EditValue) & ")" _
+                         & " WHERE strEan='" & sc & "'  "
+                    objFunciones.ExecuteSql(sSql)
                 End If
-                sSql = "UPDATE Articulos_Ean SET numStock=numStock+(" & objFunciones.PuntosXComas(Me.txtCantidad.EditValue) & ")" _
-                     & " WHERE strEan='" & sc & "'  "
-                objFunciones.ExecuteSql(sSql)
                 Me.Close()
                 Exit Sub
             End If

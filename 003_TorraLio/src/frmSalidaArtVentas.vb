@@ -42,16 +42,16 @@ Public Class frmSalidaArtVentas
             myRow = myTable.Rows(0)
             If myRow("bolConfirCantLaser") = True Then
                 bolConfirCantLaser = True
-                sSql = "UPDATE Almacen" & slueAlmacen.EditValue & " SET numStock=numStock-(" & objFunciones.PuntosXComas(txtCantidad.EditValue, False) & "), nDisponibleEans=nDisponibleEans-(" & objFunciones.PuntosXComas(txtCantidad.EditValue, False) & ") WHERE IdArticulo='" & TextoSql(lblRef.Text) & "'"
-                objFunciones.ExecuteSql(sSql, False, Nothing)
                 sSql = "SELECT strEan FROM Articulos_Ean WHERE strReferencia='" & TextoSql(lblRef.Text) & "' AND numCdAlmacen=" & slueAlmacen.EditValue
                 myTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
                 If myTable.Rows.Count = 1 Then
                     myRow = myTable.Rows(0)
                     sEan = myRow("strEan")
+                    sSql = "UPDATE Almacen" & slueAlmacen.EditValue & " SET numStock=numStock-(" & objFunciones.PuntosXComas(txtCantidad.EditValue, False) & "), nDisponibleEans=nDisponibleEans-(" & objFunciones.PuntosXComas(txtCantidad.EditValue, False) & ") WHERE IdArticulo='" & TextoSql(lblRef.Text) & "'"
+                    objFunciones.ExecuteSql(sSql, False, Nothing)
+                    sSql = "UPDATE Articulos_Ean SET numStock=numStock-(" & objFunciones.PuntosXComas(txtCantidad.EditValue, False) & ") WHERE strEan='" + TextoSql(sEan) + "'  "
+                    objFunciones.ExecuteSql(sSql, False, Nothing)
                 End If
-                sSql = "UPDATE Articulos_Ean SET numStock=numStock-(" & objFunciones.PuntosXComas(txtCantidad.EditValue, False) & ") WHERE strEan='" + TextoSql(sEan) + "'  "
-                objFunciones.ExecuteSql(sSql, False, Nothing)
                 Me.Close()
                 Exit Sub
             End If
@@ -162,7 +162,9 @@ Public Class frmSalidaArtVentas
 
                     sSql = "DELETE FROM Articulos_Ean" & _
                            " WHERE strReferencia='" & TextoSql(lblRef.Text) & "'" & _
-                           " AND strNumSerieFabrica='" & TextoSql(grdReferenciasView.GetRowCellValue(i, "strNumSerieFabrica")) & "'"
+                           " AND strNumSerieFabrica='" & TextoSql(grdReferenciasView.GetRowCellValue(i, "strNumSerieFabrica")) & "'" & _
+                           " AND numCdAlmacen=" & slueAlmacen.EditValue & _
+                           " AND numID='" & TextoSql(grdReferenciasView.GetRowCellValue(i, "numID")) & "'"
                     objFunciones.ExecuteSql(sSql, False, Nothing)
 
                     sSql = "UPDATE Almacen" & slueAlmacen.EditValue & " SET numStock=numStock-(1), nDisponibleEans=nDisponibleEans-(1) WHERE IdArticulo='" & TextoSql(lblRef.Text) & "'"
