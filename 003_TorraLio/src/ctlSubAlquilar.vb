@@ -314,7 +314,7 @@ Public Class ctlSubAlquilar
         Dim nProveedorDATA As Long
         For Ind = 0 To grdArticulosView.RowCount
             If grdArticulosView.GetRowCellValue(Ind, "bolSelected") = True And
-               grdArticulosView.GetRowCellValue(Ind, "nCdProveTmp") = 0 Then
+               objFunciones.QuitarNuloN(grdArticulosView.GetRowCellValue(Ind, "nCdProveTmp")) = 0 Then
                 objMsgBoxVoz.Show("Debe Asignar un Proveedor a la Referencia:" & vbCrLf &
                                   grdArticulosView.GetRowCellValue(Ind, "strReferencia") & " " & grdArticulosView.GetRowCellValue(Ind, "strDescripcion"))
                 Exit Sub

@@ -194,6 +194,7 @@ Partial Public Class frmSubAlquilar
         Dim sSQL As String, nCodigoLin As Long
         If nCdProve = 0 Then
             MsgBox(nCdProve)
+            Exit Sub
         End If
         ' The drop target is the row under the cursor, converted to grid coordinates.
         Dim targetRow As GridHitInfo = grdArticulosView.CalcHitInfo(grdFaltas.PointToClient(New Point(e.Location.X, e.Location.Y)))
@@ -247,7 +248,7 @@ Partial Public Class frmSubAlquilar
         ' Every selected line must have a supplier before anything is written. The check runs
         ' before any insert, so one missing supplier cancels the whole run with no orders created.
         For i = 0 To grdArticulosView.RowCount
-            If grdArticulosView.GetRowCellValue(i, "bolSelected") = True And grdArticulosView.GetRowCellValue(i, "nCdProveTmp") = 0 Then
+            If grdArticulosView.GetRowCellValue(i, "bolSelected") = True And objFunciones.QuitarNuloN(grdArticulosView.GetRowCellValue(i, "nCdProveTmp")) = 0 Then
                 objMsgBoxVoz.Show("Debe Asignar un Proveedor a la Referencia:" & vbCrLf & grdArticulosView.GetRowCellValue(i, "strReferencia") & " " & grdArticulosView.GetRowCellValue(i, "strDescripcion"), False, False, False, "", "")
                 Exit Sub
             End If
@@ -351,7 +352,7 @@ Partial Public Class frmSubAlquilar
             sCampos = sCampos & ",strNomProve"
             sDatos = sDatos & ",'" & Replace(objFunciones.QuitarNulo(dr("strNombre")), "'", "''") & "'"
             sCampos = sCampos & ",numIdDomReco"
-            sDatos = sDatos & "," & objFunciones.QuitarNulo(dr("numCdDomiReco"))
+            sDatos = sDatos & "," & objFunciones.QuitarNuloN(dr("numCdDomiReco"))
             sCampos = sCampos & ",Hora"
             sDatos = sDatos & ",'" & Format(Now, "HH:mm") & "'"
             sCampos = sCampos & ",strNifCif"
