@@ -294,7 +294,7 @@ Partial Public Class frmSubAlquilar
                 nReparaciones = objFunciones.Vinculo("Almacen" & nAlma, "nReparaciones", "IdArticulo", sRef, 1, 0)
                 nAgendaPend = objFunciones.Vinculo("Almacen" & nAlma, "nAgendaPend", "IdArticulo", sRef, 1, 0)
                 nDisponibles = nEnstock - nReparaciones - nAgendaPend - nCanti
-                dtDispo.Rows.Add(sRef, sDescri, dDiaOpcio, nEnstock, My.Resources.Resources.Completado, nDisponibles, 0, 0, 0, 0, 0, nAlma)
+                dtDispo.Rows.Add(sRef, sDescri, dDiaOpcio, nEnstock, If(nDisponibles < 0, My.Resources.Resources.NoDisponibles, My.Resources.Resources.Completado), nDisponibles, 0, 0, 0, 0, 0, nAlma)
                 If nDisponibles < 0 Then
                     bNoDisponibles = True
                 Else
