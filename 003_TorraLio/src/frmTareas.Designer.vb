@@ -170,7 +170,7 @@ Partial Class frmTareas
         Me.rgConfirmado.Properties.Appearance.Options.UseBorderColor = True
         Me.rgConfirmado.Properties.Appearance.Options.UseFont = True
         Me.rgConfirmado.Properties.Columns = 4
-        Me.rgConfirmado.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "E-mail"), New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "WhatsAap"), New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "Móvil")})
+        Me.rgConfirmado.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "E-mail"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "WhatsAap"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Móvil")})
         Me.rgConfirmado.Size = New System.Drawing.Size(261, 34)
         Me.rgConfirmado.TabIndex = 1358
         '
@@ -385,6 +385,7 @@ Partial Class frmTareas
         '
         'rgPrioridad
         '
+        Me.rgPrioridad.EditValue = 0
         Me.rgPrioridad.Location = New System.Drawing.Point(272, 444)
         Me.rgPrioridad.Name = "rgPrioridad"
         Me.rgPrioridad.Properties.Appearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
@@ -392,7 +393,7 @@ Partial Class frmTareas
         Me.rgPrioridad.Properties.Appearance.Options.UseBorderColor = True
         Me.rgPrioridad.Properties.Appearance.Options.UseFont = True
         Me.rgPrioridad.Properties.Columns = 4
-        Me.rgPrioridad.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Normal"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Media"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Alta"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Urgente")})
+        Me.rgPrioridad.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Normal"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Media"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Alta"), New DevExpress.XtraEditors.Controls.RadioGroupItem(3, "Urgente")})
         Me.rgPrioridad.Size = New System.Drawing.Size(311, 34)
         Me.rgPrioridad.TabIndex = 1366
         '
