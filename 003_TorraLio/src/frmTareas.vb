@@ -255,7 +255,11 @@ Public Class frmTareas
             If sresp = vbYes Then
 
                 objFunciones.ExecuteSql("UPDATE TareasUsuarios SET bolRealizada=1 WHERE numID=" & gView.GetFocusedRowCellValue("numID"), False, Nothing)
-                CargarTareas("Pendientes")
+                If nbTareasEnviadas.Appearance.BackColor = Color.LimeGreen Then
+                    CargarTareas("Enviadas")
+                Else
+                    CargarTareas("Pendientes")
+                End If
 
             End If
 
