@@ -188,6 +188,8 @@ Partial Public Class frmTransportistas
             CtlBarraMto.ControlModo("CANCELAR")
         Else
             CtlBarraMto.ControlModo("CONSULTAS")
+            nbModoBarra.Caption = "CONSULTAS"
+            nbModoBarra.AppearanceDisabled.BackColor = Color.LimeGreen
             txtNombre.Focus()
         End If
 
