@@ -153,7 +153,7 @@ Partial Public Class frmTransportistas
         objFunciones.ExecuteSql(lSql)
 
         '-Inlser
-        lSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe)" & " VALUES ('" & LiteralSql(Codigo) & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & LiteralSql(Strings.Left(Codigo, 2)) & "')"
+        lSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe)" & " VALUES ('" & LiteralSql(Me.txtCtaContable.Text) & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & LiteralSql(Strings.Left(Codigo, 2)) & "')"
         objFunciones.ExecuteSql(lSql)
     End Sub
 
