@@ -34,6 +34,8 @@ Partial Public Class frmTraspasoAsientos
 
         strSelect = "SELECT DISTINCT ASIEN, TABLA FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 ORDER BY ASIEN ASC"
 
+        Try
+
         ' File.Create overwrites any existing file. The Kill above only runs after the user
         ' confirms.
         srStream = System.IO.File.Create(objConfiguracion.struConfiGeneral.RutaContabilidad + "\EnlaceEntrada.txt")
@@ -57,7 +59,13 @@ Partial Public Class frmTraspasoAsientos
         ' Chr(26) is the ASCII SUB character, written as the closing end-of-file mark.
         swStreamWriter.WriteLine(Chr(26))
 
-        swStreamWriter.Close()
+        Finally
+            If swStreamWriter IsNot Nothing Then
+                swStreamWriter.Close()
+            ElseIf srStream IsNot Nothing Then
+                srStream.Close()
+            End If
+        End Try
 
     End Sub
     Private Sub VNVM(ByVal nAsiento As Long, ByVal sw As System.IO.StreamWriter, ByVal sTabla As String)
