@@ -375,6 +375,7 @@ Public Class frmTraspasoAlmacenes
                     Dim sEan As String = drwEan("strEan")
                     strSql = "UPDATE Articulos_Ean SET numStock=numStock+(" & nCanti & ")  WHERE strEan='" & TextoSql(drwEan("strEan")) & "' AND numCdAlmacen=" & slueDestino.EditValue
                     Call objFunciones.ExecuteSql(strSql)
+                    objFunciones.EjecutarSqlParam("UPDATE Articulos_Ean SET numStock=numStock-(@p0) WHERE strEan=@p1 AND numCdAlmacen=@p2", nCanti, txtCodBarras.Text, AlmacenOrigen)
                 Else
                     objMsgBoxVoz.Show("No se ha encontrado ningún Código de Barras para esta Referencia en el Almacen de Destino", False, False, False, "", "")
                     txtCantidad.Visible = False
