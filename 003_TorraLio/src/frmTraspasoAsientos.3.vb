@@ -204,9 +204,10 @@ Partial Public Class frmTraspasoAsientos
                     ElseIf coltype = "logical" Then
                         If row(listCol(index).ToString()).ToString() = "False" Then
                             query = query & "0,"
-                        End If
-                        If row(listCol(index).ToString()).ToString() = "True" Then
+                        ElseIf row(listCol(index).ToString()).ToString() = "True" Then
                             query = query & "-1,"
+                        Else
+                            query = query & "NULL,"
                         End If
                     ElseIf coltype = "Double" OrElse coltype = "int" Then
                         query = query & objFunciones.PuntosXComas(ReplaceEscape(row(listCol(index).ToString()).ToString()), True) & ","
@@ -215,8 +216,6 @@ Partial Public Class frmTraspasoAsientos
                     End If
                 Next index
                 query = query.Substring(0, query.Length - 1) + ")"
-                query = query.Replace("True", "-1")
-                query = query.Replace("False", "0")
                 cmd.CommandText = query
                 cmd.ExecuteNonQuery()
             Next row
