@@ -307,30 +307,33 @@ Partial Public Class frmTraspasoAsientos
 
         dtTabla = objFunciones.LlenarDataTable(strSQL, False, Nothing)
 
-        For Each drFila In dtTabla.Rows
+        Try
+            For Each drFila In dtTabla.Rows
 
-            Select Case drFila("TABLA")
-                Case "FacClientes"
-                    A3AsesorAsientosFACTURAS(drFila("ASIEN"), swFichero, True)
-                Case "FacProveedores"
-                    A3AsesorAsientosFACTURAS(drFila("ASIEN"), swFichero, False)
-                Case "CajaMovi"
-                    CobroVtoA3SOFTWARE(drFila("ASIEN"), swFichero)
-                Case "RemesasCli"
-                    RemesaCliente(drFila("ASIEN"), swFichero)
+                Select Case drFila("TABLA")
+                    Case "FacClientes"
+                        A3AsesorAsientosFACTURAS(drFila("ASIEN"), swFichero, True)
+                    Case "FacProveedores"
+                        A3AsesorAsientosFACTURAS(drFila("ASIEN"), swFichero, False)
+                    Case "CajaMovi"
+                        CobroVtoA3SOFTWARE(drFila("ASIEN"), swFichero)
+                    Case "RemesasCli"
+                        RemesaCliente(drFila("ASIEN"), swFichero)
 
-            End Select
+                End Select
 
-            ' Each entry is flagged as transferred as soon as its lines are written, so entries
-            ' already handled stay flagged even if a later entry fails. Entries whose TABLA
-            ' matches none of the cases above write no lines but are still flagged.
-            objFunciones.ExecuteSql("UPDATE XDiario SET BOLTRAS=1 WHERE ASIEN=" & drFila("ASIEN"), False, Nothing)
+                ' Each entry is flagged as transferred as soon as its lines are written, so entries
+                ' already handled stay flagged even if a later entry fails. Entries whose TABLA
+                ' matches none of the cases above write no lines but are still flagged.
+                objFunciones.ExecuteSql("UPDATE XDiario SET BOLTRAS=1 WHERE ASIEN=" & drFila("ASIEN"), False, Nothing)
 
-        Next
+            Next
 
-        ' The writer is closed only here, so the file is flushed once every entry has been
-        ' written.
+            ' The writer is closed here even if an entry fails, so the file is flushed with every
+            ' entry written so far.
+        Finally
         swFichero.Close()
+        End Try
 
         ' Reruns the selection so the grid reloads. Entries just flagged BOLTRAS=1 no longer
         ' match. The field checks run again and can stop with a message before the grid is
