@@ -217,7 +217,7 @@ Partial Public Class frmTraspasoAsientos
                 topolinea2 = dtTemporal3.Rows(0)
                 ' The rate becomes text by concatenation, so an integer rate of 21 becomes
                 ' "21.00".
-                sIVA = topolinea2.Item("IVA") & ".00"
+                sIVA = Format(topolinea2.Item("IVA"), "00") & ".00"
                 sCodigo = sCodigo & sIVA
             End If
 
@@ -240,7 +240,7 @@ Partial Public Class frmTraspasoAsientos
                 dtTemporal3 = objFunciones.LlenarDataTable(sSql, False, Nothing)
                 If dtTemporal3.Rows.Count > 0 Then
                     topolinea2 = dtTemporal3.Rows(0)
-                    sIRPF = topolinea2.Item("numPorIrpf") & ".00"
+                    sIRPF = Format(topolinea2.Item("numPorIrpf"), "00") & ".00"
                     sCodigo = sCodigo & sIRPF
 
                     sImporte = "+" & Format(topolinea2.Item("numImporteIrpf"), "0#########.0003S")
