@@ -156,10 +156,10 @@ Partial Class frmTraspasoAsientos
                 If Dir(objConfiguracion.struConfiGeneral.RutaContabilidad & "\Xdiario.txt") <> "" Then
                     ' RenameFile takes only the new name, so the file stays in the accounting
                     ' folder.
-                    My.Computer.FileSystem.RenameFile(objConfiguracion.struConfiGeneral.RutaContabilidad & "\Xdiario.txt", "Xdiario" & Format(Now, "ddmmyyyyhhmmss") & ".txt")
+                    My.Computer.FileSystem.RenameFile(objConfiguracion.struConfiGeneral.RutaContabilidad & "\Xdiario.txt", "Xdiario" & Format(Now, "ddMMyyyyHHmmss") & ".txt")
                 End If
                 If Dir(objConfiguracion.struConfiGeneral.RutaContabilidad & "\Xsubcta.txt") <> "" Then
-                    My.Computer.FileSystem.RenameFile(objConfiguracion.struConfiGeneral.RutaContabilidad & "\Xsubcta.txt", "Xsubcta" & Format(Now, "ddmmyyyyhhmmss") & ".txt")
+                    My.Computer.FileSystem.RenameFile(objConfiguracion.struConfiGeneral.RutaContabilidad & "\Xsubcta.txt", "Xsubcta" & Format(Now, "ddMMyyyyHHmmss") & ".txt")
                 End If
             Else
                 Exit Sub
@@ -170,29 +170,32 @@ Partial Class frmTraspasoAsientos
         Dim fs As FileStream = File.Create(sRuta)
         sRutaSubCta = objConfiguracion.struConfiGeneral.RutaContabilidad & "\XsubCta.txt"
         Dim ss As FileStream = File.Create(sRutaSubCta)
-        ' Each selected, untransferred entry comes once per table. Its rows are read again inside
-        ' AsientoCC6.
-        sql = "SELECT DISTINCT ASIEN, TABLA FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 ORDER BY ASIEN ASC"
-        tDatos = objFunciones.LlenarDataTable(sql, False, Nothing)
+        Try
+            ' Each selected, untransferred entry comes once per table. Its rows are read again inside
+            ' AsientoCC6.
+            sql = "SELECT DISTINCT ASIEN, TABLA FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 ORDER BY ASIEN ASC"
+            tDatos = objFunciones.LlenarDataTable(sql, False, Nothing)
 
-        For Each rw In tDatos.Rows
-            Select Case rw.Item("TABLA")
-                Case "FacClientes"
-                    AsientoCC6(rw!ASIEN, fs, True)
-                    CtaCC6(ss, "Clientes")
-                Case "FacProveedores"
-                    AsientoCC6(rw!ASIEN, fs, False)
-                    CtaCC6(ss, "Proveedores")
-                Case "CajaMovi"
-                Case "RemesasCli"
+            For Each rw In tDatos.Rows
+                Select Case rw.Item("TABLA")
+                    Case "FacClientes"
+                        AsientoCC6(rw!ASIEN, fs, True)
+                        CtaCC6(ss, "Clientes")
+                    Case "FacProveedores"
+                        AsientoCC6(rw!ASIEN, fs, False)
+                        CtaCC6(ss, "Proveedores")
+                    Case "CajaMovi"
+                    Case "RemesasCli"
 
-            End Select
-            ' Every listed entry is marked as transferred, including CajaMovi and RemesasCli
-            ' entries, which write no lines here.
-            objFunciones.ExecuteSql("UPDATE XDiario SET BOLTRAS=1 WHERE ASIEN=" & rw!ASIEN, False, Nothing)
-        Next
-        fs.Close()
-        ss.Close()
+                End Select
+                ' Every listed entry is marked as transferred, including CajaMovi and RemesasCli
+                ' entries, which write no lines here.
+                objFunciones.ExecuteSql("UPDATE XDiario SET BOLTRAS=1 WHERE ASIEN=" & rw!ASIEN, False, Nothing)
+            Next
+        Finally
+            fs.Close()
+            ss.Close()
+        End Try
         Seleccionar()
     End Sub
 
