@@ -50,6 +50,7 @@ Public Class frmVistaGantt
             GanttControl1.OptionsBehavior.Editable = False
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
