@@ -780,7 +780,7 @@ Public Class frmWeddingPlanner
         CtlBusquedas1.grdBuscarView.OptionsBehavior.Editable = bEditar
 
         '' DESHABILITAR LAS COLUMNAS QUE NO QUIERES QUE SE EDITEN
-        CtlBusquedas1.grdBuscarView.Columns("numCdTecnico").OptionsColumn.AllowEdit = bEditar
+        CtlBusquedas1.grdBuscarView.Columns("numIdWPlanner").OptionsColumn.AllowEdit = bEditar
     End Sub
     Private Sub CtlBusquedas1_EventoEditarRejilla() Handles CtlBusquedas1.EventoEditarRejilla
         If CtlBusquedas1.cmdEditarRejilla.Caption = "Activar Modo Edición Rejilla" Then
