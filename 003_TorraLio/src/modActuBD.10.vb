@@ -86,7 +86,7 @@ Partial Module modActuBD
         If bExiste = False Then
             sql = "CREATE TABLE [dbo].[CRM_HojasRuta_Vehiculos](
 	                    [numID] [int] NOT NULL,
-	                    [strNumHojaRuta] [nvarchar](11) NULL,
+	                    [strNumHojaRuta] [nvarchar](15) NULL,
 	                    [fDia] [smalldatetime] NULL,
 	                    [strMatricula] [nvarchar](50) NULL,
 	                    [strTipo] [nvarchar](50) NULL,

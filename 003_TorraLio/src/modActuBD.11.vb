@@ -239,7 +239,7 @@ Partial Module modActuBD
             ' which fits "HH:MM:SS" exactly (2+1+2+1+2 = 8).
             strSql = "CREATE TABLE [dbo].[CRM_HojasRuta_Operarios](
 	                [numId] [int] NOT NULL,
-	                [strNumHojaRuta] [nvarchar](11) NULL,
+	                [strNumHojaRuta] [nvarchar](15) NULL,
 	                [numCdOperario] [int] NULL,
 	                [numCdCalidad] [int] NULL,
 	                [strNomOperario] [nvarchar](50) NULL,
