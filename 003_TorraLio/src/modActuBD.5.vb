@@ -354,8 +354,7 @@ Partial Module modActuBD
             objFunciones.ExecuteSql(sSql, False, Nothing)
             sSql = "ALTER TABLE [dbo].[EstrategiaComercial_Repres] ADD  CONSTRAINT [DF_EstrategiaComercial_Repres_numMargen5]  DEFAULT ((0)) FOR [numMargen5]"
             objFunciones.ExecuteSql(sSql, False, Nothing)
-            sSql = "ALTER TABLE [dbo].[EstrategiaComercial_Repres] ADD  CONSTRAINT [DF_Table_1_numJun]  DEFAULT ((0)) FOR [numFact6]
-GO"
+            sSql = "ALTER TABLE [dbo].[EstrategiaComercial_Repres] ADD  CONSTRAINT [DF_Table_1_numJun]  DEFAULT ((0)) FOR [numFact6]"
             objFunciones.ExecuteSql(sSql, False, Nothing)
             sSql = "ALTER TABLE [dbo].[EstrategiaComercial_Repres] ADD  CONSTRAINT [DF_EstrategiaComercial_Repres_numMargen6]  DEFAULT ((0)) FOR [numMargen6]"
             objFunciones.ExecuteSql(sSql, False, Nothing)
@@ -449,8 +448,6 @@ GO"
 	                        [numID] ASC
                         )WITH (PAD_INDEX = OFF, STATISTICS_NORECOMPUTE = OFF, IGNORE_DUP_KEY = OFF, ALLOW_ROW_LOCKS = ON, ALLOW_PAGE_LOCKS = ON) ON [PRIMARY]
                         ) ON [PRIMARY] TEXTIMAGE_ON [PRIMARY]"
-            objFunciones.ExecuteSql(sSql, False, Nothing)
-            sSql = "ALTER TABLE [dbo].[OrdenesCargaEAN_Histo] ADD  CONSTRAINT [DF_OrdenesCargaEAN_Histo_numID]  DEFAULT ((0)) FOR [numID]"
             objFunciones.ExecuteSql(sSql, False, Nothing)
 
         End If
