@@ -71,9 +71,9 @@ Partial Module modActuBD
         AñadirCampoNumero("PreClientes", "bolMatVenta", True, "0", "bit", False)
 
         ' bNoImprimirCero is not added in this routine, so the column must already exist. The
-        ' update has no WHERE, so every row of ConfiguracionGeneral is set to 1 on each run, not
-        ' only the first time.
-        objFunciones.ExecuteSql("UPDATE ConfiguracionGeneral SET bNoImprimirCero=1", False, Nothing)
+        ' update only runs while the database is still below this version, so a value the user
+        ' saved later is kept when the schema update runs again.
+        objFunciones.ExecuteSql("UPDATE ConfiguracionGeneral SET bNoImprimirCero=1 WHERE strVersionBD IS NULL OR strVersionBD<>'0.0.9.5'", False, Nothing)
 
         '11/10/2024
         AñadirCampoNumero("ConfiguracionUsuarios", "bolAutoDevEan", True, "1", "bit", False)
