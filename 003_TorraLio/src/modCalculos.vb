@@ -67,13 +67,13 @@ Module modCalculos
         sValores = sValores & "," & objFunciones.QuitarNuloN(nCdCliPro)
 
         sCampos = sCampos & ",strNombreCliPro"
-        sValores = sValores & ",'" & objFunciones.QuitarNulo(sNomCliPro) & "'"
+        sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(sNomCliPro), "'", "''") & "'"
 
         sCampos = sCampos & ",strReferencia"
-        sValores = sValores & ",'" & objFunciones.QuitarNulo(sRefe) & "'"
+        sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(sRefe), "'", "''") & "'"
 
         sCampos = sCampos & ",strDescripcion"
-        sValores = sValores & ",'" & objFunciones.QuitarNulo(sDescri) & "'"
+        sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(sDescri), "'", "''") & "'"
 
         sCampos = sCampos & ",numCantiAnulada"
         sValores = sValores & "," & objFunciones.PuntosXComas(numCantPedida - numCantServida)
@@ -387,7 +387,7 @@ Module modCalculos
         dt = objFunciones.LlenarDataTable(lSql)
         For Each drFila In dt.Rows
             AnotarAnulaciones(sNumDoc, dFecha, sTipoClaveDoc, nCodigo, sNombre, drFila("strReferencia"), objFunciones.QuitarNulo(drFila("strDescripcion")), _
-                              objFunciones.QuitarNuloN(drFila("numCantidad")), objFunciones.QuitarNuloN(drFila("numServidas")), objFunciones.QuitarNuloN(drFila("numPrecio")), objFunciones.QuitarNuloN(drFila("numCdAlmacen")), sRealizadoPor)
+                              objFunciones.QuitarNuloN(drFila("numCantidad")), objFunciones.QuitarNuloN(drFila("numServidas")), objFunciones.QuitarNuloN(drFila(sNombreCampoPrecio)), objFunciones.QuitarNuloN(drFila("numCdAlmacen")), sRealizadoPor)
         Next
 
         lSql = "SELECT strReferencia, strDescripcion, numCantidad, numServidas, numPrecio, numCdAlmacen, " & sNombreIdLinea & " FROM " & sNombreTablaCon & " WHERE " & sNombreCampo & "='" & sNumDoc & "'"
