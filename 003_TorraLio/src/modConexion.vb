@@ -13,10 +13,10 @@ Module modConexion
     Public Sub CargaSkin()
         Try
             Dim sSkin As String = objFunciones.Vinculo("ConfiguracionUsuarios", "sSkinGPM", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
-            DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(DevExpress.LookAndFeel.SkinStyle.WXI, sSkin)
             If sSkin <> "Calmness" AndAlso sSkin <> "Sharpness" Then
                 sSkin = "Calmness" : objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET sSkinGPM='Calmness' WHERE numIdUsuario=" & objFunciones.UsuarioNum, False, Nothing)
             End If
+            DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(DevExpress.LookAndFeel.SkinStyle.WXI, sSkin)
 
             If sSkin = "Calmness" Then frmPrincipal.documentManager.View.Appearance.BackColor = Color.WhiteSmoke Else frmPrincipal.documentManager.View.Appearance.BackColor = Color.Black
         Catch ex As SqlException
@@ -32,16 +32,16 @@ Module modConexion
 
         Escritor.WriteLine("<?xml version=""1.0"" encoding=""ISO-8859-1""?>")
         Escritor.WriteLine("<UltimaConexion>")
-        Escritor.WriteLine("<IdUsuario>" & sqlIni.IdUsuario & "</IdUsuario>")
-        Escritor.WriteLine("<NombreUsuario>" & sqlIni.NombreUsuario & "</NombreUsuario>")
-        Escritor.WriteLine("<NombreEmpresa>" & sqlIni.NombreEmpresa & "</NombreEmpresa>")
-        Escritor.WriteLine("<RutaExeGESinPRO>" & sqlIni.RutaExeGESinPRO & "</RutaExeGESinPRO>")
-        Escritor.WriteLine("<UConexion>" & sqlIni.UltimaConexion & "</UConexion>")
-        Escritor.WriteLine("<NombrePC>" & sqlIni.NombrePC & "</NombrePC>")
-        Escritor.WriteLine("<Server>" & sqlIni.Server & "</Server>")
+        Escritor.WriteLine("<IdUsuario>" & System.Security.SecurityElement.Escape(sqlIni.IdUsuario) & "</IdUsuario>")
+        Escritor.WriteLine("<NombreUsuario>" & System.Security.SecurityElement.Escape(sqlIni.NombreUsuario) & "</NombreUsuario>")
+        Escritor.WriteLine("<NombreEmpresa>" & System.Security.SecurityElement.Escape(sqlIni.NombreEmpresa) & "</NombreEmpresa>")
+        Escritor.WriteLine("<RutaExeGESinPRO>" & System.Security.SecurityElement.Escape(sqlIni.RutaExeGESinPRO) & "</RutaExeGESinPRO>")
+        Escritor.WriteLine("<UConexion>" & System.Security.SecurityElement.Escape(sqlIni.UltimaConexion) & "</UConexion>")
+        Escritor.WriteLine("<NombrePC>" & System.Security.SecurityElement.Escape(sqlIni.NombrePC) & "</NombrePC>")
+        Escritor.WriteLine("<Server>" & System.Security.SecurityElement.Escape(sqlIni.Server) & "</Server>")
         Escritor.WriteLine("<UseWinAuth>" & sqlIni.UseWinAuth & "</UseWinAuth>")
-        Escritor.WriteLine("<Login>" & sqlIni.Login & "</Login>")
-        Escritor.WriteLine("<Password>" & sqlIni.Password & "</Password>")
+        Escritor.WriteLine("<Login>" & System.Security.SecurityElement.Escape(sqlIni.Login) & "</Login>")
+        Escritor.WriteLine("<Password>" & System.Security.SecurityElement.Escape(sqlIni.Password) & "</Password>")
         Escritor.WriteLine("</UltimaConexion>")
 
         Escritor.Close()
