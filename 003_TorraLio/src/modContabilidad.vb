@@ -210,7 +210,7 @@ Module modContabilidad
                 If nInterVtos > 0 Then
                     mes = Month(fecha)
                     If mes = 1 And (nInterVtos > 28 And nInterVtos <= 31) Then
-                        If objFunciones.Es_Bisiesto(Year(Now())) Then
+                        If objFunciones.Es_Bisiesto(Year(fecha)) Then
                             nInterVtos = 29
                         Else
                             nInterVtos = 28
@@ -426,9 +426,9 @@ Module modContabilidad
                 sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Cadena, 1)
                 CtaCliente = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", nCodigo, NumTipoDato.Numero, 1)
                 If ReganivaFra("ImpoRe1") <> 0 Then
-                    sivaCliente = objFunciones.Vinculo("TiposIva", "strCtaIvaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numero, 1)
+                    Cuenta = objFunciones.Vinculo("TiposIva", "strCtaIvaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numero, 1)
                 Else
-                    sivaCliente = objFunciones.Vinculo("TiposIva", sTipoIva, "numCodigo", nTipoIva, NumTipoDato.Numero, 1)
+                    Cuenta = objFunciones.Vinculo("TiposIva", sTipoIva, "numCodigo", nTipoIva, NumTipoDato.Numero, 1)
                 End If
 
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
@@ -469,7 +469,7 @@ Module modContabilidad
             End If
 
             nImpBase = ReganivaFra("Base4")
-            nImporte = ReganivaFra("ImpoIva4")
+            nIva = ReganivaFra("ImpoIva4")
             nPorIva = ReganivaFra("Iva4")
             If ReganivaFra("Base4") <> 0 Then
                 nRe = ReganivaFra("Re4")
@@ -655,7 +655,7 @@ Module modContabilidad
             nIva = ReganivaFra("ImpoRe1")
             If ReganivaFra("Base1") <> 0 And ReganivaFra("Re1") <> 0 Then
                 If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re1")), NumTipoDato.Numero, 0)
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", nPorIva, NumTipoDato.Numero, 1)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re1")), NumTipoDato.Numero, 1)
                 sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Cadena, 1)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
@@ -682,7 +682,7 @@ Module modContabilidad
             nIva = ReganivaFra("ImpoRe2")
             If ReganivaFra("Base2") <> 0 And ReganivaFra("Re2") <> 0 Then
                 If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re2")), NumTipoDato.Numero, 0)
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", nPorIva, NumTipoDato.Numero, 1)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re2")), NumTipoDato.Numero, 1)
                 sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Cadena, 1)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
@@ -708,7 +708,7 @@ Module modContabilidad
             nIva = ReganivaFra("ImpoRe3")
             If ReganivaFra("Base3") <> 0 And ReganivaFra("Re3") <> 0 Then
                 If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re3")), NumTipoDato.Numero, 0)
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", nPorIva, NumTipoDato.Numero, 1)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re3")), NumTipoDato.Numero, 1)
                 sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Cadena, 1)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
@@ -736,7 +736,7 @@ Module modContabilidad
             nIva = ReganivaFra("ImpoRe4")
             If ReganivaFra("Base4") <> 0 And ReganivaFra("Re4") <> 0 Then
                 If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re4")), NumTipoDato.Numero, 0)
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", nPorIva, NumTipoDato.Numero, 1)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re4")), NumTipoDato.Numero, 1)
                 sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Cadena, 1)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
@@ -856,6 +856,7 @@ Module modContabilidad
 
         If ReganivaFra("numBIesp") <> 0 Then
             nRe = ReganivaFra("numPorReP")
+            nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, NumTipoDato.Numero, 0)
             sivaCliente = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nPorIva, "Id", 1, NumTipoDato.Numero, 1)
             sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Cadena, 1)
             InsertarLineaAsiento(nAsiento, ReganivaFra("fecFecha"), sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, 21, nRe, nImpBase, "FacClientes", ReganivaFra("numCdCliente"), sTit)
@@ -925,7 +926,7 @@ Module modContabilidad
         If Not nImporte = 0 Then
             CtaProve = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", Regfrapro("numCdProvedor"), NumTipoDato.Numero, 1)
             sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaProve, NumTipoDato.Cadena, 1)
-            InsertarLineaAsiento(nAsiento, Regfrapro("fecFecha"), sNumDoc, CtaProve, CtaProve, Regfrapro("strNomProve"), nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), Regfrapro("strNomProve"))
+            InsertarLineaAsientoPro(nAsiento, Regfrapro("fecFecha"), sNumDoc, CtaProve, CtaProve, Regfrapro("strNomProve"), nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), Regfrapro("strNomProve"))
             nImpBase = 0
             nIva = 0
             nPorIva = 0
@@ -938,7 +939,7 @@ Module modContabilidad
         If Not nIva = 0 Then
             Cuenta = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nTipoIva, NumTipoDato.Numero, 1)
             sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Cadena, 1)
-            InsertarLineaAsiento(nAsiento, Regfrapro("fecFecha"), sNumDoc, Cuenta, CtaProve, Regfrapro("strNomProve"), nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), Regfrapro("strNomProve"))
+            InsertarLineaAsientoPro(nAsiento, Regfrapro("fecFecha"), sNumDoc, Cuenta, CtaProve, Regfrapro("strNomProve"), nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), Regfrapro("strNomProve"))
             nImpBase = 0
             nIva = 0
             nPorIva = 0
@@ -953,7 +954,7 @@ Module modContabilidad
             nRe = Regfrapro("numPorReP")
             sivaProve = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numCodigo", nTipoIva, NumTipoDato.Numero, 1)
             sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaProve, NumTipoDato.Cadena, 1)
-            InsertarLineaAsiento(nAsiento, Regfrapro("fecFecha"), sNumDoc, sivaProve, CtaProve, sTit, nIva, nImporte, 21, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), sTit)
+            InsertarLineaAsientoPro(nAsiento, Regfrapro("fecFecha"), sNumDoc, sivaProve, CtaProve, sTit, nIva, nImporte, 21, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), sTit)
             nImpBase = 0
             nIva = 0
             nPorIva = 0
@@ -965,7 +966,7 @@ Module modContabilidad
         If Regfrapro("numBIesp") <> 0 And Regfrapro("numREesp") <> 0 Then
             sivaProve = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numCodigo", nTipoIva, NumTipoDato.Numero, 1)
             sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaProve, NumTipoDato.Cadena, 1)
-            InsertarLineaAsiento(nAsiento, Regfrapro("fecFecha"), sNumDoc, sivaProve, CtaProve, Regfrapro("strNomProve"), nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), Regfrapro("strNomProve"))
+            InsertarLineaAsientoPro(nAsiento, Regfrapro("fecFecha"), sNumDoc, sivaProve, CtaProve, Regfrapro("strNomProve"), nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), Regfrapro("strNomProve"))
             nImpBase = 0
             nIva = 0
             nPorIva = 0
