@@ -584,7 +584,7 @@ Public Class clsFacturarDocumentosSinVinculos
                 ' The address id is copied under the same column name, so the source header must
                 ' have that column.
                 sCampoNombre = sCampoNombre & "," & struCmposDocu.sIdLineaDomicilio
-                sCampoValor = sCampoValor & "," & objFunciones.QuitarNulo(drDoc(struCmposDocu.sIdLineaDomicilio))
+                sCampoValor = sCampoValor & "," & objFunciones.QuitarNuloN(drDoc(struCmposDocu.sIdLineaDomicilio))
                 sCampoNombre = sCampoNombre & ",strEnvio"
                 sCampoValor = sCampoValor & ",'" & TextoSql(drDoc("strEnvio")) & "'"
                 sCampoNombre = sCampoNombre & ",strRecogida"

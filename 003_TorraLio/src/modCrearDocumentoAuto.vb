@@ -386,7 +386,7 @@ Module modCrearDocumentoAuto
         'CANTIDAD
         sCampos = sCampos & ",numCantidad"
         If nCantidadLeida <> 0 Then
-            nCantidad = drDoc("numLeidas")
+            nCantidad = nCantidadLeida
         Else
             nCantidad = drDoc("numCantidad") - drDoc("numServidas")
         End If
@@ -849,10 +849,10 @@ Module modCrearDocumentoAuto
         Select Case struCmposDocu.sTabla
             Case "PedClientes", "AlbClientes", "FacClientes"
                 sCampos = sCampos & ",strNomCliente"
-                sValores = sValores & ",'" & objFunciones.QuitarNulo(drDoc("strNomCliente")) & "'"
+                sValores = sValores & ",'" & objFunciones.CaracterNoValido(drDoc("strNomCliente")) & "'"
 
                 sCampos = sCampos & "," & struCmposDocu.sIdLineaDomicilio
-                sValores = sValores & "," & objFunciones.QuitarNulo(drDoc(struCmposDocu.sIdLineaDomicilio))
+                sValores = sValores & "," & objFunciones.QuitarNuloN(drDoc(struCmposDocu.sIdLineaDomicilio))
 
                 sCampos = sCampos & ",bolAsisTecnica"
                 sValores = sValores & "," & CLng(drDoc("bolAsisTecnica"))
@@ -867,7 +867,7 @@ Module modCrearDocumentoAuto
 
             Case "PedProveedores", "AlbProveedores", "FacProveedores"
                 sCampos = sCampos & ",strNomProve"
-                sValores = sValores & ",'" & objFunciones.QuitarNulo(drDoc("strNomProve")) & "'"
+                sValores = sValores & ",'" & objFunciones.CaracterNoValido(drDoc("strNomProve")) & "'"
 
                 sCampos = sCampos & "," & struCmposDocu.sIdLineaDomicilio
                 sValores = sValores & "," & objFunciones.QuitarNulo(drDoc(struCmposDocu.sIdLineaDomicilio))
@@ -1264,10 +1264,10 @@ Module modCrearDocumentoAuto
 
             If sNumDocumento <> "" Then
                 sCampos = sCampos & ",sCliePro"
-                sValores = sValores & ",'" & objFunciones.QuitarNulo(sCliePro) & "'"
+                sValores = sValores & ",'" & objFunciones.CaracterNoValido(sCliePro) & "'"
 
                 sCampos = sCampos & ",sEvento"
-                sValores = sValores & ",'" & objFunciones.QuitarNulo(drDato.Item("strObserva")) & "'"
+                sValores = sValores & ",'" & objFunciones.CaracterNoValido(drDato.Item("strObserva")) & "'"
 
                 sCampos = sCampos & ",fFecha"
                 sValores = sValores & ",'" & objFunciones.QuitarNulo(Format(drDato.Item("fecFecha"), "dd/MM/yyyy")) & "'"
