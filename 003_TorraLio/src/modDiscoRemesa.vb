@@ -24,7 +24,7 @@ Module modDiscoRemesa
         strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena(CType(Strings.Left(sIban, 2) & sIdenti & strSufijo & modInicio.objFunciones.EliminaCadena(strNif, "-"), String), 35)
         strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena(strNombre, 70)
         strLinea = strLinea & Format(fecFecha, "yyyyMMdd")
-        strLinea = strLinea & "PRE" & Format(fecFecha, "yyyyMMdd") & Format(Now, "hhmmss") & "00000" & strSufijo & modInicio.objFunciones.EliminaCadena(strNif, "-") & " " & numEntidad & numOficina
+        strLinea = strLinea & "PRE" & Format(fecFecha, "yyyyMMdd") & Format(Now, "HHmmss") & "00000" & strSufijo & modInicio.objFunciones.EliminaCadena(strNif, "-") & " " & numEntidad & numOficina
         FicheroEscribirLinea(strLinea, sw)
     End Sub
 
@@ -52,9 +52,10 @@ Module modDiscoRemesa
             strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena(CStr(sIban), 34)
             FicheroEscribirLinea(strLinea, sw)
         Catch ex As Exception
-            ' A failure is shown to the user and swallowed. The header line is then not written,
-            ' and the caller carries on.
+            ' A failure is shown to the user and raised again, so the caller learns that the
+            ' header line is missing.
             objMsgBoxVoz.Show(ex.Message, False, False, False, "", "")
+            Throw
         End Try
     End Sub
 
@@ -468,14 +469,15 @@ ByVal numCuenta As Double, ByVal numImporte As Double, ByVal strCdDevol As Strin
     End Sub
 
     ''' <summary>
-    ''' A write error is shown to the user and swallowed. The caller never learns that the line is
-    ''' missing and goes on with the next record.
+    ''' A write error is shown to the user and then raised again, so the caller learns that the
+    ''' line is missing.
     ''' </summary>
     Private Sub FicheroEscribirLinea(ByVal strLinea As String, ByVal sw As StreamWriter)
         Try
             sw.WriteLine(strLinea)
         Catch ex As Exception
             objMsgBoxVoz.Show(ex.Message, False, False, False, "", "")
+            Throw
         End Try
     End Sub
 
@@ -501,11 +503,11 @@ ByVal numCuenta As Double, ByVal numImporte As Double, ByVal strCdDevol As Strin
         Dim orden As String
         Dim sIdenAux As String
 
-        ' This is read from the raw input, before cleaning. A first character that is not 1-9 (a
-        ' letter, a space or a zero) leaves Num at 0, and the letter code then goes in front of
+        ' This is read from the raw input, before cleaning. A first character that is not a digit
+        ' (a letter or a space) leaves Num at 0, and the letter code then goes in front of
         ' the digits below.
         Num = Val(Strings.Left(sIden, 1))
-        If Num = 0 Then orden = "I"
+        If Num = 0 And Strings.Left(sIden, 1) <> "0" Then orden = "I"
         On Error GoTo errores
         ' Separators are dropped so that only letters and digits take part in the check.
         sIden = Replace(sIden, " ", "")
@@ -534,8 +536,9 @@ ByVal numCuenta As Double, ByVal numImporte As Double, ByVal strCdDevol As Strin
         sIden = Replace(sIden, "8", "")
         sIden = Replace(sIden, "9", "")
 
-        ' Each single letter maps to 10 through 35. Any other remainder, whether no letter or two
-        ' or more, matches no case, so PT stays empty and only the digits are used.
+        ' Each single letter maps to 10 through 35. With no letter, PT stays empty and only the
+        ' digits are used. With two or more, PT stays empty and each letter is replaced in place
+        ' by its code.
         Select Case sIden
             Case "A" : PT = "10"
                 ' Removes the letter from the copy, leaving only the digits to combine with PT.
@@ -590,6 +593,12 @@ ByVal numCuenta As Double, ByVal numImporte As Double, ByVal strCdDevol As Strin
                 sIdenAux = Replace(sIdenAux, sIden, "")
             Case "Z" : PT = "35"
                 sIdenAux = Replace(sIdenAux, sIden, "")
+            Case Else
+                For Each c As Char In sIden
+                    If c >= "A"c AndAlso c <= "Z"c Then
+                        sIdenAux = Replace(sIdenAux, CStr(c), CStr(Asc(c) - 55))
+                    End If
+                Next
         End Select
         ' Example: "12345678Z" starts with a digit, so the code for Z (35) follows the digits:
         ' "1234567835142800". "B12345678" starts with a letter, giving "1112345678142800".
