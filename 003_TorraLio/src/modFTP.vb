@@ -157,13 +157,17 @@ Module modFTP
         Dim credenciales As NetworkCredential = New NetworkCredential(user, pass)
         request.Credentials = credenciales
         request.Method = WebRequestMethods.Ftp.DownloadFile
-        Dim strReader As StreamReader = New StreamReader(request.GetResponse.GetResponseStream)
-        Dim strContenido As String = strReader.ReadToEnd
-        Dim strDirFinal = Path.Combine(dirLocal, System.IO.Path.GetFileName(ficFTP))
-        Dim writer As StreamWriter = New StreamWriter(strDirFinal, False, System.Text.Encoding.Default)
-        writer.Write(strContenido)
-        writer.Close()
-        strReader.Close()
+        Using response As WebResponse = request.GetResponse
+            Using strReader As StreamReader = New StreamReader(response.GetResponseStream)
+                Dim strContenido As String = strReader.ReadToEnd
+                Dim strDirFinal = Path.Combine(dirLocal, System.IO.Path.GetFileName(ficFTP))
+                Using writer As StreamWriter = New StreamWriter(strDirFinal, False, System.Text.Encoding.Default)
+                    writer.Write(strContenido)
+                    writer.Close()
+                End Using
+                strReader.Close()
+            End Using
+        End Using
 
     End Sub
 
