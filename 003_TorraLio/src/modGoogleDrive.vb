@@ -10,12 +10,12 @@ Module modGoogleDrive
         objGoogleCalendario.EnterFolder(sIdCarpeta)
 
         X2 = sNumDoc & " - Presupuesto Cliente.pdf"
-        For Each s As Object In objGoogleCalendario.FilesListBox.Items
+        For i As Integer = 0 To objGoogleCalendario.FilesListBox.Items.Count - 1
             ' Every file with exactly this name is deleted, including duplicates.
-            If X2 = s Then
+            If X2 = objGoogleCalendario.FilesListBox.Items(i) Then
                 ' The position in FilesListBox is used as the index into FileListID, so both lists
                 ' must stay in the same order.
-                objGoogleDrive.service.Files.Delete(objGoogleDrive.FileListID(objGoogleCalendario.FilesListBox.Items.IndexOf(s))).ExecuteAsync()
+                objGoogleDrive.service.Files.Delete(objGoogleDrive.FileListID(i)).ExecuteAsync()
             End If
         Next
     End Sub
@@ -27,11 +27,17 @@ Module modGoogleDrive
         objGoogleCalendario.EnterFolder(sIdCarpeta)
 
         X2 = sNumDoc & " - " & sTipoDoc & ".pdf"
-        For Each s As Object In objGoogleCalendario.FilesListBox.Items
-            If X2 = s Then
-                objGoogleDrive.service.Files.Delete(objGoogleDrive.FileListID(objGoogleCalendario.FilesListBox.Items.IndexOf(s))).ExecuteAsync()
-            End If
-        Next
+        Try
+            For i As Integer = 0 To objGoogleCalendario.FilesListBox.Items.Count - 1
+                If X2 = objGoogleCalendario.FilesListBox.Items(i) Then
+                    objGoogleDrive.service.Files.Delete(objGoogleDrive.FileListID(i)).Execute()
+                End If
+            Next
+        Catch ex As Exception
+            ' The stale PDF is still there, so the new one is not uploaded beside it.
+            objMsgBoxVoz.Show("Problemas al convertir el Documento Nº: " & sNumDoc)
+            Exit Sub
+        End Try
         X2 = objConfiguracion.struConfiUsuarios.RutaPDF & "\" & sNumDoc & " - " & sTipoDoc & ".pdf"
         X3 = objFunciones.Vinculo("Clientes", "strFormatoPresu", "numCdCliente", nCodigo)
 
@@ -40,9 +46,10 @@ Module modGoogleDrive
         objReporte = objInformes.DameRpt(X3, "Presupuesto de Ventas", " WHERE " & sTabla & ".strNumPresupuesto='" & Replace(sNumDoc, "'", "''") & "'")
         Try
             ' FileMode.Create overwrites an existing PDF of the same name.
-            Dim piFile As New FileStream(X2, FileMode.Create)
-            objReporte.ExportToPdf(piFile)
-            piFile.Close()
+            Using piFile As New FileStream(X2, FileMode.Create)
+                objReporte.ExportToPdf(piFile)
+                piFile.Close()
+            End Using
             ' The dialog is never shown. It only turns the path into the FileNames array.
             Dim ofdUpload As New OpenFileDialog()
             ofdUpload.FileName = X2
@@ -135,15 +142,15 @@ Module modGoogleDrive
                 objGoogleCalendario.apt.End = CDate(Format(drOperarios("fFechaEventoFin"), "dd/MM/yyyy") & " " & Format(drOperarios("HoraCalendarioFin"), "HH:mm:ss"))
             End If
             objGoogleCalendario.apt.Subject = drOperarios("strNombreCliente")
-            ' A space id of 0 means no space. sEspacio and X4 then stay empty, and the place line
-            ' is left blank.
+            ' A space id of 0 means no space. sEspacio and X4 then stay empty, and no space line
+            ' is written.
             If drOperarios("numIdEspacio") <> 0 Then
                 sEspacio = objFunciones.Vinculo("CRM_Espacios", "strEspacio", "numIdEspacio", drOperarios("numIdEspacio"))
                 X4 = " -Espacio: " & sEspacio & vbNewLine
             End If
             sSQL = objFunciones.Vinculo("ConfiguracionUsuarios", "strUsuario", "numIdUsuario", drOperarios("numIdUsuario"))
             X2 = X2 & vbNewLine & "Cliente: " & sNombre & vbNewLine & " -Evento: " & drOperarios("strNombreCliente") & vbNewLine &
-                " -Lugar: " & sEspacio & vbNewLine & X4 & " -Usuario: " & sSQL & vbNewLine & " -Solicitado por: " & drOperarios("sContacto") & vbNewLine & " -Observaciones: " & drOperarios("strObserva")
+                " -Lugar: " & objFunciones.QuitarNulo(drOperarios("sLugar")) & vbNewLine & X4 & " -Usuario: " & sSQL & vbNewLine & " -Solicitado por: " & drOperarios("sContacto") & vbNewLine & " -Observaciones: " & drOperarios("strObserva")
             objGoogleCalendario.apt.Description = X2
             sSQL = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", nIdEvento)
             ' The current folder changes only when the event has a Drive folder.
