@@ -111,7 +111,7 @@ Module modInicio
                     Using comando.ExecuteReader()
                     End Using
                 Catch ex As Exception
-
+                    Throw
                 End Try
                 dependencia = nuevaDependencia
             End Using
@@ -228,9 +228,9 @@ Module modInicio
         If objConfiguracion.struConfiUsuarios.RutaImagenEspera <> "" Then
             Dim sRutaImagen As String = objConfiguracion.struConfiUsuarios.RutaImagenEspera
             Dim imgEspera As Image
-            Dim fsImagen As New IO.FileStream(sRutaImagen, IO.FileMode.Open)
-            imgEspera = Image.FromStream(fsImagen)
-            fsImagen.Close()
+            Using fsImagen As New IO.FileStream(sRutaImagen, IO.FileMode.Open)
+                imgEspera = Image.FromStream(fsImagen)
+            End Using
             Dim opcionesImagen As New OverlayWindowOptions(, , , , 0.7, imgEspera)
             Dim handleImagen As IOverlaySplashScreenHandle = SplashScreenManager.ShowOverlayForm(frmPrincipal, opcionesImagen)
             Return handleImagen
