@@ -29,22 +29,36 @@ Module modPDF
             iPageCounter += 1
             Dim iRotation As Integer = oPdfReader.GetPageRotation(iPageCounter)
             Dim oPdfImportedPage As iTextSharp.text.pdf.PdfImportedPage = oPdfWriter.GetImportedPage(oPdfReader, iPageCounter)
-            If oPdfImportedPage.Width <= oPdfImportedPage.Height Then
+            Dim fPageWidth As Single = oPdfImportedPage.Width
+            Dim fPageHeight As Single = oPdfImportedPage.Height
+            If iRotation = 90 OrElse iRotation = 270 Then
+                fPageWidth = oPdfImportedPage.Height
+                fPageHeight = oPdfImportedPage.Width
+            End If
+            If fPageWidth <= fPageHeight Then
                 ' The page size must be set before NewPage because it applies to the next page.
                 oPdfDoc.SetPageSize(iTextSharp.text.PageSize.LETTER)
             Else
                 oPdfDoc.SetPageSize(iTextSharp.text.PageSize.LETTER.Rotate())
             End If
             oPdfDoc.NewPage()
-            Dim fRatioX As Single = oPdfDoc.PageSize.Width / oPdfReader.GetPageSize(iPageCounter).Width
-            Dim fRatioY As Single = oPdfDoc.PageSize.Height / oPdfReader.GetPageSize(iPageCounter).Height
+            Dim fRatioX As Single = oPdfDoc.PageSize.Width / oPdfReader.GetPageSizeWithRotation(iPageCounter).Width
+            Dim fRatioY As Single = oPdfDoc.PageSize.Height / oPdfReader.GetPageSizeWithRotation(iPageCounter).Height
             ' Uniform scale, centred. A 595×842 page gives min(1.029, 0.941) = 0.941. It is scaled
             ' to 560×792, so offsetX is about 26 and offsetY is 0.
             Dim fRatio As Single = Math.Min(fRatioX, fRatioY)
-            Dim fOffsetX As Single = (oPdfDoc.PageSize.Width - oPdfImportedPage.Width * fRatio) / 2.0F
-            Dim fOffsetY As Single = (oPdfDoc.PageSize.Height - oPdfImportedPage.Height * fRatio) / 2.0F
-            oPdfContentByte.AddTemplate(oPdfImportedPage, fRatio, 0, 0, fRatio, fOffsetX, fOffsetY)
+            Dim fOffsetX As Single = (oPdfDoc.PageSize.Width - fPageWidth * fRatio) / 2.0F
+            Dim fOffsetY As Single = (oPdfDoc.PageSize.Height - fPageHeight * fRatio) / 2.0F
+            If iRotation = 90 Then
+                oPdfContentByte.AddTemplate(oPdfImportedPage, 0, -fRatio, fRatio, 0, fOffsetX, fOffsetY + fPageHeight * fRatio)
+            ElseIf iRotation = 270 Then
+                oPdfContentByte.AddTemplate(oPdfImportedPage, 0, fRatio, -fRatio, 0, fOffsetX + fPageWidth * fRatio, fOffsetY)
+            Else
+                oPdfContentByte.AddTemplate(oPdfImportedPage, fRatio, 0, 0, fRatio, fOffsetX, fOffsetY)
+            End If
         End While
+        oPdfWriter.FreeReader(oPdfReader)
+        oPdfReader.Close()
     End Sub
 
 End Module
