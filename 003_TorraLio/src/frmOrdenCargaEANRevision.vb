@@ -796,11 +796,17 @@ Public Class frmOrdenCargaEANRevision
 
         CrearDependencia()
 
-        ' This query reads every row of OrdenesCargaEAN, without the numEnRevision>0 or order
-        ' filter that CargarOrdenAlquilada applies.
-        sSnpName = "SELECT numID, strNumPedido, numCdAlmacen, strReferencia, " _
-& "strDescripcion, numCantidad, bolConfirCantLaser, strEan, strLote, fecFechaCarga, Hora, " _
-& "bAñadido, strIdOperario FROM OrdenesCargaEAN"
+        ' The same rows and columns as CargarOrdenAlquilada: units still under revision, of this
+        ' order when one is given.
+        Dim sCondi As String = ""
+        If sNumPedido <> "" Then sCondi = " AND OrdenesCargaEAN.strNumPedido='" & SqlTexto(sNumPedido) & "' "
+        sSnpName = "SELECT OrdenesCargaEAN.numID, OrdenesCargaEAN.strNumPedido, OrdenesCargaEAN.numCdAlmacen, OrdenesCargaEAN.strReferencia, " _
+     & "OrdenesCargaEAN.strDescripcion, OrdenesCargaEAN.numCantidad, OrdenesCargaEAN.strEan, OrdenesCargaEAN.strLote, OrdenesCargaEAN.bolConfirCantLaser, OrdenesCargaEAN.numLeidos, OrdenesCargaEAN.bAñadido, " _
+     & "OrdenesCargaEAN.numEnRevision, OrdenesCargaEAN.bolRevision, OrdenesCargaEAN.fecFechaCarga, OrdenesCargaEAN.Hora, " _
+          & "OrdenesCargaEAN.strIdOperario, PedClientes.strObserva, PedClientes.strNomCliente " _
+     & "FROM OrdenesCargaEAN LEFT OUTER JOIN PedClientes ON OrdenesCargaEAN.strNumPedido = PedClientes.strNumPedido " _
+        & "WHERE OrdenesCargaEAN.numEnRevision>0 " & sCondi _
+        & " ORDER BY OrdenesCargaEAN.strNumPedido, OrdenesCargaEAN.strEan DESC"
 
         ' The previous table is disposed before it is replaced, so only one copy stays bound.
         If Not dt Is Nothing Then
@@ -841,6 +847,8 @@ Public Class frmOrdenCargaEANRevision
         sSnpName = "SELECT dbo.[OrdenesCargaEAN].numEnRevision " & _
          " FROM dbo.[OrdenesCargaEAN] "
 
+        ' Each activation subscribes again, so the previous subscription is let go first.
+        If dep IsNot Nothing Then RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
         dep = ExecuteSqlConSqlDependency(sSnpName)
 
         AddHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
@@ -895,6 +903,8 @@ Public Class frmOrdenCargaEANRevision
 
     Private Sub frmOrdenCargaEANRevision_Closed(sender As Object, e As EventArgs) Handles Me.Closed
 
+        If dep IsNot Nothing Then RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
+        dep = Nothing
         Call objFunciones.DisposeAll(Me)
         Me.Dispose()
 
