@@ -178,9 +178,10 @@ Public Class frmInvenCodBar
                 objMsgBoxVoz.AlertaSonoraOK("")
             End If 'If Not IsDBNull(rwEan("fFechaInventario")) Then
 
-            ' In this branch only Articulos_Ean gets today's date. The InventarioCodBar row keeps
-            ' its date, or its NULL.
+            ' Both tables get today's date, so a code whose date was cleared counts as a repeat
+            ' on its next scan.
             objFunciones.ExecuteSql(String.Format("UPDATE Articulos_Ean SET fFechaInventario='{0}' WHERE strEan='{1}' AND numCdAlmacen={2}", Format(Now, "dd/MM/yyyy"), EscaparSql(txtCodBarras.Text), nAlma), False, Nothing)
+            objFunciones.EjecutarSqlParam("UPDATE InventarioCodBar SET fFechaInventario=@p0 WHERE strEan=@p1 AND numCdAlmacen=@p2", Today, txtCodBarras.Text, nAlma)
         End If 'If rwEan Is Nothing Then
         ' Clearing the box and taking focus back lets the next scan go straight in.
         txtCodBarras.Text = ""
@@ -376,9 +377,9 @@ Public Class frmInvenCodBar
     Private Sub GridListadoView_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridListadoView.CellValueChanged
         Dim strSql As String
 
-        If e.Column.FieldName = "strNotas" Then
-            strSql = "UPDATE InventarioCodBar SET strNotas='" & objFunciones.CaracterNoValido(GridListadoView.GetRowCellValue(e.RowHandle, "strNotas")) & "'" & " WHERE strEan='" & EscaparSql(GridListadoView.GetRowCellValue(e.RowHandle, "strEan")) & "' AND numCdAlmacen=" & nAlma
-            objFunciones.ExecuteSql(strSql, False, Nothing)
+        ' The Notas column shows Articulos_Ean.strObservaciones, so an edit is written back there.
+        If e.Column.FieldName = "strObservaciones" Then
+            objFunciones.EjecutarSqlParam("UPDATE Articulos_Ean SET strObservaciones=@p0 WHERE strEan=@p1 AND numCdAlmacen=@p2", objFunciones.QuitarNulo(GridListadoView.GetRowCellValue(e.RowHandle, "strObservaciones")), objFunciones.QuitarNulo(GridListadoView.GetRowCellValue(e.RowHandle, "strEan")), nAlma)
         End If
 
         ' Stock may not be changed on added codes. Any nonzero value is reset to 0, and the 0
@@ -390,12 +391,14 @@ Public Class frmInvenCodBar
 
             objMsgBoxVoz.Show("No se puede Modificar el Stock de un Código Añadido", False, False, False, "", "")
             GridListadoView.SetRowCellValue(e.RowHandle, "numStock", 0)
+            Exit Sub
         End If '  If e.Column.FieldName = "numStock" And GridListadoView.GetRowCellValue(e.RowHandle, "bAñadido") = True Then
 
-        ' Setting numStock back to 0 below raises CellValueChanged again. The early exit on 0
-        ' stops that second pass from showing the message or writing to the database.
+        ' Setting numStock back to 0 below raises CellValueChanged again. For unit codes the early
+        ' exit on 0 stops that second pass from showing the message; a quantity-counted code
+        ' saves a stock of 0.
         If e.Column.FieldName = "numStock" Then
-            If GridListadoView.GetRowCellValue(e.RowHandle, "numStock") = 0 Then
+            If GridListadoView.GetRowCellValue(e.RowHandle, "numStock") = 0 AndAlso Not True.Equals(GridListadoView.GetRowCellValue(e.RowHandle, "bolConfirCantLaser")) Then
                 Exit Sub
             End If
             ' Only quantity-counted codes (bolConfirCantLaser) take a stock edit. The warehouse
@@ -414,11 +417,14 @@ Public Class frmInvenCodBar
     End Sub
 
     ''' <summary>
-    ''' Clears the inventory date of the focused EAN in both tables. The grid then reloads through
-    ''' the SqlDependency on Articulos_Ean.fFechaInventario, not from this handler.
+    ''' Delete on an item row clears the inventory date of the focused EAN in both tables. The grid
+    ''' then reloads through the SqlDependency on Articulos_Ean.fFechaInventario, not from this
+    ''' handler.
     ''' </summary>
     Private Sub GridListadoView_KeyDown(sender As Object, e As KeyEventArgs) Handles GridListadoView.KeyDown
         Dim nResp As MsgBoxResult
+
+        If e.KeyCode <> Keys.Delete OrElse GridListadoView.IsGroupRow(GridListadoView.FocusedRowHandle) Then Exit Sub
 
         nResp = objMsgBoxVoz.Show("Desea Reiniciar el código en el Inventario", False, True, False, "", "")
 
@@ -435,6 +441,8 @@ Public Class frmInvenCodBar
     End Sub
 
     Private Sub frmInvenCodBar_Closed(sender As Object, e As System.EventArgs) Handles MyBase.Closed
+        If dep IsNot Nothing Then RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
+        dep = Nothing
         objFunciones.DisposeAll(Me)
         Me.Dispose()
     End Sub
@@ -681,7 +689,7 @@ Public Class frmInvenCodBar
         strSql = "UPDATE Almacen" & slueAlmacen.EditValue & " SET nAgendaPend=nAgendaPend+(1), nDisponibleEans=nDisponibleEans-(1) WHERE IdArticulo='" & EscaparSql(objFunciones.QuitarNulo(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"))) & "'"
         objFunciones.ExecuteSql(strSql, False, Nothing)
 
-        strSql = "UPDATE Articulos_Ean " & "SET nAgendaPend=nAgendaPend+(1), fFechaInventario='" & Format(Now, "dd/MM/yyyy") & "' WHERE strReferencia='" & EscaparSql(objFunciones.QuitarNulo(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"))) & "' AND strEan='" & EscaparSql(objFunciones.QuitarNulo(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strEan"))) & "'"
+        strSql = "UPDATE Articulos_Ean " & "SET nAgendaPend=nAgendaPend+(1), fFechaInventario='" & Format(Now, "dd/MM/yyyy") & "' WHERE strReferencia='" & EscaparSql(objFunciones.QuitarNulo(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"))) & "' AND strEan='" & EscaparSql(objFunciones.QuitarNulo(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strEan"))) & "' AND numCdAlmacen=" & Vista.GetRowCellValue(Vista.FocusedRowHandle, "numCdAlmacen")
         objFunciones.ExecuteSql(strSql, False, Nothing)
 
         ' Setting the cell to 1 recolours the row and blocks a second send before any reload.
