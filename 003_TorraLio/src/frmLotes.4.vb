@@ -17,20 +17,20 @@ Partial Public Class frmLotes
             Select Case e.Column.FieldName
                 Case "GrupoRef"
                     If grdDetallesView.GetFocusedDisplayText <> "" Then grdDetallesView.SetRowCellValue(e.RowHandle, "strGrupoRef", grdDetallesView.GetFocusedDisplayText)
-                    strSQL = "UPDATE Lotes SET strGrupoRef='" & objFunciones.QuitarNulo(e.Value) & "' " & "WHERE strLote ='" & grdDetallesView.GetRowCellValue(e.RowHandle, "strLote") & "' " & "AND nIdLote=" & grdDetallesView.GetRowCellValue(e.RowHandle, "nIdLote")
+                    strSQL = "UPDATE Lotes SET strGrupoRef='" & objFunciones.CaracterNoValido(e.Value) & "' " & "WHERE strLote ='" & grdDetallesView.GetRowCellValue(e.RowHandle, "strLote") & "' " & "AND nIdLote=" & grdDetallesView.GetRowCellValue(e.RowHandle, "nIdLote")
                     objFunciones.ExecuteSql(strSQL, False, Nothing)
                     Exit Sub
                 Case "SubGrupoRef"
                     If grdDetallesView.GetFocusedDisplayText <> "" Then grdDetallesView.SetRowCellValue(e.RowHandle, "strSubGrupoRef", grdDetallesView.GetFocusedDisplayText)
-                    strSQL = "UPDATE Lotes SET strSubGrupoRef='" & objFunciones.QuitarNulo(e.Value) & "' " & "WHERE strLote ='" & grdDetallesView.GetRowCellValue(e.RowHandle, "strLote") & "' " & "AND nIdLote=" & grdDetallesView.GetRowCellValue(e.RowHandle, "nIdLote")
+                    strSQL = "UPDATE Lotes SET strSubGrupoRef='" & objFunciones.CaracterNoValido(e.Value) & "' " & "WHERE strLote ='" & grdDetallesView.GetRowCellValue(e.RowHandle, "strLote") & "' " & "AND nIdLote=" & grdDetallesView.GetRowCellValue(e.RowHandle, "nIdLote")
                     objFunciones.ExecuteSql(strSQL, False, Nothing)
                     Exit Sub
                 Case "strGrupoRef"
-                    strSQL = "UPDATE Lotes SET strGrupoRef='" & objFunciones.QuitarNulo(e.Value) & "' " & "WHERE strLote ='" & grdDetallesView.GetRowCellValue(e.RowHandle, "strLote") & "' " & " AND nIdLote=" & grdDetallesView.GetRowCellValue(e.RowHandle, "nIdLote")
+                    strSQL = "UPDATE Lotes SET strGrupoRef='" & objFunciones.CaracterNoValido(e.Value) & "' " & "WHERE strLote ='" & grdDetallesView.GetRowCellValue(e.RowHandle, "strLote") & "' " & " AND nIdLote=" & grdDetallesView.GetRowCellValue(e.RowHandle, "nIdLote")
                     objFunciones.ExecuteSql(strSQL, False, Nothing)
                     Exit Sub
                 Case "strSubGrupoRef"
-                    strSQL = "UPDATE Lotes SET strSubGrupoRef='" & objFunciones.QuitarNulo(e.Value) & "' " & "WHERE strLote ='" & grdDetallesView.GetRowCellValue(e.RowHandle, "strLote") & "' " & "AND nIdLote=" & grdDetallesView.GetRowCellValue(e.RowHandle, "nIdLote")
+                    strSQL = "UPDATE Lotes SET strSubGrupoRef='" & objFunciones.CaracterNoValido(e.Value) & "' " & "WHERE strLote ='" & grdDetallesView.GetRowCellValue(e.RowHandle, "strLote") & "' " & "AND nIdLote=" & grdDetallesView.GetRowCellValue(e.RowHandle, "nIdLote")
                     objFunciones.ExecuteSql(strSQL, False, Nothing)
                     Exit Sub
                 Case Else
@@ -131,6 +131,8 @@ Partial Public Class frmLotes
         grdDetallesView.FocusedRowHandle = nRow
     End Sub
 
+    Private dicFuentesDescri As New Dictionary(Of String, Drawing.Font)
+
     Private Sub grdDetallesView_RowCellStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles grdDetallesView.RowCellStyle
         Dim grdVentanaGrid As BandedGridView = TryCast(sender, BandedGridView)
         If e.Column.FieldName = "strDescripcion" Then
@@ -147,7 +149,10 @@ Partial Public Class frmLotes
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + 2
             End If
             If objFunciones.QuitarNulo(grdVentanaGrid.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then
-                e.Appearance.Font = New Drawing.Font(CStr(grdVentanaGrid.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numFuenteSize")))
+                ' One font per name and size, kept for the later repaints.
+                Dim sFuente As String = grdVentanaGrid.GetRowCellValue(e.RowHandle, "strFuenteDescri") & "|" & grdVentanaGrid.GetRowCellValue(e.RowHandle, "numFuenteSize")
+                If Not dicFuentesDescri.ContainsKey(sFuente) Then dicFuentesDescri.Add(sFuente, New Drawing.Font(CStr(grdVentanaGrid.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numFuenteSize"))))
+                e.Appearance.Font = dicFuentesDescri(sFuente)
             End If
             If CInt(objFunciones.QuitarNuloN(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 Dim nColor As Long = objFunciones.QuitarNuloN(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numColorFuente"))
@@ -155,7 +160,7 @@ Partial Public Class frmLotes
                     e.Appearance.ForeColor = Color.FromArgb(nColor)
                 End If
             End If
-            If CInt(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numColorFondo")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numColorFondo"))) <> 0 Then
                 Dim nColor2 As Integer = objFunciones.QuitarNuloN(grdVentanaGrid.GetRowCellValue(e.RowHandle, "numColorFondo"))
                 e.Appearance.BackColor = Color.FromArgb(nColor2)
                 e.Appearance.BackColor2 = Color.FromArgb(nColor2)
@@ -177,8 +182,10 @@ Partial Public Class frmLotes
         Dim grdVentanaGrid As BandedGridView = grdEanLibresView
 
         'Lo primero que comprobamos es que no se ha asociado todos los Eans necesarios para su unidades.
-        strSQL = "SELECT numID, strLote, strReferencia, strDescripcion, strEan, strNumSerie, " & "strNumSerieFabrica FROM Lotes_Eans_Relacion " & "WHERE strLote='" & txtLote.Text & "' " & "AND strReferencia='" & sRef & "' ORDER BY strReferencia "
+        strSQL = "SELECT numID, strLote, strReferencia, strDescripcion, strEan, strNumSerie, " & "strNumSerieFabrica FROM Lotes_Eans_Relacion " & "WHERE strLote='" & objFunciones.CaracterNoValido(txtLote.Text) & "' " & "AND strReferencia='" & sRef & "' ORDER BY strReferencia "
         dtTabla = objFunciones.LlenarDataTable(strSQL, False, Nothing)
+        ' Counted on each insert below, so no more barcodes are associated than the quantity needs.
+        Dim nAsociados As Integer = dtTabla.Rows.Count
         If dtTabla.Rows.Count < nCanti Then
             bEntro = True
         Else
@@ -186,16 +193,16 @@ Partial Public Class frmLotes
             CargarEanslibres()
             Exit Sub
         End If
-        For nRow = 0 To grdVentanaGrid.RowCount
-            If grdVentanaGrid.GetRowCellValue(nRow, "bolSelected") = True Then
+        For nRow As Integer = 0 To grdVentanaGrid.RowCount - 1
+            If grdVentanaGrid.GetRowCellValue(nRow, "bolSelected") = True AndAlso nAsociados < nCanti Then
                 strCampos = "strLote"
-                strDatos = "'" & txtLote.Text & "'"
+                strDatos = "'" & objFunciones.CaracterNoValido(txtLote.Text) & "'"
                 nID = CLng(objFunciones.Contador("Lotes_Eans_Relacion", "A"))
                 strCampos &= ",numID"
                 strDatos &= "," & nID
 
                 strCampos &= ",strDescriLote"
-                strDatos &= ",'" & txtDescriLote.Text & "'"
+                strDatos &= ",'" & objFunciones.CaracterNoValido(txtDescriLote.Text) & "'"
 
                 strCampos &= ",strReferencia"
                 strDatos &= ",'" & grdVentanaGrid.GetRowCellValue(nRow, "strReferencia") & "'"
@@ -223,6 +230,7 @@ Partial Public Class frmLotes
                 strSQL = "UPDATE Articulos_Ean SET bLoteAsociado=1 WHERE strEan='" & grdVentanaGrid.GetRowCellValue(nRow, "strEan") & "'"
                 objFunciones.ExecuteSql(strSQL, False, Nothing)
                 bEntro = CargarEansAsociados()
+                nAsociados += 1
             End If
         Next
         CargarEanslibres()
