@@ -267,9 +267,22 @@ Public Class AlquilerTests
                 CType(Miembro(frm, "txtCodBarras"), Control).Text = sEan
                 Llamar(frm, "txtCodBarras_KeyDown", frm, New KeyEventArgs(Keys.Enter))
             Next
+            ' Supr en la fila del código lo reinicia (Sí a la pregunta); leído otra vez, el inventario vuelve a tener su fecha.
+            Dim vista = CType(Miembro(frm, "GridListadoView"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim dgv = Rejilla(Miembro(frm, "GridListado"))
+            vista.FocusedRowHandle = vista.LocateByValue("strEan", "1000002")
+            dgv.Focus()
+            Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, New List(Of String))
+            Teclas(dgv, "Delete")
+            Esperar()
+            tmr.Stop()
+            Assert.True(IsDBNull(programa.Funciones.ConsultarSql("SELECT fFechaInventario FROM InventarioCodBar WHERE strEan='1000002'").Rows(0)(0)))
+            CType(Miembro(frm, "txtCodBarras"), Control).Text = "1000002"
+            Llamar(frm, "txtCodBarras_KeyDown", frm, New KeyEventArgs(Keys.Enter))
         End Using
         Dim f = programa.Funciones
         Assert.Equal({"1000002"}, f.ConsultarSql("SELECT strEan FROM InventarioCodBar WHERE numCdAlmacen=1").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Assert.Equal(Today, CDate(f.ConsultarSql("SELECT fFechaInventario FROM InventarioCodBar WHERE strEan='1000002'").Rows(0)(0)))
         Assert.Equal(Today, CDate(f.ConsultarSql("SELECT fFechaInventario FROM Articulos_Ean WHERE strEan='1000002'").Rows(0)(0)))
     End Sub
 
