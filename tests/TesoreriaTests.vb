@@ -592,6 +592,25 @@ Public Class TesoreriaTests
         Assert.StartsWith("5170", aLineas(0))
         Assert.Equal(2, aLineas.Count(Function(l) l.StartsWith("5670")))
         Assert.True(CBool(Filas("SELECT bolEscritaCSB FROM RemesasCli WHERE strNumRemesa=@p0", sRemesa).Rows(0)(0)))
+        ' Importes con céntimos que suman cientos de miles: cada línea y los totales llevan los céntimos (58 y 19.14).
+        f.EjecutarSqlParam("UPDATE RemesasCli SET numImporteVto=CASE WHEN strNumRecibo LIKE 'R-0001%' THEN 456789.12 ELSE 321098.76 END WHERE strNumRemesa=@p0", sRemesa)
+        Dim campo = ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal")
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal() ' la 19.14 oculta al acabar la barra de progreso de la ventana principal
+        tmr.Start()
+        For Each sOpcion In {"opt58", "opt1914"}
+            Funciones.clsFunciones.sItemBuscarKeyDown = sRemesa
+            Llamar(frm, "CargarDocumento")
+            Llamar(frm, "nbNormasCSB_ElementClick", Nothing, Nothing)
+            Ctl(frm, "txtNombreArchivo").Text = "GRANDE" & sOpcion
+            Ctl(frm, sOpcion).Checked = True
+            Llamar(frm, "cmdAceptar_Click", Nothing, EventArgs.Empty)
+            Dim sFichero = IO.File.ReadAllText(sRuta & "\GRANDE" & sOpcion & ".dat")
+            Assert.Contains("45678912", sFichero)
+            Assert.Contains("32109876", sFichero)
+            Assert.Contains("77788788", sFichero)
+        Next
+        tmr.Stop()
+        campo.SetValue(Nothing, frmAnterior)
     End Sub
 
     ' Diario contable (frmMain.btnDiario_ItemClick): asientos de facturas de proveedores, todos o sólo los pendientes de traspasar.
