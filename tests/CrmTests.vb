@@ -922,6 +922,11 @@ Public Class CrmTests
         Dim dr = Filas("SELECT numGastosPersonal, numOtrosGastos, numCompras, numImporteTotal, numBeneficio, numComision FROM CRM_ResumenGastosEventos WHERE numIDEvento=923").Rows(0)
         Assert.Equal({320.0, 50.0, 300.0, 1000.0, 330.0, 33.0}, dr.ItemArray.Select(Function(v) CDbl(v)))
         Assert.Equal(1, CInt(Ctl(frm, "BandedGridView").RowCount))
+        ' Un evento del último día del rango, por la tarde, también entra en el resumen y recibe la comisión.
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin, numPorComision) VALUES (924, 1, 1, 1, 2, 'TARDE924', 'AUDITORIO', @p0, @p0, 0)", CDate(Ctl(frm, "dtAFecha").EditValue).Date.AddHours(18))
+        CType(Ctl(frm, "cmdAsignaComision"), Button).PerformClick()
+        Assert.Equal(1, Filas("SELECT numID FROM CRM_ResumenGastosEventos WHERE numIDEvento=924").Rows.Count)
+        Assert.Equal(10.0, CDbl(Filas("SELECT numPorComision FROM CRM_Eventos WHERE numID=924").Rows(0)(0)))
         frm.Close()
         tmr.Stop()
     End Sub
