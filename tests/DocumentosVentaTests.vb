@@ -266,6 +266,14 @@ Public Class DocumentosVentaTests
         Assert.Equal("CLIENTE UNO", drVto(2))
         Dim drAsiento = Fila("SELECT SUM(EURODEBE), SUM(EUROHABER) FROM XDiario WHERE sDOCUMENTO=@p0 AND TABLA='FacClientes'", sNum)
         Assert.Equal({96.8D, 96.8D}, {CDec(drAsiento(0)), CDec(drAsiento(1))})
+        ' Con cuatro tipos de IVA (21, 10, 5 y 4 %) el IVA de la cuarta base va al haber y el asiento también cuadra.
+        If Fila("SELECT numCodigo FROM TiposIva WHERE numCodigo=5") Is Nothing Then
+            programa.Funciones.EjecutarSqlParam("INSERT INTO TiposIva (numCodigo, strDescripcion, numTpcIva, numTpcRe) VALUES (5, @p0, 5, 0.6)", "REDUCIDO 5%")
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numPVP, numCdTipoIva, numCoste) VALUES ('LIBRO', @p0, 10, 2, 4), ('ACEITE', @p1, 10, 5, 4), ('PAN', @p2, 10, 3, 4)", "Libro", "Aceite", "Pan")
+        End If
+        sNum = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xSILLA", "1xLIBRO", "1xACEITE", "1xPAN"), "txtNumeroDoc")
+        drAsiento = Fila("SELECT SUM(EURODEBE), SUM(EUROHABER) FROM XDiario WHERE sDOCUMENTO=@p0 AND TABLA='FacClientes'", sNum)
+        Assert.Equal({44D, 44D}, {Math.Round(CDec(drAsiento(0)), 2), Math.Round(CDec(drAsiento(1)), 2)})
     End Sub
     ' Relación de Facturas: una factura por parte de la base del presupuesto; lo pendiente baja y no se puede pasar.
     <Fact>
