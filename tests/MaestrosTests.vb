@@ -182,6 +182,32 @@ Public Class MaestrosTests
         FichaCompleta("frmOperarios", "Operarios", "numCodigo", "strNombre", "txtNombre", "OPERARIO UNO")
     End Sub
 
+    ' Ficha de operario, pestaña de sus citas: Supr y Sí sobre una cita la borran del calendario; la línea de hoja de ruta
+    ' que tiene el mismo número sigue.
+    <Fact>
+    Public Sub CitaDelOperarioSeBorraConSuprDelCalendario()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre) VALUES (951, 'OPERARIO CITAS')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CalendarioGeneral (numId, numCdOperario, fFechaIni, fFechaFin, strTitulo) VALUES (77, 951, @p0, @p0, 'REVISION')", Today)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_HojasRuta_Operarios (numId, numCdOperario, strNumHojaRuta) VALUES (77, 951, 'HR77')")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm = AbrirFicha("frmOperarios")
+        Llamar(Ctl(frm, "CtlBusquedas1"), "nbRecargarRejilla_ElementClick", Nothing, Nothing)
+        AbrirDesdeBusqueda(frm, "numCodigo", 951)
+        Dim tab = CType(Ctl(frm, "TabMAIN"), Control)
+        Dim sTitulo As String = CObj(tab).Pages(5).Caption
+        tab.Controls.OfType(Of ToolStrip)().First().Items.Cast(Of ToolStripItem)().First(Function(b) b.Text = sTitulo).PerformClick()
+        Esperar()
+        Dim dgv = Rejilla(Ctl(frm, "grdCitas"))
+        Dim rCelda = dgv.GetCellDisplayRectangle(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index, 0, False)
+        Clic(dgv, rCelda.X + 5, rCelda.Y + rCelda.Height \ 2)
+        Teclas(dgv, "Delete")
+        Esperar()
+        tmr.Stop()
+        frm.Close()
+        Assert.Equal(0, Filas("SELECT numId FROM CalendarioGeneral WHERE numId=77").Rows.Count)
+        Assert.Equal(1, Filas("SELECT numId FROM CRM_HojasRuta_Operarios WHERE numId=77").Rows.Count)
+    End Sub
+
     <Fact>
     Public Sub ComercialSeCreaEditaBuscaYElimina()
         FichaCompleta("frmRepresentantes", "Representantes", "numCdRepresentante", "strNombre", "txtNombre", "COMERCIAL UNO", "txtCif", "12345678Z", "txtDomicilio", "C/ DOS", "txtCodPos", "28003", "txtPoblacion", "MADRID", "txtProvincia", "MADRID", "txtTarifa", "1")
