@@ -215,7 +215,12 @@ Public Class MaestrosTests
 
     <Fact>
     Public Sub TransportistaSeCreaEditaBuscaYElimina()
-        FichaCompleta("frmTransportistas", "Transportistas", "numCdTransportista", "strNombre", "txtNombre", "TRANSPORTES UNO", "txtCif", "B44444444", "txtDomicilio", "C/ TRES", "txtCodPos", "28004", "txtPoblacion", "MADRID", "txtProvincia", "MADRID")
+        Dim vCodigo = FichaCompleta("frmTransportistas", "Transportistas", "numCdTransportista", "strNombre", "txtNombre", "TRANSPORTES UNO", "txtCif", "B44444444", "txtDomicilio", "C/ TRES", "txtCodPos", "28004", "txtPoblacion", "MADRID", "txtProvincia", "MADRID")
+        ' Alta y edición dejan una sola subcuenta, la 624 con el código del transportista.
+        Dim dtCta = Filas("SELECT strCodigo FROM SubCuentas WHERE strTitulo LIKE 'TRANSPORTES UNO%'")
+        Assert.Equal(1, dtCta.Rows.Count)
+        Assert.StartsWith("624", CStr(dtCta.Rows(0)(0)))
+        Assert.EndsWith(CStr(vCodigo), CStr(dtCta.Rows(0)(0)))
     End Sub
 
     <Fact>
