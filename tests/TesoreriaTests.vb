@@ -282,7 +282,7 @@ Public Class TesoreriaTests
     Public Sub TraspasoContaPlusEscribeXDiarioDbf()
         Dim f = programa.Funciones
         Dim nAsiento = CLng(f.ContadorPorMaximo("XDiario", "ASIEN"))
-        f.insertaLineaAsi(80, 0, New Date(2026, 5, 4), nAsiento, "A-0201", "430000801", "FACTURA A-0201", "TALLERES SUR", "FacClientes", "A")
+        f.insertaLineaAsi(80, 0, New Date(2026, 5, 4), nAsiento, "A-0201", "430000801", "FACTURA A-0201", "TALLERES Trueba", "FacClientes", "A")
         f.insertaLineaAsi(0, 80, New Date(2026, 5, 4), nAsiento, "A-0201", "700000021", "FACTURA A-0201", "VENTAS", "FacClientes", "A")
         Dim sRuta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "contaplus-" & Guid.NewGuid().ToString("N"))).FullName
         f.EjecutarSqlParam("UPDATE ConfiguracionGeneral SET strRutaContabilidad=@p0 WHERE Id=1", sRuta)
@@ -312,6 +312,8 @@ Public Class TesoreriaTests
                         Return Text.Encoding.ASCII.GetString(aDbf, nPos, aDbf(32 + 32 * aNombres.IndexOf(sCampo) + 16)).Trim()
                     End Function
         Assert.Equal({"430000801", "20260504", "80.000000", "A-0201"}, {Valor(0, "SUBCTA"), Valor(0, "FECHA"), Valor(0, "EURODEBE"), Valor(0, "sDOCUMENTO")})
+        ' El texto de los apuntes pasa tal cual, aunque lleve "True" dentro de una palabra.
+        Assert.Equal("TALLERES Trueba", Valor(0, "TITULO"))
         Assert.Equal(0, Filas("SELECT ASIEN FROM XDiario WHERE ASIEN=@p0 AND BOLTRAS=0", nAsiento).Rows.Count)
     End Sub
 
