@@ -258,7 +258,27 @@ Public Class DocumentosVentaTests
     ' Al validar una factura nueva se crean su vencimiento (forma de pago CONTADO) y su asiento, que cuadra.
     <Fact>
     Public Sub FacturaNuevaCreaVencimientoYAsientoCuadrado()
-        Dim sNum As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "3xSILLA", "1xMESA"), "txtNumeroDoc")
+        ' La mesa se vende por su nº de serie (códigos de venta): leído en la salida de artículos, se borra sólo su código del
+        ' almacén 1, no el de otro almacén con el mismo nº de serie.
+        Dim f = programa.Funciones
+        Dim nId = CLng(f.ContadorPorMaximo("Articulos_Ean", "numID"))
+        f.EjecutarSqlParam("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, strNumSerieFabrica, numStock, numCdAlmacen, bolConfirCantLaser, bEanVenta) VALUES (@p0, '89000001', 'MESA', 'Mesa', 'NS-89', 1, 1, 0, 1), (@p1, '89000002', 'MESA', 'Mesa', 'NS-89', 1, 2, 0, 1)", nId, nId + 1)
+        f.EjecutarSqlParam("UPDATE ConfiguracionGeneral SET bEanVencom=1 WHERE Id=1")
+        ProgramaPrueba.Invocar("modInicio", "CargarConfiguracionGeneral")
+        EnDialogo("frmSalidaArtVentas", Sub(frm)
+                                            Ctl(frm, "txtCodBarras").Text = "NS-89"
+                                            Llamar(frm, "txtCodBarras_KeyDown", frm, New KeyEventArgs(Keys.Enter))
+                                            Ctl(frm, "cmdAceptar").PerformClick()
+                                        End Sub)
+        Dim sNum As String
+        Try
+            sNum = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "3xSILLA", "1xMESA"), "txtNumeroDoc")
+        Finally
+            f.EjecutarSqlParam("UPDATE ConfiguracionGeneral SET bEanVencom=0 WHERE Id=1")
+            ProgramaPrueba.Invocar("modInicio", "CargarConfiguracionGeneral")
+        End Try
+        Assert.Null(exDialogo)
+        Assert.Equal({"89000002"}, f.ConsultarSql("SELECT strEan FROM Articulos_Ean WHERE strNumSerieFabrica='NS-89'").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
         Assert.Equal(96.8D, CDec(Fila("SELECT numTotalFactura FROM FacClientes WHERE strNumFactura=@p0", sNum)(0)))
         Dim drVto = Fila("SELECT numImporteVto, bolPendiente, strNombre FROM VtosClientes WHERE strNumFactura=@p0", sNum)
         Assert.Equal(96.8D, CDec(drVto(0)))
