@@ -185,11 +185,11 @@ Partial Public Class frmPresupuestosProve
                     Exit Sub
             End Select
             strNumPedido = CrearDocumento("Presupuesto Compra", txtNumeroDoc, Nothing, "", False, False)
-            objAvisosAlquiler.PresupuestosConfirmados(txtNumeroDoc, True)
             If strNumPedido = "" Then
                 CerrarFrmEspere()
                 Exit Sub
             End If
+            objAvisosAlquiler.PresupuestosConfirmados(txtNumeroDoc, True)
 
             'Conversaciones
             PasarConversacionesDocNew(txtNumeroDoc, strNumPedido)
