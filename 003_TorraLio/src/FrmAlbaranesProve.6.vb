@@ -322,6 +322,12 @@ Partial Public Class frmAlbaranesProve
                 End If
 
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
+                If objFunciones.ExisteRegistro("AlbProveedores", "strNumAlbaran", txtNumeroDoc) Then
+                    objMsgBoxVoz.Show("El Número para Cambiar de Serie ya existe", False, False, False, "", "")
+                    txtNumeroDoc = sNumAlquiAntiguo
+                    bNoCerrar = False
+                    Exit Sub
+                End If
 
                 CambiarSerie(sNumAlquiAntiguo, txtNumeroDoc, "AlbProveedores",
                              "ConAlbProveedores", "strNumAlbaran", "Alb Com")

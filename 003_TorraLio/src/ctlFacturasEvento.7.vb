@@ -221,6 +221,12 @@ Partial Public Class ctlFacturasEvento
                 End If
 
                 Me.txtNumeroDoc = objFunciones.ComponerNumeroDoc(Me.slueSerie.EditValue, Me.txtAño.EditValue, Me.txtNumero.EditValue)
+                If objFunciones.ExisteRegistro("FacClientes", "strNumFactura", Me.txtNumeroDoc) Then
+                    objMsgBoxVoz.Show("El Número para Cambiar de Serie ya existe", False, False, False, "", "")
+                    Me.txtNumeroDoc = sNumeroDocAntiguo
+                    Me.bNoCerrar = False
+                    Exit Sub
+                End If
                 CambiarSerie(sNumeroDocAntiguo, Me.txtNumeroDoc, "FacClientes", "ConFacClientes", "strNumFactura", "Fac Ven")
 
                 sMsg = "CAMBIO SERIE" & vbNewLine & _

@@ -242,6 +242,12 @@ Partial Public Class frmAlbaranesClientes
                     Exit Sub
                 End If
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), txtNumero.EditValue)
+                If objFunciones.ExisteRegistro("AlbClientes", "strNumAlbaran", txtNumeroDoc) Then
+                    objMsgBoxVoz.Show("El Número para Cambiar de Serie ya existe", False, False, False, "", "")
+                    txtNumeroDoc = sAntiguo
+                    bNoCerrar = False
+                    Exit Sub
+                End If
 
                 Call CambiarSerie(sAntiguo, txtNumeroDoc, "AlbClientes", "ConAlbClientes", "strNumAlbaran", "Alb Ven")
 

@@ -239,6 +239,12 @@ Partial Public Class frmFacturasProve
                 End If
 
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), txtNumero.EditValue)
+                If objFunciones.ExisteRegistro("FacProveedores", "strNumFactura", txtNumeroDoc) Then
+                    objMsgBoxVoz.Show("El Número para Cambiar de Serie ya existe", False, False, False, "", "")
+                    txtNumeroDoc = sNumAntiguo
+                    bNoCerrar = False
+                    Exit Sub
+                End If
                 Call CambiarSerie(sNumAntiguo, txtNumeroDoc, "FacProveedores", "ConFacProveedores", "strNumFactura", "Fac Com")
 
                 sCambios = "CAMBIO SERIE" & vbNewLine & "Factura Compra Nº: " & sNumAntiguo & " por: " & txtNumeroDoc

@@ -196,10 +196,18 @@ Partial Public Class frmPedidosProve
                 txtNumero.EditValue = 0
                 txtNumero.EditValue = objFunciones.Contador("PEDIDOSCOMPRAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
                 If CInt(txtNumero.EditValue) = 0 Then
+                    If chkAlquiler.Checked = True Then objAvisosAlquiler.SalidasPendientesProve(strNumAux, False)
                     bNoCerrar = False
                     Exit Sub
                 End If
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
+                If objFunciones.ExisteRegistro("PedProveedores", "strNumPedido", txtNumeroDoc) Then
+                    objMsgBoxVoz.Show("El Número para Cambiar de Serie ya existe", False, False, False, "", "")
+                    txtNumeroDoc = strNumAux
+                    If chkAlquiler.Checked = True Then objAvisosAlquiler.SalidasPendientesProve(strNumAux, False)
+                    bNoCerrar = False
+                    Exit Sub
+                End If
 
                 'CAMBIAMOS LA SERIE EN TABLAS VINCULADAS
                 CambiarSerie(strNumAux, txtNumeroDoc, "PedProveedores", "ConPedProveedores", "strNumPedido", "Ped Com")

@@ -189,6 +189,14 @@ Partial Public Class frmPresupuestosProve
                         End If
 
                         txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
+
+                        Bdpt = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, 1)
+                        If Bdpt = True Then
+                            objMsgBoxVoz.Show("El Número para Cambiar de Serie ya existe", False, False, False, "", "")
+                            txtNumeroDoc = numDoc
+                            bNoCerrar = False
+                            Exit Sub
+                        End If
                         'Cambiamos el Nº del documento en todas las tablas que se guarda su nº de documento.
                         CambiarSerie(numDoc, txtNumeroDoc, "PreProveedores", "ConPreProveedores", "strNumPresupuesto", "Pre Com")
 
