@@ -696,6 +696,29 @@ Public Class TesoreriaTests
         Assert.Contains("300 € con Fecha de vencimiento", sCuerpo)
         Assert.Contains("Factura Nº: A2025000777 Empresa: MOROSO SL", sCuerpo)
         Assert.Contains("BANCO COBROS", sCuerpo)
+
+        ' Envío agrupado con la rejilla ya ordenada por vencimiento: un solo correo por cliente.
+        f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strEmail) VALUES (805, 'PRIMERO SL', 'primero@example.com'), (806, 'SEGUNDO SL', 'segundo@example.com')")
+        For Each o In {New Object() {"A2025000781/1", 805, -50}, New Object() {"A2025000782/1", 806, -45}, New Object() {"A2025000783/1", 805, -35}}
+            f.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, numImporteVto, numPendienteVto, fecFechaVto, bolPendiente) VALUES (@p0, @p1, @p2, 'CLIENTE', 100, 100, @p3, 1)", o(0), CStr(o(0)).Split("/"c)(0), o(1), Today.AddDays(CInt(o(2))))
+        Next
+        aCorreos = Correos(Sub()
+                               Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+                               Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmReclamacionesImpagados"))
+                               frm.Show()
+                               Application.DoEvents()
+                               Dim vista = Ctl(frm, "GridVtosViewT")
+                               vista.Columns("fecFechaVto").SortOrder = DevExpress.Data.ColumnSortOrder.Ascending
+                               For i = 0 To CInt(vista.RowCount) - 1
+                                   If CStr(vista.GetRowCellValue(i, "strNumRecibo")).StartsWith("A202500078") Then vista.SetRowCellValue(i, "bolSelected", True)
+                               Next
+                               Ctl(frm, "slueBancoCobro").EditValue = "BANCO COBROS"
+                               Llamar(frm, "nbEnviaEmailAgru_Click", Nothing, EventArgs.Empty)
+                               tmr.Stop()
+                               frm.Close()
+                           End Sub)
+        Assert.Equal(2, aCorreos.Count())
+        Assert.Single(aCorreos, Function(c) c.Contains("primero@example.com"))
     End Sub
 
     ' Remesas Documentos (frmMain.btnRemesaPagare_ItemClick): alta, añadir pagarés cobrados por caja y validar la remesa.
