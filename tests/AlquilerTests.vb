@@ -236,6 +236,27 @@ Public Class AlquilerTests
         Assert.Equal(1, dr.Count)
         Assert.Equal({"1000003", "1", "2", "NAVE 2", "1"}, dr(0).ItemArray.Select(Function(o) CStr(o)).ToArray())
         Assert.Equal(1, f.ConsultarSql("SELECT IdArticulo FROM Almacen2 WHERE IdArticulo='SILLA'").Rows.Count)
+        ' Nuevo traspaso: 5 CABLE a un almacén sin código de CABLE no mueve el stock y queda pendiente; el código entero
+        ' leído después va con 1 unidad, no con las 5 escritas antes.
+        f.EjecutarSqlParam("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, numStock, numCdAlmacen, bolConfirCantLaser) VALUES (@p0, '2000002', 'CABLE', 'CABLE', 50, 1, 1)", f.ContadorPorMaximo("Articulos_Ean", "numID"))
+        Dim nStockCable = CDbl(f.ConsultarSql("SELECT numStock FROM Almacen1 WHERE IdArticulo='CABLE'").Rows(0)(0))
+        Dim tmrMsg = ProgramaPrueba.Contestar(DialogResult.Yes, New List(Of String))
+        Using frm As New frmIntercambioAlma
+            frm.Show()
+            Llamar(frm, "cmdNuevo_Click", frm, EventArgs.Empty)
+            CType(Miembro(frm, "slueDestino"), DevExpress.XtraEditors.SearchLookUpEdit).EditValue = 2
+            CType(Miembro(frm, "txtCodBarras"), Control).Text = "2000002"
+            Llamar(frm, "txtCodBarras_KeyDown", frm, New KeyEventArgs(Keys.Enter))
+            CType(Miembro(frm, "txtCantidad"), DevExpress.XtraEditors.TextEdit).EditValue = 5
+            Llamar(frm, "txtCantidad_KeyDown", frm, New KeyEventArgs(Keys.Enter))
+            Llamar(frm, "cmdTraspasar_Click", frm, EventArgs.Empty)
+            CType(Miembro(frm, "txtCodBarras"), Control).Text = "1000002"
+            Llamar(frm, "txtCodBarras_KeyDown", frm, New KeyEventArgs(Keys.Enter))
+        End Using
+        tmrMsg.Stop()
+        Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Traspaso Almacenes").ToList().ForEach(Sub(x) x.Close())
+        Assert.Equal(nStockCable, CDbl(f.ConsultarSql("SELECT numStock FROM Almacen1 WHERE IdArticulo='CABLE'").Rows(0)(0)))
+        Assert.Equal({"2000002|5", "1000002|1"}, f.ConsultarSql("SELECT strEan, numCantidad FROM TraspasoAlmacenes_Info ORDER BY numID").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & CDbl(r(1))))
     End Sub
 
     ' J138: 'Notas Almacén': una nota de varios días guarda una por día y avisa al control de material alquilado.
