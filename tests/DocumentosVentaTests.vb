@@ -631,10 +631,15 @@ Public Class DocumentosVentaTests
         Ctl(frm, "dtDeFecha").EditValue = Today.AddDays(1)
         Ctl(frm, "cmdCargar").PerformClick()
         Assert.Contains(lstMensajes, Function(s) s.StartsWith("La Fecha Inicial no puede ser Mayor"))
+        ' Una factura de las 15:30 y un cobro con notas.
+        programa.Funciones.EjecutarSqlParam("UPDATE FacClientes SET Hora=@p1 WHERE strNumFactura=@p0", sFactura, Today.AddHours(15.5))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CajaMovi (numID, bolCobro, fecFechaCaja, strNumRecibo, strNombre, numImporte, strNotas) VALUES (9601, 1, @p0, 'R-9601', 'CLIENTE UNO', 10, 'PAGA EN MANO')", Today)
         Ctl(frm, "dtDeFecha").EditValue = Today
         Ctl(frm, "cmdCargar").PerformClick()
         Dim dt = CType(Ctl(frm, "GridInfoDia").DataSource, DataTable)
         Assert.Contains(dt.Rows.Cast(Of DataRow), Function(r) CStr(r("strNumero")) = sFactura AndAlso Not IsDBNull(r("numBaseImpo")) AndAlso CDec(r("numBaseImpo")) = 50D)
+        Assert.Equal("15:30:00", dt.Rows.Cast(Of DataRow).Single(Function(r) CStr(r("strDocumento")) = "Facturas Clientes" AndAlso CStr(r("strNumero")) = sFactura)("strHora"))
+        Assert.Equal("PAGA EN MANO", dt.Rows.Cast(Of DataRow).Single(Function(r) CStr(r("strNumero")) = "R-9601")("strNotas"))
         frm.Close()
     End Sub
 
