@@ -98,6 +98,9 @@ Public Class HostsTests
     Public Sub DocumentosSeImprimenEnPdfYSeEnvianPorCorreo()
         Dim f = programa.Funciones
         f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strEmail) VALUES (9301, 'IMPRESOS SL', 'impresos@example.com')")
+        ' Antes en la lista, un cliente sin correo: su factura no se envía ni va en el correo del siguiente.
+        f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9300, 'SIN CORREO SL')")
+        f.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura, strSerie, numCdCliente, strNomCliente, fecFecha, numTotalFactura, bolAlquiler, bolEnviado) VALUES ('A2026009300', 'A', 9300, 'SIN CORREO SL', @p0, 121, 0, 0)", Today)
         f.EjecutarSqlParam("INSERT INTO FacClientes (strNumFactura, strSerie, numCdCliente, strNomCliente, fecFecha, numTotalFactura, bolAlquiler, bolEnviado) VALUES ('A2026009301', 'A', 9301, 'IMPRESOS SL', @p0, 121, 0, 0)", Today)
         f.EjecutarSqlParam("INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEntero) VALUES ('Factura PDF', 'Factura', 'Factura de Ventas', 1, 'SELECT strNumFactura, strNomCliente FROM FacClientes', @p0)", Diseño("strNumFactura", "strNomCliente"))
         Dim sBuzon = BuzonSmtp()
@@ -110,7 +113,9 @@ Public Class HostsTests
             Application.DoEvents()
             Llamar(frm, "btnFiltrar_Click", Nothing, EventArgs.Empty)
             Dim vista = Ctl(frm, "grdFacturasView")
-            vista.SetRowCellValue(Enumerable.Range(0, CInt(vista.RowCount)).Single(Function(i) CStr(vista.GetRowCellValue(i, "strNumFactura")) = "A2026009301"), "bolSelected", True)
+            For Each sFactura In {"A2026009300", "A2026009301"}
+                vista.SetRowCellValue(Enumerable.Range(0, CInt(vista.RowCount)).Single(Function(i) CStr(vista.GetRowCellValue(i, "strNumFactura")) = sFactura), "bolSelected", True)
+            Next
             Ctl(frm, "slueFormatoFac").EditValue = "Factura PDF"
             Llamar(frm, "nbImprimir_ElementClick", Nothing, Nothing)
             Assert.True(Esperar(Function() Directory.Exists(sImpresos) AndAlso Directory.GetFiles(sImpresos).Length > nAntes, 60), "CUPS no ha dejado el PDF en " & sImpresos)
@@ -122,6 +127,7 @@ Public Class HostsTests
         Dim sCorreo = File.ReadAllText(Directory.GetFiles(sBuzon).Single())
         Assert.Contains("To: impresos@example.com", sCorreo)
         Assert.Contains("A2026009301.pdf", sCorreo)
+        Assert.DoesNotContain("A2026009300", sCorreo)
         Assert.True(CBool(f.ConsultarSql("SELECT bolEnviado FROM FacClientes WHERE strNumFactura='A2026009301'").Rows(0)(0)))
     End Sub
 
