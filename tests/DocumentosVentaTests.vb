@@ -162,10 +162,13 @@ Public Class DocumentosVentaTests
         Dim ctlPed = Ctl(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1")
         Dim sPedido As String = Ctl(ctlPed, "txtNumeroDoc")
         Assert.Equal(sPresu, Fila("SELECT DISTINCT sNumPresupuesto FROM ConPedClientes WHERE strNumPedido=@p0 AND strReferencia<>'.'", sPedido)(0))
+        ' Un nombre de cliente con apóstrofo pasa al albarán tal cual.
+        programa.Funciones.EjecutarSqlParam("UPDATE PedClientes SET strNomCliente=@p0 WHERE strNumPedido=@p1", "BAR O'NEILL", sPedido)
 
         Pulsar(ctlPed, "cmdFacturarDoc")
         Dim frmAlb = FormDefecto("frmAlbaranesClientes")
         Dim sAlbaran As String = Ctl(frmAlb, "txtNumeroDoc")
+        Assert.Equal("BAR O'NEILL", Fila("SELECT strNomCliente FROM AlbClientes WHERE strNumAlbaran=@p0", sAlbaran)(0))
         Assert.Equal(sPedido, Fila("SELECT DISTINCT sNumPedido FROM ConAlbClientes WHERE strNumAlbaran=@p0 AND strReferencia<>'.'", sAlbaran)(0))
 
         Pulsar(frmAlb, "cmdFacturarDoc")
