@@ -590,6 +590,9 @@ Public Class TesoreriaTests
         Ctl(frm, "opt58").Checked = True
         Llamar(frm, "cmdAceptar_Click", Nothing, EventArgs.Empty)
         tmr.Stop()
+        ' Dígitos de control del identificador de la norma 19.14 para una empresa con NIE (dos letras) o con DNI que empieza por cero.
+        Assert.Equal("59", ProgramaPrueba.Invocar("modDiscoRemesa", "Identificador", "X1234567L"))
+        Assert.Equal("89", ProgramaPrueba.Invocar("modDiscoRemesa", "Identificador", "01234567L"))
         Dim aLineas = IO.File.ReadAllLines(sRuta & "\REMESA1.dat")
         Assert.StartsWith("5170", aLineas(0))
         Assert.Equal(2, aLineas.Count(Function(l) l.StartsWith("5670")))
