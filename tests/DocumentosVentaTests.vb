@@ -162,10 +162,13 @@ Public Class DocumentosVentaTests
         Dim ctlPed = Ctl(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1")
         Dim sPedido As String = Ctl(ctlPed, "txtNumeroDoc")
         Assert.Equal(sPresu, Fila("SELECT DISTINCT sNumPresupuesto FROM ConPedClientes WHERE strNumPedido=@p0 AND strReferencia<>'.'", sPedido)(0))
+        ' Un nombre de cliente con apóstrofo pasa al albarán tal cual.
+        programa.Funciones.EjecutarSqlParam("UPDATE PedClientes SET strNomCliente=@p0 WHERE strNumPedido=@p1", "BAR O'NEILL", sPedido)
 
         Pulsar(ctlPed, "cmdFacturarDoc")
         Dim frmAlb = FormDefecto("frmAlbaranesClientes")
         Dim sAlbaran As String = Ctl(frmAlb, "txtNumeroDoc")
+        Assert.Equal("BAR O'NEILL", Fila("SELECT strNomCliente FROM AlbClientes WHERE strNumAlbaran=@p0", sAlbaran)(0))
         Assert.Equal(sPedido, Fila("SELECT DISTINCT sNumPedido FROM ConAlbClientes WHERE strNumAlbaran=@p0 AND strReferencia<>'.'", sAlbaran)(0))
 
         Pulsar(frmAlb, "cmdFacturarDoc")
@@ -258,7 +261,27 @@ Public Class DocumentosVentaTests
     ' Al validar una factura nueva se crean su vencimiento (forma de pago CONTADO) y su asiento, que cuadra.
     <Fact>
     Public Sub FacturaNuevaCreaVencimientoYAsientoCuadrado()
-        Dim sNum As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "3xSILLA", "1xMESA"), "txtNumeroDoc")
+        ' La mesa se vende por su nº de serie (códigos de venta): leído en la salida de artículos, se borra sólo su código del
+        ' almacén 1, no el de otro almacén con el mismo nº de serie.
+        Dim f = programa.Funciones
+        Dim nId = CLng(f.ContadorPorMaximo("Articulos_Ean", "numID"))
+        f.EjecutarSqlParam("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, strNumSerieFabrica, numStock, numCdAlmacen, bolConfirCantLaser, bEanVenta) VALUES (@p0, '89000001', 'MESA', 'Mesa', 'NS-89', 1, 1, 0, 1), (@p1, '89000002', 'MESA', 'Mesa', 'NS-89', 1, 2, 0, 1)", nId, nId + 1)
+        f.EjecutarSqlParam("UPDATE ConfiguracionGeneral SET bEanVencom=1 WHERE Id=1")
+        ProgramaPrueba.Invocar("modInicio", "CargarConfiguracionGeneral")
+        EnDialogo("frmSalidaArtVentas", Sub(frm)
+                                            Ctl(frm, "txtCodBarras").Text = "NS-89"
+                                            Llamar(frm, "txtCodBarras_KeyDown", frm, New KeyEventArgs(Keys.Enter))
+                                            Ctl(frm, "cmdAceptar").PerformClick()
+                                        End Sub)
+        Dim sNum As String
+        Try
+            sNum = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "3xSILLA", "1xMESA"), "txtNumeroDoc")
+        Finally
+            f.EjecutarSqlParam("UPDATE ConfiguracionGeneral SET bEanVencom=0 WHERE Id=1")
+            ProgramaPrueba.Invocar("modInicio", "CargarConfiguracionGeneral")
+        End Try
+        Assert.Null(exDialogo)
+        Assert.Equal({"89000002"}, f.ConsultarSql("SELECT strEan FROM Articulos_Ean WHERE strNumSerieFabrica='NS-89'").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
         Assert.Equal(96.8D, CDec(Fila("SELECT numTotalFactura FROM FacClientes WHERE strNumFactura=@p0", sNum)(0)))
         Dim drVto = Fila("SELECT numImporteVto, bolPendiente, strNombre FROM VtosClientes WHERE strNumFactura=@p0", sNum)
         Assert.Equal(96.8D, CDec(drVto(0)))
@@ -266,6 +289,14 @@ Public Class DocumentosVentaTests
         Assert.Equal("CLIENTE UNO", drVto(2))
         Dim drAsiento = Fila("SELECT SUM(EURODEBE), SUM(EUROHABER) FROM XDiario WHERE sDOCUMENTO=@p0 AND TABLA='FacClientes'", sNum)
         Assert.Equal({96.8D, 96.8D}, {CDec(drAsiento(0)), CDec(drAsiento(1))})
+        ' Con cuatro tipos de IVA (21, 10, 5 y 4 %) el IVA de la cuarta base va al haber y el asiento también cuadra.
+        If Fila("SELECT numCodigo FROM TiposIva WHERE numCodigo=5") Is Nothing Then
+            programa.Funciones.EjecutarSqlParam("INSERT INTO TiposIva (numCodigo, strDescripcion, numTpcIva, numTpcRe) VALUES (5, @p0, 5, 0.6)", "REDUCIDO 5%")
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numPVP, numCdTipoIva, numCoste) VALUES ('LIBRO', @p0, 10, 2, 4), ('ACEITE', @p1, 10, 5, 4), ('PAN', @p2, 10, 3, 4)", "Libro", "Aceite", "Pan")
+        End If
+        sNum = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xSILLA", "1xLIBRO", "1xACEITE", "1xPAN"), "txtNumeroDoc")
+        drAsiento = Fila("SELECT SUM(EURODEBE), SUM(EUROHABER) FROM XDiario WHERE sDOCUMENTO=@p0 AND TABLA='FacClientes'", sNum)
+        Assert.Equal({44D, 44D}, {Math.Round(CDec(drAsiento(0)), 2), Math.Round(CDec(drAsiento(1)), 2)})
     End Sub
     ' Relación de Facturas: una factura por parte de la base del presupuesto; lo pendiente baja y no se puede pasar.
     <Fact>
@@ -603,10 +634,15 @@ Public Class DocumentosVentaTests
         Ctl(frm, "dtDeFecha").EditValue = Today.AddDays(1)
         Ctl(frm, "cmdCargar").PerformClick()
         Assert.Contains(lstMensajes, Function(s) s.StartsWith("La Fecha Inicial no puede ser Mayor"))
+        ' Una factura de las 15:30 y un cobro con notas.
+        programa.Funciones.EjecutarSqlParam("UPDATE FacClientes SET Hora=@p1 WHERE strNumFactura=@p0", sFactura, Today.AddHours(15.5))
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CajaMovi (numID, bolCobro, fecFechaCaja, strNumRecibo, strNombre, numImporte, strNotas) VALUES (9601, 1, @p0, 'R-9601', 'CLIENTE UNO', 10, 'PAGA EN MANO')", Today)
         Ctl(frm, "dtDeFecha").EditValue = Today
         Ctl(frm, "cmdCargar").PerformClick()
         Dim dt = CType(Ctl(frm, "GridInfoDia").DataSource, DataTable)
         Assert.Contains(dt.Rows.Cast(Of DataRow), Function(r) CStr(r("strNumero")) = sFactura AndAlso Not IsDBNull(r("numBaseImpo")) AndAlso CDec(r("numBaseImpo")) = 50D)
+        Assert.Equal("15:30:00", dt.Rows.Cast(Of DataRow).Single(Function(r) CStr(r("strDocumento")) = "Facturas Clientes" AndAlso CStr(r("strNumero")) = sFactura)("strHora"))
+        Assert.Equal("PAGA EN MANO", dt.Rows.Cast(Of DataRow).Single(Function(r) CStr(r("strNumero")) = "R-9601")("strNotas"))
         frm.Close()
     End Sub
 

@@ -282,7 +282,7 @@ Public Class TesoreriaTests
     Public Sub TraspasoContaPlusEscribeXDiarioDbf()
         Dim f = programa.Funciones
         Dim nAsiento = CLng(f.ContadorPorMaximo("XDiario", "ASIEN"))
-        f.insertaLineaAsi(80, 0, New Date(2026, 5, 4), nAsiento, "A-0201", "430000801", "FACTURA A-0201", "TALLERES SUR", "FacClientes", "A")
+        f.insertaLineaAsi(80, 0, New Date(2026, 5, 4), nAsiento, "A-0201", "430000801", "FACTURA A-0201", "TALLERES Trueba", "FacClientes", "A")
         f.insertaLineaAsi(0, 80, New Date(2026, 5, 4), nAsiento, "A-0201", "700000021", "FACTURA A-0201", "VENTAS", "FacClientes", "A")
         Dim sRuta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "contaplus-" & Guid.NewGuid().ToString("N"))).FullName
         f.EjecutarSqlParam("UPDATE ConfiguracionGeneral SET strRutaContabilidad=@p0 WHERE Id=1", sRuta)
@@ -312,6 +312,8 @@ Public Class TesoreriaTests
                         Return Text.Encoding.ASCII.GetString(aDbf, nPos, aDbf(32 + 32 * aNombres.IndexOf(sCampo) + 16)).Trim()
                     End Function
         Assert.Equal({"430000801", "20260504", "80.000000", "A-0201"}, {Valor(0, "SUBCTA"), Valor(0, "FECHA"), Valor(0, "EURODEBE"), Valor(0, "sDOCUMENTO")})
+        ' El texto de los apuntes pasa tal cual, aunque lleve "True" dentro de una palabra.
+        Assert.Equal("TALLERES Trueba", Valor(0, "TITULO"))
         Assert.Equal(0, Filas("SELECT ASIEN FROM XDiario WHERE ASIEN=@p0 AND BOLTRAS=0", nAsiento).Rows.Count)
     End Sub
 
@@ -588,10 +590,32 @@ Public Class TesoreriaTests
         Ctl(frm, "opt58").Checked = True
         Llamar(frm, "cmdAceptar_Click", Nothing, EventArgs.Empty)
         tmr.Stop()
+        ' Dígitos de control del identificador de la norma 19.14 para una empresa con NIE (dos letras) o con DNI que empieza por cero.
+        Assert.Equal("59", ProgramaPrueba.Invocar("modDiscoRemesa", "Identificador", "X1234567L"))
+        Assert.Equal("89", ProgramaPrueba.Invocar("modDiscoRemesa", "Identificador", "01234567L"))
         Dim aLineas = IO.File.ReadAllLines(sRuta & "\REMESA1.dat")
         Assert.StartsWith("5170", aLineas(0))
         Assert.Equal(2, aLineas.Count(Function(l) l.StartsWith("5670")))
         Assert.True(CBool(Filas("SELECT bolEscritaCSB FROM RemesasCli WHERE strNumRemesa=@p0", sRemesa).Rows(0)(0)))
+        ' Importes con céntimos que suman cientos de miles: cada línea y los totales llevan los céntimos (58 y 19.14).
+        f.EjecutarSqlParam("UPDATE RemesasCli SET numImporteVto=CASE WHEN strNumRecibo LIKE 'R-0001%' THEN 456789.12 ELSE 321098.76 END WHERE strNumRemesa=@p0", sRemesa)
+        Dim campo = ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal")
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal() ' la 19.14 oculta al acabar la barra de progreso de la ventana principal
+        tmr.Start()
+        For Each sOpcion In {"opt58", "opt1914"}
+            Funciones.clsFunciones.sItemBuscarKeyDown = sRemesa
+            Llamar(frm, "CargarDocumento")
+            Llamar(frm, "nbNormasCSB_ElementClick", Nothing, Nothing)
+            Ctl(frm, "txtNombreArchivo").Text = "GRANDE" & sOpcion
+            Ctl(frm, sOpcion).Checked = True
+            Llamar(frm, "cmdAceptar_Click", Nothing, EventArgs.Empty)
+            Dim sFichero = IO.File.ReadAllText(sRuta & "\GRANDE" & sOpcion & ".dat")
+            Assert.Contains("45678912", sFichero)
+            Assert.Contains("32109876", sFichero)
+            Assert.Contains("77788788", sFichero)
+        Next
+        tmr.Stop()
+        campo.SetValue(Nothing, frmAnterior)
     End Sub
 
     ' Diario contable (frmMain.btnDiario_ItemClick): asientos de facturas de proveedores, todos o sólo los pendientes de traspasar.
@@ -675,6 +699,29 @@ Public Class TesoreriaTests
         Assert.Contains("300 € con Fecha de vencimiento", sCuerpo)
         Assert.Contains("Factura Nº: A2025000777 Empresa: MOROSO SL", sCuerpo)
         Assert.Contains("BANCO COBROS", sCuerpo)
+
+        ' Envío agrupado con la rejilla ya ordenada por vencimiento: un solo correo por cliente.
+        f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strEmail) VALUES (805, 'PRIMERO SL', 'primero@example.com'), (806, 'SEGUNDO SL', 'segundo@example.com')")
+        For Each o In {New Object() {"A2025000781/1", 805, -50}, New Object() {"A2025000782/1", 806, -45}, New Object() {"A2025000783/1", 805, -35}}
+            f.EjecutarSqlParam("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, numImporteVto, numPendienteVto, fecFechaVto, bolPendiente) VALUES (@p0, @p1, @p2, 'CLIENTE', 100, 100, @p3, 1)", o(0), CStr(o(0)).Split("/"c)(0), o(1), Today.AddDays(CInt(o(2))))
+        Next
+        aCorreos = Correos(Sub()
+                               Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+                               Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmReclamacionesImpagados"))
+                               frm.Show()
+                               Application.DoEvents()
+                               Dim vista = Ctl(frm, "GridVtosViewT")
+                               vista.Columns("fecFechaVto").SortOrder = DevExpress.Data.ColumnSortOrder.Ascending
+                               For i = 0 To CInt(vista.RowCount) - 1
+                                   If CStr(vista.GetRowCellValue(i, "strNumRecibo")).StartsWith("A202500078") Then vista.SetRowCellValue(i, "bolSelected", True)
+                               Next
+                               Ctl(frm, "slueBancoCobro").EditValue = "BANCO COBROS"
+                               Llamar(frm, "nbEnviaEmailAgru_Click", Nothing, EventArgs.Empty)
+                               tmr.Stop()
+                               frm.Close()
+                           End Sub)
+        Assert.Equal(2, aCorreos.Count())
+        Assert.Single(aCorreos, Function(c) c.Contains("primero@example.com"))
     End Sub
 
     ' Remesas Documentos (frmMain.btnRemesaPagare_ItemClick): alta, añadir pagarés cobrados por caja y validar la remesa.

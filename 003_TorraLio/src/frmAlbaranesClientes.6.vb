@@ -62,11 +62,11 @@ Partial Public Class frmAlbaranesClientes
                 CtlBarraMtoGestion1.ControlModo("CANCELAR")
         End Select
         VisualizacionBotonesBarra("CANCELAR")    'Cambiamos la Visualización de los Botones (Cambiaremos el Color de los Botones y Estado Habilitado)
+        objBloqueos.EliminaBloqueo("AlbClientes", txtNumeroDoc, objFunciones.UsuarioNum)
         txtNumeroDoc = ""
         nbModoBarra.Caption = "CONSULTAS"
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
-        objBloqueos.EliminaBloqueo("AlbClientes", txtNumeroDoc, objFunciones.UsuarioNum)
         BorrarDatos()
         TabPaneMedio.SelectedPageIndex = 0
         NavigationFramePie.SelectedPageIndex = 0
@@ -132,7 +132,7 @@ Partial Public Class frmAlbaranesClientes
             ' True means the record is locked, so the note is left as it is.
             Bloqueo = objBloqueos.BloqueoDeRegistro("AlbClientes", txtNumeroDoc)
             If Bloqueo Then
-                objMsgBoxVoz.Show("Albarán Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Albarán Bloqueado por otro Usuario", False, False, False, "", "")
                 Exit Sub
             End If
             ' The mode switches before the question; on No it goes back to CONSULTAS and the lock

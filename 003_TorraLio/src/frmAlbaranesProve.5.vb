@@ -37,7 +37,7 @@ Partial Public Class frmAlbaranesProve
                     Dim respetarMessage As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Actualizar las Nuevas Fechas de Inicio y Fin en Todas las Líneas?", False, True, False, "", "")
                     If respetarMessage = MsgBoxResult.Yes Then
                         Dim IRec As Integer
-                        For IRec = 0 To gridDetallesView.RowCount
+                        For IRec = 0 To gridDetallesView.RowCount - 1
 
                             ' Lines whose reference is "." are not checked for served quantities.
                             If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(IRec, "strReferencia")) <> "." Then
@@ -126,7 +126,7 @@ Partial Public Class frmAlbaranesProve
         bBloqueado = objBloqueos.BloqueoDeRegistro("AlbProveedores", txtNumeroDoc)
         If bBloqueado = True Then
             bNoCambiar = True
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario", False, False, False, "", "")
             TabPaneMedio.SelectedPageIndex = 0
         Else
             BloquearControlesCONSULTA(True)
@@ -204,12 +204,12 @@ Partial Public Class frmAlbaranesProve
         End Select
 
         VisualizacionBotonesBarra("CANCELAR")
+        objBloqueos.EliminaBloqueo("AlbProveedores", txtNumeroDoc, objFunciones.UsuarioNum)
         txtNumeroDoc = ""
 
         nbModoBarra.Caption = "CONSULTAS"
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
-        objBloqueos.EliminaBloqueo("AlbProveedores", txtNumeroDoc, objFunciones.UsuarioNum)
         BorrarDatos()
         TabPaneMedio.SelectedPageIndex = 0
         BorrarPantalla()
@@ -266,7 +266,7 @@ Partial Public Class frmAlbaranesProve
         ' A locked note stops the deletion here, before the mode changes.
         bBloqueado = objBloqueos.BloqueoDeRegistro("AlbProveedores", txtNumeroDoc)
         If bBloqueado = True Then
-            objMsgBoxVoz.Show("Albarán Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Albarán Bloqueado por otro Usuario", False, False, False, "", "")
             Exit Sub
         End If
 

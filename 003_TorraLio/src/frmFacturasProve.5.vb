@@ -245,7 +245,7 @@ Partial Public Class frmFacturasProve
 
                     If res = MsgBoxResult.Yes Then
 
-                        For n As Integer = 0 To gridDetallesView.RowCount
+                        For n As Integer = 0 To gridDetallesView.RowCount - 1
 
                             ' Rows whose reference is "." are not checked for delivery notes.
                             If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(n, "strReferencia")) <> "." Then
@@ -377,7 +377,7 @@ Partial Public Class frmFacturasProve
         If bBloqueo Then
 
             bNoCambiar = True
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario)
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario")
             TabPaneMedio.SelectedPageIndex = 0
 
             Exit Sub

@@ -82,12 +82,12 @@ Partial Public Class frmFacturasProve
         End Select
 
         VisualizacionBotonesBarra("CANCELAR")
+        objBloqueos.EliminaBloqueo("FacProveedores", Me.txtNumeroDoc, objFunciones.UsuarioNum)
         txtNumeroDoc = ""
         nbModoBarra.Caption = "CONSULTAS"
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
 
-        objBloqueos.EliminaBloqueo("FacProveedores", Me.txtNumeroDoc, objFunciones.UsuarioNum)
         BorrarDatos()
         Me.TabPaneMedio.SelectedPageIndex = 0
 
@@ -181,7 +181,7 @@ Partial Public Class frmFacturasProve
             blnBloquear = objBloqueos.BloqueoDeRegistro("FacProveedores", Me.txtNumeroDoc)
             ' If the record is already locked, nothing is changed.
             If blnBloquear = True Then
-                objMsgBoxVoz.Show("Factura Bloqueada por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Factura Bloqueada por otro Usuario", False, False, False, "", "")
                 Exit Sub
             End If
             '''''BLOQUEO

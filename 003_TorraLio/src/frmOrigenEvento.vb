@@ -638,7 +638,8 @@ Public Class frmOrigenEvento
     Private Sub EditarColumnas(bEditar As Boolean)
         CtlBusquedas1.grdBuscarView.OptionsBehavior.Editable = bEditar
 
-        CtlBusquedas1.grdBuscarView.Columns("numCdTecnico").OptionsColumn.AllowEdit = bEditar
+        Dim colTecnico = CtlBusquedas1.grdBuscarView.Columns("numCdTecnico")
+        If colTecnico IsNot Nothing Then colTecnico.OptionsColumn.AllowEdit = bEditar
     End Sub
 
     Private Sub CtlBusquedas1_EventoEditarRejilla() Handles CtlBusquedas1.EventoEditarRejilla
@@ -666,6 +667,7 @@ Public Class frmOrigenEvento
     End Sub
     Private Sub CtlBusquedas1_EventoKeyDowm() Handles CtlBusquedas1.EventoKeyDowm
 
+        txtCodigo.EditValue = CtlBusquedas1.grdBuscarView.GetFocusedRowCellValue("numIdOrigen")
         CargarDocumento()
 
         NavigationMAIN.SelectedPageIndex = 1

@@ -39,7 +39,7 @@ Partial Public Class frmPedidosProve
         ' back to the first tab.
         If b Then
             bNoCambiar = True
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario", False, False, False, "", "")
             TabPaneMedio.SelectedPageIndex = 0
             Exit Sub
         End If
@@ -110,13 +110,13 @@ Partial Public Class frmPedidosProve
 
         VisualizacionBotonesBarra("CANCELAR")           'HAY QUE VISUALIZAR LOS BOTONES
 
+        objBloqueos.EliminaBloqueo("PedProveedores", txtNumeroDoc, objFunciones.UsuarioNum)          'AL SALIR DE INSERTAR HAY QUE DESBLOQUEAR EL REGISTRO
         txtNumeroDoc = ""       'PONGO A NULO EL NUMERO DE PEDIDO
 
         nbModoBarra.Caption = "CONSULTAS"
         cmdRegAnterior.Visible = True
         cmdRegSiguiente.Visible = True
 
-        objBloqueos.EliminaBloqueo("PedProveedores", txtNumeroDoc, objFunciones.UsuarioNum)          'AL SALIR DE INSERTAR HAY QUE DESBLOQUEAR EL REGISTRO
         BorrarDatos()
         TabPaneMedio.SelectedPageIndex = 0
         BorrarPantalla()
@@ -177,7 +177,7 @@ Partial Public Class frmPedidosProve
         Dim bBloqueo As Boolean = objBloqueos.BloqueoDeRegistro("PedProveedores", txtNumeroDoc)
 
         If bBloqueo Then
-            objMsgBoxVoz.Show("Pedido Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Pedido Bloqueado por otro Usuario", False, False, False, "", "")
             Exit Sub
         End If
 

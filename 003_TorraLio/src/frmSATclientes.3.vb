@@ -68,8 +68,9 @@ Partial Public Class frmSATclientes
             txtAño.EditValue = Mid(txtNumeroDoc.Text, 2, 4)
             ' The number is split by position: one character of serie, a four-digit year, then the
             ' last six characters as the order number. For example, "B", a year and "000042" give
-            ' serie B and number 42. If those six characters are not numeric, CInt throws.
-            txtNumero.EditValue = CInt(Microsoft.VisualBasic.Right(txtNumeroDoc.Text, 6))
+            ' serie B and number 42. If those six characters are not numeric, the number is left as it is.
+            Dim iNumero As Integer
+            If Integer.TryParse(Microsoft.VisualBasic.Right(txtNumeroDoc.Text, 6), iNumero) Then txtNumero.EditValue = iNumero
         End If
     End Sub
 
@@ -180,7 +181,7 @@ Partial Public Class frmSATclientes
             ' screen but the bar stays in its current mode.
             bBloqueo = objBloqueos.BloqueoDeRegistro("SAT_Clientes", txtNumeroDoc.Text)
             If bBloqueo = True Then
-                objMsgBoxVoz.Show("Orden Bloqueada por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Orden Bloqueada por otro Usuario", False, False, False, "", "")
                 Exit Sub
             End If
             CtlBarraMto.ControlModo("EDITAR")
@@ -234,7 +235,7 @@ Partial Public Class frmSATclientes
         End If
         Dim bBloqueo As Boolean = objBloqueos.BloqueoDeRegistro("SAT_Clientes", txtNumeroDoc.Text)
         If bBloqueo = True Then
-            objMsgBoxVoz.Show("Orden Bloqueada por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Orden Bloqueada por otro Usuario", False, False, False, "", "")
             Exit Sub
         End If
         CtlBarraMto.ControlModo("ELIMINAR")

@@ -130,7 +130,7 @@ Partial Public Class frmTransportistas
             ' stays in its current mode and nothing else changes.
             seRegistro = objBloqueos.BloqueoDeRegistro("Transportistas", txtCodigo.EditValue)
             If seRegistro = True Then
-                objMsgBoxVoz.Show("Transportista Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Transportista Bloqueado por otro Usuario", False, False, False, "", "")
                 Exit Sub
             End If
 
@@ -188,6 +188,8 @@ Partial Public Class frmTransportistas
             CtlBarraMto.ControlModo("CANCELAR")
         Else
             CtlBarraMto.ControlModo("CONSULTAS")
+            nbModoBarra.Caption = "CONSULTAS"
+            nbModoBarra.AppearanceDisabled.BackColor = Color.LimeGreen
             txtNombre.Focus()
         End If
 
@@ -408,8 +410,8 @@ Partial Public Class frmTransportistas
             Else
                 ' Items 1 and 2 are the second and third columns of the selected row, so this
                 ' depends on the column order of the lookup source.
-                txtInfoBanco.Text = CType(oRow, DataRowView).Row.ItemArray(1)
-                txtInfoBanco.Text = txtInfoBanco.Text + "   " + CStr(CType(oRow, DataRowView).Row.ItemArray(2))
+                txtInfoBanco.Text = objFunciones.QuitarNulo(CType(oRow, DataRowView).Row.ItemArray(1))
+                txtInfoBanco.Text = txtInfoBanco.Text + "   " + CStr(objFunciones.QuitarNulo(CType(oRow, DataRowView).Row.ItemArray(2)))
             End If
         End If
     End Sub

@@ -153,7 +153,7 @@ Partial Public Class frmTransportistas
         objFunciones.ExecuteSql(lSql)
 
         '-Inlser
-        lSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe)" & " VALUES ('" & LiteralSql(Codigo) & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & LiteralSql(Strings.Left(Codigo, 2)) & "')"
+        lSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe)" & " VALUES ('" & LiteralSql(Me.txtCtaContable.Text) & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & LiteralSql(Strings.Left(Codigo, 2)) & "')"
         objFunciones.ExecuteSql(lSql)
     End Sub
 
@@ -281,7 +281,7 @@ Partial Public Class frmTransportistas
     End Sub
 
     Private Sub CtlBusquedas1_EventoKeyDowm() Handles CtlBusquedas1.EventoKeyDowm
-        ' Loads whatever code is currently in txtCodigo.
+        Me.txtCodigo.EditValue = Me.CtlBusquedas1.grdBuscarView.GetFocusedRowCellValue("numCdTransportista")
         CargarDocumento()
         Me.NavigationMAIN.SelectedPageIndex = 1
     End Sub
