@@ -57,20 +57,16 @@ Public Class frmOrdenCargaEANRevision
 
     End Function
 
-    Private Sub CargarOrdenAlquilada()
-
-        Dim sDatos As DiseñoGrid
-        Dim objDataSet As DataSet
+    ''' <summary>
+    ''' Only rows with units still under revision (numEnRevision>0) are listed, of the order in sNumPedido
+    ''' when one is given. The join adds customer and event text when the order exists in PedClientes.
+    ''' </summary>
+    Private Function SqlOrdenAlquilada() As String
         Dim sSpName As String
         Dim sCondi As String
 
-        sDatos = New DiseñoGrid
-        objDataSet = New DataSet
-
         If sNumPedido <> "" Then sCondi = " AND OrdenesCargaEAN.strNumPedido='" & SqlTexto(sNumPedido) & "' "
 
-        ' Only rows with units still under revision (numEnRevision>0) are listed. The join adds
-        ' customer and event text when the order exists in PedClientes.
         sSpName = "SELECT OrdenesCargaEAN.numID, OrdenesCargaEAN.strNumPedido, OrdenesCargaEAN.numCdAlmacen, OrdenesCargaEAN.strReferencia, " _
      & "OrdenesCargaEAN.strDescripcion, OrdenesCargaEAN.numCantidad, OrdenesCargaEAN.strEan, OrdenesCargaEAN.strLote, OrdenesCargaEAN.bolConfirCantLaser, OrdenesCargaEAN.numLeidos, OrdenesCargaEAN.bAñadido, " _
      & "OrdenesCargaEAN.numEnRevision, OrdenesCargaEAN.bolRevision, OrdenesCargaEAN.fecFechaCarga, OrdenesCargaEAN.Hora, " _
@@ -78,6 +74,19 @@ Public Class frmOrdenCargaEANRevision
      & "FROM OrdenesCargaEAN LEFT OUTER JOIN PedClientes ON OrdenesCargaEAN.strNumPedido = PedClientes.strNumPedido " _
         & "WHERE OrdenesCargaEAN.numEnRevision>0 " & sCondi _
         & " ORDER BY OrdenesCargaEAN.strNumPedido, OrdenesCargaEAN.strEan DESC"
+        Return sSpName
+    End Function
+
+    Private Sub CargarOrdenAlquilada()
+
+        Dim sDatos As DiseñoGrid
+        Dim objDataSet As DataSet
+        Dim sSpName As String
+
+        sDatos = New DiseñoGrid
+        objDataSet = New DataSet
+
+        sSpName = SqlOrdenAlquilada()
 
         ' Each entry holds a caption, field name, width and editor type. imgOrdenRepa has no
         ' column in the query; its value comes from GridAlquiladoView_CustomUnboundColumnData.
@@ -796,17 +805,8 @@ Public Class frmOrdenCargaEANRevision
 
         CrearDependencia()
 
-        ' The same rows and columns as CargarOrdenAlquilada: units still under revision, of this
-        ' order when one is given.
-        Dim sCondi As String = ""
-        If sNumPedido <> "" Then sCondi = " AND OrdenesCargaEAN.strNumPedido='" & SqlTexto(sNumPedido) & "' "
-        sSnpName = "SELECT OrdenesCargaEAN.numID, OrdenesCargaEAN.strNumPedido, OrdenesCargaEAN.numCdAlmacen, OrdenesCargaEAN.strReferencia, " _
-     & "OrdenesCargaEAN.strDescripcion, OrdenesCargaEAN.numCantidad, OrdenesCargaEAN.strEan, OrdenesCargaEAN.strLote, OrdenesCargaEAN.bolConfirCantLaser, OrdenesCargaEAN.numLeidos, OrdenesCargaEAN.bAñadido, " _
-     & "OrdenesCargaEAN.numEnRevision, OrdenesCargaEAN.bolRevision, OrdenesCargaEAN.fecFechaCarga, OrdenesCargaEAN.Hora, " _
-          & "OrdenesCargaEAN.strIdOperario, PedClientes.strObserva, PedClientes.strNomCliente " _
-     & "FROM OrdenesCargaEAN LEFT OUTER JOIN PedClientes ON OrdenesCargaEAN.strNumPedido = PedClientes.strNumPedido " _
-        & "WHERE OrdenesCargaEAN.numEnRevision>0 " & sCondi _
-        & " ORDER BY OrdenesCargaEAN.strNumPedido, OrdenesCargaEAN.strEan DESC"
+        ' The same rows and columns as CargarOrdenAlquilada.
+        sSnpName = SqlOrdenAlquilada()
 
         ' The previous table is disposed before it is replaced, so only one copy stays bound.
         If Not dt Is Nothing Then
