@@ -8,17 +8,17 @@ export DEBIAN_FRONTEND=noninteractive MONO_IOMAP=all
 PAQUETES="mono-complete xvfb xauth openbox python3-pyftpdlib python3-aiosmtpd cups printer-driver-cups-pdf"
 FALTAN=$(for p in $PAQUETES; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 [ -z "$FALTAN" ] || { apt-get update -qq && apt-get install -y -qq $FALTAN >/dev/null; }
-[ -f 003_TorraLio/src/bin/Debug/net48/TorraLio ] || dotnet build TorraLio.slnx -v q -nologo
+[ -f TorraLio/bin/Debug/net48/TorraLio ] || dotnet build TorraLio.slnx -v q -nologo
 DATOS=$(realpath -m "${TORRALIO_DATOS:-$HOME/.torralio/datos}")
 SERVIDOR=stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll
 if [ ! -d "$DATOS" ]; then
   mkdir -p "$DATOS"
-  dotnet $SERVIDOR --script 003_TorraLio/src/BaseDatos/TorraLio.sql --database TorraLio --data "$DATOS"
+  dotnet $SERVIDOR --script TorraLio/BaseDatos/TorraLio.sql --database TorraLio --data "$DATOS"
 fi
 dotnet $SERVIDOR 14330 --data "$DATOS" > "$DATOS/../sqlserver.log" 2>&1 &
 trap 'kill $(jobs -p) 2>/dev/null' EXIT
 STUBS=$PWD/stubs
-cd 003_TorraLio/src/bin/Debug/net48
+cd TorraLio/bin/Debug/net48
 # The update check reads VersionGP4.ini by FTP with the user the code sends; holding this exe's version, the
 # program goes on to the login (TORRALIO_VERSION_FTP=another version shows the update panel instead).
 FTP=$(dirname "$DATOS")/ftp

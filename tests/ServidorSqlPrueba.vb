@@ -17,7 +17,7 @@ Public Class ServidorSqlPrueba
     Public Sub New()
         Dim sCarpeta = Path.Combine(Path.GetTempPath(), "torralio-pruebas-" & Guid.NewGuid().ToString("N"))
         Dim sServidor = Path.Combine(RaizRepositorio, "stubs", "SqlServer", "bin", "Debug", "net10.0", "SqlServer.dll")
-        Dim sGuion = Path.Combine(RaizRepositorio, "003_TorraLio", "src", "BaseDatos", "TorraLio.sql")
+        Dim sGuion = Path.Combine(RaizRepositorio, "TorraLio", "BaseDatos", "TorraLio.sql")
         Using p = Process.Start(New ProcessStartInfo("dotnet", """" & sServidor & """ --script """ & sGuion & """ --database TorraLio --data """ & sCarpeta & """") With {.UseShellExecute = False, .RedirectStandardError = True})
             p.StandardError.ReadToEnd()
             p.WaitForExit()
