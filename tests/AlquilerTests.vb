@@ -37,7 +37,7 @@ Public Class AlquilerTests
         Next
     End Sub
 
-    ' J131: Almacén > Utilidades 'Almacén de Artículos' con códigos EAN abre el almacén con los artículos de unidades y su stock.
+    ' Almacén > Utilidades 'Almacén de Artículos' con códigos EAN abre el almacén con los artículos de unidades y su stock.
     <Fact>
     Public Sub ElAlmacenEanListaLosArticulosDeUnidadesConSuStock()
         Using frm As New frmAlmacenEAN2
@@ -51,7 +51,7 @@ Public Class AlquilerTests
         End Using
     End Sub
 
-    ' J131: en el almacén EAN se elige un artículo con el ratón, la cabecera 'Altas Ean' despliega su panel y su botón crea la
+    ' En el almacén EAN se elige un artículo con el ratón, la cabecera 'Altas Ean' despliega su panel y su botón crea la
     ' unidad con código de barras.
     <Fact>
     Public Sub AltasEanDespliegaSuPanelYCreaLaUnidad()
@@ -96,7 +96,7 @@ Public Class AlquilerTests
         Assert.Equal(15.0, CDbl(programa.Funciones.ConsultarSql("SELECT numCantidad FROM OrdenesCargaEAN WHERE strNumPedido='PA-1' AND strReferencia='CABLE'").Rows(0)(0)))
     End Sub
 
-    ' J134: 'Devolución Masiva' lista lo que está fuera y, al leer el código de una unidad, la devuelve al almacén.
+    ' 'Devolución Masiva' lista lo que está fuera y, al leer el código de una unidad, la devuelve al almacén.
     <Fact>
     Public Sub LaDevolucionMasivaDevuelveLaUnidadLeida()
         CrearPedidoAlquiler("PA-2", "SILLA", 1)
@@ -120,7 +120,7 @@ Public Class AlquilerTests
         Assert.Equal(0.0, CDbl(f.ConsultarSql("SELECT numAlquiladasVen FROM Almacen1 WHERE IdArticulo='SILLA'").Rows(0)(0)))
     End Sub
 
-    ' J135: 'Artículos en Revisión' lista las unidades devueltas a revisar; leer una la deja disponible, y un código que no está en revisión no cambia nada.
+    ' 'Artículos en Revisión' lista las unidades devueltas a revisar; leer una la deja disponible, y un código que no está en revisión no cambia nada.
     <Fact>
     Public Sub AlLeerUnaUnidadEnRevisionQuedaDisponible()
         Dim f = programa.Funciones
@@ -143,7 +143,7 @@ Public Class AlquilerTests
         Assert.Equal({0.0, 3.0}, {CDbl(dr(0)), CDbl(dr(1))})
     End Sub
 
-    ' J135: el martillo de 'Artículos en Revisión' crea la orden de reparación de la fila pulsada. Mientras el usuario teclea el
+    ' El martillo de 'Artículos en Revisión' crea la orden de reparación de la fila pulsada. Mientras el usuario teclea el
     ' diagnóstico (aquí 45 s: más que los 30 s del CommandTimeout con que SqlClient corta la espera de la escucha de SqlDependency),
     ' ningún aviso recarga la rejilla con las demás filas de OrdenesCargaEAN, y el UPDATE va a la fila de la unidad, no a otra.
     <Fact>
@@ -200,7 +200,7 @@ Public Class AlquilerTests
         Assert.Equal(1, f.ConsultarSql("SELECT strNumOrden FROM OrdenReparacion WHERE strEan='1000008' AND strDiagnostico='PATA ROTA'").Rows.Count)
     End Sub
 
-    ' J136: 'Avisos Envíos S.A.T.': leer el código de una unidad alquilada la marca para enviarla al S.A.T. al volver.
+    ' 'Avisos Envíos S.A.T.': leer el código de una unidad alquilada la marca para enviarla al S.A.T. al volver.
     <Fact>
     Public Sub LeerUnaUnidadAlquiladaLaAvisaParaElSat()
         Dim f = programa.Funciones
@@ -217,7 +217,7 @@ Public Class AlquilerTests
         Assert.True(CBool(f.ConsultarSql("SELECT bolAvisoEnvioSat FROM OrdenesCargaEAN WHERE strNumPedido='PA-4'").Rows(0)(0)))
     End Sub
 
-    ' J140: 'Traspaso entre Almacenes': el código leído queda preparado hacia el almacén de destino; uno que no existe solo se avisa.
+    ' 'Traspaso entre Almacenes': el código leído queda preparado hacia el almacén de destino; uno que no existe solo se avisa.
     <Fact>
     Public Sub ElCodigoLeidoQuedaPreparadoParaElAlmacenDeDestino()
         Dim f = programa.Funciones
@@ -259,7 +259,7 @@ Public Class AlquilerTests
         Assert.Equal({"2000002|5", "1000002|1"}, f.ConsultarSql("SELECT strEan, numCantidad FROM TraspasoAlmacenes_Info ORDER BY numID").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & CDbl(r(1))))
     End Sub
 
-    ' J138: 'Notas Almacén': una nota de varios días guarda una por día y avisa al control de material alquilado.
+    ' 'Notas Almacén': una nota de varios días guarda una por día y avisa al control de material alquilado.
     <Fact>
     Public Sub UnaNotaDeTresDiasGuardaUnaPorDiaYAvisaAlControl()
         Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
@@ -279,7 +279,7 @@ Public Class AlquilerTests
         Assert.Equal(1, f.ConsultarSql("SELECT numId FROM ControlAlquiler WHERE sTipoDocumento='Notas Alquiler'").Rows.Count)
     End Sub
 
-    ' J139: 'Inventario Almacén': cada código leído entra una vez en el inventario con la fecha de hoy; uno desconocido no entra.
+    ' 'Inventario Almacén': cada código leído entra una vez en el inventario con la fecha de hoy; uno desconocido no entra.
     <Fact>
     Public Sub ElInventarioApuntaCadaCodigoLeidoUnaVez()
         Using frm As New frmInvenCodBar
@@ -327,7 +327,7 @@ Public Class AlquilerTests
         Return CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form).MdiChildren.OfType(Of frmAvisosAlquilerNEW)().Single()
     End Function
 
-    ' J132: 'Control Material Alquilado', sin avisos, pide las fechas (sin fecha avisa) y pone una ficha por documento pendiente;
+    ' 'Control Material Alquilado', sin avisos, pide las fechas (sin fecha avisa) y pone una ficha por documento pendiente;
     ' cada 5 segundos recarga si otro puesto avisa en ControlAlquiler (aquí, una nota de almacén).
     <Fact>
     Public Sub ElControlDeMaterialAlquiladoMuestraUnaFichaPorDocumentoPendiente()
@@ -364,7 +364,7 @@ Public Class AlquilerTests
         Assert.Contains("Introduzca la Fecha de Inicio del Evento", lstMensajes)
     End Sub
 
-    ' J132: la orden de un pedido sin tipo de evento (como la que da CREAR EVENTO de 'Control de Eventos') se pinta como ficha en
+    ' La orden de un pedido sin tipo de evento (como la que da CREAR EVENTO de 'Control de Eventos') se pinta como ficha en
     ' 'Control Material Alquilado' y el clic derecho del ratón en ella abre el menú de sus acciones (Ver Orden de Carga...).
     <Fact>
     Public Sub LaFichaDeUnaOrdenSinTipoDeEventoSePintaYAbreSusAcciones()
@@ -393,7 +393,7 @@ Public Class AlquilerTests
         End Try
     End Sub
 
-    ' J137: 'Material Perdido': devolver al almacén deja la unidad disponible; facturar pide cliente (uno que está en la ficha) y,
+    ' 'Material Perdido': devolver al almacén deja la unidad disponible; facturar pide cliente (uno que está en la ficha) y,
     ' con él, crea la factura del artículo y lo saca del stock; eliminar lo quita de la lista.
     <Fact>
     Public Sub ElMaterialPerdidoSeDevuelveSeFacturaOSeElimina()
@@ -437,7 +437,7 @@ Public Class AlquilerTests
         Assert.Equal({"901", "MESA", "25"}, {CStr(dr(0)(1)), CStr(dr(0)(2)), CStr(CDbl(dr(0)(3)))})
     End Sub
 
-    ' J148: 'S.A.T. Clientes': alta de la reparación (sin nº de serie avisa), y Facturar crea la factura del cliente con el importe
+    ' 'S.A.T. Clientes': alta de la reparación (sin nº de serie avisa), y Facturar crea la factura del cliente con el importe
     ' y las líneas del trabajo, y la deja anotada en la orden.
     <Fact>
     Public Sub LaReparacionDeUnClienteSeGuardaYSeFactura()
@@ -471,7 +471,7 @@ Public Class AlquilerTests
         Assert.Equal({"CAMBIO DE FUSIBLE", "Marca: ACME - Modelo: ", "Nº de Serie: SN-77"}, f.ConsultarSql("SELECT strDescripcion FROM ConFacClientes WHERE strNumFactura=@p0 AND strDescripcion<>'' ORDER BY nNumLineaDocumento", sFactura).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
     End Sub
 
-    ' J146: 'Activar Bloqueo Salidas Almacén': sin contraseña no bloquea; con ella, cada código leído con nombre y lugar queda apuntado
+    ' 'Activar Bloqueo Salidas Almacén': sin contraseña no bloquea; con ella, cada código leído con nombre y lugar queda apuntado
     ' (los de confirmar cantidad, con la cantidad escrita) y la ventana solo se cierra con la contraseña.
     <Fact>
     Public Sub ElBloqueoDeAlmacenApuntaLasSalidasHastaLaContraseña()
@@ -517,7 +517,7 @@ Public Class AlquilerTests
         Assert.Equal({"1000002|SILLA|1|PEPE|FERIA", "2000001|CABLE|20|PEPE|FERIA"}, dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(o) CStr(o)))))
     End Sub
 
-    ' J146 con el ratón y el teclado: un clic en la casilla de la contraseña (bajo su texto) y la contraseña tecleada con Intro
+    ' Con el ratón y el teclado: un clic en la casilla de la contraseña (bajo su texto) y la contraseña tecleada con Intro
     ' quitan el bloqueo y cierran la ventana.
     <Fact>
     Public Sub LaContraseñaTecleadaQuitaElBloqueoDeAlmacen()
@@ -553,7 +553,7 @@ Public Class AlquilerTests
         Assert.False(CBool(f.ConsultarSql("SELECT bBlocSalidasAlma FROM ConfiguracionUsuarios WHERE numIdUsuario=1").Rows(0)(0)))
     End Sub
 
-    ' J145: 'Reclamación de Artículos sin Devolver': sin elegir avisa; elegido el albarán con material fuera, un correo al cliente con
+    ' 'Reclamación de Artículos sin Devolver': sin elegir avisa; elegido el albarán con material fuera, un correo al cliente con
     ' el texto de reclamaciones del usuario y las unidades que faltan de su albarán de alquiler.
     <Fact>
     Public Sub LaReclamacionDeMaterialSinDevolverLlegaPorCorreo()
@@ -586,7 +586,7 @@ Public Class AlquilerTests
         Assert.StartsWith("Les recordamos que tienen pendiente:" & vbCrLf & vbCrLf & "2 - SILLA" & vbCrLf & "Departamento Logística", sCuerpo)
     End Sub
 
-    ' J133: 'Control de Eventos' > Nuevo Evento: sin lugar avisa; completo, CREAR EVENTO da el evento del C.R.M. y su pedido para el
+    ' 'Control de Eventos' > Nuevo Evento: sin lugar avisa; completo, CREAR EVENTO da el evento del C.R.M. y su pedido para el
     ' cliente con el material leído en su orden de carga.
     <Fact>
     Public Sub UnEventoNuevoCreaElEventoYSuPedido()
@@ -640,7 +640,7 @@ Public Class AlquilerTests
                                                                   "WHERE c.numIdEvento=@p0 AND c.strObserva='BODA GARCIA'", dr(0)(0)).Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1) & "|" & r(2)))
     End Sub
 
-    ' J147: Recalcular el almacén cuenta la orden de reparación pendiente que 'Enviar al S.A.T.' crea sin código EAN.
+    ' Recalcular el almacén cuenta la orden de reparación pendiente que 'Enviar al S.A.T.' crea sin código EAN.
     <Fact>
     Public Sub RecalcularCuentaLaOrdenDeReparacionSinEan()
         Dim f = programa.Funciones
@@ -652,7 +652,7 @@ Public Class AlquilerTests
         Assert.Equal(1.0, CDbl(f.ConsultarSql("SELECT nReparaciones FROM Almacen1 WHERE IdArticulo='CABLE'").Rows(0)(0)))
     End Sub
 
-    ' J147: 'Enviar al S.A.T.' del almacén, contestando Sí, crea la orden de reparación pendiente, la cuenta en el almacén y la abre en el S.A.T.
+    ' 'Enviar al S.A.T.' del almacén, contestando Sí, crea la orden de reparación pendiente, la cuenta en el almacén y la abre en el S.A.T.
     <Fact>
     Public Sub EnviarAlSatCreaLaOrdenDeReparacionYLaAbre()
         Dim tmr As New Timer With {.Interval = 100}

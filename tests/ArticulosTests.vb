@@ -264,7 +264,7 @@ Partial Class ArticulosTests
 End Class
 
 Partial Class ArticulosTests
-    ' J49: el artículo toma su foto con el menú de la imagen de la rejilla en modo edición (clic derecho, Load... y el archivo);
+    ' El artículo toma su foto con el menú de la imagen de la rejilla en modo edición (clic derecho, Load... y el archivo);
     ' Comprimir Imágenes deja su miniatura de 120 px, y Exportar la guarda.
     <Fact>
     Public Sub ComprimirYExportarImagenes()
@@ -314,7 +314,7 @@ Partial Class ArticulosTests
         frm.Close()
     End Sub
 
-    ' J49: Comprimir Imágenes rehace la miniatura de la referencia marcada y deja la de las demás.
+    ' Comprimir Imágenes rehace la miniatura de la referencia marcada y deja la de las demás.
     <Fact>
     Public Sub ComprimirImagenesDejaLaMiniaturaDeLasNoMarcadas()
         Dim bytFoto As Byte()
@@ -336,7 +336,7 @@ Partial Class ArticulosTests
 End Class
 
 Partial Class ArticulosTests
-    ' J44: Evolución de la ficha del artículo: las compras y ventas del artículo en su almacén, por fecha.
+    ' Evolución de la ficha del artículo: las compras y ventas del artículo en su almacén, por fecha.
     <Fact>
     Public Sub EvolucionMuestraLasComprasYVentasDelArticulo()
         MostrarPrincipal()
@@ -359,7 +359,7 @@ Partial Class ArticulosTests
         frmArt.Close()
     End Sub
 
-    ' J44: Evolución > Documentos: el detalle de la fila del artículo tiene una pestaña por documento con líneas suyas; el usuario
+    ' Evolución > Documentos: el detalle de la fila del artículo tiene una pestaña por documento con líneas suyas; el usuario
     ' pulsa la de los albaranes de compra y luego la de los de venta, y el detalle enseña el albarán de cada uno.
     <Fact>
     Public Sub EvolucionEnseñaCadaDocumentoEnSuPestaña()
@@ -387,7 +387,7 @@ Partial Class ArticulosTests
         frmEvo.Close()
     End Sub
 
-    ' J46: Herramientas > Eliminar Artículos sin Comprobar Movimientos de la búsqueda de artículos: sin fecha avisa; con ella marca los que
+    ' Herramientas > Eliminar Artículos sin Comprobar Movimientos de la búsqueda de artículos: sin fecha avisa; con ella marca los que
     ' no se movieron desde esa fecha (con la barra de progreso de la ventana principal) y borra los elegidos.
     <Fact>
     Public Sub BajaDeArticulosSinMovimientosDesdeUnaFecha()
@@ -426,7 +426,7 @@ Partial Class ArticulosTests
         End Try
     End Sub
 
-    ' J52-J68: cada tabla auxiliar desde su botón de la cinta (frmMain): Nuevo, sus datos, Validar.
+    ' Cada tabla auxiliar desde su botón de la cinta (frmMain): Nuevo, sus datos, Validar.
     <Theory>
     <InlineData("btnGrupos_ItemClick", "Grupos WHERE strNombre='GRUPO BODAS'", "txtNombre=GRUPO BODAS")>
     <InlineData("btnCodPostal_ItemClick", "CodPos WHERE strCodigo='46001' AND strPoblaci='VALENCIA'", "txtCodigoP=46001;txtPoblacion=VALENCIA;txtProvincia=VALENCIA;txtPais=ESPAÑA")>
@@ -480,7 +480,7 @@ Partial Class ArticulosTests
         Application.DoEvents()
     End Sub
 
-    ' J43: el interruptor del modo edición de la rejilla de búsqueda (a la derecha de una cabecera diseñada con 2209 px,
+    ' El interruptor del modo edición de la rejilla de búsqueda (a la derecha de una cabecera diseñada con 2209 px,
     ' colocada por su plantilla HTML) queda en la pantalla a 1920x1080 y cambia el modo.
     <Fact>
     Public Sub ArticulosModoEdicionRejillaAlAlcanceEnLaVentanaPrincipal()
@@ -493,7 +493,7 @@ Partial Class ArticulosTests
         CType(ctlB, Control).FindForm().Close()
     End Sub
 
-    ' J43: en la búsqueda de artículos (de sólo lectura en su diseñador), un clic en un artículo e Intro lo abren en su ficha,
+    ' En la búsqueda de artículos (de sólo lectura en su diseñador), un clic en un artículo e Intro lo abren en su ficha,
     ' sin activar y desactivar antes el modo edición de la rejilla; también en la ventana en la que antes se ha dado de alta
     ' otro artículo (Nuevo, tecleado, Validar pulsado en la barra lateral y vuelta a BUSCAR).
     <Fact>
@@ -521,7 +521,7 @@ Partial Class ArticulosTests
         frm.Close()
     End Sub
 
-    ' J46: Herramientas > Eliminar Artículos sin Comprobar Movimientos; la fecha se elige en el calendario de su desplegable
+    ' Herramientas > Eliminar Artículos sin Comprobar Movimientos; la fecha se elige en el calendario de su desplegable
     ' (entero: la línea de hoy queda dentro y, pulsada, pone hoy) y, tras buscar los artículos sin movimientos desde ella, el
     ' botón Eliminar Referencias (que se muestra entonces) queda en la pantalla y pide confirmación.
     <Fact>
@@ -559,7 +559,7 @@ Partial Class ArticulosTests
 End Class
 
 Partial Class ArticulosTests
-    ' J43: Almacén > Artículos > Nuevo: la familia se busca en su lista (se abre con el cursor en su buscador), la subfamilia en la suya (clic
+    ' Almacén > Artículos > Nuevo: la familia se busca en su lista (se abre con el cursor en su buscador), la subfamilia en la suya (clic
     ' en su buscador) y se teclean la referencia (Intro pasa a la descripción) y la descripción; F6 valida. Sin referencia, el aviso del programa.
     <Fact>
     Public Sub ArticuloNuevoSeTecleaDesdeLaCinta()
@@ -598,7 +598,7 @@ Partial Class ArticulosTests
 End Class
 
 Partial Class ArticulosTests
-    ' J43, J48: Almacén > Artículos > Nuevo: el P.V.P. se teclea con la coma de es-ES (45, 5 y 25,50) y F6 valida; en Cambiar Tarifas
+    ' Almacén > Artículos > Nuevo: el P.V.P. se teclea con la coma de es-ES (45, 5 y 25,50) y F6 valida; en Cambiar Tarifas
     ' se teclea un 10 % sólo para el P.V.P. y se pulsa Aceptar: quedan 49,50, 5,50 y 28,05, como los calcula SQL Server.
     <Fact>
     Public Sub PvpConDecimalesTecleadoYSubidoUnDiezPorCiento()

@@ -236,7 +236,7 @@ Public Class ConfiguracionTests
         Assert.Equal({"TorraLio" & Now.ToString("ddMMyyyy") & ".bak"}, lstEntradas)
     End Sub
 
-    ' Realizar Copia Manual (J22): la copia (TO DISK = 'C:\Temp\...') queda en C:\Temp del servidor, en esta máquina su carpeta
+    ' Realizar Copia Manual: la copia (TO DISK = 'C:\Temp\...') queda en C:\Temp del servidor, en esta máquina su carpeta
     ' temporal, con el nombre que le da el programa, y es la base; la del mismo día se reemplaza (WITH INIT).
     <Fact>
     Public Sub CopiaManualQuedaEnLaCarpetaTemporalDeEstaMaquina()

@@ -161,7 +161,7 @@ Public Class CrmTests
         Return frm
     End Function
 
-    ' J108: un evento que acaba en un día bloqueado (hora de fin antes de la de inicio) no se da de alta y la ficha sigue abierta.
+    ' Un evento que acaba en un día bloqueado (hora de fin antes de la de inicio) no se da de alta y la ficha sigue abierta.
     <Fact>
     Public Sub EventoQueAcabaEnDiaBloqueadoNoSeDaDeAlta()
         Dim fecDia = New Date(2027, 9, 14)
@@ -174,7 +174,7 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
-    ' J108: en el alta del evento el cliente se elige con el ratón: el botón del desplegable (de tipo Default) lo abre y el doble
+    ' En el alta del evento el cliente se elige con el ratón: el botón del desplegable (de tipo Default) lo abre y el doble
     ' clic en su fila lo pone; Guardar da de alta el evento con ese cliente.
     <Fact>
     Public Sub EventoNuevoEligeSuClienteConElRaton()
@@ -206,7 +206,7 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
-    ' J108: alta de un evento con el teclado (la ficha es más ancha que la pantalla de la prueba: el cursor va a cada cuadro como con el
+    ' Alta de un evento con el teclado (la ficha es más ancha que la pantalla de la prueba: el cursor va a cada cuadro como con el
     ' tabulador); el tipo se escoge en su lista después del usuario (VENDEDORA) y, sin usuario propio (BODA), lo deja: Guardar da de alta
     ' el evento con ese usuario.
     <Fact>
@@ -239,7 +239,7 @@ Public Class CrmTests
         Assert.Equal(1, CInt(dt.Rows(0)("nCdEvento")))
     End Sub
 
-    ' J108 en el alta que abre la barra de etapas del selector (un diálogo modal), con el gestor de ventanas de iniciar.sh: Guardar
+    ' En el alta que abre la barra de etapas del selector (un diálogo modal), con el gestor de ventanas de iniciar.sh: Guardar
     ' sin cliente avisa y abre la lista de clientes, que sigue abierta tras el aviso; elegido el cliente, Guardar da de alta el
     ' evento del tipo escogido (BODA, sin usuario propio) con el usuario que tenía.
     <Fact>
@@ -287,7 +287,7 @@ Public Class CrmTests
         Assert.Equal({1, 1, 1}, {CInt(dt.Rows(0)(0)), CInt(dt.Rows(0)(1)), CInt(dt.Rows(0)(2))})
     End Sub
 
-    ' J108/J78: una etapa guardada sin colores (0, transparentes) se ve en la barra del selector con su nombre, y un clic en él
+    ' Una etapa guardada sin colores (0, transparentes) se ve en la barra del selector con su nombre, y un clic en él
     ' abre el alta de un evento en esa etapa.
     <Fact>
     Public Sub EtapaSinColoresSeVeYAbreElAlta()
@@ -404,7 +404,7 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
-    ' J117: un doble clic en un sitio vacío del calendario de eventos abre el alta de un evento (frmAltaEventoCRM, nuevo) en el día que se ve.
+    ' Un doble clic en un sitio vacío del calendario de eventos abre el alta de un evento (frmAltaEventoCRM, nuevo) en el día que se ve.
     <Fact>
     Public Sub CalendarioDobleClicEnVacioAbreElAlta()
         Dim frm = CType(Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmCalendarioCRM")), Form)
@@ -453,7 +453,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Eventos con aviso (J123): al abrir el selector salen los que avisan hoy.
+    ' Eventos con aviso: al abrir el selector salen los que avisan hoy.
     <Fact>
     Public Sub AlAbrirElSelectorSalenLosEventosConAvisoDeHoy()
         programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, fFechaEvento, fFechaEventoFin, fecFechaAviso) VALUES (903, 1, 1, 1, 1, 'LLAMAR NOVIOS', @p0, @p0, @p1), (904, 1, 1, 1, 1, 'OTRO DIA', @p0, @p0, @p2)", New Date(2027, 10, 1), Date.Today, Date.Today.AddDays(1))
@@ -497,7 +497,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Documentos del evento (J110): la flecha del botón Presupuesto abre su menú y "Pedido Cliente" empieza el pedido unido al evento y con su cliente.
+    ' Documentos del evento: la flecha del botón Presupuesto abre su menú y "Pedido Cliente" empieza el pedido unido al evento y con su cliente.
     <Fact>
     Public Sub PedidoNuevoDesdeLaFichaQuedaUnidoAlEvento()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -519,7 +519,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Vincular Documentos, Vincular Carpetas y Archivos PDF de la ficha (J111): el pedido del cliente pasa al evento con su albarán; la carpeta y el PDF quedan guardados.
+    ' Vincular Documentos, Vincular Carpetas y Archivos PDF de la ficha: el pedido del cliente pasa al evento con su albarán; la carpeta y el PDF quedan guardados.
     <Fact>
     Public Sub DocumentoYArchivoSeVinculanAlEvento()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -558,7 +558,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' SubAlquilar Material (J112): la línea que falta recibe su proveedor al arrastrar su ficha hasta ella y Crear Pedidos hace el pedido de compra del evento.
+    ' SubAlquilar Material: la línea que falta recibe su proveedor al arrastrar su ficha hasta ella y Crear Pedidos hace el pedido de compra del evento.
     <Fact>
     Public Sub MaterialQueFaltaSeSubalquilaConUnPedidoDeCompra()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
@@ -598,7 +598,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' DOCUMENTACION OPERARIOS (J113): un .zip con una carpeta por operario y sus documentos.
+    ' DOCUMENTACION OPERARIOS: un .zip con una carpeta por operario y sus documentos.
     <Fact>
     Public Sub DocumentacionDeLosOperariosSeExportaEnUnZip()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
@@ -622,7 +622,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' I.R.P.F + TC1 de la ficha (J114): la nómina de cada operario suma al día lo que se apunta de IRPF y TC1.
+    ' I.R.P.F + TC1 de la ficha: la nómina de cada operario suma al día lo que se apunta de IRPF y TC1.
     <Fact>
     Public Sub IrpfYTc1SeSumanALaNominaDelOperario()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -645,7 +645,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Grupos de pagos de operarios (J115): desde la pestaña Operarios se añade un pago (no sin importe), que pasa a Otros Pagos y se ve en Consultar.
+    ' Grupos de pagos de operarios: desde la pestaña Operarios se añade un pago (no sin importe), que pasa a Otros Pagos y se ve en Consultar.
     <Fact>
     Public Sub PagoDeGrupoSeAnadeAlOperarioYSeConsulta()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -694,7 +694,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Antigua Hojas de Ruta (J116): no sin fecha de inicio; crea la hoja de cada día del evento y Guardar HR graba su cabecera.
+    ' Antigua Hojas de Ruta: no sin fecha de inicio; crea la hoja de cada día del evento y Guardar HR graba su cabecera.
     <Fact>
     Public Sub HojasDeRutaAntiguasSeCreanYSeGuardan()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -720,7 +720,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Antigua Hojas de Ruta (J116): la lista de días tiene cada día del evento una vez, también el que ya es día de trabajo.
+    ' Antigua Hojas de Ruta: la lista de días tiene cada día del evento una vez, también el que ya es día de trabajo.
     <Fact>
     Public Sub HojasDeRutaAntiguasListanCadaDiaUnaVez()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -734,7 +734,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Importar Eventos Excel (J118): cada fila con tipo de evento pasa al CRM; la que no lo tiene queda marcada en la hoja.
+    ' Importar Eventos Excel: cada fila con tipo de evento pasa al CRM; la que no lo tiene queda marcada en la hoja.
     <Fact>
     Public Sub EventosSeImportanDesdeLaHojaExcel()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
@@ -763,7 +763,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Material Presupuestado por Eventos (J119): cada día de cada línea de presupuesto confirmado de un evento dentro de las fechas.
+    ' Material Presupuestado por Eventos: cada día de cada línea de presupuesto confirmado de un evento dentro de las fechas.
     <Fact>
     Public Sub MaterialPresupuestadoSeListaPorDiaYEvento()
         With programa.Funciones
@@ -781,7 +781,7 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
-    ' Eventos por Días (Operarios) (J120): los días trabajados de cada operario entre las fechas; no con las fechas al revés.
+    ' Eventos por Días (Operarios): los días trabajados de cada operario entre las fechas; no con las fechas al revés.
     <Fact>
     Public Sub DiasTrabajadosPorOperarioEntreFechas()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -802,7 +802,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Pagos Operarios Eventos (J121): Actualizar pone lo de cada operario en su día del mes elegido, con su total, y las dietas aparte.
+    ' Pagos Operarios Eventos: Actualizar pone lo de cada operario en su día del mes elegido, con su total, y las dietas aparte.
     <Fact>
     Public Sub PagosDeOperariosPorDiaDelMes()
         EventoConOperarios(922, "FERIA922", New Date(2026, 10, 7))
@@ -820,7 +820,7 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
-    ' Pagos Operarios Eventos (J121): en el detalle (hojas) de un operario, marcar una línea como pagada la paga (grdHojasView_CellValueChanged) y marca el día en su fila.
+    ' Pagos Operarios Eventos: en el detalle (hojas) de un operario, marcar una línea como pagada la paga (grdHojasView_CellValueChanged) y marca el día en su fila.
     <Fact>
     Public Sub PagarUnaLineaDesdeElDetalleDelOperario()
         EventoConOperarios(924, "FERIA924", New Date(2026, 10, 8))
@@ -840,7 +840,7 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
-    ' Días Trabajados por Operario (J120) con el ratón: Filtrar agrupa por el operario oculto; cada uno tiene su fila de grupo
+    ' Días Trabajados por Operario con el ratón: Filtrar agrupa por el operario oculto; cada uno tiene su fila de grupo
     ' (con su nombre) encima de sus días.
     <Fact>
     Public Sub DiasTrabajadosConUnaFilaDeGrupoPorOperario()
@@ -864,7 +864,7 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
-    ' Pagos Operarios Eventos (J121) con el ratón: el botón del detalle de un operario abre sus días; con la rejilla editable, un
+    ' Pagos Operarios Eventos con el ratón: el botón del detalle de un operario abre sus días; con la rejilla editable, un
     ' clic en la casilla de un día lo marca pagado.
     <Fact>
     Public Sub PagarUnDiaConElBotonDelDetalle()
@@ -901,7 +901,7 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
-    ' Resumen Gastos Eventos (J122): Asignar Comisiones pone la del comercial a los eventos sin ella y el resumen da gastos, beneficio y comisión.
+    ' Resumen Gastos Eventos: Asignar Comisiones pone la del comercial a los eventos sin ella y el resumen da gastos, beneficio y comisión.
     <Fact>
     Public Sub ResumenDeGastosConComisionDelComercial()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -931,7 +931,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' Vista Gantt (J130, sin llamador en el programa): una barra por evento del usuario desde su primer día hasta el final del último.
+    ' Vista Gantt (sin llamador en el programa): una barra por evento del usuario desde su primer día hasta el final del último.
     <Fact>
     Public Sub VistaGanttMuestraLosEventosDelUsuario()
         programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin) VALUES (930, 1, 1, 1, 1, 'GANTT UNO', 'SALA', @p0, @p1), (931, 2, 2, 1, 1, 'GANTT OTRO', 'SALA', @p0, @p1)", Today.AddDays(3), Today.AddDays(4))
@@ -942,7 +942,7 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
-    ' J110/J78: en la ficha del evento, Presupuesto abre el presupuesto del evento en alta; la referencia tecleada con Intro, su
+    ' En la ficha del evento, Presupuesto abre el presupuesto del evento en alta; la referencia tecleada con Intro, su
     ' cantidad y OK hacen la línea en el almacén del presupuesto y Validar lo guarda unido al evento.
     <Fact>
     Public Sub PresupuestoDelEventoTomaLineasTecleadas()
@@ -968,7 +968,7 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
-    ' J109/J170: en la hoja de ruta del evento, ASIGNAR OPERARIOS enseña sus días; el clic en el día y luego en cada operario
+    ' En la hoja de ruta del evento, ASIGNAR OPERARIOS enseña sus días; el clic en el día y luego en cada operario
     ' (de un oficio, activo) los pone, uno tras otro, en la hoja de ruta de ese día.
     <Fact>
     Public Sub OperarioSeAsignaALaHojaDeRutaDelEvento()
@@ -1073,7 +1073,7 @@ Public Class CrmTests
         End Try
     End Sub
 
-    ' J110/J109: en la ficha del evento, el doble clic en la fila del presupuesto (en su número) lo abre en la pantalla de
+    ' En la ficha del evento, el doble clic en la fila del presupuesto (en su número) lo abre en la pantalla de
     ' presupuestos del evento.
     <Fact>
     Public Sub DobleClicEnElPresupuestoDelEventoLoAbre()
@@ -1129,8 +1129,8 @@ Public Class CrmTests
         Return tmr
     End Function
 
-    ' J125 (C.R.M. > Etapas, frmAuxiliar 'CRM'): el color de fondo de una etapa se elige en su rejilla y queda en su fila (por su
-    ' clave, ID); la barra del selector (J107) pinta la etapa con su color.
+    ' C.R.M. > Etapas, frmAuxiliar 'CRM': el color de fondo de una etapa se elige en su rejilla y queda en su fila (por su
+    ' clave, ID); la barra del selector pinta la etapa con su color.
     <Fact>
     Public Sub EtapaTomaSuColorDesdeLaRejilla()
         Dim frmAnterior = ProgramaPrueba.PonerPrincipal()

@@ -95,7 +95,7 @@ Public Class DisponibilidadTests
         Return Enumerable.Range(0, CInt(vista.RowCount)).Select(Function(i) CStr(vista.GetRowCellValue(i, sCampo))).Where(Function(s) s <> "").ToList()
     End Function
 
-    ' J142: 'Disponibilidad de Material': con las fechas al revés avisa; elegida la referencia, una fila por día con stock, pedidas y
+    ' 'Disponibilidad de Material': con las fechas al revés avisa; elegida la referencia, una fila por día con stock, pedidas y
     ' disponibles del almacén; al pulsar el día que falta, el panel lista sus pedidos.
     <Fact>
     Public Sub LaDisponibilidadDeUnaReferenciaDaUnaFilaPorDia()
@@ -124,7 +124,7 @@ Public Class DisponibilidadTests
         Assert.Contains("La Fecha de Inicio NO Puede ser Mayor que la Fecha Fin", lstMensajes)
     End Sub
 
-    ' J142 con el ratón: Filtrar muestra las columnas del almacén bajo su banda, con la cabecera de dos filas (bandas y columnas) y
+    ' Con el ratón: Filtrar muestra las columnas del almacén bajo su banda, con la cabecera de dos filas (bandas y columnas) y
     ' cada título entero, no las 133 columnas del diseño ("…").
     <Fact>
     Public Sub LaDisponibilidadMuestraSusCabecerasYBandas()
@@ -145,7 +145,7 @@ Public Class DisponibilidadTests
         frm.Close()
     End Sub
 
-    ' J143: 'Faltas de Material en Eventos': de pedidos, las líneas del día que falta agrupadas por evento; pulsada una, sus pedidos del día.
+    ' 'Faltas de Material en Eventos': de pedidos, las líneas del día que falta agrupadas por evento; pulsada una, sus pedidos del día.
     <Fact>
     Public Sub LasFaltasEnEventosListanLosPedidosDelDiaQueFalta()
         Dim frm = FaltaEnPedidos("ATRIL", "btnFaltasDispo_ItemClick")
@@ -160,7 +160,7 @@ Public Class DisponibilidadTests
         frm.Close()
     End Sub
 
-    ' J143 con el ratón: Contraer Rejilla cierra los grupos (de cada evento queda su fila de grupo); el botón de la fila de grupo
+    ' Con el ratón: Contraer Rejilla cierra los grupos (de cada evento queda su fila de grupo); el botón de la fila de grupo
     ' de un evento lo abre de nuevo.
     <Fact>
     Public Sub LasFaltasEnEventosSeContraenYUnGrupoSeAbreConSuBoton()
@@ -185,7 +185,7 @@ Public Class DisponibilidadTests
         frm.Close()
     End Sub
 
-    ' J144: 'Faltas de Material en Pedidos': fechas al revés avisan; filtrado, una fila por referencia y mes con lo pedido cada día, y
+    ' 'Faltas de Material en Pedidos': fechas al revés avisan; filtrado, una fila por referencia y mes con lo pedido cada día, y
     ' al pulsar un día los pedidos que lo piden.
     <Fact>
     Public Sub LasFaltasEnPedidosSumanLoPedidoPorDia()

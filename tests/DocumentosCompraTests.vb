@@ -199,7 +199,7 @@ Public Class DocumentosCompraTests
         Assert.Empty(programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConPedProveedores WHERE strNumPedido=@p0 AND numServidas<>numCantidad AND strReferencia<>'.'", sDocTraer).Rows)
     End Sub
 
-    ' J92 en compras: Importar Líneas de un pedido de compra pasa la línea marcada al albarán con su coste.
+    ' En compras: Importar Líneas de un pedido de compra pasa la línea marcada al albarán con su coste.
     <Fact>
     Public Sub AlbaranImportaLineaDeUnPedidoConSuCoste()
         Dim sPedido As String = Ctl(NuevoDocumento("frmPedidosProve", "2xMESA"), "txtNumeroDoc")

@@ -130,7 +130,7 @@ Public Class DocumentosVentaTests
         Assert.Equal("CONSULTAS", Ctl(ctlP, "CtlBarraMtoGestion1").ModoBarra)
     End Sub
 
-    ' J69: validado el presupuesto, su pestaña Añadir Artículos se oculta y deja sitio a la del presupuesto: donde estaba la
+    ' Validado el presupuesto, su pestaña Añadir Artículos se oculta y deja sitio a la del presupuesto: donde estaba la
     ' referencia el ratón ya no alcanza casillas para añadir líneas.
     <Fact>
     Public Sub PresupuestoValidadoNoDejaAñadirLineasConElRaton()
@@ -431,7 +431,7 @@ Public Class DocumentosVentaTests
         Next
     End Sub
 
-    ' J92 Organizar Líneas con el ratón: una línea arrastrada arriba queda delante de la primera, y arrastrada a la mitad de abajo
+    ' Organizar Líneas con el ratón: una línea arrastrada arriba queda delante de la primera, y arrastrada a la mitad de abajo
     ' de la última queda detrás; las líneas se renumeran en ese orden.
     <Fact>
     Public Sub OrganizarLineasArrastrandolas()
@@ -453,7 +453,7 @@ Public Class DocumentosVentaTests
         Assert.Equal({"1/1", "2/2", "3/3"}, programa.Funciones.ConsultarSql("SELECT nNumLineaDocumento, numCantidad FROM ConPreClientes WHERE strNumPresupuesto=@p0 ORDER BY nNumLineaDocumento", sNum).Rows.Cast(Of DataRow).Select(Function(r) r(0) & "/" & CInt(r(1))))
     End Sub
 
-    ' J69: Imprimir / E-mail de una factura: su formato de InformesNew sale en PDF con su número, líneas y total.
+    ' Imprimir / E-mail de una factura: su formato de InformesNew sale en PDF con su número, líneas y total.
     <Fact>
     Public Sub FacturaImpresaSaleEnPdfConSuNumeroYTotal()
         Dim ctlF = NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "2xSILLA", "1xMESA")
@@ -468,7 +468,7 @@ Public Class DocumentosVentaTests
         Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Text = "Factura")?.Close()
     End Sub
 
-    ' J89 (Añadir Presupuestos / Añadir Albaranes) y J82 (Incluir Presupuestos): las líneas pendientes elegidas
+    ' Añadir Presupuestos / Añadir Albaranes y Incluir Presupuestos: las líneas pendientes elegidas
     ' pasan al documento nuevo y quedan servidas en el de origen; sin elegir ninguna se avisa.
     <Fact>
     Public Sub FacturaYPedidoNuevosTraenLineasDeOtrosDocumentos()
@@ -508,7 +508,7 @@ Public Class DocumentosVentaTests
         Assert.Equal({"SILLA", "5", sPresu2}, {CStr(drPed(0)), CStr(CInt(drPed(1))), CStr(drPed(2))})
     End Sub
 
-    ' J71: un pedido por cada fecha de inicio de las líneas del presupuesto de alquiler, con esas fechas; fuera de consultas no.
+    ' Un pedido por cada fecha de inicio de las líneas del presupuesto de alquiler, con esas fechas; fuera de consultas no.
     <Fact>
     Public Sub PedidosAgrupandoPorFechaDeInicio()
         Dim fec1 = Today.AddDays(10), fec2 = Today.AddDays(20)
@@ -532,7 +532,7 @@ Public Class DocumentosVentaTests
         Assert.Equal("Finalizado", Fila("SELECT strEstado FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)(0))
     End Sub
 
-    ' J75: el alta y cada edición validada guardan una versión de las líneas; Versiones vuelve a la elegida con un doble clic
+    ' El alta y cada edición validada guardan una versión de las líneas; Versiones vuelve a la elegida con un doble clic
     ' en ella (la ventana se cierra, y libera su rejilla, dentro del doble clic).
     <Fact>
     Public Sub VersionesDeUnPresupuesto()
@@ -559,7 +559,7 @@ Public Class DocumentosVentaTests
         Assert.Equal({"MESA", "SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConPreClientes WHERE strNumPresupuesto=@p0 ORDER BY strReferencia", sPresu).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
     End Sub
 
-    ' J76: Comparativa abre el presupuesto elegido en otra ventana, en la página del documento (no en la lista).
+    ' Comparativa abre el presupuesto elegido en otra ventana, en la página del documento (no en la lista).
     <Fact>
     Public Sub ComparativaAbreElPresupuestoElegido()
         Dim ctlP = NuevoPresupuesto("1xMESA")
@@ -576,7 +576,7 @@ Public Class DocumentosVentaTests
         Assert.Equal(1, CInt(Ctl(Ctl(frmAbierto, "CtlPresuEventos1"), "NavigationMAIN").SelectedPageIndex))
     End Sub
 
-    ' J81: Fusionar Presupuestos pasa las líneas de los marcados al que permanece y borra los otros; sin elegir antes el que
+    ' Fusionar Presupuestos pasa las líneas de los marcados al que permanece y borra los otros; sin elegir antes el que
     ' permanece, Añadir avisa y no se borra nada.
     <Fact>
     Public Sub FusionarPresupuestos()
@@ -607,7 +607,7 @@ Public Class DocumentosVentaTests
         Assert.Equal(3, CInt(Fila("SELECT COUNT(*) FROM ConPreClientes WHERE strNumPresupuesto=@p0", sMain)(0)))
     End Sub
 
-    ' J93: Enviar Documentos por E-mail: Filtrar lista las facturas del día; sin marcar ninguna no se envía nada
+    ' Enviar Documentos por E-mail: Filtrar lista las facturas del día; sin marcar ninguna no se envía nada
     ' (el envío de la marcada al buzón SMTP está en HostsTests).
     <Fact>
     Public Sub EnviarDocumentosSinMarcarNoEnviaNada()
@@ -624,7 +624,7 @@ Public Class DocumentosVentaTests
         frm.Close()
     End Sub
 
-    ' J95: Resumen Diario: las facturas y presupuestos del día, con su número y base.
+    ' Resumen Diario: las facturas y presupuestos del día, con su número y base.
     <Fact>
     Public Sub ResumenDiarioListaLosDocumentosDelDia()
         Dim sFactura As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA"), "txtNumeroDoc")
@@ -646,7 +646,7 @@ Public Class DocumentosVentaTests
         frm.Close()
     End Sub
 
-    ' J95 en pantalla: las columnas del Resumen Diario (no enlazadas, con el nombre de los campos) enseñan cada documento del día.
+    ' En pantalla: las columnas del Resumen Diario (no enlazadas, con el nombre de los campos) enseñan cada documento del día.
     <Fact>
     Public Sub ResumenDiarioEnseñaLosDocumentosEnLaRejilla()
         Dim sFactura As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA"), "txtNumeroDoc")
@@ -659,7 +659,7 @@ Public Class DocumentosVentaTests
         frm.Close()
     End Sub
 
-    ' J96: Archivar Documentos marca las facturas del rango y la serie; Anular quita la marca a todas.
+    ' Archivar Documentos marca las facturas del rango y la serie; Anular quita la marca a todas.
     <Fact>
     Public Sub ArchivarYDesarchivarFacturas()
         Dim sFactura As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "1xMESA"), "txtNumeroDoc")
@@ -685,7 +685,7 @@ Public Class DocumentosVentaTests
         Assert.False(CBool(Fila("SELECT bolArchivado FROM FacClientes WHERE strNumFactura=@p0", sFactura)(0)))
     End Sub
 
-    ' J98: Histórico de Movimientos > Facturas Ventas: Nuevo y Guardar anotan la factura antigua con su número de registro.
+    ' Histórico de Movimientos > Facturas Ventas: Nuevo y Guardar anotan la factura antigua con su número de registro.
     <Fact>
     Public Sub HistoricoDeFacturasDeVentas()
         Dim nPaso = 0
@@ -713,7 +713,7 @@ Public Class DocumentosVentaTests
         Assert.Equal(121D, CDec(dt.Rows(1)(3)))
     End Sub
 
-    ' J77: estado del contrato: el contrato nuevo se elige y sus cláusulas y el estado quedan en el presupuesto.
+    ' Estado del contrato: el contrato nuevo se elige y sus cláusulas y el estado quedan en el presupuesto.
     <Fact>
     Public Sub ContratoDeUnPresupuesto()
         Dim ctlP = NuevoPresupuesto("1xMESA")
@@ -736,7 +736,7 @@ Public Class DocumentosVentaTests
         Assert.Equal("Pago por adelantado", Fila("SELECT memGenerales FROM ContratosPresupuestos WHERE strNombre=@p0", "CONTRATO BODA")(0))
     End Sub
 
-    ' J77: el contrato recién creado se elimina con su botón Eliminar.
+    ' El contrato recién creado se elimina con su botón Eliminar.
     <Fact>
     Public Sub ContratoNuevoSeElimina()
         dicDialogos("frmContratosPresupuestos") = Sub(f)
@@ -751,7 +751,7 @@ Public Class DocumentosVentaTests
         Assert.Equal(0, CInt(Fila("SELECT COUNT(*) FROM ContratosPresupuestos WHERE strNombre=@p0", "CONTRATO ANULADO")(0)))
     End Sub
 
-    ' J78: Resumen Costes y Beneficios: venta, coste y beneficio (venta - coste) de las líneas de los presupuestos del evento.
+    ' Resumen Costes y Beneficios: venta, coste y beneficio (venta - coste) de las líneas de los presupuestos del evento.
     <Fact>
     Public Sub ResumenCostesYBeneficiosDelEvento()
         programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_Eventos (numID, strNombreCliente) VALUES (9501, @p0)", "BODA GARCIA")
@@ -772,7 +772,7 @@ Public Class DocumentosVentaTests
         Assert.Equal("BODA GARCIA", dt.Rows(0)(4))
     End Sub
 
-    ' J80: Hoja de Actuaciones: los datos de la actuación de una línea se guardan y pasan a la línea; sin líneas se avisa.
+    ' Hoja de Actuaciones: los datos de la actuación de una línea se guardan y pasan a la línea; sin líneas se avisa.
     <Fact>
     Public Sub HojaDeActuacionesDeUnaLinea()
         lstMensajes.Clear()

@@ -28,7 +28,7 @@ Partial Public Class DocumentosVentaTests
         Return Enumerable.Range(0, vista.RowCount).Select(Function(n) CStr(vista.GetRowCellValue(n, sCampo))).ToList()
     End Function
 
-    ' J97: Todos los Documentos y Movimientos: los pedidos de venta, sólo los pendientes y los archivados; sus líneas.
+    ' Todos los Documentos y Movimientos: los pedidos de venta, sólo los pendientes y los archivados; sus líneas.
     <Fact>
     Public Sub TodosLosDocumentosPendientesYArchivados()
         Dim sPendiente As String = Ctl(NuevoDocumento(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1", "4xSILLA", "1xMESA"), "txtNumeroDoc")
@@ -55,7 +55,7 @@ Partial Public Class DocumentosVentaTests
         frm.Close()
     End Sub
 
-    ' J97 en pantalla: los movimientos de las facturas de venta, una fila por línea con su referencia.
+    ' En pantalla: los movimientos de las facturas de venta, una fila por línea con su referencia.
     <Fact>
     Public Sub TodosLosMovimientosEnseñanLasLineasDeLasFacturas()
         Dim sFactura As String = Ctl(NuevoDocumento(FormDefecto("frmFacturasClientes"), "CtlFacturasEvento1", "3xSILLA", "1xMESA"), "txtNumeroDoc")
@@ -72,7 +72,7 @@ Partial Public Class DocumentosVentaTests
         frm.Close()
     End Sub
 
-    ' J90: Crear Factura Electrónica: sin domicilio de envío no se hace; con él y sus centros (fiscal, pagador,
+    ' Crear Factura Electrónica: sin domicilio de envío no se hace; con él y sus centros (fiscal, pagador,
     ' receptor) sale el XML Facturae con el número, las líneas y el total de la factura.
     <Fact>
     Public Sub FacturaElectronicaSaleEnXmlFacturae()
@@ -99,7 +99,7 @@ Partial Public Class DocumentosVentaTests
         Assert.Contains("<InvoiceTotal>96.80</InvoiceTotal>", sXml)
     End Sub
 
-    ' J80: el menú Opciones de la factura, abierto con el ratón en su botón, trae cada opción una vez (el diseñador guarda
+    ' El menú Opciones de la factura, abierto con el ratón en su botón, trae cada opción una vez (el diseñador guarda
     ' sus enlaces con ItemLinks.Add y también en LinksPersistInfo).
     <Fact>
     Public Sub OpcionesDeLaFacturaUnaVezCadaUna()
@@ -113,7 +113,7 @@ Partial Public Class DocumentosVentaTests
         Assert.Equal(lstOpciones.Distinct(), lstOpciones)
     End Sub
 
-    ' J92: Importar Referencias de otros Documentos: sin marcar líneas avisa; la marcada del pedido elegido pasa a la factura.
+    ' Importar Referencias de otros Documentos: sin marcar líneas avisa; la marcada del pedido elegido pasa a la factura.
     <Fact>
     Public Sub ImportarLineasDeUnPedidoALaFactura()
         Dim sPedido As String = Ctl(NuevoDocumento(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1", "2xSILLA", "1xMESA"), "txtNumeroDoc")
@@ -140,7 +140,7 @@ Partial Public Class DocumentosVentaTests
         Assert.Equal({"MESA|1|50", "SILLA|2|10"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & CDbl(r(1)) & "|" & CDbl(r(2))))
     End Sub
 
-    ' J88: Devolución de Material de un albarán: más de lo alquilado no se devuelve; una parte queda devuelta y apuntada.
+    ' Devolución de Material de un albarán: más de lo alquilado no se devuelve; una parte queda devuelta y apuntada.
     <Fact>
     Public Sub DevolucionParcialDeMaterialDeUnAlbaran()
         Dim frmAlb = FormDefecto("frmAlbaranesClientes")
@@ -162,7 +162,7 @@ Partial Public Class DocumentosVentaTests
         Assert.Equal(3.0, CDbl(Fila("SELECT SUM(numCantidad) FROM ConAlbClientes_Dev WHERE strNumAlbaran=@p0 AND strReferencia='SILLA'", sAlbaran)(0)))
     End Sub
 
-    ' J88: la devolución a reparación queda unida a la orden de reparación que crea.
+    ' La devolución a reparación queda unida a la orden de reparación que crea.
     <Fact>
     Public Sub DevolucionAReparacionApuntaSuOrden()
         Dim frmAlb = FormDefecto("frmAlbaranesClientes")
@@ -190,7 +190,7 @@ Partial Public Class DocumentosVentaTests
         Return ctlP
     End Function
 
-    ' J84: Salida de Material: se leen los códigos de las sillas (uno desconocido no entra) y Confirmar Salida crea el albarán
+    ' Salida de Material: se leen los códigos de las sillas (uno desconocido no entra) y Confirmar Salida crea el albarán
     ' del pedido con lo leído y lo deja como salido en la orden de carga.
     <Fact>
     Public Sub SalidaDeMaterialPorCodigosCreaElAlbaran()
@@ -210,7 +210,7 @@ Partial Public Class DocumentosVentaTests
         Assert.Equal(2.0, CDbl(Fila("SELECT SUM(numSalidas) FROM OrdenesCargaEAN WHERE strNumPedido=@p0 AND strReferencia='SILLA'", sPedido)(0)))
     End Sub
 
-    ' J85: Ver Orden de Carga del pedido: una línea por silla y la mesa; Imprimir la saca en PDF y, contestando Sí, pone a cero
+    ' Ver Orden de Carga del pedido: una línea por silla y la mesa; Imprimir la saca en PDF y, contestando Sí, pone a cero
     ' las últimas devoluciones y cierra.
     <Fact>
     Public Sub VerEImprimirLaOrdenDeCarga()

@@ -92,7 +92,7 @@ Public Class HostsTests
             "</Controls></Item1></Bands></XtraReportsLayoutSerializer>"
     End Function
 
-    ' J93 (Facturación > Enviar Documentos por Email - PDF - Impresión): la factura marcada sale por la impresora del usuario
+    ' Facturación > Enviar Documentos por Email - PDF - Impresión: la factura marcada sale por la impresora del usuario
     ' (la cola PDF de CUPS, que deja un PDF en ~/PDF) y por correo con su PDF adjunto, y queda como enviada.
     <Fact>
     Public Sub DocumentosSeImprimenEnPdfYSeEnvianPorCorreo()
@@ -158,7 +158,7 @@ Public Class HostsTests
         Ajuste("ServidorFTPActualizaciones", "127.0.0.1:" & Arrancar("/usr/bin/python3", sGuion & " {0} " & Path.Combine(sCarpeta, "ftp")))
     End Sub
 
-    ' J3 (Buscar Actualizaciones) y J4 (Novedades): confirmada la búsqueda, frmDescargarActu baja del FTP la actualización y
+    ' Buscar Actualizaciones y Novedades: confirmada la búsqueda, frmDescargarActu baja del FTP la actualización y
     ' sus novedades a C:\Temp (bajo Mono, en la carpeta actual) y deja la ventana principal lista para enseñarlas; Novedades
     ' las abre (el .docx, con su texto) en el procesador de textos desde la carpeta del usuario, que en esta máquina es la misma.
     <Fact>
@@ -192,7 +192,7 @@ Public Class HostsTests
         End Try
     End Sub
 
-    ' J3 con la ventana principal a la vista y el gestor de ventanas de iniciar.sh (openbox): pulsado Buscar Actualizaciones en la
+    ' Con la ventana principal a la vista y el gestor de ventanas de iniciar.sh (openbox): pulsado Buscar Actualizaciones en la
     ' barra de estado, la pregunta desactiva la ventana principal (como en Windows) y, confirmada la búsqueda, al cerrarse la
     ' descarga la ventana principal vuelve a activarse y enseña el panel de la actualización con su botón ACTUALIZAR y las
     ' novedades bajadas (C:\Temp\NovedadesGP4.docx).
@@ -237,7 +237,7 @@ Public Class HostsTests
         End Try
     End Sub
 
-    ' J181 (IA): sin clave de OpenAI en la configuración general no se abre; con ella, la pregunta va al servicio y su
+    ' IA: sin clave de OpenAI en la configuración general no se abre; con ella, la pregunta va al servicio y su
     ' respuesta sale en la ventana.
     <Fact>
     Public Sub AsistenteIAContestaConLaClaveDeLaEmpresa()
@@ -274,7 +274,7 @@ Public Class HostsTests
         Assert.Contains(sPregunta, sRespuesta)
     End Sub
 
-    ' J173 (Google): el usuario con Google Calendar y Drive (como en la base que se entrega) se conecta con el inicio de sesión
+    ' Google: el usuario con Google Calendar y Drive (como en la base que se entrega) se conecta con el inicio de sesión
     ' guardado; el evento del CRM se escribe en el calendario de su etapa con su id en CRM_Eventos, y el presupuesto ya subido
     ' de un evento se vuelve a subir en PDF a la carpeta de Drive del evento.
     <Fact>
@@ -349,7 +349,7 @@ Public Class HostsTests
         Assert.Contains("Cantidad: 40 SILLA TIFFANY", File.ReadAllText(Path.Combine(sCalendarios, "BODAS", "events", sIdNuevo & ".json")))
     End Sub
 
-    ' J117/J173: al cambiar de etapa en la ficha de alta del evento (Guardar), su entrada pasa del calendario de la etapa
+    ' Al cambiar de etapa en la ficha de alta del evento (Guardar), su entrada pasa del calendario de la etapa
     ' anterior al de la nueva; al borrarlo en el selector (Supr), desaparece.
     <Fact>
     Public Sub EventoCambiaDeCalendarioConLaEtapaYSeBorraDeGoogle()
@@ -418,7 +418,7 @@ Public Class HostsTests
         End Try
     End Sub
 
-    ' J91 (factura de venta, pestaña VeriFactu, con la clave de la empresa): Enviar manda la factura al servicio, que la
+    ' factura de venta, pestaña VeriFactu, con la clave de la empresa: Enviar manda la factura al servicio, que la
     ' guarda; enviada otra vez, su estado es Correcta y no se manda de nuevo.
     <Fact>
     Public Sub FacturaSeRegistraEnVeriFactuUnaVez()
@@ -470,7 +470,7 @@ Public Class HostsTests
         End Try
     End Sub
 
-    ' J182 (Utilidades > Mailing): los clientes marcados reciben un correo (el primero como destinatario, los demás en copia
+    ' Utilidades > Mailing: los clientes marcados reciben un correo (el primero como destinatario, los demás en copia
     ' oculta) con el archivo adjunto; la dirección no válida se lista y no se envía.
     <Fact>
     Public Sub MailingLlegaALosClientesMarcadosConSuAdjunto()

@@ -117,7 +117,7 @@ Public Class InformesTests
         Application.DoEvents()
     End Sub
 
-    ' J164: ventas por cliente y mes del año elegido (Base - Portes - Dto. PP), con el año 0 cambiado por el actual.
+    ' Ventas por cliente y mes del año elegido (Base - Portes - Dto. PP), con el año 0 cambiado por el actual.
     <Fact>
     Public Sub EstadisticaDeVentasPorClienteYMes()
         Dim f = programa.Funciones
@@ -141,7 +141,7 @@ Public Class InformesTests
         Assert.True(CType(Ctl(frm, "grdCliProView"), DevExpress.XtraGrid.Views.Grid.GridView).RowCount >= 2)
     End Sub
 
-    ' J169: "Informes y Listados" de la ficha de clientes: se elige el informe que se entrega en el grupo y su PDF sale con los clientes.
+    ' "Informes y Listados" de la ficha de clientes: se elige el informe que se entrega en el grupo y su PDF sale con los clientes.
     <Fact>
     Public Sub InformeDeClientesSaleEnPdf()
         Dim f = programa.Funciones
@@ -172,7 +172,7 @@ Public Class InformesTests
         frm.Close()
     End Sub
 
-    ' J170: calendario de hojas de ruta de un mes (frmMain.CalOper): una fila por hoja con sus operarios; Filtrar con Freelance deja solo esos.
+    ' Calendario de hojas de ruta de un mes (frmMain.CalOper): una fila por hoja con sus operarios; Filtrar con Freelance deja solo esos.
     <Fact>
     Public Sub CalendarioHojasDeRutaPorMesYFreelance()
         Dim f = programa.Funciones
@@ -196,7 +196,7 @@ Public Class InformesTests
         Assert.Contains("LUIS", CStr(dt.Rows(0)("Name6")))
         frm.Close()
     End Sub
-    ' J170: una hoja sin evento (sin cliente ni lugar) se enseña, y la misma hoja en dos días da una fila por día.
+    ' Una hoja sin evento (sin cliente ni lugar) se enseña, y la misma hoja en dos días da una fila por día.
     <Fact>
     Public Sub CalendarioHojasDeRutaSinEventoYEnDosDias()
         Dim f = programa.Funciones
@@ -209,7 +209,7 @@ Public Class InformesTests
         Assert.Equal("", dt.Rows(1)("Name1"))
         frm.Close()
     End Sub
-    ' J166: facturación por años de los clientes: una fila por cliente con su importe de cada año elegido y el total;
+    ' Facturación por años de los clientes: una fila por cliente con su importe de cada año elegido y el total;
     ' un año inicial anterior a 2010 (el primero que tiene columna) vuelve a 2010.
     <Fact>
     Public Sub FacturacionPorAñosDeClientes()
@@ -232,7 +232,7 @@ Public Class InformesTests
         Assert.True(vista.Columns("n" & nAño).Visible AndAlso Not vista.Columns("n" & (nAño - 2)).Visible)
     End Sub
 
-    ' J177: incidencias de los usuarios entre dos fechas (Filtrar); una fecha inicial posterior a la final se avisa.
+    ' Incidencias de los usuarios entre dos fechas (Filtrar); una fecha inicial posterior a la final se avisa.
     <Fact>
     Public Sub IncidenciasDeUsuariosEntreFechas()
         Dim objCambios = ProgramaPrueba.ObjetoGlobal("objControlcambios")
@@ -261,7 +261,7 @@ Public Class InformesTests
         Assert.Equal(nFilasHoy + 1, nFilasSemanas)
     End Sub
 
-    ' J178: avisos pendientes de los próximos días (seguro, revisión e ITV de vehículos, revisión de artículos y de operarios);
+    ' Avisos pendientes de los próximos días (seguro, revisión e ITV de vehículos, revisión de artículos y de operarios);
     ' 0 días se toma como 30.
     <Fact>
     Public Sub AvisosPendientesDeVehiculosArticulosYOperarios()
@@ -288,7 +288,7 @@ Public Class InformesTests
         Assert.Equal(30, CInt(Ctl(frm, "txtDias").EditValue))
     End Sub
 
-    ' J180: una tarea nueva para dos usuarios (sin texto no se envía); la propia sale en Mis Tareas y Suprimir la marca como realizada.
+    ' Una tarea nueva para dos usuarios (sin texto no se envía); la propia sale en Mis Tareas y Suprimir la marca como realizada.
     <Fact>
     Public Sub TareaNuevaParaUsuariosYRealizada()
         programa.Funciones.EjecutarSqlParam("INSERT INTO ConfiguracionUsuarios (numIdUsuario, strUsuario, strClave) VALUES (9601, 'ZOE', '1')")
@@ -324,7 +324,7 @@ Public Class InformesTests
         Assert.Equal(1, nRealizadas)
     End Sub
 
-    ' J180 con el ratón y el teclado: en Mis Tareas, un clic en el texto de una tarea (abre su editor), Escape y Suprimir la
+    ' Con el ratón y el teclado: en Mis Tareas, un clic en el texto de una tarea (abre su editor), Escape y Suprimir la
     ' marcan como realizada.
     <Fact>
     Public Sub SuprimirTrasEscapeMarcaLaTareaRealizada()
@@ -357,7 +357,7 @@ Public Class InformesTests
         Assert.True(CBool(Filas("SELECT bolRealizada FROM TareasUsuarios WHERE numID=9602").Rows(0)(0)))
     End Sub
 
-    ' J180 con el ratón: un clic en el indicador de una tarea la enfoca; Suprimir y Sí marcan esa como realizada, no la enfocada antes.
+    ' Con el ratón: un clic en el indicador de una tarea la enfoca; Suprimir y Sí marcan esa como realizada, no la enfocada antes.
     <Fact>
     Public Sub SuprimirMarcaLaTareaElegidaPorSuIndicador()
         programa.Funciones.EjecutarSqlParam("INSERT INTO TareasUsuarios (numID, fecFecha, strTarea, nIdUsuarioEnvia, strNombreUsuEnvia, nIdUsuarioRecibe, strNombreUsuRecibe, strPrioridad, bolRealizada) VALUES (9603, @p0, 'Llamar al cliente', 1, 'Administrador', 1, 'Administrador', 'Normal', 0), (9604, @p0, 'Preparar montaje', 1, 'Administrador', 1, 'Administrador', 'Normal', 0)", Today)
@@ -377,7 +377,7 @@ Public Class InformesTests
         Assert.Equal({False, True}, Filas("SELECT bolRealizada FROM TareasUsuarios WHERE numID IN (9603, 9604) ORDER BY numID").Rows.Cast(Of DataRow)().Select(Function(r) CBool(r(0))).ToArray())
     End Sub
 
-    ' J183: conversaciones de la ficha de un transportista (botón Conversaciones): sin texto no se guarda; cada nota queda con su usuario.
+    ' Conversaciones de la ficha de un transportista (botón Conversaciones): sin texto no se guarda; cada nota queda con su usuario.
     <Fact>
     Public Sub ConversacionesDeUnaFicha()
         programa.Funciones.EjecutarSqlParam("INSERT INTO Transportistas (numCdTransportista, strNombre) VALUES (9701, 'TRANSPORTES NOTAS')")
@@ -415,7 +415,7 @@ Public Class InformesTests
         Return -1
     End Function
 
-    ' J165: estadística de artículos: Analizar Referencia con Alquilados (sin tipo de documento se avisa) reparte la cantidad de
+    ' Estadística de artículos: Analizar Referencia con Alquilados (sin tipo de documento se avisa) reparte la cantidad de
     ' cada día de alquiler en su mes (5 uds. del 30/1 al 2/2: 10 en enero y 10 en febrero) y suma el importe del año de cada línea.
     <Fact>
     Public Sub EstadisticaDeArticuloPorMesesDeAlquiler()
@@ -443,7 +443,7 @@ Public Class InformesTests
         Assert.Equal({nAño, 10, 12, 0, 22, 130}, {CInt(dt.Rows(0)("numAño")), CInt(dt.Rows(0)("numMes1")), CInt(dt.Rows(0)("numMes2")), CInt(dt.Rows(0)("numMes3")), CInt(dt.Rows(0)("numTotal")), CInt(dt.Rows(0)("numImporteAnual"))})
         Assert.Equal({"AL-1", "AL-2"}, Filas("SELECT DISTINCT strNumeroDoc FROM Analisis_Alquiler_Docs WHERE strReferencia='EST-1' ORDER BY strNumeroDoc").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
     End Sub
-    ' J165, Analizar Seleccionadas: solo las referencias marcadas en la rejilla, cada una con su fila de estadística.
+    ' Analizar Seleccionadas: solo las referencias marcadas en la rejilla, cada una con su fila de estadística.
     <Fact>
     Public Sub EstadisticaDeLasReferenciasMarcadas()
         Dim nAño = Year(Now)
@@ -474,7 +474,7 @@ Public Class InformesTests
         Application.DoEvents()
     End Sub
 
-    ' J176: contrato de un cliente (sin cliente se avisa y se abre su lista), su partida, sus facturas y el total editado en la rejilla
+    ' Contrato de un cliente (sin cliente se avisa y se abre su lista), su partida, sus facturas y el total editado en la rejilla
     ' (base e IVA del 21 % se recalculan).
     <Fact>
     Public Sub ContratoDeClienteConPartidaYFacturas()
@@ -517,7 +517,7 @@ Public Class InformesTests
         tmr.Stop()
         Assert.Single(lstMensajes)
     End Sub
-    ' J176: 'Aceptar Contrato' cabe en su barra (de 123 de ancho; DevExpress no tiene menú de desbordamiento) y el ratón lo pulsa
+    ' 'Aceptar Contrato' cabe en su barra (de 123 de ancho; DevExpress no tiene menú de desbordamiento) y el ratón lo pulsa
     ' allí: el contrato se guarda.
     <Fact>
     Public Sub AceptarContratoEstaEnSuBarraYGuarda()
@@ -535,7 +535,7 @@ Public Class InformesTests
         Usuario(Puntero(tnp, boton.Bounds.X + boton.Width \ 2, boton.Bounds.Y + boton.Height \ 2) & " click 1")
         tmr.Stop()
         Assert.Equal(1, Filas("SELECT numID FROM Contratos WHERE strContrato='LIMPIEZA COLEGIOS'").Rows.Count)
-        programa.Funciones.EjecutarSqlParam("DELETE FROM Contratos WHERE strContrato='LIMPIEZA COLEGIOS'") ' J176 cuenta los contratos
+        programa.Funciones.EjecutarSqlParam("DELETE FROM Contratos WHERE strContrato='LIMPIEZA COLEGIOS'") ' cuenta los contratos
     End Sub
     ' Elige en la lista desplegable la fila con ese valor (el cierre lanza QueryCloseUp).
     Private Shared Sub Elegir(frm As Object, sSlue As String, sVista As String, sCampo As String, vValor As Object)
@@ -547,7 +547,7 @@ Public Class InformesTests
         Application.DoEvents()
     End Sub
 
-    ' J179: control horario: sin coordenadas GPS de la empresa no se abre; el operario elegido ficha con su clave (una clave
+    ' Control horario: sin coordenadas GPS de la empresa no se abre; el operario elegido ficha con su clave (una clave
     ' errónea se avisa) la entrada y después la salida, que guarda las horas del periodo; una entrada de ayer sin salida se
     ' cierra con la salida de hoy.
     <Fact>
@@ -586,7 +586,7 @@ Public Class InformesTests
         Fichar("1234", Today.AddHours(6), "btnSalida")
         Assert.Equal("06:00", CDate(Filas("SELECT sHoraSalida FROM HorarioLaboral WHERE numID=77").Rows(0)(0)).ToString("HH:mm"))
     End Sub
-    ' J171: calendario general del operario del usuario (sin operario vinculado no se abre): Reiniciar cobros pendientes los
+    ' Calendario general del operario del usuario (sin operario vinculado no se abre): Reiniciar cobros pendientes los
     ' pone como citas del día de su vencimiento; una cita nueva (con las fechas al revés se avisa) se guarda, se guarda otra vez
     ' sin que su título crezca y se elimina.
     <Fact>
@@ -646,7 +646,7 @@ Public Class InformesTests
         Assert.Empty(Filas("SELECT numId FROM CalendarioGeneral WHERE sTipoCita='CITAS'").Rows)
         Assert.Contains("La Fecha de Inicio no puede ser mayor que la de Fin", lstMensajes)
     End Sub
-    ' J167: estrategia comercial del año: un grupo nuevo (frmAuxiliar), dos conceptos (sin grupo se avisa) con su margen bruto y
+    ' Estrategia comercial del año: un grupo nuevo (frmAuxiliar), dos conceptos (sin grupo se avisa) con su margen bruto y
     ' facturación, el margen mensual por comercial del equipo, el resumen guardado y el margen de los presupuestos que no lo tienen.
     <Fact>
     Public Sub EstrategiaComercialDelAño()
@@ -704,7 +704,7 @@ Public Class InformesTests
         Dim drBodas = Filas("SELECT numVenta, numTotalVenta FROM EstrategiaComercial WHERE strConcepto='BODAS'").Rows(0)
         Assert.Equal({123456.78, 1234567.8}, {CDbl(drBodas(0)), CDbl(drBodas(1))})
     End Sub
-    ' J167: al abrir la estrategia comercial, el clic en la casilla de grupos despliega los que hay y el doble clic elige uno,
+    ' Al abrir la estrategia comercial, el clic en la casilla de grupos despliega los que hay y el doble clic elige uno,
     ' con el que se guarda el concepto.
     <Fact>
     Public Sub EstrategiaComercialEligeElGrupoConElRaton()
@@ -726,11 +726,11 @@ Public Class InformesTests
         Pulsar(ctlEstr, "cmdOKConcepto")
         tmr.Stop()
         Dim nGrupo = CInt(Filas("SELECT numCdGrupo FROM EstrategiaComercial WHERE strConcepto='COMUNIONES'").Rows(0)(0))
-        programa.Funciones.EjecutarSqlParam("DELETE FROM EstrategiaComercial WHERE strConcepto='COMUNIONES'") ' la estrategia del año (J167) cuenta sus conceptos
+        programa.Funciones.EjecutarSqlParam("DELETE FROM EstrategiaComercial WHERE strConcepto='COMUNIONES'") ' la estrategia del año cuenta sus conceptos
         Assert.Equal(9167, nGrupo)
     End Sub
 
-    ' J168: estrategia financiera (solo con permiso): grupo nuevo (frmAuxiliar), concepto de gasto anual (sin grupo se avisa) y su
+    ' Estrategia financiera (solo con permiso): grupo nuevo (frmAuxiliar), concepto de gasto anual (sin grupo se avisa) y su
     ' mensual, cambio en la rejilla, nota de un mes (clic derecho), tasa y Recalcular con la facturación y el beneficio de un evento.
     <Fact>
     Public Sub EstrategiaFinancieraCierreDeGastos()
@@ -793,7 +793,7 @@ Public Class InformesTests
         frm.Close()
         IO.File.Delete(sPlantilla)
     End Sub
-    ' J168: una factura pendiente con dos vencimientos es una fila con lo que queda de ambos; Recalcular rehace solo las filas del año elegido.
+    ' Una factura pendiente con dos vencimientos es una fila con lo que queda de ambos; Recalcular rehace solo las filas del año elegido.
     <Fact>
     Public Sub EstrategiaFinancieraCuentaCadaFacturaUnaVezYRecalculaSoloSuAño()
         Dim f = programa.Funciones
@@ -844,7 +844,7 @@ Public Class InformesTests
         Return sTexto
     End Function
 
-    ' J175: unir PDFs: dos archivos (el repetido se avisa) en uno, en el orden de la lista, que se cambia con Subir; con
+    ' Unir PDFs: dos archivos (el repetido se avisa) en uno, en el orden de la lista, que se cambia con Subir; con
     ' contraseña (sin ella se avisa) se guarda cifrado donde se elija.
     <Fact>
     Public Sub UnirPdfsEnOrdenYConContraseña()
@@ -894,7 +894,7 @@ Public Class InformesTests
             Environment.CurrentDirectory = sDirAnterior
         End Try
     End Sub
-    ' J175: los botones de arriba de Unir PDFs (de 17 de alto) enseñan su texto; el ratón pulsa 'Seleccionar Archivo PDF' y el PDF
+    ' Los botones de arriba de Unir PDFs (de 17 de alto) enseñan su texto; el ratón pulsa 'Seleccionar Archivo PDF' y el PDF
     ' elegido entra en la lista.
     <Fact>
     Public Sub LosBotonesDeUnirPdfsEnseñanSuTexto()
@@ -928,7 +928,7 @@ Public Class InformesTests
         Application.DoEvents()
     End Sub
 
-    ' J174 con el teclado: lo tecleado en el procesador de textos se guarda (Guardar) como .docx de Office Open XML, que vuelve
+    ' Con el teclado: lo tecleado en el procesador de textos se guarda (Guardar) como .docx de Office Open XML, que vuelve
     ' a abrirse con su texto.
     <Fact>
     Public Sub ProcesadorDeTextosGuardaYAbreUnDocx()
@@ -947,7 +947,7 @@ Public Class InformesTests
         Assert.Equal("CARTA", frmPrincipal.MdiChildren.Last().Controls.OfType(Of Funciones.ctlProcesadorTexto)().Single().RichEditControl1.Text)
     End Sub
 
-    ' J174: herramientas de oficina de la cinta: hoja de cálculo (Guardar Como y Abrir), procesador de textos (Guardar y volver
+    ' Herramientas de oficina de la cinta: hoja de cálculo (Guardar Como y Abrir), procesador de textos (Guardar y volver
     ' a abrir), visor de PDF, visor de correos, organigramas (Añadir) y el almacén de archivos, que los lista todos.
     <Fact>
     Public Sub HerramientasDeOficina()
@@ -1014,7 +1014,7 @@ Public Class InformesTests
         Application.DoEvents()
     End Sub
 
-    ' J184: de una rejilla a su ficha o documento: en la facturación por años, el clic en el importe de un año lista sus facturas;
+    ' De una rejilla a su ficha o documento: en la facturación por años, el clic en el importe de un año lista sus facturas;
     ' el doble clic en el número de factura abre la factura y en el código, la ficha del cliente.
     <Fact>
     Public Sub DobleClicEnRejillaAbreFacturaYFicha()

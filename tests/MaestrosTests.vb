@@ -158,7 +158,7 @@ Public Class MaestrosTests
         Assert.Fail(sTexto & " no se alcanza")
     End Sub
 
-    ' J24: en la ficha de un cliente (vista de registro, la barra en 139x129) Eliminar se alcanza con el ratón y lo borra.
+    ' En la ficha de un cliente (vista de registro, la barra en 139x129) Eliminar se alcanza con el ratón y lo borra.
     <Fact>
     Public Sub ClienteEnSuFichaSeEliminaConElRatonDesdeLaBarra()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
@@ -228,7 +228,7 @@ Public Class MaestrosTests
         FichaCompleta("frmControlVehiculos", "ControlVehiculos", "numId", "strMatricula", "txtMatriculaCV", "1234ABC", "txtMarcaCV", "FORD", "txtModeloCV", "TRANSIT")
     End Sub
 
-    ' J37: en la ficha de operarios (Nuevo con F2) cada casilla lleva en pantalla su rótulo sobre el texto, como el de Nombre.
+    ' En la ficha de operarios (Nuevo con F2) cada casilla lleva en pantalla su rótulo sobre el texto, como el de Nombre.
     <Fact>
     Public Sub LasCasillasDeLaFichaDeOperariosLlevanSuRotulo()
         Dim frm = AbrirFicha("frmOperarios")
@@ -250,7 +250,7 @@ Public Class MaestrosTests
         Assert.True(nTinta > 5, "píxeles de texto en el rótulo: " & nTinta)
     End Sub
 
-    ' J39: en la ficha de un comercial, tras Validar en blanco (cada obligatorio lleva su icono), "5,5" tecleado en % Comisión se
+    ' En la ficha de un comercial, tras Validar en blanco (cada obligatorio lleva su icono), "5,5" tecleado en % Comisión se
     ' ve: el icono de Domicilio, su vecino de la izquierda, queda dentro de Domicilio y no tapa el texto.
     <Fact>
     Public Sub ComisionTecleadaSeVeJuntoAlIconoDelVecino()
@@ -473,7 +473,7 @@ Public Class MaestrosTests
         Assert.Equal("UD", dt.Rows(0)(1))
     End Sub
 
-    ' J26: la condición especial de una subfamilia, buscada y elegida en su lista (Intro) dos veces, se guarda una vez y la
+    ' La condición especial de una subfamilia, buscada y elegida en su lista (Intro) dos veces, se guarda una vez y la
     ' segunda avisa.
     <Fact>
     Public Sub CondicionEspecialPorSubFamiliaSeGuardaUnaVez()
@@ -502,7 +502,7 @@ Public Class MaestrosTests
 End Class
 
 Partial Class MaestrosTests
-    ' J30: Herramientas > Fusionar de la ficha de clientes: sin el cliente a eliminar avisa; con los dos, sus datos pasan al que queda.
+    ' Herramientas > Fusionar de la ficha de clientes: sin el cliente a eliminar avisa; con los dos, sus datos pasan al que queda.
     <Fact>
     Public Sub FusionarClientesPasaSusDatosAlQuePermaneceYBorraElOtro()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
@@ -540,7 +540,7 @@ Partial Class MaestrosTests
         Return Enumerable.Range(0, CInt(vista.RowCount)).First(Function(h) CStr(vista.GetRowCellValue(h, sCampo)) = CStr(vValor))
     End Function
 
-    ' J31: Herramientas > Verificación de los Datos Fiscales: el e-mail cambiado en la rejilla pasa a la ficha y cada cliente marcado con e-mail recibe sus datos.
+    ' Herramientas > Verificación de los Datos Fiscales: el e-mail cambiado en la rejilla pasa a la ficha y cada cliente marcado con e-mail recibe sus datos.
     <Fact>
     Public Sub VerificacionDeDatosFiscalesEnviaSusDatosACadaClienteMarcado()
         MostrarPrincipal()
@@ -569,7 +569,7 @@ Partial Class MaestrosTests
         Assert.Contains("Domicilio: C/ UNO 1", sCuerpo)
     End Sub
 
-    ' J32: botón Auto Facturación de la ficha (visible para la empresa que lo usa): cada cliente marcado con artículos sin facturar recibe su factura.
+    ' Botón Auto Facturación de la ficha (visible para la empresa que lo usa): cada cliente marcado con artículos sin facturar recibe su factura.
     <Fact>
     Public Sub AutoFacturacionCreaUnaFacturaPorClienteConSusArticulos()
         MostrarPrincipal()
@@ -621,7 +621,7 @@ Partial Class MaestrosTests
         Return frm
     End Function
 
-    ' J30 (proveedores): Herramientas > Fusionar de la ficha de proveedores.
+    ' proveedores: Herramientas > Fusionar de la ficha de proveedores.
     <Fact>
     Public Sub FusionarProveedoresPasaSusDocumentosYBorraElOtro()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
@@ -645,7 +645,7 @@ Partial Class MaestrosTests
         Assert.Equal("PROV QUEDA", Filas("SELECT strNomProve FROM FacProveedores WHERE strNumFactura='FP862' AND numCdProvedor=861").Rows(0)(0))
     End Sub
 
-    ' J34: Herramientas > Renumerar (un proveedor) y Eliminar Proveedores de la ficha de proveedores.
+    ' Herramientas > Renumerar (un proveedor) y Eliminar Proveedores de la ficha de proveedores.
     <Fact>
     Public Sub RenumerarUnProveedorYEliminarLosMarcados()
         MostrarPrincipal()
@@ -682,7 +682,7 @@ Partial Class MaestrosTests
         Assert.Equal({872}, Filas("SELECT numIdProve FROM DomRecoProv WHERE numIdProve IN (971, 872, 873)").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))))
     End Sub
 
-    ' J35: marcas del proveedor desde su ficha (sin marca avisa) y el listado de marcas de todos los proveedores (botón Marcas).
+    ' Marcas del proveedor desde su ficha (sin marca avisa) y el listado de marcas de todos los proveedores (botón Marcas).
     <Fact>
     Public Sub MarcasDelProveedorSeAñadenYSeListan()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -709,7 +709,7 @@ Partial Class MaestrosTests
         Assert.Equal({"ACME", "ZETA"}, lstMarcas)
     End Sub
 
-    ' J36: botón de etiquetas del transportista en la ficha del proveedor: sin formato avisa; con el que se entrega, una etiqueta por bulto al informe.
+    ' Botón de etiquetas del transportista en la ficha del proveedor: sin formato avisa; con el que se entrega, una etiqueta por bulto al informe.
     <Fact>
     Public Sub EtiquetasDeTransporteDelProveedorVanAlInforme()
         CrearProveedor(891, "PROV ETIQUETAS")
@@ -743,7 +743,7 @@ Partial Class MaestrosTests
         Assert.Contains("POLIGONO 891", sContenido)
     End Sub
 
-    ' J38: Herramientas > Llamamientos a Operarios: sin formato avisa; con el que se entrega, cada operario marcado queda en Operarios_Llamamientos y recibe su PDF por correo.
+    ' Herramientas > Llamamientos a Operarios: sin formato avisa; con el que se entrega, cada operario marcado queda en Operarios_Llamamientos y recibe su PDF por correo.
     <Fact>
     Public Sub LlamamientosLleganACadaOperarioMarcadoConSuPdf()
         MostrarPrincipal()
@@ -782,7 +782,7 @@ Partial Class MaestrosTests
         Assert.Equal("Llamamiento Operarios", Ctl(frmLla, "slueFormatos").Text)
     End Sub
 
-    ' J38: en Llamamientos, el calendario de Fecha Llamamiento pinta el número de cada día y el día pulsado queda elegido.
+    ' En Llamamientos, el calendario de Fecha Llamamiento pinta el número de cada día y el día pulsado queda elegido.
     <Fact>
     Public Sub FechaDeLlamamientoSeEligeEnSuCalendario()
         MostrarPrincipal()
@@ -813,7 +813,7 @@ Partial Class MaestrosTests
         Assert.Equal(dDia, CDate(vFecha))
     End Sub
 
-    ' J51 (Almacén > Agrupaciones): el formato de etiquetas que se entrega se elige en su desplegable y, con doble clic en el
+    ' Almacén > Agrupaciones: el formato de etiquetas que se entrega se elige en su desplegable y, con doble clic en el
     ' código de cada agrupación, su etiqueta sale en PDF con el código.
     <Fact>
     Public Sub EtiquetasDeDosAgrupacionesSalenConSuCodigo()

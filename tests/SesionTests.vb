@@ -135,7 +135,7 @@ Public Class SesionTests
         Assert.True(bLibre)
     End Sub
 
-    ' J1: con el programa abierto, otra copia arrancada igual pregunta si seguir (Escritorio Remoto); con No (tecla N) se acaba y
+    ' Con el programa abierto, otra copia arrancada igual pregunta si seguir (Escritorio Remoto); con No (tecla N) se acaba y
     ' la primera sigue abierta.
     <Fact>
     Public Sub SegundaCopiaDelProgramaPreguntaYConNoSeAcaba()
@@ -170,7 +170,7 @@ Public Class SesionTests
         Assert.True(CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
     End Sub
 
-    ' J6: con el aviso de copias activado y una copia sin ver, el acceso (frmConexion.Conectar) enseña el aviso; su botón Cerrar
+    ' Con el aviso de copias activado y una copia sin ver, el acceso (frmConexion.Conectar) enseña el aviso; su botón Cerrar
     ' lo da por visto y lo apunta, y en el siguiente acceso ya no hay copia sin ver.
     <Fact>
     Public Sub AvisoDeCopiaSeCierraConSuBotonYNoVuelve()
@@ -186,7 +186,7 @@ Public Class SesionTests
         Assert.Equal(1, programa.Funciones.ConsultarSql("SELECT strDatos FROM Inciden WHERE strTipoDocumento='COPIA SEGURIDAD'").Rows.Count)
     End Sub
 
-    ' J98: tras entrar en una empresa que no es de las dos del histórico, la pestaña Utilidades de la cinta no enseña Histórico Antiguo.
+    ' Tras entrar en una empresa que no es de las dos del histórico, la pestaña Utilidades de la cinta no enseña Histórico Antiguo.
     <Fact>
     Public Sub HistoricoAntiguoNoSeVeEnOtraEmpresaTrasEntrar()
         programa.Funciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET bolConectado=0")
@@ -356,8 +356,8 @@ Public Class SesionTests
         Application.DoEvents()
     End Sub
 
-    ' J13 con el ratón: Skin Negro, pulsado en su menú de la barra de acceso rápido, pone la ventana principal oscura y el texto
-    ' de sus controles claro (el botón ACTUALIZAR de las novedades, J2, se lee sobre su panel); lo que se ve de ella, la zona
+    ' Con el ratón: Skin Negro, pulsado en su menú de la barra de acceso rápido, pone la ventana principal oscura y el texto
+    ' de sus controles claro (el botón ACTUALIZAR de las novedades, se lee sobre su panel); lo que se ve de ella, la zona
     ' donde se abren las pantallas, pasa de claro con Skin Blanco a oscuro con Skin Negro.
     <Fact>
     Public Sub SkinNegroPoneFondoOscuroYTextoClaro()
@@ -385,7 +385,7 @@ Public Class SesionTests
         Assert.True(nZonaBlanco > 0.9 AndAlso nZonaNegro < 0.5, "zona de las pantallas " & nZonaBlanco & " / " & nZonaNegro)
     End Sub
 
-    ' J4 y Cerrar Todas las Ventanas con el ratón: Novedades, en el menú Utilidades de la barra de acceso rápido, abre las
+    ' Novedades y Cerrar Todas las Ventanas con el ratón: Novedades, en el menú Utilidades de la barra de acceso rápido, abre las
     ' novedades en el procesador de textos; Cerrar Todas las Ventanas la cierra con las demás ventanas del programa.
     <Fact>
     Public Sub CerrarTodasLasVentanasCierraLasNovedades()

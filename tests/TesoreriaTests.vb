@@ -36,7 +36,7 @@ Public Class TesoreriaTests
         Return Enumerable.Range(0, CInt(ctlV.GridVtosViewT.RowCount)).Select(Function(i) CStr(ctlV.GridVtosViewT.GetRowCellValue(i, "strNumRecibo"))).ToList()
     End Function
 
-    ' J65: Tesorería > Tipos de IVA: Nuevo, la descripción y los porcentajes con decimales tecleados (5,5 y 0,6) y Validar dan de alta el tipo.
+    ' Tesorería > Tipos de IVA: Nuevo, la descripción y los porcentajes con decimales tecleados (5,5 y 0,6) y Validar dan de alta el tipo.
     <Fact>
     Public Sub TipoDeIvaConDecimalesSeDaDeAlta()
         Dim campo = ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal")
@@ -86,7 +86,7 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
-    ' J151: Tesorería Proveedores (frmMain.btnTesoreriaPro_ItemClick): los vencimientos de proveedores, sin vista de remesas; Pendientes deja los que faltan por pagar.
+    ' Tesorería Proveedores (frmMain.btnTesoreriaPro_ItemClick): los vencimientos de proveedores, sin vista de remesas; Pendientes deja los que faltan por pagar.
     <Fact>
     Public Sub TesoreriaProveedoresMuestraVencimientosPendientes()
         programa.Funciones.EjecutarSqlParam("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (701, 'SONIDO PRO SL')")
@@ -109,7 +109,7 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
-    ' J152: el doble clic en el vencimiento de un proveedor (Tesorería Proveedores) abre Gestión Cajas en la página de cobros y
+    ' El doble clic en el vencimiento de un proveedor (Tesorería Proveedores) abre Gestión Cajas en la página de cobros y
     ' pagos, que oculta las otras; su Aceptar se alcanza con el ratón y lo paga como pago a proveedor.
     <Fact>
     Public Sub VencimientoDeProveedorSePagaEnCajaConDobleClic()
@@ -138,7 +138,7 @@ Public Class TesoreriaTests
         frmT.Close()
     End Sub
 
-    ' J152: Gestión Cajas > Cobros / Pagos > Cobros, doble clic en el vencimiento de un cliente; cobrado por pagaré con su cuenta
+    ' Gestión Cajas > Cobros / Pagos > Cobros, doble clic en el vencimiento de un cliente; cobrado por pagaré con su cuenta
     ' bancaria, Aceptar (pulsado con el ratón) rechaza un D.C. equivocado y acepta el correcto (2100 0418 45 0200051332).
     <Fact>
     Public Sub CobroPorPagareCompruebaLosDigitosDeControl()
@@ -277,7 +277,7 @@ Public Class TesoreriaTests
         Assert.Equal(0, Filas("SELECT ASIEN FROM XDiario WHERE ASIEN>=@p0 AND BOLTRAS=0", nAsiento).Rows.Count)
     End Sub
 
-    ' J162, CONTA PLUS: los apuntes elegidos se escriben en XDiario.dbf (dBASE IV, como lo lee CONTA PLUS) y quedan traspasados.
+    ' CONTA PLUS: los apuntes elegidos se escriben en XDiario.dbf (dBASE IV, como lo lee CONTA PLUS) y quedan traspasados.
     <Fact>
     Public Sub TraspasoContaPlusEscribeXDiarioDbf()
         Dim f = programa.Funciones
@@ -317,7 +317,7 @@ Public Class TesoreriaTests
         Assert.Equal(0, Filas("SELECT ASIEN FROM XDiario WHERE ASIEN=@p0 AND BOLTRAS=0", nAsiento).Rows.Count)
     End Sub
 
-    ' J162, A3 ASESOR: sin el código de empresa A3 de la configuración general no se escribe SUENLACE.DAT.
+    ' A3 ASESOR: sin el código de empresa A3 de la configuración general no se escribe SUENLACE.DAT.
     <Fact>
     Public Sub TraspasoA3SinCodigoDeEmpresaNoEscribe()
         Dim sRuta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "a3-" & Guid.NewGuid().ToString("N"))).FullName
@@ -334,7 +334,7 @@ Public Class TesoreriaTests
         Assert.False(IO.File.Exists(sRuta & "\SUENLACE.DAT"))
     End Sub
 
-    ' J162, A3 ASESOR desde la cinta en la ventana principal maximizada: su botón, el último de la barra de programas de
+    ' A3 ASESOR desde la cinta en la ventana principal maximizada: su botón, el último de la barra de programas de
     ' contabilidad (sin imagen aquí, con su nombre), queda en la barra, en la pantalla, y se pulsa donde está.
     <Fact>
     Public Sub TraspasoA3AlAlcanceEnLaVentanaPrincipal()
@@ -431,7 +431,7 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
-    ' J160: Modelo 347 abierto desde la cinta en la ventana principal maximizada: Ventas y Compras, alineados a la derecha
+    ' Modelo 347 abierto desde la cinta en la ventana principal maximizada: Ventas y Compras, alineados a la derecha
     ' de su barra, quedan en la pantalla y Ventas se pulsa con el ratón.
     <Fact>
     Public Sub Modelo347VentasAlAlcanceEnLaVentanaPrincipal()
@@ -448,7 +448,7 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
-    ' J160: tras Ventas, los botones de Modelo 347 alineados a la derecha quedan en la pantalla en el orden del diseñador
+    ' Tras Ventas, los botones de Modelo 347 alineados a la derecha quedan en la pantalla en el orden del diseñador
     ' (Ventas, Compras y los que Ventas muestra: Imprimir Carta, Enviar E-mail, Convertir a PDF); Convertir a PDF, pulsado
     ' donde está, pregunta por el informe.
     <Fact>
@@ -467,7 +467,7 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
-    ' J152: Gestión Cajas abierta desde la cinta (un documento de la ventana principal): la pestaña Cobros / Pagos, su botón
+    ' Gestión Cajas abierta desde la cinta (un documento de la ventana principal): la pestaña Cobros / Pagos, su botón
     ' Cobros y la rejilla de recibos quedan en la pantalla; Cobros muestra los recibos pendientes.
     <Fact>
     Public Sub GestionCajasCobrosAlAlcanceEnLaVentanaPrincipal()
@@ -498,7 +498,7 @@ Public Class TesoreriaTests
     End Function
 
     ' IVA de caja (frmMain.btnIvaCaja_ItemClick): cobros de caja del periodo con el IVA que contienen; exento a cero; fechas al revés avisan.
-    ' Sin caja elegida y con todas las cajas salen los cobros de las dos cajas (J153).
+    ' Sin caja elegida y con todas las cajas salen los cobros de las dos cajas.
     <Fact>
     Public Sub IvaCajaDeLosCobrosDelPeriodo()
         For Each o In {New Object() {"I-0001", 121.0, 21.0, "General", 9001, 1}, New Object() {"I-0002", 50.0, 0.0, "Exento", 9002, 2}}
@@ -527,7 +527,7 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
-    ' J153: IVA de caja, Proveedores y el botón "Agrupar por Tipo de IVA" (pulsado con el ratón): la fila del pago lleva encima su fila de grupo.
+    ' IVA de caja, Proveedores y el botón "Agrupar por Tipo de IVA" (pulsado con el ratón): la fila del pago lleva encima su fila de grupo.
     <Fact>
     Public Sub IvaCajaAgrupaLosPagosPorTipoDeIva()
         Dim f = programa.Funciones
