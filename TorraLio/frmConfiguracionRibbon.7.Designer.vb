@@ -1,4 +1,0 @@
-Partial Class frmConfiguracionRibbon
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
