@@ -266,7 +266,7 @@ Partial Public Class ctlConfiguracionGeneral
       ' Vinculo looks the key up in strCampoS of strTablaB. An empty result counts as a gap and
       ' anything else as an existing document. There is one Vinculo call per number, so a counter
       ' of 5000 means 5000 lookups.
-      strNumN = objFunciones.Vinculo(strTablaB, strCampoS, strCampoS, strNumN, Funciones.NumTipoDato.Alfanumerico, Funciones.NumTipoDato.Alfanumerico, "")
+      strNumN = objFunciones.Vinculo(strTablaB, strCampoS, strCampoS, strNumN, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
       If strNumN = "" Then
         ' strNumN now holds the lookup result, not the key, so the key is rebuilt here. Both
         ' branches must use the same format as the key above, or the listed numbers will differ

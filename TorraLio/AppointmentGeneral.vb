@@ -152,8 +152,8 @@ Public Class AppointmentGeneral
         nCdOperario = apt.CustomFields("CdOperario")
         Dim sNombre As String
         Dim sApellidos As String
-        sNombre = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", nCdOperario, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
-        sApellidos = objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", nCdOperario, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        sNombre = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", nCdOperario, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        sApellidos = objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", nCdOperario, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
         txtNombre.Text = UCase(sNombre & " " & sApellidos)
         Dim sSufijo As String = " (" & txtNombre.Text & ")"
         If txtTitulo.Text.TrimEnd().EndsWith(sSufijo, StringComparison.OrdinalIgnoreCase) Then
@@ -274,8 +274,8 @@ Public Class AppointmentGeneral
             sConsulta = sConsulta & ",numCdAsistencia=0"
         Else
             If slueAsistencias.EditValue > 0 Then
-                nColor = objFunciones.Vinculo("Asistencias", "nColor", "nCd", slueAsistencias.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
-                nColorF = objFunciones.Vinculo("Asistencias", "nColorF", "nCd", slueAsistencias.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                nColor = objFunciones.Vinculo("Asistencias", "nColor", "nCd", slueAsistencias.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                nColorF = objFunciones.Vinculo("Asistencias", "nColorF", "nCd", slueAsistencias.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
             End If
             sConsulta = sConsulta & ",nColor=" & nColor
             sConsulta = sConsulta & ",nColorF=" & nColorF

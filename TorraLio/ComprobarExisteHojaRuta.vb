@@ -2,8 +2,8 @@ Imports System.Data.SqlClient
 Module ComprobarExisteHojaRuta
     Public Sub ComprobarHojasRuta(nIdEvento As Long, FechaIni As Date, FechaFin As Date, nCdTipoEvento As Integer, nIdEtapa As Integer)
         '>> Tipos de eventos en los que no hay hojas de ruta
-        Dim bNoGenerarHR As Boolean = objFunciones.Vinculo("Eventos", "bNoGenerarHR", "nCdEvento", nCdTipoEvento, Funciones.NumTipoDato.Numero,
-                                                Funciones.NumTipoDato.ALFANUMERICO, "", False, Nothing)
+        Dim bNoGenerarHR As Boolean = objFunciones.Vinculo("Eventos", "bNoGenerarHR", "nCdEvento", nCdTipoEvento, Funciones.NumTipoDato.Numerico,
+                                                Funciones.NumTipoDato.Texto, "", False, Nothing)
         If bNoGenerarHR Then
             '   No hace nada
             Return

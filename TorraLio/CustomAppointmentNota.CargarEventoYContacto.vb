@@ -170,7 +170,7 @@ Partial Public Class CustomAppointmentNota
             objSlueGrid.CargarDomicilioCli(slueViewDomicilio, slueDomiEnvio, objFunciones.QuitarNuloN(rowEvento("nCdCliente")), "DomEnvioClien", "Cliente", "numIdDomEnvio", "numIdCliente")
             slueDomiEnvio.EditValue = objFunciones.QuitarNuloN(rowEvento("numIdDomEnvio"))
             ' The photo comes from the venue record that matches numIdEspacio.
-            picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", rowEvento("numIdEspacio"), Funciones.NumTipoDato.Long, Funciones.NumTipoDato.Image, "", False, Nothing)
+            picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", rowEvento("numIdEspacio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Imagen, "", False, Nothing)
         End If
 
         ' Client and address are locked on saved events. A change has to go through the

@@ -22,17 +22,17 @@ Partial Public Class CustomAppointmentNota
         Dim nBodas As Long
         Dim strCalNI As String
 
-        nIdEtapa = objFunciones.Vinculo("CRM_Eventos", "IdEtapa", "numID", nIdEvento, NumTipoDato._Long, NumTipoDato._String, "", False, Nothing)
+        nIdEtapa = objFunciones.Vinculo("CRM_Eventos", "IdEtapa", "numID", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
         If objConfiguracion.struConfiUsuarios.GoogleCalendario = True Then
-            nBodas = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", nIdEvento, NumTipoDato._Long, NumTipoDato._String, "", False, Nothing)
-            strCalNI = objFunciones.Vinculo("CRM_Eventos", "strIdEventoCalendario", "numID", nIdEvento, NumTipoDato._Long, NumTipoDato._String, "", False, Nothing)
+            nBodas = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+            strCalNI = objFunciones.Vinculo("CRM_Eventos", "strIdEventoCalendario", "numID", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
             If objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = False Then
-                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nIdEtapa, NumTipoDato._Long, NumTipoDato._String, "", False, Nothing)
-                EliminarEventoGoogle(objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nIdEtapa, NumTipoDato._Long, NumTipoDato._String, "", False, Nothing), strCalNI)
+                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nIdEtapa, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+                EliminarEventoGoogle(objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nIdEtapa, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing), strCalNI)
             Else
-                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nBodas, NumTipoDato._Long, NumTipoDato._String, "", False, Nothing)
-                EliminarEventoGoogle(objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nBodas, NumTipoDato._Long, NumTipoDato._String, "", False, Nothing), strCalNI)
+                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nBodas, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+                EliminarEventoGoogle(objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nBodas, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing), strCalNI)
             End If
 
             System.Windows.Forms.Application.DoEvents()
@@ -90,7 +90,7 @@ Partial Public Class CustomAppointmentNota
         If nIdEtapa <> objFunciones.QuitarNuloN(slueGrupos.EditValue) Then
             Dim nombreEtapa As String
 
-            nombreEtapa = objFunciones.Vinculo("CRM", "sNombreEtapa", "IdEtapa", objFunciones.QuitarNuloN(slueGrupos.EditValue), NumTipoDato._Long, NumTipoDato._String, "", False, Nothing)
+            nombreEtapa = objFunciones.Vinculo("CRM", "sNombreEtapa", "IdEtapa", objFunciones.QuitarNuloN(slueGrupos.EditValue), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             If nombreEtapa = objConfiguracion.struConfiGeneral.EtapaAvisoEmail Then
                 If objConfiguracion.struConfiGeneral.EmailCambioEtapa <> "" Then
                     Dim envio As Boolean = objEnviarEmails.EnvioEmails(objConfiguracion.struConfiGeneral.EmailCambioEtapa, "Evento: " & txtNombre.Text, "Este Evento ha sido Cambiado a la Etapa " & objConfiguracion.struConfiGeneral.EtapaAvisoEmail & " por el Usuario " & objFunciones.Usuario, Nothing, Nothing, False, False)
@@ -105,9 +105,9 @@ Partial Public Class CustomAppointmentNota
         objFunciones.ExecuteSql(sSQL, False, Nothing)
         If objConfiguracion.struConfiUsuarios.GoogleCalendario = True Then
             If objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = False Then
-                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", objFunciones.QuitarNuloN(slueGrupos.EditValue), NumTipoDato._Long, NumTipoDato._String, "", False, Nothing)
+                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", objFunciones.QuitarNuloN(slueGrupos.EditValue), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             Else
-                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", slueEvento.EditValue, NumTipoDato._Long, NumTipoDato._String, "", False, Nothing)
+                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", slueEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             End If
             CrearEventoGoogle(nIdEvento)
         End If
@@ -115,7 +115,7 @@ Partial Public Class CustomAppointmentNota
     End Sub
 
     Private Sub slueEspacio_QueryCloseUp(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles slueEspacio.QueryCloseUp
-        picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", slueEspacioView.GetFocusedRowCellValue("numIdEspacio"), NumTipoDato._Long, NumTipoDato._Image, "", False, Nothing)
+        picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", slueEspacioView.GetFocusedRowCellValue("numIdEspacio"), NumTipoDato.Numerico, NumTipoDato.Imagen, "", False, Nothing)
         If IsNothing(picFoto.Image) Then
             picFoto.Image = My.Resources.BLANCO
         End If
@@ -128,7 +128,7 @@ Partial Public Class CustomAppointmentNota
     Private Sub CustomAppointmentForm_Load(Sender As Object, e As EventArgs) Handles MyBase.Load
         objFunciones.InicializaForm(Me, "")
 
-        Dim nBanderaActiva As Boolean = objFunciones.Vinculo("ConfiguracionGeneral", "bNoBodas", "Id", 1, NumTipoDato._Long, NumTipoDato._Boolean, "", False, Nothing)
+        Dim nBanderaActiva As Boolean = objFunciones.Vinculo("ConfiguracionGeneral", "bNoBodas", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
 
         If nBanderaActiva Then
             slueWP.Visible = False
@@ -152,8 +152,8 @@ Partial Public Class CustomAppointmentNota
         If nIdEvento = 0 Then
             dtFechaFin.EditValue = dtFecha.EditValue
             slueUsuario.EditValue = objFunciones.UsuarioNum
-            slueGrupos.EditValue = objFunciones.Vinculo("ConfiguracionGeneral", "nEtapaCalenNotas", "Id", 1, NumTipoDato._Long, NumTipoDato._Long, "", False, Nothing)
-            slueEvento.EditValue = objFunciones.Vinculo("ConfiguracionGeneral", "nEventoCalenNotas", "Id", 1, NumTipoDato._Long, NumTipoDato._Long, "", False, Nothing)
+            slueGrupos.EditValue = objFunciones.Vinculo("ConfiguracionGeneral", "nEtapaCalenNotas", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+            slueEvento.EditValue = objFunciones.Vinculo("ConfiguracionGeneral", "nEventoCalenNotas", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -194,10 +194,10 @@ Partial Public Class CustomAppointmentNota
             Dim strNombre As String
             Dim strLugar As String
 
-            strUsuario = objFunciones.Vinculo("Eventos", "sUsuario", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), NumTipoDato._Long, NumTipoDato._String, "", False, Nothing)
-            nCdUsuario = objFunciones.Vinculo("ConfiguracionUsuarios", "numIdUsuario", "strUsuario", strUsuario, NumTipoDato._String, NumTipoDato._Long, "", False, Nothing)
-            strNombre = objFunciones.Vinculo("Eventos", "sNombre", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), NumTipoDato._Long, NumTipoDato._String, "", False, Nothing)
-            strLugar = objFunciones.Vinculo("Eventos", "sLugar", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), NumTipoDato._Long, NumTipoDato._String, "", False, Nothing)
+            strUsuario = objFunciones.Vinculo("Eventos", "sUsuario", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+            nCdUsuario = objFunciones.Vinculo("ConfiguracionUsuarios", "numIdUsuario", "strUsuario", strUsuario, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+            strNombre = objFunciones.Vinculo("Eventos", "sNombre", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+            strLugar = objFunciones.Vinculo("Eventos", "sLugar", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
             If nCdUsuario <> "" Then slueUsuario.EditValue = nCdUsuario
             If strNombre <> "" Then txtNombre.Text = strNombre

@@ -98,7 +98,7 @@ Partial Public Class CustomAppointmentNota
         Me.slueDomiEnvio.EditValue = objFunciones.QuitarNuloN(apt.CustomFields("IdDomEnvio"))
 
         ' The venue photo is looked up in CRM_Espacios by the venue id.
-        picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", apt.CustomFields("Espacio"), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Imagen, "", False, Nothing)
+        picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", apt.CustomFields("Espacio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Imagen, "", False, Nothing)
 
 
         ' nIdEvento decides whether saving inserts (zero) or updates, both here and in OnOkButton.
@@ -137,7 +137,7 @@ Partial Public Class CustomAppointmentNota
             For Each dr In dt.Rows
                 ' Any invoice whose due-date lookup gives bolPendiente False blocks the change,
                 ' even when the other invoices are still pending.
-                Dim bol As Boolean = objFunciones.Vinculo("VtosClientes", "bolPendiente", "strNumFactura", dr("strNumFactura"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Boleano, "", False, Nothing)
+                Dim bol As Boolean = objFunciones.Vinculo("VtosClientes", "bolPendiente", "strNumFactura", dr("strNumFactura"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
                 If bol = False Then
                     objMsgBoxVoz.Show("No es posible cambiar de cliente en un evento que tiene vencimientos de factura cobrados o remesados. Por favor, anule el cobro correspondiente y vuelva a intentarlo.", False, False, False, "", "")
                     Exit Sub

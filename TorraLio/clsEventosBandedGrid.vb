@@ -86,7 +86,7 @@ Public Class clsEventosBANDEDGRID
                         If imgToolTipCache Is Nothing OrElse sClave <> sClaveToolTipCache Then
                             ' TryCast gives Nothing when the lookup returns anything but an Image,
                             ' which selects the blank fallback below.
-                            Dim imageRes As Image = TryCast(objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", sReferencia, NumTipoDato.TipoCadena, NumTipoDato.TipoImagen), Image)
+                            Dim imageRes As Image = TryCast(objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Imagen), Image)
                             ' The blank fallback is shown at its own size; only a found photo is
                             ' scaled.
                             Dim imageResize As Image = If(imageRes, My.Resources.BLANCO)
@@ -440,10 +440,10 @@ Public Class clsEventosBANDEDGRID
 
 
                                     frmDevolRecibo.lblInfoCli.Text = view.GetFocusedRowCellValue("numCdCliente") & " - " & view.GetFocusedRowCellValue("strNombre")
-                                    frmDevolRecibo.lblCdFormaPago.Text = objFunciones.Vinculo("VtosClientes", "numCdFormaPago", "strNumRecibo", view.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.TipoCadena, NumTipoDato.TipoCadena)
-                                    frmDevolRecibo.lblInfoFormaPago.Text = objFunciones.Vinculo("FormasPago", "strNombre", "numCdFormaPago", frmDevolRecibo.lblCdFormaPago.Text, NumTipoDato.TipoNumerico, NumTipoDato.TipoCadena)
-                                    frmDevolRecibo.lblInfoBanco.Text = objFunciones.Vinculo("BancosClientes", "strNomBan", "numID", view.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.TipoNumerico, NumTipoDato.TipoCadena)
-                                    frmDevolRecibo.lblInfoBanco.Text = frmDevolRecibo.lblInfoBanco.Text & " " & objFunciones.Vinculo("BancosClientes", "strIBAN", "numID", view.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.TipoNumerico, NumTipoDato.TipoCadena)
+                                    frmDevolRecibo.lblCdFormaPago.Text = objFunciones.Vinculo("VtosClientes", "numCdFormaPago", "strNumRecibo", view.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Texto)
+                                    frmDevolRecibo.lblInfoFormaPago.Text = objFunciones.Vinculo("FormasPago", "strNombre", "numCdFormaPago", frmDevolRecibo.lblCdFormaPago.Text, NumTipoDato.Numerico, NumTipoDato.Texto)
+                                    frmDevolRecibo.lblInfoBanco.Text = objFunciones.Vinculo("BancosClientes", "strNomBan", "numID", view.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.Numerico, NumTipoDato.Texto)
+                                    frmDevolRecibo.lblInfoBanco.Text = frmDevolRecibo.lblInfoBanco.Text & " " & objFunciones.Vinculo("BancosClientes", "strIBAN", "numID", view.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.Numerico, NumTipoDato.Texto)
                                     frmDevolRecibo.lblRecibo.Text = view.GetFocusedRowCellValue("strNumRecibo")
                                     frmDevolRecibo.lblCliente.Text = view.GetFocusedRowCellValue("strNombre")
                                     frmDevolRecibo.lblCdCliente.Text = view.GetFocusedRowCellValue("numCdCliente")
@@ -453,13 +453,13 @@ Public Class clsEventosBANDEDGRID
                                     frmDevolRecibo.lblCdCtaBanco.Text = view.GetFocusedRowCellValue("numCdCtaBancariaCli")
                                     ' Keeps the first 10 characters of the looked-up date text,
                                     ' dropping any time part after them.
-                                    frmDevolRecibo.lblFechaFactura.Text = Left(objFunciones.Vinculo("VtosClientes", "fecFechaFactura", "strNumRecibo", view.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.TipoCadena, NumTipoDato.TipoCadena), 10)
+                                    frmDevolRecibo.lblFechaFactura.Text = Left(objFunciones.Vinculo("VtosClientes", "fecFechaFactura", "strNumRecibo", view.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Texto), 10)
                                     frmDevolRecibo.lblFechaVto.Text = view.GetFocusedRowCellValue("fecFechaVto")
                                     frmDevolRecibo.txtImporteVto.Text = view.GetFocusedRowCellValue("numImporteVto")
                                     frmDevolRecibo.lblConcepto.Text = view.GetFocusedRowCellValue("strConcepto")
 
-                                    Dim sCtaContaCliente As String = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", view.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.TipoNumerico, NumTipoDato.TipoCadena)
-                                    Dim sCtaContaRemesa As String = objFunciones.Vinculo("BancosRemesas", "strCtaContaReme", "numID", view.GetFocusedRowCellValue("numCdCtaBancaria"), NumTipoDato.TipoNumerico, NumTipoDato.TipoCadena)
+                                    Dim sCtaContaCliente As String = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", view.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Texto)
+                                    Dim sCtaContaRemesa As String = objFunciones.Vinculo("BancosRemesas", "strCtaContaReme", "numID", view.GetFocusedRowCellValue("numCdCtaBancaria"), NumTipoDato.Numerico, NumTipoDato.Texto)
                                     frmDevolRecibo.lblCtaContableCliente.Text = sCtaContaCliente
                                     frmDevolRecibo.lblCtaContableRemesa.Text = sCtaContaRemesa
 
@@ -493,7 +493,7 @@ Public Class clsEventosBANDEDGRID
 
                         ' Set before CargarDocumento runs and cleared at the end of this handler,
                         ' so the remittance number is held there only for this call.
-                        clsFunciones.sItemBuscarKeyDown = objFunciones.Vinculo("RemesasCli", "strNumRemesa", "strNumRecibo", view.GetRowCellValue(view.FocusedRowHandle, "strNumRecibo"), NumTipoDato.TipoCadena, NumTipoDato.TipoCadena)
+                        clsFunciones.sItemBuscarKeyDown = objFunciones.Vinculo("RemesasCli", "strNumRemesa", "strNumRecibo", view.GetRowCellValue(view.FocusedRowHandle, "strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Texto)
 
                         frmRemesasCli.CargarDocumento()
 

@@ -77,7 +77,7 @@ Public Class clsEventosGRIDVIEW
                     Dim imgToolTip As System.Drawing.Image = Nothing
                     ' The thumbnail is looked up for the row's reference on every tooltip request.
                     ' A result that is not an Image, such as DBNull, means no picture.
-                    Dim objToolTip As Object = objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", sReferencia, NumTipoDato.Cadena, NumTipoDato.Imagen)
+                    Dim objToolTip As Object = objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Imagen)
                     If TypeOf objToolTip Is System.Drawing.Image Then
                         imgToolTip = CType(objToolTip, System.Drawing.Image)
                     End If
@@ -395,15 +395,15 @@ Public Class clsEventosGRIDVIEW
 
                                     frmDevolRecibo.lblCdFormaPago.Text = objFunciones.Vinculo("VtosClientes", "numCdFormaPago",
                                                                                               "strNumRecibo", view.GetFocusedRowCellValue("strNumRecibo"),
-                                                                                              NumTipoDato.Cadena, NumTipoDato.Cadena)
+                                                                                              NumTipoDato.Texto, NumTipoDato.Texto)
                                     frmDevolRecibo.lblInfoFormaPago.Text = objFunciones.Vinculo("FormasPago", "strNombre",
-                                                                                                "numCdFormaPago", frmDevolRecibo.lblCdFormaPago.Text, NumTipoDato.Numerico, NumTipoDato.Cadena)
+                                                                                                "numCdFormaPago", frmDevolRecibo.lblCdFormaPago.Text, NumTipoDato.Numerico, NumTipoDato.Texto)
 
                                     frmDevolRecibo.lblInfoBanco.Text = objFunciones.Vinculo("BancosClientes", "strNomBan",
-                                                                                            "numID", view.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.Numerico, NumTipoDato.Cadena)
+                                                                                            "numID", view.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.Numerico, NumTipoDato.Texto)
                                     frmDevolRecibo.lblInfoBanco.Text = frmDevolRecibo.lblInfoBanco.Text & " " &
                                                                        objFunciones.Vinculo("BancosClientes", "strIBAN",
-                                                                                            "numID", view.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.Numerico, NumTipoDato.Cadena)
+                                                                                            "numID", view.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.Numerico, NumTipoDato.Texto)
 
                                     frmDevolRecibo.lblRecibo.Text = CType(view.GetFocusedRowCellValue("strNumRecibo"), String)
                                     frmDevolRecibo.lblCliente.Text = CType(view.GetFocusedRowCellValue("strNombre"), String)
@@ -414,18 +414,18 @@ Public Class clsEventosGRIDVIEW
                                     frmDevolRecibo.lblCdCtaBanco.Text = view.GetFocusedRowCellValue("numCdCtaBancariaCli")
                                     frmDevolRecibo.lblFechaFactura.Text =
                                         Left(objFunciones.Vinculo("VtosClientes", "fecFechaFactura",
-                                                                  "strNumRecibo", view.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Cadena, NumTipoDato.Cadena), 10)
+                                                                  "strNumRecibo", view.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Texto), 10)
                                     frmDevolRecibo.lblFechaVto.Text = CType(view.GetFocusedRowCellValue("fecFechaVto"), String)
                                     frmDevolRecibo.txtImporteVto.Text = CType(view.GetFocusedRowCellValue("numImporteVto"), String)
                                     frmDevolRecibo.lblConcepto.Text = CType(view.GetFocusedRowCellValue("strConcepto"), String)
 
                                     sCtaContaCli = objFunciones.Vinculo("Clientes", "strCtaContable",
-                                                                        "numCdCliente", view.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Cadena)
+                                                                        "numCdCliente", view.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Texto)
                                     ' The customer account comes from the customer record. The
                                     ' remittance account is looked up from numCdCtaBancaria, not
                                     ' from the customer bank used above.
                                     sCtaContaRemesaDev = objFunciones.Vinculo("BancosRemesas", "strCtaContaReme",
-                                                                           "numID", view.GetFocusedRowCellValue("numCdCtaBancaria"), NumTipoDato.Numerico, NumTipoDato.Cadena)
+                                                                           "numID", view.GetFocusedRowCellValue("numCdCtaBancaria"), NumTipoDato.Numerico, NumTipoDato.Texto)
                                     frmDevolRecibo.lblCtaContableCliente.Text = sCtaContaCli
                                     frmDevolRecibo.lblCtaContableRemesa.Text = sCtaContaRemesaDev
 
@@ -458,7 +458,7 @@ Public Class clsEventosGRIDVIEW
                         ' loaded. Its search box is then filtered to the receipt.
                         clsFunciones.sItemBuscarKeyDown =
                         objFunciones.Vinculo("RemesasCli", "strNumRemesa", "strNumRecibo",
-                                             view.GetRowCellValue(view.FocusedRowHandle, "strNumRecibo"), NumTipoDato.Cadena, NumTipoDato.Cadena)
+                                             view.GetRowCellValue(view.FocusedRowHandle, "strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Texto)
                         frmRemesasCli.CargarDocumento()
                         frmRemesasCli.scBuscar.Text = view.GetRowCellValue(view.FocusedRowHandle, "strNumRecibo")
                     End If

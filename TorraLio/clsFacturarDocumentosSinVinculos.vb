@@ -120,7 +120,7 @@ Public Class clsFacturarDocumentosSinVinculos
         End Select
 
         'Aqui tmb. sacamos el num.de proveedor o cliente que viene
-        nNumCdCliPro = objFunciones.Vinculo(sNomTablaViene, struCmposDocu.sCampoCodCliProDoc, sNombreCampoDocViene, sNumDocEnviado, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+        nNumCdCliPro = objFunciones.Vinculo(sNomTablaViene, struCmposDocu.sCampoCodCliProDoc, sNombreCampoDocViene, sNumDocEnviado, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         'Sacamos la fecha del documento de donde viene
         fFecha = objFunciones.Vinculo(sNomTablaViene, "fecFecha", sNombreCampoDocViene, sNumDocEnviado, NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
 
@@ -169,7 +169,7 @@ Public Class clsFacturarDocumentosSinVinculos
         ' Rental flag of the source header, passed to RecalcularPrecios together with the rental
         ' columns selected below.
         Dim bAlquiler As Boolean
-        bAlquiler = objFunciones.Vinculo(sNomTablaViene, "bolAlquiler", sNombreCampoDocViene, sNumDocEnviado, NumTipoDato.Texto, NumTipoDato.Logico, "", False, Nothing)
+        bAlquiler = objFunciones.Vinculo(sNomTablaViene, "bolAlquiler", sNombreCampoDocViene, sNumDocEnviado, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
 
         'calculamos los precios
         sSql = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, " & struCmposDocu.sNombrePrecio & ", numDto, numCoeficiente, numDiasAlq FROM " & struCmposDocu.sTablaCon & " WHERE " & struCmposDocu.sNombreCampoDoc & "='" & sNFactura & "'"
@@ -207,18 +207,18 @@ Public Class clsFacturarDocumentosSinVinculos
         'Si es de venta, sacamos numcliente
         Select Case sNomTablaViene
             Case "PreClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePre", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePre", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             Case "PedClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePed", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePed", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             Case "AlbClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSerieAlb", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSerieAlb", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
             Case "PreProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePre", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePre", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             Case "PedProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePed", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePed", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             Case "AlbProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSerieAlb", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSerieAlb", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
         End Select
         sCampoNombre = sCampoNombre & "," & struCmposDocu.sIdLineaCon
@@ -273,18 +273,18 @@ Public Class clsFacturarDocumentosSinVinculos
 
         Select Case sNomTablaViene
             Case "PreClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePre", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePre", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             Case "PedClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePed", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePed", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             Case "AlbClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSerieAlb", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSerieAlb", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
             Case "PreProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePre", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePre", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             Case "PedProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePed", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePed", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             Case "AlbProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSerieAlb", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSerieAlb", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
         End Select
 
@@ -315,7 +315,7 @@ Public Class clsFacturarDocumentosSinVinculos
         Select Case sNomTablaViene
             Case "PedClientes", "PedProveedores"
                 Dim bArticulo As Boolean
-                bArticulo = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", (drDoc("strReferencia")), NumTipoDato.Texto, NumTipoDato.Logico, "", False, Nothing)
+                bArticulo = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", (drDoc("strReferencia")), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                 If bArticulo = True Then
                     sCampoNombre = sCampoNombre & ",numDevAlq"
                     sCampoValor = sCampoValor & "," & objFunciones.PuntosXComas(nDevAlquilerPres, False)
@@ -429,7 +429,7 @@ Public Class clsFacturarDocumentosSinVinculos
         Dim bAlquiler As Boolean
         ' Read from the source header once per line, so every line of one document gets the same
         ' value.
-        bAlquiler = objFunciones.Vinculo(sNomTablaViene, "bolAlquiler", sNombreCampoDocViene, sNumDocEnviado, NumTipoDato.Texto, NumTipoDato.Logico, "", False, Nothing)
+        bAlquiler = objFunciones.Vinculo(sNomTablaViene, "bolAlquiler", sNombreCampoDocViene, sNumDocEnviado, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
 
         'Insertamos los datos de alquiler en el caso de que ese sea el tipo de documento.
         If bAlquiler = True Then

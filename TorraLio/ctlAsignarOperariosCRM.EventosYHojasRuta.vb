@@ -44,7 +44,7 @@ Partial Public Class ctlAsignarOperariosCRM
         cboTipo.Text = "Activo"
 
         ' Per-user flag that controls whether pay and allowance columns may be shown.
-        bMostrarPreciosHR = objFunciones.Vinculo("ConfiguracionUsuarios", "bMostrarPreciosHR", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.TextoSinApostrofes, NumTipoDato.Logico)
+        bMostrarPreciosHR = objFunciones.Vinculo("ConfiguracionUsuarios", "bMostrarPreciosHR", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Booleano)
 
         clsColorearRejilla = New clsEventosBANDEDGRID(gridOperariosHRView)
         clsColorearRejilla = New clsEventosBANDEDGRID(grdTipoProfesionView)
@@ -279,10 +279,10 @@ Partial Public Class ctlAsignarOperariosCRM
             sCampos = sCampos & ",sDescriProyecto"
             sValores = sValores & ",'" & "PROYECTO Nº 1" & "'"
             sCampos = sCampos & ",fFechaInicio"
-            FechaIni = objFunciones.Vinculo("CRM_Eventos", "fFechaEvento", "numID", nIdEve, NumTipoDato.TextoSinApostrofes, NumTipoDato.Fecha)
+            FechaIni = objFunciones.Vinculo("CRM_Eventos", "fFechaEvento", "numID", nIdEve, NumTipoDato.Numerico, NumTipoDato.Fecha)
             sValores = sValores & ",'" & Format(FechaIni, "dd/MM/yyyy") & "'"
             sCampos = sCampos & ",fFechaFin"
-            FechaFin = objFunciones.Vinculo("CRM_Eventos", "fFechaEventoFin", "numID", nIdEve, NumTipoDato.TextoSinApostrofes, NumTipoDato.Fecha)
+            FechaFin = objFunciones.Vinculo("CRM_Eventos", "fFechaEventoFin", "numID", nIdEve, NumTipoDato.Numerico, NumTipoDato.Fecha)
             sValores = sValores & ",'" & Format(FechaFin, "dd/MM/yyyy") & "'"
             sSql = "INSERT INTO CRM_Eventos_Info (" & sCampos & ") VALUES (" & sValores & ")"
             objFunciones.ExecuteSql(sSql)
@@ -367,12 +367,12 @@ Partial Public Class ctlAsignarOperariosCRM
                 contProy = 0
                 If Dt2.Rows.Count > 0 Then
                     For Each Dr2 In Dt2.Rows
-                        sNombreEvento = objFunciones.Vinculo("CRM_Eventos_Info", "sDescriProyecto", "numIdEvento", Dr("nIdEvento"), NumTipoDato.TextoSinApostrofes, NumTipoDato.Texto, " AND CRM_Eventos_Info.numIdProyecto=" & Dr2("numIdProyecto"))
+                        sNombreEvento = objFunciones.Vinculo("CRM_Eventos_Info", "sDescriProyecto", "numIdEvento", Dr("nIdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto, " AND CRM_Eventos_Info.numIdProyecto=" & Dr2("numIdProyecto"))
 
                         If sNombreEvento = "" Then
                             ' The client name becomes the event text of the new project record.
                             NuevoProyecto(Dr("nIdEvento"), Dr("strNombreCliente"))
-                            sNombreEvento = objFunciones.Vinculo("CRM_Eventos_Info", "sDescriProyecto", "numIdEvento", Dr("nIdEvento"), NumTipoDato.TextoSinApostrofes, NumTipoDato.Texto, " AND CRM_Eventos_Info.numIdProyecto=" & Dr2("numIdProyecto"))
+                            sNombreEvento = objFunciones.Vinculo("CRM_Eventos_Info", "sDescriProyecto", "numIdEvento", Dr("nIdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto, " AND CRM_Eventos_Info.numIdProyecto=" & Dr2("numIdProyecto"))
 
                         End If
 

@@ -166,7 +166,7 @@ Partial Public Class ctlAsignarOperariosCRM
         If e.Column.FieldName = "numImporteDia" Then
             ' Continuing does not clear bolPagado on the expense row, so the new amount keeps
             ' counting as paid.
-            Dim bPAgado As Boolean = objFunciones.Vinculo("CRM_GastosEvento", "bolPagado", "numIdHROperario", nId, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+            Dim bPAgado As Boolean = objFunciones.Vinculo("CRM_GastosEvento", "bolPagado", "numIdHROperario", nId, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
             Dim resultado As MsgBoxResult
             If bPAgado = True Then
                 resultado = objMsgBoxVoz.Show("El pago de este evento ya ha sido realizado. NOTA: Si continúa, el nuevo importe será marcado como PAGADO. ¿Desea continuar?", False, True, False, "", "")
@@ -180,7 +180,7 @@ Partial Public Class ctlAsignarOperariosCRM
 
         If e.Column.FieldName = "numDietas" Then
             ' Same check as above, but against the separate paid flag for allowances.
-            Dim bPAgado As Boolean = objFunciones.Vinculo("CRM_GastosEvento", "bolPagadoDietas", "numIdHROperario", nId, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+            Dim bPAgado As Boolean = objFunciones.Vinculo("CRM_GastosEvento", "bolPagadoDietas", "numIdHROperario", nId, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
             Dim resultado As MsgBoxResult
             If bPAgado = True Then
                 resultado = objMsgBoxVoz.Show("El pago de las dietas de este evento ya ha sido realizado. NOTA: Si continúa, el nuevo importe será marcado como PAGADO. ¿Desea continuar?", False, True, False, "", "")
@@ -207,10 +207,10 @@ Partial Public Class ctlAsignarOperariosCRM
                 objFunciones.ExecuteSql(strSQL, False, Nothing)
             Case System.Type.GetType("System.Single"), System.Type.GetType("System.Decimal"), System.Type.GetType("System.Int32")
                 If e.Column.FieldName = "numCdOperario" And e.Value > 0 Then
-                    strNomOperario = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    strNomOperario = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
                     ' Ahora añadimos el apellido
-                    strNomOperario += " " & objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    strNomOperario += " " & objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
                     strSQL = "UPDATE CRM_HojasRuta_Operarios SET strNomOperario ='" & Replace(strNomOperario, "'", "''") & "' WHERE numId=" & nId
                     objFunciones.ExecuteSql(strSQL, False, Nothing)
@@ -234,7 +234,7 @@ Partial Public Class ctlAsignarOperariosCRM
                     strValores += "," & e.Value
 
                     strCampos += ",strConcepto"
-                    strCdTecnico = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", gridOperariosHRView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                    strCdTecnico = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", gridOperariosHRView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                     strValores += ",'" & Replace(strCdTecnico, "'", "''") & "'"
 
                     strCampos += ",strNotas"
@@ -301,7 +301,7 @@ Partial Public Class ctlAsignarOperariosCRM
 
         If e.Column.FieldName = "numCdCalidad" Then
             ' The expense concept follows the description of the newly chosen category code.
-            Dim strCdTecnico As String = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", gridOperariosHRView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            Dim strCdTecnico As String = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", gridOperariosHRView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             strSQL = "UPDATE CRM_GastosEvento SET strConcepto='" & Replace(strCdTecnico, "'", "''") & "' WHERE numIdHROperario=" & nId
             objFunciones.ExecuteSql(strSQL, False, Nothing)
             EscribirTecnicosGrid()

@@ -110,8 +110,8 @@ Public Class ctlCalenOperCRM
         ' An Id of 0 is treated as a new appointment, and the dialog is prefilled with the current
         ' worker's name in upper case.
         If numId = 0 Then
-            sNombre = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", nCdOperario, CType(0, NumTipoDato), CType(1, NumTipoDato), "", False, Nothing)
-            sApellidos = objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", nCdOperario, CType(0, NumTipoDato), CType(1, NumTipoDato), "", False, Nothing)
+            sNombre = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", nCdOperario, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+            sApellidos = objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", nCdOperario, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
 
             frmNewEdit.txtNombre.Text = UCase(sNombre & " " & sApellidos)
@@ -119,7 +119,7 @@ Public Class ctlCalenOperCRM
         End If
 
         ' The admin flag is read for every appointment, new or existing.
-        Dim bMarcaAdmin As Boolean = objFunciones.Vinculo("Operarios", "bAdminAppMovil", "numcodigo", nCdOperario, CType(0, NumTipoDato), CType(3, NumTipoDato), "", False, Nothing)
+        Dim bMarcaAdmin As Boolean = objFunciones.Vinculo("Operarios", "bAdminAppMovil", "numcodigo", nCdOperario, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
 
         frmNewEdit.bAdmin = bMarcaAdmin
         objSlueGrid.CargarAsistenciasCustom(frmNewEdit.slueAsistenciasView, frmNewEdit.slueAsistencias)

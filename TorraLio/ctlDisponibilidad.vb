@@ -20,7 +20,7 @@ Public Class ctlDisponibilidad
         sFechaFin = Format(sFechaFin, "dd/MM/yyyy")
         dtDispo.Clear()
         Me.lblInfoCanti.Text = ""
-        Me.lblRef.Text = UCase(sRef & " " & objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sRef, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena))
+        Me.lblRef.Text = UCase(sRef & " " & objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto))
         Me.sReferencia = sRef
         ' The label only shows quantities above zero. The same nCanti is still used in every day's
         ' figure below.

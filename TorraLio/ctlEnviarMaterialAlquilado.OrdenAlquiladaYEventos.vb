@@ -146,9 +146,9 @@ Partial Public Class ctlEnviarMaterialAlquilado
         Dim sIdEtapa As String
         sIdEtapa = view.GetRowCellValue(e.RowHandle, "IdEtapa")
         ' Runs for every row painted, and each colour is a separate lookup by IdEtapa.
-        iColor1 = objFunciones.Vinculo("CRM", "nColor1", "IdEtapa", sIdEtapa, Funciones.NumTipoDato.tInt, Funciones.NumTipoDato.tString, "", False, Nothing)
-        iColor2 = objFunciones.Vinculo("CRM", "nColor2", "IdEtapa", sIdEtapa, Funciones.NumTipoDato.tInt, Funciones.NumTipoDato.tString, "", False, Nothing)
-        iColorText = objFunciones.Vinculo("CRM", "nColorTexto", "IdEtapa", sIdEtapa, Funciones.NumTipoDato.tInt, Funciones.NumTipoDato.tString, "", False, Nothing)
+        iColor1 = objFunciones.Vinculo("CRM", "nColor1", "IdEtapa", sIdEtapa, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+        iColor2 = objFunciones.Vinculo("CRM", "nColor2", "IdEtapa", sIdEtapa, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+        iColorText = objFunciones.Vinculo("CRM", "nColorTexto", "IdEtapa", sIdEtapa, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         ' FromArgb reads the stored integer as packed ARGB, so its alpha byte must be set; a
         ' stored 0 paints fully transparent.
         e.Appearance.BackColor = System.Drawing.Color.FromArgb((iColor1))

@@ -42,7 +42,7 @@ Partial Public Class ctlEstrategiaComercial
 
         ' The name is read from the focused row and is used only in the grid caption. The focused
         ' row also supplies the numCdRepre used in the query below.
-        sNombre = objFunciones.Vinculo("Representantes", "strNombre", "numCdRepresentante", grdRepresView.GetRowCellValue(grdRepresView.FocusedRowHandle, "numCdRepre"), NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+        sNombre = objFunciones.Vinculo("Representantes", "strNombre", "numCdRepresentante", grdRepresView.GetRowCellValue(grdRepresView.FocusedRowHandle, "numCdRepre"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
         For X As Integer = 1 To 12
             If e.Column.FieldName = "numFact" & X Or e.Column.FieldName = "numMargen" & X Then

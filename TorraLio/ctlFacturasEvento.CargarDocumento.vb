@@ -68,7 +68,7 @@ Partial Public Class ctlFacturasEvento
 
                 ' The event colour is stored as a packed ARGB integer. A value of 0 gives a fully
                 ' transparent label.
-                Dim ColorTipoEvento As Integer = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueEvento.EditValue, Funciones.NumTipoDato.Entero, Funciones.NumTipoDato.Entero, "", False, Nothing)
+                Dim ColorTipoEvento As Integer = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 lblColorTipoEvento.BackColor = Color.FromArgb(ColorTipoEvento)
 
                 dtFecha.EditValue = objFunciones.QuitarNuloFecha(.Item("fecFecha"))

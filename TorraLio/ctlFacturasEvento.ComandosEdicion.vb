@@ -195,7 +195,7 @@ Partial Public Class ctlFacturasEvento
         Select Case cboRegiIva.Text
             Case "General"
                 If Not chkMonoIva.Checked Then
-                    iTipoIVA = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Cadena)
+                    iTipoIVA = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto)
                 Else
                     iTipoIVA = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico)
                 End If
@@ -203,9 +203,9 @@ Partial Public Class ctlFacturasEvento
 
             Case "Recargo"
                 If Not chkMonoIva.Checked Then
-                    iTipoIVA = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Cadena, NumTipoDato.Numerico)
+                    iTipoIVA = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico)
                 Else
-                    iTipoIVA = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Cadena, NumTipoDato.Numerico)
+                    iTipoIVA = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Texto, NumTipoDato.Numerico)
                 End If
                 nIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", iTipoIVA, NumTipoDato.Numerico)
                 nReq = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", iTipoIVA, NumTipoDato.Numerico)

@@ -19,7 +19,7 @@ Partial Public Class ctlFacturasEvento
 
         ' Starts from the article's bolCompraVenta flag. It is forced to True below whenever the
         ' invoice line carries serial numbers.
-        bBorrarAlb = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", Me.gridDetallesView.GetRowCellValue(nRow, "strReferencia"), NumTipoDato.Cadena, NumTipoDato.Booleano)
+        bBorrarAlb = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", Me.gridDetallesView.GetRowCellValue(nRow, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano)
 
         'Comprobamos si los articulos eliminados tienen albaranes asociados
         'Hay que borrar los albaranes lote indicados en el detalle
@@ -31,7 +31,7 @@ Partial Public Class ctlFacturasEvento
 
         ' strNumSeries holds the line's serial numbers separated by "#". For example, "A1#A2"
         ' re-creates two barcode records.
-        sAlbaran = objFunciones.Vinculo("ConFacClientes", "strNumSeries", "nIdConFaccliente", Me.gridDetallesView.GetRowCellValue(nRow, "nIdConFacCliente"), NumTipoDato.Numerico, NumTipoDato.Cadena)
+        sAlbaran = objFunciones.Vinculo("ConFacClientes", "strNumSeries", "nIdConFaccliente", Me.gridDetallesView.GetRowCellValue(nRow, "nIdConFacCliente"), NumTipoDato.Numerico, NumTipoDato.Texto)
 
         If sAlbaran <> "" Then
             bBorrarAlb = True
@@ -173,8 +173,8 @@ Partial Public Class ctlFacturasEvento
             nEans = rowArticulos("nEans")
         End If
 
-        sFamilia = objFunciones.Vinculo("Articulos", "strCodFamilia", "strReferencia", sRef, NumTipoDato.Cadena, NumTipoDato.Cadena)
-        sSubfamilia = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", sRef, NumTipoDato.Cadena, NumTipoDato.Cadena)
+        sFamilia = objFunciones.Vinculo("Articulos", "strCodFamilia", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Texto)
+        sSubfamilia = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Texto)
 
         'Ahora creamos los que faltan
         sCampos = "numID"
@@ -186,7 +186,7 @@ Partial Public Class ctlFacturasEvento
         sValores = sValores & ",'" & Replace(sRef, "'", "''") & "'"
         'sDescripcion
         sCampos = sCampos & ",strDescripcion"
-        Dim sDes As String = objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sRef, NumTipoDato.Cadena, NumTipoDato.Cadena)
+        Dim sDes As String = objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Texto)
         sValores = sValores & ",'" & objFunciones.CaracterNoValido(sDes) & "'"
         'sNumSerie()
         sCampos = sCampos & ",strNumSerie"
@@ -231,7 +231,7 @@ Partial Public Class ctlFacturasEvento
         sValores = sValores & ",'" & Format(dtFecha.EditValue, "dd/MM/yyyy") & "'"
 
         'añadido bolConfirCantLaser
-        bConfirmarCantidad = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", sRef, NumTipoDato.Cadena, NumTipoDato.Booleano)
+        bConfirmarCantidad = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Booleano)
         ' The column is only included for flagged articles. Otherwise the table's own default
         ' applies.
         If bConfirmarCantidad Then
@@ -377,10 +377,10 @@ Partial Public Class ctlFacturasEvento
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que Tengan Albarán")
 
                                     Dim dtFecha As Date
-                                    dtFecha = objFunciones.Vinculo("FacClientes", "fecFechaSolicitud", "strNumFactura", txtNumeroDoc, NumTipoDato.Cadena, NumTipoDato.Fecha)
+                                    dtFecha = objFunciones.Vinculo("FacClientes", "fecFechaSolicitud", "strNumFactura", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Fecha)
                                     Me.dtFechaInicio.EditValue = dtFecha
                                     Dim dtFechaDev As Date
-                                    dtFechaDev = objFunciones.Vinculo("FacClientes", "fecFechaEntrega", "strNumFactura", txtNumeroDoc, NumTipoDato.Cadena, NumTipoDato.Fecha)
+                                    dtFechaDev = objFunciones.Vinculo("FacClientes", "fecFechaEntrega", "strNumFactura", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Fecha)
                                     Me.dtFechaDevol.EditValue = dtFechaDev
 
                                     Exit Sub
@@ -442,7 +442,7 @@ Partial Public Class ctlFacturasEvento
 
         ' With no event selected, sFormato is left unassigned and is passed as Nothing.
         If slueEvento.Text <> "" Then
-            sFormato = objFunciones.Vinculo("Eventos", "strFormatoFactu", "nCdEvento", slueEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Cadena)
+            sFormato = objFunciones.Vinculo("Eventos", "strFormatoFactu", "nCdEvento", slueEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto)
         End If
 
         objInformes.VistaPrevia("FacClientes", txtNumeroDoc, txtCodigo.EditValue, "strNumFactura", Me.chkAlquiler.Checked, sFormato)

@@ -21,7 +21,7 @@ Partial Public Class ctlFacturasEvento
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            CtlResumenIva1.txtPorRecargoFin.EditValue = objFunciones.Vinculo("FacClientes", "numPorRecFin", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.CadenaTexto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+            CtlResumenIva1.txtPorRecargoFin.EditValue = objFunciones.Vinculo("FacClientes", "numPorRecFin", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -29,7 +29,7 @@ Partial Public Class ctlFacturasEvento
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            CtlResumenIva1.txtPorRetencion.EditValue = objFunciones.Vinculo("FacClientes", "numPorRetencion", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.CadenaTexto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+            CtlResumenIva1.txtPorRetencion.EditValue = objFunciones.Vinculo("FacClientes", "numPorRetencion", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -145,7 +145,7 @@ Partial Public Class ctlFacturasEvento
             CalcularIva()
             CalcularPreciosEspeciales()
         Else
-            cboRegiIva.Text = objFunciones.Vinculo("FacClientes", "strRegiIva", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.CadenaTexto, Funciones.NumTipoDato.CadenaTexto, "", False, Nothing)
+            cboRegiIva.Text = objFunciones.Vinculo("FacClientes", "strRegiIva", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
             objMsgBoxVoz.Show("Para Cambiar el Régimen de IVA No Puede estar en MODO Consultas", False, False, False, "", "")
         End If
     End Sub
@@ -154,7 +154,7 @@ Partial Public Class ctlFacturasEvento
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtImpDtoComercial.EditValue = objFunciones.Vinculo("FacClientes", "numDescuentoPP", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.CadenaTexto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+            txtImpDtoComercial.EditValue = objFunciones.Vinculo("FacClientes", "numDescuentoPP", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -162,7 +162,7 @@ Partial Public Class ctlFacturasEvento
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtPorDtoComerial.EditValue = objFunciones.Vinculo("FacClientes", "numPorDtoPP", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.CadenaTexto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+            txtPorDtoComerial.EditValue = objFunciones.Vinculo("FacClientes", "numPorDtoPP", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -170,7 +170,7 @@ Partial Public Class ctlFacturasEvento
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtPortes.EditValue = objFunciones.Vinculo("FacClientes", "numPortes", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.CadenaTexto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+            txtPortes.EditValue = objFunciones.Vinculo("FacClientes", "numPortes", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -187,7 +187,7 @@ Partial Public Class ctlFacturasEvento
     ''' cleared.
     ''' </summary>
     Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTarifa.Click
-        Dim strArt As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.CadenaTexto, Funciones.NumTipoDato.CadenaTexto, "", False, Nothing)
+        Dim strArt As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
         If strArt <> "" Then
             InformacionRef(txtReferencia.Text, False)
         Else

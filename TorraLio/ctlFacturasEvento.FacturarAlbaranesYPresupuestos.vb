@@ -174,7 +174,7 @@ Partial Public Class ctlFacturasEvento
 
     Private Sub nbInfo_ElementClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbInfo.ElementClick
         'Visualizamos el último Número
-        objMsgBoxVoz.Show("Ultimo Número de la Serie " & slueSerie.Text & "  " & objFunciones.Vinculo("Contadores", slueSerie.Text, "NomTabla", "FACTURAVENTAS" & CInt(txtAño.EditValue), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing), False, False, False, "", "")
+        objMsgBoxVoz.Show("Ultimo Número de la Serie " & slueSerie.Text & "  " & objFunciones.Vinculo("Contadores", slueSerie.Text, "NomTabla", "FACTURAVENTAS" & CInt(txtAño.EditValue), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing), False, False, False, "", "")
     End Sub
 
     Private Async Sub btnEnviarVeriFactu_Click(sender As Object, e As EventArgs) Handles btnEnviarVeriFactu.Click

@@ -87,8 +87,8 @@ Partial Public Class ctlFacturasEvento
             ' Detail lines of a batch skip customer discounts. They keep the tariff price and the
             ' discount left by BorrarDatos.
             If Not bEsDetalleLote Then
-                Dim strFamilia As String = objFunciones.Vinculo("Articulos", "strCodFamilia", "strReferencia", sRef, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "", False, Nothing)
-                Dim strSubFamilia As String = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", sRef, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "", False, Nothing)
+                Dim strFamilia As String = objFunciones.Vinculo("Articulos", "strCodFamilia", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                Dim strSubFamilia As String = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 objFunciones.ControlDescuentosClientes(Me, lblInfoDtos, sRef, txtPorDto, txtPrecio,
                                                          strFamilia, strSubFamilia, txtCodigo.EditValue,
                                                          True, "Cliente", "Clientes", "numCdCliente", False)
@@ -101,7 +101,7 @@ Partial Public Class ctlFacturasEvento
             ' The stored thumbnail takes priority. The file path in the article record is only
             ' tried when there is none.
             Dim imgAnterior As Image = picImage.Image
-            picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Binario, "", False, Nothing)
+            picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Imagen, "", False, Nothing)
             If imgAnterior IsNot Nothing AndAlso imgAnterior IsNot picImage.Image Then imgAnterior.Dispose()
 
             If picImage.Image Is Nothing Then
@@ -114,7 +114,7 @@ Partial Public Class ctlFacturasEvento
                         ' The file image is moved into ArticulosImagen only when the article has
                         ' no row there yet. Its path is then cleared, so later loads use the
                         ' stored thumbnail.
-                        Dim sRefImg As String = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "", False, Nothing)
+                        Dim sRefImg As String = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
                         If sRefImg = "" Then
                             objFunciones.ExecuteSql("INSERT INTO ArticulosImagen (strReferencia) VALUES ('" & Replace(txtReferencia.Text, "'", "''") & "')", False, Nothing)
                             objFunciones.ExecuteSql("UPDATE Articulos SET strRutaImagen='' WHERE strReferencia='" & Replace(txtReferencia.Text, "'", "''") & "'", False, Nothing)
@@ -169,7 +169,7 @@ Partial Public Class ctlFacturasEvento
 
             btnOK.Visible = True
             cmdCancelAlta.Visible = True
-            Dim bolNoAplicarCoef As Boolean = objFunciones.Vinculo("Clientes", "bolSinCoef", "numCdCliente", txtCodigo.EditValue, Funciones.NumTipoDato.Entero, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+            Dim bolNoAplicarCoef As Boolean = objFunciones.Vinculo("Clientes", "bolSinCoef", "numCdCliente", txtCodigo.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
             ' The customer's no-coefficient flag is checked after the rental block. It therefore
             ' overrides any coefficient set there, including the day-based one.
             If bolNoAplicarCoef = True Then slueCoeficientes.EditValue = 1

@@ -35,7 +35,7 @@ Partial Public Class ctlFacturasEvento
         Call InicializaValoresForm()
         ' Read once per initialisation, so a change to this user setting takes effect only after
         ' InicializaCtl runs again.
-        bIntrRefPosicion = objFunciones.Vinculo("ConfiguracionUsuarios", "bIntrRefPosicion", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Entero, Funciones.NumTipoDato.Logico, "", False, Nothing)
+        bIntrRefPosicion = objFunciones.Vinculo("ConfiguracionUsuarios", "bIntrRefPosicion", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
         TabArticulos.PageVisible = False
 
         SeleccionMultiple = New Funciones.clsSeleccionMultipleGrid(gridDetallesView)
@@ -71,7 +71,7 @@ Partial Public Class ctlFacturasEvento
 
         txtDiasAlq.EditValue = 1
 
-        memApiVeriFactu = objFunciones.Vinculo("ConfiguracionGeneral", "memApiVeriFactu", "Id", 1, Funciones.NumTipoDato.Entero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        memApiVeriFactu = objFunciones.Vinculo("ConfiguracionGeneral", "memApiVeriFactu", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
         ' The VeriFactu tab shows only when general configuration row 1 has a non-empty
         ' memApiVeriFactu.
         If memApiVeriFactu = "" Then

@@ -34,7 +34,7 @@ Partial Public Class ctlFacturasEvento
         objSlueGrid.CargarCliPro(slueViewNombre, slueNombre, "Clientes", "numCdCliente", False) 'le cargo nombre con su codigo
         ' The new name is read from the customer record by code and then copied into every invoice
         ' of that customer.
-        sNom = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Integer, NumTipoDato.Texto, "", False, Nothing) 'obtengo el nuevo nombre
+        sNom = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing) 'obtengo el nuevo nombre
 
         ' Single quotes in the name are doubled so a name containing an apostrophe still forms
         ' valid SQL text.
@@ -82,23 +82,23 @@ Partial Public Class ctlFacturasEvento
                 If chkMonoIva.Checked = False Then 'DESmarcado para 1 solo Iva
                     ' Reference "." is the same one the inserted line gets, so the line takes that
                     ' article's VAT type.
-                    nCoe = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Integer, "", False, Nothing)
+                    nCoe = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Else
                     ' With single VAT checked, the customer's VAT type applies to the line instead
                     ' of the article's.
-                    nCoe = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Integer, NumTipoDato.Integer, "", False, Nothing)
+                    nCoe = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 End If
                 'obtengo los % de iva
-                nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCoe, NumTipoDato.Integer, NumTipoDato.Integer, "", False, Nothing)
+                nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCoe, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Recargo"
                 If chkMonoIva.Checked = False Then 'DESmarcado para 1 solo Iva
-                    nCoe = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Integer, "", False, Nothing)
+                    nCoe = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nCoe = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Texto, NumTipoDato.Integer, "", False, Nothing)
+                    nCoe = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 End If
                 'obtengo los % de iva
-                nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCoe, NumTipoDato.Integer, NumTipoDato.Integer, "", False, Nothing)
-                nPorRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCoe, NumTipoDato.Integer, NumTipoDato.Integer, "", False, Nothing)
+                nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCoe, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                nPorRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCoe, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Exento"
                 nPorIva = 0
                 nPorRe = 0
@@ -176,21 +176,21 @@ Partial Public Class ctlFacturasEvento
                 Case "General"
                     'obtengo el tipo de IVA
                     If chkMonoIva.Checked = False Then 'DESmarcado para 1 solo Iva
-                        nCoe = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Integer, "", False, Nothing)
+                        nCoe = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                     Else
-                        nCoe = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Integer, NumTipoDato.Integer, "", False, Nothing)
+                        nCoe = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                     End If
                     'obtengo los % de iva
-                    nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCoe, NumTipoDato.Integer, NumTipoDato.Integer, "", False, Nothing)
+                    nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCoe, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 Case "Recargo"
                     If chkMonoIva.Checked = False Then 'DESmarcado para 1 solo Iva
-                        nCoe = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Integer, "", False, Nothing)
+                        nCoe = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                     Else
-                        nCoe = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Texto, NumTipoDato.Integer, "", False, Nothing)
+                        nCoe = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                     End If
                     'obtengo los % de iva
-                    nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCoe, NumTipoDato.Integer, NumTipoDato.Integer, "", False, Nothing)
-                    nPorRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCoe, NumTipoDato.Integer, NumTipoDato.Integer, "", False, Nothing)
+                    nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCoe, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                    nPorRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCoe, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 Case "Exento"
                     nPorIva = 0
                     nPorRe = 0

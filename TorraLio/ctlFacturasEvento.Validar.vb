@@ -84,9 +84,9 @@ Partial Public Class ctlFacturasEvento
                 ' the invoice already marked as uploaded and the event to have a folder ID.
                 If Me.txtIdEvento.EditValue <> 0 Then
                     If objConfiguracion.struConfiUsuarios.bGoogleDrive = True Then
-                        Dim bExisteDrive As Boolean = objFunciones.Vinculo("FacClientes", "bSubidoDrive", "strNumFactura", Me.txtNumeroDoc, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Booleano, "", False)
+                        Dim bExisteDrive As Boolean = objFunciones.Vinculo("FacClientes", "bSubidoDrive", "strNumFactura", Me.txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False)
                         If bExisteDrive = True Then
-                            Dim sRutaEvento As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", Me.txtIdEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Cadena, "", False)
+                            Dim sRutaEvento As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", Me.txtIdEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False)
                             If Not objFunciones.QuitarNulo(sRutaEvento) = "" Then
                                 ActualizarDocumentoGoogleDrive(Me.txtIdEvento.EditValue, Me.txtNumeroDoc, sRutaEvento, Me.txtCodigo.EditValue, "Factura Cliente", "FacClientes")
                             End If
@@ -134,9 +134,9 @@ Partial Public Class ctlFacturasEvento
                     ' bSubidoDrive is read.
                     If Me.txtIdEvento.EditValue <> 0 Then
                         If objConfiguracion.struConfiUsuarios.bGoogleDrive = True Then
-                            Dim bExisteDrive As Boolean = objFunciones.Vinculo("FacClientes", "bSubidoDrive", "strNumFactura", Me.txtNumeroDoc, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Booleano, "", False)
+                            Dim bExisteDrive As Boolean = objFunciones.Vinculo("FacClientes", "bSubidoDrive", "strNumFactura", Me.txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False)
                             If bExisteDrive = True Then
-                                Dim sRutaEvento As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", Me.txtIdEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Cadena, "", False)
+                                Dim sRutaEvento As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", Me.txtIdEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False)
                                 If Not objFunciones.QuitarNulo(sRutaEvento) = "" Then
                                     ActualizarDocumentoGoogleDrive(Me.txtIdEvento.EditValue, Me.txtNumeroDoc, sRutaEvento, Me.txtCodigo.EditValue, "Factura Cliente", "FacClientes")
                                 End If

@@ -84,7 +84,7 @@ Partial Public Class ctlFacturasEvento
 
         ' When the payment method is flagged not to generate due dates, neither the due dates nor
         ' the accounting entry are created.
-        strNoGeneraVto = objFunciones.Vinculo("FormasPago", "bolNoGenVto", "numCdFormaPago", slueFormaPago.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+        strNoGeneraVto = objFunciones.Vinculo("FormasPago", "bolNoGenVto", "numCdFormaPago", slueFormaPago.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
         If strNoGeneraVto = False Then
             ' The month code is read as the first two characters, so an empty combo becomes

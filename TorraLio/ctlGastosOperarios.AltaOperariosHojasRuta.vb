@@ -33,7 +33,7 @@ Partial Public Class ctlGastosOperarios
             If dr1.Rows.Count > 0 Then
                 Dim dR2 As DataRow
                 dR2 = dr1.Rows(0)
-                sEvento = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", dR2("numIdEvento"), Funciones.NumTipoDato.ConvierteAEntero, Funciones.NumTipoDato.ConvierteATexto, "", False, Nothing)
+                sEvento = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", dR2("numIdEvento"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 Dim x As MsgBoxResult = objMsgBoxVoz.Show(drOperario("sOperario") & vbCrLf & vbCrLf & " Trabaja ese día en el Evento: " & vbCrLf & vbCrLf & sEvento & vbCrLf & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
                 If x = MsgBoxResult.No Then
                     Return False
@@ -47,7 +47,7 @@ Partial Public Class ctlGastosOperarios
                 Dim sAsistencia As String
                 dR2 = dr1.Rows(0)
                 If dR2("numCdAsistencia") <> 0 Then
-                    sAsistencia = objFunciones.Vinculo("Asistencias", "sNombre", "nCd", dR2("numCdAsistencia"), Funciones.NumTipoDato.ConvierteAEntero, Funciones.NumTipoDato.ConvierteATexto, "", False, Nothing)
+                    sAsistencia = objFunciones.Vinculo("Asistencias", "sNombre", "nCd", dR2("numCdAsistencia"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                     Dim x As MsgBoxResult = objMsgBoxVoz.Show("El Operario " & drOperario("sOperario") & " está Ocupado este Día por:" & vbCrLf & vbCrLf & sAsistencia & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
                     If x = MsgBoxResult.No Then
                         Return False
@@ -239,8 +239,8 @@ Partial Public Class ctlGastosOperarios
             strDatos = strDatos & ",'" & "PROYECTO Nº " & dR.Rows.Count + 1 & "'"
 
             Dim fFechaEvento, fFechaEventoFin As Date
-            fFechaEvento = objFunciones.Vinculo("CRM_Eventos", "fFechaEvento", "numID", nIdEvento, Funciones.NumTipoDato.ConvierteAEntero, Funciones.NumTipoDato.ConvierteAFecha, "", False, Nothing)
-            fFechaEventoFin = objFunciones.Vinculo("CRM_Eventos", "fFechaEventoFin", "numID", nIdEvento, Funciones.NumTipoDato.ConvierteAEntero, Funciones.NumTipoDato.ConvierteAFecha, "", False, Nothing)
+            fFechaEvento = objFunciones.Vinculo("CRM_Eventos", "fFechaEvento", "numID", nIdEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Fecha, "", False, Nothing)
+            fFechaEventoFin = objFunciones.Vinculo("CRM_Eventos", "fFechaEventoFin", "numID", nIdEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Fecha, "", False, Nothing)
 
             strCampos = strCampos & ",fFechaInicio"
             strDatos = strDatos & ",'" & Format(fFechaEvento, "dd/MM/yyyy") & "'"
@@ -664,7 +664,7 @@ Partial Public Class ctlGastosOperarios
                 ' The route sheet number and work-day flag are looked up per selected date of this
                 ' event.
                 Dim sNumHR As String = objFunciones.Vinculo("CRM_HojasRuta", "strNumHojaRuta", "nIdEvento", nIdEvento, , , " And fecDiaEvento='" & grdDiasEventoView.GetRowCellValue(c, "fecDiaEvento") & "'")
-                Dim bDiaTrabajo As Boolean = objFunciones.Vinculo("CRM_HojasRuta", "bDiaTrabajo", "nIdEvento", nIdEvento, , Funciones.NumTipoDato.Boolean, " AND fecDiaEvento='" & grdDiasEventoView.GetRowCellValue(c, "fecDiaEvento") & "'")
+                Dim bDiaTrabajo As Boolean = objFunciones.Vinculo("CRM_HojasRuta", "bDiaTrabajo", "nIdEvento", nIdEvento, , Funciones.NumTipoDato.Booleano, " AND fecDiaEvento='" & grdDiasEventoView.GetRowCellValue(c, "fecDiaEvento") & "'")
                 ' bAgregado holds the result of the last call made in the loop.
                 bAgregado = AgregarTecnicoHojaRuta(slueOperarios.EditValue, slueTecnicos.EditValue, slueTecnicos.Text, sNumHR, sNombreEvento, bDiaTrabajo, grdDiasEventoView.GetRowCellValue(c, "fecDiaEvento"))
             End If

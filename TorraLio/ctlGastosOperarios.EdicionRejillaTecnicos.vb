@@ -36,7 +36,7 @@ Partial Public Class ctlGastosOperarios
             Dim bHasPagado As Boolean
 
 
-            bHasPagado = objFunciones.Vinculo("CRM_GastosEvento", "bolPagado", "numIdHROperario", nId, Funciones.NumTipoDato.numero, Funciones.NumTipoDato.booleano, "", False, Nothing)
+            bHasPagado = objFunciones.Vinculo("CRM_GastosEvento", "bolPagado", "numIdHROperario", nId, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
             If bHasPagado Then
                 Dim dr As MsgBoxResult
                 dr = objMsgBoxVoz.Show("El pago de este evento ya ha sido realizado. NOTA: Si continúa, el nuevo importe será marcado como PAGADO. ¿Desea continuar?", False, True, False, "", "")
@@ -53,7 +53,7 @@ Partial Public Class ctlGastosOperarios
             Dim bHasPagado As Boolean
 
 
-            bHasPagado = objFunciones.Vinculo("CRM_GastosEvento", "bolPagadoDietas", "numIdHROperario", nId, Funciones.NumTipoDato.numero, Funciones.NumTipoDato.booleano, "", False, Nothing)
+            bHasPagado = objFunciones.Vinculo("CRM_GastosEvento", "bolPagadoDietas", "numIdHROperario", nId, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
             If bHasPagado Then
                 Dim dr As MsgBoxResult
                 dr = objMsgBoxVoz.Show("El pago de las dietas de este evento ya ha sido realizado. NOTA: Si continúa, el nuevo importe será marcado como PAGADO. ¿Desea continuar?", False, True, False, "", "")
@@ -85,8 +85,8 @@ Partial Public Class ctlGastosOperarios
             Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Int32")
                 If e.Column.FieldName = "numCdOperario" And objFunciones.QuitarNuloN(e.Value) > 0 Then
                     Dim sNomOperaro As String
-                    sNomOperaro = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.cadena, Funciones.NumTipoDato.numero, "", False, Nothing)
-                    sNomOperaro = sNomOperaro & " " & objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.cadena, Funciones.NumTipoDato.numero, "", False, Nothing)
+                    sNomOperaro = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                    sNomOperaro = sNomOperaro & " " & objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
                     sql = "UPDATE CRM_HojasRuta_Operarios SET strNomOperario ='" & objFunciones.CaracterNoValido(sNomOperaro) & "' WHERE numId=" & nId
                     objFunciones.ExecuteSql(sql, False, Nothing)
@@ -121,7 +121,7 @@ Partial Public Class ctlGastosOperarios
 
                     sCampos = sCampos & ",strConcepto"
                     Dim sCategoria As String 'Se pone igual q el tecnico. Esto se desglosa en excel con varios datos
-                    sCategoria = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", GridTecnicoslView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.numero, Funciones.NumTipoDato.cadena, "", False, Nothing)
+                    sCategoria = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", GridTecnicoslView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                     sValores = sValores & ",'" & objFunciones.CaracterNoValido(sCategoria) & "'"
 
                     sCampos = sCampos & ",strNotas"
@@ -235,7 +235,7 @@ Partial Public Class ctlGastosOperarios
 
         If e.Column.FieldName = "numCdCalidad" Then
             Dim sCategoria As String
-            sCategoria = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", GridTecnicoslView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.numero, Funciones.NumTipoDato.cadena, "", False, Nothing)
+            sCategoria = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", GridTecnicoslView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
             sql = "UPDATE CRM_GastosEvento SET strConcepto='" & objFunciones.CaracterNoValido(sCategoria) & "' WHERE numIdHROperario=" & nId
             objFunciones.ExecuteSql(sql, False, Nothing)

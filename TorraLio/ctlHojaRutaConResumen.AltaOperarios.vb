@@ -69,8 +69,8 @@ Partial Class ctlHojaRutaConResumen
     Private Sub txtCodPos_LostFocus(sender As Object, e As EventArgs) Handles txtCodPos.LostFocus
         If txtCodPos.Text = "" Then Exit Sub
 
-        txtPoblacion.Text = objFunciones.Vinculo("CodPos", "strPoblaci", "strCodigo", txtCodPos.Text, NumTipoDato.No_Numerico, NumTipoDato.No_Numerico, "", False, Nothing)
-        txtProvincia.Text = objFunciones.Vinculo("Codpos", "strProvinc", "strCodigo", txtCodPos.Text, NumTipoDato.No_Numerico, NumTipoDato.No_Numerico, "", False, Nothing)
+        txtPoblacion.Text = objFunciones.Vinculo("CodPos", "strPoblaci", "strCodigo", txtCodPos.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
+        txtProvincia.Text = objFunciones.Vinculo("Codpos", "strProvinc", "strCodigo", txtCodPos.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
     End Sub
 
@@ -120,7 +120,7 @@ Partial Class ctlHojaRutaConResumen
             dt1 = objFunciones.LlenarDataTable(sSql, False, Nothing)
             If dt1.Rows.Count > 0 Then
                 Dim dtrOperario = dt1.Rows(0)
-                Dim sEvento As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", dtrOperario("numIdEvento"), NumTipoDato.Numerico, NumTipoDato.No_Numerico, "", False, Nothing)
+                Dim sEvento As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", dtrOperario("numIdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
                 Dim rdo As MsgBoxResult = objMsgBoxVoz.Show(slueOperarios.Text & vbCrLf & vbCrLf & " Trabaja ese día en el Evento: " & vbCrLf & vbCrLf & sEvento & vbCrLf & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
                 If rdo = MsgBoxResult.No Then
                     Exit Sub
@@ -133,7 +133,7 @@ Partial Class ctlHojaRutaConResumen
             If dt1.Rows.Count > 0 Then
                 Dim dtrocupado = dt1.Rows(0)
                 If dtrocupado("numCdAsistencia") <> 0 Then
-                    Dim sEvento As String = objFunciones.Vinculo("Asistencias", "sNombre", "nCd", dtrocupado("numCdAsistencia"), NumTipoDato.Numerico, NumTipoDato.No_Numerico, "", False, Nothing)
+                    Dim sEvento As String = objFunciones.Vinculo("Asistencias", "sNombre", "nCd", dtrocupado("numCdAsistencia"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
                     Dim rdo As MsgBoxResult = objMsgBoxVoz.Show(slueOperarios.Text & " está Ocupado este Día por:" & vbCrLf & vbCrLf & sEvento & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
                     If rdo = MsgBoxResult.No Then
                         Exit Sub

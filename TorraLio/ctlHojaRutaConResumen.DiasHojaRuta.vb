@@ -125,7 +125,7 @@ Partial Public Class ctlHojaRutaConResumen
     Public Sub InicializaControl()
         '--PRECIOS
         '-Busco en la configuración del Usuario si se deben mostrar los precios
-        bMostrarPreciosHR = objFunciones.Vinculo("ConfiguracionUsuarios", "bMostrarPreciosHR", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Entero, Funciones.NumTipoDato.Logico, "", False, Nothing)
+        bMostrarPreciosHR = objFunciones.Vinculo("ConfiguracionUsuarios", "bMostrarPreciosHR", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
         '- Cargo los operarios en la SLUE
         objSlueGrid.CargarOperarios(slueViewOperarios, slueOperarios, 0, "")

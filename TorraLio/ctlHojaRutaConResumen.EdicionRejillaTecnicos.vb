@@ -40,8 +40,8 @@ Partial Public Class ctlHojaRutaConResumen
 
         If e.Column.FieldName = "numImporteDia" Then
             Dim bPagado As Boolean
-            bPagado = objFunciones.Vinculo("CRM_GastosEvento", "bolPagado", "numIdHROperario", numCodigo, Funciones.NumTipoDato.Numero,
-                                            Funciones.NumTipoDato.Boleano, "", False, Nothing)
+            bPagado = objFunciones.Vinculo("CRM_GastosEvento", "bolPagado", "numIdHROperario", numCodigo, Funciones.NumTipoDato.Numerico,
+                                            Funciones.NumTipoDato.Booleano, "", False, Nothing)
             If bPagado Then
                 Dim res As MsgBoxResult
                 res = objMsgBoxVoz.Show("El Pago de este Evento ya ha sido REALIZADO" & vbCrLf & "NOTA:" & vbCrLf &
@@ -57,8 +57,8 @@ Partial Public Class ctlHojaRutaConResumen
 
         If e.Column.FieldName = "numDietas" Then
             Dim bPagado As Boolean
-            bPagado = objFunciones.Vinculo("CRM_GastosEvento", "bolPagadoDietas", "numIdHROperario", numCodigo, Funciones.NumTipoDato.Numero,
-                                            Funciones.NumTipoDato.Boleano, "", False, Nothing)
+            bPagado = objFunciones.Vinculo("CRM_GastosEvento", "bolPagadoDietas", "numIdHROperario", numCodigo, Funciones.NumTipoDato.Numerico,
+                                            Funciones.NumTipoDato.Booleano, "", False, Nothing)
             If bPagado Then
                 Dim res As MsgBoxResult
                 res = objMsgBoxVoz.Show("El Pago de las dietas de este Evento ya ha sido REALIZADO" & vbCrLf & "NOTA:" & vbCrLf &
@@ -84,8 +84,8 @@ Partial Public Class ctlHojaRutaConResumen
 
             Case Is = Type.GetType("System.Single"), Is = Type.GetType("System.Decimal"), Is = Type.GetType("System.Int32")
                 If e.Column.FieldName = "numCdOperario" AndAlso e.Value > 0 Then
-                    Dim sNombreOper As String = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
-                    sNombreOper = sNombreOper & " " & objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    Dim sNombreOper As String = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                    sNombreOper = sNombreOper & " " & objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
                     sSql = "UPDATE CRM_HojasRuta_Operarios SET strNomOperario ='" & Replace(sNombreOper, "'", "''") & "' WHERE numId=" & numCodigo
                     objFunciones.ExecuteSql(sSql, False, Nothing)
@@ -112,7 +112,7 @@ Partial Public Class ctlHojaRutaConResumen
 
                     Dim sDescTec As String
                     sCadenaCampos = sCadenaCampos & ",strConcepto"
-                    sDescTec = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", GridTecnicoslView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                    sDescTec = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", GridTecnicoslView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                     sCadenaValores = sCadenaValores & ",'" & Replace(sDescTec, "'", "''") & "'"
                     sCadenaCampos = sCadenaCampos & ",strNotas"
                     sCadenaValores = sCadenaValores & ",''"
@@ -216,7 +216,7 @@ Partial Public Class ctlHojaRutaConResumen
 
         If e.Column.FieldName = "numCdCalidad" Then
             Dim sDescTec As String
-            sDescTec = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", GridTecnicoslView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            sDescTec = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", GridTecnicoslView.GetRowCellValue(e.RowHandle, "numCdCalidad"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
             sSql = "UPDATE CRM_GastosEvento SET strConcepto='" & Replace(sDescTec, "'", "''") & "' WHERE numIdHROperario=" & numCodigo
             objFunciones.ExecuteSql(sSql, False, Nothing)

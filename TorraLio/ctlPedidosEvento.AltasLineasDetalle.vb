@@ -40,18 +40,18 @@ Partial Public Class ctlPedidosEvento
         ' With chkMonoIva the VAT type comes from the customer. Otherwise it comes from the
         ' article.
         If chkMonoIva.Checked = False Then
-            nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, NumTipoDato.varchar, NumTipoDato.numeric, "", False, Nothing)
+            nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         Else
-            nTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.numeric, NumTipoDato.numeric, "", False, Nothing)
+            nTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
         End If
         ' Any other regime text leaves both rates at their default of 0.
         Select Case cboRegiIva.Text
             Case "General"
-                nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, NumTipoDato.numeric, NumTipoDato.numeric, "", False, Nothing)
+                nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 nTpcRe = 0
             Case "Recargo"
-                nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, NumTipoDato.numeric, NumTipoDato.numeric, "", False, Nothing)
-                nTpcRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva, NumTipoDato.numeric, NumTipoDato.numeric, "", False, Nothing)
+                nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                nTpcRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Exento"
                 nTpcIva = 0
                 nTpcRe = 0
@@ -79,7 +79,7 @@ Partial Public Class ctlPedidosEvento
         strInto = strInto & ",strReferencia"
         strValues = strValues & ",'" & TextoSql(txtReferencia.Text) & "'"
         strInto = strInto & ",strRefFabricante"
-        strRefFabricante = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, NumTipoDato.varchar, NumTipoDato.varchar, "", False, Nothing)
+        strRefFabricante = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         strValues = strValues & ",'" & TextoSql(objFunciones.QuitarNulo(strRefFabricante)) & "'"
         strInto = strInto & ",strDescripcion"
         strValues = strValues & ",'" & objFunciones.CaracterNoValido(txtDescripcion.Text) & "'"
@@ -103,10 +103,10 @@ Partial Public Class ctlPedidosEvento
         'Antes de refrescar el grid propiedad readonly del campo
         If chkGastosGenerales.Checked Then
             strInto = strInto & ",numPorDtoGasto1"
-            Dim nDtoCliente1 As Single = objFunciones.Vinculo("Clientes", "numGastosGen1", "numCdCliente", txtCodigo.EditValue, NumTipoDato.numeric, NumTipoDato.numeric, "", False, Nothing)
+            Dim nDtoCliente1 As Single = objFunciones.Vinculo("Clientes", "numGastosGen1", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             strValues = strValues & "," & objFunciones.PuntosXComas(nDtoCliente1, False)
             '2do Dto.
-            Dim nDtoCliente2 As Single = objFunciones.Vinculo("Clientes", "numGastosGen2", "numCdCliente", txtCodigo.EditValue, NumTipoDato.numeric, NumTipoDato.numeric, "", False, Nothing)
+            Dim nDtoCliente2 As Single = objFunciones.Vinculo("Clientes", "numGastosGen2", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             strInto = strInto & ",numPorDtoGasto2"
             strValues = strValues & "," & objFunciones.PuntosXComas(nDtoCliente2, False)
         End If
@@ -126,7 +126,7 @@ Partial Public Class ctlPedidosEvento
         strValues = strValues & "," & objFunciones.PuntosXComas(txtCantidad.EditValue * txtPrecio.EditValue, False)
         Dim nPrecioNeto As Single = objFunciones.RestaTantoporCiento(txtPrecio.EditValue, txtPorDto.EditValue)
         nPrecioNeto = objFunciones.Redondear(nPrecioNeto, 2)
-        Dim nPrecioCoste As Single = objFunciones.Vinculo("Articulos", "numCoste", "strReferencia", txtReferencia.Text, NumTipoDato.varchar, NumTipoDato.numeric, "", False, Nothing)
+        Dim nPrecioCoste As Single = objFunciones.Vinculo("Articulos", "numCoste", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
 
         ' Both guards avoid division by zero and leave the value at 0. Net 60 and cost 40 give 50
         ' over cost ((60-40)/40*100) and 33.33 over sale ((60-40)/60*100).
@@ -145,13 +145,13 @@ Partial Public Class ctlPedidosEvento
         strInto = strInto & ",numPrecioNeto"
         strValues = strValues & "," & objFunciones.PuntosXComas(nPrecioNeto, False)
 
-        Dim nCodDivisa As Integer = objFunciones.Vinculo("Articulos", "numCdDivisa", "strReferencia", txtReferencia.Text, NumTipoDato.varchar, NumTipoDato.numeric, "", False, Nothing)
+        Dim nCodDivisa As Integer = objFunciones.Vinculo("Articulos", "numCdDivisa", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         ' The currency value is looked up through the article's own currency code.
-        Dim nValorEuros As Single = objFunciones.Vinculo("Divisas", "numValor", "numCdDivisa", nCodDivisa, NumTipoDato.numeric, NumTipoDato.numeric, "", False, Nothing)
+        Dim nValorEuros As Single = objFunciones.Vinculo("Divisas", "numValor", "numCdDivisa", nCodDivisa, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
         strInto = strInto & ",numValorDivisa"
         strValues = strValues & "," & objFunciones.PuntosXComas(nValorEuros, False)
 
-        cCta = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", cCta, NumTipoDato.numeric, NumTipoDato.varchar, "", False, Nothing)
+        cCta = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", cCta, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
 
         strInto = strInto & ",numTipoIVA"
@@ -233,9 +233,9 @@ Partial Public Class ctlPedidosEvento
             strValues = strValues & ",'" & TextoSql(objFunciones.QuitarNulo(txtSubGrupoRef.Text)) & "'"
         End If
 
-        bNoImprimirRefPre = objFunciones.Vinculo("GrupoRef", "bNoImprimirGrupoPre", "strDescripcion", slueGrupoRef.Text, NumTipoDato.varchar, NumTipoDato.bolean, "", False, Nothing)
+        bNoImprimirRefPre = objFunciones.Vinculo("GrupoRef", "bNoImprimirGrupoPre", "strDescripcion", slueGrupoRef.Text, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
         ' The subgroup flag is only looked up when the group does not already hide the line.
-        If bNoImprimirRefPre = False Then bNoImprimirRefPre = objFunciones.Vinculo("SubGrupoRef", "bNoImprimirSubGrupoPre", "strDescripcion", slueSubGrupoRef.Text, NumTipoDato.varchar, NumTipoDato.bolean, "", False, Nothing)
+        If bNoImprimirRefPre = False Then bNoImprimirRefPre = objFunciones.Vinculo("SubGrupoRef", "bNoImprimirSubGrupoPre", "strDescripcion", slueSubGrupoRef.Text, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
         If bNoImprimirRefPre = True Then
             strInto = strInto & ",bNoImprimirLinea"
             strValues = strValues & ",1"

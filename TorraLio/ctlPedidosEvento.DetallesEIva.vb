@@ -41,7 +41,7 @@ Partial Public Class ctlPedidosEvento
         If Me.CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             Me.CalcularIva()
         Else
-            CtlResumenIva1.txtPorRecargoFin.EditValue = objFunciones.Vinculo("PedClientes", "numPorRecFin", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoCadena, NumTipoDato.DescripCadena, "", False, Nothing)
+            CtlResumenIva1.txtPorRecargoFin.EditValue = objFunciones.Vinculo("PedClientes", "numPorRecFin", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -49,7 +49,7 @@ Partial Public Class ctlPedidosEvento
         If Me.CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             Me.CalcularIva()
         Else
-            CtlResumenIva1.txtPorRetencion.EditValue = objFunciones.Vinculo("PedClientes", "numPorRetencion", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoCadena, NumTipoDato.DescripCadena, "", False, Nothing)
+            CtlResumenIva1.txtPorRetencion.EditValue = objFunciones.Vinculo("PedClientes", "numPorRetencion", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -70,7 +70,7 @@ Partial Public Class ctlPedidosEvento
             ' Deferred so the stored regime is restored after the popup commits its value. The
             ' message is deferred too, as its dialog would run the restore before that commit.
             Me.BeginInvoke(New Action(Sub()
-                                          cboRegiIva.Text = objFunciones.Vinculo("PedClientes", "strRegiIva", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoCadena, NumTipoDato.TextoCadena, "", False, Nothing)
+                                          cboRegiIva.Text = objFunciones.Vinculo("PedClientes", "strRegiIva", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
                                           objMsgBoxVoz.Show("Para Cambiar el Régimen de IVA No Puede estar en MODO Consultas", False, False, False, "", "")
                                       End Sub))
         End If
@@ -80,7 +80,7 @@ Partial Public Class ctlPedidosEvento
         If Me.CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             Me.CalcularIva()
         Else
-            txtImpDtoComercial.EditValue = objFunciones.Vinculo("PedClientes", "numDescuentoPP", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoCadena, NumTipoDato.DescripCadena, "", False, Nothing)
+            txtImpDtoComercial.EditValue = objFunciones.Vinculo("PedClientes", "numDescuentoPP", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -88,7 +88,7 @@ Partial Public Class ctlPedidosEvento
         If Me.CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             Me.CalcularIva()
         Else
-            txtPorDtoComerial.EditValue = objFunciones.Vinculo("PedClientes", "numPorDtoPP", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoCadena, NumTipoDato.DescripCadena, "", False, Nothing)
+            txtPorDtoComerial.EditValue = objFunciones.Vinculo("PedClientes", "numPorDtoPP", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -96,7 +96,7 @@ Partial Public Class ctlPedidosEvento
         If Me.CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             Me.CalcularIva()
         Else
-            txtPortes.EditValue = objFunciones.Vinculo("PedClientes", "numPortes", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoCadena, NumTipoDato.DescripCadena, "", False, Nothing)
+            txtPortes.EditValue = objFunciones.Vinculo("PedClientes", "numPortes", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 

@@ -124,7 +124,7 @@ Partial Public Class ctlPedidosEvento
                 Dim nIdConPreCliente As Long = objFunciones.QuitarNuloN(Vista.GetRowCellValue(e.RowHandle, "nIdConPreCliente"))
 
                 Dim bNoControlFechasDispo As Boolean
-                bNoControlFechasDispo = objFunciones.Vinculo("ConfiguracionGeneral", "bNoControlFechasDispo", "Id", 1, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Booleano)
+                bNoControlFechasDispo = objFunciones.Vinculo("ConfiguracionGeneral", "bNoControlFechasDispo", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano)
 
                 Dim nCantidadSuper As Single
 

@@ -67,7 +67,7 @@ Partial Public Class ctlPedidosEvento
 
         'si el Articulo es Cortado en la Laser gestionarselo a la OrdenCarga
         Dim bConfirCantLaser As Boolean = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", gridDetallesView.GetRowCellValue(nRow, "strReferencia"),
-                                                               Funciones.NumTipoDato.TextoNumerico,
+                                                               Funciones.NumTipoDato.Texto,
                                                                Funciones.NumTipoDato.Booleano, "",
                                                                False,
                                                                Nothing)
@@ -304,14 +304,14 @@ Partial Public Class ctlPedidosEvento
 
                                     Dim dFechaInicioOrigen As Date = objFunciones.Vinculo("PedClientes", "fecFechaSolicitud",
                                                                                      "strNumPedido", txtNumeroDoc,
-                                                                                     Funciones.NumTipoDato.TextoNumerico,
+                                                                                     Funciones.NumTipoDato.Texto,
                                                                                      Funciones.NumTipoDato.Fecha, "",
                                                                                      False, Nothing)
                                     dtFechaInicio.EditValue = dFechaInicioOrigen
 
                                     Dim dFechaFinOrigen As Date = objFunciones.Vinculo("PedClientes", "fecFechaEntrega",
                                                                                    "strNumPedido", txtNumeroDoc,
-                                                                                   Funciones.NumTipoDato.TextoNumerico,
+                                                                                   Funciones.NumTipoDato.Texto,
                                                                                    Funciones.NumTipoDato.Fecha, "",
                                                                                    False, Nothing)
                                     dtFechaDevol.EditValue = dFechaFinOrigen

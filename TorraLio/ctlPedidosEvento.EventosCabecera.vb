@@ -271,7 +271,7 @@ Partial Public Class ctlPedidosEvento
         ' chosen series.
         chkAlquiler.Checked = False
         sTabla = "SeriesCli"
-        chkAlquiler.Checked = objFunciones.Vinculo(sTabla, "bolAlquiler", "sIdSerie", sSerie, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Si_No, "", False, Nothing)
+        chkAlquiler.Checked = objFunciones.Vinculo(sTabla, "bolAlquiler", "sIdSerie", sSerie, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
         If chkAlquiler.Checked = True Then
             If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then

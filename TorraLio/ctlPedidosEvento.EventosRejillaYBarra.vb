@@ -341,7 +341,7 @@ Partial Public Class ctlPedidosEvento
 
     Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTarifa.Click
         Dim sReferencia As String
-        sReferencia = CStr(objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.StDato, Funciones.NumTipoDato.StDato, "", False, Nothing))
+        sReferencia = CStr(objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing))
         ' The reference must exist in Articulos to load its information. Otherwise the entry
         ' fields are cleared.
         If sReferencia <> "" Then

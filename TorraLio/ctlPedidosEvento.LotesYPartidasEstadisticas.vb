@@ -57,7 +57,7 @@ Partial Public Class ctlPedidosEvento
                                 " AND nIdLoteCon=" & numIdLoteConPed
             ' The result is used below as the line's previous quantity, so this lookup has to stay
             ' before the UPDATE on the next line runs.
-            IdOLConPedCliente = objFunciones.Vinculo("ConPedClientes", "numCantidad", "nIdConPedCliente", cr!nIdConPedCliente, Funciones.NumTipoDato.fTexto, Funciones.NumTipoDato.fTexto, "", False, Nothing) 'No graba disponibilidad
+            IdOLConPedCliente = objFunciones.Vinculo("ConPedClientes", "numCantidad", "nIdConPedCliente", cr!nIdConPedCliente, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing) 'No graba disponibilidad
             objFunciones.ExecuteSql(cssql, False, Nothing)
 
             'Disponibilidad. Si viene del presupuesto la disponibilidad está en el presupuesto
@@ -93,7 +93,7 @@ Partial Public Class ctlPedidosEvento
                 If objFunciones.QuitarNuloN(IdOLConPedCliente) > 0 Then
                     ' When this article flag is set, the existing load-order reference is raised
                     ' or lowered by quantity. Otherwise a reference entry is added or removed.
-                    Dim bConfirmCantLaser As Boolean = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", cr!strReferencia, Funciones.NumTipoDato.fGrid, Funciones.NumTipoDato.fBuscDentro, "", False, Nothing)
+                    Dim bConfirmCantLaser As Boolean = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", cr!strReferencia, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
                     'si esta incrementada con la que pide
                     If objFunciones.QuitarNuloN(nCantiNueva) > objFunciones.QuitarNuloN(IdOLConPedCliente) Then
                         'si esta incrementada sumo la nueva cantidad

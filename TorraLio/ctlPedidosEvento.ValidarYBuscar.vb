@@ -93,9 +93,9 @@ Partial Public Class ctlPedidosEvento
 
                 If txtIdEvento.EditValue <> 0 Then
                     If objConfiguracion.struConfiUsuarios.bGoogleDrive Then
-                        bSubidoDriveBD = objFunciones.Vinculo("PedClientes", "bSubidoDrive", "strNumPedido", txtNumeroDoc, NumTipoDato.texto, NumTipoDato.boolean, "", False, Nothing)
+                        bSubidoDriveBD = objFunciones.Vinculo("PedClientes", "bSubidoDrive", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                         If bSubidoDriveBD = True Then
-                            Dim strIdCarpetaDrive As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, NumTipoDato.numero, NumTipoDato.texto, "", False, Nothing)
+                            Dim strIdCarpetaDrive As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
                             If objFunciones.QuitarNulo(strIdCarpetaDrive) <> "" Then
                                 ActualizarDocumentoGoogleDrive(txtIdEvento.EditValue, txtNumeroDoc, strIdCarpetaDrive, txtCodigo.EditValue, "Pedido Cliente", "PedClientes")
                             End If
@@ -160,9 +160,9 @@ Partial Public Class ctlPedidosEvento
                     ' Drive is refreshed only when the order is already flagged as uploaded and
                     ' the event has a folder id; an empty id skips it.
                     If objConfiguracion.struConfiUsuarios.bGoogleDrive Then
-                        bSubidoDriveBD = objFunciones.Vinculo("PedClientes", "bSubidoDrive", "strNumPedido", txtNumeroDoc, NumTipoDato.texto, NumTipoDato.boolean, "", False, Nothing)
+                        bSubidoDriveBD = objFunciones.Vinculo("PedClientes", "bSubidoDrive", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                         If bSubidoDriveBD = True Then
-                            strIdDrive = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, NumTipoDato.numero, NumTipoDato.texto, "", False, Nothing)
+                            strIdDrive = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
                             If objFunciones.QuitarNulo(strIdDrive) <> "" Then
                                 ActualizarDocumentoGoogleDrive(txtIdEvento.EditValue, txtNumeroDoc, strIdDrive, txtCodigo.EditValue, "Pedido Cliente", "PedClientes")
                             End If

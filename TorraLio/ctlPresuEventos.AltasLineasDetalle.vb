@@ -75,20 +75,20 @@ Partial Public Class ctlPresuEventos
 
         ' With chkMonoIva the VAT type comes from the client instead of the article.
         If chkMonoIva.Checked = False Then
-            sFormaIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Text, Funciones.NumTipoDato.Numero, "", False, Nothing)
+            sFormaIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         Else
             'Lo sacaremos del cliente, siempre y cuando la configuración tenga chkMonoiva con  el check activo
-            sFormaIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+            sFormaIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         End If
 
         ' A regime other than these three leaves both rates at 0.
         Select Case cboRegiIva.Text
             Case "General"
-                nPorcIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", sFormaIva, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+                nPorcIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", sFormaIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 nPorcRE = 0
             Case "Recargo"
-                nPorcIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", sFormaIva, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
-                nPorcRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", sFormaIva, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+                nPorcIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", sFormaIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                nPorcRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", sFormaIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Exento"
                 nPorcIVA = 0
                 nPorcRE = 0
@@ -132,7 +132,7 @@ Partial Public Class ctlPresuEventos
         sValores = sValores & ",'" & Replace(txtReferencia.Text, "'", "''") & "'"
         'Referencia al proveedor
         sCampos = sCampos & ",strRefFabricante"
-        sRefFab = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, NumTipoDato.Text, NumTipoDato.Text, "", False, Nothing)
+        sRefFab = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(sRefFab), "'", "''") & "'"
 
         'Descripción
@@ -159,10 +159,10 @@ Partial Public Class ctlPresuEventos
         If chkGastosGenerales.Checked = True Then
             sCampos = sCampos & ",numPorDtoGasto1"
             Dim nGastosGen1 As Single
-            nGastosGen1 = objFunciones.Vinculo("Clientes", "numGastosGen1", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+            nGastosGen1 = objFunciones.Vinculo("Clientes", "numGastosGen1", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             sValores = sValores & "," & objFunciones.PuntosXComas(nGastosGen1, False)
             Dim nGastosGen2 As Single
-            nGastosGen2 = objFunciones.Vinculo("Clientes", "numGastosGen2", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+            nGastosGen2 = objFunciones.Vinculo("Clientes", "numGastosGen2", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             sCampos = sCampos & ",numPorDtoGasto2"
             sValores = sValores & "," & objFunciones.PuntosXComas(nGastosGen2, False)
         End If
@@ -193,7 +193,7 @@ Partial Public Class ctlPresuEventos
         nPrecioVentaArticulo = objFunciones.RestaTantoporCiento(txtPrecio.EditValue, txtPorDto.EditValue)
         nPrecioVentaArticulo = objFunciones.Redondear(nPrecioVentaArticulo, 2)
 
-        nPrecioCosteArticulo = objFunciones.Vinculo("Articulos", "numCoste", "strReferencia", txtReferencia.Text, NumTipoDato.Text, NumTipoDato.Numero, "", False, Nothing)
+        nPrecioCosteArticulo = objFunciones.Vinculo("Articulos", "numCoste", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         ' Margins use the net price after discount, and each one is skipped when its divisor is
         ' not positive, which leaves it at 0. Example: net 80 and cost 60 give (80-60)/60*100 =
         ' 33.33 over cost and (80-60)/80*100 = 25 over sale.
@@ -211,15 +211,15 @@ Partial Public Class ctlPresuEventos
         sCampos = sCampos & ",numPrecioNeto"
         sValores = sValores & "," & objFunciones.PuntosXComas(nPrecioVentaArticulo, False)
 
-        nMoneda = CInt(objFunciones.Vinculo("Articulos", "numCdDivisa", "strReferencia", txtReferencia.Text, NumTipoDato.Text, NumTipoDato.Numero, "", False, Nothing))
-        nValorDivisa = CSng(objFunciones.Vinculo("Divisas", "numValor", "numCdDivisa", nMoneda, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing))
+        nMoneda = CInt(objFunciones.Vinculo("Articulos", "numCdDivisa", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing))
+        nValorDivisa = CSng(objFunciones.Vinculo("Divisas", "numValor", "numCdDivisa", nMoneda, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing))
 
         sCampos = sCampos & ",numValorDivisa"
         sValores = sValores & "," & objFunciones.PuntosXComas(nValorDivisa, False)
 
 
         'Valor IVA
-        sCuentaVentas = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", sCuentaVentas, NumTipoDato.Numero, NumTipoDato.Text, "", False, Nothing)
+        sCuentaVentas = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", sCuentaVentas, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
         sCampos = sCampos & ",numTipoIVA"
         sValores = sValores & "," & objFunciones.PuntosXComas(nPorcIVA, False)
 
@@ -326,11 +326,11 @@ Partial Public Class ctlPresuEventos
 
         Dim bNoImprimir As Boolean
 
-        bNoImprimir = objFunciones.Vinculo("GrupoRef", "bNoImprimirGrupoPre", "strDescripcion", slueGrupoRef.Text, Funciones.NumTipoDato.Text, Funciones.NumTipoDato.Logico, "", False, Nothing)
+        bNoImprimir = objFunciones.Vinculo("GrupoRef", "bNoImprimirGrupoPre", "strDescripcion", slueGrupoRef.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
         ' The subgroup is only checked when the group itself does not hide the line from printing.
         If bNoImprimir = False Then
-            bNoImprimir = objFunciones.Vinculo("SubGrupoRef", "bNoImprimirSubGrupoPre", "strDescripcion", slueSubGrupoRef.Text, Funciones.NumTipoDato.Text, Funciones.NumTipoDato.Logico, "", False, Nothing)
+            bNoImprimir = objFunciones.Vinculo("SubGrupoRef", "bNoImprimirSubGrupoPre", "strDescripcion", slueSubGrupoRef.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
         End If
         If bNoImprimir = True Then
             sCampos = sCampos & ",bNoImprimirLinea"
@@ -460,7 +460,7 @@ Partial Public Class ctlPresuEventos
         Dim bBloquearImpLote As Boolean
         'Buscamos todas las líneas de Lotes con Numero de Lote = sLote
 
-        bBloquearImpLote = objFunciones.Vinculo("Articulos", "bIncluirPreLote", "strReferencia", sLote, Funciones.NumTipoDato.Text, Funciones.NumTipoDato.Logico, "", False, Nothing)
+        bBloquearImpLote = objFunciones.Vinculo("Articulos", "bIncluirPreLote", "strReferencia", sLote, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
         sLoteCompuesto = sLote
         ' chkLote is cleared so the component lines do not take a new IdLineaLote; they keep the
         ' id that is already set.

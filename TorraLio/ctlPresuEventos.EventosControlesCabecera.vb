@@ -229,7 +229,7 @@ Partial Public Class ctlPresuEventos
         Dim sTabla As String
         chkAlquiler.Checked = False
         sTabla = "SeriesCli"
-        chkAlquiler.Checked = objFunciones.Vinculo(sTabla, "bolAlquiler", "sIdSerie", sSerie, Funciones.NumTipoDato.toString, Funciones.NumTipoDato.toInt, "", False, Nothing)
+        chkAlquiler.Checked = objFunciones.Vinculo(sTabla, "bolAlquiler", "sIdSerie", sSerie, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
         ' Only in ALTAS, empty start and return dates are filled with the document date.
         If chkAlquiler.Checked Then

@@ -83,7 +83,7 @@ Partial Public Class ctlPresuEventos
         Dim lNumLinea As Long
         Dim dtRes As ctlResumenIva
 
-        lCdCliente = objFunciones.Vinculo("Clientes", "numCdCliente", "strNombre", slueNombre1.Text, Funciones.NumTipoDato.TdCadena, Funciones.NumTipoDato.TdNumerico)
+        lCdCliente = objFunciones.Vinculo("Clientes", "numCdCliente", "strNombre", slueNombre1.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico)
         sNumFac = objFunciones.Contador("FACTURAVENTAS" & Year(Fecha), sSerie)
         sNumFac = objFunciones.ComponerNumeroDoc(sSerie, Year(Fecha), sNumFac)
 

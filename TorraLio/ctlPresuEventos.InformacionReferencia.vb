@@ -124,7 +124,7 @@ Partial Public Class ctlPresuEventos
 
         ' The stored thumbnail is tried first. If there is none, the image comes from the file
         ' path on the item record.
-        picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, , NumTipoDato.LongBinary)
+        picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, , NumTipoDato.Imagen)
         If picImage.Image Is Nothing Then
             If objFunciones.QuitarNulo(dr.Item("strRutaImagen")) <> "" Then
                 Dim bExiste As Boolean

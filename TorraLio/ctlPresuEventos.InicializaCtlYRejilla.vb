@@ -47,7 +47,7 @@ Partial Public Class ctlPresuEventos
         txtDtoMaterial.EditValue = 0
 
         InicializaValoresForm()
-        bIntrRefPosicion = objFunciones.Vinculo("ConfiguracionUsuarios", "bIntrRefPosicion", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.numbers, NumTipoDato.bolValue, "", False, Nothing)
+        bIntrRefPosicion = objFunciones.Vinculo("ConfiguracionUsuarios", "bIntrRefPosicion", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
 
         TabArticulos.PageVisible = False
 

@@ -185,22 +185,22 @@ Partial Public Class ctlPresuEventos
         Select Case cboRegiIva.Text
             Case "General"
                 If chkMonoIva.Checked = False Then
-                    nCodigoTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
+                    nCodigoTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nCodigoTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+                    nCodigoTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 End If
 
-                numPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCodigoTipoIva, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+                numPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCodigoTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
 
             Case "Recargo"
                 If chkMonoIva.Checked = False Then
-                    nCodigoTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
+                    nCodigoTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nCodigoTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
+                    nCodigoTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 End If
 
-                numPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCodigoTipoIva, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
-                nNumTipoRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCodigoTipoIva, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+                numPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCodigoTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                nNumTipoRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCodigoTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Exento"
                 numPorIva = 0
                 nNumTipoRe = 0
@@ -269,7 +269,7 @@ Partial Public Class ctlPresuEventos
                     End If
                     ' The coefficient is looked up by number of days. For example, 3 rental days
                     ' reads the Coeficientes row with numDia = 3.
-                    Dim nCoefArticulo As Single = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+                    Dim nCoefArticulo As Single = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                     sValores &= "," & objFunciones.PuntosXComas(nCoefArticulo, False)
 
                 End If
@@ -411,7 +411,7 @@ Partial Public Class ctlPresuEventos
             ' the user's bIncluirPre setting is on.
             If FrmSegui.bHayCambios Then
                 If chkAlquiler.Checked = True Then
-                    Dim Aviso As Boolean = objFunciones.Vinculo("ConfiguracionUsuarios", "bIncluirPre", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numero, NumTipoDato.booleano, "", False, Nothing)
+                    Dim Aviso As Boolean = objFunciones.Vinculo("ConfiguracionUsuarios", "bIncluirPre", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
                     If Aviso Then
                         objAvisosAlquiler.PresupuestosConfirmados(txtNumeroDoc, False)
                         modCrearDocumentoAuto.InsertarLineaControlAlquiler(txtNumeroDoc, "Presupuesto Venta", objFunciones.Usuario, CtlBarraMtoGestion1.ModoBarra)

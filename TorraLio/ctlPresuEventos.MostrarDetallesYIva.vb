@@ -27,7 +27,7 @@ Partial Public Class ctlPresuEventos
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            Me.CtlResumenIva1.txtPorRecargoFin.EditValue = objFunciones.Vinculo("PreClientes", "numPorRecFin", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+            Me.CtlResumenIva1.txtPorRecargoFin.EditValue = objFunciones.Vinculo("PreClientes", "numPorRecFin", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -35,7 +35,7 @@ Partial Public Class ctlPresuEventos
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            Me.CtlResumenIva1.txtPorRetencion.EditValue = objFunciones.Vinculo("PreClientes", "numPorRetencion", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+            Me.CtlResumenIva1.txtPorRetencion.EditValue = objFunciones.Vinculo("PreClientes", "numPorRetencion", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -116,7 +116,7 @@ Partial Public Class ctlPresuEventos
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            Me.txtImpDtoComercial.EditValue = objFunciones.Vinculo("PreClientes", "numDescuentoPP", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+            Me.txtImpDtoComercial.EditValue = objFunciones.Vinculo("PreClientes", "numDescuentoPP", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class ctlPresuEventos
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            Me.txtPorDtoComerial.EditValue = objFunciones.Vinculo("PreClientes", "numPorDtoPP", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+            Me.txtPorDtoComerial.EditValue = objFunciones.Vinculo("PreClientes", "numPorDtoPP", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -132,7 +132,7 @@ Partial Public Class ctlPresuEventos
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            Me.txtPortes.EditValue = objFunciones.Vinculo("PreClientes", "numPortes", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+            Me.txtPortes.EditValue = objFunciones.Vinculo("PreClientes", "numPortes", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 

@@ -36,21 +36,21 @@ Partial Public Class ctlPresuEventos
             Select Case cboRegiIva.Text
                 Case "General"
                     If Not chkMonoIva.Checked Then
-                        nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                        nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                     Else
-                        nTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                        nTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                     End If
 
-                    nAlquiler = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    nAlquiler = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 Case "Recargo"
                     If Not chkMonoIva.Checked Then
-                        nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                        nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                     Else
-                        nTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                        nTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                     End If
 
-                    nAlquiler = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
-                    nAlquilerRec = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    nAlquiler = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                    nAlquilerRec = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
                 Case "Exento"
                     nAlquiler = 0

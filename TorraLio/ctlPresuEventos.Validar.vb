@@ -110,7 +110,7 @@ Partial Public Class ctlPresuEventos
                 ' folder id. The calendar update does not depend on Drive.
                 If txtIdEvento.EditValue <> 0 Then  ' 06/04/2024 Lo tenía más abajo
                     If objConfiguracion.struConfiUsuarios.bGoogleDrive Then  ' 06/04/2024
-                        Dim bSubidoDrive As Boolean = objFunciones.Vinculo("PreClientes", "bSubidoDrive", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Boleano)
+                        Dim bSubidoDrive As Boolean = objFunciones.Vinculo("PreClientes", "bSubidoDrive", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano)
                         If bSubidoDrive Then
                             Dim sIdCarpeta As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue)
                             If objFunciones.QuitarNulo(sIdCarpeta) <> "" Then
@@ -198,7 +198,7 @@ Partial Public Class ctlPresuEventos
 
                 If txtIdEvento.EditValue <> 0 Then  ' 06/04/2024 Lo tenía más abajo
                     If objConfiguracion.struConfiUsuarios.bGoogleDrive Then  ' 06/04/2024
-                        Dim bSubidoDrive As Boolean = objFunciones.Vinculo("PreClientes", "bSubidoDrive", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Boleano)
+                        Dim bSubidoDrive As Boolean = objFunciones.Vinculo("PreClientes", "bSubidoDrive", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano)
                         If bSubidoDrive Then
                             Dim sIdCarpeta As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue)
                             If objFunciones.QuitarNulo(sIdCarpeta) <> "" Then

@@ -190,7 +190,7 @@ Public Class ctlRemesa
                 Case DevExpress.Data.UnboundColumnType.String
                     sValAntiguo = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
                 Case DevExpress.Data.UnboundColumnType.Bound, DevExpress.Data.UnboundColumnType.Integer, DevExpress.Data.UnboundColumnType.Decimal
-                    sValAntiguo = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Entero, "", False, Nothing)
+                    sValAntiguo = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Case DevExpress.Data.UnboundColumnType.DateTime
                     sValAntiguo = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
             End Select
@@ -243,7 +243,7 @@ Public Class ctlRemesa
             'Cuando se cambia a un Banco diferente, añadimos la Descripción
             If e.Column.FieldName = "numCdCtaBancaria" Then
                 Dim sTextoccc As String
-                sTextoccc = objFunciones.Vinculo(sNomTablaBanco, "strNomBan", "numID", GridVtosViewT.GetRowCellValue(e.RowHandle, "numCdCtaBancaria"), NumTipoDato.Entero, NumTipoDato.Texto, "", False, Nothing)
+                sTextoccc = objFunciones.Vinculo(sNomTablaBanco, "strNomBan", "numID", GridVtosViewT.GetRowCellValue(e.RowHandle, "numCdCtaBancaria"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
                 GridVtosViewT.SetRowCellValue(e.RowHandle, "strNomBan", sTextoccc)
             End If
         End If
@@ -548,11 +548,11 @@ Public Class ctlRemesa
         sCampos = sCampos & ",bolPendiente" : sValores = sValores & ",1"
         sCampos = sCampos & ",strNumFactura" : sValores = sValores & ",'" & sNumAgrupa & "'"
         sCampos = sCampos & ",fecFechaFactura" : sValores = sValores & ",'" & Format(Now, "dd/MM/yyyy") & "'"
-        sCampos = sCampos & ",numCdFormaPago" : numIdOCC = objFunciones.Vinculo(sTablaCliPro, "numCdFormaPago", sNombreCdCliPro, nPrimerCodigo, NumTipoDato.Entero, NumTipoDato.Entero, "", False, Nothing) : sValores = sValores & ",'" & objFunciones.QuitarNuloN(numIdOCC) & "'"
+        sCampos = sCampos & ",numCdFormaPago" : numIdOCC = objFunciones.Vinculo(sTablaCliPro, "numCdFormaPago", sNombreCdCliPro, nPrimerCodigo, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing) : sValores = sValores & ",'" & objFunciones.QuitarNuloN(numIdOCC) & "'"
         sCampos = sCampos & "," & sNombreCdCliPro : sValores = sValores & "," & nPrimerCodigo
 
         sCampos = sCampos & ",strNombre" : sValores = sValores & ",'" & TextoSql(objFunciones.QuitarNulo(sNombre)) & "'"
-        sCampos = sCampos & ",numCdCtaBancaria" : numCuenta = objFunciones.Vinculo(sTablaCliPro, "numCdCtaBancaria", sNombreCdCliPro, nPrimerCodigo, NumTipoDato.Entero, NumTipoDato.Entero, "", False, Nothing) : sValores = sValores & ",'" & objFunciones.QuitarNulo(numCuenta) & "'"
+        sCampos = sCampos & ",numCdCtaBancaria" : numCuenta = objFunciones.Vinculo(sTablaCliPro, "numCdCtaBancaria", sNombreCdCliPro, nPrimerCodigo, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing) : sValores = sValores & ",'" & objFunciones.QuitarNulo(numCuenta) & "'"
         sCampos = sCampos & ",strControl" : sValores = sValores & ",'" & TextoSql(objFunciones.QuitarNulo(scontrol)) & "'"
 
         numNvoIdVto = objFunciones.Contador(sTablaVtos & Year(Now), Strings.Left(sNumAgrupa, 1))

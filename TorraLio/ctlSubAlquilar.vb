@@ -31,7 +31,7 @@ Public Class ctlSubAlquilar
         ' The Id 1 row of ConfiguracionGeneral decides whether budgeted quantities (nPre) count
         ' against availability in AnalizarDisponibilidadReferencia.
         bNoCalcuPresuDispoActual = objFunciones.Vinculo("ConfiguracionGeneral", "bNoCalcuPresuDispoActual", "Id", 1,
-                                                        Funciones.NumTipoDato.NumEnt, Funciones.NumTipoDato.Logico)
+                                                        Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano)
 
         clsColorearRejillaGrid = New clsEventosGRIDVIEW(grdArticulosView, False)
         clsColorearRejillaGrid = New clsEventosGRIDVIEW(grdDisponibilidadView, False)
@@ -520,9 +520,9 @@ Public Class ctlSubAlquilar
         Dim nPorcentajeIVA As Single
         Dim nIdLin As Long
 
-        nAlmacen = objFunciones.Vinculo("Articulos", "numCdAlmacen", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.NumEnt)
-        nIVAArticulo = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.NumEnt)
-        nPorcentajeIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nIVAArticulo, Funciones.NumTipoDato.NumEnt, Funciones.NumTipoDato.NumEnt)
+        nAlmacen = objFunciones.Vinculo("Articulos", "numCdAlmacen", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico)
+        nIVAArticulo = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico)
+        nPorcentajeIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nIVAArticulo, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico)
 
         'Insertar las lineas del documento
         nIdLin = objFunciones.Contador("ContadorLineasDocs", "A")
@@ -705,7 +705,7 @@ Public Class ctlSubAlquilar
         Dim sSql As String
         Dim bNOMirarDispo, bPerdida As Boolean
 
-        bNOMirarDispo = objFunciones.Vinculo("Articulos", "bNoControlDispo", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Logico)
+        bNOMirarDispo = objFunciones.Vinculo("Articulos", "bNoControlDispo", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano)
         If bNOMirarDispo = True Then
             ' Articles flagged bNoControlDispo give 0 and add no availability rows.
             Return 0
@@ -760,9 +760,9 @@ Public Class ctlSubAlquilar
                 drDispo = dtDatos.Rows(0)
 
                 'Mediante la fecha de la linea actual buscamos los datos en el Almacen de Faltas recalculando
-                nDisponibles = objFunciones.Vinculo("Almacen" & drDispo.Item("nIdAlmacen"), "numStock", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.NumEnt)
-                nReparacion = objFunciones.Vinculo("Almacen" & drDispo.Item("nIdAlmacen"), "nReparaciones", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.NumEnt)
-                nAgendaPend = objFunciones.Vinculo("Almacen" & drDispo.Item("nIdAlmacen"), "nAgendaPend", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.NumEnt) 'OT0001463
+                nDisponibles = objFunciones.Vinculo("Almacen" & drDispo.Item("nIdAlmacen"), "numStock", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico)
+                nReparacion = objFunciones.Vinculo("Almacen" & drDispo.Item("nIdAlmacen"), "nReparaciones", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico)
+                nAgendaPend = objFunciones.Vinculo("Almacen" & drDispo.Item("nIdAlmacen"), "nAgendaPend", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico) 'OT0001463
 
                 If bNoCalcuPresuDispoActual = False Then
                     ' Example with stock 10, repairs 1, pending agenda 0, budgeted 2, ordered 6,
@@ -797,9 +797,9 @@ Public Class ctlSubAlquilar
                 End If
             Else
                 'Mediante la lista del Stock de Faltas recalculando
-                nDisponibles = objFunciones.Vinculo("Almacen" & nAlma, "numStock", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.NumEnt)
-                nReparacion = objFunciones.Vinculo("Almacen" & nAlma, "nReparaciones", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.NumEnt)
-                nAgendaPend = objFunciones.Vinculo("Almacen" & nAlma, "nAgendaPend", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.NumEnt) 'OT0001463
+                nDisponibles = objFunciones.Vinculo("Almacen" & nAlma, "numStock", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico)
+                nReparacion = objFunciones.Vinculo("Almacen" & nAlma, "nReparaciones", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico)
+                nAgendaPend = objFunciones.Vinculo("Almacen" & nAlma, "nAgendaPend", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico) 'OT0001463
                 nDiferenciaUnidades = nDisponibles - nReparacion - nAgendaPend - nCanti
                 If bUtilizarRejilla = True Then
                     dtDispo.Rows.Add(sRef, sDescri, actual, nDisponibles, If(nDiferenciaUnidades >= 0, My.Resources.Completado, My.Resources.NoDisponibles), nDiferenciaUnidades, 0, 0, 0, 0, 0, nAlma)

@@ -69,9 +69,9 @@ Partial Public Class ctlVencimientosII
 
                 sCampos &= ",strDescripcion"
                 If sTablaVtos = "VtosProveedores" Then
-                    sNombreEvento = objFunciones.Vinculo("FacProveedores", "strObserva", "strNumFactura", Strings.Left(sNumRecibo, 11), NumTipoDato.G_CADENA, NumTipoDato.G_CADENA)
+                    sNombreEvento = objFunciones.Vinculo("FacProveedores", "strObserva", "strNumFactura", Strings.Left(sNumRecibo, 11), NumTipoDato.Texto, NumTipoDato.Texto)
                 Else
-                    sNombreEvento = objFunciones.Vinculo("FacClientes", "strObserva", "strNumFactura", Strings.Left(sNumRecibo, 11), NumTipoDato.G_CADENA, NumTipoDato.G_CADENA)
+                    sNombreEvento = objFunciones.Vinculo("FacClientes", "strObserva", "strNumFactura", Strings.Left(sNumRecibo, 11), NumTipoDato.Texto, NumTipoDato.Texto)
                 End If
                 sDatos &= ",'IMPORTE: " & nImportePend & "€ (Recibo Nº " & sNumRecibo & vbNewLine & "Evento:" & vbNewLine & objFunciones.CaracterNoValido(sNombreEvento) & " '"
                 sCampos &= ",bTodoDiaCalendario"
@@ -194,7 +194,7 @@ Partial Public Class ctlVencimientosII
             frmPrincipal.IniciaBarraProgreso(DtVencimientos.Rows.Count, "Analizando Vencimientos...")
             If IsDBNull(DrVencimientos.Item("fecFechaVto")) = False Then
                 sMSG = ""
-                sMSG = objFunciones.Vinculo(sTablaFac, "memNotas", "strNumFactura", Strings.Left(DrVencimientos.Item("strNumRecibo"), 11), NumTipoDato.G_CADENA, NumTipoDato.G_CADENA)
+                sMSG = objFunciones.Vinculo(sTablaFac, "memNotas", "strNumFactura", Strings.Left(DrVencimientos.Item("strNumRecibo"), 11), NumTipoDato.Texto, NumTipoDato.Texto)
                 nDiasDif = DateDiff(DateInterval.Day, DrVencimientos.Item("fecFechaVto"), Now)
                 Select Case nDiasDif
                     Case Is < 0 ' Faltan Dias a la FechaVto

@@ -49,12 +49,12 @@ Partial Public Class ctlVencimientosII
 
             Select Case e.Column.UnboundType
                 Case DevExpress.Data.UnboundColumnType.String
-                    oRcbv = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Cadena, NumTipoDato.Cadena, "", False, Nothing)
+                    oRcbv = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
                 Case DevExpress.Data.UnboundColumnType.Bound, DevExpress.Data.UnboundColumnType.Integer, DevExpress.Data.UnboundColumnType.Decimal
-                    oRcbv = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Cadena, NumTipoDato.Numerico, "", False, Nothing)
+                    oRcbv = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Case DevExpress.Data.UnboundColumnType.DateTime
-                    oRcbv = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Cadena, NumTipoDato.Fecha, "", False, Nothing)
+                    oRcbv = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
 
             End Select
 
@@ -172,7 +172,7 @@ Partial Public Class ctlVencimientosII
 
             Do While sNumReciboD <> snNumRecibo
 
-                sNumReciboD = objFunciones.Vinculo(sTablaVtos, "strNumRecibo", "strNumRecibo", snNumRecibo, NumTipoDato.Cadena, NumTipoDato.Cadena, "", False, Nothing)
+                sNumReciboD = objFunciones.Vinculo(sTablaVtos, "strNumRecibo", "strNumRecibo", snNumRecibo, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
                 If sNumReciboD = snNumRecibo Then
 
@@ -267,9 +267,9 @@ Partial Public Class ctlVencimientosII
 
         Dim strTexto As String
         If sTablaVtos = "VtosProveedores" Then
-            strTexto = objFunciones.Vinculo("FacProveedores", "strObserva", "strNumFactura", sNumFactura, NumTipoDato.Cadena, NumTipoDato.Cadena, "", False, Nothing)
+            strTexto = objFunciones.Vinculo("FacProveedores", "strObserva", "strNumFactura", sNumFactura, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         Else
-            strTexto = objFunciones.Vinculo("FacClientes", "strObserva", "strNumFactura", sNumFactura, NumTipoDato.Cadena, NumTipoDato.Cadena, "", False, Nothing)
+            strTexto = objFunciones.Vinculo("FacClientes", "strObserva", "strNumFactura", sNumFactura, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         End If
         sValores = sValores & ",'IMPORTE: " & nImporteNuevoVto & "€ (Recibo Nº " + TextoSql(snNumRecibo) + vbNewLine & "Evento:" + vbNewLine & Replace(strTexto, "'", "''") & " '"
 

@@ -165,12 +165,12 @@ Public Class frmAñadirPacks
             ' TiposIva under "Recargo".
             Select Case sRegimen
                 Case "General"
-                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drwDetalle("strReferencia"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
-                    numTipoIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drwDetalle("strReferencia"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                    numTipoIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 Case "Recargo"
-                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drwDetalle("strReferencia"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
-                    numTipoIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
-                    numTipoRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drwDetalle("strReferencia"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                    numTipoIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                    numTipoRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 Case "Exento"
                     numTipoIVA = 0
                     numTipoRE = 0

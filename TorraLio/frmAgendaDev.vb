@@ -382,10 +382,10 @@ Public Class frmAgendaDev
 
             ' The article's tax-type code is looked up first; the VAT and RE percentages are then
             ' read from TiposIva by that code.
-            nTipoIVA = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", objFunciones.QuitarNulo(drLinea("strReferencia")), NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+            nTipoIVA = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", objFunciones.QuitarNulo(drLinea("strReferencia")), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
 
-            fTipoIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIVA, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
-            fTipoRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIVA, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+            fTipoIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIVA, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+            fTipoRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIVA, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
 
             sSql = sSql & ",numTipoIVA"
             sValores = sValores & "," & objFunciones.PuntosXComas(fTipoIVA, False)

@@ -364,7 +364,7 @@ Partial Public Class frmAlbaranesClientes
             Me.picVerFirma.Visible = True
             ' The signature image is read from AlbClientes.picFirma for the current document
             ' number.
-            picVerFirma.Image = objFunciones.Vinculo("AlbClientes", "picFirma", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Datostext, NumTipoDato.StringConComilla, "", False, Nothing)
+            picVerFirma.Image = objFunciones.Vinculo("AlbClientes", "picFirma", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Imagen, "", False, Nothing)
         End If
 
         gridDetallesView.Columns.Item("GrupoRef").Visible = False

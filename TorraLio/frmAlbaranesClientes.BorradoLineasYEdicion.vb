@@ -25,7 +25,7 @@ Partial Public Class frmAlbaranesClientes
 
         'Actualizar cantidad servida en la linea de pedido de cliente
         If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPedido")) <> "" Then
-            strNumPedido = objFunciones.Vinculo("OrdenesCargaEAN", "strNumPedido", "strReferencia", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "strReferencia")), NumTipoDato.TextoST, NumTipoDato.TextoST, " AND numDevueltas = 0 AND strNumPedido = '" & objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPedido")) & "'",, Nothing)
+            strNumPedido = objFunciones.Vinculo("OrdenesCargaEAN", "strNumPedido", "strReferencia", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "strReferencia")), NumTipoDato.Texto, NumTipoDato.Texto, " AND numDevueltas = 0 AND strNumPedido = '" & objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPedido")) & "'",, Nothing)
 
             If strNumPedido <> "" Then
                 objMsgBoxVoz.Show("No se puede eliminar la referencia al estar incluida en una orden de carga. NOTA: Haga primero la devolución.")
@@ -52,7 +52,7 @@ Partial Public Class frmAlbaranesClientes
             Next
 
         End If
-        bLote = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(nRow, "strReferencia"), NumTipoDato.TextoST, NumTipoDato.Logico,,, Nothing)
+        bLote = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(nRow, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano,,, Nothing)
         If bLote Then 'Mover al almacen correspondiente MERCADERIA EN RECEPCION
             objFunciones.MoverAlmacenCompraVenta(
                                     "ENTRADA",
@@ -222,9 +222,9 @@ Partial Public Class frmAlbaranesClientes
                             If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "strReferencia")) <> "." Then
                                 If objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "numServidas")) > 0 Then
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que Tengan Albarán")
-                                    dtFecha1 = objFunciones.Vinculo("AlbClientes", "fecFechaSolicitud", "strNumAlbaran", txtNumeroDoc, NumTipoDato.TextoST, NumTipoDato.Fecha,,, Nothing)
+                                    dtFecha1 = objFunciones.Vinculo("AlbClientes", "fecFechaSolicitud", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Fecha,,, Nothing)
                                     dtFechaInicio.EditValue = dtFecha1
-                                    dtFecha2 = objFunciones.Vinculo("AlbClientes", "fecFechaEntrega", "strNumAlbaran", txtNumeroDoc, NumTipoDato.TextoST, NumTipoDato.Fecha,,, Nothing)
+                                    dtFecha2 = objFunciones.Vinculo("AlbClientes", "fecFechaEntrega", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Fecha,,, Nothing)
                                     dtFechaDevol.EditValue = dtFecha2
                                     Exit Sub
                                 End If

@@ -341,31 +341,31 @@ btnActuFechas.Click
             Case "General"
                 If chkMonoIva.Checked = False Then
                     Iva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".",
-                                               NumTipoDato.TextoSQL, NumTipoDato.Numero)
+                                               NumTipoDato.Texto, NumTipoDato.Numerico)
                 Else
                     Iva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue,
-                                               NumTipoDato.Numero,
-                                               NumTipoDato.Numero)
+                                               NumTipoDato.Numerico,
+                                               NumTipoDato.Numerico)
                 End If
 
-                TipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", Iva, NumTipoDato.Numero,
-                                               NumTipoDato.Numero)
+                TipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", Iva, NumTipoDato.Numerico,
+                                               NumTipoDato.Numerico)
 
             Case "Recargo"
                 If chkMonoIva.Checked = False Then
                     Iva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".",
-                                               NumTipoDato.TextoSQL, NumTipoDato.Numero)
+                                               NumTipoDato.Texto, NumTipoDato.Numerico)
                 Else
                     Iva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue,
-                                               NumTipoDato.TextoSQL,
-                                               NumTipoDato.Numero)
+                                               NumTipoDato.Texto,
+                                               NumTipoDato.Numerico)
                 End If
 
-                TipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", Iva, NumTipoDato.Numero,
-                                               NumTipoDato.Numero)
+                TipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", Iva, NumTipoDato.Numerico,
+                                               NumTipoDato.Numerico)
 
-                TipoRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", Iva, NumTipoDato.Numero,
-                                              NumTipoDato.Numero)
+                TipoRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", Iva, NumTipoDato.Numerico,
+                                              NumTipoDato.Numerico)
 
             Case "Exento" 'sin IVA
                 TipoIva = 0
@@ -432,7 +432,7 @@ btnActuFechas.Click
                     txtDiasAlq.EditValue = DateDiff(
                         DateInterval.Day, (dtFechaInicio.EditValue), (dtFechaDevol.EditValue)) + 1
                     nCoeficSegun = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue,
-                                                        NumTipoDato.Numero, NumTipoDato.Numero)
+                                                        NumTipoDato.Numerico, NumTipoDato.Numerico)
 
                     SValores = SValores & "," & objFunciones.PuntosXComas(nCoeficSegun, False)
                 End If

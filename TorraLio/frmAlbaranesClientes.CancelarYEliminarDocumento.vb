@@ -40,7 +40,7 @@ Partial Public Class frmAlbaranesClientes
                 AlmacenYDocsVinculados()
                 For NumLinea = 0 To gridDetallesView.RowCount - 1
 
-                    Consult = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(NumLinea, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Boleano, "", False, Nothing)
+                    Consult = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(NumLinea, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
 
                     If Consult Then objFunciones.MoverAlmacenCompraVenta("ENTRADA", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(NumLinea, "strReferencia")), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(NumLinea, "numCdAlmacen"))), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(NumLinea, "numCantidad"))), 0)
                 Next
@@ -158,7 +158,7 @@ Partial Public Class frmAlbaranesClientes
                     objFunciones.ExecuteSql("DELETE FROM ConAlbClientes_Pendientes_Dev WHERE numIdLinea=" & gridDetallesView.GetRowCellValue(i, "nIdConAlbCliente"), False, Nothing)
                     ' Only articles flagged bolCompraVenta move stock; their quantity goes back
                     ' into the line's warehouse as an ENTRADA.
-                    Dim Consult As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(i, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Boleano, "", False, Nothing)
+                    Dim Consult As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(i, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                     If Consult Then
                         objFunciones.MoverAlmacenCompraVenta("ENTRADA", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(i, "strReferencia")), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(i, "numCdAlmacen"))), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(i, "numCantidad"))), 0)
                     End If

@@ -51,7 +51,7 @@ Partial Public Class frmAlbaranesClientes
             ' A representative linked to the logged-in user overrides the one stored on the
             ' customer record. The customer's own representative is used only when that lookup
             ' returns 0.
-            Dim numCdRepresentante As Integer = objFunciones.Vinculo("Representantes", "numCdRepresentante", "numCdUsuario", objFunciones.UsuarioNum, NumTipoDato.IntSinPto, NumTipoDato.IntSinPto, "", False, Nothing)
+            Dim numCdRepresentante As Integer = objFunciones.Vinculo("Representantes", "numCdRepresentante", "numCdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             If numCdRepresentante <> 0 Then
                 slueRepresentante.EditValue = numCdRepresentante
             Else
@@ -113,7 +113,7 @@ Partial Public Class frmAlbaranesClientes
                 CtlResumenIva1.txtPorRetencion.EditValue = objFunciones.QuitarNuloN(dr("numPorRetencion"))
             End If
 
-            cboGrupoDoc.Text = objFunciones.Vinculo("Grupos", "strNombre", "numCdGrupo", objFunciones.QuitarNuloN(dr("numCdGrupo")), NumTipoDato.IntSinPto, NumTipoDato.StrSinPto, "", False, Nothing)
+            cboGrupoDoc.Text = objFunciones.Vinculo("Grupos", "strNombre", "numCdGrupo", objFunciones.QuitarNuloN(dr("numCdGrupo")), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             chkGastosGenerales.Checked = objFunciones.QuitarNuloN(dr("bGastosGenerales"))
 
             slueBancoCobro.Text = objFunciones.QuitarNulo(dr("strBancoCobro"))
@@ -305,7 +305,7 @@ Partial Public Class frmAlbaranesClientes
         ' The last number is read from the Contadores row whose NomTabla is "ALBARANESVENTAS"
         ' followed by the year as an integer. The column read is the one named by the series text,
         ' so series "B" reads column B of that row.
-        objMsgBoxVoz.Show("Ultimo Número de la Serie " & slueSerie.Text & "  " & objFunciones.Vinculo("Contadores", slueSerie.Text, "NomTabla", "ALBARANESVENTAS" & CInt(txtAño.EditValue), NumTipoDato.StrSinPto, NumTipoDato.IntSinPto, "", False, Nothing), False, False, False, "", "")
+        objMsgBoxVoz.Show("Ultimo Número de la Serie " & slueSerie.Text & "  " & objFunciones.Vinculo("Contadores", slueSerie.Text, "NomTabla", "ALBARANESVENTAS" & CInt(txtAño.EditValue), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing), False, False, False, "", "")
     End Sub
 
 #End Region

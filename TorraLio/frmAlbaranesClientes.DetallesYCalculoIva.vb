@@ -15,7 +15,7 @@ Partial Public Class frmAlbaranesClientes
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtPorDtoComerial.EditValue = objFunciones.Vinculo("AlbClientes", "numPorDtoPP", "strNumAlbaran", txtNumeroDoc, Funciones.NumTipoDato.Nd, Funciones.NumTipoDato.Entero, "", False, Nothing)
+            txtPorDtoComerial.EditValue = objFunciones.Vinculo("AlbClientes", "numPorDtoPP", "strNumAlbaran", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -27,7 +27,7 @@ Partial Public Class frmAlbaranesClientes
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtPortes.EditValue = objFunciones.Vinculo("AlbClientes", "numPortes", "strNumAlbaran", txtNumeroDoc, Funciones.NumTipoDato.Nd, Funciones.NumTipoDato.Entero, "", False, Nothing)
+            txtPortes.EditValue = objFunciones.Vinculo("AlbClientes", "numPortes", "strNumAlbaran", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 

@@ -104,7 +104,7 @@ Partial Public Class frmAlbaranesClientes
     ''' </summary>
     Private Sub slueEvento_Closed(sender As System.Object, e As DevExpress.XtraEditors.Controls.ClosedEventArgs) Handles slueEvento.Closed
         If e.CloseMode = DevExpress.XtraEditors.PopupCloseMode.Normal Then
-            Dim nRes As Integer = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueEvento.EditValue, Funciones.NumTipoDato.NumericoBD, Funciones.NumTipoDato.NumericoBD, "", False, Nothing)
+            Dim nRes As Integer = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
             lblColorTipoEvento.BackColor = Color.FromArgb(nRes)
         Else
             slueEvento.EditValue = 0
@@ -258,7 +258,7 @@ Partial Public Class frmAlbaranesClientes
     Private Sub ControlCheckAlquiler(sSerie As String)
         chkAlquiler.Checked = False
         Dim sTablaInicio As String = "SeriesCli"
-        chkAlquiler.Checked = objFunciones.Vinculo(sTablaInicio, "bolAlquiler", "sIdSerie", sSerie, Funciones.NumTipoDato.TextoBD, Funciones.NumTipoDato.BooleanoBD, "", False, Nothing)
+        chkAlquiler.Checked = objFunciones.Vinculo(sTablaInicio, "bolAlquiler", "sIdSerie", sSerie, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
         If chkAlquiler.Checked Then
             ' Only in ALTAS are empty rental start and return dates filled from the document date.

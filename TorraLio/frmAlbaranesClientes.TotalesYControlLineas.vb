@@ -12,14 +12,14 @@ Partial Public Class frmAlbaranesClientes
             ' entered are kept. Each one is written to AlbClientes as well as to the form.
             If memObservaciones.Text = "" Then
                 Dim sOb As String
-                sOb = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", txtIdEvento.EditValue, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                sOb = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
                 objFunciones.ExecuteSql("UPDATE AlbClientes SET strObserva='" & objFunciones.CaracterNoValido(sOb) & "' WHERE strNumAlbaran='" & Replace(txtNumeroDoc, "'", "''") & "'", False, Nothing)
                 If sOb <> "" Then memObservaciones.Text = sOb
             End If
 
             If slueEvento.Text = "" Then
                 Dim nIdtipo As Integer
-                nIdtipo = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", txtIdEvento.EditValue, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+                nIdtipo = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 objFunciones.ExecuteSql("UPDATE AlbClientes SET nCdTipoEvento='" & objFunciones.QuitarNuloN(nIdtipo) & "' WHERE strNumAlbaran='" & Replace(txtNumeroDoc, "'", "''") & "'", False, Nothing)
                 ' Comparing an Integer with Nothing tests against 0, so with no event type the
                 ' lookup keeps its value while the table stores 0.
@@ -119,7 +119,7 @@ Partial Public Class frmAlbaranesClientes
             If IsDBNull(gridDetallesView.GetRowCellValue(nRow, "numCantidad")) Then Exit Function
             If IsDBNull(gridDetallesView.GetRowCellValue(nRow, "numServidas")) Then Exit Function
             ' Once units of the linked order line have been read, its quantity is locked.
-            nModLeidas = objFunciones.Vinculo("ConPedClientes", "numLeidas", "nIdConPedCliente", gridDetallesView.GetRowCellValue(nRow, "nIdConPedCliente"), NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+            nModLeidas = objFunciones.Vinculo("ConPedClientes", "numLeidas", "nIdConPedCliente", gridDetallesView.GetRowCellValue(nRow, "nIdConPedCliente"), NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             If nModLeidas > 0 Then
                 objMsgBoxVoz.Show("No puede Modificar la Cantidad de un Articulo con Cantidades Leídas", False, False, False, "Introduzca la Referencia en una Línea aparte ó introduzca la Referencia mediante el Lector de Códigos de Barras", "")
                 ' The details are reloaded so the grid shows the stored quantity again instead of

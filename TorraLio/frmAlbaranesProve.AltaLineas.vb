@@ -72,12 +72,12 @@ Partial Public Class frmAlbaranesProve
         Select Case cboRegiIva.Text
             Case "General", "Recargo"
                 If chkMonoIva.Checked = False Then
-                    nCodIva = modInicio.objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    nCodIva = modInicio.objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nCodIva = modInicio.objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    nCodIva = modInicio.objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 End If
-                nTipoIva = modInicio.objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCodIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
-                If cboRegiIva.Text = "Recargo" Then nPorcenRE = modInicio.objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCodIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing) Else nPorcenRE = 0
+                nTipoIva = modInicio.objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCodIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                If cboRegiIva.Text = "Recargo" Then nPorcenRE = modInicio.objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCodIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing) Else nPorcenRE = 0
             Case "Exento"
                 nTipoIva = 0 : nPorcenRE = 0
         End Select
@@ -146,7 +146,7 @@ Partial Public Class frmAlbaranesProve
         Dim nPrecioDto As Single = modInicio.objFunciones.RestaTantoporCiento(txtPrecio.EditValue, txtPorDto.EditValue)
         nPrecioDto = modInicio.objFunciones.Redondear(nPrecioDto, 2)
         'Precio + Descuento
-        nCtaConta = modInicio.objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nCodIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        nCtaConta = modInicio.objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nCodIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
         sInsertInicio = sInsertInicio & ",strCtaConta"
         sValores = sValores & ",'" & Replace(modInicio.objFunciones.QuitarNulo(nCtaConta), "'", "''") & "'"

@@ -74,7 +74,7 @@ Partial Public Class frmAlbaranesProve
 
         ' The rental flag comes from bolAlquiler in SeriesPro for this series. False is passed as
         ' the default.
-        chkAlquiler.Checked = objFunciones.Vinculo("SeriesPro", "bolAlquiler", "sIdSerie", sSerie, NumTipoDato.tdNumerico, NumTipoDato.tdBooleano, "", False, Nothing)
+        chkAlquiler.Checked = objFunciones.Vinculo("SeriesPro", "bolAlquiler", "sIdSerie", sSerie, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
 
         If chkAlquiler.Checked Then
             If Me.CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then

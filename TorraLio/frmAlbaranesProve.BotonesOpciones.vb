@@ -230,22 +230,22 @@ Partial Public Class frmAlbaranesProve
             Case "General"
                 Dim nCdTipoIva As Integer
                 If chkMonoIva.Checked = False Then
-                    nCdTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    nCdTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nCdTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    nCdTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 End If
-                nIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                nIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
             Case "Recargo"
                 Dim nCdTipoIva As Integer
                 If chkMonoIva.Checked = False Then
-                    nCdTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    nCdTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nCdTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    nCdTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 End If
 
-                nIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
-                nRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCdTipoIva, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                nIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                nRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCdTipoIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
             Case "Exento"
                 nIva = 0
                 nRe = 0
@@ -289,7 +289,7 @@ Partial Public Class frmAlbaranesProve
                     sValores = sValores & "," & 1
                 Else
                     txtDiasAlq.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
-                    nCoef = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    nCoef = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                     sValores = sValores & "," & objFunciones.PuntosXComas(nCoef, False)
                 End If
             End If

@@ -471,7 +471,7 @@ Partial Public Class frmAlbaranesProve
         End If
         Call objSlueGrid.CargarCliPro(slueViewNombre, slueNombre, "Proveedores", "numCdProveedor", False)
 
-        sNom = objFunciones.Vinculo("Proveedores", "strNombre", "numCdProveedor", txtCodigo.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        sNom = objFunciones.Vinculo("Proveedores", "strNombre", "numCdProveedor", txtCodigo.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
         sNom = Replace(sNom, "'", "''")
 
         sActu = "UPDATE AlbProveedores SET strNomProve='" & sNom & "' WHERE numCdProvedor=" & txtCodigo.EditValue

@@ -82,7 +82,7 @@ Partial Class frmAlbaranesProve
         Dim numCoste As Double = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numCoste"))
         Dim sNumPedidoProveRelacionado As String = objFunciones.QuitarNulo(view.GetRowCellValue(e.RowHandle, "sNumPedido"))
         Dim nIdConPedProve As Long = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "nIdConPedProve"))
-        Dim nCantidadAntes As Single = objFunciones.Vinculo("ConAlbProveedores", "numCantidad", "nIdConAlbProve", nIdConAlbProve, NumTipoDato.Entero, NumTipoDato.Entero, "", False, Nothing)
+        Dim nCantidadAntes As Single = objFunciones.Vinculo("ConAlbProveedores", "numCantidad", "nIdConAlbProve", nIdConAlbProve, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
 
         If fecFij2 <> Date.MinValue AndAlso fecFij1 > fecFij2 Then 'Control de Fechas de Inicio y Fin
             objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False, False, False, "", "")
@@ -103,8 +103,8 @@ Partial Class frmAlbaranesProve
                     objFunciones.ExecuteSql(strSql, False, Nothing)
                     view.SetRowCellValue(e.RowHandle, "numCoeficiente", nNumCoeficiente)
                 Else
-                    nNumCoeficiente = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", objFunciones.PuntosXComas(nNumDias, False), NumTipoDato.Entero, NumTipoDato.Entero, "", False, Nothing)
-                    Dim bCoeficientePorUno As Boolean = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", strRef, NumTipoDato.Texto1, NumTipoDato.Booleano, "", False, Nothing)
+                    nNumCoeficiente = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", objFunciones.PuntosXComas(nNumDias, False), NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                    Dim bCoeficientePorUno As Boolean = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", strRef, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                     If nNumCoeficiente = 0 Then
                         strSql = "SELECT MAX(numCoef) AS maxCoef FROM Coeficientes"
                         Dim dt As DataTable = objFunciones.LlenarDataTable(strSql, False, Nothing)
@@ -113,7 +113,7 @@ Partial Class frmAlbaranesProve
                             view.SetRowCellValue(e.RowHandle, "numCoeficiente", dr("maxCoef"))
                         End If
                     Else
-                        Dim bNoAplicarCoef As Boolean = objFunciones.Vinculo("Articulos", "bolNoAplicarCoef", "strReferencia", strRef, NumTipoDato.Texto1, NumTipoDato.Booleano, "", False, Nothing)
+                        Dim bNoAplicarCoef As Boolean = objFunciones.Vinculo("Articulos", "bolNoAplicarCoef", "strReferencia", strRef, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                         bNoPasar = True
                         If bNoAplicarCoef Then
                             If bCoeficientePorUno Then 'Si el articulo esta parametrizado con la propiedad de usar siempre coef 1.0 y quub el coef no aplica hace que el elemento siempre sea 1.0
@@ -137,7 +137,7 @@ Partial Class frmAlbaranesProve
 
         If e.Column.FieldName = "numDto" Then
             If objFunciones.QuitarNuloN(e.Value) > 0 Then
-                Dim bNoDto As Boolean = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", strRef, NumTipoDato.Texto1, NumTipoDato.Booleano, "", False, Nothing)
+                Dim bNoDto As Boolean = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", strRef, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                 If bNoDto Then
                     view.SetRowCellValue(e.RowHandle, "numDto", 0)
                     objMsgBoxVoz.Show("Este Artículo NO Admite Descuento", False, False, False, "", "")
@@ -206,7 +206,7 @@ Partial Class frmAlbaranesProve
             Case "numCantidad", "numCoste", "numDto", "numCoeficiente", "numDiasAlq", "numPrecioCoste"
                 strSql = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, numCoste, numDto, numCoeficiente, numDiasAlq FROM ConAlbProveedores WHERE strNumAlbaran='" & Replace(strNumAlb, "'", "''") & "'"
                 RecalcularPrecios(strSql, "strNumAlbaran", "nIdConAlbProve", txtNumeroDoc, "ConAlbProveedores", chkAlquiler.Checked, "numCoste", False)
-                Dim nImporte As Double = objFunciones.Vinculo("ConAlbProveedores", "numImporte", "nIdConAlbProve", nIdConAlbProve, NumTipoDato.Entero, NumTipoDato.Entero, "", False, Nothing)
+                Dim nImporte As Double = objFunciones.Vinculo("ConAlbProveedores", "numImporte", "nIdConAlbProve", nIdConAlbProve, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 bNoPasar = True
                 view.SetRowCellValue(e.RowHandle, "numImporte", nImporte)
                 MostrarTotales()
@@ -225,7 +225,7 @@ Partial Class frmAlbaranesProve
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            CtlResumenIva1.txtPorRecargoFin.EditValue = objFunciones.Vinculo("AlbProveedores", "numPorRecFin", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto1, NumTipoDato.Entero, "", False, Nothing)
+            CtlResumenIva1.txtPorRecargoFin.EditValue = objFunciones.Vinculo("AlbProveedores", "numPorRecFin", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -233,7 +233,7 @@ Partial Class frmAlbaranesProve
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            cboRegiIva.Text = objFunciones.Vinculo("AlbProveedores", "strRegiIva", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto1, NumTipoDato.Texto1, "", False, Nothing)
+            cboRegiIva.Text = objFunciones.Vinculo("AlbProveedores", "strRegiIva", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
             objMsgBoxVoz.Show("Para Cambiar el Régimen de IVA No Puede estar en MODO Consultas", False, False, False, "", "")
         End If
     End Sub
@@ -242,7 +242,7 @@ Partial Class frmAlbaranesProve
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtPorDtoComerial.EditValue = objFunciones.Vinculo("AlbProveedores", "numPorDtoPP", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto1, NumTipoDato.Entero, "", False, Nothing)
+            txtPorDtoComerial.EditValue = objFunciones.Vinculo("AlbProveedores", "numPorDtoPP", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -250,7 +250,7 @@ Partial Class frmAlbaranesProve
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtPortes.EditValue = objFunciones.Vinculo("AlbProveedores", "numPortes", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto1, NumTipoDato.Entero, "", False, Nothing)
+            txtPortes.EditValue = objFunciones.Vinculo("AlbProveedores", "numPortes", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 

@@ -50,13 +50,13 @@ Partial Public Class frmAlbaranesProve
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que Tengan Albarán", False, False, False, "", "")
 
                                     Dim dtFechaInicioAnt As Date = objFunciones.Vinculo("AlbProveedores", "fecFechaSolicitud", "strNumAlbaran", txtNumeroDoc,
-                                                                                        Funciones.NumTipoDato.esCadena,
-                                                                                        Funciones.NumTipoDato.esFechaHora, "", False, Nothing)
+                                                                                        Funciones.NumTipoDato.Texto,
+                                                                                        Funciones.NumTipoDato.Fecha, "", False, Nothing)
                                     dtFechaInicio.EditValue = dtFechaInicioAnt
 
                                     Dim dtFechaDevolAnt As Date = objFunciones.Vinculo("AlbProveedores", "fecFechaEntrega", "strNumAlbaran", txtNumeroDoc,
-                                                                                    Funciones.NumTipoDato.esCadena,
-                                                                                    Funciones.NumTipoDato.esFechaHora, "", False, Nothing)
+                                                                                    Funciones.NumTipoDato.Texto,
+                                                                                    Funciones.NumTipoDato.Fecha, "", False, Nothing)
                                     dtFechaDevol.EditValue = dtFechaDevolAnt
                                     Exit Sub
                                 End If
@@ -176,7 +176,7 @@ Partial Public Class frmAlbaranesProve
                 For iLinea = 0 To iTotLineas
 
                     Dim bControlado As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(iLinea, "strReferencia"),
-                                                                      Funciones.NumTipoDato.esCadena, Funciones.NumTipoDato.esLogico, "", False, Nothing)
+                                                                      Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
                     ' Lines for articles with bolCompraVenta set get a SALIDA movement for their
                     ' warehouse and quantity. This runs when an unsaved note is discarded.
@@ -297,7 +297,7 @@ Partial Public Class frmAlbaranesProve
                                 CSng(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(iLinea, "numImporte"))) & vbCrLf
 
                 Dim bControlado As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(iLinea, "strReferencia"),
-                                                    Funciones.NumTipoDato.esCadena, Funciones.NumTipoDato.esLogico, "", False, Nothing)
+                                                    Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
                 If bControlado = True Then objFunciones.MoverAlmacenCompraVenta("SALIDA", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(iLinea, "strReferencia")), CInt(CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(iLinea, "numCdAlmacen")))), CSng(CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(iLinea, "numCantidad")))), 0)
             Next iLinea

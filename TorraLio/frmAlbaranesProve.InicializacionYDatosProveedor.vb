@@ -295,6 +295,6 @@ Partial Public Class frmAlbaranesProve
     Private Sub nbInfo_ElementClick(sender As Object, e As NavElementEventArgs) Handles nbInfo.ElementClick
         ' The counter is looked up by "ALBARANESCOMPRAS" followed by the year as a whole number,
         ' so each year has its own numbering for the series.
-        objMsgBoxVoz.Show("Ultimo Número de la Serie " + slueSerie.Text + "  " + CStr(objFunciones.Vinculo("Contadores", slueSerie.Text, "NomTabla", "ALBARANESCOMPRAS" + CStr(CInt(txtAño.EditValue)), NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)), False, False, False, "", "")
+        objMsgBoxVoz.Show("Ultimo Número de la Serie " + slueSerie.Text + "  " + CStr(objFunciones.Vinculo("Contadores", slueSerie.Text, "NomTabla", "ALBARANESCOMPRAS" + CStr(CInt(txtAño.EditValue)), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)), False, False, False, "", "")
     End Sub
 End Class

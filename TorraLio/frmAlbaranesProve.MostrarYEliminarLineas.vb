@@ -255,7 +255,7 @@ Partial Public Class frmAlbaranesProve
         ' Stock is moved only for articles flagged bolCompraVenta. The receipt had added stock, so
         ' deleting the line books a SALIDA of the line quantity from its warehouse.
         bComprandoVendiendo = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia",
-                                  gridDetallesView.GetRowCellValue(nRow, "strReferencia"), Funciones.NumTipoDato.TextoAI)
+                                  gridDetallesView.GetRowCellValue(nRow, "strReferencia"), Funciones.NumTipoDato.Texto)
 
         If bComprandoVendiendo = True Then
 

@@ -73,7 +73,7 @@ Partial Public Class frmAlbaranesProve
             'Mete las obserbaciones del evento en Albarán proveedores
             If memObservaciones.Text = "" Then
                 Dim strObservaciones As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", txtIdEvento.EditValue,
-                                                                      Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                                                                      Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 objFunciones.ExecuteSql("UPDATE AlbProveedores SET strObserva='" & objFunciones.CaracterNoValido(strObservaciones) & "' WHERE strNumAlbaran='" & objFunciones.CaracterNoValido(txtNumeroDoc) & "'", False, Nothing)
                 If strObservaciones <> "" Then
                     memObservaciones.Text = strObservaciones
@@ -83,7 +83,7 @@ Partial Public Class frmAlbaranesProve
             'Mete el evento que tiene asignado el documento en el albarán proveedor
             If slueEvento.Text = "" Then
                 Dim numCdEvento As Integer = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", txtIdEvento.EditValue,
-                                                                  Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                                                                  Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 objFunciones.ExecuteSql("UPDATE AlbProveedores SET nCdTipoEvento='" & objFunciones.QuitarNuloN(numCdEvento) & "' WHERE strNumAlbaran='" & objFunciones.CaracterNoValido(txtNumeroDoc) & "'", False, Nothing)
                 If Not numCdEvento = 0 Then
                     slueEvento.EditValue = numCdEvento

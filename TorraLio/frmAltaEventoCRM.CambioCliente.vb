@@ -36,7 +36,7 @@ Partial Public Class frmAltaEventoCRM
 
                 Dim nCdCliOld, nCdCliNew As Long
 
-                nCdCliOld = objFunciones.QuitarNuloN(objFunciones.Vinculo("CRM_Eventos", "nCdCliente", "numID", nIdEvento, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing))
+                nCdCliOld = objFunciones.QuitarNuloN(objFunciones.Vinculo("CRM_Eventos", "nCdCliente", "numID", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing))
                 nCdCliNew = drFrm("numCdCliente")
 
                 ' With no default delivery address (null or 0), strDireccionDom is never set, so
@@ -47,11 +47,11 @@ Partial Public Class frmAltaEventoCRM
                     objSlueGrid.CargarDomicilioCli(slueViewDomicilio, slueDomiEnvio, slueClienteView.GetFocusedRowCellValue("numCdCliente"), "DomEnvioClien", "Cliente", "numIdDomEnvio", "numIdCliente")
 
                     Dim sNomDomEnv As String, sDirDomi As String, sCPDomi As String, sPobDomi As String, sProvDomi As String
-                    sDirDomi = objFunciones.Vinculo("DomEnvioClien", "strDomici", "numIdDomEnvio", drFrm("numCdDomiEnvio"), NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
-                    sCPDomi = objFunciones.Vinculo("DomEnvioClien", "strCodPos", "numIdDomEnvio", drFrm("numCdDomiEnvio"), NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
-                    sPobDomi = objFunciones.Vinculo("DomEnvioClien", "strPoblaci", "numIdDomEnvio", drFrm("numCdDomiEnvio"), NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
-                    sProvDomi = objFunciones.Vinculo("DomEnvioClien", "strProvinc", "numIdDomEnvio", drFrm("numCdDomiEnvio"), NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
-                    sNomDomEnv = objFunciones.Vinculo("DomEnvioClien", "strNombre", "numIdDomEnvio", drFrm("numCdDomiEnvio"), NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+                    sDirDomi = objFunciones.Vinculo("DomEnvioClien", "strDomici", "numIdDomEnvio", drFrm("numCdDomiEnvio"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+                    sCPDomi = objFunciones.Vinculo("DomEnvioClien", "strCodPos", "numIdDomEnvio", drFrm("numCdDomiEnvio"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+                    sPobDomi = objFunciones.Vinculo("DomEnvioClien", "strPoblaci", "numIdDomEnvio", drFrm("numCdDomiEnvio"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+                    sProvDomi = objFunciones.Vinculo("DomEnvioClien", "strProvinc", "numIdDomEnvio", drFrm("numCdDomiEnvio"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+                    sNomDomEnv = objFunciones.Vinculo("DomEnvioClien", "strNombre", "numIdDomEnvio", drFrm("numCdDomiEnvio"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
                     ' Name, then four spaces, then street, postcode, town and province three
                     ' spaces apart, e.g. "Shop    Main St 5   28001   Town   Province". The same
@@ -144,16 +144,16 @@ Partial Public Class frmAltaEventoCRM
             ' delivery address is selected from it.
             objSlueGrid.CargarDomicilioCli(slueViewDomicilio, slueDomiEnvio, slueClienteView.GetFocusedRowCellValue("numCdCliente"), "DomEnvioClien", "Cliente", "numIdDomEnvio", "numIdCliente")
 
-            slueDomiEnvio.EditValue = objFunciones.Vinculo("Clientes", "numCdDomiEnvio", "numCdCliente", slueClienteView.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+            slueDomiEnvio.EditValue = objFunciones.Vinculo("Clientes", "numCdDomiEnvio", "numCdCliente", slueClienteView.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
 
             Dim sNomDomEnv As String, sDirDomi As String, sCPDomi As String, sPobDomi As String, sProvDomi As String
             ' The address parts are read by the id just put into slueDomiEnvio, so they follow the
             ' customer's default.
-            sDirDomi = objFunciones.Vinculo("DomEnvioClien", "strDomici", "numIdDomEnvio", slueDomiEnvio.EditValue, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
-            sCPDomi = objFunciones.Vinculo("DomEnvioClien", "strCodPos", "numIdDomEnvio", slueDomiEnvio.EditValue, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
-            sPobDomi = objFunciones.Vinculo("DomEnvioClien", "strPoblaci", "numIdDomEnvio", slueDomiEnvio.EditValue, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
-            sProvDomi = objFunciones.Vinculo("DomEnvioClien", "strProvinc", "numIdDomEnvio", slueDomiEnvio.EditValue, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
-            sNomDomEnv = objFunciones.Vinculo("DomEnvioClien", "strNombre", "numIdDomEnvio", slueDomiEnvio.EditValue, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+            sDirDomi = objFunciones.Vinculo("DomEnvioClien", "strDomici", "numIdDomEnvio", slueDomiEnvio.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+            sCPDomi = objFunciones.Vinculo("DomEnvioClien", "strCodPos", "numIdDomEnvio", slueDomiEnvio.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+            sPobDomi = objFunciones.Vinculo("DomEnvioClien", "strPoblaci", "numIdDomEnvio", slueDomiEnvio.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+            sProvDomi = objFunciones.Vinculo("DomEnvioClien", "strProvinc", "numIdDomEnvio", slueDomiEnvio.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+            sNomDomEnv = objFunciones.Vinculo("DomEnvioClien", "strNombre", "numIdDomEnvio", slueDomiEnvio.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
             txtInfoDomicilio.Text = sNomDomEnv + "    " + sDirDomi + "   " + sCPDomi + "   " + sPobDomi + "   " + sProvDomi
         End If
@@ -161,15 +161,15 @@ Partial Public Class frmAltaEventoCRM
         ' Contact fields are only filled in when empty, so anything the user already typed is
         ' kept.
         If txtEmail.Text = "" Then
-            txtEmail.Text = objFunciones.Vinculo("Clientes", "strEmail", "numCdCliente", slueClienteView.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+            txtEmail.Text = objFunciones.Vinculo("Clientes", "strEmail", "numCdCliente", slueClienteView.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
         End If
 
         If txtTelfono1.Text = "" Then
-            txtTelfono1.Text = objFunciones.Vinculo("Clientes", "strTelefo", "numCdCliente", slueClienteView.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+            txtTelfono1.Text = objFunciones.Vinculo("Clientes", "strTelefo", "numCdCliente", slueClienteView.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
         End If
 
         If txtTelfono2.Text = "" Then
-            txtTelfono2.Text = objFunciones.Vinculo("Clientes", "strMovil", "numCdCliente", slueClienteView.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+            txtTelfono2.Text = objFunciones.Vinculo("Clientes", "strMovil", "numCdCliente", slueClienteView.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
         End If
 
         ' Focus goes to the requester field as the next thing to enter.

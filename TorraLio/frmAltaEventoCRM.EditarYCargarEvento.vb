@@ -22,18 +22,18 @@ Partial Public Class frmAltaEventoCRM
         Dim nEtapaAntes As Long
         Dim strEventoCalendario As String
         Dim nCdEvento As Long
-        nEtapaAntes = objFunciones.Vinculo("CRM_Eventos", "IdEtapa", "numID", nIdEvento, NumTipoDato.NumEntero, NumTipoDato.NumDecimal, "", False, Nothing)
+        nEtapaAntes = objFunciones.Vinculo("CRM_Eventos", "IdEtapa", "numID", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
         If objConfiguracion.struConfiUsuarios.GoogleCalendario = True Then
-            nCdEvento = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", nIdEvento, NumTipoDato.NumEntero, NumTipoDato.NumDecimal, "", False, Nothing)
-            strEventoCalendario = objFunciones.Vinculo("CRM_Eventos", "strIdEventoCalendario", "numID", nIdEvento, NumTipoDato.NumEntero, NumTipoDato.NumDecimal, "", False, Nothing)
+            nCdEvento = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+            strEventoCalendario = objFunciones.Vinculo("CRM_Eventos", "strIdEventoCalendario", "numID", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
             If objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = False Then
-                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nEtapaAntes, NumTipoDato.NumEntero, NumTipoDato.NumDecimal, "", False, Nothing)
-                EliminarEventoGoogle(objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nEtapaAntes, NumTipoDato.NumEntero, NumTipoDato.NumDecimal, "", False, Nothing), strEventoCalendario)
+                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nEtapaAntes, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+                EliminarEventoGoogle(objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nEtapaAntes, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing), strEventoCalendario)
             Else
-                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nCdEvento, NumTipoDato.NumEntero, NumTipoDato.NumDecimal, "", False, Nothing)
-                EliminarEventoGoogle(objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nCdEvento, NumTipoDato.NumEntero, NumTipoDato.NumDecimal, "", False, Nothing), strEventoCalendario)
+                objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nCdEvento, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+                EliminarEventoGoogle(objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nCdEvento, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing), strEventoCalendario)
             End If
             Application.DoEvents()
         End If
@@ -72,7 +72,7 @@ Partial Public Class frmAltaEventoCRM
         strSq = strSq & ",numPorComision=" & objFunciones.PuntosXComas(txtPorComision.EditValue, False)
         strSq = strSq & ",numImportePropuesto=" & objFunciones.PuntosXComas(txtImportePropuesto.EditValue, False)
         If nEtapaAntes <> objFunciones.QuitarNuloN(slueEtapa.EditValue) Then
-            Dim strL As String = objFunciones.Vinculo("CRM", "sNombreEtapa", "IdEtapa", objFunciones.QuitarNuloN(slueEtapa.EditValue), NumTipoDato.NumEntero, NumTipoDato.NumDecimal, "", False, Nothing)
+            Dim strL As String = objFunciones.Vinculo("CRM", "sNombreEtapa", "IdEtapa", objFunciones.QuitarNuloN(slueEtapa.EditValue), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             If strL = objConfiguracion.struConfiGeneral.EtapaAvisoEmail Then
                 If objConfiguracion.struConfiGeneral.EmailCambioEtapa <> "" Then
                     Dim bolEnvioCorreo As Boolean = objEnviarEmails.EnvioEmails(objConfiguracion.struConfiGeneral.EmailCambioEtapa, "Evento: " & txtNombreEvento.Text, "Este Evento ha sido Cambiado a la Etapa " & objConfiguracion.struConfiGeneral.EtapaAvisoEmail & " por el Usuario " & objFunciones.Usuario, Nothing, Nothing, False, False)
@@ -168,12 +168,12 @@ Partial Public Class frmAltaEventoCRM
                     If objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = False Then
                         objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.QuitarNulo(row.Item("strCalendarioAsociado"))
                     Else
-                        objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", row.Item("nCdEvento"), NumTipoDato.NumEntero, NumTipoDato.NumDecimal, "", False, Nothing)
+                        objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", row.Item("nCdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
                     End If
                 End If
 
                 slueEtapa.EditValue = row.Item("IdEtapa")
-                Dim nColorE As Object = objFunciones.Vinculo("CRM", "nColor1", "IdEtapa", row.Item("IdEtapa"), NumTipoDato.NumEntero, NumTipoDato.NumEntero, "", False, Nothing)
+                Dim nColorE As Object = objFunciones.Vinculo("CRM", "nColor1", "IdEtapa", row.Item("IdEtapa"), NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 lblColorEtapa.BackColor = Color.FromArgb(CInt(nColorE))
                 slueUsuario.EditValue = row.Item("numIdUsuario")
                 slueCliente.EditValue = objFunciones.QuitarNuloN(row.Item("nCdCliente"))
@@ -184,8 +184,8 @@ Partial Public Class frmAltaEventoCRM
                 CargarPlantillaControles()
                 lblColorTipoEvento.BackColor = Color.FromArgb(CInt(objFunciones.QuitarNuloN(row.Item("nColorEvento"))))
                 slueEspacio.EditValue = objFunciones.QuitarNuloN(row.Item("numIdEspacio"))
-                txtNotasEspacio.Text = objFunciones.Vinculo("CRM_Espacios", "memNotas", "numIdEspacio", objFunciones.QuitarNuloN(row.Item("numIdEspacio")), NumTipoDato.NumEntero, NumTipoDato.NumDecimal, "", False, Nothing)
-                picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", row.Item("numIdEspacio"), NumTipoDato.NumEntero, NumTipoDato.Tipo_Imagen, "", False, Nothing)
+                txtNotasEspacio.Text = objFunciones.Vinculo("CRM_Espacios", "memNotas", "numIdEspacio", objFunciones.QuitarNuloN(row.Item("numIdEspacio")), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+                picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", row.Item("numIdEspacio"), NumTipoDato.Numerico, NumTipoDato.Imagen, "", False, Nothing)
 
                 If IsNothing(picFoto.Image) Then
                     If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then

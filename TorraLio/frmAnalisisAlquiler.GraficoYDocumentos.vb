@@ -130,7 +130,7 @@ Partial Public Class frmAnalisisAlquiler
                 ChartComparativa.Series(i).LabelsVisibility = True
                 ' The legend uses iCdAlmacen and sTipoDoc of the current combination. The warehouse
                 ' code is shown as its name from the Almacenes table.
-                ChartComparativa.Series(i).LegendText = "Año: " & iAno & " " & objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", iCdAlmacen, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing) & " " & sTipoDoc
+                ChartComparativa.Series(i).LegendText = "Año: " & iAno & " " & objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", iCdAlmacen, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing) & " " & sTipoDoc
                 i += 1
             Next
         Else

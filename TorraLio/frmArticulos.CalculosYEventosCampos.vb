@@ -158,7 +158,7 @@ Partial Public Class frmArticulos
         If e.KeyCode = Keys.Enter Then
             If CtlBarraMtoArticulos1.ModoBarra = "ALTAS" Then
                 ' An empty answer means no item has this reference yet.
-                Dim sRespuesta As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Cadena_de_texto, Funciones.NumTipoDato.Cadena_de_texto)
+                Dim sRespuesta As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto)
                 If sRespuesta <> "" Then
                     objMsgBoxVoz.Show("El Código de Referencia ya existe, Introduzca otro")
                     txtReferencia.Focus()
@@ -304,7 +304,7 @@ Partial Public Class frmArticulos
                 frmAlmacenEAN2.chkSoloRefConfirmCant.Checked = chkConfirCantLaser.Checked
                 frmAlmacenEAN2.slueAlmacen.EditValue = slueAlmacen.EditValue
 
-                frmAlmacenEAN2.picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Cadena_de_texto, Funciones.NumTipoDato.Imagen)
+                frmAlmacenEAN2.picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Imagen)
 
                 If chkConfirCantLaser.Checked Then frmAlmacenEAN2.rgOpciones.SelectedIndex = 1
                 If chkCompraVenta.Checked Then frmAlmacenEAN2.rgOpciones.SelectedIndex = 2

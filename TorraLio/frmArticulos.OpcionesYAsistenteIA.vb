@@ -120,7 +120,7 @@ Partial Public Class frmArticulos
     Private Sub slueEvento_Closed(sender As Object, e As DevExpress.XtraEditors.Controls.ClosedEventArgs) Handles slueEvento.Closed
         If e.CloseMode = DevExpress.XtraEditors.PopupCloseMode.Normal Then
             Dim nColor As Integer
-            nColor = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", Me.slueEvento.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+            nColor = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", Me.slueEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
             lblColorTipoEvento.BackColor = Color.FromArgb(nColor)
         Else
             Me.slueEvento.EditValue = 0
@@ -166,7 +166,7 @@ Partial Public Class frmArticulos
 #Region "Open AI"
     Private Async Sub cmdIACaracTecnicas_Click(sender As Object, e As EventArgs) Handles cmdIACaracTecnicas.Click
 
-        apiKey = objFunciones.Vinculo("ConfiguracionGeneral", "memClaveApiOpenIA", "Id", 1, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        apiKey = objFunciones.Vinculo("ConfiguracionGeneral", "memClaveApiOpenIA", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
 
         If apiKey = "" Then objMsgBoxVoz.Show("Necesitas una cuenta de Open AI, Consulta con Fentetec99", False, False, False, "", "") : Exit Sub

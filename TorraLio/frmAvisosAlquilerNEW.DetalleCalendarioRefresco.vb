@@ -41,9 +41,9 @@ Partial Public Class frmAvisosAlquilerNEW
         grdAuxiliarView.Columns.Item("sDispo").Visible = False
 
         ' Notes and info are read from the header table by the same document number as the lines.
-        memNotas.Text = objFunciones.Vinculo(ssTabla, "memNotas", sNombreCampo, sFiltroNumDoc, Funciones.NumTipoDato.CADENA, Funciones.NumTipoDato.CADENA, "", False, Nothing)
+        memNotas.Text = objFunciones.Vinculo(ssTabla, "memNotas", sNombreCampo, sFiltroNumDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
-        memNotasInfo.Text = objFunciones.Vinculo(ssTabla, "strInfo", sNombreCampo, sFiltroNumDoc, Funciones.NumTipoDato.CADENA, Funciones.NumTipoDato.CADENA, "", False, Nothing)
+        memNotasInfo.Text = objFunciones.Vinculo(ssTabla, "strInfo", sNombreCampo, sFiltroNumDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
         sSql = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
         ' Attaches the warehouse lookup to numCdAlmacen so the code shows with its warehouse name.

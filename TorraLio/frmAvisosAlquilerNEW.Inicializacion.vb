@@ -39,14 +39,14 @@ Partial Public Class frmAvisosAlquilerNEW
         clsColorearRejilla = New clsEventosBANDEDGRID(grdAuxiliarView, False)
 
         ' This reads the current user's setting from ConfigurationUsuarios by numIdUsuario.
-        bInfoFecFinalPedProv = modInicio.objFunciones.Vinculo("ConfiguracionUsuarios", "bInfoFecFinalPedProv", "numIdUsuario", modInicio.objFunciones.UsuarioNum, Funciones.NumTipoDato.NumEnteroLargo, Funciones.NumTipoDato.NumBooleanoSiNo, "", False, Nothing)
+        bInfoFecFinalPedProv = modInicio.objFunciones.Vinculo("ConfiguracionUsuarios", "bInfoFecFinalPedProv", "numIdUsuario", modInicio.objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
         ' This only ever shows the panel. If the setting is off, the panel keeps whatever
         ' visibility it already had.
         If bInfoFecFinalPedProv = True Then hccFechaDevol.Visible = True
         CargarAvisos("")
 
-        Dim bivaPresupuestos As Boolean = modInicio.objFunciones.Vinculo("ConfiguracionUsuarios", "bIncluirPre", "numIdUsuario", modInicio.objFunciones.UsuarioNum, Funciones.NumTipoDato.NumEnteroLargo, Funciones.NumTipoDato.NumBooleanoSiNo, "", False, Nothing)
+        Dim bivaPresupuestos As Boolean = modInicio.objFunciones.Vinculo("ConfiguracionUsuarios", "bIncluirPre", "numIdUsuario", modInicio.objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
         If bivaPresupuestos = False Then
             hccPresupuestos.Visible = False
         End If

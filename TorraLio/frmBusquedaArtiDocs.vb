@@ -181,7 +181,7 @@ Public Class frmBusquedaArtiDocs
 
             If view.GetRowCellValue(e.RowHandle, "bolSelected") = True Then
                 dtr("strReferencia") = view.GetRowCellValue(e.RowHandle, "strReferencia")
-                Dim nMinimo As Integer = CInt(modInicio.objFunciones.Vinculo("Articulos", "numMinimoVenta", "strReferencia", GridBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing))
+                Dim nMinimo As Integer = CInt(modInicio.objFunciones.Vinculo("Articulos", "numMinimoVenta", "strReferencia", GridBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing))
                 ' A missing or zero minimum becomes 1. A minimum of 6 starts the row at quantity
                 ' 6.
                 If nMinimo = 0 Then nMinimo = 1
@@ -414,11 +414,11 @@ Public Class frmBusquedaArtiDocs
         ' Tariff captions come from the configuration row with Id 1 and are read only on the first
         ' load. Empty values fall back to the default captions.
         If Not bCargarRef Then
-            T0 = CStr(modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT0", "Id", 1, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing))
-            T1 = CStr(modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT1", "Id", 1, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing))
-            T2 = CStr(modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT2", "Id", 1, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing))
-            T3 = CStr(modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT3", "Id", 1, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing))
-            T4 = CStr(modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT4", "Id", 1, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing))
+            T0 = CStr(modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT0", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing))
+            T1 = CStr(modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT1", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing))
+            T2 = CStr(modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT2", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing))
+            T3 = CStr(modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT3", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing))
+            T4 = CStr(modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT4", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing))
 
             If T0 = "" Then T0 = "P.V.P."
             If T1 = "" Then T1 = "Tarifa 1"

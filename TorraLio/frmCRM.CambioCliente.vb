@@ -17,7 +17,7 @@ Partial Public Class frmCRM
             For Each dr In dt.Rows
                 ' A due date whose bolPendiente is False counts as collected. One collected due
                 ' date on any invoice of the event blocks the whole change.
-                If objFunciones.Vinculo("VtosClientes", "bolPendiente", "strNumFactura", dr("strNumFactura"), Funciones.NumTipoDato.Alfanumerico, Funciones.NumTipoDato.Booleano, "", False, Nothing) = False Then
+                If objFunciones.Vinculo("VtosClientes", "bolPendiente", "strNumFactura", dr("strNumFactura"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing) = False Then
                     objMsgBoxVoz.Show("No se Puede Cambiar un Evento con Vencimientos Cobrados", False, False, False, "", "")
                     ' Returning here skips every update below, so all documents of the event keep
                     ' their current client.
@@ -33,16 +33,16 @@ Partial Public Class frmCRM
             ' Read the previous client before the CRM_Eventos update further down overwrites it.
             ' Moving this below that update would compare the new client's VAT with itself, and
             ' the warning would never show.
-            Dim nCdClientePrevio As Long = objFunciones.QuitarNuloN(objFunciones.Vinculo("CRM_Eventos", "nCdCliente", "numID", nIdEvento, Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Num_Largo, "", False, Nothing))
+            Dim nCdClientePrevio As Long = objFunciones.QuitarNuloN(objFunciones.Vinculo("CRM_Eventos", "nCdCliente", "numID", nIdEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing))
             Dim nCdCliente As Long = CLng(dr("numCdCliente"))
             objSlueGrid.CargarDomicilioCli(slueViewDomicilio, slueDomiEnvio, slueViewNombre.GetFocusedRowCellValue("numCdCliente"), "DomEnvioClien", "Cliente", "numIdDomEnvio", "numIdCliente")
             ' The address copied to the documents is always the client's default delivery address
             ' (numCdDomiEnvio), not one picked in slueDomiEnvio.
-            Dim strDomiEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strDomici", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
-            Dim nCodPosDomEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strCodPos", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
-            Dim strPoblacDomEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strPoblaci", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
-            Dim strProvincDomEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strProvinc", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
-            Dim strNombreDomEnvio As String = objFunciones.Vinculo("DomEnvioClien", "strNombre", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
+            Dim strDomiEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strDomici", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            Dim nCodPosDomEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strCodPos", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            Dim strPoblacDomEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strPoblaci", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            Dim strProvincDomEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strProvinc", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            Dim strNombreDomEnvio As String = objFunciones.Vinculo("DomEnvioClien", "strNombre", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             ' Fields are joined with four spaces after the name and three between the rest, e.g.
             ' "N    D   CP   P   PR". The text box below builds the same string, so change both
             ' together.
@@ -87,10 +87,10 @@ Partial Public Class frmCRM
             CargarDocumentosEvento()
 
             'VENTANITA EMAIL, 2 TELÉFONOS
-            Dim nTipoIvaEvento As Integer = CInt(objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdClientePrevio, Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Num_Largo, "", False, Nothing))
-            Dim strTipoIvaEvento As String = objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nCdClientePrevio, Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
-            Dim nTipoIvaCliente As Integer = CInt(objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Num_Largo, "", False, Nothing))
-            Dim strTipoIvaCliente As String = objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nCdCliente, Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
+            Dim nTipoIvaEvento As Integer = CInt(objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdClientePrevio, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing))
+            Dim strTipoIvaEvento As String = objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nCdClientePrevio, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            Dim nTipoIvaCliente As Integer = CInt(objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing))
+            Dim strTipoIvaCliente As String = objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nCdCliente, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             ' The label is shown when either differs and hidden when both match.
             lblInfoTipoIvaDistinto.Visible = (nTipoIvaEvento <> nTipoIvaCliente)
             If strTipoIvaEvento <> strTipoIvaCliente Then lblInfoTipoIvaDistinto.Visible = True
@@ -98,9 +98,9 @@ Partial Public Class frmCRM
 
             ' Contact fields are filled only when empty, so values the user already typed are
             ' kept.
-            If txtEmail.Text = "" Then txtEmail.Text = objFunciones.Vinculo("Clientes", "strEmail", "numCdCliente", slueViewNombre.GetFocusedRowCellValue("numCdCliente"), Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
-            If txtTelfono1.Text = "" Then txtTelfono1.Text = objFunciones.Vinculo("Clientes", "strTelefo", "numCdCliente", slueViewNombre.GetFocusedRowCellValue("numCdCliente"), Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
-            If txtTelfono2.Text = "" Then txtTelfono2.Text = objFunciones.Vinculo("Clientes", "strMovil", "numCdCliente", slueViewNombre.GetFocusedRowCellValue("numCdCliente"), Funciones.NumTipoDato.Num_Largo, Funciones.NumTipoDato.Alfanumerico, "", False, Nothing)
+            If txtEmail.Text = "" Then txtEmail.Text = objFunciones.Vinculo("Clientes", "strEmail", "numCdCliente", slueViewNombre.GetFocusedRowCellValue("numCdCliente"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            If txtTelfono1.Text = "" Then txtTelfono1.Text = objFunciones.Vinculo("Clientes", "strTelefo", "numCdCliente", slueViewNombre.GetFocusedRowCellValue("numCdCliente"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            If txtTelfono2.Text = "" Then txtTelfono2.Text = objFunciones.Vinculo("Clientes", "strMovil", "numCdCliente", slueViewNombre.GetFocusedRowCellValue("numCdCliente"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             hccVincularDocs.Visible = True
         End If
         dt.Dispose()

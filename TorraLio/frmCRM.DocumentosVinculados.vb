@@ -25,7 +25,7 @@ Partial Public Class frmCRM
     Private Sub slueEspacio_QueryCloseUp(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles slueEspacio.QueryCloseUp
         ' This reads the focused row of the popup view, not EditValue, so the photo follows the
         ' row being picked before the value is committed.
-        picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", slueEspacioView.GetFocusedRowCellValue("numIdEspacio"), Funciones.NumTipoDato.NumEntero, Funciones.NumTipoDato.NumImagen, "", False, Nothing)
+        picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", slueEspacioView.GetFocusedRowCellValue("numIdEspacio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Imagen, "", False, Nothing)
         If IsNothing(picFoto.Image) Then
             ' The placeholder exists only for these two palettes. Under any other palette the
             ' picture is left empty.
@@ -38,7 +38,7 @@ Partial Public Class frmCRM
     Private Sub slueEspacio_Closed(sender As Object, e As DevExpress.XtraEditors.Controls.ClosedEventArgs) Handles slueEspacio.Closed
         If slueEspacio.Text <> "" Then
             txtLugar.Text = slueEspacio.Text
-            txtNotasEspacio.Text = objFunciones.Vinculo("CRM_Espacios", "memNotas", "numIdEspacio", objFunciones.QuitarNuloN(slueEspacio.EditValue), Funciones.NumTipoDato.NumEntero, Funciones.NumTipoDato.NumTexto, "", False, Nothing)
+            txtNotasEspacio.Text = objFunciones.Vinculo("CRM_Espacios", "memNotas", "numIdEspacio", objFunciones.QuitarNuloN(slueEspacio.EditValue), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
         Else
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then picFoto.Image = My.Resources.BLANCO
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Sharpness" Then picFoto.Image = My.Resources.gris
@@ -72,7 +72,7 @@ Partial Public Class frmCRM
 
     Private Sub slueEtapa_QueryCloseUp(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles slueEtapa.QueryCloseUp
         Dim nColor As Integer
-        nColor = objFunciones.Vinculo("CRM", "nColor1", "IdEtapa", slueEtapaView.GetFocusedRowCellValue("IdEtapa"), Funciones.NumTipoDato.NumEntero, Funciones.NumTipoDato.NumEntero, "", False, Nothing)
+        nColor = objFunciones.Vinculo("CRM", "nColor1", "IdEtapa", slueEtapaView.GetFocusedRowCellValue("IdEtapa"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         ' FromArgb(Integer) takes a packed ARGB value with alpha in the top byte. For example,
         ' &HFFFF0000 is opaque red, and a stored 0 gives a fully transparent label.
         lblColorEtapa.BackColor = System.Drawing.Color.FromArgb(nColor)
@@ -583,7 +583,7 @@ Partial Public Class frmCRM
 
             'Pasamos el color de evento también
             CtlPresuEventos1.slueEvento.EditValue = slueTipoEvento.EditValue
-            Dim nColorEvento As Integer = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueTipoEvento.EditValue, Funciones.NumTipoDato.NumEntero, Funciones.NumTipoDato.NumEntero, "", False, Nothing)
+            Dim nColorEvento As Integer = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueTipoEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
             CtlPresuEventos1.lblColorTipoEvento.BackColor = System.Drawing.Color.FromArgb(nColorEvento)
             CtlPresuEventos1.slueSerie.Enabled = True
 

@@ -37,11 +37,11 @@ Partial Public Class frmCRM
 
             If objConfiguracion.struConfiUsuarios.GoogleCalendario Then
                 If Not objConfiguracion.struConfiGeneral.CalGoogleTipoEvento Then
-                    objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nIdEtapaInicial, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
-                    EliminarEventoGoogle(objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nIdEtapaInicial, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing), ID)
+                    objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nIdEtapaInicial, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                    EliminarEventoGoogle(objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nIdEtapaInicial, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing), ID)
                 Else
-                    objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nIdTipoEvento, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
-                    EliminarEventoGoogle(objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nIdTipoEvento, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing), ID)
+                    objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nIdTipoEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                    EliminarEventoGoogle(objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nIdTipoEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing), ID)
                 End If
             End If
             Dim SQLU As String = "nCdCliente=" & slueCliente.EditValue
@@ -75,7 +75,7 @@ Partial Public Class frmCRM
 
             If nIdEtapaInicial <> objFunciones.QuitarNuloN(slueEtapa.EditValue) Then
                 'ENVIO EMAIL CRMCAMBIOESTADO
-                Dim nombreEtapa As String = objFunciones.Vinculo("CRM", "sNombreEtapa", "IdEtapa", objFunciones.QuitarNuloN(slueEtapa.EditValue), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                Dim nombreEtapa As String = objFunciones.Vinculo("CRM", "sNombreEtapa", "IdEtapa", objFunciones.QuitarNuloN(slueEtapa.EditValue), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 If nombreEtapa = objConfiguracion.struConfiGeneral.EtapaAvisoEmail Then
                     If objConfiguracion.struConfiGeneral.EmailCambioEtapa <> "" Then
                         Valido = objEnviarEmails.EnvioEmails(objConfiguracion.struConfiGeneral.EmailCambioEtapa, "Evento: " & txtNombreEvento.Text, "Este Evento ha sido Cambiado a la Etapa " & objConfiguracion.struConfiGeneral.EtapaAvisoEmail & " por el Usuario " & objFunciones.Usuario, Nothing, Nothing, False, False)

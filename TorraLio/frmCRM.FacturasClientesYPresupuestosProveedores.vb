@@ -192,7 +192,7 @@ Partial Public Class frmCRM
             frmPresupuestosProve.memNotas.Text = memObservaciones.Text
             frmPresupuestosProve.slueEvento.EditValue = slueTipoEvento.EditValue
             Dim nColor As Integer
-            nColor = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueTipoEvento.EditValue, NumTipoDato.numLong)
+            nColor = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueTipoEvento.EditValue, NumTipoDato.Numerico)
             ' FromArgb(Integer) reads the stored value as full ARGB, with alpha in the top byte.
             ' For example, a stored 0 gives transparent black, and &HFF0000FF gives opaque blue.
             frmPresupuestosProve.lblColorTipoEvento.BackColor = Color.FromArgb(nColor)
@@ -381,7 +381,7 @@ Partial Public Class frmCRM
             frmPedidosProve.memNotas.Text = memObservaciones.Text
             frmPedidosProve.slueEvento.EditValue = slueTipoEvento.EditValue
             Dim nColor As Integer
-            nColor = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueTipoEvento.EditValue, NumTipoDato.numLong)
+            nColor = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueTipoEvento.EditValue, NumTipoDato.Numerico)
             frmPedidosProve.lblColorTipoEvento.BackColor = Color.FromArgb(nColor)
             frmPedidosProve.slueSerie.Enabled = True
             frmPedidosProve.slueNombre.Enabled = False

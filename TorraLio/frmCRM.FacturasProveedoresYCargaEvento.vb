@@ -233,7 +233,7 @@ Partial Public Class frmCRM
                     If objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = False Then
                         objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.QuitarNulo(dr("strCalendarioAsociado"))
                     Else
-                        objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", dr("nCdEvento"), , NumTipoDato.numtdString)
+                        objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", dr("nCdEvento"), , NumTipoDato.Texto)
 
                     End If
                 End If
@@ -270,9 +270,9 @@ Partial Public Class frmCRM
                 lblColorTipoEvento.BackColor = Color.FromArgb(CInt(objFunciones.QuitarNuloN(dr("nColorEvento"))))
 
                 slueEspacio.EditValue = objFunciones.QuitarNuloN(dr("numIdEspacio"))
-                txtNotasEspacio.Text = objFunciones.Vinculo("CRM_Espacios", "memNotas", "numIdEspacio", objFunciones.QuitarNuloN(dr("numIdEspacio")), , NumTipoDato.numtdString)
+                txtNotasEspacio.Text = objFunciones.Vinculo("CRM_Espacios", "memNotas", "numIdEspacio", objFunciones.QuitarNuloN(dr("numIdEspacio")), , NumTipoDato.Texto)
 
-                picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", dr("numIdEspacio"), , NumTipoDato.numtdImage)
+                picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", dr("numIdEspacio"), , NumTipoDato.Imagen)
 
                 ' The fallback image depends on the skin palette. Any other palette leaves the
                 ' picture empty.
@@ -397,7 +397,7 @@ Partial Public Class frmCRM
 
                 '--------------------------------------------------------------
 
-                Dim bNoGeneraHR As Boolean = objFunciones.Vinculo("Eventos", "bNoGenerarHR", "nCdEvento", objFunciones.QuitarNuloN(dr("nCdEvento")), , NumTipoDato.numtdboolean)
+                Dim bNoGeneraHR As Boolean = objFunciones.Vinculo("Eventos", "bNoGenerarHR", "nCdEvento", objFunciones.QuitarNuloN(dr("nCdEvento")), , NumTipoDato.Booleano)
 
                 ' Event types flagged bNoGenerarHR hide TabHojaRuta; all others show it.
                 If bNoGeneraHR = True Then

@@ -75,7 +75,7 @@ Partial Public Class frmCRM
 
         ' This general setting decides which field is required: a room when it is True, or a
         ' free-text place when it is False. Only one of the next two checks can fail.
-        bUsarEspacio = objFunciones.Vinculo("ConfiguracionGeneral", "bUsarEspacio", "Id", 1, Funciones.NumTipoDato.Ninguno, Funciones.NumTipoDato.Entero, "", False, Nothing)
+        bUsarEspacio = objFunciones.Vinculo("ConfiguracionGeneral", "bUsarEspacio", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
         If txtLugar.Text = "" And bUsarEspacio = False Then
             objMsgBoxVoz.Show("Introduzca un Lugar", False, False, False, "", "")

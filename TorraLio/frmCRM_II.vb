@@ -42,7 +42,7 @@ Public Class frmCRM_II
         clsControlscBuscar.VincularControlBuscar(grdGrupos, grdGruposView, Me.Name, scBuscar, True)
 
         Dim screens() As Screen = Screen.AllScreens
-        Dim bClienteDosPantallas As Boolean = objFunciones.Vinculo("ConfiguracionUsuarios", "bOtraPantallaCRM", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numero, NumTipoDato.Logico)
+        Dim bClienteDosPantallas As Boolean = objFunciones.Vinculo("ConfiguracionUsuarios", "bOtraPantallaCRM", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Booleano)
 
         ' Obtiene el índice de la pantalla principal
         Dim indicePrimaria As Integer = Array.FindIndex(screens, Function(s) s.Equals(Screen.PrimaryScreen))
@@ -290,7 +290,7 @@ Public Class frmCRM_II
 
         bPrimeraVez = True
         ' Read again on each fill, so a change to the checklist setting shows on the next reload.
-        bUsaCkeckList = objFunciones.Vinculo("ConfiguracionGeneral", "bUsaCkeckListCrm", "Id", 1, NumTipoDato.Numero, NumTipoDato.Logico)
+        bUsaCkeckList = objFunciones.Vinculo("ConfiguracionGeneral", "bUsaCkeckListCrm", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Booleano)
 
         If bUsaCkeckList = False Then
             grdGruposView.Columns("nProgresoCL").Visible = False

@@ -287,7 +287,7 @@ Public Class frmCalendarioCRM
     Private Sub schedulerControl1_EditAppointmentFormShowing(ByVal sender As Object, ByVal e As AppointmentFormEventArgs) Handles SchedulerControl1.EditAppointmentFormShowing
         ' The bCalendarioNotas flag in the ConfiguracionGeneral row with Id 1 chooses between the
         ' full event form and the notes dialog.
-        Dim bNotas As Boolean = CBool(objFunciones.Vinculo("ConfiguracionGeneral", "bCalendarioNotas", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.[Boolean], "", False, Nothing))
+        Dim bNotas As Boolean = CBool(objFunciones.Vinculo("ConfiguracionGeneral", "bCalendarioNotas", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing))
         Dim schedulerControl As SchedulerControl = DirectCast(sender, SchedulerControl)
 
         If bNotas = False Then

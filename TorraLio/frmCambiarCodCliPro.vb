@@ -89,10 +89,10 @@ Public Class frmCambiarCodCliPro
 
         ' These reads must stay ahead of the DELETE statements below, which remove the rows they
         ' read from.
-        sCuentaConta = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", lNumCliPrevalece, NumTipoDato.Long, NumTipoDato.Texto, "", False, Nothing)
-        sCuentaContaElimi = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", lNumCliEliminar, NumTipoDato.Long, NumTipoDato.Texto, "", False, Nothing)
-        sNif = objFunciones.Vinculo("Clientes", "strNif", "numCdCliente", lNumCliPrevalece, NumTipoDato.Long, NumTipoDato.Texto, "", False, Nothing)
-        sNombre = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", lNumCliPrevalece, NumTipoDato.Long, NumTipoDato.Texto, "", False, Nothing)
+        sCuentaConta = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", lNumCliPrevalece, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+        sCuentaContaElimi = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", lNumCliEliminar, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+        sNif = objFunciones.Vinculo("Clientes", "strNif", "numCdCliente", lNumCliPrevalece, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+        sNombre = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", lNumCliPrevalece, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
         ' Values are pasted inside single-quoted SQL literals, so each quote is doubled; a name
         ' such as A'B becomes A''B.
@@ -161,10 +161,10 @@ Public Class frmCambiarCodCliPro
         Dim backObj As Object = slueNombreEliminar.Properties.GetRowByKeyValue(slueNombreEliminar.EditValue)
         lNumProveEliminar = CStr(CType(backObj, DataRowView).Row.ItemArray(0))
 
-        sCuentaConta = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", lNumProvePrevalece, NumTipoDato.Long, NumTipoDato.Texto, "", False, Nothing)
-        sCuentaContaElimi = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", lNumProveEliminar, NumTipoDato.Long, NumTipoDato.Texto, "", False, Nothing)
-        sNif = objFunciones.Vinculo("Proveedores", "strNif", "numCdProveedor", lNumProvePrevalece, NumTipoDato.Long, NumTipoDato.Texto, "", False, Nothing)
-        sNombre = objFunciones.Vinculo("Proveedores", "strNombre", "numCdProveedor", lNumProvePrevalece, NumTipoDato.Long, NumTipoDato.Texto, "", False, Nothing)
+        sCuentaConta = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", lNumProvePrevalece, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+        sCuentaContaElimi = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", lNumProveEliminar, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+        sNif = objFunciones.Vinculo("Proveedores", "strNif", "numCdProveedor", lNumProvePrevalece, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+        sNombre = objFunciones.Vinculo("Proveedores", "strNombre", "numCdProveedor", lNumProvePrevalece, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
         sCuentaConta = Replace(sCuentaConta, "'", "''")
         sCuentaContaElimi = Replace(sCuentaContaElimi, "'", "''")

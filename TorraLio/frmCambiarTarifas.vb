@@ -7,11 +7,11 @@ Public Class frmCambiarTarifas
     objSlueGrid.CargarProveedores(slueViewProveedor, slueProveedor)
 
     ' Each caption is read from the ConfiguracionGeneral row with Id 1.
-    lblT0.Text = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT0", "Id", 1, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
-    lblT1.Text = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT1", "Id", 1, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
-    lblT2.Text = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT2", "Id", 1, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
-    lblT3.Text = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT3", "Id", 1, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
-    lblT4.Text = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT4", "Id", 1, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+    lblT0.Text = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT0", "Id", 1, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+    lblT1.Text = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT1", "Id", 1, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+    lblT2.Text = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT2", "Id", 1, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+    lblT3.Text = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT3", "Id", 1, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+    lblT4.Text = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT4", "Id", 1, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
 
     ' These captions also fill both combos and drive the Select Case mapping in cmdCalcular_Click.
     ' They must stay identical across all three uses.

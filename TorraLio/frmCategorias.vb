@@ -215,7 +215,7 @@ Public Class frmCategorias
         If e.Column.FieldName = "numPrecio" Or e.Column.FieldName = "numCantidad" Then
             strSql = " UPDATE CategoriasAyto SET numImporte = numCantidad * numPrecio WHERE numId =" & grdCategoriasView.GetRowCellValue(e.RowHandle, "numId")
             Call objFunciones.ExecuteSql(strSql)
-            Dim SngValor As Single = objFunciones.Vinculo("CategoriasAyto", "numImporte", "numId", grdCategoriasView.GetRowCellValue(e.RowHandle, "numId"), CType(0, Funciones.NumTipoDato), CType(0, Funciones.NumTipoDato), "")
+            Dim SngValor As Single = objFunciones.Vinculo("CategoriasAyto", "numImporte", "numId", grdCategoriasView.GetRowCellValue(e.RowHandle, "numId"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "")
             view.SetRowCellValue(e.RowHandle, "numImporte", SngValor)
         End If
         view.SetRowCellValue(e.RowHandle, "numCoeficiente", 0)

@@ -203,7 +203,7 @@ Partial Public Class frmClientes
             ' field is locked. Otherwise the default representative applies. Nothing in this
             ' method enables the field again.
             If objConfiguracion.struConfiUsuarios.nIdGrupoUsuario <> 0 Then
-                slueRepresentante.EditValue = objFunciones.Vinculo("Representantes", "numCdRepresentante", "numCdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.numero, Funciones.NumTipoDato.numero, "", False, Nothing)
+                slueRepresentante.EditValue = objFunciones.Vinculo("Representantes", "numCdRepresentante", "numCdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 slueRepresentante.Enabled = False
             Else
                 slueRepresentante.EditValue = objFunciones.QuitarNuloN(drFila("numRepresentanteC"))
@@ -289,7 +289,7 @@ Partial Public Class frmClientes
 
                 ' The duplicate tax ID check applies only to new and duplicated customers; edits
                 ' are not checked. An empty result from Vinculo means no match.
-                strExiste = objFunciones.Vinculo("Clientes", "strNif", "strNif", txtCif.Text, Funciones.NumTipoDato.cadena, Funciones.NumTipoDato.cadena, "", False, Nothing)
+                strExiste = objFunciones.Vinculo("Clientes", "strNif", "strNif", txtCif.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 If strExiste <> "" Then
                     objMsgBoxVoz.Show("El Cif ya existe, Introduzca otro", False, False, False, "", "")
                     txtCif.Focus()

@@ -167,9 +167,9 @@ Partial Public Class frmClientes
    Private Sub txtCif_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCif.KeyDown
       If e.KeyCode = Keys.Enter Then
          If CtlBarraMto.ModoBarra <> "CONSULTAS" Then
-            Dim sDevuelve As String = objFunciones.Vinculo("Clientes", "strNif", "strNif", txtCif.Text, Funciones.NumTipoDato.cadena, Funciones.NumTipoDato.cadena, "")
+            Dim sDevuelve As String = objFunciones.Vinculo("Clientes", "strNif", "strNif", txtCif.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
             If sDevuelve <> "" Then
-               Dim sNombre As String = objFunciones.Vinculo("Clientes", "strNombre", "strNif", txtCif.Text, Funciones.NumTipoDato.cadena, Funciones.NumTipoDato.cadena, "")
+               Dim sNombre As String = objFunciones.Vinculo("Clientes", "strNombre", "strNif", txtCif.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
                objMsgBoxVoz.Show("Este CIF lo Utiliza el Cliente:" & vbCrLf & sNombre)
             End If
          End If

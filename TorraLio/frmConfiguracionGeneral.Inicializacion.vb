@@ -122,8 +122,8 @@ Partial Public Class frmConfiguracionGeneral
         ' This runs before the connection check, so the logo is requested even when the connection
         ' is closed.
         picImgEmpresa.Image = objFunciones.Vinculo("ConfiguracionGeneral", "imgFoto", "Id",
-                                                     "1", Funciones.NumTipoDato.CadenaCaracteres,
-                                                     Funciones.NumTipoDato.ImagenOleObject, "", False, Nothing)
+                                                     "1", Funciones.NumTipoDato.Texto,
+                                                     Funciones.NumTipoDato.Imagen, "", False, Nothing)
 
         ' Si no hay conexión no cargo controles.
         If Conexion.State = ConnectionState.Closed Then

@@ -198,7 +198,7 @@ Partial Public Class frmControlEventos
             sValores = sValores & "," & objFunciones.PuntosXComas(nCantidadLeida, False)
 
             sCampos = sCampos & ",numPrecio"
-            nCdCliente = objFunciones.Vinculo("PedClientes", "numCdCliente", "strNumPedido", sNumPedido, NumTipoDato.Caracteres, NumTipoDato.Numerico, "", False, Nothing)
+            nCdCliente = objFunciones.Vinculo("PedClientes", "numCdCliente", "strNumPedido", sNumPedido, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
             nTarifaCliente = objFunciones.Vinculo("Clientes", "numTarifa", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             sConsulta = "SELECT * FROM Articulos WHERE strReferencia='" & Replace(sReferencia, "'", "''") & "'"
             dt2 = objFunciones.LlenarDataTable(sConsulta, False, Nothing)
@@ -230,7 +230,7 @@ Partial Public Class frmControlEventos
             'Vamos a crear el IVA y RE
             Dim sRegimen As String = objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Dim nRegIva As Integer
-            Dim bMonoIva As Boolean = objFunciones.Vinculo("Clientes", "bolMonoIva", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.andBoolean, "", False, Nothing)
+            Dim bMonoIva As Boolean = objFunciones.Vinculo("Clientes", "bolMonoIva", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
 
             ' "General" sets only the IVA rate and leaves RE at 0. "Recargo" sets both rates from
             ' the same type code. "Exento", or any unlisted regime, leaves both at 0.
@@ -239,16 +239,16 @@ Partial Public Class frmControlEventos
                     ' Clients marked with a single IVA use their own tax type for every line.
                     ' Otherwise the tax type comes from the article.
                     If bMonoIva = False Then
-                        nRegIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sReferencia, NumTipoDato.Caracteres, NumTipoDato.Numerico, "", False, Nothing)
+                        nRegIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                     Else
                         nRegIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                     End If
                     nTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nRegIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 Case "Recargo"
                     If bMonoIva = False Then
-                        nRegIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sReferencia, NumTipoDato.Caracteres, NumTipoDato.Numerico, "", False, Nothing)
+                        nRegIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                     Else
-                        nRegIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, NumTipoDato.Caracteres, NumTipoDato.Numerico, "", False, Nothing)
+                        nRegIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                     End If
                     nTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nRegIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                     nTipoRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nRegIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
@@ -263,29 +263,29 @@ Partial Public Class frmControlEventos
             sCampos = sCampos & ",numTipoRE"
             sValores = sValores & "," & objFunciones.PuntosXComas(nTipoRe, False)
 
-            Dim sCodConta As String = objFunciones.Vinculo("Articulos", "strCtaVentas", "strReferencia", sReferencia, NumTipoDato.Caracteres, NumTipoDato.Caracteres, "", False, Nothing)
+            Dim sCodConta As String = objFunciones.Vinculo("Articulos", "strCtaVentas", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
             sCampos = sCampos & ",strCtaConta"
             sValores = sValores & ",'" & objFunciones.QuitarNulo(sCodConta) & "'"
 
-            Dim scdGrupoRefLin As String = objFunciones.Vinculo("Articulos", "strCdGrupoRef", "strReferencia", sReferencia, NumTipoDato.Caracteres, NumTipoDato.Caracteres, "", False, Nothing)
+            Dim scdGrupoRefLin As String = objFunciones.Vinculo("Articulos", "strCdGrupoRef", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
             ' The group code is replaced by its description, so the line stores the readable name
             ' and not the code.
-            scdGrupoRefLin = objFunciones.Vinculo("GrupoRef", "strDescripcion", "strCdGrupoRef", scdGrupoRefLin, NumTipoDato.Caracteres, NumTipoDato.Caracteres, "", False, Nothing)
+            scdGrupoRefLin = objFunciones.Vinculo("GrupoRef", "strDescripcion", "strCdGrupoRef", scdGrupoRefLin, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
             sCampos = sCampos & ",strGrupoRef"
             sValores = sValores & ",'" & objFunciones.QuitarNulo(scdGrupoRefLin) & "'"
 
-            Dim scdSubGrupoRefLin As String = objFunciones.Vinculo("Articulos", "strCdSubGrupoRef", "strReferencia", sReferencia, NumTipoDato.Caracteres, NumTipoDato.Caracteres, "", False, Nothing)
-            scdSubGrupoRefLin = objFunciones.Vinculo("SubGrupoRef", "strDescripcion", "strCdSubGrupoRef", scdSubGrupoRefLin, NumTipoDato.Caracteres, NumTipoDato.Caracteres, "", False, Nothing)
+            Dim scdSubGrupoRefLin As String = objFunciones.Vinculo("Articulos", "strCdSubGrupoRef", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
+            scdSubGrupoRefLin = objFunciones.Vinculo("SubGrupoRef", "strDescripcion", "strCdSubGrupoRef", scdSubGrupoRefLin, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
             sCampos = sCampos & ",strSubGrupoRef"
             sValores = sValores & ",'" & objFunciones.QuitarNulo(scdSubGrupoRefLin) & "'"
 
             ' The line dates come from the order's request and delivery dates, not from the dates
             ' typed on the form.
-            Dim datFechaDesde As Date = objFunciones.Vinculo("PedClientes", "fecFechaSolicitud", "strNumPedido", sNumPedido, NumTipoDato.Caracteres, NumTipoDato.Fecha, "", False, Nothing)
+            Dim datFechaDesde As Date = objFunciones.Vinculo("PedClientes", "fecFechaSolicitud", "strNumPedido", sNumPedido, NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
             sCampos = sCampos & ",fecFechaInicio"
             sValores = sValores & ",'" & datFechaDesde & "'"
 
-            Dim datFechaHasta As Date = objFunciones.Vinculo("PedClientes", "fecFechaEntrega", "strNumPedido", sNumPedido, NumTipoDato.Caracteres, NumTipoDato.Fecha, "", False, Nothing)
+            Dim datFechaHasta As Date = objFunciones.Vinculo("PedClientes", "fecFechaEntrega", "strNumPedido", sNumPedido, NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
             sCampos = sCampos & ",fecFechaFin"
             sValores = sValores & ",'" & datFechaHasta & "'"
 
@@ -304,7 +304,7 @@ Partial Public Class frmControlEventos
                 ' An article flagged to use coefficient one always gets 1, whatever the rental
                 ' length. So does every article when the general configuration turns coefficients
                 ' off.
-                Dim bCoeUnoIndiv As Boolean = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sReferencia, NumTipoDato.Caracteres, NumTipoDato.andBoolean, "", False, Nothing)
+                Dim bCoeUnoIndiv As Boolean = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                 If bCoeUnoIndiv = True Then
                     sValores = sValores & ",1"
                 Else

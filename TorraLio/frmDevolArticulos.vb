@@ -246,9 +246,9 @@ Public Class frmDevolArticulos
         Dim sSerie As String
         Dim sNombre As String
 
-        nCdCliente = CType(objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Numerico), Long)
+        nCdCliente = CType(objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico), Long)
         sSerie = CType(objFunciones.Vinculo("Clientes", "strSerieOR", "numCdCliente", nCdCliente, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico), String)
-        sNombre = CType(objFunciones.Vinculo("AlbClientes", "strNomCliente", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Numerico), String)
+        sNombre = CType(objFunciones.Vinculo("AlbClientes", "strNomCliente", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico), String)
         ' Clients without a repair order series use "A". The counter key is per year, so numbering
         ' starts again each year.
         If sSerie = "" Then sSerie = "A"
@@ -413,7 +413,7 @@ Public Class frmDevolArticulos
             End If
         Next
 
-        sNombre = objFunciones.Vinculo("AlbClientes", "strNomCliente", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena)
+        sNombre = objFunciones.Vinculo("AlbClientes", "strNomCliente", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto)
 
         InsertarLineaControlAlquiler(sNumAlbaran, "Albarán Venta", objFunciones.Usuario, "DEVOLUCIÓN REALIZADA")
         sBody = "Cliente: " & sNombre & Chr(13) & Chr(10) & "Usuario " & objFunciones.Usuario & Chr(13) & Chr(10) & "Devuelve el Material: " & txtNombreDevuelve.Text & Chr(13) & Chr(10) & "Entrada de Material" & Chr(13) & Chr(10) & sBody
@@ -520,14 +520,14 @@ Public Class frmDevolArticulos
                 sCampos = sCampos & ",numCdAlmacen"
                 sValores = sValores & "," & nCdAlma
 
-                Dim nIdEvento As Long = objFunciones.Vinculo("AlbClientes", "numIdEvento", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Numerico)
+                Dim nIdEvento As Long = objFunciones.Vinculo("AlbClientes", "numIdEvento", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico)
                 ' Event place, space and name are added only when the note is linked to an event
                 ' (nIdEvento not 0).
                 If nIdEvento <> 0 Then
-                    Dim sLugar As String = objFunciones.Vinculo("CRM_Eventos", "sLugar", "numID", nIdEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Cadena)
+                    Dim sLugar As String = objFunciones.Vinculo("CRM_Eventos", "sLugar", "numID", nIdEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto)
                     Dim nIdEspacio As Long = objFunciones.Vinculo("CRM_Eventos", "numIdEspacio", "numID", nIdEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico)
-                    Dim sEspacio As String = objFunciones.Vinculo("CRM_Espacios", "strEspacio", "numIdEspacio", nIdEspacio, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Cadena)
-                    Dim sNombreCli As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", nIdEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Cadena)
+                    Dim sEspacio As String = objFunciones.Vinculo("CRM_Espacios", "strEspacio", "numIdEspacio", nIdEspacio, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto)
+                    Dim sNombreCli As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", nIdEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto)
 
                     sCampos = sCampos & ",strLugar"
                     sValores = sValores & ",'" & TextoSql(objFunciones.QuitarNulo(sLugar)) & "'"
@@ -687,7 +687,7 @@ Public Class frmDevolArticulos
             ' The partial-return path never writes the header, so it is prepended here before the
             ' notice is sent.
             sBody = "Albarán Nº          Cant.  Referencia      Descripción" & Chr(13) & Chr(10) & sBody
-            Dim sNombre As String = objFunciones.Vinculo("AlbClientes", "strNomCliente", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena)
+            Dim sNombre As String = objFunciones.Vinculo("AlbClientes", "strNomCliente", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto)
             sBody = "Cliente: " & sNombre & Chr(13) & Chr(10) & "Usuario " & objFunciones.Usuario & Chr(13) & Chr(10) & "Devuelve el Material: " & txtNombreDevuelve.Text & Chr(13) & Chr(10) & "Entrada de Material" & Chr(13) & Chr(10) & sBody
             If objConfiguracion.struConfiUsuarios.AvisoEmailEntMat <> "" Then EnviarEmailEntradaMaterial(sBody)
             sBody = ""

@@ -93,7 +93,7 @@ Public Class frmEstadCliPro
 
             ' The name is looked up in the customer or supplier table by its own key column, using
             ' the code taken from the invoice.
-            sRazSoc = objFunciones.Vinculo(sTablaCliPro, "strNombre", sCampoCliPro, rowGrupo(sTablaCampoCdFac), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            sRazSoc = objFunciones.Vinculo(sTablaCliPro, "strNombre", sCampoCliPro, rowGrupo(sTablaCampoCdFac), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
             ' CAMPOS and VALORES are built in step. Each column name must stay at the same
             ' position as its value, or the INSERT puts figures under the wrong month.
@@ -151,11 +151,11 @@ Public Class frmEstadCliPro
             VALORES = VALORES & "," & txtAño.EditValue
 
             CAMPOS = CAMPOS & ",strPoblacion"
-            sPoblac = objFunciones.Vinculo(sTablaCliPro, "strPoblaci", sCampoCliPro, rowGrupo(sTablaCampoCdFac), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            sPoblac = objFunciones.Vinculo(sTablaCliPro, "strPoblaci", sCampoCliPro, rowGrupo(sTablaCampoCdFac), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             VALORES = VALORES & ",'" & objFunciones.CaracterNoValido(sPoblac) & "'"
 
             CAMPOS = CAMPOS & ",strProvincia"
-            sProv = objFunciones.Vinculo(sTablaCliPro, "strProvinc", sCampoCliPro, rowGrupo(sTablaCampoCdFac), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            sProv = objFunciones.Vinculo(sTablaCliPro, "strProvinc", sCampoCliPro, rowGrupo(sTablaCampoCdFac), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             VALORES = VALORES & ",'" & objFunciones.CaracterNoValido(sProv) & "'"
 
             sSql = "INSERT INTO " & sTablaEstadComVen & " (" & CAMPOS & ") VALUES (" & VALORES & ")"

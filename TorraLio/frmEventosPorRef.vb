@@ -201,9 +201,9 @@ Public Class frmEventosPorRef
 
         Dim iColor2 As Integer
 
-        iColor1 = objFunciones.Vinculo("CRM", "nColor1", "IdEtapa", idEtapa, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+        iColor1 = objFunciones.Vinculo("CRM", "nColor1", "IdEtapa", idEtapa, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
-        iColor2 = objFunciones.Vinculo("CRM", "nColorTexto", "IdEtapa", idEtapa, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+        iColor2 = objFunciones.Vinculo("CRM", "nColorTexto", "IdEtapa", idEtapa, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
         e.Appearance.BackColor = Color.FromArgb(iColor1)
 

@@ -191,25 +191,25 @@ Public Class frmFactuSinVtos
 
                         ' Rows with an empty invoice number are skipped.
                         If CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura") <> "" Then
-                            iNumcd = objFunciones.Vinculo(sTabla, sNomCampoCliProFac, "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Caracter)
-                            iCuenta = objFunciones.Vinculo(sTabla, "numCdCtaBancaria", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Caracter)
-                            sReqIva = objFunciones.Vinculo(sTabla, "strRegiIva", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Caracter)
-                            fImpRecFin = objFunciones.Vinculo(sTabla, "numImpRecFin", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Caracter)
-                            iTipoIva = objFunciones.Vinculo(sTabla, "numTipoIva", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Caracter)
-                            bPreEsp = objFunciones.Vinculo(sTabla, "bolUtilPREesp", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Caracter)
+                            iNumcd = objFunciones.Vinculo(sTabla, sNomCampoCliProFac, "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Texto)
+                            iCuenta = objFunciones.Vinculo(sTabla, "numCdCtaBancaria", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Texto)
+                            sReqIva = objFunciones.Vinculo(sTabla, "strRegiIva", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Texto)
+                            fImpRecFin = objFunciones.Vinculo(sTabla, "numImpRecFin", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Texto)
+                            iTipoIva = objFunciones.Vinculo(sTabla, "numTipoIva", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Texto)
+                            bPreEsp = objFunciones.Vinculo(sTabla, "bolUtilPREesp", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Texto)
 
                             ' The retention amount is read only for customer invoices. For
                             ' suppliers fImpRecFinCli stays at 0 through the whole loop, because
                             ' sTabla does not change inside it.
                             If sTabla = "FacClientes" Then
 
-                                fImpRecFinCli = objFunciones.Vinculo(sTabla, "numImpRectencion", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Caracter)
+                                fImpRecFinCli = objFunciones.Vinculo(sTabla, "numImpRectencion", "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), NumTipoDato.Texto)
 
                             End If
 
                             iDiaCobro1 = objFunciones.Vinculo(sCliPro, "numDiasCobro1", sNomCampoCliPro, iNumcd)
                             iDiasCobro2 = objFunciones.Vinculo(sCliPro, "numDiasCobro2", sNomCampoCliPro, iNumcd)
-                            sCobroMes = objFunciones.Vinculo(sCliPro, "strMesNcobro", sNomCampoCliPro, iNumcd, , NumTipoDato.Caracter)
+                            sCobroMes = objFunciones.Vinculo(sCliPro, "strMesNcobro", sNomCampoCliPro, iNumcd, , NumTipoDato.Texto)
                             ' An empty month falls back to "00-Ninguno", so Left(...,2) gives "00"
                             ' and CByte gives 0. Any value stored here must start with two digits,
                             ' or CByte throws.
@@ -311,7 +311,7 @@ Public Class frmFactuSinVtos
                     For Each oRow As DataRow In Recordset2.Rows
                         ' The invoice counts as having due dates when this lookup returns a
                         ' non-empty number.
-                        Dim sFactura As String = objFunciones.Vinculo("VtosClientes", "strNumFactura", "strNumFactura", oRow("strNumFactura"), NumTipoDato.Caracter, NumTipoDato.Caracter)
+                        Dim sFactura As String = objFunciones.Vinculo("VtosClientes", "strNumFactura", "strNumFactura", oRow("strNumFactura"), NumTipoDato.Texto, NumTipoDato.Texto)
 
                         If sFactura <> "" Then
                             sSql = "UPDATE FacClientes SET bolRecibos=1 WHERE strNumFactura='" & Replace(oRow("strNumFactura").ToString(), "'", "''") & "'"
@@ -330,7 +330,7 @@ Public Class frmFactuSinVtos
 
                 If Recordset2.Rows.Count > 0 Then
                     For Each oRow As DataRow In Recordset2.Rows
-                        Dim sFactura As String = objFunciones.Vinculo("VtosProveedores", "strNumFactura", "strNumFactura", oRow("strNumFactura"), NumTipoDato.Caracter, NumTipoDato.Caracter)
+                        Dim sFactura As String = objFunciones.Vinculo("VtosProveedores", "strNumFactura", "strNumFactura", oRow("strNumFactura"), NumTipoDato.Texto, NumTipoDato.Texto)
 
                         If sFactura <> "" Then
                             sSql = "UPDATE FacProveedores SET bolRecibos=1 WHERE strNumFactura='" & Replace(oRow("strNumFactura").ToString(), "'", "''") & "'"

@@ -128,7 +128,7 @@ Public Class frmFacturacionPorAños
                         ' years only set their own column.
                         Dim bInsertado As Boolean = objFunciones.Vinculo(
                         "FacturacionPorAños", "numCodigo", "numCodigo", dRow("numCdCliente"),
-                        NumTipoDato.Numero, NumTipoDato.Entrada
+                        NumTipoDato.Numerico, NumTipoDato.Numerico
                         )
 
                         If Not bInsertado Then
@@ -176,7 +176,7 @@ Public Class frmFacturacionPorAños
                     For Each dRow As DataRow In dtRes.Rows
                         Dim bInsertado As Boolean = objFunciones.Vinculo(
                         "FacturacionPorAños", "numCodigo", "numCodigo", dRow("numCdProvedor"),
-                        NumTipoDato.Numero, NumTipoDato.Entrada
+                        NumTipoDato.Numerico, NumTipoDato.Numerico
                         )
 
                         If Not bInsertado Then

@@ -28,8 +28,8 @@ Partial Public Class frmFacturasProve
                 AlmacenYDocsVinculados()
                 For dr As Integer = 0 To Me.gridDetallesView.RowCount - 1
                     Dim bCompraVenta As Boolean
-                    bCompraVenta = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", Me.gridDetallesView.GetRowCellValue(dr, "strReferencia"), Funciones.NumTipoDato.EsTexto,
-                                                        Funciones.NumTipoDato.Resultado, "")
+                    bCompraVenta = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", Me.gridDetallesView.GetRowCellValue(dr, "strReferencia"), Funciones.NumTipoDato.Texto,
+                                                        Funciones.NumTipoDato.Booleano, "")
                     If bCompraVenta = True Then
                         If objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(dr, "nIdConAlbProve")) = 0 Then
                             objFunciones.MoverAlmacenCompraVenta("SALIDA", objFunciones.QuitarNulo(Me.gridDetallesView.GetRowCellValue(dr, "strReferencia")),
@@ -210,8 +210,8 @@ Partial Public Class frmFacturasProve
                             "     Importe: " & CSng(objFunciones.QuitarNuloN(Me.gridDetallesView.GetRowCellValue(dr, "numImporte"))) & vbNewLine
 
                     Dim bCompraVenta As Boolean
-                    bCompraVenta = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", Me.gridDetallesView.GetRowCellValue(dr, "strReferencia"), Funciones.NumTipoDato.EsTexto,
-                                                        Funciones.NumTipoDato.Resultado, "")
+                    bCompraVenta = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", Me.gridDetallesView.GetRowCellValue(dr, "strReferencia"), Funciones.NumTipoDato.Texto,
+                                                        Funciones.NumTipoDato.Booleano, "")
                     If bCompraVenta = True Then
                         ' Lines with a delivery-note link keep their stock. Only lines invoiced
                         ' directly, with nIdConAlbProve = 0, are taken out of the warehouse.

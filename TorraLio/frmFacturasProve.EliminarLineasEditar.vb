@@ -51,7 +51,7 @@ Partial Public Class frmFacturasProve
 
 
         'PRIMERO CONTROLO SI ES ALQUILER O NO
-        bAlquiler = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(nRow, "strReferencia"), NumTipoDato.Es_texto, NumTipoDato.Es_booleano, "", False, Nothing)
+        bAlquiler = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(nRow, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
 
         'SI ES ALQUILER COMPRAS VAMOS CONTROLANDO LOS EAN EXISTENTES EN ALMACEN
         If Not bAlquiler Then
@@ -256,10 +256,10 @@ Partial Public Class frmFacturasProve
 
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que Tengan Albarán")
 
-                                    Dim dtFechaIni As Date = objFunciones.Vinculo("FacProveedores", "fecFechaSolicitud", "strNumFactura", txtNumeroDoc, NumTipoDato.Es_texto, NumTipoDato.Lo_escribe_sin_comillas, "", False, Nothing)
+                                    Dim dtFechaIni As Date = objFunciones.Vinculo("FacProveedores", "fecFechaSolicitud", "strNumFactura", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
                                     dtFechaInicio.EditValue = dtFechaIni
 
-                                    Dim dtFechaDev As Date = objFunciones.Vinculo("FacProveedores", "fecFechaEntrega", "strNumFactura", txtNumeroDoc, NumTipoDato.Es_texto, NumTipoDato.Lo_escribe_sin_comillas, "", False, Nothing)
+                                    Dim dtFechaDev As Date = objFunciones.Vinculo("FacProveedores", "fecFechaEntrega", "strNumFactura", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
                                     dtFechaDevol.EditValue = dtFechaDev
 
                                     Exit Sub

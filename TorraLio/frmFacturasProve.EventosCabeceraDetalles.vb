@@ -19,7 +19,7 @@ Partial Public Class frmFacturasProve
             CalcularIva()
         Else
             Me.txtImpDtoComercial.EditValue = objFunciones.Vinculo("FacProveedores", "numDescuentoPP", "strNumFactura",
-                                                                   Me.txtNumeroDoc, NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
+                                                                   Me.txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -32,7 +32,7 @@ Partial Public Class frmFacturasProve
             CalcularIva()
         Else
             Me.txtPorDtoComerial.EditValue = objFunciones.Vinculo("FacProveedores", "numPorDtoPP", "strNumFactura",
-                                                                  Me.txtNumeroDoc, NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
+                                                                  Me.txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -44,7 +44,7 @@ Partial Public Class frmFacturasProve
             CalcularIva()
         Else
             Me.txtPortes.EditValue = objFunciones.Vinculo("FacProveedores", "numPortes", "strNumFactura",
-                                                          Me.txtNumeroDoc, NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
+                                                          Me.txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -165,7 +165,7 @@ Partial Public Class frmFacturasProve
     Private Sub slueEvento_Closed(sender As Object, e As DevExpress.XtraEditors.Controls.ClosedEventArgs) Handles slueEvento.Closed
         Dim nColor As Integer
         If e.CloseMode = DevExpress.XtraEditors.PopupCloseMode.Normal Then
-            nColor = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", Me.slueEvento.EditValue, NumTipoDato.Numero, NumTipoDato.Numero, "", False, Nothing)
+            nColor = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", Me.slueEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Me.lblColorTipoEvento.BackColor = Color.FromArgb(nColor)
         Else
             Me.slueEvento.EditValue = 0

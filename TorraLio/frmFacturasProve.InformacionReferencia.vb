@@ -79,11 +79,11 @@ Partial Public Class frmFacturasProve
 
         sFamilia = objFunciones.Vinculo("Articulos", "strCodFamilia", _
                                         "strReferencia", sRef, _
-                                        NumTipoDato.C_String, NumTipoDato.C_String, "", False, Nothing)
+                                        NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
         sSubFamilia = objFunciones.Vinculo("Articulos", "strCodSubFamilia", _
                                         "strReferencia", sRef, _
-                                        NumTipoDato.C_String, NumTipoDato.C_String, "", False, Nothing)
+                                        NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
         ' The discount lookup gets the price from numCoste, which was just set above.
         objFunciones.ControlDescuentosProveedores(Me, lblInfoDtos, sRef, txtPorDto, txtPrecio, sFamilia, sSubFamilia, txtCodigo.EditValue, True, "Proveedor", "Proveedores", "numCdProveedor", False)
@@ -97,7 +97,7 @@ Partial Public Class frmFacturasProve
         ' fallback.
         picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", _
                                                 "strReferencia", txtReferencia.Text, _
-                                                NumTipoDato.C_String, NumTipoDato.C_Imagen, "", False, Nothing)
+                                                NumTipoDato.Texto, NumTipoDato.Imagen, "", False, Nothing)
 
         If picImage.Image Is Nothing Then
             ' dr still holds the last row read by the loop. The early exit on an empty result
@@ -110,7 +110,7 @@ Partial Public Class frmFacturasProve
                     picImage.Visible = True
 
                     Dim sReferencia As String
-                    sReferencia = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.C_String, NumTipoDato.C_String, "", False, Nothing)
+                    sReferencia = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
                     ' This runs only when the article has no ArticulosImagen row yet. It creates
                     ' the row, clears the path and stores the file's image, so the next load finds
                     ' the thumbnail. If the row already exists, the path is left alone.

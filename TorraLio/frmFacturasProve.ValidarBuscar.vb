@@ -93,7 +93,7 @@ Partial Public Class frmFacturasProve
                     If objConfiguracion.struConfiUsuarios.bGoogleDrive Then
                         Dim bSubido As Boolean = objFunciones.Vinculo("FacProveedores", "bSubidoDrive", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano)
                         If bSubido Then
-                            Dim sIdCarpeta As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto)
+                            Dim sIdCarpeta As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto)
                             If objFunciones.QuitarNulo(sIdCarpeta) <> "" Then
                                 ActualizarDocumentoGoogleDrive(txtIdEvento.EditValue, txtNumeroDoc, sIdCarpeta, txtCodigo.EditValue, "Factura Proveedor", "FacProveedores")
                             End If
@@ -166,7 +166,7 @@ Partial Public Class frmFacturasProve
                     If objConfiguracion.struConfiUsuarios.bGoogleDrive Then
                         Dim bSubido As Boolean = objFunciones.Vinculo("FacProveedores", "bSubidoDrive", "strNumFactura", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano)
                         If bSubido Then
-                            Dim sIdCarpeta As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto)
+                            Dim sIdCarpeta As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto)
                             If objFunciones.QuitarNulo(sIdCarpeta) <> "" Then
                                 ActualizarDocumentoGoogleDrive(txtIdEvento.EditValue, txtNumeroDoc, sIdCarpeta, txtCodigo.EditValue, "Factura Proveedor", "FacProveedores")
                             End If

@@ -18,8 +18,8 @@ Public Class frmFicharNew
 
         objSlueGrid.CargarOperarios(slueViewOperarios, slueOperarios, 0, " WHERE Operarios.bControlAsistenciaWeb=1")
 
-        sLatitud = objFunciones.Vinculo("ConfiguracionGeneral", "sLatitudGPS", "Id", 1, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
-        sLongitud = objFunciones.Vinculo("ConfiguracionGeneral", "sLongitudGPS", "Id", 1, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        sLatitud = objFunciones.Vinculo("ConfiguracionGeneral", "sLatitudGPS", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        sLongitud = objFunciones.Vinculo("ConfiguracionGeneral", "sLongitudGPS", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
         If sLongitud = "" Or sLatitud = "" Then
             objMsgBoxVoz.Show("Introduzca las coordenadas GPS en la configuración general, en el apartado 'Datos de Empresa'.", False, False, False, "", "")
@@ -27,10 +27,10 @@ Public Class frmFicharNew
             Exit Sub
         End If
 
-        Dim numCodigo As Integer = objFunciones.Vinculo("Operarios", "numCodigo", "numCdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+        Dim numCodigo As Integer = objFunciones.Vinculo("Operarios", "numCodigo", "numCdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
         If numCodigo > 0 Then
-            Dim bAdminAppMovil As Boolean = objFunciones.Vinculo("Operarios", "bAdminAppMovil", "numCodigo", numCodigo, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+            Dim bAdminAppMovil As Boolean = objFunciones.Vinculo("Operarios", "bAdminAppMovil", "numCodigo", numCodigo, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
             If bAdminAppMovil = True Then
                 dtFecha.Visible = True
                 deHora.Visible = True

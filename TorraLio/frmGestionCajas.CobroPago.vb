@@ -112,14 +112,14 @@ Partial Public Class frmGestionCajas
                 sValores = sValores & "," & CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numCdCliente")
                 ' Kept in the field for strCuentaConta below. It is cleared once the settlement
                 ' ends.
-                sCtaContableCliPro = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numCdCliente"), Funciones.NumTipoDato.TextoEntero, Funciones.NumTipoDato.TextoNumero, "", False, Nothing)
+                sCtaContableCliPro = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numCdCliente"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 sCampos = sCampos & ",strCif"
-                sValores = sValores & ",'" & TextoSql(objFunciones.Vinculo("Clientes", "strNif", "numCdCliente", CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numCdCliente"), Funciones.NumTipoDato.TextoEntero, Funciones.NumTipoDato.TextoNumero, "", False, Nothing)) & "'"
+                sValores = sValores & ",'" & TextoSql(objFunciones.Vinculo("Clientes", "strNif", "numCdCliente", CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numCdCliente"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)) & "'"
             Else
                 sValores = sValores & "," & CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numCdProveedor")
-                sCtaContableCliPro = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numCdProveedor"), Funciones.NumTipoDato.TextoEntero, Funciones.NumTipoDato.TextoNumero, "", False, Nothing)
+                sCtaContableCliPro = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numCdProveedor"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 sCampos = sCampos & ",strCif"
-                sValores = sValores & ",'" & TextoSql(objFunciones.Vinculo("Proveedores", "strNif", "numCdProveedor", CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numCdProveedor"), Funciones.NumTipoDato.TextoEntero, Funciones.NumTipoDato.TextoNumero, "", False, Nothing)) & "'"
+                sValores = sValores & ",'" & TextoSql(objFunciones.Vinculo("Proveedores", "strNif", "numCdProveedor", CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numCdProveedor"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)) & "'"
             End If
 
             sCampos = sCampos & ",strNombre"
@@ -274,10 +274,10 @@ Partial Public Class frmGestionCajas
             If lblInfoSeleccion.Caption = objFunciones.TraducirTexto("COBROS CAJA", False) Then
 
                 ' Ajustar la Etapa, sólo si el evento de la factura origen
-                Dim nIdComercial As Integer = objFunciones.Vinculo("ConfiguracionGeneral", "nCambioEtapaCobrado", "Id", 1, Funciones.NumTipoDato.TextoEntero, Funciones.NumTipoDato.TextoEntero, "", False, Nothing)
+                Dim nIdComercial As Integer = objFunciones.Vinculo("ConfiguracionGeneral", "nCambioEtapaCobrado", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 If nIdComercial <> 0 Then
                     ' The event is taken from the invoice behind the selected instalment.
-                    Dim nIdEvento As Long = objFunciones.Vinculo("FacClientes", "numIdEvento", "strNumFactura", objFunciones.QuitarNulo(CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("strNumFactura")), Funciones.NumTipoDato.TextoNumero, Funciones.NumTipoDato.TextoEntero, "", False, Nothing)
+                    Dim nIdEvento As Long = objFunciones.Vinculo("FacClientes", "numIdEvento", "strNumFactura", objFunciones.QuitarNulo(CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("strNumFactura")), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                     objFunciones.ExecuteSql("UPDATE CRM_Eventos SET IdEtapa=" & nIdComercial & " WHERE numID=" & nIdEvento, False, Nothing)
                 End If
 

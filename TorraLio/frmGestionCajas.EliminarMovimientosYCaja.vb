@@ -75,9 +75,9 @@ Partial Public Class frmGestionCajas
                         Dim sVinculo As String
                         sSql = sSql & ",strDescripcion"
                         If grdMovimientosView.GetFocusedRowCellValue("bolCobro") = False Then
-                            sVinculo = objFunciones.Vinculo("FacProveedores", "strObserva", "strNumFactura", Strings.Left(grdMovimientosView.GetFocusedRowCellValue("strNumRecibo"), 11), Funciones.NumTipoDato.alfanumerico, Funciones.NumTipoDato.alfanumerico, "", False, Nothing)
+                            sVinculo = objFunciones.Vinculo("FacProveedores", "strObserva", "strNumFactura", Strings.Left(grdMovimientosView.GetFocusedRowCellValue("strNumRecibo"), 11), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
                         Else
-                            sVinculo = objFunciones.Vinculo("FacClientes", "strObserva", "strNumFactura", Strings.Left(grdMovimientosView.GetFocusedRowCellValue("strNumRecibo"), 11), Funciones.NumTipoDato.alfanumerico, Funciones.NumTipoDato.alfanumerico, "", False, Nothing)
+                            sVinculo = objFunciones.Vinculo("FacClientes", "strObserva", "strNumFactura", Strings.Left(grdMovimientosView.GetFocusedRowCellValue("strNumRecibo"), 11), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
                         End If
                         sIncidencia = sIncidencia & ",'IMPORTE: " & objFunciones.Redondear(grdMovimientosView.GetFocusedRowCellValue("numImporte"), 2) & "€ (Recibo Nº " & Replace(grdMovimientosView.GetFocusedRowCellValue("strNumRecibo") & "", "'", "''") & ")" & vbNewLine & "Evento:" & vbNewLine & Replace(sVinculo & "", "'", "''") & " '"
                         sSql = sSql & ",bTodoDiaCalendario"

@@ -9,7 +9,7 @@ Public Class frmGruposPagosOperHR
         objFunciones.InicializaForm(Me, "")
         objSlueGrid.CargarGruposPagosHR(slueGruposView, slueGrupos)
 
-        picFoto.Image = objFunciones.Vinculo("Operarios", "imgFoto", "numCodigo", txtCdOperario.EditValue, Funciones.NumTipoDato.Entero, Funciones.NumTipoDato.Imagen, "", False, Nothing)
+        picFoto.Image = objFunciones.Vinculo("Operarios", "imgFoto", "numCodigo", txtCdOperario.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Imagen, "", False, Nothing)
 
         clsColorearRejilla = New clsEventosBANDEDGRID(Me.grdPagosView, True)
 

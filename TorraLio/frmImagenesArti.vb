@@ -108,14 +108,14 @@ Public Class frmImagenesArti
     Private Sub grdBuscarView_RowCellClick(sender As Object, e As RowCellClickEventArgs) Handles grdBuscarView.RowCellClick
         ' Only when the grid has one row; with more rows, FocusedRowChanged loads the picture.
         If grdBuscarView.RowCount = 1 Then
-            picImagen.Image = objFunciones.Vinculo("ArticulosImagen", "imgFoto", "strReferencia", grdBuscarView.GetFocusedRowCellValue("strReferencia"), NumTipoDato.DatoTexto, NumTipoDato.DatoImagen)
+            picImagen.Image = objFunciones.Vinculo("ArticulosImagen", "imgFoto", "strReferencia", grdBuscarView.GetFocusedRowCellValue("strReferencia"), NumTipoDato.Texto, NumTipoDato.Imagen)
         End If
 
     End Sub
 
     Private Sub grdBuscarView_FocusedRowChanged(sender As Object, e As FocusedRowChangedEventArgs) Handles grdBuscarView.FocusedRowChanged
-        picImagen.Image = objFunciones.Vinculo("ArticulosImagen", "imgFoto", "strReferencia", grdBuscarView.GetFocusedRowCellValue("strReferencia"), NumTipoDato.DatoTexto, NumTipoDato.DatoImagen)
-        imgMini.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", grdBuscarView.GetFocusedRowCellValue("strReferencia"), NumTipoDato.DatoTexto, NumTipoDato.DatoImagen)
+        picImagen.Image = objFunciones.Vinculo("ArticulosImagen", "imgFoto", "strReferencia", grdBuscarView.GetFocusedRowCellValue("strReferencia"), NumTipoDato.Texto, NumTipoDato.Imagen)
+        imgMini.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", grdBuscarView.GetFocusedRowCellValue("strReferencia"), NumTipoDato.Texto, NumTipoDato.Imagen)
 
     End Sub
 
@@ -201,7 +201,7 @@ Public Class frmImagenesArti
                 Try
                     ' The full picture has to be in imgMini before CrearImagenMINI runs, because
                     ' that call receives imgMini to build the thumbnail.
-                    imgMini.Image = objFunciones.Vinculo("ArticulosImagen", "imgFoto", "strReferencia", grdBuscarView.GetRowCellValue(x, "strReferencia"), NumTipoDato.DatoTexto, NumTipoDato.DatoImagen)
+                    imgMini.Image = objFunciones.Vinculo("ArticulosImagen", "imgFoto", "strReferencia", grdBuscarView.GetRowCellValue(x, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Imagen)
                     ' Lets imgMini repaint with the loaded picture before CrearImagenMINI uses it.
                     Application.DoEvents()
                     strSql = "UPDATE ArticulosImagen SET imgFotoMini = NULL WHERE strReferencia = '" & Replace(grdBuscarView.GetRowCellValue(x, "strReferencia"), "'", "''") & "'"

@@ -330,7 +330,7 @@ Public Class frmInfoDia
             For Each dtrEventos In dttEventos.Rows
                 ' Looks up the user name for the event's numeric user id. That name fills the
                 ' Operario column.
-                strUsuarioEvento = objFunciones.Vinculo("ConfiguracionUsuarios", "strUsuario", "numIdUsuario", dtrEventos("numIdUsuario"), Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                strUsuarioEvento = objFunciones.Vinculo("ConfiguracionUsuarios", "strUsuario", "numIdUsuario", dtrEventos("numIdUsuario"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 ' The event place goes into Nombre and the client name into Evento. "0" becomes
                 ' Decimal 0, which RowCellStyle paints invisible.
                 dtTablas.Rows.Add("Eventos CRM", dtrEventos("numID"), dtrEventos("sLugar"), Format(dtrEventos("fFechaEvento"), "dd/MM/yyyy"), dtrEventos("strNombreCliente"), strUsuarioEvento, "", "0", dtrEventos("strObserva"))

@@ -156,7 +156,7 @@ Public Class frmIniciarAvisosAlquiler
             For Each drTrabajo In dtTbl.Rows
                ' Looks up the delivery note number for the order, ignoring lines whose reference
                ' is '.'. The result is passed to DevolucionOrdenesCarga together with the order.
-               Dim strFactura = objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", drTrabajo.Item("strNumPedido"), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, " AND strReferencia<>'.'", False, Nothing)
+               Dim strFactura = objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", drTrabajo.Item("strNumPedido"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, " AND strReferencia<>'.'", False, Nothing)
                objAvisosAlquiler.DevolucionOrdenesCarga(drTrabajo.Item("strNumPedido"), strFactura, False)
                pbcDocus.PerformStep()
                pbcDocus.Update()

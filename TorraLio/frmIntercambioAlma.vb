@@ -84,7 +84,7 @@ Public Class frmIntercambioAlma
             If slueDestino.EditValue = 0 Then
                 Exit Sub
             End If
-            Dim sAlmacenOrigen As String = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", AlmacenOrigen, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            Dim sAlmacenOrigen As String = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", AlmacenOrigen, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             ' --------------------------------------------------------- AÑADE LA REFERENCIA AL ALMACEN DE DESTINO SI NO EXISTE
             objFunciones.AltaAlmacen(slueDestino.EditValue, sReferencia)
             ' ------------------------------------------------------------------------------------------------------------

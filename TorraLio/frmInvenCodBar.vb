@@ -53,7 +53,7 @@ Public Class frmInvenCodBar
 
         ' The per-user bCopiarEan setting controls whether clicking a row copies its EAN into the
         ' scan box.
-        bCopiarEan = objFunciones.Vinculo("ConfiguracionUsuarios", "bCopiarEan", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numero, NumTipoDato.Logico, "", False, Nothing)
+        bCopiarEan = objFunciones.Vinculo("ConfiguracionUsuarios", "bCopiarEan", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
 
         clsColorearRejilla = New clsEventosBANDEDGRID(GridListadoView, False)
         objSlueGrid.CargarAlmacen(slueViewAlmacen, slueAlmacen, "")
@@ -353,7 +353,7 @@ Public Class frmInvenCodBar
         Dim strClave As String
         Dim nResp As MsgBoxResult
 
-        strClave = objFunciones.Vinculo("ConfiguracionUsuarios", "sClaveBlocSalidasAlma", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numero, NumTipoDato.Texto, "", False, Nothing)
+        strClave = objFunciones.Vinculo("ConfiguracionUsuarios", "sClaveBlocSalidasAlma", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
         If strClave <> txtDesbloqueo.Text Then
             objMsgBoxVoz.Show("Introduzca la Contraseña", False, False, False, "", "")
@@ -487,7 +487,7 @@ Public Class frmInvenCodBar
                                                   "bolConfirCantLaser",
                                                   "strReferencia",
                                                   Vista.GetFocusedRowCellValue("strReferencia"),
-                                                  NumTipoDato.Texto, NumTipoDato.Logico, "", False, Nothing)
+                                                  NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
 
         If Not bolConfirCantLaser Then
             If objFunciones.QuitarNuloN(Vista.GetRowCellValue(Vista.FocusedRowHandle, "numCantidad")) <> 0 Then
@@ -518,7 +518,7 @@ Public Class frmInvenCodBar
         Else 'If bolConfirCantLaser = True Then
             ' The available count is read from the warehouse table named after slueAlmacen's
             ' value, for example Almacen2 when the value is 2.
-            nStockDispoBD = objFunciones.Vinculo("Almacen" & slueAlmacen.EditValue, "nDisponibleEans", "IdArticulo", Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+            nStockDispoBD = objFunciones.Vinculo("Almacen" & slueAlmacen.EditValue, "nDisponibleEans", "IdArticulo", Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
             ' Verificamos la Existencia con la Tienda
             If nStockDispoBD <= 0 Then
                 objMsgBoxVoz.Show("No se Encuentran Unidades Disponibles para Enviar al S.A.T.", False, False, False, "", "")
@@ -607,7 +607,7 @@ Public Class frmInvenCodBar
                                                   "bolConfirCantLaser",
                                                   "strReferencia",
                                                   Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"),
-                                                  NumTipoDato.Texto, NumTipoDato.Logico, "", False, Nothing)
+                                                  NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
 
         If bolConfirCantLaser = False Then
             If Vista.GetRowCellValue(Vista.FocusedRowHandle, "nAgendaPend") > 0 Then
@@ -635,7 +635,7 @@ Public Class frmInvenCodBar
                                                "nDisponibleEans",
                                                "IdArticulo",
                                                Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"),
-                                               NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+                                               NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
 
             If nStockDispo <= 0 Then
                 objMsgBoxVoz.Show("No se Encuentran Unidades Disponibles para Enviar a la Agenda de Pérdidas", False, False, False, "", "")

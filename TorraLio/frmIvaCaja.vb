@@ -30,7 +30,7 @@ Public Class frmIvaCaja
 
         objFunciones.InicializaForm(Me, "")
         objSlueGrid.Cajas(slueViewCajas, slueCajas)
-        lblCtaCaja.Text = objFunciones.Vinculo("Cajas", "strCtaContable", "numCodigo", slueCajas.EditValue, Funciones.NumTipoDato.dNumero, Funciones.NumTipoDato.dTexto, "", False, Nothing)
+        lblCtaCaja.Text = objFunciones.Vinculo("Cajas", "strCtaContable", "numCodigo", slueCajas.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
         clsColorearRejilla = New clsEventosBANDEDGRID(grdMovimientosView, False)
         clsColorearRejillaGrid = New clsEventosGRIDVIEW(grdComprasView, False)

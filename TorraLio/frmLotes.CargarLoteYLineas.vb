@@ -88,7 +88,7 @@ Partial Public Class frmLotes
         grdDetallesView.Columns("numColorFondo").Visible = False
 
         'Cargamos el campo Descripcion
-        txtDescriLote.Text = objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sLote, NumTipoDato.Texto, NumTipoDato.Memo, "", False, Nothing)
+        txtDescriLote.Text = objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sLote, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
         'Cargamos el Codigo de Barras
         txtEan.Text = objFunciones.Vinculo("Articulos_Ean", "strEan", "strReferencia", txtLote.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)

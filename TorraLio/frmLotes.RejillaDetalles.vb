@@ -40,7 +40,7 @@ Partial Public Class frmLotes
                     End If
                     Select Case e.Column.UnboundType
                         Case DevExpress.Data.UnboundColumnType.Bound, DevExpress.Data.UnboundColumnType.Integer, DevExpress.Data.UnboundColumnType.Decimal
-                            objVinculo = objFunciones.Vinculo("Lotes", e.Column.FieldName, "strReferencia", grdDetallesView.GetRowCellValue(e.RowHandle, "strReferencia"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Ninguno, "", False, Nothing)
+                            objVinculo = objFunciones.Vinculo("Lotes", e.Column.FieldName, "strReferencia", grdDetallesView.GetRowCellValue(e.RowHandle, "strReferencia"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                     End Select
                     If Not IsDBNull(e.Value) Then
                         Dim nImporte As Single = objFunciones.CalculaImporte(grdDetallesView.GetRowCellValue(e.RowHandle, "numPrecio"), grdDetallesView.GetRowCellValue(e.RowHandle, "numCantidad"), grdDetallesView.GetRowCellValue(e.RowHandle, "numDto"))

@@ -350,7 +350,7 @@ Partial Public Class frmMain
     Private Sub btnBloqueoAlmacen_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBloqueoAlmacen.ItemClick
         Dim sConstraseñaBloq As String
 
-        sConstraseñaBloq = objFunciones.Vinculo("ConfiguracionUsuarios", "sClaveBlocSalidasAlma", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        sConstraseñaBloq = objFunciones.Vinculo("ConfiguracionUsuarios", "sClaveBlocSalidasAlma", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
         ' An empty value or "0" counts as no password set, and the lock is refused.
         If sConstraseñaBloq = "" Or sConstraseñaBloq = "0" Then
@@ -431,7 +431,7 @@ Partial Public Class frmMain
 
         ' The permission is read from the database on every click, so a change in user settings
         ' takes effect without restarting.
-        bAcceso = objFunciones.Vinculo("ConfiguracionUsuarios", "bAccesoEstraFinan", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+        bAcceso = objFunciones.Vinculo("ConfiguracionUsuarios", "bAccesoEstraFinan", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
         If bAcceso = False Then
             objMsgBoxVoz.Show("No tiene Permiso para Utilizar esta Opción", False, False, False, "", "")
@@ -472,7 +472,7 @@ Partial Public Class frmMain
 
         Dim nCdOperario As Integer
 
-        nCdOperario = objFunciones.Vinculo("Operarios", "numCodigo", "numCdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+        nCdOperario = objFunciones.Vinculo("Operarios", "numCodigo", "numCdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
         ' An operator code of 0 means no operator record is linked to the current user, so the
         ' calendar is not opened.
@@ -593,7 +593,7 @@ Partial Public Class frmMain
 
         ' The key is read from the single general-configuration row with Id 1. An empty key blocks
         ' opening the assistant.
-        sClave = objFunciones.Vinculo("ConfiguracionGeneral", "memClaveApiOpenIA", "Id", 1, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        sClave = objFunciones.Vinculo("ConfiguracionGeneral", "memClaveApiOpenIA", "Id", 1, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
         If sClave = "" Then
             objMsgBoxVoz.Show("Necesitas una cuenta de Open AI, Consulta con Fentetec99", False, False, False, "", "")

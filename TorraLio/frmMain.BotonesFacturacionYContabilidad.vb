@@ -605,7 +605,7 @@ Partial Public Class frmMain
 
         ' Reads the per-user flag bOtraPantallaCRM from ConfiguracionUsuarios for the current user
         ' number.
-        Dim bAbrirEnOtraPantalla As Boolean = objFunciones.Vinculo("ConfiguracionUsuarios", "bOtraPantallaCRM", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico_Entero, CType(3, Funciones.NumTipoDato), "", False, Nothing)
+        Dim bAbrirEnOtraPantalla As Boolean = objFunciones.Vinculo("ConfiguracionUsuarios", "bOtraPantallaCRM", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
         ' With a single monitor, the user setting is ignored and the window always opens inside
         ' the main window.

@@ -209,7 +209,7 @@ Partial Public Class frmMain
 
         'Establecer la dirrección de la imagen del fondo del formulario principal
         Try
-            frmPrincipal.BackgroundImage = objFunciones.Vinculo("ConfiguracionGeneral", "imgFoto", "Id", "1", Funciones.NumTipoDato.Buscar, Funciones.NumTipoDato.ImagenBinari, "", False, Nothing)
+            frmPrincipal.BackgroundImage = objFunciones.Vinculo("ConfiguracionGeneral", "imgFoto", "Id", "1", Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Imagen, "", False, Nothing)
         Catch ex As Exception
         End Try
 

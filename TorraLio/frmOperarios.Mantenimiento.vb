@@ -359,7 +359,7 @@ Partial Public Class frmOperarios
         ' In any mode other than EDITAR or ALTAS the Select does nothing, but this photo save and
         ' the reload below still run. The photo is stored after the insert or update, keyed by the
         ' same code.
-        objFunciones.GuardarImagen("Operarios", "numCodigo", "imgFoto", Numtipodato.numCero, picFoto.Image, txtCodigo.EditValue)
+        objFunciones.GuardarImagen("Operarios", "numCodigo", "imgFoto", NumTipoDato.Numerico, picFoto.Image, txtCodigo.EditValue)
 
         EnciendeBotonesBarra(True)
 

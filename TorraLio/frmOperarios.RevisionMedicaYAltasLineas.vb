@@ -529,11 +529,11 @@ Partial Public Class frmOperarios
 
         ' Each field is looked up separately by strCodigo in CodPos. If a code is not found, the
         ' lookup result is still assigned to the field.
-        txtPoblacion.Text = objFunciones.Vinculo("CodPos", "strPoblaci", "strCodigo", txtCodPos.Text, NumTipoDato.TextoCorto, NumTipoDato.TextoCorto, "", False, Nothing)
-        txtProvincia.Text = objFunciones.Vinculo("Codpos", "strProvinc", "strCodigo", txtCodPos.Text, NumTipoDato.TextoCorto, NumTipoDato.TextoCorto, "", False, Nothing)
+        txtPoblacion.Text = objFunciones.Vinculo("CodPos", "strPoblaci", "strCodigo", txtCodPos.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
+        txtProvincia.Text = objFunciones.Vinculo("Codpos", "strProvinc", "strCodigo", txtCodPos.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         ' The country column name comes from txtPais.Tag, so the control's Tag must hold a valid
         ' CodPos column name.
-        txtPais.Text = objFunciones.Vinculo("Codpos", txtPais.Tag, "strCodigo", txtCodPos.Text, NumTipoDato.TextoCorto, NumTipoDato.TextoCorto, "", False, Nothing)
+        txtPais.Text = objFunciones.Vinculo("Codpos", txtPais.Tag, "strCodigo", txtCodPos.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
         ' A validation error is cleared only on fields the lookup filled, so empty ones still
         ' block saving.

@@ -15,7 +15,7 @@ Partial Public Class frmOrdenCargaEANEntrada
         ' This flag comes from the Articulos master. The lost-material and repair actions run only
         ' when it is False. The sub-rental return needs it and the row's own bolSubAlquiler both
         ' True.
-        Dim bolSubAlquiler As Boolean = objFunciones.Vinculo("Articulos", "bolSubAlquiler", "strReferencia", objFunciones.QuitarNulo(GridAlquiladoViewS.GetRowCellValue(rowHandle, "strReferencia")), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+        Dim bolSubAlquiler As Boolean = objFunciones.Vinculo("Articulos", "bolSubAlquiler", "strReferencia", objFunciones.QuitarNulo(GridAlquiladoViewS.GetRowCellValue(rowHandle, "strReferencia")), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
         Select Case e.Column.FieldName
             Case "imgAñadir"
 
@@ -47,7 +47,7 @@ Partial Public Class frmOrdenCargaEANEntrada
                         strSQLComp = "UPDATE OrdenesCargaEAN SET numDevueltas=numDevueltas+(" & objFunciones.PuntosXComas(nMaterialSubAlquiler, False) & "), numSalidas=numSalidas-(" & objFunciones.PuntosXComas(nMaterialSubAlquiler, False) & "), strIdOperarioDev='" & TextoSql(slueUsuario.Text) & "', fecFechaDev='" & Format(Now, "dd/MM/yyyy") & "', HoraDev='" & Format(Now, "HH:mm") & "',numCdAlmacen=" & slueAlmaDelegacion.EditValue & " WHERE numID=" & GridAlquiladoViewS.GetRowCellValue(rowHandle, "numID")
                         objFunciones.ExecuteSql(strSQLComp, False, Nothing)
 
-                        Dim strObservaSubA As String = objFunciones.Vinculo("PedClientes", "strObserva", "strNumPedido", drFilaCursor("strNumPedido"), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "", False, Nothing)
+                        Dim strObservaSubA As String = objFunciones.Vinculo("PedClientes", "strObserva", "strNumPedido", drFilaCursor("strNumPedido"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
 
                         lstDevoluciones.Items.Add(strObservaSubA)
@@ -77,7 +77,7 @@ Partial Public Class frmOrdenCargaEANEntrada
                     If objFunciones.QuitarNulo(GridAlquiladoViewS.GetRowCellValue(rowHandle, "bolConfirCantLaser")) = True Then
                     Else
                         Dim strResultadoAgenda As String = ""
-                        strResultadoAgenda = objFunciones.Vinculo("AgendaPendienteDev", "strEan", "strEan", objFunciones.QuitarNulo(GridAlquiladoViewS.GetRowCellValue(rowHandle, "strEan")), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "", False, Nothing)
+                        strResultadoAgenda = objFunciones.Vinculo("AgendaPendienteDev", "strEan", "strEan", objFunciones.QuitarNulo(GridAlquiladoViewS.GetRowCellValue(rowHandle, "strEan")), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
                         ' If the EAN is already in AgendaPendienteDev, the scan inputs are reset
                         ' with an error alert and no row or counter is written.
@@ -102,11 +102,11 @@ Partial Public Class frmOrdenCargaEANEntrada
                     Dim strCampos As String = "Id" : Dim strValores As String = CStr(nID)
                     strCampos &= ",fecPrevistaDevo" : strValores &= ",'" & Format(Now, "dd/MM/yyyy") & "'"
                     strCampos &= ",strNumAlbaran"
-                    Dim strNumAlbaran As String = objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", GridAlquiladoViewS.GetRowCellValue(rowHandle, "strNumPedido"), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "", False, Nothing)
+                    Dim strNumAlbaran As String = objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", GridAlquiladoViewS.GetRowCellValue(rowHandle, "strNumPedido"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
                     strValores &= ",'" & TextoSql(strNumAlbaran) & "'"
 
                     strCampos &= ",numCdCliente"
-                    Dim nCodiCliente As Long = objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", strNumAlbaran, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    Dim nCodiCliente As Long = objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", strNumAlbaran, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                     strValores &= "," & nCodiCliente
 
                     strCampos &= ",strNombre"
@@ -127,13 +127,13 @@ Partial Public Class frmOrdenCargaEANEntrada
                     strCampos &= ",numCdAlmacen"
                     strValores &= "," & GridAlquiladoViewS.GetRowCellValue(rowHandle, "numCdAlmacen")
 
-                    Dim nIdEvento As Long = objFunciones.Vinculo("PedClientes", "numIdEvento", "strNumPedido", GridAlquiladoViewS.GetRowCellValue(rowHandle, "strNumPedido"), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                    Dim nIdEvento As Long = objFunciones.Vinculo("PedClientes", "numIdEvento", "strNumPedido", GridAlquiladoViewS.GetRowCellValue(rowHandle, "strNumPedido"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                     ' When numIdEvento is 0, the four event columns are left out of the insert.
                     If nIdEvento <> 0 Then
-                        Dim sLugar As String = objFunciones.Vinculo("CRM_Eventos", "sLugar", "numID", nIdEvento, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Cadena, "", False, Nothing)
-                        Dim nIdEspacio As Long = objFunciones.Vinculo("CRM_Eventos", "numIdEspacio", "numID", nIdEvento, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
-                        Dim strNombreEspacio As String = objFunciones.Vinculo("CRM_Espacios", "strEspacio", "numIdEspacio", nIdEspacio, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Cadena, "", False, Nothing)
-                        Dim strNombreEvento As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", nIdEvento, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Cadena, "", False, Nothing)
+                        Dim sLugar As String = objFunciones.Vinculo("CRM_Eventos", "sLugar", "numID", nIdEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                        Dim nIdEspacio As Long = objFunciones.Vinculo("CRM_Eventos", "numIdEspacio", "numID", nIdEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                        Dim strNombreEspacio As String = objFunciones.Vinculo("CRM_Espacios", "strEspacio", "numIdEspacio", nIdEspacio, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                        Dim strNombreEvento As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", nIdEvento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
 
                         strCampos &= ",strLugar"
@@ -182,7 +182,7 @@ Partial Public Class frmOrdenCargaEANEntrada
                     ' same row as rowHandle.
                     GridAlquiladoViewS.FocusedRowHandle = rowHandle
 
-                    Dim bolConfirCantLaser As Boolean = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", objFunciones.QuitarNulo(GridAlquiladoViewS.GetRowCellValue(rowHandle, "strReferencia")), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+                    Dim bolConfirCantLaser As Boolean = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", objFunciones.QuitarNulo(GridAlquiladoViewS.GetRowCellValue(rowHandle, "strReferencia")), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
                     ' Only articles without laser confirmation are checked for a nonzero
                     ' numCantidad and an existing pending order. Laser-confirmed articles go
@@ -258,7 +258,7 @@ Partial Public Class frmOrdenCargaEANEntrada
                 Dim vbRes As Integer = objMsgBoxVoz.Show("¿Desea Realizar la Devolución de este Articulo de subAlquiler?", False, True, False, "", "")
                 If vbRes = MsgBoxResult.No Then Exit Sub
 
-                Dim bolRevision As Boolean = objFunciones.Vinculo("Articulos", "bolRevision", "strReferencia", GridAlquiladoViewS.GetRowCellValue(rowHandle, "strReferencia"), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+                Dim bolRevision As Boolean = objFunciones.Vinculo("Articulos", "bolRevision", "strReferencia", GridAlquiladoViewS.GetRowCellValue(rowHandle, "strReferencia"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
                 ' When sNumPedido is set, the lookup is limited to the current order. Without it,
                 ' an EAN out on two orders returns two rows and the single-row check below skips
@@ -295,7 +295,7 @@ Partial Public Class frmOrdenCargaEANEntrada
 
                     FaltanPorleer()
 
-                    Dim strObservaSubA As String = objFunciones.Vinculo("PedClientes", "strObserva", "strNumPedido", drFilaCursor("strNumPedido"), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "", False, Nothing)
+                    Dim strObservaSubA As String = objFunciones.Vinculo("PedClientes", "strObserva", "strNumPedido", drFilaCursor("strNumPedido"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
 
                     lstDevoluciones.Items.Add(strObservaSubA)

@@ -36,14 +36,14 @@ Partial Public Class frmOrdenCargaEANEntrada
         If sNumPedido <> "" Then
             ' The order's event id is the key used to read the collector's name and phone from
             ' CRM_Eventos.
-            Dim lngCli As Long = objFunciones.Vinculo("PedClientes", "numIdEvento", "strNumPedido", sNumPedido, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
-            Dim strRetiradoPor As String = objFunciones.Vinculo("CRM_Eventos", "strRetiradoPor", "numID", lngCli, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+            Dim lngCli As Long = objFunciones.Vinculo("PedClientes", "numIdEvento", "strNumPedido", sNumPedido, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            Dim strRetiradoPor As String = objFunciones.Vinculo("CRM_Eventos", "strRetiradoPor", "numID", lngCli, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
             ' The phone is added only when a collector name exists. An empty name leaves
             ' lblRetiradoPor with its designer text.
             If strRetiradoPor <> "" Then
                 strRetiradoPor = "Retirado por: " & strRetiradoPor
 
-                strRetiradoPor = strRetiradoPor & "    Tel: " & objFunciones.Vinculo("CRM_Eventos", "strTelRetira", "numID", lngCli, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                strRetiradoPor = strRetiradoPor & "    Tel: " & objFunciones.Vinculo("CRM_Eventos", "strTelRetira", "numID", lngCli, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 lblRetiradoPor.Text = strRetiradoPor
             End If
             ' Single quotes in the order number are doubled so that it stays inside the SQL string
@@ -81,7 +81,7 @@ Partial Public Class frmOrdenCargaEANEntrada
         CrearDependencia()
         FaltanPorleer()
 
-        bCopiarEan = objFunciones.Vinculo("ConfiguracionUsuarios", "bCopiarEan", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+        bCopiarEan = objFunciones.Vinculo("ConfiguracionUsuarios", "bCopiarEan", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
         ' This runs after the no-order branch has hidden cmdAutoDevol, so the user's copy setting
         ' can show the button even when no order number is set.
         If bCopiarEan Then

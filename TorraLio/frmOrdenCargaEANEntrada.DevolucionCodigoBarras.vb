@@ -138,7 +138,7 @@ Partial Public Class frmOrdenCargaEANEntrada
 
                                 ' Read before the update below and only matches a line whose
                                 ' numSalidas is exactly 1 at that moment.
-                                Dim bEnviarSat As Boolean = objFunciones.Vinculo("OrdenesCargaEAN", "bolAvisoEnvioSat", "strEan", txtCodBarras.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.BitCheck, "AND numSalidas=1", False)
+                                Dim bEnviarSat As Boolean = objFunciones.Vinculo("OrdenesCargaEAN", "bolAvisoEnvioSat", "strEan", txtCodBarras.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "AND numSalidas=1", False)
                                 If bEnviarSat Then
                                     objMsgBoxVoz.AlertaSonoraEnvioSat()
                                 End If
@@ -391,7 +391,7 @@ Partial Public Class frmOrdenCargaEANEntrada
             If drConAlb.Rows.Count > 0 Then
                 drControlDisp = drConAlb.Rows(0)
                 For Each drControlDisp In drConAlb.Rows
-                    nCantAlquilada = objFunciones.Vinculo("ControlDisponibles", "numAlquiladas", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Doble,
+                    nCantAlquilada = objFunciones.Vinculo("ControlDisponibles", "numAlquiladas", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico,
                                                   " AND strNumAlbaran='" & TextoSql(lblNumAlbaran.Text) & "' AND nIdLinAlbaran=" & drControlDisp.Item("nIdConAlbCliente"), False)
 
                     If nCantidad >= nCantAlquilada Then

@@ -56,8 +56,8 @@ Partial Public Class frmOrdenCargaEANEntrada
         End If
 
         If sNumPedido <> "" Then
-            memObservaciones.Text = objFunciones.Vinculo("PedClientes", "strObserva", "strNumPedido", sNumPedido, Funciones.NumTipoDato.Texto_si, Funciones.NumTipoDato.Texto_si, "", False, Nothing)
-            lblCliente.Text = objFunciones.Vinculo("PedClientes", "strNomCliente", "strNumPedido", sNumPedido, Funciones.NumTipoDato.Texto_si, Funciones.NumTipoDato.Texto_si, "", False, Nothing)
+            memObservaciones.Text = objFunciones.Vinculo("PedClientes", "strObserva", "strNumPedido", sNumPedido, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            lblCliente.Text = objFunciones.Vinculo("PedClientes", "strNomCliente", "strNumPedido", sNumPedido, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
         Else
             ' The overall filter already excludes confirmed and subrented rows, so these columns
             ' carry no information there.
@@ -121,7 +121,7 @@ Partial Public Class frmOrdenCargaEANEntrada
         ' A quantity of zero is treated as one unit.
         If nCanti = 0 Then nCanti = 1
 
-        sAlmacenOrigenNomb = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", AlmacenOrigen, Funciones.NumTipoDato.Texto_no, Funciones.NumTipoDato.Texto_si, "", False, Nothing)
+        sAlmacenOrigenNomb = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", AlmacenOrigen, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
         objFunciones.AltaAlmacen(slueAlmaDelegacion.EditValue, sReferencia)
 

@@ -71,15 +71,15 @@ Partial Public Class frmOrdenCargaEANSalida
                         Else
                             nCdTipoIva = rowCli("numTipoIva")
                         End If
-                        constIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, NumTipoDato.Numérico, NumTipoDato.Numérico, "", False, Nothing)
+                        constIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                     Case "Recargo"
                         If rowCli("bolMonoIva") = False Then
                             nCdTipoIva = rowArt("numCdTipoIva")
                         Else
                             nCdTipoIva = rowCli("numTipoIva")
                         End If
-                        constIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, NumTipoDato.Numérico, NumTipoDato.Numérico, "", False, Nothing)
-                        constIvaRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCdTipoIva, NumTipoDato.Numérico, NumTipoDato.Numérico, "", False, Nothing)
+                        constIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                        constIvaRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCdTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                     Case "Exento"
                         constIva = 0
                         constIvaRe = 0
@@ -94,21 +94,21 @@ Partial Public Class frmOrdenCargaEANSalida
                 campos = campos & ",strGrupoRef"
                 Dim sGrupoRef As String
                 sGrupoRef = objFunciones.QuitarNulo(rowArt("strCdGrupoRef"))
-                sGrupoRef = objFunciones.Vinculo("GrupoRef", "strDescripcion", "strCdGrupoRef", sGrupoRef, NumTipoDato.Carácter, NumTipoDato.Carácter, "", False, Nothing)
+                sGrupoRef = objFunciones.Vinculo("GrupoRef", "strDescripcion", "strCdGrupoRef", sGrupoRef, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
                 valores = valores & ",'" & objFunciones.QuitarNulo(sGrupoRef) & "'"
                 campos = campos & ",strSubGrupoRef"
                 Dim sSubGrupoRef As String
                 sSubGrupoRef = objFunciones.QuitarNulo(rowArt("strCdSubGrupoRef"))
-                sSubGrupoRef = objFunciones.Vinculo("SubGrupoRef", "strDescripcion", "strCdSubGrupoRef", sSubGrupoRef, NumTipoDato.Carácter, NumTipoDato.Carácter, "", False, Nothing)
+                sSubGrupoRef = objFunciones.Vinculo("SubGrupoRef", "strDescripcion", "strCdSubGrupoRef", sSubGrupoRef, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
                 valores = valores & ",'" & objFunciones.QuitarNulo(sSubGrupoRef) & "'"
 
                 campos = campos & ",fecFechaInicio"
                 Dim fechaPedido, fechaEntrega As Date
-                fechaPedido = objFunciones.Vinculo("PedClientes", "fecFechaSolicitud", "strNumPedido", sNumPedido, NumTipoDato.Carácter, NumTipoDato.Fecha, "", False, Nothing)
+                fechaPedido = objFunciones.Vinculo("PedClientes", "fecFechaSolicitud", "strNumPedido", sNumPedido, NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
                 valores = valores & ",'" & fechaPedido & "'"
 
                 campos = campos & ",fecFechaFin"
-                fechaEntrega = objFunciones.Vinculo("PedClientes", "fecFechaEntrega", "strNumPedido", sNumPedido, NumTipoDato.Carácter, NumTipoDato.Fecha, "", False, Nothing)
+                fechaEntrega = objFunciones.Vinculo("PedClientes", "fecFechaEntrega", "strNumPedido", sNumPedido, NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
                 valores = valores & ",'" & fechaEntrega & "'"
 
                 campos = campos & ",numDiasAlq"
@@ -121,7 +121,7 @@ Partial Public Class frmOrdenCargaEANSalida
                     valores = valores & ",1"
                 Else
                     Dim bolCoeficientePorUno As Boolean
-                    bolCoeficientePorUno = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sReferencia, NumTipoDato.Carácter, NumTipoDato.Bit, "", False, Nothing)
+                    bolCoeficientePorUno = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                     If bolCoeficientePorUno Then
                         valores = valores & ",1"
                     Else
@@ -193,10 +193,10 @@ Partial Public Class frmOrdenCargaEANSalida
 
 
         Dim nCdCliente As Long
-        nCdCliente = objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", sNumAlbaran, NumTipoDato.Carácter, NumTipoDato.Numérico, "", False, Nothing)
+        nCdCliente = objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", sNumAlbaran, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
 
         Dim nTarifa As Integer
-        nTarifa = objFunciones.Vinculo("Clientes", "numTarifa", "numCdCliente", nCdCliente, NumTipoDato.Numérico, NumTipoDato.Numérico, "", False, Nothing)
+        nTarifa = objFunciones.Vinculo("Clientes", "numTarifa", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
 
         sSql = "SELECT * FROM Articulos WHERE strReferencia='" & Replace(sReferencia, "'", "''") & "'"
         Dim dtArticulos As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
@@ -227,26 +227,26 @@ Partial Public Class frmOrdenCargaEANSalida
         Dim nCdTipoIva As Integer
 
         Dim sRegiIva As String
-        sRegiIva = objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nCdCliente, NumTipoDato.Numérico, NumTipoDato.Numérico, "", False, Nothing)
+        sRegiIva = objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
         Dim bMono As Boolean
 
-        bMono = objFunciones.Vinculo("Clientes", "bolMonoIva", "numCdCliente", nCdCliente, NumTipoDato.Numérico, NumTipoDato.Bit, "", False, Nothing)
+        bMono = objFunciones.Vinculo("Clientes", "bolMonoIva", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
         Select Case sRegiIva
             Case "General"
                 If Not bMono Then
-                    nCdTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sReferencia, NumTipoDato.Carácter, NumTipoDato.Numérico, "", False, Nothing)
+                    nCdTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nCdTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, NumTipoDato.Numérico, NumTipoDato.Numérico, "", False, Nothing)
+                    nCdTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 End If
-                constIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, NumTipoDato.Numérico, NumTipoDato.Numérico, "", False, Nothing)
+                constIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Recargo"
                 If Not bMono Then
-                    nCdTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sReferencia, NumTipoDato.Carácter, NumTipoDato.Numérico, "", False, Nothing)
+                    nCdTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nCdTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, NumTipoDato.Carácter, NumTipoDato.Numérico, "", False, Nothing)
+                    nCdTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 End If
-                constIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, NumTipoDato.Numérico, NumTipoDato.Numérico, "", False, Nothing)
-                constIvaRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCdTipoIva, NumTipoDato.Numérico, NumTipoDato.Numérico, "", False, Nothing)
+                constIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                constIvaRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCdTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Exento"
                 constIva = 0
                 constIvaRe = 0
@@ -255,29 +255,29 @@ Partial Public Class frmOrdenCargaEANSalida
         valores = valores & "," & objFunciones.PuntosXComas(constIva, False)
         campos = campos & ",numTipoRE"
         valores = valores & "," & objFunciones.PuntosXComas(constIvaRe, False)
-        sCtaVentas = objFunciones.Vinculo("Articulos", "strCtaVentas", "strReferencia", sReferencia, NumTipoDato.Carácter, NumTipoDato.Carácter, "", False, Nothing)
+        sCtaVentas = objFunciones.Vinculo("Articulos", "strCtaVentas", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         campos = campos & ",strCtaConta"
         valores = valores & ",'" & objFunciones.QuitarNulo(sCtaVentas) & "'"
 
 
         campos = campos & ",strGrupoRef"
         Dim sGrupoRef As String
-        sGrupoRef = objFunciones.Vinculo("Articulos", "strCdGrupoRef", "strReferencia", sReferencia, NumTipoDato.Carácter, NumTipoDato.Carácter, "", False, Nothing)
-        sGrupoRef = objFunciones.Vinculo("GrupoRef", "strDescripcion", "strCdGrupoRef", sGrupoRef, NumTipoDato.Carácter, NumTipoDato.Carácter, "", False, Nothing)
+        sGrupoRef = objFunciones.Vinculo("Articulos", "strCdGrupoRef", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
+        sGrupoRef = objFunciones.Vinculo("GrupoRef", "strDescripcion", "strCdGrupoRef", sGrupoRef, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         valores = valores & ",'" & objFunciones.QuitarNulo(sGrupoRef) & "'"
         campos = campos & ",strSubGrupoRef"
         Dim sSubGrupoRef As String
-        sSubGrupoRef = objFunciones.Vinculo("Articulos", "strCdSubGrupoRef", "strReferencia", sReferencia, NumTipoDato.Carácter, NumTipoDato.Carácter, "", False, Nothing)
-        sSubGrupoRef = objFunciones.Vinculo("SubGrupoRef", "strDescripcion", "strCdSubGrupoRef", sSubGrupoRef, NumTipoDato.Carácter, NumTipoDato.Carácter, "", False, Nothing)
+        sSubGrupoRef = objFunciones.Vinculo("Articulos", "strCdSubGrupoRef", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
+        sSubGrupoRef = objFunciones.Vinculo("SubGrupoRef", "strDescripcion", "strCdSubGrupoRef", sSubGrupoRef, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         valores = valores & ",'" & objFunciones.QuitarNulo(sSubGrupoRef) & "'"
 
         campos = campos & ",fecFechaInicio"
         Dim fechaAlbaran, fechaEntrega As Date
-        fechaAlbaran = objFunciones.Vinculo("AlbClientes", "fecFechaSolicitud", "strNumAlbaran", sNumAlbaran, NumTipoDato.Carácter, NumTipoDato.Fecha, "", False, Nothing)
+        fechaAlbaran = objFunciones.Vinculo("AlbClientes", "fecFechaSolicitud", "strNumAlbaran", sNumAlbaran, NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
         valores = valores & ",'" & fechaAlbaran & "'"
 
         campos = campos & ",fecFechaFin"
-        fechaEntrega = objFunciones.Vinculo("AlbClientes", "fecFechaEntrega", "strNumAlbaran", sNumAlbaran, NumTipoDato.Carácter, NumTipoDato.Fecha, "", False, Nothing)
+        fechaEntrega = objFunciones.Vinculo("AlbClientes", "fecFechaEntrega", "strNumAlbaran", sNumAlbaran, NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
         valores = valores & ",'" & fechaEntrega & "'"
         campos = campos & ",numDiasAlq"
         Dim numDias As Integer
@@ -289,7 +289,7 @@ Partial Public Class frmOrdenCargaEANSalida
             valores = valores & ",1"
         Else
             Dim bolCoeficientePorUno As Boolean
-            bolCoeficientePorUno = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sReferencia, NumTipoDato.Carácter, NumTipoDato.Bit, "", False, Nothing)
+            bolCoeficientePorUno = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
             If bolCoeficientePorUno Then
                 valores = valores & ",1"
             Else
@@ -325,7 +325,7 @@ Partial Public Class frmOrdenCargaEANSalida
         sSqlPC = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numPrecioIvaIncl, numCantidad, numPrecio, numDto, numCoeficiente, numDiasAlq, numPrecioCoste, numPorBene FROM ConPedClientes WHERE strNumPedido='" & Replace(txtNumPedido.Text, "'", "''") & "'"
         RecalcularPrecios(sSqlPC, "strNumPedido", "", txtNumPedido.Text, "ConPedClientes", True, "numPrecio", False)
 
-        sNumAlb = objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", txtNumPedido.Text, NumTipoDato.Carácter, NumTipoDato.Carácter, "", False, Nothing)
+        sNumAlb = objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", txtNumPedido.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         ControlMaterialAlqEnvioInfo(txtNumPedido.Text, sNumAlb)
 
         objFunciones.DisposeAll(Me)

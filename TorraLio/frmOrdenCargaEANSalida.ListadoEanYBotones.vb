@@ -236,7 +236,7 @@ Partial Public Class frmOrdenCargaEANSalida
             objFunciones.ExecuteSql(sSql)
 
             ' The preview needs the customer of the delivery note.
-            Dim numCdCliente As Long = objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", c, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Sin_TD)
+            Dim numCdCliente As Long = objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", c, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico)
             objInformes.VistaPrevia("AlbClientes", c, numCdCliente, "strNumAlbaran")
 
         End If
@@ -272,7 +272,7 @@ Partial Public Class frmOrdenCargaEANSalida
                 numLeidos = GridDetallesView.GetRowCellValue(i, "numLeidos")
                 strReferencia = GridDetallesView.GetRowCellValue(i, "strReferencia")
 
-                bolConfirCantLaser = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", strReferencia, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Boleano)
+                bolConfirCantLaser = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", strReferencia, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano)
 
                 EliminarLinea(bolConfirCantLaser, numIDOrdenLector, numCantidad, numLeidos, strReferencia, GridDetallesView.GetRowCellValue(i, "numCdAlmacen"))
 

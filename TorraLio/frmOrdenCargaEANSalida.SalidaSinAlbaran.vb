@@ -38,7 +38,7 @@ Partial Public Class frmOrdenCargaEANSalida
             objRow = objRs.Rows(0)
 
             For Each objRow In objRs.Rows
-                Dim bolConsumible As Boolean = objFunciones.Vinculo("Articulos", "bolConsumibles", "strReferencia", objRow.Item("strReferencia"), NumTipoDato.Cadena, NumTipoDato.Sin_Moneda, "", False, Nothing)
+                Dim bolConsumible As Boolean = objFunciones.Vinculo("Articulos", "bolConsumibles", "strReferencia", objRow.Item("strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                 ' DESCONTAR VENDIDAS, PARA ARTICULOS NO CONSUMIBLES GUITAR DISPONIBLES EANS
                 If Not bolConsumible Then
                     ' Non-consumable material goes out on rent: numAlquiladasVen rises and
@@ -168,7 +168,7 @@ Partial Public Class frmOrdenCargaEANSalida
         objResultado = objMsgBoxVoz.Show("¿Desea Imprimir el Albarán?", False, True, False, "", "")
         If objResultado = MsgBoxResult.Yes Then
             ' The customer for the preview is read from the delivery note just created.
-            Dim nCdCliente As Long = objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", sNumDocumento, NumTipoDato.Cadena, NumTipoDato.Numerico, "", False, Nothing)
+            Dim nCdCliente As Long = objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", sNumDocumento, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
             objInformes.VistaPrevia("AlbClientes", sNumDocumento, nCdCliente, "strNumAlbaran", True, "", False)
         End If
 
@@ -225,7 +225,7 @@ Partial Public Class frmOrdenCargaEANSalida
         ' 31/03/2021 ACTUALIZAR EL CONTROL DE DISPONIBILIDAD 
         Dim sSQL As String
         ' The note number is looked up before the empty-order check below.
-        Dim sNumAlbaran As String = objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", txtNumPedido.Text, NumTipoDato.Cadena, NumTipoDato.Cadena, "", False, Nothing)
+        Dim sNumAlbaran As String = objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", txtNumPedido.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
         Dim objrs As DataTable
         Dim objRow As DataRow
@@ -238,7 +238,7 @@ Partial Public Class frmOrdenCargaEANSalida
                 objRow = objrs.Rows(0)
                 For Each objRow In objrs.Rows
                     nCantPendLineaAlquiler = objFunciones.Vinculo("ControlDisponibles", "numAlquiladas", "strReferencia", sRef,
-                                                      NumTipoDato.Cadena, NumTipoDato.Numerico, " AND strNumAlbaran='" & Replace(sNumAlbaran, "'", "''") & "' AND nIdLinAlbaran=" & objRow.Item("nIdConAlbCliente"), False, Nothing)
+                                                      NumTipoDato.Texto, NumTipoDato.Numerico, " AND strNumAlbaran='" & Replace(sNumAlbaran, "'", "''") & "' AND nIdLinAlbaran=" & objRow.Item("nIdConAlbCliente"), False, Nothing)
 
                     ' Shares nCantidad out over the note's lines for this reference, smallest
                     ' numCantidad first. A line takes its whole numAlquiladas value while enough

@@ -489,11 +489,11 @@ Public Class frmOrigenEvento
 
         ' The lookup overwrites whatever town, province and country were typed. It is skipped for
         ' an empty code and in query mode.
-        txtPoblacion.Text = objFunciones.Vinculo("CodPos", "strPoblaci", "strCodigo", txtCodPos.Text, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "", False, Nothing)
-        txtProvincia.Text = objFunciones.Vinculo("Codpos", "strProvinc", "strCodigo", txtCodPos.Text, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "", False, Nothing)
+        txtPoblacion.Text = objFunciones.Vinculo("CodPos", "strPoblaci", "strCodigo", txtCodPos.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        txtProvincia.Text = objFunciones.Vinculo("Codpos", "strProvinc", "strCodigo", txtCodPos.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
         ' The Tag of txtPais is used as the column name in CodPos, so the Tag must match a column
         ' there.
-        txtPais.Text = objFunciones.Vinculo("Codpos", txtPais.Tag, "strCodigo", txtCodPos.Text, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "", False, Nothing)
+        txtPais.Text = objFunciones.Vinculo("Codpos", txtPais.Tag, "strCodigo", txtCodPos.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
         ' An error is cleared only where the lookup filled the field, so empty fields keep their
         ' warning.
         If txtPoblacion.Text <> "" Then DxValidationProvider1.RemoveControlError(txtPoblacion)

@@ -79,7 +79,7 @@ Partial Public Class frmPedidosProve
                 ' When chkMonoIva is checked, the VAT type comes from the supplier instead of the
                 ' article, and the no-VAT warning below is not shown.
                 If chkMonoIva.Checked = False Then
-                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, NumTipoDato.TextChar, 0)
+                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, 0)
                 Else
                     nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, 0, 0)
                 End If
@@ -133,7 +133,7 @@ Partial Public Class frmPedidosProve
         'Referencia del proveedor
         sCampos = sCampos & ",strRefFabricante"
         Dim sRefProveedor As String
-        sRefProveedor = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, NumTipoDato.TextChar, NumTipoDato.TextChar)
+        sRefProveedor = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto)
         sValor = sValor & "," & "'" & Replace(objFunciones.QuitarNulo(sRefProveedor), "'", "''") & "'"
 
 
@@ -178,7 +178,7 @@ Partial Public Class frmPedidosProve
         ' discount.
         sValor = sValor & "," & objFunciones.PuntosXComas(txtCantidad.EditValue * txtPrecio.EditValue)
 
-        gb = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", gb, 0, NumTipoDato.TextChar)
+        gb = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", gb, 0, NumTipoDato.Texto)
 
         'IVA VIGENTE DEL ARTICULO
 
@@ -425,7 +425,7 @@ Partial Public Class frmPedidosProve
 
         ' Vinculo returns the reference itself when the article exists. An empty result means the
         ' reference is not found.
-        sRef = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.TextChar, NumTipoDato.TextChar)
+        sRef = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto)
 
         If sRef = "" Then
             objMsgBoxVoz.Show("La Referencia no Existe, Introduzca una Referencia Válida", False, False, False, "", "")

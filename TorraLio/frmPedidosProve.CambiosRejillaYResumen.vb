@@ -92,12 +92,12 @@ Partial Public Class frmPedidosProve
         numLeidas = objFunciones.QuitarNuloN(GridView1.GetRowCellValue(e.RowHandle, "numLeidas"))
         numCoste = objFunciones.QuitarNuloN(GridView1.GetRowCellValue(e.RowHandle, "numCoste"))
         sNumPedido = objFunciones.QuitarNulo(GridView1.GetRowCellValue(e.RowHandle, "sNumPedido"))
-        nCantidadGrid = objFunciones.Vinculo("ConPedProveedores", "numCantidad", "nIdConPedProve", nId, NumTipoDato.CuatroBytesN)
+        nCantidadGrid = objFunciones.Vinculo("ConPedProveedores", "numCantidad", "nIdConPedProve", nId, NumTipoDato.Numerico)
         nIdConPedPrinc = objFunciones.QuitarNuloN(GridView1.GetRowCellValue(e.RowHandle, "nIdConPreProve"))
 
         Dim sSql, c As String
         Dim bSoloConsul As Boolean
-        bSoloConsul = objFunciones.Vinculo("ConfiguracionGeneral", "bNoControlFechasDispo", "Id", 1, NumTipoDato.CuatroBytesN, NumTipoDato.UnByteN)
+        bSoloConsul = objFunciones.Vinculo("ConfiguracionGeneral", "bNoControlFechasDispo", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Booleano)
 
         If bSoloConsul = False Then
             If (dFechaF <> Date.MinValue And dFechaI > dFechaF) Then
@@ -127,10 +127,10 @@ Partial Public Class frmPedidosProve
                     GridView1.SetRowCellValue(e.RowHandle, "numCoeficiente", sCampoValor)
                 Else
 
-                    sCampoValor = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", objFunciones.PuntosXComas(nCoefi, False), NumTipoDato.CuatroBytesN)
+                    sCampoValor = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", objFunciones.PuntosXComas(nCoefi, False), NumTipoDato.Numerico)
                     '11-8-2022 ANALIZAMOS SI EL ARTICULO ADMITE COEFICIENTE POR UNO
                     Dim bCoeficientePorUno As Boolean
-                    bCoeficientePorUno = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sReferencia, NumTipoDato.TextoN, NumTipoDato.UnByteN)
+                    bCoeficientePorUno = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Booleano)
                     If sCampoValor = 0 Then
                         sSql = "SELECT MAX(numCoef) AS maxCoef FROM Coeficientes"
                         Dim dt4 As DataTable = objFunciones.LlenarDataTable(sSql)
@@ -142,7 +142,7 @@ Partial Public Class frmPedidosProve
                     Else
                         '22-05-2020 NO APLICARLE COEFICIENTE AL ARTICULO
                         Dim bNoAplicarCoef As Boolean
-                        bNoAplicarCoef = objFunciones.Vinculo("Articulos", "bolNoAplicarCoef", "strReferencia", sReferencia, NumTipoDato.TextoN, NumTipoDato.UnByteN)
+                        bNoAplicarCoef = objFunciones.Vinculo("Articulos", "bolNoAplicarCoef", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Booleano)
                         bNoPasar = True
                         If bNoAplicarCoef = True Then
                             If bCoeficientePorUno = True Then
@@ -171,7 +171,7 @@ Partial Public Class frmPedidosProve
 
             If objFunciones.QuitarNuloN(e.Value) > 0 Then
                 Dim bNoDto As Boolean
-                bNoDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", sReferencia, NumTipoDato.TextoN, NumTipoDato.UnByteN)
+                bNoDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Booleano)
                 If bNoDto = True Then
                     GridView1.SetRowCellValue(e.RowHandle, "numDto", 0)
                     objMsgBoxVoz.Show("Este Artículo NO Admite Descuento", False, False, False, "", "")
@@ -242,7 +242,7 @@ Partial Public Class frmPedidosProve
                 modCalculos.RecalcularPrecios(c, "strNumPedido", "nIdConPedProve", txtNumeroDoc, "ConPedProveedores",
                         chkAlquiler.Checked, "numCoste", False)
                 Dim numImporte As Double
-                numImporte = objFunciones.Vinculo("ConPedProveedores", "numImporte", "nIdConPedProve", nId, NumTipoDato.CuatroBytesN)
+                numImporte = objFunciones.Vinculo("ConPedProveedores", "numImporte", "nIdConPedProve", nId, NumTipoDato.Numerico)
                 bNoPasar = True
                 GridView1.SetRowCellValue(e.RowHandle, "numImporte", numImporte)
                 MostrarTotales()
@@ -260,7 +260,7 @@ Partial Public Class frmPedidosProve
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            CtlResumenIva1.txtPorRecargoFin.EditValue = objFunciones.Vinculo("PedProveedores", "numPorRecFin", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoN)
+            CtlResumenIva1.txtPorRecargoFin.EditValue = objFunciones.Vinculo("PedProveedores", "numPorRecFin", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
         End If
     End Sub
 
@@ -268,7 +268,7 @@ Partial Public Class frmPedidosProve
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            CtlResumenIva1.txtPorRetencion.EditValue = objFunciones.Vinculo("PedProveedores", "numPorRetencion", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoN)
+            CtlResumenIva1.txtPorRetencion.EditValue = objFunciones.Vinculo("PedProveedores", "numPorRetencion", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
         End If
     End Sub
 
@@ -276,7 +276,7 @@ Partial Public Class frmPedidosProve
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            cboRegiIva.Text = objFunciones.Vinculo("PedProveedores", "strRegiIva", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoN, NumTipoDato.TextoN)
+            cboRegiIva.Text = objFunciones.Vinculo("PedProveedores", "strRegiIva", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Texto)
             objMsgBoxVoz.Show("Para Cambiar el Régimen de IVA No Puede estar en MODO Consultas", False, False, False, "", "")
         End If
     End Sub
@@ -286,7 +286,7 @@ Partial Public Class frmPedidosProve
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtPorDtoComerial.EditValue = objFunciones.Vinculo("PedProveedores", "numPorDtoPP", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoN)
+            txtPorDtoComerial.EditValue = objFunciones.Vinculo("PedProveedores", "numPorDtoPP", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
         End If
     End Sub
 
@@ -294,7 +294,7 @@ Partial Public Class frmPedidosProve
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtPortes.EditValue = objFunciones.Vinculo("PedProveedores", "numPortes", "strNumPedido", txtNumeroDoc, NumTipoDato.TextoN)
+            txtPortes.EditValue = objFunciones.Vinculo("PedProveedores", "numPortes", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
         End If
     End Sub
 

@@ -327,7 +327,7 @@ Partial Public Class frmPedidosProve
             'ACTUALIZAMOS EN EL PEDIDO EL EVENTO Y SU INSTALACION
             'SI NO HAY OBSERVACIONES COGEMOS LAS DEL EVENTO
             If memObservaciones.Text = "" Then
-                strBuscar = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Cadena, "", False, Nothing)
+                strBuscar = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
                 objFunciones.ExecuteSql("UPDATE PedProveedores SET strObserva='" & objFunciones.CaracterNoValido(strBuscar) & "' WHERE strNumPedido='" & txtNumeroDoc & "'", False, Nothing)
                 If strBuscar <> "" Then
                     memObservaciones.Text = strBuscar

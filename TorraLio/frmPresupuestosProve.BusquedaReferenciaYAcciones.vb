@@ -66,14 +66,14 @@ Partial Public Class frmPresupuestosProve
             If dts.Rows.Count > 0 AndAlso dts.Rows(0)("bActivo") = True Then
                 dtrs = dts.Rows(0)
                 If dtrs("sContiene") = False Then
-                    strNum = objFunciones.Vinculo("Articulos", "strReferencia", dtrs("sCampo"), txtReferencia.Text, NumTipoDato.CodigoTexto, NumTipoDato.CodigoTexto, "", False, Nothing)
+                    strNum = objFunciones.Vinculo("Articulos", "strReferencia", dtrs("sCampo"), txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
                     If strNum <> "" Then
                         txtReferencia.Text = CStr(strNum)
                         InformacionRef(txtReferencia.Text)
 
                         Exit Sub
                     Else
-                        strNum = objFunciones.Vinculo("Articulos", "strReferencia", "strModelo", txtReferencia.Text, NumTipoDato.CodigoTexto, NumTipoDato.CodigoTexto, "", False, Nothing)
+                        strNum = objFunciones.Vinculo("Articulos", "strReferencia", "strModelo", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
                         If strNum <> "" Then
                             txtReferencia.Text = CStr(strNum)
                             InformacionRef(txtReferencia.Text)
@@ -258,7 +258,7 @@ Partial Public Class frmPresupuestosProve
         Dim nIdLinea As Integer
         Dim sinDto As Boolean
 
-        sinDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", gridDetallesView.GetFocusedRowCellValue("strReferencia"), NumTipoDato.CodigoTexto, NumTipoDato.Logico, "", False, Nothing)
+        sinDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", gridDetallesView.GetFocusedRowCellValue("strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
         If sinDto = True Then
             objMsgBoxVoz.Show("Este Artículo NO Admite Descuentos", False, False, False, "", "")
             Exit Sub
@@ -422,7 +422,7 @@ Partial Public Class frmPresupuestosProve
         Dim strActu As String
         Dim strNom As String
 
-        strNom = objFunciones.Vinculo("Proveedores", "strNombre", "numCdProveedor", txtCodigo.EditValue, NumTipoDato.CodigoNumerico, NumTipoDato.CodigoTexto, "", False, Nothing)
+        strNom = objFunciones.Vinculo("Proveedores", "strNombre", "numCdProveedor", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
         strNom = Replace(strNom, "'", "''")
 
         strActu = "UPDATE PreProveedores SET strNomProve='" & strNom & "' WHERE numCdProvedor=" & txtCodigo.EditValue

@@ -267,7 +267,7 @@ Partial Public Class frmPresupuestosProve
 
         sTabla = "SeriesPro"
 
-        chkAlquiler.Checked = objFunciones.Vinculo(sTabla, "bolAlquiler", "sIdSerie", sSerie, NumTipoDato.Cadena, NumTipoDato.Booleano, "", False, Nothing)
+        chkAlquiler.Checked = objFunciones.Vinculo(sTabla, "bolAlquiler", "sIdSerie", sSerie, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
 
         If chkAlquiler.Checked = True Then
 

@@ -38,8 +38,8 @@ Partial Public Class frmPresupuestosProve
                                 ' is changed.
                                 If objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(n, "numServidas")) > 0 Then
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que Tengan Pedido")
-                                    dtFechaInicio.EditValue = CDate(objFunciones.Vinculo("PreProveedores", "fecFechaSolicitud", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Cadena, NumTipoDato.Fecha))
-                                    dtFechaDevol.EditValue = CDate(objFunciones.Vinculo("PreProveedores", "fecFechaEntrega", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Cadena, NumTipoDato.Fecha))
+                                    dtFechaInicio.EditValue = CDate(objFunciones.Vinculo("PreProveedores", "fecFechaSolicitud", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Fecha))
+                                    dtFechaDevol.EditValue = CDate(objFunciones.Vinculo("PreProveedores", "fecFechaEntrega", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Fecha))
                                     Exit Sub
                                 End If
                             End If

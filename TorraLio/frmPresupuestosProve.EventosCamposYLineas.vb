@@ -27,7 +27,7 @@ Partial Public Class frmPresupuestosProve
             CalcularIva()
         Else
             ' In query mode the edited value is discarded and the stored one is reloaded.
-            Me.txtPorDtoComerial.EditValue = objFunciones.Vinculo("PreProveedores", "numPorDtoPP", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+            Me.txtPorDtoComerial.EditValue = objFunciones.Vinculo("PreProveedores", "numPorDtoPP", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 
@@ -36,7 +36,7 @@ Partial Public Class frmPresupuestosProve
             CalcularIva()
         Else
             ' In query mode the edited value is discarded and the stored one is reloaded.
-            Me.txtPortes.EditValue = objFunciones.Vinculo("PreProveedores", "numPortes", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numero, "", False, Nothing)
+            Me.txtPortes.EditValue = objFunciones.Vinculo("PreProveedores", "numPortes", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         End If
     End Sub
 

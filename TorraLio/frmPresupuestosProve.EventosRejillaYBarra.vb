@@ -93,7 +93,7 @@ Partial Public Class frmPresupuestosProve
                         Grupo.SetRowCellValue(e.RowHandle, "numCoeficiente", numCoeficiente)
                     Else
                         Dim numCoeficienteNuevo As Single = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", objFunciones.PuntosXComas(nCantidad2, False), NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
-                        Dim bCoef As Boolean = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Logico, "", False, Nothing)
+                        Dim bCoef As Boolean = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                         If numCoeficienteNuevo = 0 Then
                             sSql = "SELECT MAX(numCoef) AS maxCoef FROM Coeficientes"
                             Dim dt As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
@@ -102,7 +102,7 @@ Partial Public Class frmPresupuestosProve
                                 Grupo.SetRowCellValue(e.RowHandle, "numCoeficiente", row("maxCoef"))
                             End If
                         Else
-                            Dim bCoefUno As Boolean = objFunciones.Vinculo("Articulos", "bolNoAplicarCoef", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Logico, "", False, Nothing)
+                            Dim bCoefUno As Boolean = objFunciones.Vinculo("Articulos", "bolNoAplicarCoef", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                             bNoPasar = True 'Para que no entre más veces en esta instrucción
                             If bCoefUno Then
                                 If bCoef = True Then
@@ -125,7 +125,7 @@ Partial Public Class frmPresupuestosProve
         End Select
         If e.Column.FieldName = "numDto" Then
             If objFunciones.QuitarNuloN(e.Value) > 0 Then
-                Dim bNoDtos As Boolean = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Logico, "", False, Nothing)
+                Dim bNoDtos As Boolean = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                 If bNoDtos = True Then
                     Grupo.SetRowCellValue(e.RowHandle, "numDto", 0)
                     objMsgBoxVoz.Show("Este Artículo NO Admite Descuento", False, False, False, "", "")

@@ -346,7 +346,7 @@ Partial Public Class frmPresupuestosProve
         ' the table and on screen, so text the user has entered is kept.
         If memObservaciones.Text = "" Then
             Dim sObserva As String
-            sObserva = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", txtIdEvento.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            sObserva = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", txtIdEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             objFunciones.ExecuteSql("UPDATE PreProveedores SET strObserva='" & objFunciones.CaracterNoValido(sObserva) & "' WHERE strNumPresupuesto='" & TextoSql(txtNumeroDoc) & "'", False, Nothing)
             If sObserva <> "" Then memObservaciones.Text = sObserva
         End If
@@ -355,7 +355,7 @@ Partial Public Class frmPresupuestosProve
         ' editor unchanged but is still written to the table.
         If slueEvento.Text = "" Then
             Dim iEvento As Integer
-            iEvento = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", txtIdEvento.EditValue, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "", False, Nothing)
+            iEvento = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", txtIdEvento.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
             objFunciones.ExecuteSql("UPDATE PreProveedores SET nCdTipoEvento='" & objFunciones.QuitarNuloN(iEvento) & "' WHERE strNumPresupuesto='" & TextoSql(txtNumeroDoc) & "'", False, Nothing)
             If iEvento <> 0 Then slueEvento.EditValue = iEvento
             slueEvento.Refresh()

@@ -76,11 +76,11 @@ Public Class frmReclamacionesAlquiler
 
             ' The body opens with the text stored for the current user in memReclamaciones, read
             ' again at send time, then a blank line and the list of pending items.
-            sTexto = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamaciones", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing) & vbCrLf & vbCrLf & sTexto
+            sTexto = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamaciones", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing) & vbCrLf & vbCrLf & sTexto
             ' Each item line ends in vbCrLf, so the signature starts on its own line. With no
             ' items it follows the blank line straight away.
             sTexto = sTexto + "Departamento Logística"
-            sTexto = sTexto + vbCrLf & objFunciones.Vinculo("ConfiguracionGeneral", "sNombreEmpresa", "Id", 1, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+            sTexto = sTexto + vbCrLf & objFunciones.Vinculo("ConfiguracionGeneral", "sNombreEmpresa", "Id", 1, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
             ' The e-mail has no attachments; the subject is fixed.
             bOK = objEnviarEmails.EnvioEmails(strEmail, "Material Pendiente de Devolución", sTexto, Nothing, Nothing, False, False)
@@ -168,7 +168,7 @@ Public Class frmReclamacionesAlquiler
     End If
 
     ' The memo shows the same stored text that is read again for each e-mail when sending.
-    MemReclamaciones.Text = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamaciones", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+    MemReclamaciones.Text = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamaciones", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
   End Sub
 

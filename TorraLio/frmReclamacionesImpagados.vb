@@ -109,8 +109,8 @@ Public Class frmReclamacionesImpagados
         Dim resp As Integer
         Dim bValido As Boolean
         Dim sEmail As String
-        Dim strTextoNotas1 As String = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamImpago1", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Entero, NumTipoDato.Texto)
-        Dim strTextoNotas2 As String = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamImpago2", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Entero, NumTipoDato.Texto)
+        Dim strTextoNotas1 As String = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamImpago1", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Texto)
+        Dim strTextoNotas2 As String = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamImpago2", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Texto)
 
         ' The first bank account is required. The second is appended to the text even when empty.
         If Me.slueBancoCobro.Text = "" Then
@@ -182,7 +182,7 @@ Public Class frmReclamacionesImpagados
                 If resp = MsgBoxResult.No Then Exit Sub
 
                 ' The customer code is looked up through the receipt number of the edited row.
-                lidcliente = objFunciones.Vinculo("VtosClientes", "numCdCliente", "strNumRecibo", view.GetRowCellValue(e.RowHandle, "strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Entero)
+                lidcliente = objFunciones.Vinculo("VtosClientes", "numCdCliente", "strNumRecibo", view.GetRowCellValue(e.RowHandle, "strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Numerico)
 
                 ' Single quotes are doubled so the value stays inside the SQL string literal.
                 sSql = "UPDATE Clientes Set strEmail='" & Replace(objFunciones.QuitarNulo(e.Value), "'", "''") & "' WHERE numCdCliente =" & lidcliente
@@ -195,8 +195,8 @@ Public Class frmReclamacionesImpagados
         Dim resp As Integer
         Dim sEmail As String
         Dim idCliente As Long
-        Dim strTextoNotas1 As String = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamImpago1", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Entero, NumTipoDato.Texto)
-        Dim strTextoNotas2 As String = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamImpago2", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Entero, NumTipoDato.Texto)
+        Dim strTextoNotas1 As String = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamImpago1", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Texto)
+        Dim strTextoNotas2 As String = objFunciones.Vinculo("ConfiguracionUsuarios", "memReclamImpago2", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Texto)
 
         If Me.slueBancoCobro.Text = "" Then
             objMsgBoxVoz.Show("Seleccione una cuenta de Banco")

@@ -102,7 +102,7 @@ Partial Public Class frmRemesasCli
                 ' bolB2B pair must be appended after it with a leading comma.
                 sCampos = sCampos & "numIdVencimiento"
                 sValores = sValores & CtlRemesa.GridVtosViewT.GetRowCellValue(N, "numIdVencimiento")
-                bolB2B = objFunciones.Vinculo("Clientes", "bolB2B", "numCdCliente", CtlRemesa.GridVtosViewT.GetRowCellValue(N, "numCdCliente"), NumTipoDato.sDateTime, NumTipoDato.sInt, "", False, Nothing)
+                bolB2B = objFunciones.Vinculo("Clientes", "bolB2B", "numCdCliente", CtlRemesa.GridVtosViewT.GetRowCellValue(N, "numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
                 ' bolB2B is only written when the customer has it set; otherwise the column keeps
                 ' its table default.
                 If bolB2B = True Then

@@ -103,10 +103,10 @@ Partial Public Class frmRemesasCli
             If intResp = vbYes Then
 
                 frmDevolRecibo.lblInfoCli.Text = grdRemesaView.GetFocusedRowCellValue("numCdCliente") & " - " & grdRemesaView.GetFocusedRowCellValue("strNombre")
-                frmDevolRecibo.lblCdFormaPago.Text = objFunciones.Vinculo("VtosClientes", "numCdFormaPago", "strNumRecibo", grdRemesaView.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Constante, NumTipoDato.StringSinComillas, )
-                frmDevolRecibo.lblInfoFormaPago.Text = objFunciones.Vinculo("FormasPago", "strNombre", "numCdFormaPago", frmDevolRecibo.lblCdFormaPago.Text, NumTipoDato.Numerico, NumTipoDato.StringSinComillas, )
-                frmDevolRecibo.lblInfoBanco.Text = objFunciones.Vinculo("BancosClientes", "strNomBan", "numID", grdRemesaView.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.Numerico, NumTipoDato.StringSinComillas, )
-                frmDevolRecibo.lblInfoBanco.Text = frmDevolRecibo.lblInfoBanco.Text & " " & objFunciones.Vinculo("BancosClientes", "strIBAN", "numID", grdRemesaView.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.Numerico, NumTipoDato.StringSinComillas, )
+                frmDevolRecibo.lblCdFormaPago.Text = objFunciones.Vinculo("VtosClientes", "numCdFormaPago", "strNumRecibo", grdRemesaView.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Texto, )
+                frmDevolRecibo.lblInfoFormaPago.Text = objFunciones.Vinculo("FormasPago", "strNombre", "numCdFormaPago", frmDevolRecibo.lblCdFormaPago.Text, NumTipoDato.Numerico, NumTipoDato.Texto, )
+                frmDevolRecibo.lblInfoBanco.Text = objFunciones.Vinculo("BancosClientes", "strNomBan", "numID", grdRemesaView.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.Numerico, NumTipoDato.Texto, )
+                frmDevolRecibo.lblInfoBanco.Text = frmDevolRecibo.lblInfoBanco.Text & " " & objFunciones.Vinculo("BancosClientes", "strIBAN", "numID", grdRemesaView.GetFocusedRowCellValue("numCdCtaBancariaCli"), NumTipoDato.Numerico, NumTipoDato.Texto, )
 
                 frmDevolRecibo.lblRecibo.Text = grdRemesaView.GetFocusedRowCellValue("strNumRecibo")
                 frmDevolRecibo.lblCliente.Text = grdRemesaView.GetFocusedRowCellValue("strNombre")
@@ -116,14 +116,14 @@ Partial Public Class frmRemesasCli
                 frmDevolRecibo.lblCdCtaBanco.Text = grdRemesaView.GetFocusedRowCellValue("numCdCtaBancariaCli")
                 ' Keeps the first 10 characters of the returned text, so any trailing time part is
                 ' cut off.
-                frmDevolRecibo.lblFechaFactura.Text = Strings.Left(objFunciones.Vinculo("VtosClientes", "fecFechaFactura", "strNumRecibo", grdRemesaView.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Constante, NumTipoDato.StringSinComillas, ), 10)
+                frmDevolRecibo.lblFechaFactura.Text = Strings.Left(objFunciones.Vinculo("VtosClientes", "fecFechaFactura", "strNumRecibo", grdRemesaView.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Texto, ), 10)
                 frmDevolRecibo.lblFechaVto.Text = grdRemesaView.GetFocusedRowCellValue("fecFechaVto")
                 frmDevolRecibo.txtImporteVto.EditValue = grdRemesaView.GetFocusedRowCellValue("numImporteVto")
 
                 frmDevolRecibo.lblConcepto.Text = grdRemesaView.GetFocusedRowCellValue("strConcepto")
 
-                Dim cta As String = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", grdRemesaView.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.StringSinComillas, )
-                Dim ctar As String = objFunciones.Vinculo("BancosRemesas", "strCtaContaReme", "numID", grdRemesaView.GetFocusedRowCellValue("numCdCtaBancaria"), NumTipoDato.Numerico, NumTipoDato.StringSinComillas, )
+                Dim cta As String = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", grdRemesaView.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Texto, )
+                Dim ctar As String = objFunciones.Vinculo("BancosRemesas", "strCtaContaReme", "numID", grdRemesaView.GetFocusedRowCellValue("numCdCtaBancaria"), NumTipoDato.Numerico, NumTipoDato.Texto, )
                 frmDevolRecibo.lblCtaContableCliente.Text = cta
                 frmDevolRecibo.lblCtaContableRemesa.Text = ctar
 

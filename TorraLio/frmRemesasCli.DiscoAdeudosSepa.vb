@@ -41,9 +41,9 @@ Partial Public Class frmRemesasCli
 
         For intN = 0 To intmax - 1
 
-            strEMail = objFunciones.Vinculo("Clientes", "strEmail", "numCdCliente", grdRemesaView.GetRowCellValue(intN, "numCdCliente"), NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
+            strEMail = objFunciones.Vinculo("Clientes", "strEmail", "numCdCliente", grdRemesaView.GetRowCellValue(intN, "numCdCliente"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
             ' Only the last four characters of the IBAN go into the message, behind asterisks.
-            strCCC = Strings.Right(objFunciones.Vinculo("BancosClientes", "strIBAN", "numID", grdRemesaView.GetRowCellValue(intN, "numCdCtaBancariaCli"), NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing), 4)
+            strCCC = Strings.Right(objFunciones.Vinculo("BancosClientes", "strIBAN", "numID", grdRemesaView.GetRowCellValue(intN, "numCdCtaBancariaCli"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing), 4)
             strCuerpo = "A la atención de: " & vbCrLf & grdRemesaView.GetRowCellValue(intN, "strNombre") & " (Dpto. Administración)" & vbCrLf & vbCrLf &
                                       "Le Informamos que con fecha de hoy, hemos puesto en circulación el siguiente efecto:" & vbCrLf &
                                       "Recibo " & grdRemesaView.GetRowCellValue(intN, "strNumRecibo") & " con Fecha Vencimiento: " & grdRemesaView.GetRowCellValue(intN, "fecFechaVto") & ", por un Importe de " & objFunciones.Redondear(grdRemesaView.GetRowCellValue(intN, "numImporteVto"), 2) & " €uros" & vbCrLf &

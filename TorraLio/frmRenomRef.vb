@@ -4,7 +4,7 @@ Public Class frmRenomRef
     ''' mean the code is unused.
     ''' </summary>
     Private Sub ComprobarCodigo()
-        Dim strReferencia As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtNuevaRef.Text, Funciones.NumTipoDato.String10, Funciones.NumTipoDato.String10, "", False, Nothing)
+        Dim strReferencia As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtNuevaRef.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
         If strReferencia = "" Then
             ' Renombrar compares txtMensaje against this exact literal, so both places must change
             ' together.

@@ -268,9 +268,9 @@ Partial Public Class frmRepresentantes
         If CtlBarraMto.ModoBarra = "CONSULTAS" Then
             Exit Sub
         End If
-        txtPoblacion.Text = objFunciones.Vinculo("CodPos", txtPoblacion.Tag, "strCodigo", txtCodPos.Text, NumTipoDato.TipoLong, NumTipoDato.TipoLong, "")
-        txtProvincia.Text = objFunciones.Vinculo("Codpos", txtProvincia.Tag, "strCodigo", txtCodPos.Text, NumTipoDato.TipoLong, NumTipoDato.TipoLong, "")
-        txtPais.Text = objFunciones.Vinculo("Codpos", txtPais.Tag, "strCodigo", txtCodPos.Text, NumTipoDato.TipoLong, NumTipoDato.TipoLong, "")
+        txtPoblacion.Text = objFunciones.Vinculo("CodPos", txtPoblacion.Tag, "strCodigo", txtCodPos.Text, NumTipoDato.Texto, NumTipoDato.Texto, "")
+        txtProvincia.Text = objFunciones.Vinculo("Codpos", txtProvincia.Tag, "strCodigo", txtCodPos.Text, NumTipoDato.Texto, NumTipoDato.Texto, "")
+        txtPais.Text = objFunciones.Vinculo("Codpos", txtPais.Tag, "strCodigo", txtCodPos.Text, NumTipoDato.Texto, NumTipoDato.Texto, "")
         ' Errors are cleared only for fields the lookup filled. Any left blank keep their warning.
         If txtPoblacion.Text <> "" Then DxValidationProvider1.RemoveControlError(txtPoblacion)
         If txtProvincia.Text <> "" Then DxValidationProvider1.RemoveControlError(txtProvincia)

@@ -566,7 +566,7 @@ Public Class frmResumenGastosEventos
             For Each drResumen In dtResumen.Rows
                 ' The rate comes from the Representantes record whose numCdUsuario is the event's
                 ' user.
-                nPorComision = objFunciones.Vinculo("Representantes", "numPorComision", "numCdUsuario", drResumen("numIdUsuario"), CType(0, NumTipoDato), CType(0, NumTipoDato), "", False, Nothing)
+                nPorComision = objFunciones.Vinculo("Representantes", "numPorComision", "numCdUsuario", drResumen("numIdUsuario"), NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 strSQL = "UPDATE CRM_Eventos SET numPorComision=" & objFunciones.PuntosXComas(nPorComision, False) & " WHERE numID=" & drResumen("numID")
                 objFunciones.ExecuteSql(strSQL, False, Nothing)
             Next

@@ -308,12 +308,12 @@ Salir:
                         objFunciones.CargarDatosNew(Me, sTabla, obRegistros.dsDatos, iPos)
 
                         'Evento para cargar foto (si la hay)
-                        picFoto.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", slueRef.Text, NumTipoDato.TextoCorto, NumTipoDato.Bit)
+                        picFoto.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMINI", "strReferencia", slueRef.Text, NumTipoDato.Texto, NumTipoDato.Booleano)
                         'Cargar Código de Barras
                         objSlueGrid.CargarEanReferencia(slueEanView, slueEan, slueRef.Text, , slueAlmacen.EditValue)
                         ' The barcode text is set after the barcode list is loaded, so it matches
                         ' an item in the list.
-                        slueEan.Text = objFunciones.Vinculo("OrdenReparacion", "strEan", "strNumOrden", txtNumeroDoc.Text, NumTipoDato.TextoCorto, NumTipoDato.TextoCorto)
+                        slueEan.Text = objFunciones.Vinculo("OrdenReparacion", "strEan", "strNumOrden", txtNumeroDoc.Text, NumTipoDato.Texto, NumTipoDato.Texto)
                         slueEan.Refresh() '---- para que refresque el desplegable
 
                         CtlBarraMto.ControlModo("CONSULTAS")
@@ -331,7 +331,7 @@ Salir:
                         ' Orders saved without a supplier are filled from the article's supplier.
                         ' The change is written to the database at once, even in consult mode.
                         If txtCdPro.EditValue = 0 Then
-                            txtCdPro.EditValue = objFunciones.Vinculo("Articulos", "numCdProveedor", "strReferencia", slueRef.Text, NumTipoDato.TextoCorto, NumTipoDato.Numerico)
+                            txtCdPro.EditValue = objFunciones.Vinculo("Articulos", "numCdProveedor", "strReferencia", slueRef.Text, NumTipoDato.Texto, NumTipoDato.Numerico)
                             slueProveedor.EditValue = txtCdPro.EditValue
                             lSql = "UPDATE OrdenReparacion SET numCdProveedor=" & txtCdPro.EditValue & ", strNombrePro='" & Replace(slueProveedor.Text, "'", "''") & "' WHERE strNumOrden='" & Replace(txtNumeroDoc.Text, "'", "''") & "'"
                             objFunciones.ExecuteSql(lSql)

@@ -52,7 +52,7 @@ Partial Public Class frmSubAlquilar
         objFunciones.InicializaForm(Me, "")
         ' The flag is read only here, from the general configuration row with Id 1, so a changed
         ' setting takes effect only when the form is opened again.
-        bNoCalcuPresuDispoActual = CBool(objFunciones.Vinculo("ConfiguracionGeneral", "bNoCalcuPresuDispoActual", "Id", 1, NumTipoDato.Numerico, NumTipoDato.SiNo, "", False, Nothing))
+        bNoCalcuPresuDispoActual = CBool(objFunciones.Vinculo("ConfiguracionGeneral", "bNoCalcuPresuDispoActual", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing))
         ' Both grid views get their own grid-event handler instance, assigned one after the other
         ' to the same field.
         clsColorearRejillaGrid = New clsEventosGRIDVIEW(grdArticulosView, False)

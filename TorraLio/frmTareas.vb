@@ -147,7 +147,7 @@ Public Class frmTareas
                 strCampos = strCampos & ",strNombreUsuEnvia"
                 strColumnas = strColumnas & ",'" & Replace(objFunciones.Usuario, "'", "''") & "'"
                 strCampos = strCampos & ",nIdUsuarioRecibe"
-                Dim numIdUsuario As Integer = objFunciones.Vinculo("ConfiguracionUsuarios", "numIdUsuario", "strUsuario", lstUsuarios.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+                Dim numIdUsuario As Integer = objFunciones.Vinculo("ConfiguracionUsuarios", "numIdUsuario", "strUsuario", lstUsuarios.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 strColumnas = strColumnas & "," & numIdUsuario
                 strCampos = strCampos & ",strNombreUsuRecibe"
                 strColumnas = strColumnas & ",'" & Replace(lstUsuarios.Text, "'", "''") & "'"
@@ -178,9 +178,9 @@ Public Class frmTareas
                     Dim CorrectoEmail As Boolean, CuentaEmail As String
 
                     If objConfiguracion.struConfiUsuarios.CtaEmailPred = "OUTLOOK" Then
-                        CuentaEmail = objFunciones.Vinculo("ConfiguracionUsuarios", "sCuentaEmailUsuario", "numIdUsuario", numIdUsuario, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                        CuentaEmail = objFunciones.Vinculo("ConfiguracionUsuarios", "sCuentaEmailUsuario", "numIdUsuario", numIdUsuario, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                     Else
-                        CuentaEmail = objFunciones.Vinculo("ConfiguracionUsuarios", "sCuentaEmailUsuarioGM", "numIdUsuario", numIdUsuario, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+                        CuentaEmail = objFunciones.Vinculo("ConfiguracionUsuarios", "sCuentaEmailUsuarioGM", "numIdUsuario", numIdUsuario, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                     End If
 
                     If CuentaEmail <> "" Then

@@ -32,11 +32,11 @@ Partial Public Class frmTraspasoAsientos
         If dtTemporal.Rows.Count > 0 Then
             Dim topolinea1 As DataRow = dtTemporal.Rows(0)
             If bFacVenta Then
-                sNif = objFunciones.Vinculo("Clientes", "strNif", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
-                sNombre = objFunciones.Vinculo("Clientes", "strNombre", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
+                sNif = objFunciones.Vinculo("Clientes", "strNif", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+                sNombre = objFunciones.Vinculo("Clientes", "strNombre", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
             Else
-                sNif = objFunciones.Vinculo("Proveedores", "strNif", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
-                sNombre = objFunciones.Vinculo("Proveedores", "strNombre", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
+                sNif = objFunciones.Vinculo("Proveedores", "strNif", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+                sNombre = objFunciones.Vinculo("Proveedores", "strNombre", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
             End If
 
             ' Separators are stripped so the 14-character field gets the bare identifier, for
@@ -292,11 +292,11 @@ Partial Public Class frmTraspasoAsientos
         If dtTemporal.Rows.Count > 0 Then
             Dim topolinea1 As DataRow = dtTemporal.Rows(0)
             If bFacVenta Then
-                sNif = objFunciones.Vinculo("Clientes", "strNif", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
-                sNombre = objFunciones.Vinculo("Clientes", "strNombre", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
+                sNif = objFunciones.Vinculo("Clientes", "strNif", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+                sNombre = objFunciones.Vinculo("Clientes", "strNombre", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
             Else
-                sNif = objFunciones.Vinculo("Proveedores", "strNif", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
-                sNombre = objFunciones.Vinculo("Proveedores", "strNombre", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Cadena, NumTipoDato.Numero, "", False, Nothing)
+                sNif = objFunciones.Vinculo("Proveedores", "strNif", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+                sNombre = objFunciones.Vinculo("Proveedores", "strNombre", "strCtaContable", topolinea1.Item("SUBCTA"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
             End If
 
             sNif = Replace(sNif, "-", "")

@@ -291,7 +291,7 @@ Partial Public Class frmTraspasoAsientos
 
         ' The A3 company code is read from the ConfiguracionGeneral row with Id 1. Without it, the
         ' transfer stops before any file is created.
-        sCodigoEmpresa = objFunciones.Vinculo("ConfiguracionGeneral", "strCodEmpA3", "Id", 1, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "", False, Nothing)
+        sCodigoEmpresa = objFunciones.Vinculo("ConfiguracionGeneral", "strCodEmpA3", "Id", 1, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
         If sCodigoEmpresa = "" Then
             objMsgBoxVoz.Show("Debe Introducir el Código de Empresa A3 en la configuración General.", False, False, False, "", "")

@@ -222,7 +222,7 @@ Module modCalculos
                 Case "General"
 
                     If bMonoIva = False Then
-                        sTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drFila("strReferencia"), NumTipoDato.CadenaCaracteres)
+                        sTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drFila("strReferencia"), NumTipoDato.Texto)
                     Else
                         sTipoIva = objFunciones.Vinculo(sTablaCliPro, "numTipoIva", sNombreCampoTablaCliPro, nCodigo)
                     End If
@@ -231,7 +231,7 @@ Module modCalculos
                 Case "Recargo"
 
                     If bMonoIva = False Then
-                        sTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drFila("strReferencia"), NumTipoDato.CadenaCaracteres)
+                        sTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drFila("strReferencia"), NumTipoDato.Texto)
                     Else
                         sTipoIva = nCodTipoIva
                     End If
@@ -273,7 +273,7 @@ Module modCalculos
         Dim lSql As String
         Dim bSinDto As Boolean
 
-        bSinDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", sRef, NumTipoDato.CadenaCaracteres, NumTipoDato.Booleano)
+        bSinDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Booleano)
 
         If bSinDto = False Then
 
@@ -439,7 +439,7 @@ Module modCalculos
                     sValores = sValores & ",'" & objFunciones.CaracterNoValido(drFila("strFormulaDto")) & "'"
 
                     sSql = sSql & ",strSubFamilia"
-                    strSubFami = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", drFila("strReferencia"), NumTipoDato.CadenaCaracteres, NumTipoDato.CadenaCaracteres)
+                    strSubFami = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", drFila("strReferencia"), NumTipoDato.Texto, NumTipoDato.Texto)
                     sValores = sValores & ",'" & objFunciones.QuitarNulo(strSubFami) & "'"
 
                     sSql = sSql & ",strReferencia"
@@ -453,7 +453,7 @@ Module modCalculos
                     sSql = sSql & ",sTipo"
                     sValores = sValores & ",'" & sTipoCliPro & "'"
                     sSql = sSql & ",strUdesMedida"
-                    strUdMed = objFunciones.Vinculo("Articulos", "strUdesMedida", "strReferencia", drFila("strReferencia"), NumTipoDato.CadenaCaracteres, NumTipoDato.CadenaCaracteres)
+                    strUdMed = objFunciones.Vinculo("Articulos", "strUdesMedida", "strReferencia", drFila("strReferencia"), NumTipoDato.Texto, NumTipoDato.Texto)
                     sValores = sValores & ",'" & strUdMed & "'"
                     sSql = sSql & ",strDescripcion"
                     sValores = sValores & ",'" & objFunciones.CaracterNoValido(drFila("strDescripcion")) & "'"
@@ -675,7 +675,7 @@ Module modCalculos
                 End Select
             End If
 
-            Dim bCompraVEnta As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", drFila("strReferencia"), NumTipoDato.CadenaCaracteres, NumTipoDato.Booleano)
+            Dim bCompraVEnta As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", drFila("strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano)
             If bCompraVEnta Then
 
                 Select Case sTipoDoc

@@ -12,7 +12,7 @@ Module modConexion
 
     Public Sub CargaSkin()
         Try
-            Dim sSkin As String = objFunciones.Vinculo("ConfiguracionUsuarios", "sSkinGPM", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            Dim sSkin As String = objFunciones.Vinculo("ConfiguracionUsuarios", "sSkinGPM", "numIdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             If sSkin <> "Calmness" AndAlso sSkin <> "Sharpness" Then
                 sSkin = "Calmness" : objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET sSkinGPM='Calmness' WHERE numIdUsuario=" & objFunciones.UsuarioNum, False, Nothing)
             End If

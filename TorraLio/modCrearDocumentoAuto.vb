@@ -191,7 +191,7 @@ Module modCrearDocumentoAuto
         End Select
 
         'Recupera el codigo del proveedor o de cliente
-        nNumCdCliPro = objFunciones.Vinculo(struCmposDocu.sNomTablaVin, struCmposDocu.sCampoCodCliProDoc, struCmposDocu.sNombreCampoDocVin, sNumDocEnviado, NumTipoDato.Texto, NumTipoDato.Numero)
+        nNumCdCliPro = objFunciones.Vinculo(struCmposDocu.sNomTablaVin, struCmposDocu.sCampoCodCliProDoc, struCmposDocu.sNombreCampoDocVin, sNumDocEnviado, NumTipoDato.Texto, NumTipoDato.Numerico)
 
         'RECOMPONER LAS CANTIDADES PORQUE A LO MEJOR SE MEZCLAN LINEAS
         fFecha = objFunciones.Vinculo(struCmposDocu.sNomTablaVin, "fecFecha", struCmposDocu.sNombreCampoDocVin, sNumDocEnviado, NumTipoDato.Texto, NumTipoDato.Fecha)
@@ -338,20 +338,20 @@ Module modCrearDocumentoAuto
 
         Select Case struCmposDocu.sNomTablaVin
             Case "PreClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePre", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePre", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
             Case "PedClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePed", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePed", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
             Case "AlbClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSerieAlb", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSerieAlb", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
 
 
             Case "PreProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePre", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePre", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
 
             Case "PedProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePed", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePed", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
             Case "AlbProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSerieAlb", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSerieAlb", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
         End Select
 
 
@@ -657,19 +657,19 @@ Module modCrearDocumentoAuto
         Select Case struCmposDocu.sNomTablaVin
 
             Case "PreClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePre", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePre", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
             Case "PedClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePed", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSeriePed", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
             Case "AlbClientes"
-                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSerieAlb", "numCdCliente", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Clientes", "strSerieAlb", "numCdCliente", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
 
             Case "PreProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePre", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePre", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
 
             Case "PedProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePed", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSeriePed", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
             Case "AlbProveedores"
-                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSerieAlb", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numero, NumTipoDato.Texto)
+                sSerieCliPro = objFunciones.Vinculo("Proveedores", "strSerieAlb", "numCdProveedor", nNumCdCliPro, NumTipoDato.Numerico, NumTipoDato.Texto)
         End Select
 
         sCampoDoc = sCampoDoc & "," & struCmposDocu.sIdLineaCon

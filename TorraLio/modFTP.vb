@@ -14,7 +14,7 @@ Module modFTP
         DescargarArchivo("ftp://usuario%40actualizaciones.example@" & My.Settings.ServidorFTPActualizaciones & "/ActualizacionGP4/AccesosGP4.ini",
                          "usuario@actualizaciones.example", "FTP_PASSWORD_PLACEHOLDER", "C:\Temp")
         objConfiguracion.struConfiGeneral.sLicencia = "NO"
-        strCifUsu = objFunciones.Vinculo("ConfiguracionGeneral", "sCifEmp", "id", "1", Funciones.NumTipoDato.Alfanumerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+        strCifUsu = objFunciones.Vinculo("ConfiguracionGeneral", "sCifEmp", "id", "1", Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
 
         Using reader As New System.IO.StreamReader("C:\Temp\AccesosGP4.ini")
             Do
