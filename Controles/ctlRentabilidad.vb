@@ -40,7 +40,7 @@ Public Class ctlRentabilidad
 
         Dim dtChartRef, dtDatos As DataTable
         dtChartRef = objFunciones.LlenarDataTable(sSQL)
-        Dim drChartRef, drDatos As DataRow
+        Dim drChartRef As DataRow
         Dim nAñoMin As Long
         Dim nAñoMax As Long
 
@@ -170,7 +170,7 @@ Public Class ctlRentabilidad
 
         Dim dtChartRef, dtDatos As DataTable
         dtChartRef = objFunciones.LlenarDataTable(sSQL)
-        Dim drChartRef, drDatos As DataRow
+        Dim drChartRef As DataRow
         Dim nAñoMin As Long
         Dim nAñoMax As Long
 
@@ -195,7 +195,6 @@ Public Class ctlRentabilidad
         Dim sAño As String()
         Dim i As Integer
         Dim nImporte As Double
-        Dim sSQLDatos As String
 
         While nAño <= nAñoMax
             If sCliPro = "Cliente" Then
@@ -304,7 +303,7 @@ Public Class ctlRentabilidad
 
         Dim dtChartRef, dtDatos As DataTable
         dtChartRef = objFunciones.LlenarDataTable(sSQL)
-        Dim drChartRef, drDatos As DataRow
+        Dim drChartRef As DataRow
         Dim nAñoMin As Long
         Dim nAñoMax As Long
 
@@ -330,7 +329,6 @@ Public Class ctlRentabilidad
         Dim sAño As String()
         Dim i As Integer
         Dim nImporte As Double
-        Dim sSQLDatos As String
 
         While nAño <= nAñoMax
             ' The date and representative filters apply to the invoice header, so every line of a
@@ -417,7 +415,7 @@ Public Class ctlRentabilidad
 
         Dim dtChartRef, dtDatos As DataTable
         dtChartRef = objFunciones.LlenarDataTable(sSQL)
-        Dim drChartRef, drDatos As DataRow
+        Dim drChartRef As DataRow
         Dim nAñoMin As Long
         Dim nAñoMax As Long
 
@@ -441,7 +439,6 @@ Public Class ctlRentabilidad
         Dim sAño As String()
         Dim i As Integer
         Dim nImporte As Double
-        Dim sSQLDatos As String
 
         While nAño <= nAñoMax
             ' There is no join here, so each invoice header counts once in its month.
@@ -553,7 +550,6 @@ Public Class ctlRentabilidad
     ''' worked out from the other two.
     ''' </summary>
     Public Sub AlquileresCodigoBarra(ByVal nCoste As Single, ByVal nImpoAlquilado As Single, ByVal nBeneficio As Single)
-        Dim nCont As Integer
         Dim d As New DevExpress.XtraCharts.Series("Estadística", DevExpress.XtraCharts.ViewType.Bar)
         ChartControl1.Series.Clear()
         ChartControl1.Series.Add(d)

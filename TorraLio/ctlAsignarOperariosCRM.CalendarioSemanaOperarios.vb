@@ -18,7 +18,6 @@ Partial Public Class ctlAsignarOperariosCRM
     ''' filters. Calendar entries are read with one query per worker.
     ''' </summary>
     Public Sub CargarOperarios()
-        Dim objData As Funciones.DiseñoGrid
 
         Dim sqlOperarios As String
 

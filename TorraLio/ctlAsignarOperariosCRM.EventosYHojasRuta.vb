@@ -295,10 +295,10 @@ Partial Public Class ctlAsignarOperariosCRM
     ''' name and prefixed with a status marker.
     ''' </summary>
     Public Sub CargaEventos()
-        Dim sCadena, sSql, sCondIni, sCondGr, sCondFin, sCondicion As String
+        Dim sCadena, sSql, sCondIni, sCondGr As String
         Dim ValorProyecto As Integer
-        Dim Dt, Dt2, DtInfo As DataTable
-        Dim Dr, Dr2, DrInfo As DataRow
+        Dim Dt, Dt2 As DataTable
+        Dim Dr, Dr2 As DataRow
         Dim cont, contGr, contProy As Integer
 
         ' The tile source is detached before the list is emptied and rebuilt, then reattached at

@@ -133,7 +133,7 @@ Partial Public Class ctlEstrategiaComercial
     ''' </summary>
     Private Sub CargarObjetivos(sTipo As String)
         Dim sSQL As String, Ds As DataTable, RegEst As DataRow, dtsGrids As New DataSet, dtsDatos As DataTable, u As Funciones.DiseñoGrid
-        Dim sCampos As String, sValores As String, dr As DataRow, cContador As Long
+        Dim sCampos As String, sValores As String, cContador As Long
 
         u = New Funciones.DiseñoGrid
 

@@ -19,7 +19,6 @@ Partial Public Class ctlFacturasEvento
     Public Sub Validar(ByVal bContinuar As Boolean)
 
         Dim bExiste As Boolean
-        Dim Respuesta1 As MsgBoxResult
         Dim sMsg As String
 
         ' Each check below stops at the first failure. It shows the relevant tab and opens the

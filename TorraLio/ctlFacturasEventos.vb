@@ -73,8 +73,6 @@ Partial Public Class ctlFacturasEvento
             Dim sRefSQL As String
             Dim sDescripcion As String
 
-            Dim dtFecFechaInicio As Date
-            Dim dtFecFechaFin As Date
             Dim nCdAlmacen As Integer
             Dim numCantidad As Single
             Dim numServidas As Single

@@ -216,7 +216,7 @@ Partial Public Class ctlHojaRutaConResumen
                     End If
                 End If
 
-                Dim Email, Texto, sAdjPP As String
+                Dim Email, sAdjPP As String
                 sAdjPP = objFunciones.Vinculo("ConfiguracionUsuarios", "strAvisoProxEvento", "numIdUsuario", objFunciones.UsuarioNum)
                 Email = objFunciones.Vinculo("Operarios", "strEmail", "numCodigo", GridTecnicoslView.GetFocusedRowCellValue("numCdOperario"))
                 If Email <> "" Then

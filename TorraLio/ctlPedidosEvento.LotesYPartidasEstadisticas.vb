@@ -181,8 +181,8 @@ Partial Public Class ctlPedidosEvento
     Private Sub CalcularPartidasEstadisticas(sNumero As String)
         Dim cssql As String
         Dim dt, dtEstad As DataTable
-        Dim cr, crEstad As DataRow
-        Dim campos, valores, sql As String
+        Dim cr As DataRow
+        Dim campos, valores As String
         Dim nVatios, nPeso, nVolumen, nPallets As Single
 
 

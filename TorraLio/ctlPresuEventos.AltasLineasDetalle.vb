@@ -23,20 +23,13 @@ Partial Public Class ctlPresuEventos
     Public Sub AltasLineasDetalle(ByVal sLote As String)
         Dim nPorcIVA As Single
         Dim nPorcRE As Single
-        Dim dblPrecio As Single
         Dim sCuentaVentas As String
-        Dim sCuentaAnticipos As String
-        Dim nDto As Single
-        Dim nDto2 As Single
         Dim sCampos As String
         Dim sValores As String
         Dim sNumPresupuesto As String
 
-        Dim nNumLinea As Integer
-        Dim nPrecioCoste As Single
         Dim nTpcSobreCoste As Single
         Dim nTpcSobreVenta As Single
-        Dim nPrecioNeto As Double
         Dim nMoneda As Integer
         Dim nValorDivisa As Single
         Dim cadesactualizar As String

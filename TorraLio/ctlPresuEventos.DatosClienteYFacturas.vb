@@ -264,7 +264,6 @@ Partial Public Class ctlPresuEventos
     Public Sub CargarRelacionFacturas()
         Dim dsRelacioFacturas As New DataSet
         Dim sSQL As String
-        Dim Tabla As DataTable
         Dim disenoGrid As New DiseñoGrid
 
         grdRelacionFacturas.DataSource = Nothing

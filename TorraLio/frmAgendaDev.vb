@@ -103,7 +103,6 @@ Public Class frmAgendaDev
         Dim sConsulta As String
         Dim Resp As MsgBoxResult
         Dim dt As DataTable
-        Dim bCerradoManual As Boolean
 
         If grdAgendaDevView.RowCount = 0 Then Exit Sub
 

@@ -9,7 +9,6 @@ Partial Public Class frmAlbaranesClientes
             "FROM ConAlbClientes WHERE strNumAlbaran='" & TextoSql(sNumeroAlbaran) & "' " &
             "AND strLote='" & TextoSql(sLote) & "' AND nIdLoteCon=" & numIdLoteConPed
         Dim IdConAlbCliente As Integer
-        Dim nCantiGlobAlbaran As Single
         Dim dtLinea As DataTable = objFunciones.LlenarDataTable(sSql)
         Dim drPed As DataRow
         For Each dr As DataRow In dtLinea.Rows
@@ -62,7 +61,6 @@ Partial Public Class frmAlbaranesClientes
         '14/10/2021 Nuevo parámetro
         Dim oView As DevExpress.XtraGrid.Views.Grid.GridView
         Dim nPos As Integer
-        Dim nNuevoRegistro As Integer
         Dim sSql As String
 
         oView = gridDetallesView
@@ -99,10 +97,8 @@ Partial Public Class frmAlbaranesClientes
     Private Sub CalcularPartidasEstadisticas(ByVal sNumero As String)
         '31/05/2024
         Dim sSql As String
-        Dim sExiste As String
         Dim sCampos As String
         Dim sValores As String
-        Dim sWhere As String
 
         Dim dtPartEst As DataTable
 

@@ -201,7 +201,6 @@ Partial Class frmAlbaranesProve
         objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "ALBARANES COMPRAS", strNumAlb, sMens)
 
         NotificacionesBarra()
-        Dim nCoeficiente As Single
         Select Case e.Column.FieldName
             Case "numCantidad", "numCoste", "numDto", "numCoeficiente", "numDiasAlq", "numPrecioCoste"
                 strSql = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, numCoste, numDto, numCoeficiente, numDiasAlq FROM ConAlbProveedores WHERE strNumAlbaran='" & Replace(strNumAlb, "'", "''") & "'"

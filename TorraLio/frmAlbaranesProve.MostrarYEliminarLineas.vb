@@ -12,7 +12,6 @@ Partial Public Class frmAlbaranesProve
     Public Sub MostrarDetalles()
 
         Dim sqlDetalles As String
-        Dim dtbControl As DataTable
         Dim sDatosColumnas As Funciones.DiseñoGrid
 
         Dim dtsControl As DataSet
@@ -205,7 +204,6 @@ Partial Public Class frmAlbaranesProve
         Dim sqlDetalles, sqlEliminar, sReferencia As String
         Dim bComprandoVendiendo As Boolean
         Dim dtbPedidos As DataTable
-        Dim bolActualizar As Boolean
         Dim rowPedidos As DataRow
         Dim sNumDocumento, sNombreDoc As String
 
@@ -350,7 +348,6 @@ Partial Public Class frmAlbaranesProve
         Dim numServidas As Single
         Dim bEliminar As Boolean
         Dim sMensaje As String
-        Dim sConsulta As String
         Dim sNumDocumento As String
         Dim gridDetallesBandedView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
 

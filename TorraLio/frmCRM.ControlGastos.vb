@@ -32,8 +32,6 @@ Partial Public Class frmCRM
         Dim objGrid As New Funciones.DiseñoGrid
 
         Dim rSuma As Single           ' No elimiar
-        Dim rBiEsp As Single
-        Dim rCoste As Single
         Dim rImpGastosCompras As Single
         Dim rImpGastosOpe As Single
         Dim rImpBeneficio As Single

@@ -118,7 +118,7 @@ Partial Public Class frmCRM
     End Sub
 
     Sub CargarVtosPEvento()
-        Dim sSql As String, sConsultGridVtosP As String
+        Dim sSql As String
         Dim dsVtosP As New DataSet()
         Dim dt As DataTable
         Dim myGrid As DiseñoGrid

@@ -169,7 +169,6 @@ Public Class frmCalOper
 
         Dim nMostrados As Integer
 
-        Dim sCadena As String
 
         Dim sNum As String
 

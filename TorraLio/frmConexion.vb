@@ -224,7 +224,6 @@ Public Class frmConexion
     End Sub
 
     Private Sub ListBoxControl_HtmlElementMouseClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.ListBoxHtmlElementMouseEventArgs)
-        Dim dr As DataRow
 
         If e.ElementId = "" Then
             listBoxControl.SelectedIndex = nIndice

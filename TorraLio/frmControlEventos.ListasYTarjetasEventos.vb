@@ -9,7 +9,6 @@ Partial Public Class frmControlEventos
     '   DEVOLUCIONES CON RETRASO
     '------------------------------------------------------------------
     Private Sub DevolConRetraso()
-        Dim objGrid As Funciones.DiseñoGrid
         Dim strSelect As String
         Dim sFiltro As String
 
@@ -47,7 +46,6 @@ Partial Public Class frmControlEventos
     '   ENVIOS
     '------------------------------------------------------------------
     Private Sub Completados(Optional sFiltro As String = "")
-        Dim objGrid As Funciones.DiseñoGrid
         Dim strSelect As String
         Dim sFiltrado As String
         Dim sFiltroTipoEvento As String
@@ -86,7 +84,6 @@ Partial Public Class frmControlEventos
     ''' sFiltro is appended as it is, so a caller must start it with " AND".
     ''' </summary>
     Private Sub Envios(Optional sFiltro As String = "")
-        Dim objGrid As Funciones.DiseñoGrid
         Dim strSelect As String
         Dim sFiltrado As String
         Dim sFiltroTipoEvento As String
@@ -121,7 +118,6 @@ Partial Public Class frmControlEventos
     ''' AND".
     ''' </summary>
     Private Sub SinOrdenCarga(Optional sFiltro As String = "")
-        Dim objGrid As Funciones.DiseñoGrid
         Dim strSelect As String
         Dim sFiltrado As String
         Dim sFiltroTipoEvento As String

@@ -14,7 +14,6 @@ Partial Public Class frmEstratComerFinanciera
         Dim sSQL As String
         Dim dtTabla As DataTable
         Dim dtRow As DataRow
-        Dim numMes As Integer
         Dim sCampos As String
         Dim sValores As String
         Dim numID As Long
@@ -111,7 +110,6 @@ Partial Public Class frmEstratComerFinanciera
         Dim sSQL As String
         Dim dtTabla As DataTable
         Dim dtRow As DataRow
-        Dim numMes As Integer
         Dim sCampos As String
         Dim sValores As String
         Dim numID As Long
@@ -212,7 +210,6 @@ ORDER BY Mes"
         Dim sSQL As String
         Dim dtTabla As DataTable
         Dim dtRow As DataRow
-        Dim numMes As Integer
         Dim sCampos As String
         Dim sValores As String
         Dim numID As Long
@@ -296,7 +293,6 @@ ORDER BY Mes"
         Dim dtRowBeneficio As DataRow
         Dim dtTablaGastosFijos As DataTable
         Dim dtRowGastosFijos As DataRow
-        Dim numMes As Integer
         Dim sCampos As String
         Dim sValores As String
         Dim numID As Long
@@ -383,7 +379,6 @@ ORDER BY Mes"
     Private Sub CargarRejillaPrincipal()
         Dim sSQL As String
         Dim objDG As DiseñoGrid
-        Dim dtTabla As DataTable
         ' The grid shows only rows whose numAño equals the selected year, so rows written for
         ' other years stay hidden but remain in the table.
         sSQL = "SELECT numID, numAño, sDescripcion, Mes1, Mes2, Mes3, Mes4, Mes5, Mes6, Mes7, Mes8, Mes9, Mes10, Mes11, Mes12, numTotalAnual" _

@@ -263,7 +263,7 @@ Partial Public Class frmFacturasProve
 
     Public Sub AceptarLinea(bNoTotales As Boolean)
 
-        Dim sSQL, sCambioPrecio, sFactura As String
+        Dim sCambioPrecio, sFactura As String
 
         If txtNumeroDoc = "" Then
             sFactura = objFunciones.UsuarioNum

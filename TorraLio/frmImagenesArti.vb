@@ -26,7 +26,6 @@ Public Class frmImagenesArti
     Private Sub CargarFicheroArticulos(Optional ByVal sFiltro As String = "")
 
         Dim sSqlArt As String
-        Dim dtsArt As DataTable
         Dim objDiseñoGrid As DiseñoGrid
 
         ' The LEFT OUTER JOIN keeps articles that have no ArticulosImagen row; their imgFotoMini

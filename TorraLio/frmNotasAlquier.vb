@@ -17,7 +17,7 @@ Public Class frmNotasAlquier
     End Sub
 
     Public Sub CargarNotas()
-        Dim strSql, strCampos, strValores As String
+        Dim strSql As String
         Dim dsDatosArchivo As New DataSet
         Dim objDisGrid As New DiseñoGrid
 

@@ -70,7 +70,6 @@ Partial Public Class frmOrdenCargaEANEntrada
 
     Private Sub FaltanPorleer()
         Dim objDataRow As DataRow
-        Dim sSqlQueCodi As String
         Dim sSqlConsulta As String
         Dim sCondicion As String
 

@@ -22,7 +22,6 @@ Partial Public Class frmOrdenCargaEANSalida
         Dim dr As DataRow
         Dim sReferencia As String
         Dim vResultado As MsgBoxResult
-        Dim rEanL As DataRow
         Dim dtRfId As DataTable
         Dim drRfId As DataRow
         Dim sEan As String
@@ -245,7 +244,7 @@ Partial Public Class frmOrdenCargaEANSalida
 
 
         Dim bolConfirCantLaser As Boolean, numIDOrdenLector As Long
-        Dim numCantidad As Single, numMetrosCantidad As Single, numLeidos As Single
+        Dim numCantidad As Single, numLeidos As Single
         Dim strReferencia As String
 
         Dim vResultado As MsgBoxResult

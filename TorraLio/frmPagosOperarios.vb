@@ -486,7 +486,6 @@ Public Class frmPagosOperarios
         Dim drTEMP As DataRow
         Dim dtRegistros As DataTable
         Dim drRegistro As DataRow
-        Dim i As Integer
         Dim x As Integer
 
         grdNomina.DataSource = Nothing
@@ -829,8 +828,6 @@ Public Class frmPagosOperarios
 
     Private Sub grdHojasView_RowCellStyle(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles grdHojasView.RowCellStyle
         Dim view As GridView = TryCast(sender, GridView)
-        Dim dtGrid As DataTable
-        Dim nRowHandle As Integer
 
         If view.GetRowCellValue(e.RowHandle, "bolPagado") = True Then
             If e.Column.Name = "colbolPagado" Or e.Column.Name = "colfecFechaPago" Then
@@ -958,7 +955,6 @@ Public Class frmPagosOperarios
                 Dim strBody As String
                 Dim sNombre As String = ""
                 Dim sEmail As String = objFunciones.Vinculo("Operarios", "strEmail", "numCodigo", view.GetRowCellValue(view.FocusedRowHandle, "numCdOperario"))
-                Dim sSubject As String
                 Dim strNombreCliente, strFechaEvento, strConcepto As String
                 Dim nTotal, nImporte As Single
                 Dim iMes As Integer
@@ -1111,7 +1107,6 @@ Public Class frmPagosOperarios
         '                       
         '*******************************************************************
         Dim view As GridView = TryCast(sender, GridView)
-        Dim sSql As String
         Dim sValor As String = ""
         Dim sPagado As String
         Dim sCampo As String
@@ -1280,7 +1275,6 @@ Public Class frmPagosOperarios
         Dim dr As DataRow
         Dim sSql, sCampos, sValores As String
         Dim nNumID As Long
-        Dim sAsuntoTraducido As String
 
         iRespuesta = objMsgBoxVoz.Show("¿Eliminar Registro?", False, True)
 

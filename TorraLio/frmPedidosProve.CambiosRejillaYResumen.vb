@@ -14,7 +14,6 @@ Partial Public Class frmPedidosProve
 
 
     Private Sub GridDetallesView_CellValueChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles gridDetallesView.CellValueChanged
-        Dim sql As String
         Dim GridView1 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
 
         GridView1 = TryCast(sender, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView)

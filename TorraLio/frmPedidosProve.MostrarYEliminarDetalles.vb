@@ -175,8 +175,6 @@ Partial Public Class frmPedidosProve
             objFunciones.ExecuteSql(stSQL, False, Nothing)
         End If
 
-        Dim dtsLinea As DataTable
-        Dim dtrLinea As DataRow
         strRef = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "strReferencia"))
         strDescri = objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "strDescripcion"))
         ' A cell that is not a date leaves the Date default value in place.

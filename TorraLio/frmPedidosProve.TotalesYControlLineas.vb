@@ -25,12 +25,6 @@ Partial Public Class frmPedidosProve
 
     Private Sub MostrarTotales()
 
-        Dim fTotalBruto As Single
-        Dim fTotalIva As Single
-        Dim fTotalDto As Single
-        Dim fTotalRe As Single
-        Dim fTotalDtoPP As Single
-        Dim fBaseImp As Single
 
         ' An empty document number is replaced by objFunciones.UsuarioNum before any query uses
         ' it.
@@ -60,14 +54,6 @@ Partial Public Class frmPedidosProve
 
     Private Function ControlModificarLineas(ByVal nRow As Integer) As Boolean
 
-        Dim nRowSet As Integer
-        Dim nNumCantidad As Single
-        Dim nNumServidas As Single
-        Dim i As Integer
-        Dim n As Integer
-        Dim k As String
-        Dim fCantidadOld As Single
-        Dim bHayStock As Boolean
 
         ' In EDITAR mode the ordered quantity may not drop below what has already been delivered.
         If CtlBarraMtoGestion1.ModoBarra = "EDITAR" Then
@@ -108,11 +94,7 @@ Partial Public Class frmPedidosProve
         Dim strSql As String
         Dim AQuitar As Single
         Dim Stock As Single
-        Dim fSumCant As Single
         Dim fCantNuevaRef As Single
-        Dim i As Integer
-        Dim k As Integer
-        Dim maxFila As Integer
 
         ' If several rows match, the last one wins. If none match, fCantNuevaRef stays 0 and the
         ' whole grid quantity counts as new.
@@ -175,14 +157,9 @@ Partial Public Class frmPedidosProve
         Dim dtvAuxiliar As DataTable
         Dim rowAux As DataRow
         Dim deImporte As Single
-        Dim deImporteTotal As Single
         Dim dePeso As Single
-        Dim dePesoTotal As Single
         Dim deVolumen As Single
-        Dim deVolumenTotal As Single
         Dim dePallets As Single
-        Dim dePalletsTotal As Single
-        Dim deVatios As Single
         Dim dtvAuxiliar2 As DataTable
         Dim sCampos As String
         Dim sValores As String

@@ -176,7 +176,6 @@ Partial Public Class frmPresupuestosProve
             Next i
 
             Dim strNumPedido As String
-            Dim dtsDu As DataTable
 
             Select Case objMsgBoxVoz.Show("Desea crear un Pedido de este Presupuesto?", False, True, False, "", "")
                 Case vbYes

@@ -24,8 +24,8 @@ Partial Public Class frmRemPagare
         objFunciones.ExecuteSql(ssql, False, Nothing)
         ' Asiento holds each note's amount, not an entry number.
         Dim Asiento, nImporte, Total As Decimal
-        Dim sCuenta, es, sConcepto, sCuentaContable, sDescripcion As String
-        Dim dFecha, dFecVto As Date
+        Dim sCuenta, sCuentaContable, sDescripcion As String
+        Dim dFecVto As Date
 
 
         Dim numAsiento As Long = objFunciones.ContadorPorMaximo("XDiario", "ASIEN")
@@ -40,12 +40,10 @@ Partial Public Class frmRemPagare
                                  " RemCliPagare.strNombre, RemCliPagare.fecFechaRemesa" & _
                                 " FROM (RemCliPagare INNER JOIN Clientes ON RemCliPagare.numCdCliente = Clientes.numCdCliente)" & _
                                     " WHERE RemCliPagare.strNumRemesa='" & sNumDocSql & "' ORDER BY RemCliPagare.strNumRecibo ASC"
-        Dim ss, sctabancaria, senombre As String
-        Dim dTabla, dr As DataTable
+        Dim sctabancaria, senombre As String
+        Dim dTabla As DataTable
         Dim drRemesa As DataRow
-        Dim sSerieDoc, ssDoc As String
         Dim dfechaRemesa As Date
-        Dim bContabilizadasino As Boolean
 
         dTabla = objFunciones.LlenarDataTable(ssql, False, Nothing)
         ' With no rows nothing is posted, but the old entry has already been deleted and the new

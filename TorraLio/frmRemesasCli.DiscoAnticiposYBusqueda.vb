@@ -26,7 +26,7 @@ Partial Public Class frmRemesasCli
         Dim dImportTotal As Double
         Dim bolNoDomiciliados As Boolean
         Dim lNumRegistro As Long, lTotalRegistros As Long, lTotalPresentacion As Long
-        Dim lNumRemesaOrd As Long, lTotalRemesasOrd As Long
+        Dim lTotalRemesasOrd As Long
         Dim sCtaBancObligada, sCodEntidObligada, sCodSucurObligada, sDCObligada, sPobBancoObligada As String
         Dim intFile As Integer
         Dim sFechaCargo As String

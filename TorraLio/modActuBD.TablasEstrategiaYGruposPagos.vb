@@ -121,8 +121,6 @@ Partial Module modActuBD
     Private Sub CrearControlHorario()
         Dim miTabla As Boolean
         Dim strSql As String
-        Dim strActu As String
-        Dim miRs As DataSet
 
         miTabla = objFunciones.existeTabla("ControlHorario")
         If Not miTabla Then

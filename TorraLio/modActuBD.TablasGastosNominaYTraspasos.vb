@@ -165,15 +165,6 @@ Partial Module modActuBD
     End Sub
 
     Private Sub ActualizarArchivosFotoDocu()
-        Dim sSQL As String
-        Dim varImagen() As Byte
-        Dim sqlParmFoto As SqlClient.SqlParameter
-        Dim Que_Foto As String
-        Dim Que_Docu As String
-        Dim fila As DataRow
-        Dim dTbFotos As DataTable
-        Dim bHayError As Boolean
-        Dim sql As String
 
     End Sub
 

@@ -182,8 +182,6 @@ Partial Module modActuBD
         End If
     End Sub
     Private Sub EliminarTablas()
-        Dim sSql As String
-        Dim ex As Exception
     End Sub
 #End Region
 

@@ -49,7 +49,6 @@ Module modCalculos
                              ByVal sRefe As String, ByVal sDescri As String, ByVal numCantPedida As Single, ByVal numCantServida As Single, ByVal nPrecio As Single, ByVal numCdAlma As Integer, ByVal sUsuario As String)
 
         Dim lSql, sCampos, sValores As String
-        Dim dt As DataTable
 
         sCampos = "strNumDocumento"
         sValores = "'" & objFunciones.QuitarNulo(sNumDoc) & "'"
@@ -479,10 +478,8 @@ Module modCalculos
 
         Dim dt As DataTable
         Dim drFila As DataRow
-        Dim rs As DataTable
-        Dim rowR As DataRow
         Dim sCampos, sValores As String
-        Dim nNumlinea, nCdAlma As Long
+        Dim nNumlinea As Long
 
         dt = objFunciones.LlenarDataTable(lSql)
 

@@ -630,7 +630,6 @@ Module modCrearDocumentoAuto
     End Sub
 
     Private Sub InsertarLineaInfo(drDoc As DataRow)
-        Dim sCampos As String, sValores As String
         Dim sCampoDoc As String, sValorDoc As String
         Dim sSql As String
         Dim nIdConLinea As Long
