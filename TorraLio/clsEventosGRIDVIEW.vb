@@ -62,12 +62,12 @@ Public Class clsEventosGRIDVIEW
 
             Dim column As GridColumn = hi.Column
 
-            If hi.HitTest = GridHitTest.Cell Then
+            If hi.HitTest = GridHitTest.RowCell Then
                 Dim Row As Integer = hi.RowHandle
 
                 If column.FieldName = "imgImagenes" Or column.FieldName = "imgToolTip" Then
                     ' Calculate ToolTipControlInfo for an object within a View
-                    info = New ToolTipControlInfo(GridHitTest.Cell.ToString() & hi.RowHandle.ToString(), "Row Handle: " & hi.RowHandle.ToString())
+                    info = New ToolTipControlInfo(GridHitTest.RowCell.ToString() & hi.RowHandle.ToString(), "Row Handle: " & hi.RowHandle.ToString())
                     Dim si As New ToolTipTitleItem
 
 

@@ -206,7 +206,7 @@ Partial Class ctlAsignarOperariosCRM
         Me.TileEventosView.Name = "TileEventosView"
         Me.TileEventosView.OptionsFind.FindDelay = 100
         Me.TileEventosView.OptionsHtmlTemplate.ItemAutoHeight = True
-        Me.TileEventosView.OptionsTiles.HighlightFocusedTileStyle = DevExpress.XtraGrid.Views.Tile.HighlightFocusedTileStyle.LightBorder
+        Me.TileEventosView.OptionsTiles.HighlightFocusedTileStyle = DevExpress.XtraGrid.Views.Tile.HighlightFocusedTileStyle.Border
         Me.TileEventosView.OptionsTiles.IndentBetweenGroups = 7
         Me.TileEventosView.OptionsTiles.IndentBetweenItems = 0
         Me.TileEventosView.OptionsTiles.ItemPadding = New System.Windows.Forms.Padding(0)
@@ -269,7 +269,7 @@ Partial Class ctlAsignarOperariosCRM
         Me.TileViewOperarios.Name = "TileViewOperarios"
         Me.TileViewOperarios.OptionsFind.FindDelay = 100
         Me.TileViewOperarios.OptionsHtmlTemplate.ItemAutoHeight = True
-        Me.TileViewOperarios.OptionsTiles.HighlightFocusedTileStyle = DevExpress.XtraGrid.Views.Tile.HighlightFocusedTileStyle.LightBorder
+        Me.TileViewOperarios.OptionsTiles.HighlightFocusedTileStyle = DevExpress.XtraGrid.Views.Tile.HighlightFocusedTileStyle.Border
         Me.TileViewOperarios.OptionsTiles.IndentBetweenGroups = 11
         Me.TileViewOperarios.OptionsTiles.IndentBetweenItems = 0
         Me.TileViewOperarios.OptionsTiles.ItemPadding = New System.Windows.Forms.Padding(3)

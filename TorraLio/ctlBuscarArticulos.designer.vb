@@ -298,7 +298,7 @@ Partial Class ctlBuscarArticulos
         Me.chkVariosItems.Properties.Appearance.Options.UseFont = True
         Me.chkVariosItems.Properties.Appearance.Options.UseTextOptions = True
         Me.chkVariosItems.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-        Me.chkVariosItems.Properties.Appearance.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Far
+        Me.chkVariosItems.Properties.Appearance.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Bottom
         Me.chkVariosItems.Properties.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
         Me.chkVariosItems.Properties.AutoHeight = False
         Me.chkVariosItems.Properties.Caption = "Multi-Items"

@@ -522,7 +522,7 @@ Partial Class ctlFacturasEvento
         '
         'cmdRegAnterior
         '
-        Me.cmdRegAnterior.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.cmdRegAnterior.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.cmdRegAnterior.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdRegAnterior.Appearance.Options.UseFont = True
         Me.cmdRegAnterior.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -538,7 +538,7 @@ Partial Class ctlFacturasEvento
         '
         'nbInfo
         '
-        Me.nbInfo.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbInfo.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbInfo.Appearance.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.nbInfo.Appearance.Options.UseFont = True
         Me.nbInfo.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
@@ -553,7 +553,7 @@ Partial Class ctlFacturasEvento
         '
         'cmdRegSiguiente
         '
-        Me.cmdRegSiguiente.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.cmdRegSiguiente.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.cmdRegSiguiente.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdRegSiguiente.Appearance.Options.UseFont = True
         Me.cmdRegSiguiente.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -569,7 +569,7 @@ Partial Class ctlFacturasEvento
         '
         'nbCerrar
         '
-        Me.nbCerrar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbCerrar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbCerrar.Appearance.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
         Me.nbCerrar.Appearance.Options.UseFont = True
         Me.nbCerrar.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
@@ -613,7 +613,7 @@ Partial Class ctlFacturasEvento
         '
         'NavButton3
         '
-        Me.NavButton3.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.NavButton3.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.NavButton3.Caption = Nothing
         Me.NavButton3.Enabled = False
         Me.NavButton3.Name = "NavButton3"
@@ -621,7 +621,7 @@ Partial Class ctlFacturasEvento
         '
         'nbModoBarra
         '
-        Me.nbModoBarra.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.nbModoBarra.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.nbModoBarra.Appearance.BackColor = System.Drawing.Color.Gold
         Me.nbModoBarra.Appearance.ForeColor = System.Drawing.Color.Black
         Me.nbModoBarra.Appearance.Options.UseBackColor = True
@@ -642,7 +642,7 @@ Partial Class ctlFacturasEvento
         '
         'nbConversa
         '
-        Me.nbConversa.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.nbConversa.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.nbConversa.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
         Me.nbConversa.AppearanceDisabled.Options.UseFont = True
         Me.nbConversa.Caption = "Conversaciones"

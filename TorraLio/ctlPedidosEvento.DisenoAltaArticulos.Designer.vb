@@ -435,7 +435,7 @@ Partial Class ctlPedidosEvento
         Me.cmdCancelAlta.Appearance.Options.UseFont = True
         Me.cmdCancelAlta.Appearance.Options.UseTextOptions = True
         Me.cmdCancelAlta.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.cmdCancelAlta.ImageOptions.Location = DevExpress.XtraEditors.ImageLocation.AfterText
+        Me.cmdCancelAlta.ImageOptions.Location = DevExpress.XtraEditors.ImageLocation.MiddleRight
         Me.cmdCancelAlta.ImageOptions.SvgImage = CType(resources.GetObject("cmdCancelAlta.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.cmdCancelAlta.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
         Me.cmdCancelAlta.Location = New System.Drawing.Point(1265, 0)
@@ -452,7 +452,7 @@ Partial Class ctlPedidosEvento
         Me.btnOK.Appearance.Options.UseFont = True
         Me.btnOK.Appearance.Options.UseTextOptions = True
         Me.btnOK.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
-        Me.btnOK.ImageOptions.Location = DevExpress.XtraEditors.ImageLocation.AfterText
+        Me.btnOK.ImageOptions.Location = DevExpress.XtraEditors.ImageLocation.MiddleRight
         Me.btnOK.ImageOptions.SvgImage = CType(resources.GetObject("btnOK.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.btnOK.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
         Me.btnOK.Location = New System.Drawing.Point(1237, 0)

@@ -165,7 +165,7 @@ Partial Class ctlSubAlquilar
         Me.TileViewProveedores.OptionsFind.FindDelay = 100
         Me.TileViewProveedores.OptionsHtmlTemplate.ItemAutoHeight = True
         Me.TileViewProveedores.OptionsSelection.MultiSelect = True
-        Me.TileViewProveedores.OptionsTiles.HighlightFocusedTileStyle = DevExpress.XtraGrid.Views.Tile.HighlightFocusedTileStyle.UseBackColor
+        Me.TileViewProveedores.OptionsTiles.HighlightFocusedTileStyle = DevExpress.XtraGrid.Views.Tile.HighlightFocusedTileStyle.Content
         Me.TileViewProveedores.OptionsTiles.IndentBetweenGroups = 0
         Me.TileViewProveedores.OptionsTiles.IndentBetweenItems = 0
         Me.TileViewProveedores.OptionsTiles.ItemPadding = New System.Windows.Forms.Padding(0)

@@ -71,7 +71,7 @@ Partial Class ctlUltimosEventos
         Me.grdEventosView.OptionsDragDrop.AllowDrag = True
         Me.grdEventosView.OptionsFind.FindDelay = 100
         Me.grdEventosView.OptionsHtmlTemplate.ItemAutoHeight = True
-        Me.grdEventosView.OptionsTiles.HighlightFocusedTileStyle = DevExpress.XtraGrid.Views.Tile.HighlightFocusedTileStyle.Outline
+        Me.grdEventosView.OptionsTiles.HighlightFocusedTileStyle = DevExpress.XtraGrid.Views.Tile.HighlightFocusedTileStyle.Border
         Me.grdEventosView.OptionsTiles.IndentBetweenGroups = 11
         Me.grdEventosView.OptionsTiles.IndentBetweenItems = 0
         Me.grdEventosView.OptionsTiles.ItemPadding = New System.Windows.Forms.Padding(3)

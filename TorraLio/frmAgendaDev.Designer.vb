@@ -286,7 +286,7 @@ Partial Class frmAgendaDev
         '
         'nbDevolverAlma
         '
-        Me.nbDevolverAlma.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbDevolverAlma.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbDevolverAlma.Caption = "Devolver al Almacén"
         Me.nbDevolverAlma.ImageOptions.SvgImage = CType(resources.GetObject("nbDevolverAlma.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.nbDevolverAlma.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
@@ -295,7 +295,7 @@ Partial Class frmAgendaDev
         '
         'nbEliminar
         '
-        Me.nbEliminar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbEliminar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbEliminar.Caption = "Eliminar de esta Lista"
         Me.nbEliminar.ImageOptions.SvgImage = CType(resources.GetObject("nbEliminar.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.nbEliminar.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)

@@ -154,7 +154,7 @@ Partial Class frmAuxiliar
         Me.scBuscar.Properties.Client = Me.GridControl
         Me.scBuscar.Properties.FindDelay = 100
         Me.scBuscar.Properties.NullValuePrompt = "Buscar..."
-        Me.scBuscar.Properties.ShowDefaultButtonsMode = DevExpress.XtraEditors.Repository.ShowDefaultButtonsMode.AutoHideClear
+        Me.scBuscar.Properties.ShowDefaultButtonsMode = DevExpress.XtraEditors.Repository.ShowDefaultButtonsMode.AutoShowClear
         Me.scBuscar.Properties.ShowSearchButton = False
         Me.scBuscar.Size = New System.Drawing.Size(176, 24)
         Me.scBuscar.TabIndex = 2487

@@ -694,7 +694,7 @@ Partial Class frmBancos
         '
         'nbModoBarra
         '
-        Me.nbModoBarra.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.nbModoBarra.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.nbModoBarra.Appearance.BackColor = System.Drawing.Color.Gold
         Me.nbModoBarra.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.nbModoBarra.Appearance.ForeColor = System.Drawing.Color.Black
@@ -727,13 +727,13 @@ Partial Class frmBancos
         '
         'nbAsteriscos
         '
-        Me.nbAsteriscos.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbAsteriscos.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbAsteriscos.Caption = "****"
         Me.nbAsteriscos.Name = "nbAsteriscos"
         '
         'NavButton2
         '
-        Me.NavButton2.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.NavButton2.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.NavButton2.Caption = Nothing
         Me.NavButton2.Enabled = False
         Me.NavButton2.Name = "NavButton2"
@@ -741,7 +741,7 @@ Partial Class frmBancos
         '
         'nbAsignar
         '
-        Me.nbAsignar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbAsignar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbAsignar.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
         Me.nbAsignar.Appearance.Options.UseFont = True
         Me.nbAsignar.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
@@ -982,7 +982,7 @@ Partial Class frmBancos
         '
         'btnCambiarDivisa
         '
-        Me.btnCambiarDivisa.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.btnCambiarDivisa.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.btnCambiarDivisa.Appearance.Options.UseFont = True
         Me.btnCambiarDivisa.Caption = "Cambiar Divisa"
         Me.btnCambiarDivisa.ImageOptions.AllowGlyphSkinning = DevExpress.Utils.DefaultBoolean.[False]
@@ -1002,7 +1002,7 @@ Partial Class frmBancos
         '
         'btnCambiarSerie
         '
-        Me.btnCambiarSerie.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.btnCambiarSerie.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.btnCambiarSerie.Appearance.Options.UseFont = True
         Me.btnCambiarSerie.Caption = "Cambiar Serie"
         Me.btnCambiarSerie.ImageOptions.AllowGlyphSkinning = DevExpress.Utils.DefaultBoolean.[False]
@@ -1021,7 +1021,7 @@ Partial Class frmBancos
         '
         'btnCambiarCliPro
         '
-        Me.btnCambiarCliPro.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.btnCambiarCliPro.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.btnCambiarCliPro.Appearance.Options.UseFont = True
         Me.btnCambiarCliPro.Caption = "Cambiar Proveedor"
         Me.btnCambiarCliPro.ImageOptions.AllowGlyphSkinning = DevExpress.Utils.DefaultBoolean.[False]

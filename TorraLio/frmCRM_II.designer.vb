@@ -420,7 +420,7 @@ Partial Class frmCRM_II
         '
         'NavButton3
         '
-        Me.NavButton3.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.NavButton3.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.NavButton3.AppearanceDisabled.BackColor = System.Drawing.Color.White
         Me.NavButton3.AppearanceDisabled.Options.UseBackColor = True
         Me.NavButton3.Caption = Nothing
@@ -429,7 +429,7 @@ Partial Class frmCRM_II
         '
         'NavButton2
         '
-        Me.NavButton2.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.NavButton2.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.NavButton2.AppearanceDisabled.BackColor = System.Drawing.Color.White
         Me.NavButton2.AppearanceDisabled.Options.UseBackColor = True
         Me.NavButton2.Caption = Nothing

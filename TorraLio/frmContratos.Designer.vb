@@ -420,7 +420,7 @@ Partial Class frmContratos
         Me.scBuscarC.Properties.Client = Me.grdContratos
         Me.scBuscarC.Properties.FindDelay = 100
         Me.scBuscarC.Properties.NullValuePrompt = "Buscar..."
-        Me.scBuscarC.Properties.ShowDefaultButtonsMode = DevExpress.XtraEditors.Repository.ShowDefaultButtonsMode.ShowAlways
+        Me.scBuscarC.Properties.ShowDefaultButtonsMode = DevExpress.XtraEditors.Repository.ShowDefaultButtonsMode.Always
         Me.scBuscarC.Properties.ShowSearchButton = False
         Me.scBuscarC.Size = New System.Drawing.Size(185, 24)
         Me.scBuscarC.TabIndex = 2489
@@ -761,7 +761,7 @@ Partial Class frmContratos
         Me.scBuscarP.Properties.Client = Me.grdPartidas
         Me.scBuscarP.Properties.FindDelay = 100
         Me.scBuscarP.Properties.NullValuePrompt = "Buscar..."
-        Me.scBuscarP.Properties.ShowDefaultButtonsMode = DevExpress.XtraEditors.Repository.ShowDefaultButtonsMode.ShowAlways
+        Me.scBuscarP.Properties.ShowDefaultButtonsMode = DevExpress.XtraEditors.Repository.ShowDefaultButtonsMode.Always
         Me.scBuscarP.Properties.ShowSearchButton = False
         Me.scBuscarP.Size = New System.Drawing.Size(185, 24)
         Me.scBuscarP.TabIndex = 2490
@@ -1126,7 +1126,7 @@ Partial Class frmContratos
         Me.scBuscarF.Properties.Client = Me.grdFacturas
         Me.scBuscarF.Properties.FindDelay = 100
         Me.scBuscarF.Properties.NullValuePrompt = "Buscar..."
-        Me.scBuscarF.Properties.ShowDefaultButtonsMode = DevExpress.XtraEditors.Repository.ShowDefaultButtonsMode.ShowAlways
+        Me.scBuscarF.Properties.ShowDefaultButtonsMode = DevExpress.XtraEditors.Repository.ShowDefaultButtonsMode.Always
         Me.scBuscarF.Properties.ShowSearchButton = False
         Me.scBuscarF.Size = New System.Drawing.Size(185, 24)
         Me.scBuscarF.TabIndex = 2488

@@ -181,7 +181,7 @@ Partial Class frmContratosPresupuestos
         '
         'nbModo
         '
-        Me.nbModo.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbModo.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbModo.Appearance.BackColor = System.Drawing.Color.Gold
         Me.nbModo.Appearance.ForeColor = System.Drawing.Color.Black
         Me.nbModo.Appearance.Options.UseBackColor = True
@@ -191,7 +191,7 @@ Partial Class frmContratosPresupuestos
         '
         'nbEliminar
         '
-        Me.nbEliminar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.nbEliminar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.nbEliminar.Caption = "Eliminar"
         Me.nbEliminar.ImageOptions.SvgImage = CType(resources.GetObject("nbEliminar.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.nbEliminar.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
@@ -200,7 +200,7 @@ Partial Class frmContratosPresupuestos
         '
         'nbNuevo
         '
-        Me.nbNuevo.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.nbNuevo.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.nbNuevo.Caption = "Nuevo"
         Me.nbNuevo.ImageOptions.SvgImage = CType(resources.GetObject("nbNuevo.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.nbNuevo.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
@@ -208,7 +208,7 @@ Partial Class frmContratosPresupuestos
         '
         'nbAceptar
         '
-        Me.nbAceptar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.nbAceptar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.nbAceptar.Caption = "Aceptar"
         Me.nbAceptar.ImageOptions.SvgImage = CType(resources.GetObject("nbAceptar.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.nbAceptar.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
@@ -217,7 +217,7 @@ Partial Class frmContratosPresupuestos
         '
         'nbCancelar
         '
-        Me.nbCancelar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.nbCancelar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.nbCancelar.Caption = "Cancelar"
         Me.nbCancelar.ImageOptions.SvgImage = CType(resources.GetObject("nbCancelar.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.nbCancelar.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)

@@ -261,7 +261,7 @@ Partial Class frmEstadCliPro
         '
         'nbVentas
         '
-        Me.nbVentas.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbVentas.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbVentas.Caption = "Ventas"
         Me.nbVentas.Name = "nbVentas"
         ToolTipTitleItem1.Text = "Acción:"
@@ -277,7 +277,7 @@ Partial Class frmEstadCliPro
         '
         'nbCompras
         '
-        Me.nbCompras.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbCompras.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbCompras.Caption = "Compras"
         Me.nbCompras.Name = "nbCompras"
         '

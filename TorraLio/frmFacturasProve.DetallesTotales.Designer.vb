@@ -252,7 +252,7 @@ Partial Class frmFacturasProve
         '
         'nbDuplicarLineas
         '
-        Me.nbDuplicarLineas.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.nbDuplicarLineas.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.nbDuplicarLineas.Caption = "Duplicar Líneas"
         Me.nbDuplicarLineas.ImageOptions.SvgImage = CType(resources.GetObject("nbDuplicarLineas.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.nbDuplicarLineas.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
@@ -260,7 +260,7 @@ Partial Class frmFacturasProve
         '
         'cmdImportarLineas
         '
-        Me.cmdImportarLineas.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.cmdImportarLineas.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.cmdImportarLineas.Caption = "Importar Referencias de otros Documentos"
         Me.cmdImportarLineas.ImageOptions.SvgImage = CType(resources.GetObject("cmdImportarLineas.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.cmdImportarLineas.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)

@@ -267,7 +267,7 @@ Partial Class frmImprimirFacturas
         '
         'nbImprimir
         '
-        Me.nbImprimir.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbImprimir.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbImprimir.Caption = "Imprimir"
         Me.nbImprimir.ImageOptions.SvgImage = CType(resources.GetObject("nbImprimir.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.nbImprimir.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
@@ -288,7 +288,7 @@ Partial Class frmImprimirFacturas
         '
         'nbPDFemail
         '
-        Me.nbPDFemail.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.nbPDFemail.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.nbPDFemail.Caption = "Enviar por E-mail"
         Me.nbPDFemail.ImageOptions.SvgImage = CType(resources.GetObject("nbPDFemail.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.nbPDFemail.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
@@ -309,7 +309,7 @@ Partial Class frmImprimirFacturas
         '
         'nbPDF
         '
-        Me.nbPDF.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.nbPDF.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.nbPDF.Caption = "Convertir a PDF"
         Me.nbPDF.ImageOptions.SvgImage = CType(resources.GetObject("nbPDF.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.nbPDF.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)

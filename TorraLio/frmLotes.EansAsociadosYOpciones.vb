@@ -56,7 +56,7 @@ Partial Public Class frmLotes
         ' GridCheckGroup always holds the selection of the grid loaded last.
         GridCheckGroup = New GridCheckMarksSelection(grdEanAsociadosView)
         With grdEanAsociadosView
-            .OptionsView.ShowFilterPanelMode = DevExpress.XtraGrid.Views.Base.ShowFilterPanelMode.Always
+            .OptionsView.ShowFilterPanelMode = DevExpress.XtraGrid.Views.Base.ShowFilterPanelMode.ShowAlways
             .OptionsView.ShowViewCaption = True
             SQl = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
             objDesignerGridBand.LlenarSlueEnGridView(SQl, grdEanAsociadosView, "numCdAlmacen", "Código", 80, "strNomAlmacen", "Almacén", 150, "numCdAlmacen")
@@ -90,7 +90,7 @@ Partial Public Class frmLotes
         grdEanLibres.DataSource = objDesignerGridBand.CrearColumnasGrid(grdEanLibres, grdEanLibresView, "Códigos de Barras Libres", objDatosGridView.sDatosGridView, "CODIGOS DE BARRAS LIBRES", "Articulos", SQl)
         GridCheckGroup = New GridCheckMarksSelection(grdEanLibresView)
         With grdEanLibresView
-            .OptionsView.ShowFilterPanelMode = DevExpress.XtraGrid.Views.Base.ShowFilterPanelMode.Always
+            .OptionsView.ShowFilterPanelMode = DevExpress.XtraGrid.Views.Base.ShowFilterPanelMode.ShowAlways
             .OptionsView.ShowViewCaption = True
             SQl = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
             objDesignerGridBand.LlenarSlueEnGridView(SQl, grdEanLibresView, "numCdAlmacen", "Código", 80, "strNomAlmacen", "Almacén", 150, "numCdAlmacen")

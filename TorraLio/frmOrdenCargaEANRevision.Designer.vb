@@ -517,7 +517,7 @@ Partial Class frmOrdenCargaEANRevision
         '
         'cmdSalir
         '
-        Me.cmdSalir.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.cmdSalir.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.cmdSalir.Caption = Nothing
         Me.cmdSalir.ImageOptions.SvgImage = CType(resources.GetObject("cmdSalir.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.cmdSalir.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)

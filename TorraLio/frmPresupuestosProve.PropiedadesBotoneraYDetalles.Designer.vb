@@ -92,7 +92,7 @@ Partial Class frmPresupuestosProve
         cmdF7Ref.ImageOptions.SvgImage = CType(resources.GetObject("cmdF7Ref.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         cmdF7Ref.ImageOptions.SvgImageSize = New Size(16, 16)
         cmdF7Ref.Name = "cmdF7Ref"
-        cmdAnotacion.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        cmdAnotacion.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         cmdAnotacion.Appearance.Font = New Font("Segoe UI", 9.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
         cmdAnotacion.Appearance.Options.UseFont = True
         cmdAnotacion.AppearanceDisabled.Font = New Font("Segoe UI Semibold", 8.25!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
@@ -387,7 +387,7 @@ Partial Class frmPresupuestosProve
         TileNavPane2.Size = New Size(435, 36)
         TileNavPane2.TabIndex = 2523
         TileNavPane2.Text = "1"
-        cmdRegAnterior.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.[Near]
+        cmdRegAnterior.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         cmdRegAnterior.Appearance.Font = New Font("Segoe UI", 9.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
         cmdRegAnterior.Appearance.Options.UseFont = True
         cmdRegAnterior.AppearanceDisabled.Font = New Font("Segoe UI Semibold", 8.25!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
@@ -400,7 +400,7 @@ Partial Class frmPresupuestosProve
         cmdRegAnterior.ImageOptions.SvgImage = CType(resources.GetObject("cmdRegAnterior.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         cmdRegAnterior.ImageOptions.SvgImageSize = New Size(16, 16)
         cmdRegAnterior.Name = "cmdRegAnterior"
-        nbInfo.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.[Near]
+        nbInfo.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         nbInfo.Appearance.Font = New Font("Segoe UI", 12.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
         nbInfo.Appearance.Options.UseFont = True
         nbInfo.AppearanceDisabled.Font = New Font("Segoe UI", 12.0!, FontStyle.Bold)
@@ -412,7 +412,7 @@ Partial Class frmPresupuestosProve
         nbInfo.Caption = "PRESUPUESTOS PROVEEDORES"
         nbInfo.ImageOptions.SvgImageSize = New Size(16, 16)
         nbInfo.Name = "nbInfo"
-        cmdRegSiguiente.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.[Near]
+        cmdRegSiguiente.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         cmdRegSiguiente.Appearance.Font = New Font("Segoe UI", 9.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
         cmdRegSiguiente.Appearance.Options.UseFont = True
         cmdRegSiguiente.AppearanceDisabled.Font = New Font("Segoe UI Semibold", 8.25!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
@@ -446,12 +446,12 @@ Partial Class frmPresupuestosProve
         aceBuscar.ImageOptions.SvgImage = CType(resources.GetObject("aceBuscar.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         aceBuscar.ImageOptions.SvgImageSize = New Size(16, 16)
         aceBuscar.Name = "aceBuscar"
-        NavButton3.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        NavButton3.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         NavButton3.Caption = Nothing
         NavButton3.Enabled = False
         NavButton3.Name = "NavButton3"
         NavButton3.Padding = New Padding(48, -1, -1, -1)
-        nbModoBarra.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        nbModoBarra.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         nbModoBarra.Appearance.BackColor = Color.Gold
         nbModoBarra.Appearance.ForeColor = Color.Black
         nbModoBarra.Appearance.Options.UseBackColor = True
@@ -462,7 +462,7 @@ Partial Class frmPresupuestosProve
         nbAdjuntos.ImageOptions.SvgImage = CType(resources.GetObject("nbAdjuntos.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         nbAdjuntos.ImageOptions.SvgImageSize = New Size(16, 16)
         nbAdjuntos.Name = "nbAdjuntos"
-        nbConversa.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        nbConversa.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         nbConversa.Caption = "Conversaciones"
         nbConversa.ImageOptions.SvgImage = CType(resources.GetObject("nbConversa.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         nbConversa.ImageOptions.SvgImageSize = New Size(16, 16)
@@ -475,7 +475,7 @@ Partial Class frmPresupuestosProve
         nbCrm.ImageOptions.SvgImage = CType(resources.GetObject("nbCrm.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         nbCrm.ImageOptions.SvgImageSize = New Size(16, 16)
         nbCrm.Name = "nbCrm"
-        cmdFacturarDoc.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.[Near]
+        cmdFacturarDoc.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         cmdFacturarDoc.Caption = "Pedido"
         cmdFacturarDoc.ImageOptions.SvgImage = CType(resources.GetObject("cmdFacturarDoc.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         cmdFacturarDoc.ImageOptions.SvgImageSize = New Size(16, 16)

@@ -328,7 +328,7 @@ Partial Class frmReclamacionesAlquiler
     Me.scBuscar.Properties.Client = Me.grdDocumentos
     Me.scBuscar.Properties.FindDelay = 100
     Me.scBuscar.Properties.NullValuePrompt = "Buscar..."
-    Me.scBuscar.Properties.ShowDefaultButtonsMode = DevExpress.XtraEditors.Repository.ShowDefaultButtonsMode.ShowAllButtons
+    Me.scBuscar.Properties.ShowDefaultButtonsMode = DevExpress.XtraEditors.Repository.ShowDefaultButtonsMode.Always
     Me.scBuscar.Properties.ShowSearchButton = False
     Me.scBuscar.Size = New System.Drawing.Size(182, 24)
     Me.scBuscar.TabIndex = 2486

@@ -186,7 +186,7 @@ Partial Class frmTransportistas
         '
         'nbModoBarra
         '
-        Me.nbModoBarra.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbModoBarra.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbModoBarra.Appearance.BackColor = System.Drawing.Color.Gold
         Me.nbModoBarra.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.nbModoBarra.Appearance.ForeColor = System.Drawing.Color.Black
@@ -219,7 +219,7 @@ Partial Class frmTransportistas
         '
         'nbConversa
         '
-        Me.nbConversa.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbConversa.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbConversa.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
         Me.nbConversa.Appearance.Options.UseFont = True
         Me.nbConversa.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
@@ -265,7 +265,7 @@ Partial Class frmTransportistas
         '
         'cmdRegAnterior
         '
-        Me.cmdRegAnterior.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.cmdRegAnterior.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.cmdRegAnterior.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdRegAnterior.Appearance.Options.UseFont = True
         Me.cmdRegAnterior.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -281,7 +281,7 @@ Partial Class frmTransportistas
         '
         'NavButton15
         '
-        Me.NavButton15.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.NavButton15.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.NavButton15.Appearance.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.NavButton15.Appearance.Options.UseFont = True
         Me.NavButton15.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
@@ -296,7 +296,7 @@ Partial Class frmTransportistas
         '
         'cmdRegSiguiente
         '
-        Me.cmdRegSiguiente.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Near
+        Me.cmdRegSiguiente.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
         Me.cmdRegSiguiente.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdRegSiguiente.Appearance.Options.UseFont = True
         Me.cmdRegSiguiente.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -403,7 +403,7 @@ Partial Class frmVerOrdenCarga
         '
         'nbImprimir
         '
-        Me.nbImprimir.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Far
+        Me.nbImprimir.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
         Me.nbImprimir.Caption = "Imprimir"
         Me.nbImprimir.ImageOptions.SvgImage = CType(resources.GetObject("nbImprimir.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.nbImprimir.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)

@@ -39,8 +39,6 @@ Namespace DevExpress.XtraBars.Navigation
         [Default] = 0
         [Left] = 1
         [Right] = 2
-        Near = 1
-        Far = 2
     End Enum
 
     Public Enum ScrollBarMode

@@ -31,7 +31,6 @@ Namespace DevExpress.Utils
         [Top] = 1
         [Center] = 2
         [Bottom] = 3
-        Far = 4
     End Enum
 
     Public Enum WordWrap

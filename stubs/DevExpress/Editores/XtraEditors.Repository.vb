@@ -19,24 +19,19 @@ Namespace DevExpress.XtraEditors.Repository
         Never = 4
         Inplace
         AutoVisible
-        ShowAlways
         [Single]
         UseSkin
         Hidden
         AppearInFocused
         HideTextEditButtons
-        AlwaysShowClearButton
         ShowSearchButton
         AsIs
         GlyphOnHover
-        AutoHideClear
         AppearancesFocused
         Smart
         DisplayInEditor
         AtEnd
         OnMouseHover
-        AlwaysVisible
-        ShowAllButtons
         Invisible
         AppearInclientArea
     End Enum

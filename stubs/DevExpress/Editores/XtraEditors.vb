@@ -43,7 +43,6 @@ Namespace DevExpress.XtraEditors
         TopRight = 4
         MiddleLeft = 5
         MiddleRight = 6
-        AfterText = 10
     End Enum
 
     Public Enum LabelAutoSizeMode

@@ -1328,7 +1328,6 @@ Namespace DevExpress.XtraGrid.Views.Base
 
     Public Enum ShowFilterPanelMode
         Never
-        Always
         ShowAlways
     End Enum
 

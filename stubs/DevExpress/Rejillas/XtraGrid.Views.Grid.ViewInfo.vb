@@ -10,7 +10,6 @@ Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
         EmptyRow = 3
         RowIndicator = 5
         RowCell = 8
-        Cell = 8
     End Enum
 
     ''' <summary>Lo que hay bajo un punto de la rejilla.</summary>

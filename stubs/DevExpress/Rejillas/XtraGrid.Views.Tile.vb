@@ -7,14 +7,12 @@ Imports DevExpress.XtraGrid.Views.Base
 Namespace DevExpress.XtraGrid.Views.Tile
 
     Public Enum HighlightFocusedTileStyle
-        LightBorder
         Border
         Solid
-        UseBackColor
-        Outline
         FocusedTile
         Flat
         UseTemplate
+        Content
     End Enum
 
     Public Enum TileViewLayoutMode
