@@ -108,7 +108,7 @@ Partial Public Class ctlEstrategiaComercial
 
 	Private Sub grdFacFaltaConseguirView_CustomDrawCell(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowCellCustomDrawEventArgs) Handles grdFacFaltaConseguirView.CustomDrawCell
 		Try
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numEne" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -116,7 +116,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numFeb" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -124,7 +124,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numMar" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -132,7 +132,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numAbr" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -140,7 +140,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numMay" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -148,7 +148,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numJun" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -156,7 +156,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numJul" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -164,7 +164,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numAgo" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -172,7 +172,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numSep" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -180,7 +180,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numOct" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -188,7 +188,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numNov" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -196,7 +196,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numDic" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -204,7 +204,7 @@ Partial Public Class ctlEstrategiaComercial
 					End If
 				End If
 			End If
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numTotalObjetivo" Then
 					If e.CellValue = 0 Then
 						e.DefaultDraw()
@@ -223,7 +223,7 @@ Partial Public Class ctlEstrategiaComercial
 			If e.CellValue = Nothing Then Exit Sub
 
 			For i = 1 To 12
-				If e.RowHandle <> -2147483647 AndAlso e.Column.FieldName = "numFact" & i Then
+				If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle AndAlso e.Column.FieldName = "numFact" & i Then
 					If CDbl(e.CellValue.ToString) <> 0 Then
 						e.DefaultDraw()
 						e.Cache.DrawImage(My.Resources.Presupuesto, e.Bounds.X + 2, e.Bounds.Y + 2)
@@ -231,14 +231,14 @@ Partial Public Class ctlEstrategiaComercial
 				End If
 			Next
 			For i = 1 To 12
-				If e.RowHandle <> -2147483647 AndAlso e.Column.FieldName = "numMargen" & i Then
+				If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle AndAlso e.Column.FieldName = "numMargen" & i Then
 					If CDbl(e.CellValue.ToString) <> 0 Then
 						e.DefaultDraw()
 						e.Cache.DrawImage(My.Resources.Presupuesto, e.Bounds.X + 2, e.Bounds.Y + 2)
 					End If
 				End If
 			Next
-			If e.RowHandle <> -2147483647 Then
+			If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
 				If e.Column.FieldName = "numCdRepre" Then
 					If CDbl(e.CellValue.ToString) <> 0 Then
 						e.DefaultDraw()
