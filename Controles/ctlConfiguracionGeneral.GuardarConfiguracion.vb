@@ -140,7 +140,7 @@ Partial Public Class ctlConfiguracionGeneral
 
         GuardarValoresDefecto()
         ' Saves the logo to column imgFoto of ConfiguracionGeneral, in the row whose Id is 1.
-        objFunciones.GuardarImagen("ConfiguracionGeneral", "Id", "imgFoto", 1, picImgEmpresa.Image, "1", "")
+        objFunciones.GuardarImagen("ConfiguracionGeneral", "Id", "imgFoto", Funciones.NumTipoDato.Texto, picImgEmpresa.Image, "1", "")
         ' The main window shows the same logo at once, without reloading the configuration.
         frmPrincipal.BackgroundImage = picImgEmpresa.Image
 
