@@ -58,13 +58,13 @@ Public Class ctlBuscarArticulos
 
             Select Case e.Column.UnboundType
                 Case DevExpress.Data.UnboundColumnType.String
-                    Respuesta = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), 1, 1)
+                    Respuesta = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Texto)
                 Case DevExpress.Data.UnboundColumnType.Bound, DevExpress.Data.UnboundColumnType.Integer, DevExpress.Data.UnboundColumnType.Decimal
                     If e.Column.FieldName <> "imgFotoMini" Then
-                        Respuesta = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), 1, 0)
+                        Respuesta = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Numerico)
                     End If
                 Case DevExpress.Data.UnboundColumnType.DateTime
-                    Respuesta = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), 1, 2)
+                    Respuesta = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Fecha)
             End Select
 
             Dim sMotivo As String = "Cambio de " & e.Column.Caption & " " & sAntiguoValor & " por " & grdBuscarView.GetFocusedDisplayText
@@ -96,7 +96,7 @@ Public Class ctlBuscarArticulos
                             Dim pic As New DevExpress.XtraEditors.PictureEdit
                             pic.Image = img
 
-                            objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFoto", 1, img, ref)
+                            objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFoto", NumTipoDato.Texto, img, ref)
                             ' Llamar a CrearImagenMINI para procesar la imagen y guardar la imagen reducida
                             objFunciones.CrearImagenMINI(ref, pic)
                         End If
@@ -284,11 +284,11 @@ Public Class ctlBuscarArticulos
                      " ORDER BY Articulos.strReferencia "
 
         'TITULO|CAMPO|ANCHO|TIPO|
-        Dim sDescrt0 As String = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT0", "Id", 1, 0, 1)
-        Dim sDescrt1 As String = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT1", "Id", 1, 0, 1)
-        Dim sDescrt2 As String = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT2", "Id", 1, 0, 1)
-        Dim sDescrt3 As String = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT3", "Id", 1, 0, 1)
-        Dim sDescrt4 As String = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT4", "Id", 1, 0, 1)
+        Dim sDescrt0 As String = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT0", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Texto)
+        Dim sDescrt1 As String = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT1", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Texto)
+        Dim sDescrt2 As String = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT2", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Texto)
+        Dim sDescrt3 As String = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT3", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Texto)
+        Dim sDescrt4 As String = objFunciones.Vinculo("ConfiguracionGeneral", "strDescriT4", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Texto)
         If sDescrt0 = "" Then sDescrt0 = "P.V.P."
         If sDescrt1 = "" Then sDescrt1 = "Tarifa 1"
         If sDescrt2 = "" Then sDescrt2 = "Tarifa 2"
