@@ -89,7 +89,7 @@ Partial Public Class ctlFacturasEvento
         ControlInfoModo()
         cmdRegAnterior.Visible = False
         cmdRegSiguiente.Visible = False
-        seTarifa.EditValue = objFunciones.Vinculo("Clientes", "numTarifa", "numCdCliente", txtCodigo.EditValue, 0, 0, "")
+        seTarifa.EditValue = objFunciones.Vinculo("Clientes", "numTarifa", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "")
         Me.CtlBarraMtoGestion1.aceImprimir.Visible = True
         chkGastosGenerales.Visible = True
         gridDetallesView.Columns("GrupoRef").Visible = True
@@ -129,7 +129,7 @@ Partial Public Class ctlFacturasEvento
                 ' "#"-separated serial, so "S1#S2" makes two calls and a trailing "#" adds a call
                 ' with an empty value.
                 For r = 0 To gridDetallesView.RowCount - 1
-                    blnCompraVenta = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(r, "strReferencia"), 1, 3, "")
+                    blnCompraVenta = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(r, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "")
                     If blnCompraVenta = True Then objFunciones.MoverAlmacenCompraVenta("ENTRADA", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(r, "strReferencia")), objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(r, "numCdAlmacen")), objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(r, "numCantidad")), 0)
 
                     If blnCompraVenta = False Then
@@ -309,7 +309,7 @@ Partial Public Class ctlFacturasEvento
             chDescEliminar.Append("   " & objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(r, "strReferencia")) & " " & objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(r, "strDescripcion")) & vbCrLf &
             "Cantidad: " & CType(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(r, "numCantidad")), Single) & "     Precio :  " & CType(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(r, "numPrecio")), Single) & "     % Dto: " & CType(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(r, "numDto")), Single) & "     Importe: " & CType(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(r, "numImporte")), Single) & vbCrLf)
 
-            Dim blnCompraVenta As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(r, "strReferencia"), 1, 3, "")
+            Dim blnCompraVenta As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(r, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "")
 
             Dim busuNum As String
             If txtNumeroDoc <> "" Then
@@ -318,7 +318,7 @@ Partial Public Class ctlFacturasEvento
                 busuNum = objFunciones.UsuarioNum
             End If
 
-            Dim sNumSeries As String = objFunciones.Vinculo("ConFacClientes", "strNumSeries", "nIdConFaccliente", gridDetallesView.GetRowCellValue(r, "nIdConFacCliente"), 0, 1, "")
+            Dim sNumSeries As String = objFunciones.Vinculo("ConFacClientes", "strNumSeries", "nIdConFaccliente", gridDetallesView.GetRowCellValue(r, "nIdConFacCliente"), NumTipoDato.Numerico, NumTipoDato.Texto, "")
 
             ' A line that has serial numbers is treated as a stock-moving article even if its
             ' article is not flagged as buy-and-sell.

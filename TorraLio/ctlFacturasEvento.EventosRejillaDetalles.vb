@@ -126,7 +126,7 @@ Partial Public Class ctlFacturasEvento
             nIdConAlbClientes = objFunciones.QuitarNuloN(objGrid.GetRowCellValue(e.RowHandle, "nIdConAlbCliente"))
             strLote = objFunciones.QuitarNulo(objGrid.GetRowCellValue(e.RowHandle, "strLote"))
 
-            numCantidadSinServir = objFunciones.Vinculo("ConFacClientes", "numCantidad", "nIdConFacCliente", nIdConPreCliente, 0, 0, , False)
+            numCantidadSinServir = objFunciones.Vinculo("ConFacClientes", "numCantidad", "nIdConFacCliente", nIdConPreCliente, NumTipoDato.Numerico, NumTipoDato.Numerico, , False)
 
             If dtFechaFin <> Date.MinValue AndAlso dtFechaInicio > dtFechaFin Then
                 objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False)
@@ -156,7 +156,7 @@ Partial Public Class ctlFacturasEvento
 
                             'comprobamos si viene de Importación
                             numCoeficiente = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", objFunciones.PuntosXComas(dDiasAlq), , , , False)
-                            bCoefUnoEspecial = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", strReferencia, 1, 3, , False)
+                            bCoefUnoEspecial = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", strReferencia, NumTipoDato.Texto, NumTipoDato.Booleano, , False)
 
                             If numCoeficiente = 0 Then
                                 'hay que coger el máximo, porque cuando metemos por primera vez los coeficientes hay un correlativo que hay que respetar.
@@ -168,7 +168,7 @@ Partial Public Class ctlFacturasEvento
                                 End If
                             Else
 
-                                bNoAplicarCoef = objFunciones.Vinculo("Articulos", "bolNoAplicarCoef", "strReferencia", strReferencia, 1, 3, , False)
+                                bNoAplicarCoef = objFunciones.Vinculo("Articulos", "bolNoAplicarCoef", "strReferencia", strReferencia, NumTipoDato.Texto, NumTipoDato.Booleano, , False)
 
                                 bNoPasar = True
                                 If bNoAplicarCoef Then
@@ -197,7 +197,7 @@ Partial Public Class ctlFacturasEvento
                 If e.Column.FieldName = "numDto" Then
                     If objFunciones.QuitarNuloN(e.Value) > 0 Then
                         Dim bSinDto As Boolean
-                        bSinDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", strReferencia, 1, 3, , False)
+                        bSinDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", strReferencia, NumTipoDato.Texto, NumTipoDato.Booleano, , False)
                         If bSinDto = True Then
                             objGrid.SetRowCellValue(e.RowHandle, "numDto", 0)
                             objMsgBoxVoz.Show("Este Artículo NO Admite Descuento", False)
@@ -258,7 +258,7 @@ Partial Public Class ctlFacturasEvento
 
 
                         Dim numImporte2 As Double
-                        numImporte2 = objFunciones.Vinculo("ConFacClientes", "numImporte", "nIdConFacCliente", nIdConPreCliente, 0, 0, , False)
+                        numImporte2 = objFunciones.Vinculo("ConFacClientes", "numImporte", "nIdConFacCliente", nIdConPreCliente, NumTipoDato.Numerico, NumTipoDato.Numerico, , False)
                         bNoPasar = True
                         objGrid.SetRowCellValue(e.RowHandle, "numImporte", numImporte2)
                         MostrarTotales()

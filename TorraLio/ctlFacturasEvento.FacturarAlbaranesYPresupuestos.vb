@@ -42,7 +42,7 @@ Partial Public Class ctlFacturasEvento
         Using frm As New frmCrearDocDeDocNew
             If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
                 script = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-                If objFunciones.ExisteRegistro("FacClientes", "strNumFactura", script, 1) = True Then
+                If objFunciones.ExisteRegistro("FacClientes", "strNumFactura", script, NumTipoDato.Texto) = True Then
                     objMsgBoxVoz.Show("El Número para Crear esta Factura ya existe, Introduzca otro Número", False, False, False, "", "")
                     txtNumero.Enabled = True
                     txtNumero.EditValue = 0
@@ -94,7 +94,7 @@ Partial Public Class ctlFacturasEvento
         Using frm As New frmCrearFacDePresus
             If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
                 script = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-                If objFunciones.ExisteRegistro("FacClientes", "strNumFactura", script, 1) = True Then
+                If objFunciones.ExisteRegistro("FacClientes", "strNumFactura", script, NumTipoDato.Texto) = True Then
                     objMsgBoxVoz.Show("El Número para Crear esta Factura ya existe, Introduzca otro Número", False, False, False, "", "")
                     txtNumero.Enabled = True
                     txtNumero.EditValue = 0

@@ -43,14 +43,14 @@ Partial Public Class ctlFacturasEvento
         Dim bolCompraVentas As Boolean
         ' An article counts as a sale item if its own bolCompraVenta flag is set, or if any of its
         ' EAN codes is marked bEanVenta.
-        bolCompraVentas = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", txtReferencia.Text, 1, 3, "", False, Nothing)
+        bolCompraVentas = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
         If Not bolCompraVentas Then
             sSql = "SELECT strEan FROM Articulos_Ean WHERE strReferencia='" & txtReferencia.Text.Replace("'", "''") & "'"
             Dim dtArtEan As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
             If dtArtEan.Rows.Count > 0 Then
                 Dim drArtEan As DataRow = dtArtEan.Rows(0)
                 For Each drArtEan In dtArtEan.Rows
-                    bolCompraVentas = objFunciones.Vinculo("Articulos_Ean", "bEanVenta", "strEan", drArtEan!strEan, 1, 3, "", False, Nothing)
+                    bolCompraVentas = objFunciones.Vinculo("Articulos_Ean", "bEanVenta", "strEan", drArtEan!strEan, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                     If bolCompraVentas Then Exit For
                 Next
             End If
@@ -80,7 +80,7 @@ Partial Public Class ctlFacturasEvento
         If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
             'Puede existir una Numeración y Series
             strNumFacturaDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-            Dim bExiste As Boolean = objFunciones.ExisteRegistro("FacClientes", "strNumFactura", strNumFacturaDoc, 1)
+            Dim bExiste As Boolean = objFunciones.ExisteRegistro("FacClientes", "strNumFactura", strNumFacturaDoc, NumTipoDato.Texto)
             If bExiste Then
                 objMsgBoxVoz.Show("El Número para Crear esta Factura ya existe, Introduzca otro Número", False, False, False, "", "")
                 txtNumero.Enabled = True
@@ -100,19 +100,19 @@ Partial Public Class ctlFacturasEvento
         If Not chkMonoIva.Checked Then
             ' The VAT code comes from the article, or from the customer when chkMonoIva is
             ' checked.
-            nEstadoFac = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, 1, 0, "", False, Nothing)
+            nEstadoFac = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         Else
-            nEstadoFac = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, 0, 0, "", False, Nothing)
+            nEstadoFac = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
         End If
 
         ' With any other regime text, both rates stay at 0.
         Select Case cboRegiIva.Text
             Case "General"
-                numTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nEstadoFac, 0, 0, "", False, Nothing)
+                numTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nEstadoFac, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 numTipoRE = 0
             Case "Recargo"
-                numTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nEstadoFac, 0, 0, "", False, Nothing)
-                numTipoRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nEstadoFac, 0, 0, "", False, Nothing)
+                numTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nEstadoFac, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                numTipoRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nEstadoFac, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Exento"
                 numTipoIva = 0
                 numTipoRE = 0
@@ -144,7 +144,7 @@ Partial Public Class ctlFacturasEvento
         strValores += ",'" & txtReferencia.Text.Replace("'", "''") & "'"
 
         strCampos += ",strRefFabricante"
-        Dim strRefProve As String = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, 1, 1, "", False, Nothing)
+        Dim strRefProve As String = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         strValores += ",'" & objFunciones.QuitarNulo(strRefProve).Replace("'", "''") & "'"
 
         strCampos += ",strDescripcion"
@@ -166,9 +166,9 @@ Partial Public Class ctlFacturasEvento
 
         If chkGastosGenerales.Checked Then
             strCampos += ",numPorDtoGasto1"
-            Dim numGastosGen1 As Single = objFunciones.Vinculo("Clientes", "numGastosGen1", "numCdCliente", txtCodigo.EditValue, 0, 0, "", False, Nothing)
+            Dim numGastosGen1 As Single = objFunciones.Vinculo("Clientes", "numGastosGen1", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             strValores += "," & objFunciones.PuntosXComas(numGastosGen1, False)
-            Dim numGastosGen2 As Single = objFunciones.Vinculo("Clientes", "numGastosGen2", "numCdCliente", txtCodigo.EditValue, 0, 0, "", False, Nothing)
+            Dim numGastosGen2 As Single = objFunciones.Vinculo("Clientes", "numGastosGen2", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             strCampos += ",numPorDtoGasto2"
             strValores += "," & objFunciones.PuntosXComas(numGastosGen2, False)
         End If
@@ -197,7 +197,7 @@ Partial Public Class ctlFacturasEvento
         ' The net price is rounded to 2 decimals before the margins are worked out from it.
         sngPrecioNeto = objFunciones.Redondear(sngPrecioNeto, 2)
 
-        Dim Coste As Single = objFunciones.Vinculo("Articulos", "numCoste", "strReferencia", txtReferencia.Text, 1, 0, "", False, Nothing)
+        Dim Coste As Single = objFunciones.Vinculo("Articulos", "numCoste", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         If Coste > 0 Then
             ' Margin on cost. For example, net 45 and cost 30 give (45 - 30) / 30 × 100 = 50. A
             ' cost of 0 or less leaves it at 0 and avoids dividing by zero.
@@ -222,12 +222,12 @@ Partial Public Class ctlFacturasEvento
         strCampos += ",numPrecioNeto"
         strValores += "," & objFunciones.PuntosXComas(sngPrecioNeto, False)
 
-        Dim nCodDivisa As Integer = objFunciones.Vinculo("Articulos", "numCdDivisa", "strReferencia", txtReferencia.Text, 1, 0, "", False, Nothing)
-        Dim numValorDivisa2 As Single = objFunciones.Vinculo("Divisas", "numValor", "numCdDivisa", nCodDivisa, 0, 0, "", False, Nothing)
+        Dim nCodDivisa As Integer = objFunciones.Vinculo("Articulos", "numCdDivisa", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+        Dim numValorDivisa2 As Single = objFunciones.Vinculo("Divisas", "numValor", "numCdDivisa", nCodDivisa, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
         strCampos += ",numValorDivisa"
         strValores += "," & objFunciones.PuntosXComas(numValorDivisa2, False)
 
-        strSoloCtaVentas = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", strSoloCtaVentas, 0, 1, "", False, Nothing)
+        strSoloCtaVentas = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", strSoloCtaVentas, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
         strCampos += ",numTipoIVA"
         strValores += "," & objFunciones.PuntosXComas(numTipoIva, False)
@@ -312,11 +312,11 @@ Partial Public Class ctlFacturasEvento
             strValores += ",'" & objFunciones.QuitarNulo(txtSubGrupoRef.Text).Replace("'", "''") & "'"
         End If
         '-----Comprobar si no imprimir Grupo o Subgrupo
-        Dim bNoImprimir As Boolean = objFunciones.Vinculo("GrupoRef", "bNoImprimirGrupoPre", "strDescripcion", slueGrupoRef.Text, 1, 3, "", False, Nothing)
+        Dim bNoImprimir As Boolean = objFunciones.Vinculo("GrupoRef", "bNoImprimirGrupoPre", "strDescripcion", slueGrupoRef.Text, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
         ' The no-print flag is looked up by the description shown in the lookups. A flag on either
         ' the group or the subgroup hides the line.
         If Not bNoImprimir Then
-            bNoImprimir = objFunciones.Vinculo("SubGrupoRef", "bNoImprimirSubGrupoPre", "strDescripcion", slueSubGrupoRef.Text, 1, 3, "", False, Nothing)
+            bNoImprimir = objFunciones.Vinculo("SubGrupoRef", "bNoImprimirSubGrupoPre", "strDescripcion", slueSubGrupoRef.Text, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
         End If
         If bNoImprimir Then
             strCampos += ",bNoImprimirLinea"
