@@ -26,7 +26,7 @@ Partial Public Class ctlPedidosEvento
         ' objFunciones.UsuarioNum.
         If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
             strNumPedido = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-            If objFunciones.ExisteRegistro("PedClientes", "strNumPedido", strNumPedido, 1) = True Then
+            If objFunciones.ExisteRegistro("PedClientes", "strNumPedido", strNumPedido, NumTipoDato.Texto) = True Then
                 objMsgBoxVoz.Show("El Número para Crear este Pedido ya existe, Introduzca otro Número", False, False, False, "", "")
                 txtNumero.Enabled = True
                 txtNumero.EditValue = 0

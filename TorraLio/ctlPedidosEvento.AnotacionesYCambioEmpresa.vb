@@ -341,7 +341,7 @@ Partial Public Class ctlPedidosEvento
                 ' "." is used.
                 If chkMonoIva.Checked = False Then
 
-                    NumTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", 1, 0)
+                    NumTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico)
 
                 Else
 
@@ -355,11 +355,11 @@ Partial Public Class ctlPedidosEvento
 
                 If chkMonoIva.Checked = False Then
 
-                    NumTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", 1, 0)
+                    NumTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico)
 
                 Else
 
-                    NumTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, 1, 0)
+                    NumTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Texto, NumTipoDato.Numerico)
 
                 End If
 

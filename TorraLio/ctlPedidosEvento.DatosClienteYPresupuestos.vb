@@ -190,7 +190,7 @@ Partial Public Class ctlPedidosEvento
             ' opened.
             If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
                 sNumero = objFunciones.ComponerNumeroDoc(Me.slueSerie.EditValue, Me.txtAño.EditValue, Me.txtNumero.EditValue)
-                bYaExiste = objFunciones.ExisteRegistro("PedClientes", "strNumPedido", sNumero, 1)
+                bYaExiste = objFunciones.ExisteRegistro("PedClientes", "strNumPedido", sNumero, NumTipoDato.Texto)
                 If bYaExiste = True Then
                     objMsgBoxVoz.Show("El Número para Crear este Pedido ya existe, Introduzca otro Número", False, False, False, "", "")
                     Me.txtNumero.Enabled = True

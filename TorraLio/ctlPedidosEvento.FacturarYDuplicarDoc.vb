@@ -367,7 +367,7 @@ Partial Public Class ctlPedidosEvento
         ' again through GuardarImagen.
         If objConfiguracion.struConfiUsuarios.UsarFirmaDig Then
             picVerFirma.Image = objFunciones.Vinculo("PedClientes", "picFirma", "strNumPedido", txtNumeroDoc, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Imagen, "", False, Nothing)
-            objFunciones.GuardarImagen("PedClientes", "strNumPedido", "picFirma", 1, picVerFirma.Image, txtNumeroDoc, picVerFirma.ToolTipTitle)
+            objFunciones.GuardarImagen("PedClientes", "strNumPedido", "picFirma", NumTipoDato.Texto, picVerFirma.Image, txtNumeroDoc, picVerFirma.ToolTipTitle)
         End If
     End Sub
 

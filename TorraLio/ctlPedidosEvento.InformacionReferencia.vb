@@ -100,8 +100,8 @@ Partial Public Class ctlPedidosEvento
             If bEsDetalleLote = False Then
                 Dim sCodFamilia As String
                 Dim sCodSubfamilia As String
-                sCodFamilia = objFunciones.Vinculo("Articulos", "strCodFamilia", "strReferencia", sRef, 1, 1)
-                sCodSubfamilia = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", sRef, 1, 1)
+                sCodFamilia = objFunciones.Vinculo("Articulos", "strCodFamilia", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Texto)
+                sCodSubfamilia = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Texto)
                 objFunciones.ControlDescuentosClientes(Me, lblInfoDtos, sRef, txtPorDto, txtPrecio, sCodFamilia, sCodSubfamilia, txtCodigo.EditValue, True, "Cliente", "Clientes")
             End If
 
@@ -113,7 +113,7 @@ Partial Public Class ctlPedidosEvento
             HistoricoAlmacen(slueAlmacen.EditValue, txtReferencia.Text)
             ' An image stored in ArticulosImagen takes priority. The file path is only tried when
             ' the table gives Nothing.
-            picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, 1, 4)
+            picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Imagen)
             If picImage.Image Is Nothing Then
                 If objFunciones.QuitarNulo(dr.Item("strRutaImagen")) <> "" Then
 
@@ -125,14 +125,14 @@ Partial Public Class ctlPedidosEvento
                         picImage.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(objFunciones.QuitarNulo(dr.Item("strRutaImagen")))))
                         picImage.Visible = True
                         Dim sReferencia As String
-                        sReferencia = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1)
+                        sReferencia = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto)
                         If sReferencia = "" Then
                             ' The row is inserted before GuardarImagen so the image has a row for
                             ' this reference to be saved into.
                             objFunciones.ExecuteSql("INSERT INTO ArticulosImagen (strReferencia) VALUES ('" & Replace(txtReferencia.Text, "'", "''") & "')")
                             objFunciones.ExecuteSql("UPDATE Articulos SET strRutaImagen='' WHERE strReferencia='" & Replace(txtReferencia.Text, "'", "''") & "'")
                             If Not picImage.Image Is Nothing Then
-                                objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", 1, picImage.Image, txtReferencia.Text)
+                                objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", NumTipoDato.Texto, picImage.Image, txtReferencia.Text)
                             End If
                         End If
                     Else
@@ -185,7 +185,7 @@ Partial Public Class ctlPedidosEvento
             Dim bSinCoef As Boolean
             ' This customer flag runs after the article's coefficient rules, so it forces the
             ' coefficient to 1 whatever the article says. It must stay below the rental block.
-            bSinCoef = objFunciones.Vinculo("Clientes", "bolSinCoef", "numCdCliente", txtCodigo.EditValue, 0, 3)
+            bSinCoef = objFunciones.Vinculo("Clientes", "bolSinCoef", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Booleano)
             If bSinCoef = True Then
                 slueCoeficientes.EditValue = 1
             End If

@@ -52,7 +52,7 @@ Partial Public Class ctlPedidosEvento
 
         InicializaValoresForm()
 
-        bIntrRefPosicion = objFunciones.Vinculo("ConfiguracionUsuarios", "bIntrRefPosicion", "numIdUsuario", objFunciones.UsuarioNum, 0, 3, "", False, Nothing)
+        bIntrRefPosicion = objFunciones.Vinculo("ConfiguracionUsuarios", "bIntrRefPosicion", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
 
         TabArticulos.PageVisible = False
 

@@ -7,7 +7,7 @@ Partial Public Class ctlPedidosEvento
         If txtNumeroDoc = "" Then Exit Sub
         If objFunciones.QuitarNuloN(txtIdEvento.EditValue) > 0 Then
             If memObservaciones.Text = "" Then
-                Dim sDato As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", txtIdEvento.EditValue, 0, 1)
+                Dim sDato As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto)
                 objFunciones.ExecuteSql("UPDATE PedClientes SET strObserva='" & objFunciones.CaracterNoValido(sDato) & "' WHERE strNumPedido='" & txtNumeroDoc & "'")
                 If sDato <> "" Then
                     memObservaciones.Text = sDato
@@ -15,7 +15,7 @@ Partial Public Class ctlPedidosEvento
             End If
 
             If slueEvento.Text = "" Then
-                Dim nEvento As Integer = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", txtIdEvento.EditValue, 0, 0)
+                Dim nEvento As Integer = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico)
                 objFunciones.ExecuteSql("UPDATE PedClientes SET nCdTipoEvento='" & objFunciones.QuitarNuloN(nEvento) & "' WHERE strNumPedido='" & txtNumeroDoc & "'")
                 If nEvento <> 0 Then slueEvento.EditValue = nEvento
                 slueEvento.Refresh()

@@ -123,7 +123,7 @@ Partial Public Class ctlPedidosEvento
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
                 ' If the composed number already exists, the number field is unlocked so the user
                 ' can type another. Nothing has been written yet at that point.
-                bObtenido = objFunciones.ExisteRegistro("PedClientes", "strNumPedido", txtNumeroDoc, 1)
+                bObtenido = objFunciones.ExisteRegistro("PedClientes", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
                 If bObtenido Then
                     objMsgBoxVoz.Show("El Número para Crear este Pedido ya existe, Introduzca otro Número", False, False, False, "", "")
                     txtNumero.Enabled = True
@@ -189,7 +189,7 @@ Partial Public Class ctlPedidosEvento
                     End If
                 End If
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-                bObtenido = objFunciones.ExisteRegistro("PedClientes", "strNumPedido", txtNumeroDoc, 1)
+                bObtenido = objFunciones.ExisteRegistro("PedClientes", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
                 If bObtenido Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", False, False, False, "", "")
                     txtNumero.Focus()
@@ -227,7 +227,7 @@ Partial Public Class ctlPedidosEvento
                     Exit Sub
                 End If
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-                bObtenido = objFunciones.ExisteRegistro("PedClientes", "strNumPedido", txtNumeroDoc, 1)
+                bObtenido = objFunciones.ExisteRegistro("PedClientes", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
                 If bObtenido Then
                     objMsgBoxVoz.Show("El Número para Cambiar de Serie ya existe", False, False, False, "", "")
                     txtNumeroDoc = sNumDoc
