@@ -147,10 +147,10 @@ Public Class ctlGaleriaImagenes
                     sValues += "," & CStr(nIdLinea)
 
                     sInsert += ",sTipoDoc"
-                    sValues += ",'" & Replace(CStr(sTipoDoc), "'", "''") & "'"
+                    sValues += ",'" & Replace(sTipoDoc, "'", "''") & "'"
 
                     sInsert += ",strNumDocumento"
-                    sValues += ",'" & Replace(CStr(sNumDocumento), "'", "''") & "'"
+                    sValues += ",'" & Replace(sNumDocumento, "'", "''") & "'"
                     Dim SSQL = "INSERT INTO ImagenesLineasDoc (" & sInsert & " ) VALUES (" & sValues & ")"
                     objFunciones.ExecuteSql(SSQL)
 
