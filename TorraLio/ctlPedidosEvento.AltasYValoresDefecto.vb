@@ -79,33 +79,33 @@ Partial Public Class ctlPedidosEvento
     End Sub
     Private Sub InsertaConversa(ComentariosSeg As String, strNumDocNew As String, sTipo As String)
         Dim Campos As String
-        Dim Vaores As String
+        Dim sValores As String
         Dim nNumReg As Long
 
         nNumReg = objFunciones.ContadorPorMaximo("Documentos_Seg", "numId")
 
         Campos = "numID"
-        Vaores = nNumReg
+        sValores = nNumReg
 
         Campos = Campos & ",Hora"
-        Vaores = Vaores & "," & "'" & Format(Now, "HH:mm") & "'"
+        sValores = sValores & "," & "'" & Format(Now, "HH:mm") & "'"
 
         Campos = Campos & ",fecFechaSeg"
-        Vaores = Vaores & "," & "'" & Format(Now, "dd/MM/yyyy") & "'"
+        sValores = sValores & "," & "'" & Format(Now, "dd/MM/yyyy") & "'"
 
         Campos = Campos & ",strComentariosSeg"
-        Vaores = Vaores & "," & "'" & Replace(ComentariosSeg, "'", "''") & "'"
+        sValores = sValores & "," & "'" & Replace(ComentariosSeg, "'", "''") & "'"
 
         Campos = Campos & ",strNumDocumento"
-        Vaores = Vaores & "," & "'" & Replace(strNumDocNew, "'", "''") & "'"
+        sValores = sValores & "," & "'" & Replace(strNumDocNew, "'", "''") & "'"
 
         Campos = Campos & ",strTipoDoc"
-        Vaores = Vaores & "," & "'" & Replace(sTipo, "'", "''") & "'"
+        sValores = sValores & "," & "'" & Replace(sTipo, "'", "''") & "'"
 
         Campos = Campos & ",strUsuario"
-        Vaores = Vaores & "," & "'" & Replace(objFunciones.Usuario, "'", "''") & "'"
+        sValores = sValores & "," & "'" & Replace(objFunciones.Usuario, "'", "''") & "'"
 
-        objFunciones.ExecuteSql("INSERT INTO Documentos_Seg (" & Campos & ") VALUES (" & Vaores & ")")
+        objFunciones.ExecuteSql("INSERT INTO Documentos_Seg (" & Campos & ") VALUES (" & sValores & ")")
     End Sub
     Private Sub PanelAltaArticulos()
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then Exit Sub

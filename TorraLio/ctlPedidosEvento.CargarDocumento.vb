@@ -110,9 +110,9 @@ Partial Public Class ctlPedidosEvento
             cboGrupoDoc.Text = objFunciones.QuitarNulo(row("strGrupoMat"))
             txtSuDocumento.Text = objFunciones.QuitarNulo(row("strSuDocumento"))
             txtRealizadoPor.Text = objFunciones.QuitarNulo(row("strIdOperario"))
-            Dim nAux = objFunciones.QuitarNuloFecha(row("Hora"))
+            Dim vHora = objFunciones.QuitarNuloFecha(row("Hora"))
             ' Shows only hours and minutes. A null or non-date value leaves the box empty.
-            txtHora.Text = If(nAux IsNot Nothing AndAlso IsDate(nAux), Format(nAux, "HH:mm"), String.Empty)
+            txtHora.Text = If(vHora IsNot Nothing AndAlso IsDate(vHora), Format(vHora, "HH:mm"), String.Empty)
             sluePreparadoPor.Text = objFunciones.QuitarNulo(row("strIdOperarioPrep"))
             ' In VB a string equals Nothing when it is empty, so an empty value counts as missing
             ' here. A non-empty value that is not a date leaves the previous text in place.

@@ -160,8 +160,8 @@ Partial Public Class ctlPedidosEvento
         Dim i As Integer
         Dim drSeriesNumsOC As DataRow
         Dim dtSeriesNumsOC As DataTable
-        Dim sMensaje As MsgBoxResult
-        Dim objsw As Integer
+        Dim nRespuestaEvento As MsgBoxResult
+        Dim nRespuestaEliminar As Integer
 
         ' Any line with a delivered quantity above 0 blocks deletion. A null quantity counts as 0.
         If gridDetallesView.RowCount - 1 >= 0 Then
@@ -181,8 +181,8 @@ Partial Public Class ctlPedidosEvento
         Else
 
             If txtIdEvento.EditValue <> 0 Then
-                sMensaje = objMsgBoxVoz.Show("Este pedido está vinculado a un evento. ¿Desea eliminarlo? NOTA: Se recalculará el evento.", , True)
-                If sMensaje <> vbYes Then
+                nRespuestaEvento = objMsgBoxVoz.Show("Este pedido está vinculado a un evento. ¿Desea eliminarlo? NOTA: Se recalculará el evento.", , True)
+                If nRespuestaEvento <> vbYes Then
                     Exit Sub
                 End If
             End If
@@ -218,9 +218,9 @@ Partial Public Class ctlPedidosEvento
             Else
                 CtlBarraMtoGestion1.ControlModo("ELIMINAR")
                 nbModoBarra.Caption = "ELIMINAR"
-                objsw = objMsgBoxVoz.Show("Desea Eliminar el Pedido?", , True)
+                nRespuestaEliminar = objMsgBoxVoz.Show("Desea Eliminar el Pedido?", , True)
 
-                If objsw = MsgBoxResult.Yes Then
+                If nRespuestaEliminar = MsgBoxResult.Yes Then
 
                     ' This runs after ControlModo("ELIMINAR"), so the rental control line records
                     ' the ELIMINAR mode, and it runs before any rows are removed.

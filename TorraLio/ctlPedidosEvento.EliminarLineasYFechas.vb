@@ -161,7 +161,7 @@ Partial Public Class ctlPedidosEvento
     Private Sub EliminarLineasSeleccionadas()
 
         Dim nfr As Integer
-        Dim sRespuesta As MsgBoxResult
+        Dim nRespuesta As MsgBoxResult
         Dim vistaDetalles As BandedGridView = gridDetallesView
 
         ' Focus leaves the grid and pending messages are processed before the selection is read.
@@ -179,13 +179,13 @@ Partial Public Class ctlPedidosEvento
 
         If vistaDetalles.SelectedRowsCount = 0 Then Exit Sub
         If vistaDetalles.SelectedRowsCount = 1 Then
-            sRespuesta = objMsgBoxVoz.Show("¿Desea Eliminar la Referencia ", False, True, False,
+            nRespuesta = objMsgBoxVoz.Show("¿Desea Eliminar la Referencia ", False, True, False,
                                     objFunciones.QuitarNulo(vistaDetalles.GetFocusedRowCellValue("strReferencia")) &
                                     " " & objFunciones.QuitarNulo(vistaDetalles.GetFocusedRowCellValue("strDescripcion")) & ".?")
-            If sRespuesta <> MsgBoxResult.Yes Then Exit Sub
+            If nRespuesta <> MsgBoxResult.Yes Then Exit Sub
         Else
-            sRespuesta = objMsgBoxVoz.Show("¿Desea Eliminar las Referencias Seleccionadas?", False, True)
-            If sRespuesta <> MsgBoxResult.Yes Then Exit Sub
+            nRespuesta = objMsgBoxVoz.Show("¿Desea Eliminar las Referencias Seleccionadas?", False, True)
+            If nRespuesta <> MsgBoxResult.Yes Then Exit Sub
         End If
 
         If bMoverLineasActivado Then RenumerarLineas(True)

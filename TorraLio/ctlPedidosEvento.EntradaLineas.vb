@@ -90,7 +90,7 @@ Partial Public Class ctlPedidosEvento
 
 
     Public Sub AceptarLinea(ByVal bNoTotales As Boolean)
-        Dim Proce As String
+        Dim sRefExistente As String
         Dim sMensFun As String
         Dim sPedido As String
         Dim sUsuario As String
@@ -107,8 +107,8 @@ Partial Public Class ctlPedidosEvento
             If txtPorDto.EditValue > 0 And txtPrecio.EditValue = 0 Then
                 txtPorDto.EditValue = 0
             End If
-            Proce = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text)
-            If Proce = "" Then
+            sRefExistente = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text)
+            If sRefExistente = "" Then
                 objMsgBoxVoz.Show("La Referencia no Existe, Introduzca una Referencia Válida")
                 txtReferencia.Focus()
             Else
@@ -227,7 +227,7 @@ Partial Public Class ctlPedidosEvento
     End Sub
 
     Private Sub seTarifa_EditValueChanged(sender As Object, e As EventArgs) Handles seTarifa.EditValueChanged
-        Dim Proc As DataRow
+        Dim drTarifa As DataRow
         Dim strSQL As String
         Dim dtTarifaPrecio As DataTable
         Try
@@ -239,18 +239,18 @@ Partial Public Class ctlPedidosEvento
             strSQL = "SELECT numPVP, numTarifa1, numTarifa2, numTarifa3, numTarifa4 FROM Articulos WHERE strReferencia='" & txtReferencia.Text.Replace("'", "''") & "'"
             dtTarifaPrecio = objFunciones.LlenarDataTable(strSQL)
 
-            For Each Proc In dtTarifaPrecio.Rows
+            For Each drTarifa In dtTarifaPrecio.Rows
                 Select Case seTarifa.Value
                     Case 0
-                        txtPrecio.EditValue = objFunciones.QuitarNuloN(Proc("numPVP"))
+                        txtPrecio.EditValue = objFunciones.QuitarNuloN(drTarifa("numPVP"))
                     Case 1
-                        txtPrecio.EditValue = objFunciones.QuitarNuloN(Proc("numTarifa1"))
+                        txtPrecio.EditValue = objFunciones.QuitarNuloN(drTarifa("numTarifa1"))
                     Case 2
-                        txtPrecio.EditValue = objFunciones.QuitarNuloN(Proc("numTarifa2"))
+                        txtPrecio.EditValue = objFunciones.QuitarNuloN(drTarifa("numTarifa2"))
                     Case 3
-                        txtPrecio.EditValue = objFunciones.QuitarNuloN(Proc("numTarifa3"))
+                        txtPrecio.EditValue = objFunciones.QuitarNuloN(drTarifa("numTarifa3"))
                     Case 4
-                        txtPrecio.EditValue = objFunciones.QuitarNuloN(Proc("numTarifa4"))
+                        txtPrecio.EditValue = objFunciones.QuitarNuloN(drTarifa("numTarifa4"))
                 End Select
             Next
 
@@ -322,7 +322,7 @@ Partial Public Class ctlPedidosEvento
             If txtReferencia.Text <> "" And e.KeyCode = Keys.Enter Then
 
                 txtReferencia.Text = objFunciones.CaracterNoValido(txtReferencia.Text)
-                Dim Proce2 As String
+                Dim sRefEncontrada As String
                 Dim strSQL As String
                 Dim dtBusquedas As DataTable
                 Dim drBusquedas As DataRow
@@ -369,15 +369,15 @@ Partial Public Class ctlPedidosEvento
                     ' For an exact search, the supplier code is tried first, then the model.
                     If drBusquedas.Item("sContiene") = False Then
 
-                        Proce2 = objFunciones.Vinculo("Articulos", "strReferencia", drBusquedas.Item("sCampo"), txtReferencia.Text)
-                        If Proce2 <> "" Then
-                            txtReferencia.Text = Proce2
+                        sRefEncontrada = objFunciones.Vinculo("Articulos", "strReferencia", drBusquedas.Item("sCampo"), txtReferencia.Text)
+                        If sRefEncontrada <> "" Then
+                            txtReferencia.Text = sRefEncontrada
                             InformacionRef(txtReferencia.Text, False)
                             Exit Sub
                         End If
-                        Proce2 = objFunciones.Vinculo("Articulos", "strReferencia", "strModelo", txtReferencia.Text)
-                        If Proce2 <> "" Then
-                            txtReferencia.Text = Proce2
+                        sRefEncontrada = objFunciones.Vinculo("Articulos", "strReferencia", "strModelo", txtReferencia.Text)
+                        If sRefEncontrada <> "" Then
+                            txtReferencia.Text = sRefEncontrada
                             InformacionRef(txtReferencia.Text, False)
                             Exit Sub
                         End If

@@ -40,12 +40,12 @@ Partial Public Class ctlPedidosEvento
             Exit Sub
         End If
 
-        Dim itm1 As Integer
+        Dim nIndiceForm As Integer
         ' If a delivery-notes form is already open and not in CONSULTAS mode, the user must finish
         ' it first. Focus moves to that form and nothing is created.
-        For itm1 = 0 To Application.OpenForms.Count - 1
+        For nIndiceForm = 0 To Application.OpenForms.Count - 1
             ' Si esta en Modo Edición avisa y sale.
-            If (Application.OpenForms(itm1).Name = "frmAlbaranesClientes") Then
+            If (Application.OpenForms(nIndiceForm).Name = "frmAlbaranesClientes") Then
                 If frmAlbaranesClientes.CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
                     objMsgBoxVoz.Show("Se ha Encontrado un Albarán en Modo " & frmAlbaranesClientes.CtlBarraMtoGestion1.ModoBarra, False, False, False, "Debe Validarlo antes de continuar", "")
                     frmAlbaranesClientes.Focus()
@@ -54,10 +54,10 @@ Partial Public Class ctlPedidosEvento
             End If
         Next
 
-        Dim usuario As MsgBoxResult
-        usuario = objMsgBoxVoz.Show("Desea crear un Albarán de este Pedido?", False, True, False, "", "")
+        Dim nRespuesta As MsgBoxResult
+        nRespuesta = objMsgBoxVoz.Show("Desea crear un Albarán de este Pedido?", False, True, False, "", "")
 
-        If usuario <> MsgBoxResult.Yes Then
+        If nRespuesta <> MsgBoxResult.Yes Then
             Exit Sub
         End If
 
@@ -233,11 +233,11 @@ Partial Public Class ctlPedidosEvento
 #Region "FUNCIÓN -  Importar Líneas de Otros Pedidos/Documentos"
 
     Private Sub cmdImportarLineas_ElementClick(sender As Object, e As NavElementEventArgs) Handles cmdImportarLineas.ElementClick
-        Dim usuario As MsgBoxResult
-        usuario = objMsgBoxVoz.Show("¿Desea Importar Líneas de Otros Documentos?", False, True, False, "", "")
+        Dim nRespuesta As MsgBoxResult
+        nRespuesta = objMsgBoxVoz.Show("¿Desea Importar Líneas de Otros Documentos?", False, True, False, "", "")
 
         ' Only an explicit No cancels; any other answer goes on to the import.
-        If usuario = MsgBoxResult.No Then
+        If nRespuesta = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -249,8 +249,8 @@ Partial Public Class ctlPedidosEvento
 
         Dim frm As New frmImportarLineas
 
-        usuario = objMsgBoxVoz.Show("¿Desea Utilizar las Fechas del Pedido Actual?", False, True, False, "", "")
-        If usuario = MsgBoxResult.Yes Then
+        nRespuesta = objMsgBoxVoz.Show("¿Desea Utilizar las Fechas del Pedido Actual?", False, True, False, "", "")
+        If nRespuesta = MsgBoxResult.Yes Then
             frm.bUsarFechasDocActual = True
         End If
 

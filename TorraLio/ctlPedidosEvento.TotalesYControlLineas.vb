@@ -134,13 +134,13 @@ Partial Public Class ctlPedidosEvento
         Dim sSql As String = "SELECT numCantidad FROM ConPedClientes WHERE nIdConPedCliente= " & gridDetallesView.GetRowCellValue(nRow, "nIdConPedCliente") & " AND strNumPedido='" & txtNumeroDoc & "'"
         Dim dtCantDoc As DataTable = objFunciones.LlenarDataTable(sSql)
 
-        Dim dtcantDocDV As DataRow
+        Dim drCantDoc As DataRow
         Dim cantDoc As Single
         Dim cantPre As Single
         Dim cantModif As Single
 
-        For Each dtcantDocDV In dtCantDoc.Rows
-            cantDoc = dtcantDocDV("numCantidad")
+        For Each drCantDoc In dtCantDoc.Rows
+            cantDoc = drCantDoc("numCantidad")
         Next
 
         If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto")) = "" And objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente")) = 0 Then
@@ -150,8 +150,8 @@ Partial Public Class ctlPedidosEvento
                 sSql = "SELECT numCantidad, nIdConPedCliente FROM ConPedClientes WHERE nIdConPedCliente= " & gridDetallesView.GetRowCellValue(nRow, "nIdConPedCliente") & " AND strNumPedido ='" & txtNumeroDoc & "'"
                 dtCantDoc = objFunciones.LlenarDataTable(sSql)
 
-                For Each dtcantDocDV In dtCantDoc.Rows
-                    cantDoc = objFunciones.QuitarNuloN(dtcantDocDV("numCantidad"))
+                For Each drCantDoc In dtCantDoc.Rows
+                    cantDoc = objFunciones.QuitarNuloN(drCantDoc("numCantidad"))
                 Next
                 ModificarCantidadLotePedido(txtNumeroDoc, gridDetallesView.GetRowCellValue(nRow, "strReferencia"), gridDetallesView.GetRowCellValue(nRow, "numCantidad"), cantDoc, objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdLoteCon")))
             End If
@@ -161,8 +161,8 @@ Partial Public Class ctlPedidosEvento
         sSql = "SELECT numCantidad, numServidas FROM ConPreClientes WHERE nIdConPreCliente= " & objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente")) & " AND strNumPresupuesto='" & objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto")) & "'"
         dtCantDoc = objFunciones.LlenarDataTable(sSql)
 
-        For Each dtcantDocDV In dtCantDoc.Rows
-            cantPre = dtcantDocDV("numCantidad") - dtcantDocDV("numServidas")
+        For Each drCantDoc In dtCantDoc.Rows
+            cantPre = drCantDoc("numCantidad") - drCantDoc("numServidas")
         Next
         cantModif = gridDetallesView.GetRowCellValue(nRow, "numCantidad") - cantDoc
 

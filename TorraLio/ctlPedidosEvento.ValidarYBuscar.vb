@@ -79,8 +79,8 @@ Partial Public Class ctlPedidosEvento
                     ' This runs only when editing a rental. If the user declines, nothing is
                     ' saved. Otherwise the route sheets are removed before the header is written.
                     If ControlCambioFechas("PedClientes", txtNumeroDoc, "strNumPedido", dtFechaInicio.EditValue, dtFechaDevol.EditValue) = True Then
-                        Dim iEsc As MsgBoxResult = objMsgBoxVoz.Show("Se ha Modificado la Fecha de Inicio por una Fecha Mayor ó la Fecha de Devolución por una Fecha Menor.", False, True, False, "Si continua se Eliminarán las Hojas de Ruta asociadas a este Pedido, También se Recalculará la Nómina.", "¿Desea Continuar?")
-                        If iEsc = MsgBoxResult.No Then
+                        Dim nRespuesta As MsgBoxResult = objMsgBoxVoz.Show("Se ha Modificado la Fecha de Inicio por una Fecha Mayor ó la Fecha de Devolución por una Fecha Menor.", False, True, False, "Si continua se Eliminarán las Hojas de Ruta asociadas a este Pedido, También se Recalculará la Nómina.", "¿Desea Continuar?")
+                        If nRespuesta = MsgBoxResult.No Then
                             bNoCerrar = False
                             Exit Sub
                         Else
