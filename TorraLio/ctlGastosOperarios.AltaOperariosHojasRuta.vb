@@ -23,33 +23,33 @@ Partial Public Class ctlGastosOperarios
         Dim drOperario As DataRow
 
         strTabla = "SELECT numPrecioDia, numDietas, strNombre + ' ' + strApellidos AS sOperario FROM Operarios WHERE Operarios.numCodigo=" & nCdOperario
-        Dim dr As DataTable = objFunciones.LlenarDataTable(strTabla, False, Nothing)
-        If dr.Rows.Count > 0 Then
-            drOperario = dr.Rows(0)
+        Dim dtOperario As DataTable = objFunciones.LlenarDataTable(strTabla, False, Nothing)
+        If dtOperario.Rows.Count > 0 Then
+            drOperario = dtOperario.Rows(0)
 
             Dim sEvento As String
             strTabla = "SELECT numIdEvento FROM CRM_HojasRuta_Operarios WHERE numCdOperario=" & nCdOperario & " AND fecFechaDia='" & Format(dFecha, "dd/MM/yyyy") & "'"
-            Dim dr1 As DataTable = objFunciones.LlenarDataTable(strTabla, False, Nothing)
-            If dr1.Rows.Count > 0 Then
+            Dim dtOcupacion As DataTable = objFunciones.LlenarDataTable(strTabla, False, Nothing)
+            If dtOcupacion.Rows.Count > 0 Then
                 Dim dR2 As DataRow
-                dR2 = dr1.Rows(0)
+                dR2 = dtOcupacion.Rows(0)
                 sEvento = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", dR2("numIdEvento"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
-                Dim x As MsgBoxResult = objMsgBoxVoz.Show(drOperario("sOperario") & vbCrLf & vbCrLf & " Trabaja ese día en el Evento: " & vbCrLf & vbCrLf & sEvento & vbCrLf & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
-                If x = MsgBoxResult.No Then
+                Dim nRespuesta As MsgBoxResult = objMsgBoxVoz.Show(drOperario("sOperario") & vbCrLf & vbCrLf & " Trabaja ese día en el Evento: " & vbCrLf & vbCrLf & sEvento & vbCrLf & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
+                If nRespuesta = MsgBoxResult.No Then
                     Return False
                 End If
             End If
 
             strTabla = "SELECT numCdAsistencia FROM CalendarioGeneral WHERE numCdOperario=" & nCdOperario & " AND fFechaIni ='" & Format(dFecha, "dd/MM/yyyy") & "'"
-            dr1 = objFunciones.LlenarDataTable(strTabla, False, Nothing)
-            If dr1.Rows.Count > 0 Then
+            dtOcupacion = objFunciones.LlenarDataTable(strTabla, False, Nothing)
+            If dtOcupacion.Rows.Count > 0 Then
                 Dim dR2 As DataRow
                 Dim sAsistencia As String
-                dR2 = dr1.Rows(0)
+                dR2 = dtOcupacion.Rows(0)
                 If dR2("numCdAsistencia") <> 0 Then
                     sAsistencia = objFunciones.Vinculo("Asistencias", "sNombre", "nCd", dR2("numCdAsistencia"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
-                    Dim x As MsgBoxResult = objMsgBoxVoz.Show("El Operario " & drOperario("sOperario") & " está Ocupado este Día por:" & vbCrLf & vbCrLf & sAsistencia & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
-                    If x = MsgBoxResult.No Then
+                    Dim nRespuesta As MsgBoxResult = objMsgBoxVoz.Show("El Operario " & drOperario("sOperario") & " está Ocupado este Día por:" & vbCrLf & vbCrLf & sAsistencia & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
+                    If nRespuesta = MsgBoxResult.No Then
                         Return False
                     End If
                 End If
@@ -261,12 +261,12 @@ Partial Public Class ctlGastosOperarios
         Dim strTabla As String
         strTabla = String.Format("SELECT fFechaEvento, fFechaEventoFin FROM CRM_Eventos WHERE numID = {0}", nIdEvento)
 
-        Using dr As DataTable = objFunciones.LlenarDataTable(strTabla, False, Nothing)
-            Dim dt As DataRow
-            If dr.Rows.Count > 0 Then
-                dt = dr.Rows(0)
-                Dim dFechaEventoInicio As Date = CDate(dt("fFechaEvento"))
-                Dim dFechaEventoFin As Date = CDate(dt("fFechaEventoFin"))
+        Using dtEvento As DataTable = objFunciones.LlenarDataTable(strTabla, False, Nothing)
+            Dim drEvento As DataRow
+            If dtEvento.Rows.Count > 0 Then
+                drEvento = dtEvento.Rows(0)
+                Dim dFechaEventoInicio As Date = CDate(drEvento("fFechaEvento"))
+                Dim dFechaEventoFin As Date = CDate(drEvento("fFechaEventoFin"))
 
                 ' Calculamos el intervalo de un día en ticks
                 Dim numDiasEvento As Long
@@ -488,8 +488,8 @@ Partial Public Class ctlGastosOperarios
             If frm.nCdOper > 0 Then
                 ' Checks whether this worker already has a route-sheet row on the same date in any
                 ' event. Only the first match is reported.
-                Dim dr As String = "SELECT numIdEvento FROM CRM_HojasRuta_Operarios WHERE numCdOperario=" & frm.nCdOper & " AND fecFechaDia='" & Format(GridTecnicoslView.GetFocusedRowCellValue("fecFechaDia"), "dd/MM/yyyy") & "'"
-                Dim dt As DataTable = objFunciones.LlenarDataTable(dr)
+                Dim sSql As String = "SELECT numIdEvento FROM CRM_HojasRuta_Operarios WHERE numCdOperario=" & frm.nCdOper & " AND fecFechaDia='" & Format(GridTecnicoslView.GetFocusedRowCellValue("fecFechaDia"), "dd/MM/yyyy") & "'"
+                Dim dt As DataTable = objFunciones.LlenarDataTable(sSql)
                 If dt.Rows.Count > 0 Then
                     Dim dtrAux As DataRow = dt.Rows(0)
                     Dim sEvento As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", dtrAux("numIdEvento"))
@@ -497,8 +497,8 @@ Partial Public Class ctlGastosOperarios
                     If objMsgBoxVoz.Show(frm.sNomOper & vbCrLf & vbCrLf & " Trabaja ese día en el Evento: " & vbCrLf & vbCrLf & sEvento & vbCrLf & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True) = MsgBoxResult.No Then Exit Sub
                 End If
 
-                dr = "SELECT numCdAsistencia FROM CalendarioGeneral WHERE numCdOperario=" & frm.nCdOper & " AND fFechaIni ='" & Format(GridTecnicoslView.GetFocusedRowCellValue("fecFechaDia"), "dd/MM/yyyy") & "'"
-                dt = objFunciones.LlenarDataTable(dr)
+                sSql = "SELECT numCdAsistencia FROM CalendarioGeneral WHERE numCdOperario=" & frm.nCdOper & " AND fFechaIni ='" & Format(GridTecnicoslView.GetFocusedRowCellValue("fecFechaDia"), "dd/MM/yyyy") & "'"
+                dt = objFunciones.LlenarDataTable(sSql)
                 If dt.Rows.Count > 0 Then
                     Dim dtrAux As DataRow = dt.Rows(0)
                     ' An absence code of 0 counts as no absence.
@@ -518,8 +518,8 @@ Partial Public Class ctlGastosOperarios
     Private Function BloquearCeldaKit(ByVal view As BandedGridView, ByVal row As Integer) As Boolean
         Try
             ' A value that fails conversion lands in the Catch and counts as unlocked.
-            Dim matNomKIT As Long = Convert.ToInt32(view.GetRowCellValue(row, "numCdOperario"))
-            Dim BlockCell As Boolean = (matNomKIT <> 0)
+            Dim nCdOperario As Long = Convert.ToInt32(view.GetRowCellValue(row, "numCdOperario"))
+            Dim BlockCell As Boolean = (nCdOperario <> 0)
             Return BlockCell
         Catch ex As Exception
             Return False

@@ -38,9 +38,9 @@ Partial Public Class ctlGastosOperarios
 
             bHasPagado = objFunciones.Vinculo("CRM_GastosEvento", "bolPagado", "numIdHROperario", nId, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
             If bHasPagado Then
-                Dim dr As MsgBoxResult
-                dr = objMsgBoxVoz.Show("El pago de este evento ya ha sido realizado. NOTA: Si continúa, el nuevo importe será marcado como PAGADO. ¿Desea continuar?", False, True, False, "", "")
-                If dr <> vbYes Then
+                Dim nRespuesta As MsgBoxResult
+                nRespuesta = objMsgBoxVoz.Show("El pago de este evento ya ha sido realizado. NOTA: Si continúa, el nuevo importe será marcado como PAGADO. ¿Desea continuar?", False, True, False, "", "")
+                If nRespuesta <> vbYes Then
                     bCanceloCambio = True
                     Me.GridTecnicoslView.SetRowCellValue(e.RowHandle, e.Column.FieldName, nValorAnterior)
 
@@ -55,9 +55,9 @@ Partial Public Class ctlGastosOperarios
 
             bHasPagado = objFunciones.Vinculo("CRM_GastosEvento", "bolPagadoDietas", "numIdHROperario", nId, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
             If bHasPagado Then
-                Dim dr As MsgBoxResult
-                dr = objMsgBoxVoz.Show("El pago de las dietas de este evento ya ha sido realizado. NOTA: Si continúa, el nuevo importe será marcado como PAGADO. ¿Desea continuar?", False, True, False, "", "")
-                If dr <> vbYes Then
+                Dim nRespuesta As MsgBoxResult
+                nRespuesta = objMsgBoxVoz.Show("El pago de las dietas de este evento ya ha sido realizado. NOTA: Si continúa, el nuevo importe será marcado como PAGADO. ¿Desea continuar?", False, True, False, "", "")
+                If nRespuesta <> vbYes Then
                     bCanceloCambio = True
                     Me.GridTecnicoslView.SetRowCellValue(e.RowHandle, e.Column.FieldName, nValorAnterior)
 
