@@ -519,8 +519,7 @@ Partial Public Class ctlGastosOperarios
         Try
             ' A value that fails conversion lands in the Catch and counts as unlocked.
             Dim nCdOperario As Long = Convert.ToInt32(view.GetRowCellValue(row, "numCdOperario"))
-            Dim BlockCell As Boolean = (nCdOperario <> 0)
-            Return BlockCell
+            Return (nCdOperario <> 0)
         Catch ex As Exception
             Return False
         End Try
