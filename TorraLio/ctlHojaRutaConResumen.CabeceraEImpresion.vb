@@ -88,7 +88,7 @@ Partial Public Class ctlHojaRutaConResumen
 
                 If RsEvento.Rows.Count > 0 Then
                     dr = RsEvento.Rows(0)
-                    Dim NombreEvento As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", dr("numIdEvento"), 0, 1, "", False, Nothing)
+                    Dim NombreEvento As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", dr("numIdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
                     nRet = objMsgBoxVoz.Show(frmOper.sNomOper & vbCrLf & vbCrLf & " Trabaja ese día en el Evento: " & vbCrLf & vbCrLf & NombreEvento & vbCrLf & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
                     If nRet = MsgBoxResult.No Then
                         Exit Sub
@@ -103,7 +103,7 @@ Partial Public Class ctlHojaRutaConResumen
                 If RsAsistencia.Rows.Count > 0 Then
                     dr = RsAsistencia.Rows(0)
                     If dr("numCdAsistencia") <> 0 Then
-                        Dim NombreAsistencia As String = objFunciones.Vinculo("Asistencias", "sNombre", "nCd", dr("numCdAsistencia"), 0, 1, "", False, Nothing)
+                        Dim NombreAsistencia As String = objFunciones.Vinculo("Asistencias", "sNombre", "nCd", dr("numCdAsistencia"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
                         nRet = objMsgBoxVoz.Show(frmOper.sNomOper & " está Ocupado este Día por:" & vbCrLf & vbCrLf & NombreAsistencia & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
                         If nRet = MsgBoxResult.No Then
                             Exit Sub
@@ -213,7 +213,7 @@ Partial Public Class ctlHojaRutaConResumen
                         strAnd = ""
                     Else
                         FechaEvento = CDate(lstDiaEvento.Text)
-                        NumHojaRuta = objFunciones.Vinculo("CRM_HojasRuta", "strNumHojaRuta", "nIdEvento", txtIdEvento.EditValue, 0, 1, " AND fecDiaEvento='" & Format(FechaEvento, "dd/MM/yyyy") & "'", False, Nothing)
+                        NumHojaRuta = objFunciones.Vinculo("CRM_HojasRuta", "strNumHojaRuta", "nIdEvento", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto, " AND fecDiaEvento='" & Format(FechaEvento, "dd/MM/yyyy") & "'", False, Nothing)
 
                         objInformes.struDatosEnvioEmail.nCodigoCliPro = txtCdCliente.EditValue
                         objInformes.struDatosEnvioEmail.sNumDoc = NumHojaRuta
@@ -232,7 +232,7 @@ Partial Public Class ctlHojaRutaConResumen
             'Resumen de operarios si hay más de un día de evento
             If lstDiaEvento.ItemCount >= 2 Then
 
-                Dim sInforme As String = objFunciones.Vinculo("InformesNew", "sNombreReport", "sNombreReport", "Resumen Operarios", 1, 1, "", False, Nothing)
+                Dim sInforme As String = objFunciones.Vinculo("InformesNew", "sNombreReport", "sNombreReport", "Resumen Operarios", NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
                 If sInforme = "Resumen Operarios" Then
                     objInformes.MuestraFormatos("Resumen Operarios", "Hojas de Ruta CRM", " WHERE CRM_HojasRuta_Operarios.numIdEvento=" & txtIdEvento.EditValue, False, "")
                 End If

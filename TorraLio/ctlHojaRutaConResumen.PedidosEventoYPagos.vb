@@ -128,7 +128,7 @@ Partial Public Class ctlHojaRutaConResumen
             dFecha = CDate(.GetRowCellValue(.FocusedRowHandle, "fecFechaDia"))
             ' The result is used as the strNumHojaRuta for this event and day. The day goes into
             ' the SQL text formatted as dd/MM/yyyy.
-            sSql = objFunciones.Vinculo("CRM_HojasRuta", "strNumHojaRuta", "nIdEvento", txtIdEvento.EditValue, 0, 1,
+            sSql = objFunciones.Vinculo("CRM_HojasRuta", "strNumHojaRuta", "nIdEvento", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto,
                                         " AND fecDiaEvento='" + Format(dFecha, "dd/MM/yyyy") + "'", False, Nothing)
         End With
 
@@ -155,7 +155,7 @@ Partial Public Class ctlHojaRutaConResumen
 
         Frmn.txtNumHojaRuta.Text = GridTecnicoslView.GetFocusedRowCellValue("strNumHojaRuta")
         Frmn.txtEvento.Text = txtEvento.Text
-        sApellidos = objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", GridTecnicoslView.GetFocusedRowCellValue("numCdOperario"), 0, 1, "", False, Nothing)
+        sApellidos = objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", GridTecnicoslView.GetFocusedRowCellValue("numCdOperario"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
         Frmn.txtOperario.Text = GridTecnicoslView.GetFocusedRowCellValue("strNomOperario") & " " & sApellidos
         Frmn.txtCdOperario.EditValue = GridTecnicoslView.GetFocusedRowCellValue("numCdOperario")
         Frmn.dtDia.EditValue = GridTecnicoslView.GetFocusedRowCellValue("fecFechaDia")
