@@ -296,10 +296,10 @@ Partial Class ctlFacturasEvento
             If chkAlquiler.Checked Then
                 If IsDate(dtFechaDevol.EditValue) Then
                     If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
-                        Dim aa As Date
-                        aa = dtFechaDevol.EditValue
-                        aa = aa.AddDays(objConfiguracion.struConfiGeneral.DiasDuraEvento)
-                        dtFechaDevol.EditValue = aa
+                        Dim dFechaDevol As Date
+                        dFechaDevol = dtFechaDevol.EditValue
+                        dFechaDevol = dFechaDevol.AddDays(objConfiguracion.struConfiGeneral.DiasDuraEvento)
+                        dtFechaDevol.EditValue = dFechaDevol
                     End If
                 End If
             End If

@@ -21,7 +21,7 @@ Partial Public Class ctlFacturasEvento
     Private Sub Editar()
 
         Dim bBloqueoRegAdjunto As Boolean
-        Dim e As GridView = CtlVencimientosII1.GridVtosViewT
+        Dim vistaVencimientos As GridView = CtlVencimientosII1.GridVtosViewT
 
         If txtNumeroDoc = "" Then Exit Sub
 
@@ -36,12 +36,12 @@ Partial Public Class ctlFacturasEvento
         ' The due-date grid must be reloaded for this invoice before it is scanned. A stale grid
         ' would test another invoice's receipts.
         VerVencimientos()
-        If e.RowCount > 0 Then
-            For r = 0 To e.RowCount - 1
+        If vistaVencimientos.RowCount > 0 Then
+            For r = 0 To vistaVencimientos.RowCount - 1
                 ' Only rows with a receipt number count. A receipt that is no longer pending
                 ' (collected or remitted) blocks editing, and rows with no receipt are ignored.
-                If objFunciones.QuitarNulo(e.GetRowCellValue(r, "strNumRecibo")) <> "" Then
-                    If e.GetRowCellValue(r, "bolPendiente") = False Then
+                If objFunciones.QuitarNulo(vistaVencimientos.GetRowCellValue(r, "strNumRecibo")) <> "" Then
+                    If vistaVencimientos.GetRowCellValue(r, "bolPendiente") = False Then
                         objMsgBoxVoz.Show("No se puede Modificar una Factura con Vencimientos Cobrados o Remesados")
                         bNoCambiar = True
                         Exit Sub

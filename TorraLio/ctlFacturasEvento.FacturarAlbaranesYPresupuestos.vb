@@ -35,14 +35,14 @@ Partial Public Class ctlFacturasEvento
     End Sub
 
     Private Sub bbDocDeDoc_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbDocDeDoc.ItemClick
-        Dim script As String
+        Dim sNumFacturaNueva As String
 
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then objMsgBoxVoz.Show("Sólo se Permite Añadir Albaranes en MODO ALTAS O EDICION", False, False, False, "", "") : Exit Sub
 
         Using frm As New frmCrearDocDeDocNew
             If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
-                script = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-                If objFunciones.ExisteRegistro("FacClientes", "strNumFactura", script, NumTipoDato.Texto) = True Then
+                sNumFacturaNueva = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
+                If objFunciones.ExisteRegistro("FacClientes", "strNumFactura", sNumFacturaNueva, NumTipoDato.Texto) = True Then
                     objMsgBoxVoz.Show("El Número para Crear esta Factura ya existe, Introduzca otro Número", False, False, False, "", "")
                     txtNumero.Enabled = True
                     txtNumero.EditValue = 0
@@ -87,14 +87,14 @@ Partial Public Class ctlFacturasEvento
     End Sub
 
     Private Sub bbCrearFacDePre_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbCrearFacDePre.ItemClick
-        Dim script As String
+        Dim sNumFacturaNueva As String
 
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then objMsgBoxVoz.Show("Sólo se Permite Añadir Presupuestos en MODO ALTAS O EDICION", False, False, False, "", "") : Exit Sub
 
         Using frm As New frmCrearFacDePresus
             If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
-                script = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-                If objFunciones.ExisteRegistro("FacClientes", "strNumFactura", script, NumTipoDato.Texto) = True Then
+                sNumFacturaNueva = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
+                If objFunciones.ExisteRegistro("FacClientes", "strNumFactura", sNumFacturaNueva, NumTipoDato.Texto) = True Then
                     objMsgBoxVoz.Show("El Número para Crear esta Factura ya existe, Introduzca otro Número", False, False, False, "", "")
                     txtNumero.Enabled = True
                     txtNumero.EditValue = 0

@@ -231,7 +231,7 @@ Partial Public Class ctlFacturasEvento
     Private Sub nbDuplicarDoc_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles nbDuplicarDoc.ItemClick
         Dim msg As MsgBoxResult
         Dim sSql As String
-        Dim tWS As DataTable
+        Dim dtFactura As DataTable
         Dim dRowSerie As DataRow
 
         ' SOLO SE PUEDE DUPLICAR en MODO CONSULTAS
@@ -252,10 +252,10 @@ Partial Public Class ctlFacturasEvento
         ' fields.
         sSql = "SELECT strNumFactura, strSerie, fecFecha FROM FacClientes WHERE strNumFactura='" & Replace(txtNumeroDoc, "'", "''") & "'"
 
-        tWS = objFunciones.LlenarDataTable(sSql, False, Nothing)
+        dtFactura = objFunciones.LlenarDataTable(sSql, False, Nothing)
 
-        If tWS.Rows.Count > 0 Then
-            dRowSerie = tWS.Rows(0)
+        If dtFactura.Rows.Count > 0 Then
+            dRowSerie = dtFactura.Rows(0)
 
             dtFecha.EditValue = objFunciones.QuitarNuloFecha(dRowSerie.Item("fecFecha")) ' almacena los datos del número de factura original 
             txtNumeroDoc = objFunciones.QuitarNulo(dRowSerie.Item("strNumFactura")) ' almacena los datos del número de factura original 

@@ -67,7 +67,7 @@ Partial Public Class ctlFacturasEvento
         If txtNumeroDoc = "" Then Exit Sub
 
         'Comprobar si ya existe factura con número en tabla de vtos-Clientes para repetir asiento
-        Dim strNoGeneraVto As Boolean
+        Dim bNoGeneraVto As Boolean
         Dim strSQL As String = "SELECT * FROM VtosClientes WHERE strNumFactura='" & Replace(txtNumeroDoc, "'", "''") & "'"
         Dim dtVtosClientes As DataTable = objFunciones.LlenarDataTable(strSQL, False, Nothing)
 
@@ -84,9 +84,9 @@ Partial Public Class ctlFacturasEvento
 
         ' When the payment method is flagged not to generate due dates, neither the due dates nor
         ' the accounting entry are created.
-        strNoGeneraVto = objFunciones.Vinculo("FormasPago", "bolNoGenVto", "numCdFormaPago", slueFormaPago.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
+        bNoGeneraVto = objFunciones.Vinculo("FormasPago", "bolNoGenVto", "numCdFormaPago", slueFormaPago.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Booleano, "", False, Nothing)
 
-        If strNoGeneraVto = False Then
+        If bNoGeneraVto = False Then
             ' The month code is read as the first two characters, so an empty combo becomes
             ' "00-Ninguno" and passes "00". "03-Marzo" passes "03".
             If cboMesNcobro.Text = "" Then cboMesNcobro.Text = "00-Ninguno"
