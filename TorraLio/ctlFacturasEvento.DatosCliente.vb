@@ -162,7 +162,7 @@ Partial Public Class ctlFacturasEvento
         Dim nCantidadAlbaraneada As Single
         Dim nNcantidadAlbanear As Single
 
-        strSQL = "SELECT numCantidad FROM ConFacClientes WHERE nIdConFacCliente= " & gridDetallesView.GetRowCellValue(nRow, "nIdConFacCliente") & " AND strNumFactura='" & Replace(CStr(txtNumeroDoc), "'", "''") & "'"
+        strSQL = "SELECT numCantidad FROM ConFacClientes WHERE nIdConFacCliente= " & gridDetallesView.GetRowCellValue(nRow, "nIdConFacCliente") & " AND strNumFactura='" & Replace(txtNumeroDoc, "'", "''") & "'"
         tblLineasBus = objFunciones.LlenarDataTable(strSQL, False)
         For Each RowBusca In tblLineasBus.Rows
             nCantidadFacturada = RowBusca.Item("numCantidad")
@@ -170,7 +170,7 @@ Partial Public Class ctlFacturasEvento
 
         If objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumAlbaran")) = "" And objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdConAlbCliente")) = 0 Then
             If gridDetallesView.GetRowCellValue(nRow, "bolLote") = True Then
-                strSQL = "SELECT numCantidad, nIdConFacCliente FROM ConFacClientes WHERE nIdConFacCliente= " & gridDetallesView.GetRowCellValue(nRow, "nIdConFacCliente") & " AND strNumFactura ='" & Replace(CStr(txtNumeroDoc), "'", "''") & "'"
+                strSQL = "SELECT numCantidad, nIdConFacCliente FROM ConFacClientes WHERE nIdConFacCliente= " & gridDetallesView.GetRowCellValue(nRow, "nIdConFacCliente") & " AND strNumFactura ='" & Replace(txtNumeroDoc, "'", "''") & "'"
                 tblLineasBus = objFunciones.LlenarDataTable(strSQL, False)
 
                 For Each RowBusca In tblLineasBus.Rows
