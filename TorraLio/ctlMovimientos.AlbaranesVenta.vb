@@ -9,7 +9,7 @@ Partial Public Class ctlMovimientos
     ''' </summary>
     Public Sub AlbaranV()
         Dim ds As DataSet = New DataSet(), dt1 As DataTable
-        Dim nRespuesta As Funciones.DiseñoGrid
+        Dim oDiseñoGrid As Funciones.DiseñoGrid
         Dim VistaSQL1 As String = ""
         Dim sOrderBy As String = ""
         Dim sWhere As String = ""
@@ -17,8 +17,8 @@ Partial Public Class ctlMovimientos
         GridControl.DataSource = Nothing
         ssTipoComprasVentas = "Ventas"
         sTipoDoc = "Albaranes"
-        nRespuesta = MovimientosGrid("Albarán", "strNumAlbaran", "numCdCliente", "strNomCliente", "numPrecio")
-        objDesignerGridBand.CrearColumnasBandedGridView(GridControl, BandedGridView1, "Articulos", nRespuesta.sDatosGridView, "ALBARANES CLIENTES", "ConAlbClientes")
+        oDiseñoGrid = MovimientosGrid("Albarán", "strNumAlbaran", "numCdCliente", "strNomCliente", "numPrecio")
+        objDesignerGridBand.CrearColumnasBandedGridView(GridControl, BandedGridView1, "Articulos", oDiseñoGrid.sDatosGridView, "ALBARANES CLIENTES", "ConAlbClientes")
         VistaSQL1 = "SELECT AlbClientes.strObserva,  AlbClientes.strNomCliente, ConAlbClientes.strNumAlbaran, ConAlbClientes.strReferencia, ConAlbClientes.strDescripcion, ConAlbClientes.numCdAlmacen, ConAlbClientes.numDto, 
                 ConAlbClientes.numCantidad, ConAlbClientes.numServidas, ConAlbClientes.numImporte, ConAlbClientes.numPrecio, ConAlbClientes.nIdConAlbCliente, AlbClientes.fecFecha, 
                 AlbClientes.numCdCliente, ConAlbClientes.numDiasAlq, ConAlbClientes.numCoeficiente, ConAlbClientes.fecFechaInicio, ConAlbClientes.fecFechaFin, ConAlbClientes.strGrupoRef, 
@@ -48,8 +48,8 @@ Partial Public Class ctlMovimientos
             ' This call must run before any IniCtlDoc table or field names are read below.
             CargarConfiVinculosClientes()
             VistaSQL1 = "SELECT " & IniCtlDoc.sTablaPed & "." & IniCtlDoc.sNombreCampoCliPro & ", " & IniCtlDoc.sTablaConPed & ".strNumPedido, " & IniCtlDoc.sTablaConPed & ".strReferencia, " & IniCtlDoc.sTablaConPed & ".strDescripcion, " & IniCtlDoc.sTablaConPed & ".numCdAlmacen, " & IniCtlDoc.sTablaConPed & ".numDto, " & IniCtlDoc.sTablaConPed & ".numCantidad, " & IniCtlDoc.sTablaConPed & ".numServidas, " & IniCtlDoc.sTablaConPed & ".numImporte, " & IniCtlDoc.sTablaConPed & "." & IniCtlDoc.sNombrePrecio & ", " & IniCtlDoc.sTablaConPed & "." & IniCtlDoc.sIdLineaPed & ", " & IniCtlDoc.sTablaPed & ".fecFecha, " & IniCtlDoc.sTablaPed & "." & IniCtlDoc.sNombreCampoCdCliPro & ", " & IniCtlDoc.sTablaConPed & ".numDiasAlq," & IniCtlDoc.sTablaConPed & ".numCoeficiente, " & IniCtlDoc.sTablaConPed & ".fecFechaInicio, " & IniCtlDoc.sTablaConPed & ".fecFechaFin,   " & IniCtlDoc.sTablaConPed & ".strGrupoRef, " & IniCtlDoc.sTablaConPed & ".strSubGrupoRef," & IniCtlDoc.sTablaConPed & "." & IniCtlDoc.sIdLineaPre & " FROM " & IniCtlDoc.sTablaConPed & " INNER JOIN " & IniCtlDoc.sTablaPed & " ON " & IniCtlDoc.sTablaConPed & ".strNumPedido = " & IniCtlDoc.sTablaPed & ".strNumPedido "
-            nRespuesta = MovimientosGrid("Pedidos", "strNumPedido", IniCtlDoc.sNombreCampoCdCliPro, IniCtlDoc.sNombreCampoCliPro, IniCtlDoc.sNombrePrecio)
-            dt2 = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView2, "Referencias", nRespuesta.sDatosGridView, "Pedidos Vinculados", IniCtlDoc.sTablaConPed & "", VistaSQL1, False, False, False, False, False, Nothing)
+            oDiseñoGrid = MovimientosGrid("Pedidos", "strNumPedido", IniCtlDoc.sNombreCampoCdCliPro, IniCtlDoc.sNombreCampoCliPro, IniCtlDoc.sNombrePrecio)
+            dt2 = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView2, "Referencias", oDiseñoGrid.sDatosGridView, "Pedidos Vinculados", IniCtlDoc.sTablaConPed & "", VistaSQL1, False, False, False, False, False, Nothing)
             ds.Tables.Add(dt2)
             VistaSQL1 = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
             objDesignerGridBand.LlenarSlueEnGrid(VistaSQL1, BandedGridView2, "numCdAlmacen", "Código", 80, "strNomAlmacen", "Almacén", 150, "numCdAlmacen", False, False, False, "", "", 0, False, Nothing)
@@ -60,9 +60,9 @@ Partial Public Class ctlMovimientos
             ds.Relations.Add("Level2", ds.Tables(dt1.TableName).Columns(IniCtlDoc.sIdLineaPed), ds.Tables(dt2.TableName).Columns(IniCtlDoc.sIdLineaPed), False)
 
             VistaSQL1 = "SELECT " & IniCtlDoc.sTablaPre & "." & IniCtlDoc.sNombreCampoCliPro & ", " & IniCtlDoc.sTablaConPre & ".strNumPresupuesto, " & IniCtlDoc.sTablaConPre & ".strReferencia, " & IniCtlDoc.sTablaConPre & ".strDescripcion, " & IniCtlDoc.sTablaConPre & ".numCdAlmacen, " & IniCtlDoc.sTablaConPre & ".numDto, " & IniCtlDoc.sTablaConPre & ".numCantidad, " & IniCtlDoc.sTablaConPre & ".numServidas, " & IniCtlDoc.sTablaConPre & ".numImporte, " & IniCtlDoc.sTablaConPre & "." & IniCtlDoc.sNombrePrecio & ", " & IniCtlDoc.sTablaConPre & "." & IniCtlDoc.sIdLineaPre & ", " & IniCtlDoc.sTablaPre & ".fecFecha, " & IniCtlDoc.sTablaPre & "." & IniCtlDoc.sNombreCampoCdCliPro & ", " & IniCtlDoc.sTablaConPre & ".numDiasAlq," & IniCtlDoc.sTablaConPre & ".numCoeficiente, " & IniCtlDoc.sTablaConPre & ".fecFechaInicio, " & IniCtlDoc.sTablaConPre & ".fecFechaFin,   " & IniCtlDoc.sTablaConPre & ".strGrupoRef, " & IniCtlDoc.sTablaConPre & ".strSubGrupoRef FROM " & IniCtlDoc.sTablaConPre & " INNER JOIN " & IniCtlDoc.sTablaPre & " ON " & IniCtlDoc.sTablaConPre & ".strNumPresupuesto = " & IniCtlDoc.sTablaPre & ".strNumPresupuesto "
-            nRespuesta = MovimientosGrid("Presupuestos", "strNumPresupuesto", IniCtlDoc.sNombreCampoCdCliPro, IniCtlDoc.sNombreCampoCliPro, IniCtlDoc.sNombrePrecio)
+            oDiseñoGrid = MovimientosGrid("Presupuestos", "strNumPresupuesto", IniCtlDoc.sNombreCampoCdCliPro, IniCtlDoc.sNombreCampoCliPro, IniCtlDoc.sNombrePrecio)
             Dim dt3 As DataTable
-            dt3 = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView3, "Referencias", nRespuesta.sDatosGridView, "Presupuestos Vinculados", IniCtlDoc.sTablaConPre, VistaSQL1, False, False, False, False, False, Nothing)
+            dt3 = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView3, "Referencias", oDiseñoGrid.sDatosGridView, "Presupuestos Vinculados", IniCtlDoc.sTablaConPre, VistaSQL1, False, False, False, False, False, Nothing)
             ds.Tables.Add(dt3)
             ' Quotes nest under order lines, not under delivery-note lines, so dt2 must be added
             ' first. The order query selects the IniCtlDoc.sIdLineaPre column as its last field
@@ -73,8 +73,8 @@ Partial Public Class ctlMovimientos
 
             Dim dt4 As DataTable
             VistaSQL1 = "SELECT " & IniCtlDoc.sTablaFac & "." & IniCtlDoc.sNombreCampoCliPro & ", " & IniCtlDoc.sTablaConFac & ".strNumFactura, " & IniCtlDoc.sTablaConFac & ".strReferencia, " & IniCtlDoc.sTablaConFac & ".strDescripcion, " & IniCtlDoc.sTablaConFac & ".numCdAlmacen, " & IniCtlDoc.sTablaConFac & ".numDto, " & IniCtlDoc.sTablaConFac & ".numCantidad, " & IniCtlDoc.sTablaConFac & ".numServidas, " & IniCtlDoc.sTablaConFac & ".numImporte, " & IniCtlDoc.sTablaConFac & "." & IniCtlDoc.sNombrePrecio & ", " & IniCtlDoc.sTablaConFac & "." & IniCtlDoc.sIdLineaFac & ", " & IniCtlDoc.sTablaFac & ".fecFecha, " & IniCtlDoc.sTablaFac & "." & IniCtlDoc.sNombreCampoCdCliPro & ", " & IniCtlDoc.sTablaConFac & ".numDiasAlq," & IniCtlDoc.sTablaConFac & ".numCoeficiente, " & IniCtlDoc.sTablaConFac & ".fecFechaInicio, " & IniCtlDoc.sTablaConFac & ".fecFechaFin,   " & IniCtlDoc.sTablaConFac & ".strGrupoRef, " & IniCtlDoc.sTablaConFac & ".strSubGrupoRef," & IniCtlDoc.sTablaConFac & "." & IniCtlDoc.sIdLineaAlb & "  FROM " & IniCtlDoc.sTablaConFac & " INNER JOIN " & IniCtlDoc.sTablaFac & " ON " & IniCtlDoc.sTablaConFac & ".strNumFactura = " & IniCtlDoc.sTablaFac & ".strNumFactura "
-            nRespuesta = MovimientosGrid("Facturas", "strNumFactura", IniCtlDoc.sNombreCampoCdCliPro, IniCtlDoc.sNombreCampoCliPro, IniCtlDoc.sNombrePrecio)
-            dt4 = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView9, "Referencias", nRespuesta.sDatosGridView, "Facturas Vinculadas", IniCtlDoc.sTablaConFac, VistaSQL1, False, False, False, False, False, Nothing)
+            oDiseñoGrid = MovimientosGrid("Facturas", "strNumFactura", IniCtlDoc.sNombreCampoCdCliPro, IniCtlDoc.sNombreCampoCliPro, IniCtlDoc.sNombrePrecio)
+            dt4 = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView9, "Referencias", oDiseñoGrid.sDatosGridView, "Facturas Vinculadas", IniCtlDoc.sTablaConFac, VistaSQL1, False, False, False, False, False, Nothing)
             ds.Tables.Add(dt4)
             ' Invoices hang directly off the delivery-note lines through the IniCtlDoc.sIdLineaAlb
             ' column. The invoice query selects that column as its last field, and dt1 must also

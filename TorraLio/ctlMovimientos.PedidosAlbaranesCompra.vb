@@ -19,7 +19,7 @@ Partial Public Class ctlMovimientos
         Dim dts As New DataSet
         Dim DG As New Funciones.DiseñoGrid
         DG = New Funciones.DiseñoGrid
-        Dim WWHEREANADIDO As String = ""
+        Dim sWherePendientes As String = ""
         Dim cOrderBy As String = ""
         Dim sSql As String = ""
         GridControl.DataSource = Nothing
@@ -49,9 +49,9 @@ Partial Public Class ctlMovimientos
                 ' A line counts as pending while ordered and served quantities differ. For
                 ' example, 10 ordered and 4 served is shown, 10 and 10 is hidden. A NULL in either
                 ' column makes <> unknown in SQL, so that line is left out.
-                WWHEREANADIDO = " WHERE ConPedProveedores.numCantidad<>ConPedProveedores.numServidas "
+                sWherePendientes = " WHERE ConPedProveedores.numCantidad<>ConPedProveedores.numServidas "
             Else
-                WWHEREANADIDO = " AND ConPedProveedores.numCantidad<>ConPedProveedores.numServidas "
+                sWherePendientes = " AND ConPedProveedores.numCantidad<>ConPedProveedores.numServidas "
             End If
         End If
 
@@ -59,7 +59,7 @@ Partial Public Class ctlMovimientos
 
         ' The order is fixed: select, caller filter, pending test, ORDER BY. Anything added after
         ' cOrderBy breaks the statement.
-        sSql = sSql & sFiltro & WWHEREANADIDO & cOrderBy
+        sSql = sSql & sFiltro & sWherePendientes & cOrderBy
         GridControl.DataSource = modInicio.objDesignerGridBand.LlenarTablaGrid("ConPedProveedores", sSql)
         ' LlenarTablaGrid must return a DataTable, or CType throws. DataSet.Tables.Add throws if
         ' the table already belongs to another DataSet.
@@ -166,7 +166,7 @@ Partial Public Class ctlMovimientos
         Dim dts As New DataSet
         Dim DG As New Funciones.DiseñoGrid
         DG = New Funciones.DiseñoGrid
-        Dim WWHEREANADIDO As String = ""
+        Dim sWherePendientes As String = ""
         Dim cOrderBy As String = ""
         Dim sSql As String = ""
 
@@ -193,16 +193,16 @@ Partial Public Class ctlMovimientos
         ' own WHERE.
         If cmdSoloPend.Caption = "Mostrar Todos" Then
             If sFiltro = "" Then
-                WWHEREANADIDO = " WHERE ConAlbProveedores.numCantidad<>ConAlbProveedores.numServidas "
+                sWherePendientes = " WHERE ConAlbProveedores.numCantidad<>ConAlbProveedores.numServidas "
             Else
-                WWHEREANADIDO = " AND ConAlbProveedores.numCantidad<>ConAlbProveedores.numServidas "
+                sWherePendientes = " AND ConAlbProveedores.numCantidad<>ConAlbProveedores.numServidas "
             End If
         End If
 
         cOrderBy = " ORDER BY ConAlbProveedores.strReferencia"
 
         ' The order is fixed: select, caller filter, pending test, ORDER BY.
-        sSql = sSql & sFiltro & WWHEREANADIDO & cOrderBy
+        sSql = sSql & sFiltro & sWherePendientes & cOrderBy
         GridControl.DataSource = modInicio.objDesignerGridBand.LlenarTablaGrid("ConAlbProveedores", sSql)
         Dim dtMovimientos As DataTable = CType(GridControl.DataSource, DataTable)
         dts.Tables.Add(dtMovimientos)
