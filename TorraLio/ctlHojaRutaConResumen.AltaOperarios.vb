@@ -79,14 +79,14 @@ Partial Class ctlHojaRutaConResumen
         Dim lId As Long
 
         If chkDiaTrabajo.Checked = False Then
-            Dim iContDiasCheked As Boolean = False
+            Dim bDiaMarcado As Boolean = False
             For i As Integer = 0 To lstDiaEvento.ItemCount - 1
                 If lstDiaEvento.Items.Item(i).CheckState = CheckState.Checked Then
-                    iContDiasCheked = True
+                    bDiaMarcado = True
                     Exit For
                 End If
             Next
-            If iContDiasCheked = False Then
+            If bDiaMarcado = False Then
                 objMsgBoxVoz.Show("Seleccione un Día", False, False, False, "", "")
                 lstDiaEvento.Focus()
                 Exit Sub
@@ -121,8 +121,8 @@ Partial Class ctlHojaRutaConResumen
             If dt1.Rows.Count > 0 Then
                 Dim dtrOperario = dt1.Rows(0)
                 Dim sEvento As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", dtrOperario("numIdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
-                Dim rdo As MsgBoxResult = objMsgBoxVoz.Show(slueOperarios.Text & vbCrLf & vbCrLf & " Trabaja ese día en el Evento: " & vbCrLf & vbCrLf & sEvento & vbCrLf & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
-                If rdo = MsgBoxResult.No Then
+                Dim nRespuesta As MsgBoxResult = objMsgBoxVoz.Show(slueOperarios.Text & vbCrLf & vbCrLf & " Trabaja ese día en el Evento: " & vbCrLf & vbCrLf & sEvento & vbCrLf & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
+                If nRespuesta = MsgBoxResult.No Then
                     Exit Sub
                 End If
             End If
@@ -133,9 +133,9 @@ Partial Class ctlHojaRutaConResumen
             If dt1.Rows.Count > 0 Then
                 Dim dtrocupado = dt1.Rows(0)
                 If dtrocupado("numCdAsistencia") <> 0 Then
-                    Dim sEvento As String = objFunciones.Vinculo("Asistencias", "sNombre", "nCd", dtrocupado("numCdAsistencia"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
-                    Dim rdo As MsgBoxResult = objMsgBoxVoz.Show(slueOperarios.Text & " está Ocupado este Día por:" & vbCrLf & vbCrLf & sEvento & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
-                    If rdo = MsgBoxResult.No Then
+                    Dim sAsistencia As String = objFunciones.Vinculo("Asistencias", "sNombre", "nCd", dtrocupado("numCdAsistencia"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+                    Dim nRespuesta As MsgBoxResult = objMsgBoxVoz.Show(slueOperarios.Text & " está Ocupado este Día por:" & vbCrLf & vbCrLf & sAsistencia & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
+                    If nRespuesta = MsgBoxResult.No Then
                         Exit Sub
                     End If
                 End If
