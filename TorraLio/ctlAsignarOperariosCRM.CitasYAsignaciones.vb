@@ -135,11 +135,11 @@ Partial Public Class ctlAsignarOperariosCRM
     End Sub
 
     Private Sub grdTipoProfesionView_Click(sender As Object, e As EventArgs) Handles grdTipoProfesionView.Click
-        Dim ohr As String
+        Dim sNumHojaRuta As String
         Dim bAsociado As Boolean = True
-        ohr = objFunciones.Vinculo("CRM_HojasRuta", "strNumHojaRuta", "nIdEvento", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Texto, " AND fecDiaEvento='" & fFechaDia & "'", False, Nothing)
+        sNumHojaRuta = objFunciones.Vinculo("CRM_HojasRuta", "strNumHojaRuta", "nIdEvento", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Texto, " AND fecDiaEvento='" & fFechaDia & "'", False, Nothing)
 
-        Dim ohrDiaTrabajo As Boolean = objFunciones.Vinculo("CRM_HojasRuta", "bDiaTrabajo", "nIdEvento", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Booleano, " AND fecDiaEvento='" & fFechaDia & "'", False, Nothing)
+        Dim bDiaTrabajo As Boolean = objFunciones.Vinculo("CRM_HojasRuta", "bDiaTrabajo", "nIdEvento", nIdEvento, NumTipoDato.Numerico, NumTipoDato.Booleano, " AND fecDiaEvento='" & fFechaDia & "'", False, Nothing)
 
 
         Dim nId As Long = objFunciones.ContadorPorMaximo("CRM_HojasRuta_Operarios", "numId")
@@ -147,7 +147,7 @@ Partial Public Class ctlAsignarOperariosCRM
         Dim sValores As String = nId
 
         sCampos += ", strNumHojaRuta"
-        sValores += ",'" & Replace(ohr, "'", "''") & "'"
+        sValores += ",'" & Replace(sNumHojaRuta, "'", "''") & "'"
 
         sCampos += ",numCdCalidad"
         sValores &= "," & grdTipoProfesionView.GetFocusedRowCellValue("numCdTecnico")
@@ -164,7 +164,7 @@ Partial Public Class ctlAsignarOperariosCRM
         sCampos += ",numIdProyecto"
         sValores += "," & nIdProyecto
 
-        If ohrDiaTrabajo = True Then
+        If bDiaTrabajo = True Then
             sCampos += ",bDiaTrabajo"
             sValores += ",1"
         End If
@@ -199,7 +199,7 @@ Partial Public Class ctlAsignarOperariosCRM
         Dim pt As Point = gridOperariosHR.PointToClient(New Point(e.Location.X, e.Location.Y))
         hi = gridOperariosHRView.CalcHitInfo(pt)
 
-        Dim Dato As Long = objFunciones.QuitarNuloN(gridOperariosHRView.GetRowCellValue(hi.RowHandle, "numID"))
+        Dim nIdHrOperario As Long = objFunciones.QuitarNuloN(gridOperariosHRView.GetRowCellValue(hi.RowHandle, "numID"))
 
         If Not hi.InDataRow OrElse gridOperariosHRView.GetRowCellValue(hi.RowHandle, "numCdOperario") <> 0 Then
             Exit Sub
@@ -214,8 +214,8 @@ Partial Public Class ctlAsignarOperariosCRM
         Dim dr As DataRow
         If dt.Rows.Count > 0 Then
             dr = dt.Rows(0)
-            Dim ohr As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", dr("numIdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
-            Dim msg As MsgBoxResult = objMsgBoxVoz.Show(sNomOperario & vbCrLf & vbCrLf & " Trabaja ese día en el Evento: " & vbCrLf & vbCrLf & ohr & vbCrLf & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
+            Dim sEvento As String = objFunciones.Vinculo("CRM_Eventos", "strNombreCliente", "numID", dr("numIdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
+            Dim msg As MsgBoxResult = objMsgBoxVoz.Show(sNomOperario & vbCrLf & vbCrLf & " Trabaja ese día en el Evento: " & vbCrLf & vbCrLf & sEvento & vbCrLf & vbCrLf & vbCrLf & "¿Desea Continuar?", False, True, False, "", "")
             If msg = vbNo Then
                 Exit Sub
             End If
@@ -270,7 +270,7 @@ Partial Public Class ctlAsignarOperariosCRM
         Sql = "INSERT INTO CRM_GastosEvento (" & sCampos & ") VALUES (" & sValores & ")"
         objFunciones.ExecuteSql(Sql, False, Nothing)
 
-        Sql = "UPDATE CRM_HojasRuta_Operarios SET numCdOperario=" & nCdOper & ", strNomOperario ='" & Replace(sNomOperario, "'", "''") & "' WHERE numId=" & Dato
+        Sql = "UPDATE CRM_HojasRuta_Operarios SET numCdOperario=" & nCdOper & ", strNomOperario ='" & Replace(sNomOperario, "'", "''") & "' WHERE numId=" & nIdHrOperario
         objFunciones.ExecuteSql(Sql, False, Nothing)
 
         Dim nId As Integer = objFunciones.Contador("CalendarioGeneral", "A")
@@ -312,9 +312,9 @@ Partial Public Class ctlAsignarOperariosCRM
         Sql = "INSERT INTO CalendarioGeneral (" & sCampos & ") VALUES (" & sValores & ")"
         objFunciones.ExecuteSql(Sql, False, Nothing)
 
-        Dim stri As String = "Se Asigno el Técnico: " & sTecnico & vbCrLf & " a " & sNomOperario
+        Dim sIncidencia As String = "Se Asigno el Técnico: " & sTecnico & vbCrLf & " a " & sNomOperario
 
-        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "HOJASRUTACRM", gridOperariosHRView.GetRowCellValue(hi.RowHandle, "strNumHojaRuta"), stri)
+        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "HOJASRUTACRM", gridOperariosHRView.GetRowCellValue(hi.RowHandle, "strNumHojaRuta"), sIncidencia)
 
         gridOperariosHRView.SetRowCellValue(hi.RowHandle, "numCdOperario", nCdOper)
 

@@ -448,14 +448,14 @@ Partial Public Class ctlAsignarOperariosCRM
     ''' </summary>
     Private Sub OnEvento(sender As Object, e As TileViewHtmlElementMouseEventArgs)
         Dim frmSubEventos As frmAltaEventoCRM
-        Dim dr As cEventos = TryCast(e.Row, cEventos)
+        Dim objEvento As cEventos = TryCast(e.Row, cEventos)
 
 
         ' Tiles without an event id do nothing.
-        If objFunciones.QuitarNuloN(dr.numID) = 0 Then Exit Sub
+        If objFunciones.QuitarNuloN(objEvento.numID) = 0 Then Exit Sub
         frmSubEventos = New frmAltaEventoCRM
 
-        frmSubEventos.nIdEvento = dr.numID
+        frmSubEventos.nIdEvento = objEvento.numID
 
         frmSubEventos.ShowDialog()
 
