@@ -50,7 +50,7 @@ Public Class ctlBuscarArticulos
                 Throw New ArgumentNullException("Sender o evento es Nothing.")
             End If
             Dim strConsulta As String = ""
-            Dim Respuesta As Object = Nothing
+            Dim vValorGuardado As Object = Nothing
             If bCanceloCambio = True Then
                 bCanceloCambio = False
                 Exit Sub
@@ -58,13 +58,13 @@ Public Class ctlBuscarArticulos
 
             Select Case e.Column.UnboundType
                 Case DevExpress.Data.UnboundColumnType.String
-                    Respuesta = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Texto)
+                    vValorGuardado = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Texto)
                 Case DevExpress.Data.UnboundColumnType.Bound, DevExpress.Data.UnboundColumnType.Integer, DevExpress.Data.UnboundColumnType.Decimal
                     If e.Column.FieldName <> "imgFotoMini" Then
-                        Respuesta = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Numerico)
+                        vValorGuardado = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Numerico)
                     End If
                 Case DevExpress.Data.UnboundColumnType.DateTime
-                    Respuesta = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Fecha)
+                    vValorGuardado = objFunciones.Vinculo("Articulos", e.Column.FieldName, "strReferencia", grdBuscarView.GetRowCellValue(e.RowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Fecha)
             End Select
 
             Dim sMotivo As String = "Cambio de " & e.Column.Caption & " " & sAntiguoValor & " por " & grdBuscarView.GetFocusedDisplayText
@@ -130,7 +130,7 @@ Public Class ctlBuscarArticulos
             Else
                 If Not objFunciones.ExecuteSql(strConsulta) Then
                     bCanceloCambio = True
-                    grdBuscarView.SetRowCellValue(e.RowHandle, e.Column, If(Respuesta, DBNull.Value))
+                    grdBuscarView.SetRowCellValue(e.RowHandle, e.Column, If(vValorGuardado, DBNull.Value))
                     bCanceloCambio = False
                     Exit Sub
                 End If
@@ -251,7 +251,7 @@ Public Class ctlBuscarArticulos
     End Sub
     Public Sub CargarFicheroArticulos(Optional sFiltro As String = "")
         Dim strConsulta As String
-        Dim sDatos As DiseñoGrid = Nothing
+        Dim oDiseñoGrid As DiseñoGrid = Nothing
 
         Dim strFiltro As String
         If chkInactivos.Checked = True Then
@@ -294,7 +294,7 @@ Public Class ctlBuscarArticulos
         If sDescrt2 = "" Then sDescrt2 = "Tarifa 2"
         If sDescrt3 = "" Then sDescrt3 = "Tarifa 3"
         If sDescrt4 = "" Then sDescrt4 = "Tarifa 4"
-        sDatos.sDatosGridView =
+        oDiseñoGrid.sDatosGridView =
             {{"Referencia", "strReferencia", "100", "Texto"},
              {"Imagen", "imgFotoMini", "100", "Imagen"},
              {"Descripción", "strDescripcion", "400", "Texto"},
@@ -316,7 +316,7 @@ Public Class ctlBuscarArticulos
         {"Confirm. Cant.", "bolConfirCantLaser", "120", "CheckBox"},
         {"Inactivo", "bolInactivo", "120", "CheckBox"}}
 
-        grdBuscar.DataSource = objDesignerGridBand.CrearColumnasGrid(Me.grdBuscar, grdBuscarView, "Articulos", sDatos.sDatosGridView, "LISTADO DE ARTICULOS", "Articulos", strConsulta, False, bGridSoloconsulta)
+        grdBuscar.DataSource = objDesignerGridBand.CrearColumnasGrid(Me.grdBuscar, grdBuscarView, "Articulos", oDiseñoGrid.sDatosGridView, "LISTADO DE ARTICULOS", "Articulos", strConsulta, False, bGridSoloconsulta)
 
         strConsulta = "SELECT strCdFamilia, strDescripcion FROM Familias ORDER BY strCdFamilia "
         objDesignerGridBand.LlenarSlueEnGrid(strConsulta, grdBuscarView, "strCdFamilia", "Código", 80, "strDescripcion", "Familia", 150, "strCodFamilia")
