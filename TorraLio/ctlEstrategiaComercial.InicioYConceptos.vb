@@ -67,7 +67,7 @@ Partial Public Class ctlEstrategiaComercial
 
         Dim strSql As String
         Dim Sql, Values As String
-        Dim lista As Long
+        Dim nIdEstrategia As Long
 
         'Comprobar si me dejo datos sin rellenar
         If slueGrupos.Text = "" Then
@@ -89,8 +89,8 @@ Partial Public Class ctlEstrategiaComercial
         End If
 
         Sql = "numID"
-        lista = CLng(objFunciones.Contador("EstrategiaComercial", "A"))
-        Values = lista
+        nIdEstrategia = CLng(objFunciones.Contador("EstrategiaComercial", "A"))
+        Values = nIdEstrategia
 
         Sql = Sql & ",numAño"
         Values = Values & "," & sAñoElegido

@@ -16,7 +16,7 @@ Partial Public Class ctlEstrategiaComercial
     ''' totals stay at 0.
     ''' </summary>
     Public Sub CargarRejillaEstrategia()
-        Dim u As Funciones.DiseñoGrid, sSQL As String, Ds As DataTable, RegEst As DataRow
+        Dim oDiseñoGrid As Funciones.DiseñoGrid, sSQL As String, Ds As DataTable, RegEst As DataRow
         Dim sDatosGrid(,) As String
         Dim dtsGrids As New DataSet
 
@@ -44,8 +44,8 @@ Partial Public Class ctlEstrategiaComercial
                       {"TOTAL MB", "numTotalBene", "100", "Importe"},
                       {"FACTURACIÓN", "numTotalVenta", "120", "Importe"}}
 
-        u.sDatosGridView = sDatosGrid
-        grdEstrategia.DataSource = objDesignerGridBand.CrearColumnasGrid(grdEstrategia, grdEstrategiaView, "Estrategia Comercial", u.sDatosGridView, "Estrategia Comercial", "EstrategiaComercial", sSQL, False, bPrimeraVez)
+        oDiseñoGrid.sDatosGridView = sDatosGrid
+        grdEstrategia.DataSource = objDesignerGridBand.CrearColumnasGrid(grdEstrategia, grdEstrategiaView, "Estrategia Comercial", oDiseñoGrid.sDatosGridView, "Estrategia Comercial", "EstrategiaComercial", sSQL, False, bPrimeraVez)
 
         ' When the year has no rows, nothing below runs. The footer, grouping, totals and team
         ' label are left as they were, and bPrimeraVez is not set.
