@@ -16,20 +16,20 @@ Public Class ctlNominaServAlqCRM
     Private hsPagados As New HashSet(Of String)
 
     Public Sub CrearColumnas()
-        Dim z As Funciones.DiseñoGrid
-        ReDim z.sDatosGridView(33, 3)
-        z.sDatosGridView(0, 0) = "Código" : z.sDatosGridView(0, 1) = "numCdOperario" : z.sDatosGridView(0, 2) = "75" : z.sDatosGridView(0, 3) = "Entero"
-        z.sDatosGridView(1, 0) = "Operario" : z.sDatosGridView(1, 1) = "sNombre" : z.sDatosGridView(1, 2) = "160" : z.sDatosGridView(1, 3) = "Texto"
+        Dim oDiseñoGrid As Funciones.DiseñoGrid
+        ReDim oDiseñoGrid.sDatosGridView(33, 3)
+        oDiseñoGrid.sDatosGridView(0, 0) = "Código" : oDiseñoGrid.sDatosGridView(0, 1) = "numCdOperario" : oDiseñoGrid.sDatosGridView(0, 2) = "75" : oDiseñoGrid.sDatosGridView(0, 3) = "Entero"
+        oDiseñoGrid.sDatosGridView(1, 0) = "Operario" : oDiseñoGrid.sDatosGridView(1, 1) = "sNombre" : oDiseñoGrid.sDatosGridView(1, 2) = "160" : oDiseñoGrid.sDatosGridView(1, 3) = "Texto"
         For i As Integer = 1 To 31
-            z.sDatosGridView(i + 1, 0) = CStr(i) : z.sDatosGridView(i + 1, 1) = "numDia" & i : z.sDatosGridView(i + 1, 2) = "55" : z.sDatosGridView(i + 1, 3) = "Importe"
+            oDiseñoGrid.sDatosGridView(i + 1, 0) = CStr(i) : oDiseñoGrid.sDatosGridView(i + 1, 1) = "numDia" & i : oDiseñoGrid.sDatosGridView(i + 1, 2) = "55" : oDiseñoGrid.sDatosGridView(i + 1, 3) = "Importe"
         Next
-        z.sDatosGridView(33, 0) = "Total" : z.sDatosGridView(33, 1) = "numTotal" : z.sDatosGridView(33, 2) = "90" : z.sDatosGridView(33, 3) = "Importe"
-        dtNomina = objDesignerGridBand.CrearColumnasGridView(grdNomina, grdNominaView, z.sDatosGridView, "DIETAS DE OPERARIOS", "Nomina", False, True)
+        oDiseñoGrid.sDatosGridView(33, 0) = "Total" : oDiseñoGrid.sDatosGridView(33, 1) = "numTotal" : oDiseñoGrid.sDatosGridView(33, 2) = "90" : oDiseñoGrid.sDatosGridView(33, 3) = "Importe"
+        dtNomina = objDesignerGridBand.CrearColumnasGridView(grdNomina, grdNominaView, oDiseñoGrid.sDatosGridView, "DIETAS DE OPERARIOS", "Nomina", False, True)
 
-        z.sDatosGridView = New String(,) {{"Id", "numID", "50", "Entero"}, {"Evento", "numIdEvento", "70", "Entero"}, {"Cliente", "strNombreCliente", "250", "Texto"},
+        oDiseñoGrid.sDatosGridView = New String(,) {{"Id", "numID", "50", "Entero"}, {"Evento", "numIdEvento", "70", "Entero"}, {"Cliente", "strNombreCliente", "250", "Texto"},
             {"Día", "fDiaEvento", "95", "Fecha"}, {"Concepto", "strConcepto", "250", "Texto"}, {"Dietas", "numDietas", "90", "Importe"},
             {"Pagado", "bolPagadoDietas", "70", "CheckBox"}, {"Fecha Pago", "fecFechaPagoDietas", "95", "Fecha"}, {"Operario", "numCdOperario", "70", "Entero"}}
-        dtDetalles = objDesignerGridBand.CrearColumnasGridView(grdNomina, grdHojasView, z.sDatosGridView, "", "Dietas", False, True)
+        dtDetalles = objDesignerGridBand.CrearColumnasGridView(grdNomina, grdHojasView, oDiseñoGrid.sDatosGridView, "", "Dietas", False, True)
         grdHojasView.Columns("numID").Visible = False
         grdHojasView.Columns("numCdOperario").Visible = False
 
