@@ -127,7 +127,7 @@ Public Class ctlCheckList
     ''' row exists.
     ''' </summary>
     Public Sub Colorear()
-        Dim dtCheck As DataRow
+        Dim drCheck As DataRow
         Dim dt1 As DataTable
         Dim sSqlCheck As String
 
@@ -146,8 +146,8 @@ Public Class ctlCheckList
                 sSqlCheck = "SELECT nIdEvento, nIdChecList, bIdChecList FROM CRM_CheckList WHERE nIdEvento =" & nCdEvento & " AND nIdChecList =" & control.tag
                 dt1 = modInicio.objFunciones.LlenarDataTable(sSqlCheck, False, Nothing)
                 If dt1.Rows.Count > 0 Then
-                    For Each dtCheck In dt1.Rows
-                        If dtCheck("bIdChecList") = True Then
+                    For Each drCheck In dt1.Rows
+                        If drCheck("bIdChecList") = True Then
                             tituloCard.Style.SetForeColor(Color.Black)
                             card.Style.SetBackgroundColor(Color.Gold)
                         Else
@@ -169,11 +169,11 @@ Public Class ctlCheckList
     ''' </summary>
     Private Sub OnClick(sender As Object, args As DevExpress.Utils.Html.DxHtmlElementMouseEventArgs)
         '------------Click en Tarjeta--------------
-        Dim dtCheck As DataRow
+        Dim drCheck As DataRow
         Dim dt1 As DataTable
         Dim sSqlCheck As String
         Dim nIdIncid As Long, valor As String, campos As String
-        Dim chequed As Integer
+        Dim nMarcado As Integer
 
         If chkEditar.Checked = False Then
             objMsgBoxVoz.Show("Pulse 'Habilitar Edición' para Realizar Modificaciones", False, False, False, "", "")
@@ -188,22 +188,22 @@ Public Class ctlCheckList
                 Eventos_CheckList ON CRM_CheckList.nIdChecList = Eventos_CheckList.nIdCheckList WHERE CRM_CheckList.nIdEvento =" & nCdEvento & " AND CRM_CheckList.nIdChecList =" & sender.tag
         dt1 = modInicio.objFunciones.LlenarDataTable(sSqlCheck, False, Nothing)
         If dt1.Rows.Count > 0 Then
-            For Each dtCheck In dt1.Rows
-                If dtCheck("bIdChecList") = True Then
-                    modInicio.objFunciones.ExecuteSql("UPDATE CRM_CheckList SET bIdChecList=0 WHERE nIdChecList=" & dtCheck("nIdChecList") & " AND nIdEvento=" & nCdEvento, False, Nothing)
+            For Each drCheck In dt1.Rows
+                If drCheck("bIdChecList") = True Then
+                    modInicio.objFunciones.ExecuteSql("UPDATE CRM_CheckList SET bIdChecList=0 WHERE nIdChecList=" & drCheck("nIdChecList") & " AND nIdEvento=" & nCdEvento, False, Nothing)
                     tituloCard.Style.SetForeColor(Color.Black)
                     card.Style.SetBackgroundColor(Color.WhiteSmoke)
-                    chequed = 0
+                    nMarcado = 0
                 Else
-                    modInicio.objFunciones.ExecuteSql("UPDATE CRM_CheckList SET bIdChecList=1 WHERE nIdChecList=" & dtCheck("nIdChecList") & " AND nIdEvento=" & nCdEvento, False, Nothing)
+                    modInicio.objFunciones.ExecuteSql("UPDATE CRM_CheckList SET bIdChecList=1 WHERE nIdChecList=" & drCheck("nIdChecList") & " AND nIdEvento=" & nCdEvento, False, Nothing)
                     tituloCard.Style.SetForeColor(Color.Black)
                     card.Style.SetBackgroundColor(Color.Gold)
-                    chequed = 1
+                    nMarcado = 1
                 End If
             Next
         Else
             ' No row means the item was never ticked, so the first click always ticks it.
-            chequed = 1
+            nMarcado = 1
             nIdIncid = modInicio.objFunciones.Contador("CRM_CheckList", "A")
             campos = "numID"
             valor = nIdIncid
@@ -236,7 +236,7 @@ Public Class ctlCheckList
         campos += ",nIdCheckList"
         valor += "," & sender.tag
         campos += ",bEstado"
-        If chequed = 0 Then
+        If nMarcado = 0 Then
             valor += ",0"
         Else
             '--Si acaba de chequear--
