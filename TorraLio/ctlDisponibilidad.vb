@@ -50,12 +50,12 @@ Public Class ctlDisponibilidad
                     Me.grdDisponibilidad.Visible = False
                     Exit Function
                 End If
-                Dim i As Date
+                Dim dDia As Date
                 ' The step is one day in ticks. If the end date is earlier than the start, no rows
                 ' are produced.
                 Dim nPasoDia As Long = sFechaInicio.AddDays(1).Ticks - sFechaInicio.Ticks
                 For nTicks As Long = sFechaInicio.Ticks To sFechaFin.Ticks Step nPasoDia
-                    i = New Date(nTicks)
+                    dDia = New Date(nTicks)
                     'Leer PRESUPUESTADAS. PEDIDAS Y ALQUILADAS DE ESTE DIA
                     sSql = "SELECT fecFecha, nIdAlmacen, " &
                        "SUM(numPresupuestadas) AS nPre, " &
@@ -64,7 +64,7 @@ Public Class ctlDisponibilidad
                        "SUM(numPedidasProve) AS nPedProv, " &
                        "SUM(numAlquiladasProve) AS nAlqProv " &
                        "FROM ControlDisponibles " &
-                       "WHERE fecFecha >='" & Format(i, "dd/MM/yyyy") & "' AND fecFecha<='" & Format(i, "dd/MM/yyyy") & "' AND strReferencia='" & sRef.Replace("'", "''") & "' AND nIdAlmacen=" & nNumIdAlma &
+                       "WHERE fecFecha >='" & Format(dDia, "dd/MM/yyyy") & "' AND fecFecha<='" & Format(dDia, "dd/MM/yyyy") & "' AND strReferencia='" & sRef.Replace("'", "''") & "' AND nIdAlmacen=" & nNumIdAlma &
                        " GROUP BY nIdAlmacen, fecFecha ORDER BY fecFecha "
                     dtAuxi = objFunciones.LlenarDataTable(sSql)
                     ' A row here means the item has quoted, ordered or rented movements on this
@@ -136,9 +136,9 @@ Public Class ctlDisponibilidad
                         If Not (bDocumentoProveedor) Then
                             ' With no movements the date comes from the loop itself, and all
                             ' movement columns are zero.
-                            dtDispo.Rows.Add(i, nStock, My.Resources.Resources.Completado, nStock - nNumReparaciones - nAgendaPend - nCanti, 0, 0, 0, 0, 0, nNumReparaciones, nAgendaPend, nNumIdAlma)
+                            dtDispo.Rows.Add(dDia, nStock, My.Resources.Resources.Completado, nStock - nNumReparaciones - nAgendaPend - nCanti, 0, 0, 0, 0, 0, nNumReparaciones, nAgendaPend, nNumIdAlma)
                         Else
-                            dtDispo.Rows.Add(i, nStock, My.Resources.Resources.Completado, nStock - nNumReparaciones - nAgendaPend + nCanti, 0, 0, 0, 0, 0, nNumReparaciones, nAgendaPend, nNumIdAlma)
+                            dtDispo.Rows.Add(dDia, nStock, My.Resources.Resources.Completado, nStock - nNumReparaciones - nAgendaPend + nCanti, 0, 0, 0, 0, 0, nNumReparaciones, nAgendaPend, nNumIdAlma)
                         End If
                     End If
                 Next
