@@ -1062,10 +1062,10 @@ Public Class ctlBusquedasDoc
     ''' </summary>
     Private Sub BandedGridView1_CellValueChanging(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles BandedGridView1.CellValueChanging
 
-        Dim x As Boolean
-        x = BandedGridView1.OptionsView.ShowAutoFilterRow
+        Dim bFilaFiltro As Boolean
+        bFilaFiltro = BandedGridView1.OptionsView.ShowAutoFilterRow
         ' In normal mode, lookup, date and check-box edits are committed at once.
-        If x = False Then
+        If bFilaFiltro = False Then
             Try
                 ' ColumnEdit is Nothing for columns without an in-place editor. The exception this
                 ' raises is swallowed, and the type check below still runs.
