@@ -30,19 +30,19 @@ Partial Public Class ctlEnviarMaterialAlquilado
     End Sub
 
     Private Sub GridAlquiladoView_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles GridAlquiladoView.CellValueChanged
-        Dim nunResto As Integer
+        Dim nAlquiladas As Integer
         If e.Column.FieldName <> "numSalidas" Then Exit Sub
         ' The rented amount for the focused row's numID is both the upper cap and the fallback
         ' value.
-        nunResto = objFunciones.Vinculo("OrdenesCargaEAN", "numSalidas", "numID", GridAlquiladoView.GetFocusedRowCellValue("numID"))
-        If objFunciones.QuitarNuloN(e.Value) > nunResto Then
+        nAlquiladas = objFunciones.Vinculo("OrdenesCargaEAN", "numSalidas", "numID", GridAlquiladoView.GetFocusedRowCellValue("numID"))
+        If objFunciones.QuitarNuloN(e.Value) > nAlquiladas Then
             objMsgBoxVoz.Show("No Puede poner una Cantidad Superior a las Alquiladas.", False)
-            GridAlquiladoView.SetRowCellValue(e.RowHandle, "numSalidas", nunResto)
+            GridAlquiladoView.SetRowCellValue(e.RowHandle, "numSalidas", nAlquiladas)
         End If
         ' Zero or empty resets to the full rented amount. With 5 rented, typing 8 or 0 both give
         ' 5.
         If objFunciones.QuitarNuloN(e.Value) = 0 Then
-            GridAlquiladoView.SetRowCellValue(e.RowHandle, "numSalidas", nunResto)
+            GridAlquiladoView.SetRowCellValue(e.RowHandle, "numSalidas", nAlquiladas)
         End If
     End Sub
 
