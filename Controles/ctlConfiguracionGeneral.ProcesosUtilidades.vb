@@ -9,7 +9,7 @@ Partial Public Class ctlConfiguracionGeneral
     ''' qualifying line goes through CrearDisponibilidad.
     ''' </summary>
     Private Sub cmdInicializarDispo_Click(sender As Object, e As EventArgs) Handles cmdInicializarDispo.Click
-        Dim strSq1 As String
+        Dim sSqlLineas As String
         Dim dtt As DataTable
         Dim dttL As DataTable
         Dim DRw As DataRow
@@ -32,16 +32,16 @@ Partial Public Class ctlConfiguracionGeneral
 
         ' Only order lines with numSalidas > 0 are used. Each one is matched to delivery-note
         ' lines with the same order number, reference and warehouse.
-        strSq1 = "SELECT strNumPedido, numCdAlmacen, strReferencia, numID FROM OrdenesCargaEAN WHERE numSalidas > 0 ORDER BY strNumPedido, numID"
-        dttL = objFunciones.LlenarDataTable(strSq1)
+        sSqlLineas = "SELECT strNumPedido, numCdAlmacen, strReferencia, numID FROM OrdenesCargaEAN WHERE numSalidas > 0 ORDER BY strNumPedido, numID"
+        dttL = objFunciones.LlenarDataTable(sSqlLineas)
         mnRet = 0
         If dttL.Rows.Count > 0 Then
             DRL = dttL.Rows(0)
             For Each DRL In dttL.Rows
                 ' Single quotes in the order number and reference are doubled so they stay inside
                 ' the SQL literal. numCdAlmacen is inserted unquoted, so it must be numeric.
-                strSq1 = "Select strNumAlbaran, strReferencia, nIdConAlbCliente, numCdAlmacen, fecFechaInicio, fecFechaFin, numCantidad FROM ConAlbClientes WHERE        sNumPedido = '" & Replace(DRL!strNumPedido & "", "'", "''") & "' AND strReferencia = '" & Replace(DRL!strReferencia & "", "'", "''") & "' AND numCdAlmacen=" & DRL!numCdAlmacen
-                dtt = objFunciones.LlenarDataTable(strSq1)
+                sSqlLineas = "Select strNumAlbaran, strReferencia, nIdConAlbCliente, numCdAlmacen, fecFechaInicio, fecFechaFin, numCantidad FROM ConAlbClientes WHERE        sNumPedido = '" & Replace(DRL!strNumPedido & "", "'", "''") & "' AND strReferencia = '" & Replace(DRL!strReferencia & "", "'", "''") & "' AND numCdAlmacen=" & DRL!numCdAlmacen
+                dtt = objFunciones.LlenarDataTable(sSqlLineas)
                 If dtt.Rows.Count > 0 Then
                     DRw = dtt.Rows(0)
                     For Each DRw In dtt.Rows
@@ -64,10 +64,10 @@ Partial Public Class ctlConfiguracionGeneral
         ' Only rental orders with nothing served yet and a start date of today or later are taken.
         ' Lines whose reference is "." are excluded. Today's date is formatted as dd/MM/yyyy and
         ' compared as a text literal.
-        strSq1 = "SELECT ConPedClientes.strNumPedido, ConPedClientes.nIdConPedCliente, ConPedClientes.strReferencia, ConPedClientes.strDescripcion, ConPedClientes.numCdAlmacen, ConPedClientes.numCantidad, ConPedClientes.numServidas, ConPedClientes.fecFechaInicio, ConPedClientes.fecFechaFin, PedClientes.bolAlquiler FROM ConPedClientes INNER JOIN PedClientes ON ConPedClientes.strNumPedido = PedClientes.strNumPedido WHERE ConPedClientes.fecFechaInicio >= '" & Format(Now, "dd/MM/yyyy") & "' AND ConPedClientes.numServidas = 0 AND PedClientes.bolAlquiler = 1 AND ConPedClientes.strReferencia <> '.' ORDER BY ConPedClientes.nIdConPedCliente"
+        sSqlLineas = "SELECT ConPedClientes.strNumPedido, ConPedClientes.nIdConPedCliente, ConPedClientes.strReferencia, ConPedClientes.strDescripcion, ConPedClientes.numCdAlmacen, ConPedClientes.numCantidad, ConPedClientes.numServidas, ConPedClientes.fecFechaInicio, ConPedClientes.fecFechaFin, PedClientes.bolAlquiler FROM ConPedClientes INNER JOIN PedClientes ON ConPedClientes.strNumPedido = PedClientes.strNumPedido WHERE ConPedClientes.fecFechaInicio >= '" & Format(Now, "dd/MM/yyyy") & "' AND ConPedClientes.numServidas = 0 AND PedClientes.bolAlquiler = 1 AND ConPedClientes.strReferencia <> '.' ORDER BY ConPedClientes.nIdConPedCliente"
         ' The counter restarts for each pass, so each caption counts only its own rows.
         mnRet = 0
-        dtt = objFunciones.LlenarDataTable(strSq1)
+        dtt = objFunciones.LlenarDataTable(sSqlLineas)
         If dtt.Rows.Count > 0 Then
             DRw = dtt.Rows(0)
             For Each DRw In dtt.Rows
@@ -82,9 +82,9 @@ Partial Public Class ctlConfiguracionGeneral
 
         mnRet = 0
         ' Same rules as the order pass, applied to rental quotes.
-        strSq1 = "SELECT ConPreClientes.strNumPresupuesto, ConPreClientes.nIdConPreCliente, ConPreClientes.strReferencia, ConPreClientes.strDescripcion, ConPreClientes.numCdAlmacen, ConPreClientes.numCantidad, ConPreClientes.numServidas, ConPreClientes.fecFechaInicio, ConPreClientes.fecFechaFin, PreClientes.bolAlquiler
+        sSqlLineas = "SELECT ConPreClientes.strNumPresupuesto, ConPreClientes.nIdConPreCliente, ConPreClientes.strReferencia, ConPreClientes.strDescripcion, ConPreClientes.numCdAlmacen, ConPreClientes.numCantidad, ConPreClientes.numServidas, ConPreClientes.fecFechaInicio, ConPreClientes.fecFechaFin, PreClientes.bolAlquiler
             FROM ConPreClientes INNER JOIN PreClientes ON ConPreClientes.strNumPresupuesto = PreClientes.strNumPresupuesto WHERE ConPreClientes.fecFechaInicio >= '" & Format(Now, "dd/MM/yyyy") & "' AND ConPreClientes.numServidas = 0 AND PreClientes.bolAlquiler = 1 AND ConPreClientes.strReferencia <> '.' ORDER BY ConPreClientes.nIdConPreCliente"
-        dtt = objFunciones.LlenarDataTable(strSq1)
+        dtt = objFunciones.LlenarDataTable(sSqlLineas)
         If dtt.Rows.Count > 0 Then
             DRw = dtt.Rows(0)
             For Each DRw In dtt.Rows
