@@ -338,9 +338,9 @@ Public Class AppointmentGeneral
     End Sub
 
     Private Sub cmdEliminar_Click(sender As Object, e As EventArgs) Handles cmdEliminar.Click
-        Dim utilResult As MsgBoxResult
-        utilResult = objMsgBoxVoz.Show("¿Desea Eliminar esta Cita?", False, True, False, "", "")
-        If utilResult = MsgBoxResult.No Then Exit Sub
+        Dim nRespuesta As MsgBoxResult
+        nRespuesta = objMsgBoxVoz.Show("¿Desea Eliminar esta Cita?", False, True, False, "", "")
+        If nRespuesta = MsgBoxResult.No Then Exit Sub
         Dim sSql As String
 
         sSql = "DELETE FROM CalendarioGeneral WHERE numId=" & CLng(txtId.EditValue)
