@@ -9,20 +9,20 @@ Module CommonBAS
 
     Public Function GenerateID(Optional ByVal sPrefix As String = "DAT", Optional ByVal vDataSeed As String = "4") As String
         Dim cod As String
-        Dim cod3 As Single
-        Dim cod1 As Single
-        cod1 = 0
+        Dim nPosLetra As Single
+        Dim nRonda As Single
+        nRonda = 0
 Repetir:
         Randomize()
-        cod3 = Int(Rnd() * Len(abc) + 1)
+        nPosLetra = Int(Rnd() * Len(abc) + 1)
         ' Positions 1 to Len(abc) cover the whole alphabet, so Mid always returns a character
         ' and every round adds a letter.
-        cod = vDataSeed & Mid(abc, CInt(cod3), 1)
+        cod = vDataSeed & Mid(abc, CInt(nPosLetra), 1)
         vDataSeed = cod & CStr(Int(Rnd() * 23 + 6))
 
-        cod1 = cod1 + 1
+        nRonda = nRonda + 1
         ' Runs five rounds in all.
-        If cod1 <= 4 Then GoTo Repetir
+        If nRonda <= 4 Then GoTo Repetir
         If sPrefix <> Nothing Then
             vDataSeed = Left(UCase(sPrefix), 3) + vDataSeed
         End If
