@@ -529,12 +529,12 @@ Namespace GoogleCalendarExample
         End Sub
 
         Public Sub UpdateAppointment(ByVal apt As Appointment, ByVal nColor As Integer, ByVal sIdEvento As String)
-            Dim strReresh As String = String.Empty
+            Dim strRefreshToken As String = String.Empty
             Dim errorCredential As String
 
             Dim udtUserCredential As UserCredential = credential1
             If udtUserCredential IsNot Nothing AndAlso String.IsNullOrWhiteSpace(errorCredential) Then
-                strReresh = udtUserCredential.Token.RefreshToken
+                strRefreshToken = udtUserCredential.Token.RefreshToken
             End If
             Dim nombre As String = calendarEntry1.Id
             ' The id stored on the appointment takes priority over sIdEvento.
@@ -548,7 +548,7 @@ Namespace GoogleCalendarExample
             Dim error_ As String = ""
             If Not String.IsNullOrEmpty(nombre) Then
 
-                UpdateCalenderEvents(strReresh, "", calendarEntry1.Summary, Date.Now, Date.Now.AddDays(1), nombre, error_, apt, nColor)
+                UpdateCalenderEvents(strRefreshToken, "", calendarEntry1.Summary, Date.Now, Date.Now.AddDays(1), nombre, error_, apt, nColor)
                 If Not String.IsNullOrEmpty(error_) Then
                     Throw New Exception(error_)
                 End If
@@ -558,12 +558,12 @@ Namespace GoogleCalendarExample
         End Sub
 
         Public Sub DeleteAppointment(ByVal apt As Appointment, ByVal sIdEvento As String)
-            Dim strReresh As String = String.Empty
+            Dim strRefreshToken As String = String.Empty
             Dim errorCredential As String
 
             Dim udtUserCredential As UserCredential = credential1
             If udtUserCredential IsNot Nothing AndAlso String.IsNullOrWhiteSpace(errorCredential) Then
-                strReresh = udtUserCredential.Token.RefreshToken
+                strRefreshToken = udtUserCredential.Token.RefreshToken
             End If
 
             Dim nombre As String = calendarEntry1.Id
@@ -577,7 +577,7 @@ Namespace GoogleCalendarExample
             Dim error_ As String
             If Not String.IsNullOrEmpty(nombre) Then
 
-                DeletCalendarEvents(strReresh, "", calendarEntry1.Summary, nombre, error_)
+                DeletCalendarEvents(strRefreshToken, "", calendarEntry1.Summary, nombre, error_)
                 If Not String.IsNullOrEmpty(error_) Then
                     Throw New Exception(error_)
                 End If
