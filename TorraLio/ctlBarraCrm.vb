@@ -114,10 +114,10 @@ Public Class ctlBarraCrm
 
                 Me.PanelCabecera.Controls.Add(hccEtapa)
 
-                Dim elguardarbody = hccEtapa.FindElementById("BarraBajo")
+                Dim elBarraBajo = hccEtapa.FindElementById("BarraBajo")
                 ' Colours are stored as signed ARGB integers. For example, -16776961 (0xFF0000FF)
                 ' is opaque blue.
-                elguardarbody.Style.SetBackgroundColor(Color.FromArgb(CInt(dtRow("nColor1"))))
+                elBarraBajo.Style.SetBackgroundColor(Color.FromArgb(CInt(dtRow("nColor1"))))
 
                 Dim elCantReg = hccEtapa.FindElementById("CantReg")
                 elCantReg.Style.SetForeColor(Color.FromArgb(CInt(dtRow("nColorTexto"))))
@@ -257,8 +257,8 @@ Public Class ctlBarraCrm
                 colEtapas.Add(New Etapa() With {.NombreEtapa = row("sNombreEtapa"), .Foto = img, .CantReg = strCantReg2})
                 htmlControl.DataContext = colEtapas
 
-                Dim elguardarbody = htmlControl.FindElementById("BarraBajo")
-                elguardarbody.Style.SetBackgroundColor(Color.FromArgb(CInt(row("nColor1"))))
+                Dim elBarraBajo = htmlControl.FindElementById("BarraBajo")
+                elBarraBajo.Style.SetBackgroundColor(Color.FromArgb(CInt(row("nColor1"))))
 
                 Dim elCantReg = htmlControl.FindElementById("CantReg")
                 elCantReg.Style.SetForeColor(Color.FromArgb(CInt(row("nColorTexto"))))
