@@ -39,9 +39,6 @@ Namespace GoogleCalendarExample
             MyBase.New()
             Me.CalendarService = calendarService
             Me.CalendarEntry = calendarEntry
-
-            calendarService = calendarService
-            calendarEntry = calendarEntry
         End Sub
 
         Private privateCalendarService As CalendarService
