@@ -65,12 +65,12 @@ Partial Public Class ctlDocumentosII
             sFiltroArchivado = " AND FacClientes.bolArchivado =" & CStr(bArchivado)
         End If
 
-        Dim ss As String = objConfiguracion.struConfiUsuarios.OrdenDocuRejilla
+        Dim sOrdenRejilla As String = objConfiguracion.struConfiUsuarios.OrdenDocuRejilla
 
         ' The document number comes second in each date ordering so that documents sharing a date
         ' keep a fixed order. If the setting matches none of these cases, no ORDER BY is added and
         ' the row order is left to the server.
-        Select Case ss
+        Select Case sOrdenRejilla
             Case "Fecha Documento"
                 sOrderBy = " ORDER BY FacClientes.fecFecha DESC, FacClientes.strNumFactura DESC "
             Case "Fecha Inicio"
@@ -204,9 +204,9 @@ Partial Public Class ctlDocumentosII
             End If
         End If
 
-        Dim ss As String = objConfiguracion.struConfiUsuarios.OrdenDocuRejilla
+        Dim sOrdenRejilla As String = objConfiguracion.struConfiUsuarios.OrdenDocuRejilla
 
-        Select Case ss
+        Select Case sOrdenRejilla
             Case "Fecha Documento"
                 sOrderBy = " ORDER BY PreProveedores.fecFecha DESC, PreProveedores.strNumPresupuesto DESC "
             Case "Fecha Inicio"
@@ -308,9 +308,9 @@ Partial Public Class ctlDocumentosII
             End If
         End If
 
-        Dim ss As String = objConfiguracion.struConfiUsuarios.OrdenDocuRejilla
+        Dim sOrdenRejilla As String = objConfiguracion.struConfiUsuarios.OrdenDocuRejilla
 
-        Select Case ss
+        Select Case sOrdenRejilla
             Case "Fecha Documento"
                 sOrderBy = " ORDER BY PedProveedores.fecFecha DESC, PedProveedores.strNumPedido DESC "
             Case "Fecha Inicio"
