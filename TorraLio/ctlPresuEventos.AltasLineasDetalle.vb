@@ -46,7 +46,7 @@ Partial Public Class ctlPresuEventos
 
             ' On a duplicate number the routine leaves before any INSERT. The number is reset to 0
             ' and focus goes back to the header tab.
-            bExisteCab = objFunciones.ExisteRegistro("PreClientes", "strNumPresupuesto", sNumPresupuesto, 1)
+            bExisteCab = objFunciones.ExisteRegistro("PreClientes", "strNumPresupuesto", sNumPresupuesto, NumTipoDato.Texto)
 
             If bExisteCab = True Then
                 objMsgBoxVoz.Show("El Número para Crear este Presupuesto ya existe, Introduzca otro Número", False, False, False, "", "")

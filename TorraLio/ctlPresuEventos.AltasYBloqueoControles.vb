@@ -326,7 +326,7 @@ Partial Class ctlPresuEventos
         If objConfiguracion.struConfiUsuarios.UsarFirmaDig = True Then
             picVerFirma.Visible = True
             'Mostrar firma sobre pantalla , si existe.
-            picVerFirma.Image = objFunciones.Vinculo("PreClientes", "picFirma", "strNumPresupuesto", txtNumeroDoc, 1, 4, "", False, Nothing)
+            picVerFirma.Image = objFunciones.Vinculo("PreClientes", "picFirma", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Imagen, "", False, Nothing)
         End If
 
         ' These columns are shown again by Altas after this call.

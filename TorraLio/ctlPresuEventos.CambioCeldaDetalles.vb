@@ -83,7 +83,7 @@ Partial Public Class ctlPresuEventos
         sNumPresupuesto = objFunciones.QuitarNulo(gridView.GetRowCellValue(e.RowHandle, "sNumPresupuesto"))
         sLote = objFunciones.QuitarNulo(gridView.GetRowCellValue(e.RowHandle, "strLote"))
         fCantAnterior = CSng(objFunciones.Vinculo("ConPreClientes", "numCantidad", "nIdConPreCliente", lIdConPre))
-        bNoControlFechasDispo = CBool(objFunciones.Vinculo("ConfiguracionGeneral", "bNoControlFechasDispo", "Id", 1, , 3))
+        bNoControlFechasDispo = CBool(objFunciones.Vinculo("ConfiguracionGeneral", "bNoControlFechasDispo", "Id", 1, , NumTipoDato.Booleano))
 
         Dim sRefSql As String = objFunciones.CaracterNoValido(sRef)
         Dim sNumPresuSql As String = objFunciones.CaracterNoValido(sNumPresu)
@@ -113,7 +113,7 @@ Partial Public Class ctlPresuEventos
                     nCoef = CSng(objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", objFunciones.PuntosXComas(fDiasAlq)))
 
                     Dim bNoAplicarCoef As Boolean
-                    bCoefUno = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sRef, 1, 3)
+                    bCoefUno = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Booleano)
 
                     If nCoef = 0 Then
                         sSql = "SELECT MAX(numCoef) AS maxCoef FROM Coeficientes"
@@ -127,7 +127,7 @@ Partial Public Class ctlPresuEventos
                             gridView.SetRowCellValue(e.RowHandle, "numCoeficiente", rsRegistro.Item("maxCoef"))
                         End If
                     Else
-                        bNoAplicarCoef = objFunciones.Vinculo("Articulos", "bolNoAplicarCoef", "strReferencia", sRef, 1, 3)
+                        bNoAplicarCoef = objFunciones.Vinculo("Articulos", "bolNoAplicarCoef", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Booleano)
                         bNoPasar = True
                         If bNoAplicarCoef Then
                             If bCoefUno Then
@@ -153,7 +153,7 @@ Partial Public Class ctlPresuEventos
         If e.Column.FieldName = "numDto" Then
             Dim bNoAplicarDto As Boolean
             If objFunciones.QuitarNuloN(e.Value) > 0 Then
-                bNoAplicarDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", sRef, 1, 3)
+                bNoAplicarDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Booleano)
                 If bNoAplicarDto Then
                     gridView.SetRowCellValue(e.RowHandle, "numDto", 0)
                     objMsgBoxVoz.Show("Este Artículo NO Admite Descuento")

@@ -57,7 +57,7 @@ Partial Public Class ctlPresuEventos
         ' Only a normal close takes the event colour. Any other close mode resets the event to 0
         ' and clears the colour.
         If e.CloseMode = PopupCloseMode.Normal Then
-            Dim nColor As Integer = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueEvento.EditValue, 0, 0, "", False, Nothing)
+            Dim nColor As Integer = objFunciones.Vinculo("Eventos", "nColorEvento", "nCdEvento", slueEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             lblColorTipoEvento.BackColor = Color.FromArgb(nColor)
         Else
             slueEvento.EditValue = 0

@@ -338,7 +338,7 @@ Partial Public Class ctlPresuEventos
     End Sub
 
     Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTarifa.Click
-        Dim s As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1, "", False, Nothing)
+        Dim s As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         ' An empty lookup result means the reference does not exist, so the article data is
         ' cleared.
         If Not s = "" Then

@@ -367,7 +367,7 @@ Partial Public Class ctlPresuEventos
 
     Private Sub cmdDescuentos_ElementClick(sender As Object, e As NavElementEventArgs) Handles cmdDescuentos.ElementClick
         ' Articles flagged bolSinDto refuse any discount.
-        Dim bDtoNoPer As Boolean = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", gridDetallesView.GetFocusedRowCellValue("strReferencia"), 1, 3)
+        Dim bDtoNoPer As Boolean = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", gridDetallesView.GetFocusedRowCellValue("strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano)
         If bDtoNoPer = True Then
             objMsgBoxVoz.Show("Este Artículo NO Admite Descuentos")
             Exit Sub

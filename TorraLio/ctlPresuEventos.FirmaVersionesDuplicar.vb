@@ -10,8 +10,8 @@ Partial Public Class ctlPresuEventos
         ' The signature is read back from PreClientes after the signing dialog closes, and only
         ' when digital signatures are in use.
         If objConfiguracion.struConfiUsuarios.UsarFirmaDig Then
-            picVerFirma.Image = objFunciones.Vinculo("PreClientes", "picFirma", "strNumPresupuesto", txtNumeroDoc, 1, 4)
-            objFunciones.GuardarImagen("PreClientes", "strNumPresupuesto", "picFirma", 1, picVerFirma.Image, txtNumeroDoc, picVerFirma.ToolTipTitle)
+            picVerFirma.Image = objFunciones.Vinculo("PreClientes", "picFirma", "strNumPresupuesto", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Imagen)
+            objFunciones.GuardarImagen("PreClientes", "strNumPresupuesto", "picFirma", NumTipoDato.Texto, picVerFirma.Image, txtNumeroDoc, picVerFirma.ToolTipTitle)
         End If
     End Sub
 
@@ -245,7 +245,7 @@ Partial Public Class ctlPresuEventos
         'Unificación.
         objSlueGrid.CargarCliPro(slueViewNombre, slueNombre, "Clientes", "numCdCliente", False)
 
-        sNombre = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", txtCodigo.EditValue, 0, 1)
+        sNombre = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto)
         ' Quotes are doubled because the name is placed inside an SQL string literal.
         sNombre = Replace(sNombre, "'", "''")
 
@@ -299,20 +299,20 @@ Partial Public Class ctlPresuEventos
             Case "General"
                 Dim nTipoIVA As Integer
                 If chkMonoIva.Checked = False Then
-                    nTipoIVA = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", 1, 0) 'Ponemos Explícitamente 21 de Iva en el Código '.'.
+                    nTipoIVA = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico) 'Ponemos Explícitamente 21 de Iva en el Código '.'.
                 Else
-                    nTipoIVA = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, 0, 0)
+                    nTipoIVA = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico)
                 End If
-                nIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIVA, 0, 0)
+                nIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIVA, NumTipoDato.Numerico, NumTipoDato.Numerico)
             Case "Recargo"
                 Dim nTipoIVA As Integer
                 If chkMonoIva.Checked = False Then
-                    nTipoIVA = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", 1, 0) 'Ponemos Explícitamente 21 de Iva en el Código '.'.
+                    nTipoIVA = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico) 'Ponemos Explícitamente 21 de Iva en el Código '.'.
                 Else
-                    nTipoIVA = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, 1, 0)
+                    nTipoIVA = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Texto, NumTipoDato.Numerico)
                 End If
-                nIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIVA, 0, 0)
-                nRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIVA, 0, 0)
+                nIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIVA, NumTipoDato.Numerico, NumTipoDato.Numerico)
+                nRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIVA, NumTipoDato.Numerico, NumTipoDato.Numerico)
             Case "Exento"
                 nIva = 0
                 nRe = 0
