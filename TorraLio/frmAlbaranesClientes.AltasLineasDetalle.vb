@@ -38,7 +38,7 @@ Partial Public Class frmAlbaranesClientes
         If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
             sNumAlbaran = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
-            If objFunciones.ExisteRegistro("AlbClientes", "strNumAlbaran", sNumAlbaran, 1) = True Then
+            If objFunciones.ExisteRegistro("AlbClientes", "strNumAlbaran", sNumAlbaran, NumTipoDato.Texto) = True Then
                 objMsgBoxVoz.Show("El Número para Crear este Albarán ya existe, Introduzca otro Número", False, False, False, "", "")
                 txtNumero.Enabled = True
 
@@ -54,20 +54,20 @@ Partial Public Class frmAlbaranesClientes
 
 
         If chkMonoIva.Checked = False Then
-            nCodTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, 1, 0, "", False, Nothing)
+            nCodTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
         Else
-            nCodTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, 0, 0, "", False, Nothing)
+            nCodTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
         End If
 
         Select Case cboRegiIva.Text
 
             Case "General"
-                nTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCodTipoIva, 0, 0, "", False, Nothing)
+                nTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCodTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 nTipoRE = 0
 
             Case "Recargo"
-                nTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCodTipoIva, 0, 0, "", False, Nothing)
-                nTipoRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCodTipoIva, 0, 0, "", False, Nothing)
+                nTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCodTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                nTipoRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCodTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
 
             Case "Exento"
                 nTipoIva = 0
@@ -108,7 +108,7 @@ Partial Public Class frmAlbaranesClientes
 
         ' Referencia añadido 12/05/2011
         sCampos = sCampos & ",strRefFabricante"
-        sRefFabricante = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, 1, 1, "", False, Nothing)
+        sRefFabricante = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(sRefFabricante), "'", "''") & "'"
 
         ' Descripcion
@@ -141,11 +141,11 @@ Partial Public Class frmAlbaranesClientes
 
             sCampos = sCampos & ",numPorDtoGasto1"
             Dim nDtoGasto1 As Single = objFunciones.Vinculo("Clientes", "numGastosGen1",
-                                                            "numCdCliente", txtCodigo.EditValue, 0, 0, "", False, Nothing)
+                                                            "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             sValores = sValores & "," & objFunciones.PuntosXComas(nDtoGasto1, False)
 
             Dim nDtoGasto21 As Single = objFunciones.Vinculo("Clientes", "numGastosGen2",
-                                                            "numCdCliente", txtCodigo.EditValue, 0, 0, "", False, Nothing)
+                                                            "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             sCampos = sCampos & ",numPorDtoGasto2"
             sValores = sValores & "," & objFunciones.PuntosXComas(nDtoGasto21, False)
         End If
@@ -174,7 +174,7 @@ Partial Public Class frmAlbaranesClientes
         dPtdPrecioNeto = objFunciones.Redondear(dPtdPrecioNeto, 2)
 
         ' Precio de coste 20/05/2010
-        nCoste = objFunciones.Vinculo("Articulos", "numCoste", "strReferencia", txtReferencia.Text, 1, 0, "", False, Nothing)
+        nCoste = objFunciones.Vinculo("Articulos", "numCoste", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
 
 
         ' Tanto por ciento sobre el Coste 20/05/2010
@@ -200,13 +200,13 @@ Partial Public Class frmAlbaranesClientes
         sValores = sValores & "," & objFunciones.PuntosXComas(dPtdPrecioNeto, False)
 
 
-        nCodDivisa = objFunciones.Vinculo("Articulos", "numCdDivisa", "strReferencia", txtReferencia.Text, 1, 0, "", False, Nothing)
-        nValorDivisa = objFunciones.Vinculo("Divisas", "numValor", "numCdDivisa", nCodDivisa, 0, 0, "", False, Nothing)
+        nCodDivisa = objFunciones.Vinculo("Articulos", "numCdDivisa", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+        nValorDivisa = objFunciones.Vinculo("Divisas", "numValor", "numCdDivisa", nCodDivisa, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
 
         sCampos = sCampos & ",numValorDivisa"
         sValores = sValores & "," & objFunciones.PuntosXComas(nValorDivisa, False)
 
-        sCuenta = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", sCuenta, 0, 1, "", False, Nothing)
+        sCuenta = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", sCuenta, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
         ' Tipo de IVA
         sCampos = sCampos & ",numTipoIVA"
@@ -312,12 +312,12 @@ Partial Public Class frmAlbaranesClientes
 
         bNoSerVisListadoPrecios =
             objFunciones.Vinculo("GrupoRef", "bNoImprimirGrupoPre",
-                                 "strDescripcion", slueGrupoRef.Text, 1, 3, "", False, Nothing)
+                                 "strDescripcion", slueGrupoRef.Text, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
 
         If bNoSerVisListadoPrecios = False Then
             bNoSerVisListadoPrecios =
                 objFunciones.Vinculo("SubGrupoRef", "bNoImprimirSubGrupoPre",
-                                     "strDescripcion", slueSubGrupoRef.Text, 1, 3, "", False, Nothing)
+                                     "strDescripcion", slueSubGrupoRef.Text, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
         End If
 
         If bNoSerVisListadoPrecios = True Then
@@ -374,7 +374,7 @@ Partial Public Class frmAlbaranesClientes
         CalcularPartidasEstadisticas(sNumAlbaran)
 
         ' Stock leaves the warehouse only for sale items, and only after the line is saved.
-        If objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", txtReferencia.Text, 1, 3, "", False, Nothing) Then objFunciones.MoverAlmacenCompraVenta("SALIDA", txtReferencia.Text, slueAlmacen.EditValue, txtCantidad.EditValue, 0)
+        If objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing) Then objFunciones.MoverAlmacenCompraVenta("SALIDA", txtReferencia.Text, slueAlmacen.EditValue, txtCantidad.EditValue, 0)
 
 
         If CtlBarraMtoGestion1.ModoBarra = "EDITAR" Then
@@ -437,7 +437,7 @@ Partial Public Class frmAlbaranesClientes
         Dim bIncluirPreLote As Boolean
         Dim sLoteP As String
 
-        bIncluirPreLote = objFunciones.Vinculo("Articulos", "bIncluirPreLote", "strReferencia", sLote, 1, 3, "", False, Nothing)
+        bIncluirPreLote = objFunciones.Vinculo("Articulos", "bIncluirPreLote", "strReferencia", sLote, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
 
         sLoteP = sLote
 

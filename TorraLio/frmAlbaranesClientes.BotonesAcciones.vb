@@ -198,7 +198,7 @@ Partial Public Class frmAlbaranesClientes
 
         ' The client's ledger account from Clientes is passed to the bank editor together with the
         ' client code.
-        strCodContableCli = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", txtCodigo.EditValue, 0, 1)
+        strCodContableCli = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto)
         CargarBancos("BancosClientes", "numId", objFunciones.QuitarNuloN(slueIdBanco.EditValue), "BANCOSCLIENTES",
                     "Bancos del Cliente", "El", txtCodigo.EditValue, slueNombre.Text, " WHERE numCPRTA=" & CInt(txtCodigo.EditValue), Me, strCodContableCli)
         objSlueGrid.CargarBanco(slueViewIdBanco, slueIdBanco, txtCodigo.EditValue, "Cliente", "BancosClientes")
@@ -289,7 +289,7 @@ Partial Public Class frmAlbaranesClientes
         Dim frmDto As frmFormulaDto
 
         ' Articles flagged bolSinDto refuse any discount on the focused line.
-        bSinDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", gridDetallesView.GetFocusedRowCellValue("strReferencia"), 1, 3)
+        bSinDto = objFunciones.Vinculo("Articulos", "bolSinDto", "strReferencia", gridDetallesView.GetFocusedRowCellValue("strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano)
         If bSinDto Then
             objMsgBoxVoz.Show("Este Artículo NO Admite Descuentos")
             Exit Sub
@@ -341,7 +341,7 @@ Partial Public Class frmAlbaranesClientes
 
         ' The first non-empty order number found on this note's lines is passed to the EAN entry
         ' form.
-        sNumPedido = objFunciones.Vinculo("ConAlbClientes", "sNumPedido", "strNumAlbaran", txtNumeroDoc, 1, 1, " AND sNumPedido<>''")
+        sNumPedido = objFunciones.Vinculo("ConAlbClientes", "sNumPedido", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Texto, " AND sNumPedido<>''")
 
         frmOrden = New frmOrdenCargaEANEntrada
         frmOrden.sNumPedido = sNumPedido
@@ -357,8 +357,8 @@ Partial Public Class frmAlbaranesClientes
         ' With digital signatures enabled, the picture is reloaded from AlbClientes after the
         ' signature dialog and saved back.
         If objConfiguracion.struConfiUsuarios.UsarFirmaDig Then
-            picVerFirma.Image = objFunciones.Vinculo("AlbClientes", "picFirma", "strNumAlbaran", txtNumeroDoc, 1, 4)
-            objFunciones.GuardarImagen("AlbClientes", "strNumAlbaran", "picFirma", 1, picVerFirma.Image, txtNumeroDoc, picVerFirma.ToolTipTitle)
+            picVerFirma.Image = objFunciones.Vinculo("AlbClientes", "picFirma", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Imagen)
+            objFunciones.GuardarImagen("AlbClientes", "strNumAlbaran", "picFirma", NumTipoDato.Texto, picVerFirma.Image, txtNumeroDoc, picVerFirma.ToolTipTitle)
         End If
     End Sub
 

@@ -206,7 +206,7 @@ Partial Public Class frmAlbaranesClientes
                 ' Validar que no exista el documento
                 Dim numAlbaran As String = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
                 Dim mbExiste As Boolean = objFunciones.ExisteRegistro("AlbClientes", "strNumAlbaran",
-                                                                   numAlbaran, 1)
+                                                                   numAlbaran, NumTipoDato.Texto)
                 If mbExiste = True Then
                     objMsgBoxVoz.Show("El Número para Crear este Albarán ya existe, Introduzca otro Número", False, False, False, "", "")
                     txtNumero.Enabled = True

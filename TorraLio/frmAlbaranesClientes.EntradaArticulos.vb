@@ -72,7 +72,7 @@ Partial Public Class frmAlbaranesClientes
             txtPorDto.EditValue = 0
         End If
         '--------------------------------------------------------------------
-        Dim strRef As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1, , , )
+        Dim strRef As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, , , )
 
         ' The reference must exist exactly in Articulos before the line is saved.
         If strRef = "" Then
@@ -388,7 +388,7 @@ Partial Public Class frmAlbaranesClientes
                 ' Without sContiene the supplier search tries an exact match on the configured
                 ' field, then an exact match on strModelo.
                 If drRef.Item("sContiene") = False Then
-                    strRef = objFunciones.Vinculo("Articulos", "strReferencia", drRef.Item("sCampo"), txtReferencia.Text, 1, 1, , , )
+                    strRef = objFunciones.Vinculo("Articulos", "strReferencia", drRef.Item("sCampo"), txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, , , )
                     If strRef <> "" Then
                         txtReferencia.Text = strRef
                         InformacionRef(txtReferencia.Text, False)
@@ -396,7 +396,7 @@ Partial Public Class frmAlbaranesClientes
                         Exit Sub
                     Else
                         'Articulos.strModelo
-                        strRef = objFunciones.Vinculo("Articulos", "strReferencia", "strModelo", txtReferencia.Text, 1, 1, , , )
+                        strRef = objFunciones.Vinculo("Articulos", "strReferencia", "strModelo", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, , , )
                         If strRef <> "" Then
                             txtReferencia.Text = strRef
                             InformacionRef(txtReferencia.Text, False)

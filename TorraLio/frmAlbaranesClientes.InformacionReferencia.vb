@@ -154,7 +154,7 @@ Partial Public Class frmAlbaranesClientes
             HistoricoAlmacen(slueAlmacen.EditValue, Me.txtReferencia.Text)
             ' A stored thumbnail takes priority. The file path is only tried when no thumbnail
             ' comes back.
-            picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, 1, 4)
+            picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Imagen)
             If picImage.Image Is Nothing Then
 
                 ' dr still holds the last row read by the loop above, so the image path and the
@@ -171,7 +171,7 @@ Partial Public Class frmAlbaranesClientes
                             objFunciones.ExecuteSql("INSERT INTO ArticulosImagen (strReferencia) VALUES ('" & Replace(txtReferencia.Text, "'", "''") & "')")
                             objFunciones.ExecuteSql("UPDATE Articulos SET strRutaImagen='' WHERE strReferencia='" & Replace(txtReferencia.Text, "'", "''") & "'")
                             If Not picImage.Image Is Nothing Then
-                                objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", 1, picImage.Image, txtReferencia.Text)
+                                objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", NumTipoDato.Texto, picImage.Image, txtReferencia.Text)
                             End If
                         End If
                     Else
@@ -223,7 +223,7 @@ Partial Public Class frmAlbaranesClientes
             Dim bolSinCoef As Boolean
             ' This runs after the article's coefficient rules, so a customer flagged bolSinCoef
             ' always ends with coefficient 1, whatever the article says.
-            bolSinCoef = objFunciones.Vinculo("Clientes", "bolSinCoef", "numCdCliente", txtCodigo.EditValue, 0, 3)
+            bolSinCoef = objFunciones.Vinculo("Clientes", "bolSinCoef", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Booleano)
             If bolSinCoef = True Then
                 slueCoeficientes.EditValue = 1
             End If

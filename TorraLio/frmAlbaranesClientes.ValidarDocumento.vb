@@ -92,8 +92,8 @@ Partial Public Class frmAlbaranesClientes
 
                 If txtIdEvento.EditValue <> 0 Then
                     If objConfiguracion.struConfiUsuarios.bGoogleDrive = True Then
-                        If objFunciones.Vinculo("AlbClientes", "bSubidoDrive", "strNumAlbaran", txtNumeroDoc, 1, 3) = True Then
-                            Dim strIdCarpetaDrive As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, 0, 1)
+                        If objFunciones.Vinculo("AlbClientes", "bSubidoDrive", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Booleano) = True Then
+                            Dim strIdCarpetaDrive As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto)
                             If objFunciones.QuitarNulo(strIdCarpetaDrive) <> "" Then
                                 ActualizarDocumentoGoogleDrive(txtIdEvento.EditValue, txtNumeroDoc, strIdCarpetaDrive, txtCodigo.EditValue, "Albarán Cliente", "AlbClientes")
                             End If
@@ -124,7 +124,7 @@ Partial Public Class frmAlbaranesClientes
 
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), txtNumero.EditValue)
 
-                bExiste = objFunciones.ExisteRegistro("AlbClientes", "strNumAlbaran", txtNumeroDoc, 1)
+                bExiste = objFunciones.ExisteRegistro("AlbClientes", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Crear este Albarán ya existe, Introduzca otro Número", varMsgNoDisplay:=False, varMsgNoRepeat:=False, varPremium:=False, varResultVoz:="")
                     txtNumero.Enabled = True
@@ -160,8 +160,8 @@ Partial Public Class frmAlbaranesClientes
 
                 If txtIdEvento.EditValue <> 0 Then
                     If objConfiguracion.struConfiUsuarios.bGoogleDrive = True Then
-                        If objFunciones.Vinculo("AlbClientes", "bSubidoDrive", "strNumAlbaran", txtNumeroDoc, 1, 3) = True Then
-                            Dim strIdCarpetaDrive As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, 0, 1)
+                        If objFunciones.Vinculo("AlbClientes", "bSubidoDrive", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto, NumTipoDato.Booleano) = True Then
+                            Dim strIdCarpetaDrive As String = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", txtIdEvento.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto)
                             If objFunciones.QuitarNulo(strIdCarpetaDrive) <> "" Then
                                 ActualizarDocumentoGoogleDrive(txtIdEvento.EditValue, txtNumeroDoc, strIdCarpetaDrive, txtCodigo.EditValue, "Albarán Cliente", "AlbClientes")
                             End If
@@ -191,7 +191,7 @@ Partial Public Class frmAlbaranesClientes
 
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), txtNumero.EditValue)
 
-                bExiste = objFunciones.ExisteRegistro("AlbClientes", "strNumAlbaran", txtNumeroDoc, 1)
+                bExiste = objFunciones.ExisteRegistro("AlbClientes", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", varMsgNoDisplay:=False, varMsgNoRepeat:=False, varPremium:=False, varResultVoz:="")
                     txtNumero.Focus()
