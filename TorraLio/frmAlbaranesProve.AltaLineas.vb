@@ -52,7 +52,7 @@ Partial Public Class frmAlbaranesProve
             sNumDoc = modInicio.objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
             'Comprueba NO EXISTA YA
-            bExisteReg = modInicio.objFunciones.ExisteRegistro("AlbProveedores", "strNumAlbaran", sNumDoc, 1)
+            bExisteReg = modInicio.objFunciones.ExisteRegistro("AlbProveedores", "strNumAlbaran", sNumDoc, NumTipoDato.Texto)
             If bExisteReg Then
                 modInicio.objMsgBoxVoz.Show("El Número para Crear este Albarán ya existe, Introduzca otro Número", False, False, False, "", "")
                 txtNumero.Enabled = True

@@ -85,8 +85,8 @@ Partial Public Class frmAlbaranesProve
             Next row
             ' Family and subfamily are read separately because the supplier discount rules are
             ' matched against them.
-            sCodFamilia = objFunciones.Vinculo("Articulos", "strCodFamilia", "strReferencia", sRef, 1, 1)
-            sCodSubFamilia = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", sRef, 1, 1)
+            sCodFamilia = objFunciones.Vinculo("Articulos", "strCodFamilia", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Texto)
+            sCodSubFamilia = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Texto)
 
             'calculamos al dto
             objFunciones.ControlDescuentosProveedores(Me, lblInfoDtos, sRef, txtPorDto, txtPrecio, sCodFamilia, sCodSubFamilia, txtCodigo.EditValue, True, "Proveedor", "Proveedores", "numCdProveedor", False)
@@ -98,14 +98,14 @@ Partial Public Class frmAlbaranesProve
 
             ' The stored thumbnail takes priority. The file path in the article record is only a
             ' fallback, and row here is the last row read in the loop above.
-            Me.picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, 1, 4)
+            Me.picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Imagen)
             If picImage.Image Is Nothing Then
                 If objFunciones.QuitarNulo(row.Item("strRutaImagen")) <> "" Then
                     Dim bFichero As Boolean = System.IO.File.Exists(row.Item("strRutaImagen"))
                     If bFichero = True Then
                         Me.picImage.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(objFunciones.QuitarNulo(row.Item("strRutaImagen")))))
                         Me.picImage.Visible = True
-                        Dim sReferencia As String = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1)
+                        Dim sReferencia As String = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto)
                         ' The image moves from the file into ArticulosImagen only when no row
                         ' exists for the reference. The key row is inserted, the path is cleared
                         ' so the file is not read again, and then the image is saved.
@@ -115,7 +115,7 @@ Partial Public Class frmAlbaranesProve
                             objFunciones.ExecuteSql("UPDATE Articulos SET strRutaImagen='' WHERE strReferencia='" & Replace(txtReferencia.Text, "'", "''") & "'")
                             'GUARDAR IMAGEN EN LA NUEVA TABLA
                             If Not picImage.Image Is Nothing Then
-                                objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", 1, picImage.Image, txtReferencia.Text)
+                                objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", NumTipoDato.Texto, picImage.Image, txtReferencia.Text)
                             End If
                         End If
                     Else

@@ -201,7 +201,7 @@ Partial Public Class frmAlbaranesProve
                 ' The full document number is built from series, year and number, and must be
                 ' unique in AlbProveedores.
                 sNum = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-                bExiste = objFunciones.ExisteRegistro("AlbProveedores", "strNumAlbaran", sNum, 1)
+                bExiste = objFunciones.ExisteRegistro("AlbProveedores", "strNumAlbaran", sNum, NumTipoDato.Texto)
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Crear este Albarán ya existe, Introduzca otro Número", False, False, False, "", "")
                     txtNumero.Enabled = True

@@ -178,7 +178,7 @@ Partial Public Class frmAlbaranesProve
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
                 ' A number typed by hand may already be in use, so the number field is enabled
                 ' again for another one.
-                bExiste = objFunciones.ExisteRegistro("AlbProveedores", "strNumAlbaran", txtNumeroDoc, 1)
+                bExiste = objFunciones.ExisteRegistro("AlbProveedores", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Crear este Albarán ya existe, Introduzca otro Número", False)
                     txtNumero.Enabled = True
@@ -256,7 +256,7 @@ Partial Public Class frmAlbaranesProve
                     End If
                 End If
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-                bExiste = objFunciones.ExisteRegistro("AlbProveedores", "strNumAlbaran", txtNumeroDoc, 1)
+                bExiste = objFunciones.ExisteRegistro("AlbProveedores", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", False)
                     txtNumero.Focus()
