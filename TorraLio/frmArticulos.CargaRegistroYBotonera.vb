@@ -468,7 +468,7 @@ Partial Public Class frmArticulos
                     picImage.Image = Nothing
                     If picImagenZoom.Image Is imgAnterior Then picImagenZoom.Image = Nothing
                     If imgAnterior IsNot Nothing AndAlso imgAnterior IsNot picImage.Properties.InitialImage Then imgAnterior.Dispose()
-                    obRegistros = objFunciones.ConsultarRegistroNew("Articulos", txtReferencia.Tag, txtReferencia.Text, 1)
+                    obRegistros = objFunciones.ConsultarRegistroNew("Articulos", txtReferencia.Tag, txtReferencia.Text, NumTipoDato.Texto)
                     If Not obRegistros.dsDatos Is Nothing Then
                         'Cargamos los Datos en el Formulario
                         iPos = obRegistros.dsDatos.Tables("Articulos").Rows.IndexOf(obRegistros.drFila)
@@ -489,7 +489,7 @@ Partial Public Class frmArticulos
                                     lSql = "INSERT INTO ArticulosImagen (strReferencia) VALUES ('" & Replace(txtReferencia.Text, "'", "''") & "')"
                                     objFunciones.ExecuteSql(lSql)
                                 End If
-                                objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI", 1, picImage.Image, txtReferencia.Text)
+                                objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI", NumTipoDato.Texto, picImage.Image, txtReferencia.Text)
                                 ' Once stored in ArticulosImagen, the path is cleared on screen
                                 ' and in Articulos, so later loads read the stored image instead
                                 ' of the file.

@@ -156,7 +156,7 @@ Partial Public Class frmArticulos
 
         ' The record is reloaded before locking because ControlCambios in Validar compares the
         ' screen against obRegistros.dsDatos at row iPos.
-        obRegistros = objFunciones.ConsultarRegistroNew("Articulos", "strReferencia", txtReferencia.Text, 1)
+        obRegistros = objFunciones.ConsultarRegistroNew("Articulos", "strReferencia", txtReferencia.Text, NumTipoDato.Texto)
         ' No dataset means the reference was not found, so neither mode nor lock changes.
         If obRegistros.dsDatos Is Nothing Then Exit Sub
         iPos = obRegistros.dsDatos.Tables("Articulos").Rows.IndexOf(obRegistros.drFila)
@@ -374,12 +374,12 @@ Partial Public Class frmArticulos
                 If gstrImage = "" Then
                     If picImage.Image Is Nothing = False Then
                         objFunciones.ExecuteSql("INSERT INTO ArticulosImagen (strReferencia) VALUES ('" & Replace(txtReferencia.Text, "'", "''") & "')", False, Nothing)
-                        objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI", 1, picImage.Image, txtReferencia.Text, picImage.ToolTipTitle)
+                        objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI", NumTipoDato.Texto, picImage.Image, txtReferencia.Text, picImage.ToolTipTitle)
                     Else
                         objFunciones.ExecuteSql("DELETE FROM ArticulosImagen WHERE strReferencia='" & Replace(txtReferencia.Text, "'", "''") & "'", False, Nothing)
                     End If
                 Else
-                    objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI", 1, picImage.Image, txtReferencia.Text, picImage.ToolTipTitle)
+                    objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI", NumTipoDato.Texto, picImage.Image, txtReferencia.Text, picImage.ToolTipTitle)
                 End If
 
                 ' The new description is copied to the EAN rows and to the lot row that shares
@@ -396,7 +396,7 @@ Partial Public Class frmArticulos
                 dtFechaAlta.EditValue = Now()
                 ' The key column name comes from the reference box Tag. An existing reference
                 ' blocks the insert before anything is logged or written.
-                struDatos = objFunciones.ConsultarRegistroNew("Articulos", txtReferencia.Tag, txtReferencia.Text, 1)
+                struDatos = objFunciones.ConsultarRegistroNew("Articulos", txtReferencia.Tag, txtReferencia.Text, NumTipoDato.Texto)
                 If struDatos.dsDatos Is Nothing = False Then
                     objMsgBoxVoz.Show("La Referencia ya existe, Introduzca otra Referencia", False, False, False, "", "")
                     txtReferencia.Focus() : Exit Sub
@@ -415,7 +415,7 @@ Partial Public Class frmArticulos
                 DarDeAltaRefEnAlmacen()
 
                 If gstrImage = "" Then
-                    objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI", 1, picImage.Image, txtReferencia.Text, picImage.ToolTipTitle)
+                    objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI", NumTipoDato.Texto, picImage.Image, txtReferencia.Text, picImage.ToolTipTitle)
                 End If
 
                 ' DuplicarLote runs before sRefAntigua is cleared, since clearing it drops the
@@ -446,7 +446,7 @@ Partial Public Class frmArticulos
         NotificacionesBarra()
         ' Reloads the saved record into obRegistros so that a following edit compares against the
         ' values just stored, not those from before this save.
-        obRegistros = objFunciones.ConsultarRegistroNew("Articulos", txtReferencia.Tag, txtReferencia.Text, 1)
+        obRegistros = objFunciones.ConsultarRegistroNew("Articulos", txtReferencia.Tag, txtReferencia.Text, NumTipoDato.Texto)
         picImage.ToolTipTitle = ""
     End Sub
 
