@@ -163,7 +163,7 @@ Partial Public Class frmAlbaranesProve
                 If gridDetallesView.RowCount > 0 Then
                     Dim RespuestaMensaje As Integer
                     RespuestaMensaje = objMsgBoxVoz.Show("El Albarán se encuentra en MODO " & CtlBarraMtoGestion1.ModoBarra, False, True, False, "Si Cancela se Perderán Todos los Registros del mismo.", "¿Desea Continuar?")
-                    If RespuestaMensaje = 7 Then
+                    If RespuestaMensaje = MsgBoxResult.No Then
                         Cancelar = True
                         Exit Function
                     End If
