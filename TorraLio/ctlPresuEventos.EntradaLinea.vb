@@ -220,7 +220,7 @@ Partial Public Class ctlPresuEventos
             txtReferencia.Focus()
             Exit Sub
         End If
-        If e.KeyCode = 118 Then Exit Sub 'F7 Busqueda
+        If e.KeyCode = Keys.F7 Then Exit Sub 'F7 Busqueda
         If txtReferencia.Text <> "" And e.KeyCode = Keys.Enter Then 'Enter
             txtReferencia.Text = objFunciones.CaracterNoValido(txtReferencia.Text)
             sSelect = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strReferencia'"
