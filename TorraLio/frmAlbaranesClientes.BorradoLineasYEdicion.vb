@@ -301,8 +301,8 @@ Partial Public Class frmAlbaranesClientes
             nbModoBarra.Caption = "EDICIÓN"
             ControlInfoModo()
 
-            cmdRegAnterior.Visible = 0
-            cmdRegSiguiente.Visible = 0
+            cmdRegAnterior.Visible = False
+            cmdRegSiguiente.Visible = False
 
             seTarifa.EditValue = objFunciones.Vinculo("Clientes", "numTarifa", "numCdCliente", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico,,, Nothing)
             CtlBarraMtoGestion1.aceImprimir.Visible = True
