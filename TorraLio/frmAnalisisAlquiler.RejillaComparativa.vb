@@ -255,7 +255,7 @@ Partial Public Class frmAnalisisAlquiler
                 gridGroupSparklineSummary1.SummaryType = DevExpress.Data.SummaryItemType.Count
                 gridGroupSparklineSummary1.DisplayFormat = "Total Año:"
                 gridGroupSparklineSummary1.ShowInGroupColumnFooter = BandedGridViewComparativa.Columns("CampoSparkLine")
-                CType(BandedGridViewComparativa, GridView).GroupSummary.Add(gridGroupSparklineSummary1)
+                BandedGridViewComparativa.GroupSummary.Add(gridGroupSparklineSummary1)
 
                 clmA(0).ColumnEdit = editor
                 ' ColVIndex 3 places the chart as the fourth visible column of the band.
@@ -272,8 +272,8 @@ Partial Public Class frmAnalisisAlquiler
         ' ************************************************************
         ' Hacemos que se expanda automáticamente
         ' ************************************************************
-        CType(grdAuxiliarView, GridView).ExpandAllGroups()
-        CType(BandedGridViewComparativa, GridView).ExpandAllGroups()
+        grdAuxiliarView.ExpandAllGroups()
+        BandedGridViewComparativa.ExpandAllGroups()
 
         ' ************************************************************
         grdAuxiliarView.OptionsView.ShowFilterPanelMode = DevExpress.XtraGrid.Views.Base.ShowFilterPanelMode.Never
@@ -288,7 +288,7 @@ Partial Public Class frmAnalisisAlquiler
         ' just analysed stays in view after the reload. nrow is only set in cmdAnalizarRef_Click
         ' and is 0 before that.
         grdAuxiliarView.FocusedRowHandle = nrow
-        CType(grdAuxiliarView, GridView).ExpandMasterRow(nrow)
+        grdAuxiliarView.ExpandMasterRow(nrow)
 
     End Sub
 
