@@ -478,8 +478,8 @@ Public Class ctlRemesa
         Dim lSql, sCampos, sValores, sConcepto, sNumAgru, scontrol As String, dtNumFra As DataTable, rowDato As DataRow, nImporteAgrupado As Single
 
         If Strings.Left(GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), 2) = "AG" Then
-            Dim frmResp As MsgBoxResult : frmResp = objMsgBoxVoz.Show("Está intentando introducir una agrupación dentro de otra. ¿Desea continuar?", False, True, False, "", "")
-            If frmResp <> vbYes Then
+            Dim nRespuesta As MsgBoxResult : nRespuesta = objMsgBoxVoz.Show("Está intentando introducir una agrupación dentro de otra. ¿Desea continuar?", False, True, False, "", "")
+            If nRespuesta <> vbYes Then
                 Exit Sub
             End If
         End If
@@ -581,8 +581,8 @@ Public Class ctlRemesa
         Next
 
         'Vuelcomos el Vencimiento y los quitamos de la tabla
-        Dim frmRespuesta As MsgBoxResult : frmRespuesta = objMsgBoxVoz.Show("¿ Desea Desagrupar el Recibo Nº " & sNumRecibo & " de la Matriz Nº " & sNumAgrupacion & " ?", False, True, False, "", "")
-        If frmRespuesta <> vbYes Then
+        Dim nRespuesta As MsgBoxResult : nRespuesta = objMsgBoxVoz.Show("¿ Desea Desagrupar el Recibo Nº " & sNumRecibo & " de la Matriz Nº " & sNumAgrupacion & " ?", False, True, False, "", "")
+        If nRespuesta <> vbYes Then
             Exit Sub
         End If
 
@@ -640,8 +640,8 @@ Public Class ctlRemesa
     End Sub
 
     Private Sub btnAgruVtosCliPro_ElementClick(sender As Object, e As NavElementEventArgs) Handles btnAgruVtosCliPro.ElementClick
-        Dim frmRespuesta As MsgBoxResult : frmRespuesta = objMsgBoxVoz.Show("Desea Agrupar los Vencimientos Seleccionados  del " & sTipoCliPro & " " & sNombre, False, True, False, "", "")
-        If frmRespuesta <> vbYes Then
+        Dim nRespuesta As MsgBoxResult : nRespuesta = objMsgBoxVoz.Show("Desea Agrupar los Vencimientos Seleccionados  del " & sTipoCliPro & " " & sNombre, False, True, False, "", "")
+        If nRespuesta <> vbYes Then
             Exit Sub
         End If
         CrearAgrupacion()
@@ -654,8 +654,8 @@ Public Class ctlRemesa
 
 
     Private Sub btnAgruVtosFactura_ElementClick(sender As Object, e As NavElementEventArgs) Handles btnAgruVtosFactura.ElementClick
-        Dim frmRespuesta As MsgBoxResult : frmRespuesta = objMsgBoxVoz.Show("Desea Agrupar los Recibos de la Factura Nº " & sPrimerNumFactura, False, True, False, "", "")
-        If frmRespuesta <> vbYes Then
+        Dim nRespuesta As MsgBoxResult : nRespuesta = objMsgBoxVoz.Show("Desea Agrupar los Recibos de la Factura Nº " & sPrimerNumFactura, False, True, False, "", "")
+        If nRespuesta <> vbYes Then
             Exit Sub
         End If
         AgruparVtosFactura()
