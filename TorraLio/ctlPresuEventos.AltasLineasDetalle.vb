@@ -64,24 +64,24 @@ Partial Public Class ctlPresuEventos
         End If
 
         'Se cargan los datos de precio de la cabecera al detalle
-        Dim sFormaIva As Integer
+        Dim nCdTipoIva As Integer
 
         ' With chkMonoIva the VAT type comes from the client instead of the article.
         If chkMonoIva.Checked = False Then
-            sFormaIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+            nCdTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         Else
             'Lo sacaremos del cliente, siempre y cuando la configuración tenga chkMonoiva con  el check activo
-            sFormaIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+            nCdTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", txtCodigo.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
         End If
 
         ' A regime other than these three leaves both rates at 0.
         Select Case cboRegiIva.Text
             Case "General"
-                nPorcIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", sFormaIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                nPorcIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 nPorcRE = 0
             Case "Recargo"
-                nPorcIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", sFormaIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
-                nPorcRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", sFormaIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                nPorcIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                nPorcRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nCdTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Exento"
                 nPorcIVA = 0
                 nPorcRE = 0

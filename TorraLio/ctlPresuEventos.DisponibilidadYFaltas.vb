@@ -18,9 +18,9 @@ Partial Public Class ctlPresuEventos
     ''' the current user's lock and returns True.
     ''' </summary>
     Private Function ControlBloqueo() As Boolean
-        Dim nId As Boolean
-        nId = objBloqueos.BloqueoDeRegistro("PreClientes", txtNumeroDoc)
-        If nId Then
+        Dim bBloqueado As Boolean
+        bBloqueado = objBloqueos.BloqueoDeRegistro("PreClientes", txtNumeroDoc)
+        If bBloqueado Then
             Return False
         Else
             objBloqueos.EliminaBloqueo("PreClientes", txtNumeroDoc, objFunciones.UsuarioNum)

@@ -81,7 +81,7 @@ Partial Public Class ctlPresuEventos
         Dim dtCliente As DataTable
         Dim drCliente As DataRow = Nothing
         Dim lNumLinea As Long
-        Dim dtRes As ctlResumenIva
+        Dim objResumenIva As ctlResumenIva
 
         lCdCliente = objFunciones.Vinculo("Clientes", "numCdCliente", "strNombre", slueNombre1.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico)
         sNumFac = objFunciones.Contador("FACTURAVENTAS" & Year(Fecha), sSerie)
@@ -221,14 +221,14 @@ Partial Public Class ctlPresuEventos
         sSelect = "SELECT * FROM ConFacClientes WHERE strNumFactura='" & sNumFac & "'"
         RecalcularPrecios(sSelect, "strNumFactura", "nIdConFacCliente", sNumFac, "ConFacClientes", True, "numPrecio", False)
 
-        dtRes = New ctlResumenIva
-        dtRes.CalcularResumenIva("numTotalFactura", "Fac Ven", sNumFac, "FacClientes", "ConFacClientes", "strNumFactura", 0, False, 0, 0, 0, 0, False, "numPrecio", 0, 0, 0, False, 0)
-        sInsertInt = "UPDATE FacClientes SET numImpBruto=" & objFunciones.PuntosXComas(dtRes.TotalBruto) & ", numTotalImporte=" & objFunciones.PuntosXComas(dtRes.BaseImponible) & ", numTotalIva=" & objFunciones.PuntosXComas(dtRes.TotalIva) & ", numTotalFactura=" & objFunciones.PuntosXComas(dtRes.TotalDocumento) & " WHERE strNumFactura='" & sNumFac & "'"
+        objResumenIva = New ctlResumenIva
+        objResumenIva.CalcularResumenIva("numTotalFactura", "Fac Ven", sNumFac, "FacClientes", "ConFacClientes", "strNumFactura", 0, False, 0, 0, 0, 0, False, "numPrecio", 0, 0, 0, False, 0)
+        sInsertInt = "UPDATE FacClientes SET numImpBruto=" & objFunciones.PuntosXComas(objResumenIva.TotalBruto) & ", numTotalImporte=" & objFunciones.PuntosXComas(objResumenIva.BaseImponible) & ", numTotalIva=" & objFunciones.PuntosXComas(objResumenIva.TotalIva) & ", numTotalFactura=" & objFunciones.PuntosXComas(objResumenIva.TotalDocumento) & " WHERE strNumFactura='" & sNumFac & "'"
 
         objFunciones.ExecuteSql(sInsertInt)
 
-        GeneraVencimientos("VtosClientes", slueFormaPago.EditValue, 0, 0, 0, sNumFac, dtRes.TotalDocumento, dtFecha1.EditValue, lCdCliente, slueNombre1.Text, slueIdBanco.EditValue)
-        AsientoFacturaVenta(sNumFac, lCdCliente, slueNombre1.Text, objFunciones.PuntosXComas(drCliente("numTipoIva")), objFunciones.QuitarNulo(drCliente("strRegiIva")), dtRes.txtImpRetencion.EditValue, dtRes.txtImpRecargoFin.EditValue, dtRes.txtImpDtoComer.EditValue, Fecha, dtRes.Portes)
+        GeneraVencimientos("VtosClientes", slueFormaPago.EditValue, 0, 0, 0, sNumFac, objResumenIva.TotalDocumento, dtFecha1.EditValue, lCdCliente, slueNombre1.Text, slueIdBanco.EditValue)
+        AsientoFacturaVenta(sNumFac, lCdCliente, slueNombre1.Text, objFunciones.PuntosXComas(drCliente("numTipoIva")), objFunciones.QuitarNulo(drCliente("strRegiIva")), objResumenIva.txtImpRetencion.EditValue, objResumenIva.txtImpRecargoFin.EditValue, objResumenIva.txtImpDtoComer.EditValue, Fecha, objResumenIva.Portes)
 
         'Guardar número de Factura en Presupuesto
         sInsertInt = "UPDATE PreClientes SET strNumFactura='" & sNumFac & "' WHERE strNumPresupuesto='" & Replace(txtNumeroDoc, "'", "''") & "'"

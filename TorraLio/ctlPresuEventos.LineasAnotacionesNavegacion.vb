@@ -161,14 +161,14 @@ Partial Public Class ctlPresuEventos
         Dim sSql As String
         Dim nCodigoTipoIva As Integer
 
-        Dim nIdUsuario As String
+        Dim sNumPresupuesto As String
 
         ' With no quote number yet, the note is stored under the user's number as
         ' strNumPresupuesto.
         If txtNumeroDoc <> "" Then
-            nIdUsuario = txtNumeroDoc
+            sNumPresupuesto = txtNumeroDoc
         Else
-            nIdUsuario = objFunciones.UsuarioNum
+            sNumPresupuesto = objFunciones.UsuarioNum
         End If
 
         If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
@@ -214,7 +214,7 @@ Partial Public Class ctlPresuEventos
         sCampos = "nIdConPreCliente"
         sValores = lNumLinea
         sCampos &= ",strNumPresupuesto"
-        sValores &= ",'" & Replace(nIdUsuario, "'", "''") & "'"
+        sValores &= ",'" & Replace(sNumPresupuesto, "'", "''") & "'"
 
         sCampos &= ",nNumLineaDocumento"
 

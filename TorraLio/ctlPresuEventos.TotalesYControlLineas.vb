@@ -202,7 +202,7 @@ Partial Public Class ctlPresuEventos
         If gridDetallesView.GetRowCellValue(nRow, "bolLote") = True Then
             Dim StrSQL As String
             Dim dtLote As DataTable
-            Dim nFila As DataRow
+            Dim drLote As DataRow
             Dim strNumPresu As String
             If txtNumeroDoc = "" Then
                 strNumPresu = objFunciones.UsuarioNum
@@ -212,8 +212,8 @@ Partial Public Class ctlPresuEventos
             If gridDetallesView.GetRowCellValue(nRow, "bolLote") = True Then
                 StrSQL = "SELECT numCantidad, nIdConPreCliente FROM ConPreClientes WHERE nIdConPreCliente= " & gridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente") & " AND strNumPresupuesto ='" & strNumPresu & "'"
                 dtLote = objFunciones.LlenarDataTable(StrSQL, False, Nothing)
-                For Each nFila In dtLote.Rows
-                    ncantidad = objFunciones.QuitarNuloN(nFila("numCantidad"))
+                For Each drLote In dtLote.Rows
+                    ncantidad = objFunciones.QuitarNuloN(drLote("numCantidad"))
                 Next
                 Me.ModificarCantidadLotePresupuesto(strNumPresu, gridDetallesView.GetRowCellValue(nRow, "strReferencia"), gridDetallesView.GetRowCellValue(nRow, "numCantidad"), ncantidad, objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdLoteCon")))
             End If

@@ -297,7 +297,7 @@ Partial Public Class ctlPresuEventos
     End Sub
 
     Private Sub btnCambiarSerie_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnCambiarSerie.ItemClick
-        Dim dFilas As Integer, sFilas As Integer, Mens As MsgBoxResult
+        Dim nFilas As Integer, nServidas As Integer, Mens As MsgBoxResult
 
         If nbModoBarra.Caption <> "CONSULTAS" Then
             objMsgBoxVoz.Show("Sólo se permite el Cambio de Serie en MODO CONSULTAS.", False, False, False, "", "")
@@ -305,11 +305,11 @@ Partial Public Class ctlPresuEventos
         End If
 
 
-        dFilas = gridDetallesView.RowCount
-        For i = 0 To dFilas
+        nFilas = gridDetallesView.RowCount
+        For i = 0 To nFilas
 
-            sFilas = gridDetallesView.GetRowCellValue(i, "numServidas")
-            If sFilas > 0 Then
+            nServidas = gridDetallesView.GetRowCellValue(i, "numServidas")
+            If nServidas > 0 Then
                 objMsgBoxVoz.Show("No se puede Cambiar la Serie a un Presupuesto con Cantidades Pedidas.", False, False, False, "", "")
                 Exit Sub
             End If
@@ -343,7 +343,7 @@ Partial Public Class ctlPresuEventos
     End Sub
 
     Private Sub nbCambioEmpresa_ItemClick(sender As Object, e As ItemClickEventArgs) Handles nbCambioEmpresa.ItemClick
-        Dim dFilas As Integer, sFilas As Integer, Mens As MsgBoxResult
+        Dim nFilas As Integer, nServidas As Integer, Mens As MsgBoxResult
 
         If nbModoBarra.Caption <> "CONSULTAS" Then
             objMsgBoxVoz.Show("Sólo se permite el Cambio de Empresa en MODO CONSULTAS.", False, False, False, "", "")
@@ -365,11 +365,11 @@ Partial Public Class ctlPresuEventos
 
         Dim dRsAux As DataTable, sSql As String
 
-        dFilas = gridDetallesView.RowCount
-        For i = 0 To dFilas
+        nFilas = gridDetallesView.RowCount
+        For i = 0 To nFilas
 
-            sFilas = gridDetallesView.GetRowCellValue(i, "numServidas")
-            If sFilas > 0 Then
+            nServidas = gridDetallesView.GetRowCellValue(i, "numServidas")
+            If nServidas > 0 Then
                 objMsgBoxVoz.Show("No se puede Cambiar de Nombre si tiene Cantidades Pedidas.", False, False, False, "", "")
                 Exit Sub
             End If
@@ -444,7 +444,7 @@ Partial Public Class ctlPresuEventos
         sSql = " SELECT DISTINCT fecFechaInicio FROM ConPreClientes WHERE strNumPresupuesto='" & txtNumeroDoc & "' AND numServidas<>numCantidad"
         dRs = objFunciones.LlenarDataTable(sSql, False, Nothing)
 
-        Dim dFechaFinMax As DataTable, sFilaFin As DataRow
+        Dim dtFechaFinMax As DataTable, drFechaFinMax As DataRow
 
         If dRs.Rows.Count > 0 Then
 
@@ -458,11 +458,11 @@ Partial Public Class ctlPresuEventos
                     sCodPedido = CrearDocumento("Presupuesto Venta", txtNumeroDoc, Nothing, sFiltro, False, False)
 
                     sSql = "SELECT MAX(fecFechaFin) AS fFinMax FROM ConPedClientes WHERE strNumPedido='" & sCodPedido & "'"
-                    dFechaFinMax = objFunciones.LlenarDataTable(sSql, False, Nothing)
+                    dtFechaFinMax = objFunciones.LlenarDataTable(sSql, False, Nothing)
 
-                    If dFechaFinMax.Rows.Count > 0 Then
-                        sFilaFin = dFechaFinMax.Rows(0)
-                        sSql = "UPDATE PedClientes SET fecFechaSolicitud='" & dFila("fecFechaInicio") & "', fecFechaEntrega='" & sFilaFin("fFinMax") & "' WHERE strNumPedido='" & sCodPedido & "'"
+                    If dtFechaFinMax.Rows.Count > 0 Then
+                        drFechaFinMax = dtFechaFinMax.Rows(0)
+                        sSql = "UPDATE PedClientes SET fecFechaSolicitud='" & dFila("fecFechaInicio") & "', fecFechaEntrega='" & drFechaFinMax("fFinMax") & "' WHERE strNumPedido='" & sCodPedido & "'"
                         objFunciones.ExecuteSql(sSql, False, Nothing)
                     End If
 
