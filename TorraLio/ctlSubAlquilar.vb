@@ -311,7 +311,7 @@ Public Class ctlSubAlquilar
             Exit Sub
         End If
 
-        Dim nProveedorDATA As Long
+        Dim nCdProveAnterior As Long
         For Ind = 0 To grdArticulosView.RowCount
             If grdArticulosView.GetRowCellValue(Ind, "bolSelected") = True And
                objFunciones.QuitarNuloN(grdArticulosView.GetRowCellValue(Ind, "nCdProveTmp")) = 0 Then
@@ -345,8 +345,8 @@ Public Class ctlSubAlquilar
                 ' For a Long, Nothing is 0, so the first selected row always opens an order. Zero
                 ' never matches a real supplier here because rows without a supplier were rejected
                 ' above.
-                If nProveedorDATA = Nothing Or
-                   nProveedorDATA <> grdArticulosView.GetRowCellValue(Ind, "nCdProveTmp") Then
+                If nCdProveAnterior = Nothing Or
+                   nCdProveAnterior <> grdArticulosView.GetRowCellValue(Ind, "nCdProveTmp") Then
                     CrearCabecera(grdArticulosView.GetRowCellValue(Ind, "nCdProveTmp"))
                     sInfoPedidos = sInfoPedidos & "Pedido Nº " & sNumPedido & vbCrLf
                     ' The new order is tied to the event once, when its header is created. The
@@ -361,7 +361,7 @@ Public Class ctlSubAlquilar
                                    grdArticulosView.GetRowCellValue(Ind, "PEDIR"),
                                    grdArticulosView.GetRowCellValue(Ind, "fecFechaInicio"),
                                    grdArticulosView.GetRowCellValue(Ind, "fecFechaFin"))
-                nProveedorDATA = grdArticulosView.GetRowCellValue(Ind, "nCdProveTmp")
+                nCdProveAnterior = grdArticulosView.GetRowCellValue(Ind, "nCdProveTmp")
                 ' This runs once for every selected row, so a customer order with several selected
                 ' rows is recalculated that many times.
                 ComprobarFaltas(grdArticulosView.GetRowCellValue(Ind, "strNumPedido"))
@@ -402,9 +402,9 @@ Public Class ctlSubAlquilar
                 Dim st = dtInicio
                 Dim en = dtFin
 
-                Dim sTicks As Long = dtInicio.Ticks
-                Dim eTicks As Long = dtInicio.AddDays(1).Ticks
-                Dim interval As Long = eTicks - sTicks
+                Dim nTicksInicio As Long = dtInicio.Ticks
+                Dim nTicksDiaSiguiente As Long = dtInicio.AddDays(1).Ticks
+                Dim interval As Long = nTicksDiaSiguiente - nTicksInicio
 
                 For tick As Long = st.Ticks To en.Ticks Step interval
                     Dim actual = New Date(tick)
