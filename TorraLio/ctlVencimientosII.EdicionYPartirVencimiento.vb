@@ -45,39 +45,39 @@ Partial Public Class ctlVencimientosII
                 Return
             End If
 
-            Dim oRcbv As Object
+            Dim oValorGuardado As Object
 
             Select Case e.Column.UnboundType
                 Case DevExpress.Data.UnboundColumnType.String
-                    oRcbv = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
+                    oValorGuardado = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
                 Case DevExpress.Data.UnboundColumnType.Bound, DevExpress.Data.UnboundColumnType.Integer, DevExpress.Data.UnboundColumnType.Decimal
-                    oRcbv = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+                    oValorGuardado = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Case DevExpress.Data.UnboundColumnType.DateTime
-                    oRcbv = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
+                    oValorGuardado = objFunciones.Vinculo(sTablaVtos, e.Column.FieldName, "strNumRecibo", GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), NumTipoDato.Texto, NumTipoDato.Fecha, "", False, Nothing)
 
             End Select
 
             If e.Column.FieldName = "numPendienteVto" Then
-                If GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") = oRcbv Then
+                If GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") = oValorGuardado Then
                     bCanceloCambio = True
-                    GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, oRcbv)
+                    GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, oValorGuardado)
                     Return
-                ElseIf GridVtosViewT.GetFocusedDisplayText = 0 Or oRcbv = 0 Then
+                ElseIf GridVtosViewT.GetFocusedDisplayText = 0 Or oValorGuardado = 0 Then
                     bCanceloCambio = True
-                    GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, oRcbv)
+                    GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, oValorGuardado)
                     Return
-                ElseIf GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") < 0 And oRcbv < 0 Then
+                ElseIf GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") < 0 And oValorGuardado < 0 Then
                 Else
-                    If GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") >= oRcbv Then
+                    If GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") >= oValorGuardado Then
                         objMsgBoxVoz.Show("El Importe no puede ser mayor o igual al del recibo seleccionado.", False, False, False, "", "")
                         bCanceloCambio = True
-                        GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, oRcbv)
+                        GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, oValorGuardado)
                         Return
                     ElseIf Strings.Left(GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), 2) = "AG" Then
                         objMsgBoxVoz.Show("No se Puede Partir un Recibo Agrupado.", False, False, False, "", "")
                         bCanceloCambio = True
-                        GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, oRcbv)
+                        GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, oValorGuardado)
                         Return
                     End If
                 End If
