@@ -128,9 +128,9 @@ Partial Public Class CustomAppointmentNota
     Private Sub CustomAppointmentForm_Load(Sender As Object, e As EventArgs) Handles MyBase.Load
         objFunciones.InicializaForm(Me, "")
 
-        Dim nBanderaActiva As Boolean = objFunciones.Vinculo("ConfiguracionGeneral", "bNoBodas", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
+        Dim bNoBodas As Boolean = objFunciones.Vinculo("ConfiguracionGeneral", "bNoBodas", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
 
-        If nBanderaActiva Then
+        If bNoBodas Then
             slueWP.Visible = False
             txtDisckJokey.Visible = False
             txtFotografo.Visible = False
