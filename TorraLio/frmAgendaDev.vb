@@ -331,7 +331,7 @@ Public Class frmAgendaDev
         Dim sSql As String
         Dim sValores As String
         Dim strAnoFactura As String
-        Dim nConL2002 As Long
+        Dim nIdLinea As Long
         Dim dtLinea As DataTable
         Dim drLinea As DataRow
 
@@ -344,16 +344,16 @@ Public Class frmAgendaDev
             drLinea = dtLinea.Rows(0)
 
             ' One counter value serves as both the line id and the line number.
-            nConL2002 = objFunciones.Contador("ContadorLineasDocs", "A")
+            nIdLinea = objFunciones.Contador("ContadorLineasDocs", "A")
 
             sSql = "nIdConFacCliente"
-            sValores = nConL2002
+            sValores = nIdLinea
 
             sSql = sSql & ",strNumFactura"
             sValores = sValores & ",'" & TextoSql(sNFactura) & "'"
 
             sSql = sSql & ",nNumLineaDocumento"
-            sValores = sValores & "," & nConL2002
+            sValores = sValores & "," & nIdLinea
 
             sSql = sSql & ",strReferencia"
             sValores = sValores & ",'" & TextoSql(drLinea("strReferencia")) & "'"
