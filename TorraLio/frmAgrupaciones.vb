@@ -136,9 +136,9 @@ Public Class frmAgrupaciones
                     Exit Sub
                 End If
 
-                Dim IMPRIMIR As MsgBoxResult
-                IMPRIMIR = objMsgBoxVoz.Show("¿Desea Imprimir el Código de Barras Referencia?", False, True, False, "", "")
-                If IMPRIMIR = MsgBoxResult.Yes Then
+                Dim nRespuesta As MsgBoxResult
+                nRespuesta = objMsgBoxVoz.Show("¿Desea Imprimir el Código de Barras Referencia?", False, True, False, "", "")
+                If nRespuesta = MsgBoxResult.Yes Then
                     ' The only difference between the two calls is the fourth argument, which
                     ' follows the state of chkVistaPrevia.
                     If chkVistaPrevia.Checked = False Then
