@@ -109,7 +109,7 @@ Partial Public Class frmAlbaranesClientes
     End Sub
 
     Private Sub EliminarLineasSeleccionadas()
-        Dim p As MsgBoxResult
+        Dim nRespuesta As MsgBoxResult
         Dim nFila As Integer
 
         With gridDetallesView
@@ -123,14 +123,14 @@ Partial Public Class frmAlbaranesClientes
             End If
             If .SelectedRowsCount = 0 Then Exit Sub
             If .SelectedRowsCount = 1 Then
-                p = objMsgBoxVoz.Show("¿Desea Eliminar la Referencia ", , True, ,
+                nRespuesta = objMsgBoxVoz.Show("¿Desea Eliminar la Referencia ", , True, ,
                                       objFunciones.QuitarNulo(.GetFocusedRowCellValue("strReferencia")) & " " & objFunciones.QuitarNulo(.GetFocusedRowCellValue("strDescripcion")) & ".?")
-                If p <> MsgBoxResult.Yes Then
+                If nRespuesta <> MsgBoxResult.Yes Then
                     Exit Sub
                 End If
             Else
-                p = objMsgBoxVoz.Show("¿Desea Eliminar las Referencias Seleccionadas?", , True)
-                If p <> MsgBoxResult.Yes Then
+                nRespuesta = objMsgBoxVoz.Show("¿Desea Eliminar las Referencias Seleccionadas?", , True)
+                If nRespuesta <> MsgBoxResult.Yes Then
                     Exit Sub
                 End If
             End If

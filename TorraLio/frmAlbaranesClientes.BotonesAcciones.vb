@@ -163,7 +163,7 @@ Partial Public Class frmAlbaranesClientes
     End Sub
 
     Private Sub slueDomiEnvio_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles slueDomiEnvio.ButtonClick
-        Dim nfila As Object
+        Dim oFila As Object
 
         ' Only the button at index 1 opens the address editor. A client code of 0 does nothing.
         If e.Button.Index <> 1 Then Exit Sub
@@ -176,20 +176,20 @@ Partial Public Class frmAlbaranesClientes
         ' in the list.
         objSlueGrid.CargarDomicilioCli(slueViewDomicilio, slueDomiEnvio, txtCodigo.EditValue, "DomEnvioClien", "Cliente", "numIdDomEnvio", "numIdCliente")
 
-        nfila = slueDomiEnvio.Properties.GetRowByKeyValue(slueDomiEnvio.EditValue)
-        If nfila Is Nothing Then
+        oFila = slueDomiEnvio.Properties.GetRowByKeyValue(slueDomiEnvio.EditValue)
+        If oFila Is Nothing Then
             txtInfoDomicilio.Text = ""
         Else
-            txtInfoDomicilio.Text = CType(nfila, DataRowView).Row.ItemArray(1)
-            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(nfila, DataRowView).Row.ItemArray(3))
-            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(nfila, DataRowView).Row.ItemArray(4))
-            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(nfila, DataRowView).Row.ItemArray(5))
-            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(nfila, DataRowView).Row.ItemArray(6))
+            txtInfoDomicilio.Text = CType(oFila, DataRowView).Row.ItemArray(1)
+            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(oFila, DataRowView).Row.ItemArray(3))
+            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(oFila, DataRowView).Row.ItemArray(4))
+            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(oFila, DataRowView).Row.ItemArray(5))
+            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(oFila, DataRowView).Row.ItemArray(6))
         End If
     End Sub
 
     Private Sub slueIdBanco_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles slueIdBanco.ButtonClick
-        Dim nfila As Object
+        Dim oFila As Object
         Dim strCodContableCli As String
 
         If e.Button.Index <> 1 Then Exit Sub
@@ -205,12 +205,12 @@ Partial Public Class frmAlbaranesClientes
 
         ' The summary is rebuilt from columns 1 and 2 of the reloaded bank row. It is empty when
         ' the selected key is no longer present.
-        nfila = slueIdBanco.Properties.GetRowByKeyValue(slueIdBanco.EditValue)
-        If nfila Is Nothing Then
+        oFila = slueIdBanco.Properties.GetRowByKeyValue(slueIdBanco.EditValue)
+        If oFila Is Nothing Then
             txtInfoBanco.Text = ""
         Else
-            txtInfoBanco.Text = CType(nfila, DataRowView).Row.ItemArray(1)
-            txtInfoBanco.Text = txtInfoBanco.Text + "   " + CStr(CType(nfila, DataRowView).Row.ItemArray(2))
+            txtInfoBanco.Text = CType(oFila, DataRowView).Row.ItemArray(1)
+            txtInfoBanco.Text = txtInfoBanco.Text + "   " + CStr(CType(oFila, DataRowView).Row.ItemArray(2))
         End If
     End Sub
 

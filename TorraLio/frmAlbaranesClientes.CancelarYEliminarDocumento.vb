@@ -15,7 +15,7 @@ Partial Public Class frmAlbaranesClientes
     Private Function Cancelar() As Boolean
         ' Returns True only when the user chooses to keep a note that is being created; every
         ' other path returns False.
-        Dim Consult As Boolean
+        Dim bCompraVenta As Boolean
         Dim intRes As Integer
         Dim NumLinea As Integer
 
@@ -40,9 +40,9 @@ Partial Public Class frmAlbaranesClientes
                 AlmacenYDocsVinculados()
                 For NumLinea = 0 To gridDetallesView.RowCount - 1
 
-                    Consult = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(NumLinea, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
+                    bCompraVenta = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(NumLinea, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
 
-                    If Consult Then objFunciones.MoverAlmacenCompraVenta("ENTRADA", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(NumLinea, "strReferencia")), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(NumLinea, "numCdAlmacen"))), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(NumLinea, "numCantidad"))), 0)
+                    If bCompraVenta Then objFunciones.MoverAlmacenCompraVenta("ENTRADA", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(NumLinea, "strReferencia")), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(NumLinea, "numCdAlmacen"))), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(NumLinea, "numCantidad"))), 0)
                 Next
                 ' Draft lines are stored under the user's number rather than a note number, so
                 ' that is the key deleted.
@@ -158,8 +158,8 @@ Partial Public Class frmAlbaranesClientes
                     objFunciones.ExecuteSql("DELETE FROM ConAlbClientes_Pendientes_Dev WHERE numIdLinea=" & gridDetallesView.GetRowCellValue(i, "nIdConAlbCliente"), False, Nothing)
                     ' Only articles flagged bolCompraVenta move stock; their quantity goes back
                     ' into the line's warehouse as an ENTRADA.
-                    Dim Consult As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(i, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
-                    If Consult Then
+                    Dim bCompraVenta As Boolean = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", gridDetallesView.GetRowCellValue(i, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
+                    If bCompraVenta Then
                         objFunciones.MoverAlmacenCompraVenta("ENTRADA", objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(i, "strReferencia")), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(i, "numCdAlmacen"))), CStr(objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(i, "numCantidad"))), 0)
                     End If
                 Next

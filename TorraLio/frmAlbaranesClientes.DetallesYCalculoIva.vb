@@ -63,10 +63,10 @@ Partial Public Class frmAlbaranesClientes
     Public Sub MostrarDetalles()
         Dim sSqlCad As String
 
-        Dim nfCampos As Funciones.DiseñoGrid
+        Dim oDiseñoGrid As Funciones.DiseñoGrid
         Dim dsDatos As DataSet
 
-        nfCampos = New Funciones.DiseñoGrid
+        oDiseñoGrid = New Funciones.DiseñoGrid
         dsDatos = New DataSet
 
         ' With no document number, the lines are loaded under objFunciones.UsuarioNum, and
@@ -91,7 +91,7 @@ Partial Public Class frmAlbaranesClientes
 
         ' NOTA: MOSTRANDO SUB-GRUPOS DE REFERENCIAS.
 
-        nfCampos.sDatosGridView = {{"Nº", "nNumLineaDocumento", "70", "Entero"}, _
+        oDiseñoGrid.sDatosGridView = {{"Nº", "nNumLineaDocumento", "70", "Entero"}, _
                                     {" ", "imgImagenes", "25", "Object"}, _
                                     {"DISPONIBLES", "sDispo", "90", "Texto"}, _
                                     {"Referencia", "strReferencia", "100", "Texto"}, _
@@ -138,7 +138,7 @@ Partial Public Class frmAlbaranesClientes
 
         ' On the first call bPrimeraVez is False. The columns must exist before the lookup editors
         ' below attach to them by name.
-        gridDetalles.DataSource = objDesignerGridBand.CrearColumnasGrid(gridDetalles, gridDetallesView, "", nfCampos.sDatosGridView, "", _
+        gridDetalles.DataSource = objDesignerGridBand.CrearColumnasGrid(gridDetalles, gridDetallesView, "", oDiseñoGrid.sDatosGridView, "", _
                 "ConAlbClientes", sSqlCad, False, bPrimeraVez, False, False, False, Nothing)
 
 

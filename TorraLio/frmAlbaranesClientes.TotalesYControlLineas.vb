@@ -169,7 +169,7 @@ Partial Public Class frmAlbaranesClientes
     End Function
     Public Function ControlLineaDocVinculado(nRow As Integer) As Boolean
 
-        Dim sSQL As String, bCantidad As Single, nCantMax As Single
+        Dim sSQL As String, nCantidadGuardada As Single, nCantMax As Single
 
         ''Buscamos Cantidad de Albarán de Cliente
         sSQL = "SELECT numCantidad FROM ConAlbClientes" _
@@ -181,7 +181,7 @@ Partial Public Class frmAlbaranesClientes
         Dim dtCantno As DataTable = objFunciones.LlenarDataTable(sSQL, False, Nothing)
 
         For Each row As DataRow In dtCantno.Rows
-            bCantidad = row("numCantidad")
+            nCantidadGuardada = row("numCantidad")
         Next
 
         ''Comprobamos que tiene Documento Vinculado
@@ -199,10 +199,10 @@ Partial Public Class frmAlbaranesClientes
                 dtCantno = objFunciones.LlenarDataTable(sSQL, False, Nothing)
 
                 For Each row As DataRow In dtCantno.Rows
-                    bCantidad = objFunciones.QuitarNuloN(row("numCantidad"))
+                    nCantidadGuardada = objFunciones.QuitarNuloN(row("numCantidad"))
                 Next
 
-                ModificarCantidadLoteAlbaran(txtNumeroDoc, gridDetallesView.GetRowCellValue(nRow, "strReferencia"), gridDetallesView.GetRowCellValue(nRow, "numCantidad"), bCantidad, objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdLoteCon")))
+                ModificarCantidadLoteAlbaran(txtNumeroDoc, gridDetallesView.GetRowCellValue(nRow, "strReferencia"), gridDetallesView.GetRowCellValue(nRow, "numCantidad"), nCantidadGuardada, objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdLoteCon")))
 
             End If
             Return True
@@ -221,16 +221,16 @@ Partial Public Class frmAlbaranesClientes
                 nCantMax = row("numCantidad") - row("numServidas")
             Next
 
-            Dim bTotal As Single
+            Dim nCantidadDiferencia As Single
 
             ' The difference between the quantity typed in the grid and the quantity still stored
             ' for this line is what gets checked against the order and added to its served
             ' quantity. Example: ordered 10, served 6, so the maximum is 4; a line stored as 3 and
             ' changed to 8 gives 5 and is rejected, while 6 gives 3 and the order's served
             ' quantity becomes 9.
-            bTotal = gridDetallesView.GetRowCellValue(nRow, "numCantidad") - bCantidad
+            nCantidadDiferencia = gridDetallesView.GetRowCellValue(nRow, "numCantidad") - nCantidadGuardada
 
-            If bTotal > nCantMax Then
+            If nCantidadDiferencia > nCantMax Then
                 If nCantMax = 0 Then
                     ''Cantidad Máxima a Añadir es la del Pedido
                     objMsgBoxVoz.Show("No Puede Añadir una Cantidad Mayor a la del Artículo del Pedido Nº: " & objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPedido")) & " Vinculado a esta Línea", False, False, False, "Introduzca la misma Referencia en otra Línea.", "")
@@ -244,7 +244,7 @@ Partial Public Class frmAlbaranesClientes
 
                 ' A reduction gives a negative difference, which passes the check above and lowers
                 ' the order's served quantity by the same amount.
-                sSQL = "UPDATE ConPedClientes SET numServidas=numServidas+(" & objFunciones.PuntosXComas(bTotal, False) &
+                sSQL = "UPDATE ConPedClientes SET numServidas=numServidas+(" & objFunciones.PuntosXComas(nCantidadDiferencia, False) &
                ") WHERE strReferencia='" & Replace(objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "strReferencia")), "'", "''") & "' AND strNumPedido='" & Replace(objFunciones.QuitarNulo(gridDetallesView.GetRowCellValue(nRow, "sNumPedido")), "'", "''") & "' AND " _
                 & "nIdConPedCliente" & "=" & objFunciones.QuitarNuloN(gridDetallesView.GetRowCellValue(nRow, "nIdConPedCliente"))
 

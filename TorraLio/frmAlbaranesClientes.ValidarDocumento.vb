@@ -13,7 +13,7 @@ Partial Public Class frmAlbaranesClientes
 
     Private Sub Validar(ByVal bContinuar As Boolean)
         Dim bExiste As Boolean
-        Dim sRespuesta As MsgBoxResult
+        Dim nRespuesta As MsgBoxResult
         Dim sMsgDatos As String
 
         If gridDetallesView.RowCount = 0 Then
@@ -75,11 +75,11 @@ Partial Public Class frmAlbaranesClientes
             Case "EDITAR"
                 If chkAlquiler.Checked Then
                     If ControlCambioFechas("AlbClientes", txtNumeroDoc, "strNumAlbaran", CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) Then
-                        sRespuesta = objMsgBoxVoz.Show("Se ha Modificado la Fecha de Inicio por una Fecha Mayor ó la Fecha de Devolución por una Fecha Menor.", varMsgNoDisplay:=False, varMsgNoRepeat:=True,
+                        nRespuesta = objMsgBoxVoz.Show("Se ha Modificado la Fecha de Inicio por una Fecha Mayor ó la Fecha de Devolución por una Fecha Menor.", varMsgNoDisplay:=False, varMsgNoRepeat:=True,
                     varPremium:=False, varResultVoz:="Si continua se Eliminarán las Hojas de Ruta asociadas a este Albarán, También se Recalculará la Nómina.",
                     varResultPrint:="¿Desea Continuar?")
 
-                        If sRespuesta = vbNo Then
+                        If nRespuesta = vbNo Then
                             bNoCerrar = False
                             Exit Sub
                         Else
