@@ -36,7 +36,7 @@ Partial Public Class frmAlbaranesProve
         bAltaLineaOk = False
         Dim nTipoIva, nPorcenRE As Single
         Dim nCodIva As Integer
-        Dim nCtaConta As String
+        Dim sCtaCompras As String
         Dim sSQLa, sValores As String
         Dim sRef, sInsertInicio As String
         Dim nLineaActual As Long
@@ -146,10 +146,10 @@ Partial Public Class frmAlbaranesProve
         Dim nPrecioDto As Single = modInicio.objFunciones.RestaTantoporCiento(txtPrecio.EditValue, txtPorDto.EditValue)
         nPrecioDto = modInicio.objFunciones.Redondear(nPrecioDto, 2)
         'Precio + Descuento
-        nCtaConta = modInicio.objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nCodIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        sCtaCompras = modInicio.objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nCodIva, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
 
         sInsertInicio = sInsertInicio & ",strCtaConta"
-        sValores = sValores & ",'" & Replace(modInicio.objFunciones.QuitarNulo(nCtaConta), "'", "''") & "'"
+        sValores = sValores & ",'" & Replace(modInicio.objFunciones.QuitarNulo(sCtaCompras), "'", "''") & "'"
 
         sInsertInicio = sInsertInicio & ",numTipoIVA"
         sValores = sValores & "," & modInicio.objFunciones.PuntosXComas(nTipoIva, False)

@@ -152,7 +152,7 @@ Partial Public Class frmAlbaranesProve
             Exit Sub
         End If
 
-        Dim nRowHandleUpdate As Boolean
+        Dim bHayDuplicadas As Boolean
         With gridDetallesView
             Dim nRow As Long
             Dim sSql As String
@@ -186,10 +186,10 @@ Partial Public Class frmAlbaranesProve
 
                 sSql = "UPDATE ConAlbProveedores SET " & "fecFechaInicio=" & If(IsDate(.GetRowCellValue(rowHandle, "fecFechaInicio")), "'" & .GetRowCellValue(rowHandle, "fecFechaInicio") & "'", "NULL") & ", " & "fecFechaFin=" & If(IsDate(.GetRowCellValue(rowHandle, "fecFechaFin")), "'" & .GetRowCellValue(rowHandle, "fecFechaFin") & "'", "NULL") & ", " & "bolNegrita=" & CLng(.GetRowCellValue(rowHandle, "bolNegrita")) & ", " & "bolItalica=" & CLng(.GetRowCellValue(rowHandle, "bolItalica")) & ", " & "bolTachado=" & CLng(.GetRowCellValue(rowHandle, "bolTachado")) & ", " & "bolSubRayado=" & CLng(.GetRowCellValue(rowHandle, "bolSubRayado")) & ", " & "strFuenteDescri='" & Replace(.GetRowCellValue(rowHandle, "strFuenteDescri") & "", "'", "''") & "', " & "numFuenteSize=" & objFunciones.PuntosXComas(.GetRowCellValue(rowHandle, "numFuenteSize"), False) & ", " & "numColorFuente=" & objFunciones.PuntosXComas(.GetRowCellValue(rowHandle, "numColorFuente"), False) & ", " & "numColorFondo=" & objFunciones.PuntosXComas(.GetRowCellValue(rowHandle, "numColorFondo"), False) & " WHERE nIdConAlbProve=" & nIdLineaUpdate
                 objFunciones.ExecuteSql(sSql, False, Nothing)
-                nRowHandleUpdate = True
+                bHayDuplicadas = True
             Next
 
-            If nRowHandleUpdate = True Then
+            If bHayDuplicadas = True Then
                 MostrarTotales()
                 MostrarDetalles()
                 NotificacionesBarra()

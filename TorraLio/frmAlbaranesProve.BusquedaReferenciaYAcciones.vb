@@ -298,12 +298,12 @@ Partial Public Class frmAlbaranesProve
     End Sub
 
     Private Sub cmdImportarLineas_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles cmdImportarLineas.ElementClick
-        Dim bRes As MsgBoxResult
+        Dim nRespuesta As MsgBoxResult
         Dim sNumDoc As String
         Dim sSql As String
 
-        bRes = objMsgBoxVoz.Show("¿Desea Importar Líneas de Otros Documentos?", False, True, False, "", "")
-        If bRes = vbNo Then Exit Sub
+        nRespuesta = objMsgBoxVoz.Show("¿Desea Importar Líneas de Otros Documentos?", False, True, False, "", "")
+        If nRespuesta = vbNo Then Exit Sub
         If txtNumeroDoc <> "" Then
             sNumDoc = txtNumeroDoc
         Else
@@ -311,8 +311,8 @@ Partial Public Class frmAlbaranesProve
         End If
 
         Dim frm As New frmImportarLineas
-        bRes = objMsgBoxVoz.Show("¿Desea Utilizar las Fechas del Albarán Actual?", False, True, False, "", "")
-        If bRes = vbYes Then
+        nRespuesta = objMsgBoxVoz.Show("¿Desea Utilizar las Fechas del Albarán Actual?", False, True, False, "", "")
+        If nRespuesta = vbYes Then
             frm.bUsarFechasDocActual = True
         End If
 
@@ -348,7 +348,7 @@ Partial Public Class frmAlbaranesProve
     End Sub
 
     Private Sub nbDuplicarDoc_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles nbDuplicarDoc.ItemClick
-        Dim bRes As MsgBoxResult, sSql As String, dtS As DataTable, Registro As DataRow
+        Dim nRespuesta As MsgBoxResult, sSql As String, dtS As DataTable, Registro As DataRow
         If nbModoBarra.Caption <> "CONSULTAS" Then
             objMsgBoxVoz.Show("Sólo se permite Duplicar un Albarán en MODO CONSULTAS.", False, False, False, "", "")
             Exit Sub
@@ -358,8 +358,8 @@ Partial Public Class frmAlbaranesProve
             Exit Sub
         End If
 
-        bRes = objMsgBoxVoz.Show("¿Desea Duplicar este Albarán?", False, True, False, "", "")
-        If bRes = MsgBoxResult.No Then Exit Sub
+        nRespuesta = objMsgBoxVoz.Show("¿Desea Duplicar este Albarán?", False, True, False, "", "")
+        If nRespuesta = MsgBoxResult.No Then Exit Sub
 
         sSql = "SELECT strNumAlbaran, strSerie, fecFecha FROM AlbProveedores WHERE strNumAlbaran='" & txtNumeroDoc & "'"
         dtS = objFunciones.LlenarDataTable(sSql, False, Nothing)
@@ -373,11 +373,11 @@ Partial Public Class frmAlbaranesProve
         End If
 
         dtFecha.EditValue = Now
-        bRes = objMsgBoxVoz.Show("¿Desea Utilizar el Año Actual del Albarán?", False, True, False, "NOTA:", "Cuando se Active el MODO DUPLICAR Antes de Validar puede cambiar El Año y la Serie, Proveedor, Forma de Pago, etc...")
+        nRespuesta = objMsgBoxVoz.Show("¿Desea Utilizar el Año Actual del Albarán?", False, True, False, "NOTA:", "Cuando se Active el MODO DUPLICAR Antes de Validar puede cambiar El Año y la Serie, Proveedor, Forma de Pago, etc...")
 
         Call BloquearControlesCONSULTA(True)
 
-        If bRes = vbYes Then
+        If nRespuesta = vbYes Then
             txtAño.EditValue = Mid(txtNumeroDoc, 2, 4)
         Else
             txtAño.EditValue = Format(Now, "yyyy")
@@ -458,15 +458,15 @@ Partial Public Class frmAlbaranesProve
     End Sub
 
     Private Sub nbActuNomCliente_Click(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles nbActuNomCliente.ItemClick
-        Dim bRes As MsgBoxResult, sActu As String, sNom As String
+        Dim nRespuesta As MsgBoxResult, sActu As String, sNom As String
 
         If txtCodigo.EditValue = 0 Then Exit Sub
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             objMsgBoxVoz.Show("Debe estar en MODO CONSULTAS para Unificar Nombres", False, False, False, "", "")
             Exit Sub
         End If
-        bRes = objMsgBoxVoz.Show("¿Desea Unificar Nombres?", False, True, False, "", "")
-        If bRes = vbNo Then
+        nRespuesta = objMsgBoxVoz.Show("¿Desea Unificar Nombres?", False, True, False, "", "")
+        If nRespuesta = vbNo Then
             Exit Sub
         End If
         Call objSlueGrid.CargarCliPro(slueViewNombre, slueNombre, "Proveedores", "numCdProveedor", False)

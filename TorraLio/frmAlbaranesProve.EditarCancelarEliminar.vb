@@ -34,8 +34,8 @@ Partial Public Class frmAlbaranesProve
                         strNumDoc = txtNumeroDoc
                     End If
 
-                    Dim respetarMessage As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Actualizar las Nuevas Fechas de Inicio y Fin en Todas las Líneas?", False, True, False, "", "")
-                    If respetarMessage = MsgBoxResult.Yes Then
+                    Dim nRespuesta As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Actualizar las Nuevas Fechas de Inicio y Fin en Todas las Líneas?", False, True, False, "", "")
+                    If nRespuesta = MsgBoxResult.Yes Then
                         Dim IRec As Integer
                         For IRec = 0 To gridDetallesView.RowCount - 1
 

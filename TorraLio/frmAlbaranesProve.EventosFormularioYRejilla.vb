@@ -192,10 +192,10 @@ Partial Public Class frmAlbaranesProve
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If ModInicio.objFunciones.QuitarNulo(bandedView.GetListSourceRowCellValue(e.ListSourceRowIndex, bandedView.Columns("sDispo"))) = "NO" Then
 
-                        Dim nImagen As Image = My.Resources.NoDisponibles
+                        Dim imgNoDisponible As Image = My.Resources.NoDisponibles
                         ' The unavailable image is supplied as GIF bytes, while the completed
                         ' image is passed as an Image.
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(nImagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imgNoDisponible, System.Drawing.Imaging.ImageFormat.Gif)
                         ' Nothing in this handler hides the button again once a row has shown it.
                         cmdComprobarDispo.Visible = True
                     End If

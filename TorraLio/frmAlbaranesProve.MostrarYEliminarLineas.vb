@@ -12,7 +12,7 @@ Partial Public Class frmAlbaranesProve
     Public Sub MostrarDetalles()
 
         Dim sqlDetalles As String
-        Dim sDatosColumnas As Funciones.DiseñoGrid
+        Dim oDiseñoGrid As Funciones.DiseñoGrid
 
         Dim dtsControl As DataSet
 
@@ -38,7 +38,7 @@ Partial Public Class frmAlbaranesProve
 
         ' Each entry is caption, field, width and format type. The img* fields are not in the
         ' query and are typed Object.
-        sDatosColumnas.sDatosGridView = {{" ", "imgImagenes", "25", "Object"},
+        oDiseñoGrid.sDatosGridView = {{" ", "imgImagenes", "25", "Object"},
                                          {"DISPONIBLES", "sDispo", "90", "Texto"},
                                           {"Referencia", "strReferencia", "100", "Texto"},
                                           {" ", "imgNoDisponibles", "25", "Object"},
@@ -68,7 +68,7 @@ Partial Public Class frmAlbaranesProve
                                           {"Ref. Proveedor", "strRefFabricante", "120", "Texto"}
         }
 
-        gridDetalles.DataSource = objDesignerGridBand.CrearColumnasGrid(gridDetalles, gridDetallesView, "", sDatosColumnas.sDatosGridView, "",
+        gridDetalles.DataSource = objDesignerGridBand.CrearColumnasGrid(gridDetalles, gridDetallesView, "", oDiseñoGrid.sDatosGridView, "",
                                                                         "ConAlbProveedores", sqlDetalles, False, bPrimeraVez, False, False, False)
 
         cmdComprobarDispo.Visible = False
