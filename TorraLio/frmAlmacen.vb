@@ -478,8 +478,7 @@ Partial Public Class frmAlmacen
             objMsgBoxVoz.Show("No se Encuentran Unidades Disponibles para Enviar al S.A.T.")
         Else
             nOpc = objMsgBoxVoz.Show("¿Desea Generar una Orden de Reparación?", False, True)
-            ' 7 is the standard "No" result value of a Windows message box.
-            If nOpc = 7 Then Return
+            If nOpc = MsgBoxResult.No Then Return
 
             ' The counter key includes the year, so numbering restarts each year. The series "A"
             ' must match the one used to compose the number.
