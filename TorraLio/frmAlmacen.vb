@@ -49,7 +49,7 @@ Partial Public Class frmAlmacen
         Dim sSql As String
         Dim dSet As DataSet = New DataSet
         Dim dtArticulos As DataTable
-        Dim dtRow As DataTable
+        Dim dtDetalle As DataTable
         Dim objDesignerGrid As DiseñoGrid = Nothing
 
 
@@ -82,13 +82,13 @@ Partial Public Class frmAlmacen
             ' delivered quantity.
             sSql = "SELECT ConAlbClientes.numCantidad - ConAlbClientes.numDevAlq AS nPend, ConAlbClientes.numDevAlq, AlbClientes.fecFecha, ConAlbClientes.numCantidad, ConAlbClientes.numServidas, ConAlbClientes.numPrecio, AlbClientes.numCdCliente, AlbClientes.strNomCliente, ConAlbClientes.numCdAlmacen, AlbClientes.strNumAlbaran, ConAlbClientes.strReferencia, ConAlbClientes.strDescripcion FROM ConAlbClientes INNER JOIN AlbClientes ON ConAlbClientes.strNumAlbaran = AlbClientes.strNumAlbaran  WHERE ConAlbClientes.numCantidad =ConAlbClientes.numDevAlq  AND AlbClientes.bolAlquiler = 1 AND ConAlbClientes.numCdAlmacen=" & nAlma & " ORDER BY AlbClientes.fecFecha DESC "
             objDesignerGrid.sDatosGridView = {{"Referencia", "strReferencia", "120", "Texto"}, {"Descripción", "strDescripcion", "250", "Texto"}, {"Almacén", "numCdAlmacen", "100", "Entero"}, {"Cantidad", "numCantidad", "100", "Cantidad"}, {"Devueltas", "numDevAlq", "90", "Cantidad"}, {" ", "imgDevAlq", "25", "Object"}, {"Faltan...", "nPend", "100", "Cantidad"}, {"Cliente", "strNomCliente", "250", "Texto"}, {"Nº Albarán", "strNumAlbaran", "120", "Texto"}, {"Fecha Albarán", "fecFecha", "95", "Fecha"}}
-            dtRow = objDesignerGridBand.CrearColumnasGrid(grdArticulos, grdHisto, "Histórico", objDesignerGrid.sDatosGridView, "Histórico", "ConAlbClientes", sSql)
-            dSet.Tables.Add(dtRow)
+            dtDetalle = objDesignerGridBand.CrearColumnasGrid(grdArticulos, grdHisto, "Histórico", objDesignerGrid.sDatosGridView, "Histórico", "ConAlbClientes", sSql)
+            dSet.Tables.Add(dtDetalle)
             ' Relation names must match the RelationName values in the designer level tree (Histo,
             ' Alqui, Agenda, Sat), or the detail views are not used. The last argument False
             ' creates no constraints, so child rows whose reference has no parent article do not
             ' throw.
-            dSet.Relations.Add("Histo", dSet.Tables(dtArticulos.TableName).Columns("strReferencia"), dSet.Tables(dtRow.TableName).Columns("strReferencia"), False)
+            dSet.Relations.Add("Histo", dSet.Tables(dtArticulos.TableName).Columns("strReferencia"), dSet.Tables(dtDetalle.TableName).Columns("strReferencia"), False)
 
             sSql = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
             objDesignerGridBand.LlenarSlueEnGrid(sSql, grdHisto, "numCdAlmacen", "Código", 80, "strNomAlmacen", "Almacén", 150, "numCdAlmacen")
@@ -97,24 +97,24 @@ Partial Public Class frmAlmacen
             ' returned quantity.
             sSql = "SELECT ConAlbClientes.numCantidad - ConAlbClientes.numDevAlq AS nPend, ConAlbClientes.numDevAlq, AlbClientes.fecFecha, ConAlbClientes.numCantidad, ConAlbClientes.numServidas, ConAlbClientes.numPrecio, AlbClientes.numCdCliente, AlbClientes.strNomCliente, ConAlbClientes.numCdAlmacen, AlbClientes.strNumAlbaran, ConAlbClientes.strReferencia, ConAlbClientes.strDescripcion FROM ConAlbClientes INNER JOIN AlbClientes ON ConAlbClientes.strNumAlbaran = AlbClientes.strNumAlbaran  WHERE ConAlbClientes.numCantidad - ConAlbClientes.numDevAlq > 0 AND AlbClientes.bolAlquiler = 1 AND ConAlbClientes.numCdAlmacen=" & nAlma & " ORDER BY AlbClientes.fecFecha DESC "
             objDesignerGrid.sDatosGridView = {{"Referencia", "strReferencia", "120", "Texto"}, {"Descripción", "strDescripcion", "250", "Texto"}, {"Almacén", "numCdAlmacen", "100", "Entero"}, {"Cantidad", "numCantidad", "100", "Cantidad"}, {"Devueltas", "numDevAlq", "90", "Cantidad"}, {" ", "imgDevAlq", "25", "Object"}, {"Faltan...", "nPend", "100", "Cantidad"}, {"Cliente", "strNomCliente", "250", "Texto"}, {"Nº Albarán", "strNumAlbaran", "120", "Texto"}, {"Fecha Albarán", "fecFecha", "95", "Fecha"}}
-            dtRow = objDesignerGridBand.CrearColumnasGrid(grdArticulos, grdAlqui, "Referencias Alquiladas a Clientes", objDesignerGrid.sDatosGridView, "Pendientes Devolución", "AlbClientes", sSql)
-            dSet.Tables.Add(dtRow)
-            dSet.Relations.Add("Alqui", dSet.Tables(dtArticulos.TableName).Columns("strReferencia"), dSet.Tables(dtRow.TableName).Columns("strReferencia"), False)
+            dtDetalle = objDesignerGridBand.CrearColumnasGrid(grdArticulos, grdAlqui, "Referencias Alquiladas a Clientes", objDesignerGrid.sDatosGridView, "Pendientes Devolución", "AlbClientes", sSql)
+            dSet.Tables.Add(dtDetalle)
+            dSet.Relations.Add("Alqui", dSet.Tables(dtArticulos.TableName).Columns("strReferencia"), dSet.Tables(dtDetalle.TableName).Columns("strReferencia"), False)
 
             sSql = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
             objDesignerGridBand.LlenarSlueEnGrid(sSql, grdAlqui, "numCdAlmacen", "Código", 80, "strNomAlmacen", "Almacén", 150, "numCdAlmacen")
 
             sSql = "SELECT * FROM AgendaPendienteDev "
             objDesignerGrid.sDatosGridView = {{"Fecha Devolución ", "fecPrevistaDevo", "90", "Fecha"}, {"Albarán Nº", "strNumAlbaran", "85", "Texto"}, {"Código", "numCdCliente", "100", "Entero"}, {"Cliente", "strNombre", "300", "Memo"}, {"Referencia", "strReferencia", "110", "Texto"}, {"Descripción", "strDescripcion", "300", "Memo"}, {"Cantidad", "numCantidad", "70", "Entero"}, {"Evento", "strNombreEvento", "300", "Texto"}}
-            dtRow = objDesignerGridBand.CrearColumnasGrid(grdArticulos, grdAgenda, "Agenda de Material Perdido", objDesignerGrid.sDatosGridView, "Agenda de Material Perdido", "AgendaPendienteDev", sSql)
-            dSet.Tables.Add(dtRow)
-            dSet.Relations.Add("Agenda", dSet.Tables(dtArticulos.TableName).Columns("strReferencia"), dSet.Tables(dtRow.TableName).Columns("strReferencia"), False)
+            dtDetalle = objDesignerGridBand.CrearColumnasGrid(grdArticulos, grdAgenda, "Agenda de Material Perdido", objDesignerGrid.sDatosGridView, "Agenda de Material Perdido", "AgendaPendienteDev", sSql)
+            dSet.Tables.Add(dtDetalle)
+            dSet.Relations.Add("Agenda", dSet.Tables(dtArticulos.TableName).Columns("strReferencia"), dSet.Tables(dtDetalle.TableName).Columns("strReferencia"), False)
 
             sSql = "SELECT * FROM OrdenReparacion ORDER BY strEstado"
             objDesignerGrid.sDatosGridView = {{"Nº Orden Reparación", "strNumOrden", "100", "Texto"}, {"Estado", "strEstado", "100", "Texto"}, {"Fecha Recepción", "fecFecha", "95", "Fecha"}, {"Fecha Entrega", "fecFechaEntrega", "95", "Fecha"}, {"Articulo", "strReferencia", "110", "Texto"}, {"Descripción", "strDescripcion", "200", "Texto"}, {"Nº Serie", "strNumSerie", "120", "Texto"}, {"Descripción de la Avería", "strDiagnostico", "300", "Memo"}, {"Trabajo a Realizar", "strTrabajo", "200", "Memo"}, {"Observaciones", "strObservaciones", "200", "Memo"}}
-            dtRow = objDesignerGridBand.CrearColumnasGrid(grdArticulos, grdSat, "Ordenes de Reparación", objDesignerGrid.sDatosGridView, "Ordenes de Reparación", "OrdenReparacion", sSql)
-            dSet.Tables.Add(dtRow)
-            dSet.Relations.Add("Sat", dSet.Tables(dtArticulos.TableName).Columns("strReferencia"), dSet.Tables(dtRow.TableName).Columns("strReferencia"), False)
+            dtDetalle = objDesignerGridBand.CrearColumnasGrid(grdArticulos, grdSat, "Ordenes de Reparación", objDesignerGrid.sDatosGridView, "Ordenes de Reparación", "OrdenReparacion", sSql)
+            dSet.Tables.Add(dtDetalle)
+            dSet.Relations.Add("Sat", dSet.Tables(dtArticulos.TableName).Columns("strReferencia"), dSet.Tables(dtDetalle.TableName).Columns("strReferencia"), False)
         End If
 
         ' dtArticulos is still owned by dSet, so the grid reaches the detail tables through its
@@ -466,7 +466,7 @@ Partial Public Class frmAlmacen
     End Sub
 
     Private Sub aceSat_Click(sender As Object, e As EventArgs) Handles aceSat.Click
-        Dim nOpc As Byte
+        Dim nRespuesta As Byte
         Dim sSql As String = "", sSqlCampos As String = ""
         Dim sReferencia As String
 
@@ -477,16 +477,16 @@ Partial Public Class frmAlmacen
         If objFunciones.QuitarNuloN(grdArtiView.GetRowCellValue(grdArtiView.FocusedRowHandle, "nDisponibles")) <= 0 Then
             objMsgBoxVoz.Show("No se Encuentran Unidades Disponibles para Enviar al S.A.T.")
         Else
-            nOpc = objMsgBoxVoz.Show("¿Desea Generar una Orden de Reparación?", False, True)
-            If nOpc = MsgBoxResult.No Then Return
+            nRespuesta = objMsgBoxVoz.Show("¿Desea Generar una Orden de Reparación?", False, True)
+            If nRespuesta = MsgBoxResult.No Then Return
 
             ' The counter key includes the year, so numbering restarts each year. The series "A"
             ' must match the one used to compose the number.
-            Dim nCounter As String = objFunciones.Contador("ORDENREPARACION" & Year(Now), "A")
-            nCounter = objFunciones.ComponerNumeroDoc("A", Year(Now), nCounter)
+            Dim sNumOrden As String = objFunciones.Contador("ORDENREPARACION" & Year(Now), "A")
+            sNumOrden = objFunciones.ComponerNumeroDoc("A", Year(Now), sNumOrden)
 
             sSqlCampos = "strNumOrden"
-            sSql = "'" & nCounter & "'"
+            sSql = "'" & sNumOrden & "'"
 
             sSqlCampos = sSqlCampos & ",strSerie"
             sSql = sSql & ",'" & "A" & "'"
@@ -530,7 +530,7 @@ Partial Public Class frmAlmacen
                 Else
                     ' sItemBuscarKeyDown must be set before CargarDocumento, which loads the
                     ' number stored there.
-                    clsFunciones.sItemBuscarKeyDown = nCounter
+                    clsFunciones.sItemBuscarKeyDown = sNumOrden
                     frmSAT.CargarDocumento()
                     frmSAT.Focus()
                 End If
@@ -539,7 +539,7 @@ Partial Public Class frmAlmacen
                 ' MdiParent must be set before Show for the form to open inside the main window.
                 frmSAT.MdiParent = frmPrincipal
                 frmSAT.Show()
-                clsFunciones.sItemBuscarKeyDown = nCounter
+                clsFunciones.sItemBuscarKeyDown = sNumOrden
                 frmSAT.CargarDocumento()
                 frmSAT.NavigationMAIN.SelectedPageIndex = 1
                 frmSAT.Focus()
