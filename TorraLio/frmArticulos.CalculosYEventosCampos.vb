@@ -244,7 +244,7 @@ Partial Public Class frmArticulos
 
         Dim sSQL As String
         Dim dtDatos As DataTable
-        Dim inRowDatos As DataRow
+        Dim drUltimo As DataRow
 
         ' strReferencia is ordered as text, so "REF9" sorts after "REF10" and shows as the last
         ' code.
@@ -257,9 +257,9 @@ Partial Public Class frmArticulos
             Exit Sub
         End If
 
-        inRowDatos = dtDatos.Rows(0)
+        drUltimo = dtDatos.Rows(0)
 
-        lblUltimaRef.Text = "  ÚLTIMO CÓDIGO:  " & UCase(inRowDatos("strDescripcion")) & "  -  " & UCase(inRowDatos("strReferencia"))
+        lblUltimaRef.Text = "  ÚLTIMO CÓDIGO:  " & UCase(drUltimo("strDescripcion")) & "  -  " & UCase(drUltimo("strReferencia"))
         lblUltimaRef.Visible = True
         lblUltimaRef.Appearance.BackColor = Color.Gold
         lblUltimaRef.Appearance.ForeColor = Color.Black
@@ -444,13 +444,13 @@ Partial Public Class frmArticulos
 
         Dim sSql As String
         Dim dtDatosD As DataTable
-        Dim inDatosD As DataRow
+        Dim drLote As DataRow
 
 
         sSql = "SELECT nIdLote, strLote, strReferencia FROM Lotes WHERE strReferencia ='" & Replace(txtReferencia.Text, "'", "''") & "'"
         dtDatosD = objFunciones.LlenarDataTable(sSql)
         If dtDatosD.Rows.Count > 0 Then
-            inDatosD = dtDatosD.Rows(0)
+            drLote = dtDatosD.Rows(0)
 
             ' Three updates per lot, in this order: the price becomes Tarifa 1, the amount becomes
             ' price times quantity, then the discount comes off. Example: price 10, quantity 3,
