@@ -345,9 +345,9 @@ Partial Public Class frmAnalisisAlquiler
             Exit Sub
         End If
 
-        Dim vaReturn As MsgBoxResult
-        vaReturn = objMsgBoxVoz.Show("Desea Analizar la Referencia Seleccionada?", False, True, False, "", "")
-        If vaReturn <> MsgBoxResult.Yes Then Exit Sub
+        Dim nRespuesta As MsgBoxResult
+        nRespuesta = objMsgBoxVoz.Show("Desea Analizar la Referencia Seleccionada?", False, True, False, "", "")
+        If nRespuesta <> MsgBoxResult.Yes Then Exit Sub
         ' Saved before the analysis so CargarRejilla can refocus and expand this row afterwards.
         nrow = grdAuxiliarView.FocusedRowHandle
         AbrirFrmEspere()
