@@ -68,10 +68,10 @@ Public Class frmFacturasAuto
     End Sub
     Private Sub btnFacturar_Click(sender As Object, e As EventArgs) Handles btnFacturar.Click
         Dim sSQL As String
-        Dim Caliente = objMsgBoxVoz.Show("¿Desea Facturar los Clientes Seleccionados?",, True)
+        Dim Respuesta = objMsgBoxVoz.Show("¿Desea Facturar los Clientes Seleccionados?",, True)
         Dim nTotalReg As Integer
-        If Caliente <> vbYes Then Exit Sub
-        If Caliente = vbYes Then
+        If Respuesta <> vbYes Then Exit Sub
+        If Respuesta = vbYes Then
             AbrirFrmEspere()
             Try
                 System.Windows.Forms.Application.DoEvents()
