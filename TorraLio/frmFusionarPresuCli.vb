@@ -73,7 +73,7 @@ Public Class frmFusionarPresuCli
                                            }
         grdPresupuestos.DataSource = objDesignerGridBand.CrearColumnasGrid(grdPresupuestos, grdPresupuestosView, "Presupuestos Clientes", DatosGridView.sDatosGridView, "PRESUPUESTOS", "PreClientes", sSelect, False, bPrimeraVezDocuEven, False, False, False, Nothing)
 
-        Dim RowSelect As New Funciones.GridCheckMarksSelection(grdPresupuestosView)
+        Dim checkMarks As New Funciones.GridCheckMarksSelection(grdPresupuestosView)
         ' Removes the picked row from the pending lookup's list.
         slueDocPendientesView.DeleteSelectedRows()
         slueDocPendientesView.UpdateCurrentRow()
