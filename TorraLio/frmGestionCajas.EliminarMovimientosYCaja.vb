@@ -129,8 +129,8 @@ Partial Public Class frmGestionCajas
             Exit Sub
         End If
 
-        Dim sVal As Microsoft.VisualBasic.MsgBoxResult = objMsgBoxVoz.Show("Esta caja no tiene ningún movimiento. ¿Desea eliminarla?", False, True)
-        If sVal = Microsoft.VisualBasic.MsgBoxResult.Yes Then
+        Dim Respuesta As Microsoft.VisualBasic.MsgBoxResult = objMsgBoxVoz.Show("Esta caja no tiene ningún movimiento. ¿Desea eliminarla?", False, True)
+        If Respuesta = Microsoft.VisualBasic.MsgBoxResult.Yes Then
 
             sSql = "DELETE FROM CajaNEW WHERE numIdCaja='" & nNumeroCaja & dtFecha.EditValue & " '"
             objFunciones.ExecuteSql(sSql)
