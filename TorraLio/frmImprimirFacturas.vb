@@ -85,7 +85,7 @@ Public Class frmImprimirFacturas
         grdFacturasView.OptionsView.ShowViewCaption = True
 
         ' The action handlers read the ticks from the "bolSelected" cell of each row.
-        Dim CLCK As New GridCheckMarksSelection(grdFacturasView)
+        Dim checkMarks As New GridCheckMarksSelection(grdFacturasView)
 
         bPrimeraVez = True
 
