@@ -478,7 +478,7 @@ Public Class frmInvenCodBar
         Dim strSql As String
         Dim bolConfirCantLaser As Boolean
         Dim nStockDispoBD As Single
-        Dim nExj As Byte
+        Dim nRespuesta As Byte
         Dim strNumOrden, strCampos, strDatos As String
 
         Vista = TryCast(GridListado.Views(0), DevExpress.XtraGrid.Views.Grid.GridView)
@@ -528,8 +528,8 @@ Public Class frmInvenCodBar
         End If  'If bolConfirCantLaser = True Then
 
         ' Only an explicit No cancels. Any other answer goes on to create the order.
-        nExj = objMsgBoxVoz.Show("¿Desea Generar una Orden de Reparación?", False, True, False, "", "")
-        If nExj = MsgBoxResult.No Then
+        nRespuesta = objMsgBoxVoz.Show("¿Desea Generar una Orden de Reparación?", False, True, False, "", "")
+        If nRespuesta = MsgBoxResult.No Then
 
             Exit Sub
         End If
@@ -595,7 +595,7 @@ Public Class frmInvenCodBar
     Private Sub BarButtonItem3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
         Dim Vista As GridView
         Dim strSql As String
-        Dim nExj As MsgBoxResult
+        Dim nRespuesta As MsgBoxResult
         Dim nStockDispo As Single
         Dim nIdAgenda As Long
         Dim strCampos, strDatos As String
@@ -644,8 +644,8 @@ Public Class frmInvenCodBar
 
         End If  'If bolConfirCantLaser = False Then
 
-        nExj = objMsgBoxVoz.Show("¿Desea Enviar este Código de Barras a la Agenda de Pérdidas?", False, True, False, "", "")
-        If nExj = MsgBoxResult.No Then
+        nRespuesta = objMsgBoxVoz.Show("¿Desea Enviar este Código de Barras a la Agenda de Pérdidas?", False, True, False, "", "")
+        If nRespuesta = MsgBoxResult.No Then
             Exit Sub
         End If
         ' The Id comes from ContadorPorMaximo on AgendaPendienteDev.Id, not from the counter used
