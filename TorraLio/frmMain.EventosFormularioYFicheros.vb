@@ -327,8 +327,8 @@ Partial Public Class frmMain
         Else
             If bCerrarSinPregunta = True Then Exit Sub
 
-            Dim dr As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Finalizar la Aplicación?", False, True, False, "", "")
-            If dr = vbNo Then
+            Dim nRespuesta As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Finalizar la Aplicación?", False, True, False, "", "")
+            If nRespuesta = vbNo Then
                 e.Cancel = True
                 Exit Sub
             End If
