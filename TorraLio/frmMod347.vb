@@ -67,7 +67,7 @@ Public Class frmMod347
         End If
 
         If Not bPrimeraVez Then
-            Dim Patatas = New Funciones.GridCheckMarksSelection(BandedGridView347)
+            Dim checkMarks = New Funciones.GridCheckMarksSelection(BandedGridView347)
         End If
         bPrimeraVez = True
     End Sub
