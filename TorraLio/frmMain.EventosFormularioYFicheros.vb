@@ -97,7 +97,7 @@ Partial Public Class frmMain
         ' Puedes intentar llamar a la API de Win32 SetProcessWorkingSetSize para forzar que el proceso .NET devuelva memoria al sistema
         Try
             Dim proc As Process = Process.GetCurrentProcess()
-            SetProcessWorkingSetSize(proc.Handle, CType(-1, Int32), CType(-1, Int32))
+            SetProcessWorkingSetSize(proc.Handle, -1, -1)
         Catch ex As Exception
             ' Excepciones posibles si el usuario no tiene permiso para alterar la memoria 
         End Try
@@ -107,7 +107,7 @@ Partial Public Class frmMain
             GC.Collect()
             GC.WaitForPendingFinalizers()
             If (Environment.OSVersion.Platform = PlatformID.Win32NT) Then
-                SetProcessWorkingSetSize(Process.GetCurrentProcess().Handle, CType(-1, Int32), CType(-1, Int32))
+                SetProcessWorkingSetSize(Process.GetCurrentProcess().Handle, -1, -1)
             End If
         Catch ex As Exception
 
