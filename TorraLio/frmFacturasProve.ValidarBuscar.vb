@@ -100,7 +100,7 @@ Partial Public Class frmFacturasProve
                         End If
                     End If
                     If objConfiguracion.struConfiUsuarios.GoogleCalendario Then
-                        ActualizarEventoCalendarioGoogle(CStr(slueNombre.Text), txtIdEvento.EditValue)
+                        ActualizarEventoCalendarioGoogle(slueNombre.Text, txtIdEvento.EditValue)
                     End If
                 End If
             Case "ALTAS"
@@ -173,7 +173,7 @@ Partial Public Class frmFacturasProve
                         End If
                     End If
                     If objConfiguracion.struConfiUsuarios.GoogleCalendario Then
-                        ActualizarEventoCalendarioGoogle(CStr(slueNombre.Text), txtIdEvento.EditValue)
+                        ActualizarEventoCalendarioGoogle(slueNombre.Text, txtIdEvento.EditValue)
                     End If
                 End If
 
