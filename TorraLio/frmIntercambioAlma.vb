@@ -97,7 +97,7 @@ Public Class frmIntercambioAlma
             End If
             objMsgBoxVoz.AlertaSonoraOK("")
 
-            objControlcambios.IncidenciaDirecta(objFunciones.Usuario, UCase("TRASPASO EANS"), sReferencia, strMovimiento)
+            objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "TRASPASO EANS", sReferencia, strMovimiento)
 
             ' bPorCantidad is saved as bolConfirCantLaser. At confirmation it decides between
             ' moving the EAN row itself and adding/subtracting stock.
@@ -246,7 +246,7 @@ Public Class frmIntercambioAlma
         uGrid.sDatosGridView(11, 2) = "150"
         uGrid.sDatosGridView(11, 3) = "Texto"
 
-        GridListado.DataSource = objDesignerGridBand.CrearColumnasGrid(GridListado, GridListadoView, "Información de Traspasos de Almacenes", uGrid.sDatosGridView, UCase("TRASPASO ACTUAL ENTRE ALMACENES"), "TraspasoAlmacenes_Info", strsql, False, bPrimeraVez, False, False, False, Nothing)
+        GridListado.DataSource = objDesignerGridBand.CrearColumnasGrid(GridListado, GridListadoView, "Información de Traspasos de Almacenes", uGrid.sDatosGridView, "TRASPASO ACTUAL ENTRE ALMACENES", "TraspasoAlmacenes_Info", strsql, False, bPrimeraVez, False, False, False, Nothing)
         ' numID stays in the data source but is hidden from the user.
         GridListadoView.Columns("numID").Visible = False
 
