@@ -312,7 +312,7 @@ Partial Public Class frmOrdenCargaEANEntrada
         ' Logged on every path, including unknown and not-pending barcodes, and with an empty
         ' reference when the EAN has none.
         sDes = "Devolución del Código de Barras " & txtCodBarras.Text & "(" & sRef & ") " & sDescrip
-        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, UCase("DEVOLUCION ARTICULO"), sRef, sDes)
+        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "DEVOLUCION ARTICULO", sRef, sDes)
         lblAvisoRef.Visible = False
         txtCantidad.Visible = False
         cmdCancel.Visible = False

@@ -129,7 +129,7 @@ Partial Public Class frmOrdenCargaEANEntrada
         vbCrLf & "Proceso Realizado Desde la Delegación de: " & slueAlmaDelegacion.Text & " En el Proceso de Devolución de Material"
         ' The log entry is written before any stock change. It remains even if a later update
         ' fails.
-        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, UCase("TRASPASO EANS"), sReferencia, sTextoControl)
+        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "TRASPASO EANS", sReferencia, sTextoControl)
 
         If bPorCantidad = False Then
             ' The barcode moves only if it still sits in the source warehouse. Otherwise no row is
