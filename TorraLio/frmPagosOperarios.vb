@@ -226,8 +226,6 @@ Public Class frmPagosOperarios
             Next
         End If
 
-        LLenarDetalles = LLenarDetalles
-
     End Function
 
     Private Sub colorearCelda(e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs, sEstado As String)
