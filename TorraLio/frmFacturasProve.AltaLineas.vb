@@ -23,7 +23,7 @@ Partial Public Class frmFacturasProve
 
         If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
             sFactura = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-            bExiste = objFunciones.ExisteRegistro("FacProveedores", "strNumFactura", sFactura, 1)
+            bExiste = objFunciones.ExisteRegistro("FacProveedores", "strNumFactura", sFactura, NumTipoDato.Texto)
             If bExiste Then
                 objMsgBoxVoz.Show("El Número para Crear esta Factura ya existe, Introduzca otro Número", False, False, False, "", "")
                 txtNumero.Enabled = True
@@ -41,14 +41,14 @@ Partial Public Class frmFacturasProve
         Select Case sRegimen
             Case "General", "Recargo"
                 If Not chkMonoIva.Checked Then
-                    nIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, 1, 0, "", False, Nothing)
+                    nIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, 0, 0, "", False, Nothing)
+                    nIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 End If
 
-                nTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nIva, 0, 0, "", False, Nothing)
+                nTipoIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 If cboRegiIva.Text = "Recargo" Then
-                    nTipoRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nIva, 0, 0, "", False, Nothing)
+                    nTipoRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 Else
                     nTipoRe = 0
                 End If
@@ -76,7 +76,7 @@ Partial Public Class frmFacturasProve
 
         'Controlamos ref. proveedor
         sCampos = sCampos + ",strRefFabricante"
-        sRefProve = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, 1, 1, "", False, Nothing)
+        sRefProve = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         sValores = sValores & ",'" & LiteralSql(objFunciones.QuitarNulo(sRefProve)) & "'"
 
         sCampos = sCampos + ",strDescripcion"
@@ -108,7 +108,7 @@ Partial Public Class frmFacturasProve
         sCampos = sCampos + ",numTotal"
         sValores = sValores & "," & objFunciones.PuntosXComas(txtCantidad.EditValue * txtPrecio.EditValue, False)
 
-        sCta = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nIva, 0, 1, "", False, Nothing)
+        sCta = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nIva, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
         sCampos = sCampos + ",strCtaConta"
         sValores = sValores & ",'" & LiteralSql(objFunciones.QuitarNulo(sCta)) & "'"
@@ -204,7 +204,7 @@ Partial Public Class frmFacturasProve
         CalcularPartidasEstadisticas(sFactura)
 
         ' Stock enters the warehouse only for purchase/sale items, and only after the line is saved.
-        If objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", txtReferencia.Text, 1, 3, "", False, Nothing) Then objFunciones.MoverAlmacenCompraVenta("ENTRADA", txtReferencia.Text, slueAlmacen.EditValue, txtCantidad.EditValue, 0)
+        If objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing) Then objFunciones.MoverAlmacenCompraVenta("ENTRADA", txtReferencia.Text, slueAlmacen.EditValue, txtCantidad.EditValue, 0)
 
 
         'Si está en edición
@@ -285,7 +285,7 @@ Partial Public Class frmFacturasProve
             txtPorDto.EditValue = 0
         End If
 
-        Dim sRef As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1, "", False, Nothing)
+        Dim sRef As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
         If sRef = "" Then
             objMsgBoxVoz.Show("La Referencia no Existe, Introduzca una Referencia Válida", False, False, False, "", "")

@@ -392,7 +392,7 @@ Partial Public Class frmFacturasProve
 
         ' Reads bolNoGenVto of the chosen payment method; True marks a method that creates no due
         ' dates, so such invoices get neither due dates nor an accounting entry here.
-        Contado = objFunciones.Vinculo("FormasPago", "bolNoGenVto", "numCdFormaPago", slueFormaPago.EditValue, 0, 3, "", False, Nothing)
+        Contado = objFunciones.Vinculo("FormasPago", "bolNoGenVto", "numCdFormaPago", slueFormaPago.EditValue, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing)
         If Contado = False Then
             ' CByte below parses the first two characters, so "00-Ninguno" gives 0; an empty text
             ' would make CByte throw.

@@ -94,20 +94,20 @@ Partial Public Class frmFacturasProve
         Select Case cboRegiIva.Text
             Case "General"
                 If chkMonoIva.Checked = False Then
-                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", 1, 0, "", False, Nothing)  'Tipo de iva
+                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)  'Tipo de iva
                 Else
-                    nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, 0, 0, "", False, Nothing)  'Tipo de iva
+                    nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)  'Tipo de iva
                 End If
-                nIvaOrig = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, 0, 0, "", False, Nothing)
+                nIvaOrig = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Recargo"
                 If chkMonoIva.Checked = False Then
-                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", 1, 0, "", False, Nothing)  'Tipo de iva
+                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)  'Tipo de iva
                 Else
-                    nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, 1, 0, "", False, Nothing)  'Tipo de iva
+                    nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)  'Tipo de iva
                 End If
 
-                nIvaOrig = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, 0, 0, "", False, Nothing)
-                nReOrig = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva, 0, 0, "", False, Nothing)
+                nIvaOrig = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                nReOrig = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
             Case "Exento"
                 nIvaOrig = 0
                 nReOrig = 0
@@ -144,7 +144,7 @@ Partial Public Class frmFacturasProve
                     sValores = sValores & "," & 1
                 Else
                     txtDiasAlq.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
-                    Dim nCoef As Single = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, 0, 0, "", False, Nothing)
+                    Dim nCoef As Single = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                     sValores = sValores & "," & objFunciones.PuntosXComas(nCoef, False)
                 End If
             End If
@@ -254,7 +254,7 @@ Partial Public Class frmFacturasProve
     End Sub
 
     Private Sub nbInfo_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbInfo.ElementClick
-        objMsgBoxVoz.Show("Ultimo Número de la Serie " & slueSerie.Text & "  " & CStr(objFunciones.Vinculo("Contadores", slueSerie.Text, "NomTabla", "FACTURACOMPRAS" & CStr(CInt(txtAño.EditValue)), 1, 0, "", False, Nothing)), False, False, False, "", "")
+        objMsgBoxVoz.Show("Ultimo Número de la Serie " & slueSerie.Text & "  " & CStr(objFunciones.Vinculo("Contadores", slueSerie.Text, "NomTabla", "FACTURACOMPRAS" & CStr(CInt(txtAño.EditValue)), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)), False, False, False, "", "")
     End Sub
 
 
@@ -275,7 +275,7 @@ Partial Public Class frmFacturasProve
 
         If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
             Dim sNumDocTra As String = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-            Dim bExisteTra As Boolean = objFunciones.ExisteRegistro("FacProveedores", "strNumFactura", sNumDocTra, 1)
+            Dim bExisteTra As Boolean = objFunciones.ExisteRegistro("FacProveedores", "strNumFactura", sNumDocTra, NumTipoDato.Texto)
             If bExisteTra Then
                 objMsgBoxVoz.Show("El Número para Crear esta Factura ya existe, Introduzca otro Número", False, False, False, "", "")
                 txtNumero.Enabled = True

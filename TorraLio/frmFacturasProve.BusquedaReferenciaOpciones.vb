@@ -84,7 +84,7 @@ Partial Public Class frmFacturasProve
             If dtb0.Rows.Count > 0 AndAlso dtb0.Rows(0)("bActivo") = True Then
                 drw0 = dtb0.Rows(0)
                 If drw0("sContiene") = False Then
-                    strCodigo = objFunciones.Vinculo("Articulos", "strReferencia", drw0("sCampo"), txtReferencia.Text, 1, 1)
+                    strCodigo = objFunciones.Vinculo("Articulos", "strReferencia", drw0("sCampo"), txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto)
                     If strCodigo <> "" Then
                         ' The box is overwritten with the internal strReferencia before
                         ' InformacionRef, so later steps never see the supplier code.
@@ -92,7 +92,7 @@ Partial Public Class frmFacturasProve
                         InformacionRef(txtReferencia.Text)
                         Exit Sub
                     Else
-                        strCodigo = objFunciones.Vinculo("Articulos", "strReferencia", "strModelo", txtReferencia.Text, 1, 1)
+                        strCodigo = objFunciones.Vinculo("Articulos", "strReferencia", "strModelo", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto)
                         If strCodigo <> "" Then
                             txtReferencia.Text = strCodigo
                             InformacionRef(txtReferencia.Text)
@@ -390,7 +390,7 @@ Partial Public Class frmFacturasProve
         ' The name lookup grid is reloaded first so it shows the same name that is written below.
         objSlueGrid.CargarCliPro(slueViewNombre, slueNombre, "Proveedores", "numCdProveedor", False)
 
-        strNombre = objFunciones.Vinculo("Proveedores", "strNombre", "numCdProveedor", txtCodigo.EditValue, 0, 1)
+        strNombre = objFunciones.Vinculo("Proveedores", "strNombre", "numCdProveedor", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Texto)
 
         sSql = "UPDATE FacProveedores SET strNomProve='" & Replace(strNombre, "'", "''") & "' WHERE numCdProvedor=" & CInt(txtCodigo.EditValue)
         objFunciones.ExecuteSql(sSql)

@@ -117,7 +117,7 @@ Partial Public Class frmFacturasProve
                     If sReferencia = "" Then
                         objFunciones.ExecuteSql("INSERT INTO ArticulosImagen (strReferencia) VALUES ('" & Replace(txtReferencia.Text, "'", "''") & "')", False, Nothing)
                         objFunciones.ExecuteSql("UPDATE Articulos SET strRutaImagen='' WHERE strReferencia='" & Replace(txtReferencia.Text, "'", "''") & "'", False, Nothing)
-                        If Not picImage.Image Is Nothing Then objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", 1, picImage.Image, txtReferencia.Text, "")
+                        If Not picImage.Image Is Nothing Then objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", NumTipoDato.Texto, picImage.Image, txtReferencia.Text, "")
                     End If
                 Else
                     Dim mResultado As MsgBoxResult
