@@ -48,7 +48,7 @@ Public Class frmGaleriaImagenes
                 ' nId is kept so each picture column can be read by the row's key.
                 nId = dr("nID")
                 If IsDBNull(dr("imgFoto")) = False Then
-                    picImage1.Image = objFunciones.Vinculo("ImagenesLineasDoc", "imgFoto", "nID", nId, 0, 4, "", False, Nothing)
+                    picImage1.Image = objFunciones.Vinculo("ImagenesLineasDoc", "imgFoto", "nID", nId, NumTipoDato.Numerico, NumTipoDato.Imagen, "", False, Nothing)
                     ' The delete and size buttons appear only for columns that hold a picture. An
                     ' empty column leaves its slot with just the import button.
                     cmdImage1Eliminar.Visible = True
@@ -56,19 +56,19 @@ Public Class frmGaleriaImagenes
                     cmdImage1menos.Visible = True
                 End If
                 If IsDBNull(dr("imgFoto2")) = False Then
-                    picImage2.Image = objFunciones.Vinculo("ImagenesLineasDoc", "imgFoto2", "nID", nId, 0, 4, "", False, Nothing)
+                    picImage2.Image = objFunciones.Vinculo("ImagenesLineasDoc", "imgFoto2", "nID", nId, NumTipoDato.Numerico, NumTipoDato.Imagen, "", False, Nothing)
                     cmdImage2Eliminar.Visible = True
                     cmdImage2mas.Visible = True
                     cmdImage2menos.Visible = True
                 End If
                 If IsDBNull(dr("imgFoto3")) = False Then
-                    picImage3.Image = objFunciones.Vinculo("ImagenesLineasDoc", "imgFoto3", "nID", nId, 0, 4, "", False, Nothing)
+                    picImage3.Image = objFunciones.Vinculo("ImagenesLineasDoc", "imgFoto3", "nID", nId, NumTipoDato.Numerico, NumTipoDato.Imagen, "", False, Nothing)
                     cmdImage3Eliminar.Visible = True
                     cmdImage3mas.Visible = True
                     cmdImage3menos.Visible = True
                 End If
                 If IsDBNull(dr("imgFoto4")) = False Then
-                    picImage4.Image = objFunciones.Vinculo("ImagenesLineasDoc", "imgFoto4", "nID", nId, 0, 4, "", False, Nothing)
+                    picImage4.Image = objFunciones.Vinculo("ImagenesLineasDoc", "imgFoto4", "nID", nId, NumTipoDato.Numerico, NumTipoDato.Imagen, "", False, Nothing)
                     cmdImage4Eliminar.Visible = True
                     cmdImage4mas.Visible = True
                     cmdImage4menos.Visible = True
@@ -126,7 +126,7 @@ Public Class frmGaleriaImagenes
             Dim Str As IO.FileStream
             Str = New IO.FileStream("c:\temp\img.jpg", IO.FileMode.Open)
             Dim ImageLinea As Image = Image.FromStream(Str)
-            objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto", 0, ImageLinea, nId, "")
+            objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto", NumTipoDato.Numerico, ImageLinea, nId, "")
             Str.Close()
         End If
 
@@ -137,7 +137,7 @@ Public Class frmGaleriaImagenes
             Dim Str As IO.FileStream
             Str = New IO.FileStream("c:\temp\img.jpg", IO.FileMode.Open)
             Dim ImageLinea As Image = Image.FromStream(Str)
-            objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto2", 0, ImageLinea, nId, "")
+            objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto2", NumTipoDato.Numerico, ImageLinea, nId, "")
             Str.Close()
         End If
 
@@ -148,7 +148,7 @@ Public Class frmGaleriaImagenes
             Dim Str As IO.FileStream
             Str = New IO.FileStream("c:\temp\img.jpg", IO.FileMode.Open)
             Dim ImageLinea As Image = Image.FromStream(Str)
-            objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto3", 0, ImageLinea, nId, "")
+            objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto3", NumTipoDato.Numerico, ImageLinea, nId, "")
             Str.Close()
         End If
 
@@ -159,7 +159,7 @@ Public Class frmGaleriaImagenes
             Dim Str As IO.FileStream
             Str = New IO.FileStream("c:\temp\img.jpg", IO.FileMode.Open)
             Dim ImageLinea As Image = Image.FromStream(Str)
-            objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto4", 0, ImageLinea, nId, "")
+            objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto4", NumTipoDato.Numerico, ImageLinea, nId, "")
             Str.Close()
         End If
         Try
