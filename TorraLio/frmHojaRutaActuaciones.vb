@@ -322,7 +322,7 @@ Public Class frmHojaRutaActuaciones
         End If
 
         ' Must run after the INSERT and use lngID, so the picture goes to the row just created.
-        objFunciones.GuardarImagen("HojaRutaActuacion", "numID", "imgFoto", 1, Me.picImage.Image, lngID, Me.picImage.ToolTipTitle)
+        objFunciones.GuardarImagen("HojaRutaActuacion", "numID", "imgFoto", Funciones.NumTipoDato.Texto, Me.picImage.Image, lngID, Me.picImage.ToolTipTitle)
 
         'Actualizamos los datos del presupuesto
         strSQLInsertarCampos = "cPobla='" & Replace(Me.txtPoblacion.Text, "'", "''") & "'"
