@@ -226,7 +226,7 @@ Partial Public Class frmOperarios
             If CtlBarraMto.ModoBarra = "CONSULTAS" Then
 
                 objSlueGrid.CargarBanco(slueViewIdBanco, slueIdBanco, CLng(txtCodigo.EditValue), "Operario", "BancosOperarios")
-                obRegistros = objFunciones.ConsultarRegistroNew("Operarios", txtCodigo.Tag, CLng(txtCodigo.EditValue), 0)
+                obRegistros = objFunciones.ConsultarRegistroNew("Operarios", txtCodigo.Tag, CLng(txtCodigo.EditValue), NumTipoDato.Numerico)
                 If obRegistros.dsDatos IsNot Nothing Then
 
                     ' iPos is the position of the found row inside the returned table.
