@@ -69,9 +69,9 @@ Partial Public Class frmOrdenCargaEANSalida
                     If dtPadre.Rows.Count > 0 Then
                         drPadre = dtPadre.Rows(0)
                         'Actualizar cantidades pedidas en tabla ControlDisponibles
-                        nservidas = objFunciones.Vinculo("ConPedClientes", "numServidas", "nIdConPedCliente", drPadre("nIdLinPedido"), 0, 0, "", False, Nothing)
-                        dfecInicio = objFunciones.Vinculo("ConPedClientes", "fecFechaInicio", "nIdConPedCliente", drPadre("nIdLinPedido"), 0, NumTipoDato.Fecha, "", False, Nothing)
-                        dfecFin = objFunciones.Vinculo("ConPedClientes", "fecFechaFin", "nIdConPedCliente", drPadre("nIdLinPedido"), 0, NumTipoDato.Fecha, "", False, Nothing)
+                        nservidas = objFunciones.Vinculo("ConPedClientes", "numServidas", "nIdConPedCliente", drPadre("nIdLinPedido"), NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                        dfecInicio = objFunciones.Vinculo("ConPedClientes", "fecFechaInicio", "nIdConPedCliente", drPadre("nIdLinPedido"), NumTipoDato.Numerico, NumTipoDato.Fecha, "", False, Nothing)
+                        dfecFin = objFunciones.Vinculo("ConPedClientes", "fecFechaFin", "nIdConPedCliente", drPadre("nIdLinPedido"), NumTipoDato.Numerico, NumTipoDato.Fecha, "", False, Nothing)
                         ' Pending quantity = numPedidas minus the removed amount minus what is
                         ' already served. For example, 10 ordered, 3 removed and 2 served gives 5.
                         objDisponibilidad.CrearDisponibilidad("Pedido", txtNumPedido.Text, strReferencia, drPadre("nIdLinPedido"), nCdAlmaDelegacion, dfecInicio, dfecFin, drPadre("numPedidas") - numCantidad - nservidas, "MODIFICAR", "")
@@ -84,7 +84,7 @@ Partial Public Class frmOrdenCargaEANSalida
                         sSql = "UPDATE ConPreClientes SET numServidas=numServidas-(" & numCantidad & ") WHERE strReferencia='" & TextoSql(strReferencia) & "' AND strNumPresupuesto='" & TextoSql(drd2("sNumPresupuesto")) & "' AND nIdConPreCliente=" & drd2("nIdConPreCliente") & " AND numCdAlmacen=" & nCdAlmaDelegacion
                         objFunciones.ExecuteSql(sSql, False, Nothing)
                     End If
-                    srefpadre = objFunciones.Vinculo("ConPedClientes", "strDescripcion", "nIdConPedCliente", drd2("nIdConPedCliente"), 0, NumTipoDato.Texto, "", False, Nothing)
+                    srefpadre = objFunciones.Vinculo("ConPedClientes", "strDescripcion", "nIdConPedCliente", drd2("nIdConPedCliente"), NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
                     sMensaje = "Referencia Eliminada desde SALIDA DE MATERIAL (CODIGO DE BARRAS): " & vbNewLine & strReferencia & " " & srefpadre & vbNewLine & "Cantidad: " & numCantidad
                     objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "PEDIDOS VENTAS", txtNumPedido.Text, sMensaje)
                 End If
@@ -101,9 +101,9 @@ Partial Public Class frmOrdenCargaEANSalida
                         objFunciones.ExecuteSql(sSql, False, Nothing)
                         If objFunciones.ConsultarSql("SELECT fecFecha FROM ControlDisponibles WHERE strNumPedido=@p0 AND strReferencia=@p1 AND nIdLinPedido=@p2", txtNumPedido.Text, strReferencia, drd2("nIdConPedCliente")).Rows.Count > 0 Then
                             'Actualizar cantidades pedidas en tabla ControlDisponibles
-                            Dim nServLinea As Integer = objFunciones.Vinculo("ConPedClientes", "numServidas", "nIdConPedCliente", drd2("nIdConPedCliente"), 0, 0, "", False, Nothing)
-                            Dim dIniLinea As Date = objFunciones.Vinculo("ConPedClientes", "fecFechaInicio", "nIdConPedCliente", drd2("nIdConPedCliente"), 0, NumTipoDato.Fecha, "", False, Nothing)
-                            Dim dFinLinea As Date = objFunciones.Vinculo("ConPedClientes", "fecFechaFin", "nIdConPedCliente", drd2("nIdConPedCliente"), 0, NumTipoDato.Fecha, "", False, Nothing)
+                            Dim nServLinea As Integer = objFunciones.Vinculo("ConPedClientes", "numServidas", "nIdConPedCliente", drd2("nIdConPedCliente"), NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
+                            Dim dIniLinea As Date = objFunciones.Vinculo("ConPedClientes", "fecFechaInicio", "nIdConPedCliente", drd2("nIdConPedCliente"), NumTipoDato.Numerico, NumTipoDato.Fecha, "", False, Nothing)
+                            Dim dFinLinea As Date = objFunciones.Vinculo("ConPedClientes", "fecFechaFin", "nIdConPedCliente", drd2("nIdConPedCliente"), NumTipoDato.Numerico, NumTipoDato.Fecha, "", False, Nothing)
                             objDisponibilidad.CrearDisponibilidad("Pedido", txtNumPedido.Text, strReferencia, drd2("nIdConPedCliente"), nCdAlmaDelegacion, dIniLinea, dFinLinea, drd2("numCantidad") - 1 - nServLinea, "MODIFICAR", "")
                         End If
                         If objFunciones.QuitarNulo(drd2("sNumPresupuesto")) <> "" Then
@@ -200,7 +200,7 @@ Partial Public Class frmOrdenCargaEANSalida
 
                 ' References flagged bBloqOrdenCarga cannot be removed from here. Scanned codes
                 ' can still be cancelled whatever the flag.
-                bOlcReferencia = objFunciones.Vinculo("Articulos", "bBloqOrdenCarga", "strReferencia", vistaGrid.GetRowCellValue(nnRow, "strReferencia"), 1, NumTipoDato.Booleano, "", False, Nothing)
+                bOlcReferencia = objFunciones.Vinculo("Articulos", "bBloqOrdenCarga", "strReferencia", vistaGrid.GetRowCellValue(nnRow, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
                 If bOlcReferencia Then
                     objMsgBoxVoz.Show("Este Articulo no Puede ser Eliminado desde la Orden de Carga", False, False, False, "", "")
                     GridDetalles.Enabled = True
@@ -217,7 +217,7 @@ Partial Public Class frmOrdenCargaEANSalida
             End If
             ' Read from Articulos rather than the grid row. It picks between whole-quantity and
             ' unit-by-unit removal in EliminarLinea.
-            bConfirmCanLec = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", vistaGrid.GetRowCellValue(nnRow, "strReferencia"), 1, NumTipoDato.Booleano, "", False, Nothing)
+            bConfirmCanLec = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", vistaGrid.GetRowCellValue(nnRow, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
             ' The warehouse comes from the row, not from the form's nCdAlmaDelegacion.
             EliminarLinea(bConfirmCanLec, vistaGrid.GetRowCellValue(nnRow, "numID"), vistaGrid.GetRowCellValue(nnRow, "numCantidad"), vistaGrid.GetRowCellValue(nnRow, "numLeidos"), vistaGrid.GetRowCellValue(nnRow, "strReferencia"), vistaGrid.GetRowCellValue(nnRow, "numCdAlmacen"))
             'Volvemos a cargar la orden

@@ -25,7 +25,7 @@ Partial Public Class frmOrdenCargaEANSalida
         Application.DoEvents()
         ' Every line booked below uses this one delivery note, found through the order number. It
         ' is also the one printed and signed.
-        strNumAlbaran = CStr(objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", txtNumPedido.Text, 1, 1, "", False, Nothing))
+        strNumAlbaran = CStr(objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", txtNumPedido.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing))
 
         ' Only lines with something scanned are booked. An order with no scans skips straight to
         ' the price recalculation and the prompts.
@@ -38,7 +38,7 @@ Partial Public Class frmOrdenCargaEANSalida
             For Each drOrdenCarga In dtOrdenCarga.Rows
                 'Cálculos generales
                 '• articulos.bolConfirCantLaser
-                bConfirLaser = CBool(objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", drOrdenCarga("strReferencia"), 1, 3, "", False, Nothing))
+                bConfirLaser = CBool(objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", drOrdenCarga("strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing))
                 If bConfirLaser = False Then
                     '•	almacen.numalquileven=almacen.numalquileven+canditadsoloenum (suma)
                     '•	almacen.disponibleean=almacen.disponibleean-cantidadsoloenum  (resta)
@@ -108,7 +108,7 @@ Partial Public Class frmOrdenCargaEANSalida
                     ' For confirmed-quantity articles, non-consumables move to rented/sold like
                     ' the unconfirmed path. Consumables reduce stock, both per warehouse and per
                     ' EAN, and are counted in numDevueltas.
-                    bolConsumible = CBool(objFunciones.Vinculo("Articulos", "bolConsumibles", "strReferencia", drOrdenCarga("strReferencia"), 1, 3, "", False, Nothing))
+                    bolConsumible = CBool(objFunciones.Vinculo("Articulos", "bolConsumibles", "strReferencia", drOrdenCarga("strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing))
                     '•	almacen.numalquileven=almacen.numalquileven+canditadsoloenum (suma)
                     '•	almacen.disponibleean=almacen.disponibleean-cantidadsoloenum  (resta)
                     If Not bolConsumible Then
@@ -203,7 +203,7 @@ Partial Public Class frmOrdenCargaEANSalida
         res = objMsgBoxVoz.Show("¿Desea Imprimir el Albarán?", False, True, False, "", "")
         If res = MsgBoxResult.Yes Then
             Dim NumCliente As Long
-            NumCliente = objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", strNumAlbaran, 1, 0, "", False, Nothing)
+            NumCliente = objFunciones.Vinculo("AlbClientes", "numCdCliente", "strNumAlbaran", strNumAlbaran, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
             objInformes.VistaPrevia("AlbClientes", strNumAlbaran, NumCliente, "strNumAlbaran", True, "", False)
         End If
 
