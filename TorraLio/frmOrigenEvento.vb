@@ -210,7 +210,7 @@ Public Class frmOrigenEvento
                 ' code is kept and only checked for duplicates below.
                 If txtCodigo.EditValue = 0 Then txtCodigo.EditValue = objFunciones.ContadorPorMaximo("Origenes", "numIdOrigen")
 
-                bExiste = objFunciones.ExisteRegistro("Origenes", txtCodigo.Tag, txtCodigo.EditValue, 0)
+                bExiste = objFunciones.ExisteRegistro("Origenes", txtCodigo.Tag, txtCodigo.EditValue, Funciones.NumTipoDato.Numerico)
                 ' On a duplicate nothing is written and the bar stays in ALTAS, so the user can
                 ' change the code and save again.
                 If bExiste Then
@@ -229,7 +229,7 @@ Public Class frmOrigenEvento
         ' Runs for both add and edit, after the row is written, keyed by the code just saved or
         ' assigned.
         If CtlBarraMto.ModoBarra = "EDITAR" OrElse CtlBarraMto.ModoBarra = "ALTAS" Then
-            objFunciones.GuardarImagen("Origenes", "numIdOrigen", "imgFoto", 0, Me.picFoto.Image, txtCodigo.EditValue, "")
+            objFunciones.GuardarImagen("Origenes", "numIdOrigen", "imgFoto", Funciones.NumTipoDato.Numerico, Me.picFoto.Image, txtCodigo.EditValue, "")
         End If
 
         CtlBarraMto.ControlModo("CONSULTAS")
@@ -239,7 +239,7 @@ Public Class frmOrigenEvento
         cmdRegSiguiente.Visible = True
         ComprobarControlesObligados(True)
         ' Reloads the saved row so that a later edit compares against the values just stored.
-        obRegistros = objFunciones.ConsultarRegistroNew("Origenes", txtCodigo.Tag, txtCodigo.EditValue, 0)
+        obRegistros = objFunciones.ConsultarRegistroNew("Origenes", txtCodigo.Tag, txtCodigo.EditValue, Funciones.NumTipoDato.Numerico)
         NotificacionesBarra()
     End Sub
 
@@ -431,7 +431,7 @@ Public Class frmOrigenEvento
         ' are left untouched.
         If txtCodigo.EditValue <> 0 Then
             If CtlBarraMto.ModoBarra = "CONSULTAS" Then
-                obRegistros = objFunciones.ConsultarRegistroNew("Origenes", txtCodigo.Tag, CLng(txtCodigo.EditValue), 0)
+                obRegistros = objFunciones.ConsultarRegistroNew("Origenes", txtCodigo.Tag, CLng(txtCodigo.EditValue), Funciones.NumTipoDato.Numerico)
                 If Not obRegistros.dsDatos Is Nothing Then
                     ' iPos is the index of the loaded row inside the Origenes table.
                     ' CargarDatosNew uses it to fill the screen, and ControlCambios uses it in
