@@ -48,7 +48,7 @@ Partial Public Class frmPedidosProve
         If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
 
             sNumPedido = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-            bExistePedido = objFunciones.ExisteRegistro("PedProveedores", "strNumPedido", sNumPedido, 1)
+            bExistePedido = objFunciones.ExisteRegistro("PedProveedores", "strNumPedido", sNumPedido, NumTipoDato.Texto)
 
             If bExistePedido = True Then
                 objMsgBoxVoz.Show("El Número para Crear este Pedido ya existe, Introduzca otro Número", False, False, False, "", "")
@@ -79,17 +79,17 @@ Partial Public Class frmPedidosProve
                 ' When chkMonoIva is checked, the VAT type comes from the supplier instead of the
                 ' article, and the no-VAT warning below is not shown.
                 If chkMonoIva.Checked = False Then
-                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, 0)
+                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico)
                 Else
-                    nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, 0, 0)
+                    nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico)
                 End If
 
-                nIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, 0, 0)
+                nIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico)
 
                 ' The surcharge applies only under the "Recargo" regime. Under "General" it is
                 ' stored as 0.
                 If cboRegiIva.Text = "Recargo" Then
-                    nRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva, 0, 0)
+                    nRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico)
                 Else
                     nRe = 0
                 End If
@@ -178,7 +178,7 @@ Partial Public Class frmPedidosProve
         ' discount.
         sValor = sValor & "," & objFunciones.PuntosXComas(txtCantidad.EditValue * txtPrecio.EditValue)
 
-        gb = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", gb, 0, NumTipoDato.Texto)
+        gb = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", gb, NumTipoDato.Numerico, NumTipoDato.Texto)
 
         'IVA VIGENTE DEL ARTICULO
 

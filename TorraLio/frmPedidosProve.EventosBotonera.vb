@@ -257,7 +257,7 @@ Partial Public Class frmPedidosProve
         Select Case cboRegiIva.Text
             Case "General"
                 If chkMonoIva.Checked = False Then
-                    nIdIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", 1)
+                    nIdIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto)
                 Else
                     nIdIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue)
                 End If
@@ -265,9 +265,9 @@ Partial Public Class frmPedidosProve
 
             Case "Recargo"
                 If chkMonoIva.Checked = False Then
-                    nIdIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", 1)
+                    nIdIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto)
                 Else
-                    nIdIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, 1)
+                    nIdIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, NumTipoDato.Texto)
                 End If
                 dblTipoIVA = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nIdIva)
                 dblTipoRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nIdIva)

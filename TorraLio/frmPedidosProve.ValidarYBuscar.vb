@@ -110,7 +110,7 @@ Partial Public Class frmPedidosProve
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
                 Dim bExiste As Boolean
-                bExiste = objFunciones.ExisteRegistro("PedProveedores", "strNumPedido", txtNumeroDoc, 1)
+                bExiste = objFunciones.ExisteRegistro("PedProveedores", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste = True Then
                     objMsgBoxVoz.Show("El Número para Crear este Pedido ya existe ", False, False, False, " Introduzca otro Número", "")
                     txtNumero.Enabled = True
@@ -155,7 +155,7 @@ Partial Public Class frmPedidosProve
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
                 Dim bExiste As Boolean
-                bExiste = objFunciones.ExisteRegistro("PedProveedores", "strNumPedido", txtNumeroDoc, 1)
+                bExiste = objFunciones.ExisteRegistro("PedProveedores", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste = True Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", False, False, False, "", "")
                     txtNumero.Focus()
