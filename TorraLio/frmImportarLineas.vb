@@ -49,18 +49,18 @@ Public Class frmImportarLineas
         Dim msgbResp As MsgBoxResult
         msgbResp = objMsgBoxVoz.Show("¿Desea Importar las Referencias Seleccionadas?", , MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If msgbResp = MsgBoxResult.No Then Exit Sub
-        Dim lneleccionado As Boolean
+        Dim bSeleccionado As Boolean
         With GridDetallesView
             ' This first pass only looks for any checked row and stops at the first one, so the
             ' empty case is reported without opening the wait form.
             For IncFilas = 0 To .RowCount
                 If .GetRowCellValue(IncFilas, "bolSelected") = True Then
-                    lneleccionado = True
+                    bSeleccionado = True
                     Exit For
                 End If
             Next
 
-            If lneleccionado Then
+            If bSeleccionado Then
                 ' The wait form stays open across every insert. Each row is its own statement, so
                 ' an exception partway leaves the earlier rows already inserted.
                 AbrirFrmEspere()
