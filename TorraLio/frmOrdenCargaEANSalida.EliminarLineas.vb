@@ -145,7 +145,7 @@ Partial Public Class frmOrdenCargaEANSalida
         Dim nnRow As Integer
         Dim vistaGrid As GridView = TryCast(sender, GridView)
         Dim bConfirmCanLec As Boolean
-        Dim bOlcReferencia As Boolean
+        Dim bBloqueoOrdenCarga As Boolean
         If e.Column.FieldName = "imgAñadir" Then 'Es para añadir una referencia de barras del pedido no encontrada
 
             nnRow = vistaGrid.FocusedRowHandle
@@ -200,8 +200,8 @@ Partial Public Class frmOrdenCargaEANSalida
 
                 ' References flagged bBloqOrdenCarga cannot be removed from here. Scanned codes
                 ' can still be cancelled whatever the flag.
-                bOlcReferencia = objFunciones.Vinculo("Articulos", "bBloqOrdenCarga", "strReferencia", vistaGrid.GetRowCellValue(nnRow, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
-                If bOlcReferencia Then
+                bBloqueoOrdenCarga = objFunciones.Vinculo("Articulos", "bBloqOrdenCarga", "strReferencia", vistaGrid.GetRowCellValue(nnRow, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
+                If bBloqueoOrdenCarga Then
                     objMsgBoxVoz.Show("Este Articulo no Puede ser Eliminado desde la Orden de Carga", False, False, False, "", "")
                     GridDetalles.Enabled = True
                     Exit Sub

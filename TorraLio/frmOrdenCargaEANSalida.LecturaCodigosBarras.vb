@@ -261,8 +261,8 @@ Partial Public Class frmOrdenCargaEANSalida
         bConfCantidad = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", sReferencia, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Booleano, "", False, Nothing)
         Dim bRevisar As Boolean
         Dim sCampos As String = "numID"
-        Dim nJuntaMotivo As Long = objFunciones.ContadorPorMaximo("OrdenesCargaEAN", "numID")
-        Dim sValores As String = CStr(nJuntaMotivo)
+        Dim nIdOrdenCarga As Long = objFunciones.ContadorPorMaximo("OrdenesCargaEAN", "numID")
+        Dim sValores As String = CStr(nIdOrdenCarga)
 
         sCampos &= ",strReferencia"
         sValores &= ",'" & Replace(objFunciones.QuitarNulo(sReferencia), "'", "''") & "'"
