@@ -9,7 +9,7 @@ Partial Public Class frmLotes
         Dim strSQL As String
         Dim drFila As DataRow
         Dim dtTabla As DataTable
-        Dim MyVar As String = ""
+        Dim sIncidencia As String = ""
         Dim objVinculo As Object
         If e.Column.FieldName = "numImporte" Then
             Exit Sub
@@ -61,9 +61,9 @@ Partial Public Class frmLotes
                             txtImpoCoste.EditValue = drFila.Item("Coste")
                             grdDetallesView.SetRowCellValue(e.RowHandle, "numImporte", nImporte)
                         End If
-                        MyVar = "Lote: " & grdDetallesView.GetRowCellValue(e.RowHandle, "strLote") & " - Modificación en la Referencia: " & grdDetallesView.GetRowCellValue(e.RowHandle, "strReferencia")
-                        MyVar &= ControlChars.NewLine & " Cambio de " & e.Column.Caption & " " & sAntiguoValor & " por " & grdDetallesView.GetFocusedDisplayText
-                        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "LOTES", txtLote.Text, MyVar)
+                        sIncidencia = "Lote: " & grdDetallesView.GetRowCellValue(e.RowHandle, "strLote") & " - Modificación en la Referencia: " & grdDetallesView.GetRowCellValue(e.RowHandle, "strReferencia")
+                        sIncidencia &= ControlChars.NewLine & " Cambio de " & e.Column.Caption & " " & sAntiguoValor & " por " & grdDetallesView.GetFocusedDisplayText
+                        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "LOTES", txtLote.Text, sIncidencia)
                         objFunciones.ExecuteSql(strSQL, False, Nothing)
                         bNoCerrar = False
                     End If
