@@ -68,7 +68,7 @@ Partial Public Class frmPedidosProve
 
         Dim nIva As Single
         Dim nRe As Single
-        Dim gb As String
+        Dim sCtaCompras As String
         Dim nTipoIva As Integer
         'Comprobamos si tiene asignado el tipo de Iva.Articulo
 
@@ -178,7 +178,7 @@ Partial Public Class frmPedidosProve
         ' discount.
         sValor = sValor & "," & objFunciones.PuntosXComas(txtCantidad.EditValue * txtPrecio.EditValue)
 
-        gb = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", gb, NumTipoDato.Numerico, NumTipoDato.Texto)
+        sCtaCompras = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", sCtaCompras, NumTipoDato.Numerico, NumTipoDato.Texto)
 
         'IVA VIGENTE DEL ARTICULO
 

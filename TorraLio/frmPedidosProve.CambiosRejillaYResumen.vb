@@ -46,7 +46,7 @@ Partial Public Class frmPedidosProve
             strNumDoc = objFunciones.UsuarioNum
         End If
         Dim nId As Long
-        Dim sCampoValor As Single
+        Dim nCoeficiente As Single
         Dim sReferencia As String
         Dim sDescrip As String
         Dim dFechaI As Date
@@ -74,7 +74,7 @@ Partial Public Class frmPedidosProve
         End Select
 
         nId = objFunciones.QuitarNuloN(GridView1.GetRowCellValue(e.RowHandle, "nIdConPedProve"))
-        sCampoValor = objFunciones.QuitarNuloN(GridView1.GetRowCellValue(e.RowHandle, "numCoeficiente"))
+        nCoeficiente = objFunciones.QuitarNuloN(GridView1.GetRowCellValue(e.RowHandle, "numCoeficiente"))
 
         sReferencia = objFunciones.QuitarNulo(GridView1.GetRowCellValue(e.RowHandle, "strReferencia"))
         sDescrip = objFunciones.QuitarNulo(GridView1.GetRowCellValue(e.RowHandle, "strDescripcion"))
@@ -119,18 +119,18 @@ Partial Public Class frmPedidosProve
             Else
                 'NO USAR COEFICIENTES
                 If objConfiguracion.struConfiGeneral.bNoUsarCoef = True Then
-                    sCampoValor = 1
-                    sSql = "UPDATE ConPedProveedores SET numCoeficiente=" & objFunciones.PuntosXComas(sCampoValor, False) & " WHERE strReferencia ='" & _
+                    nCoeficiente = 1
+                    sSql = "UPDATE ConPedProveedores SET numCoeficiente=" & objFunciones.PuntosXComas(nCoeficiente, False) & " WHERE strReferencia ='" & _
                     TextoSql(sReferencia) & "' AND nIdConPedProve=" & nId & " AND strNumPedido='" & TextoSql(strNumDoc) & "'"
                     objFunciones.ExecuteSql(sSql, False)
-                    GridView1.SetRowCellValue(e.RowHandle, "numCoeficiente", sCampoValor)
+                    GridView1.SetRowCellValue(e.RowHandle, "numCoeficiente", nCoeficiente)
                 Else
 
-                    sCampoValor = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", objFunciones.PuntosXComas(nCoefi, False), NumTipoDato.Numerico)
+                    nCoeficiente = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", objFunciones.PuntosXComas(nCoefi, False), NumTipoDato.Numerico)
                     '11-8-2022 ANALIZAMOS SI EL ARTICULO ADMITE COEFICIENTE POR UNO
                     Dim bCoeficientePorUno As Boolean
                     bCoeficientePorUno = objFunciones.Vinculo("Articulos", "bolCoeficientePorUno", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Booleano)
-                    If sCampoValor = 0 Then
+                    If nCoeficiente = 0 Then
                         sSql = "SELECT MAX(numCoef) AS maxCoef FROM Coeficientes"
                         Dim dt4 As DataTable = objFunciones.LlenarDataTable(sSql)
                         Dim row4 As DataRow
@@ -153,13 +153,13 @@ Partial Public Class frmPedidosProve
                             objFunciones.ExecuteSql(sSql, False)
                         Else
                             If bCoeficientePorUno = True Then
-                                sCampoValor = 1
+                                nCoeficiente = 1
                             End If
                             'ACTUALIZAMOS EL COEFICIENTE
-                            sSql = "UPDATE ConPedProveedores SET numCoeficiente=" & objFunciones.PuntosXComas(sCampoValor, False) & " WHERE strReferencia ='" & _
+                            sSql = "UPDATE ConPedProveedores SET numCoeficiente=" & objFunciones.PuntosXComas(nCoeficiente, False) & " WHERE strReferencia ='" & _
                             TextoSql(sReferencia) & "' AND nIdConPedProve=" & nId & " AND strNumPedido='" & TextoSql(strNumDoc) & "'"
                             objFunciones.ExecuteSql(sSql, False)
-                            GridView1.SetRowCellValue(e.RowHandle, "numCoeficiente", sCampoValor)
+                            GridView1.SetRowCellValue(e.RowHandle, "numCoeficiente", nCoeficiente)
                         End If
 
                     End If
