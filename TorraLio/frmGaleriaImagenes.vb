@@ -330,10 +330,10 @@ Public Class frmGaleriaImagenes
             ' Each rescale is written under a new counter-based name. Image.FromFile keeps its
             ' file open while the picture is in use, so reusing one name would mean overwriting
             ' the file the control is showing.
-            Dim strId As Long = objFunciones.Contador("Ima", "A")
+            Dim nNumImagen As Long = objFunciones.Contador("Ima", "A")
 
-            ImageLinea.Save("C:\Temp\ImagenLinea" & strId & ".jpg")
-            picImage1.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & strId & ".jpg")
+            ImageLinea.Save("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
+            picImage1.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
             cmdImage1mas.Visible = True
             cmdImage1menos.Visible = True
             cmdImage1Eliminar.Visible = True
@@ -363,9 +363,9 @@ Public Class frmGaleriaImagenes
         FS = Nothing
 
         ImageLinea = Redimensionar(ImageLinea, k, k)
-        Dim strId As Long = objFunciones.Contador("Ima", "A")
-        ImageLinea.Save("C:\Temp\ImagenLinea" & strId & ".jpg")
-        picImage1.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & strId & ".jpg")
+        Dim nNumImagen As Long = objFunciones.Contador("Ima", "A")
+        ImageLinea.Save("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
+        picImage1.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
     End Sub
 
     Private Sub cmdImage1mas_Click(sender As Object, e As EventArgs) Handles cmdImage1mas.Click
@@ -418,10 +418,10 @@ Public Class frmGaleriaImagenes
             FS = Nothing
 
             ImageLinea = Redimensionar(ImageLinea, k, k)
-            Dim strId As Long = objFunciones.Contador("Ima", "A")
+            Dim nNumImagen As Long = objFunciones.Contador("Ima", "A")
 
-            ImageLinea.Save("C:\Temp\ImagenLinea" & strId & ".jpg")
-            picImage2.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & strId & ".jpg")
+            ImageLinea.Save("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
+            picImage2.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
             cmdImage2mas.Visible = True
             cmdImage2menos.Visible = True
             cmdImage2Eliminar.Visible = True
@@ -447,9 +447,9 @@ Public Class frmGaleriaImagenes
         FS = Nothing
 
         ImageLinea = Redimensionar(ImageLinea, k, k)
-        Dim strId As Long = objFunciones.Contador("Ima", "A")
-        ImageLinea.Save("C:\Temp\ImagenLinea" & strId & ".jpg")
-        picImage2.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & strId & ".jpg")
+        Dim nNumImagen As Long = objFunciones.Contador("Ima", "A")
+        ImageLinea.Save("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
+        picImage2.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
     End Sub
 
     Private Sub cmdImage2mas_Click(sender As Object, e As EventArgs) Handles cmdImage2mas.Click
@@ -471,9 +471,9 @@ Public Class frmGaleriaImagenes
         FS = Nothing
 
         ImageLinea = Redimensionar(ImageLinea, k, k)
-        Dim strId As Long = objFunciones.Contador("Ima", "A")
-        ImageLinea.Save("C:\Temp\ImagenLinea" & strId & ".jpg")
-        picImage2.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & strId & ".jpg")
+        Dim nNumImagen As Long = objFunciones.Contador("Ima", "A")
+        ImageLinea.Save("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
+        picImage2.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
     End Sub
 
     Private Sub cmdImagen3_Click(sender As Object, e As EventArgs) Handles cmdImagen3.Click
@@ -501,10 +501,10 @@ Public Class frmGaleriaImagenes
             FS = Nothing
 
             ImageLinea = Redimensionar(ImageLinea, k, k)
-            Dim strId As Long = objFunciones.Contador("Ima", "A")
+            Dim nNumImagen As Long = objFunciones.Contador("Ima", "A")
 
-            ImageLinea.Save("C:\Temp\ImagenLinea" & strId & ".jpg")
-            picImage3.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & strId & ".jpg")
+            ImageLinea.Save("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
+            picImage3.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
             cmdImage3mas.Visible = True
             cmdImage3menos.Visible = True
             cmdImage3Eliminar.Visible = True
@@ -531,9 +531,9 @@ Public Class frmGaleriaImagenes
         FS = Nothing
 
         ImageLinea = Redimensionar(ImageLinea, k, k)
-        Dim strId As Long = objFunciones.Contador("Ima", "A")
-        ImageLinea.Save("C:\Temp\ImagenLinea" & strId & ".jpg")
-        picImage3.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & strId & ".jpg")
+        Dim nNumImagen As Long = objFunciones.Contador("Ima", "A")
+        ImageLinea.Save("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
+        picImage3.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
     End Sub
 
     Private Sub cmdImage3mas_Click(sender As Object, e As EventArgs) Handles cmdImage3mas.Click
@@ -555,9 +555,9 @@ Public Class frmGaleriaImagenes
         FS = Nothing
 
         ImageLinea = Redimensionar(ImageLinea, k, k)
-        Dim strId As Long = objFunciones.Contador("Ima", "A")
-        ImageLinea.Save("C:\Temp\ImagenLinea" & strId & ".jpg")
-        picImage3.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & strId & ".jpg")
+        Dim nNumImagen As Long = objFunciones.Contador("Ima", "A")
+        ImageLinea.Save("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
+        picImage3.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
     End Sub
 
     Private Sub cmdImagen4_Click(sender As Object, e As EventArgs) Handles cmdImagen4.Click
@@ -585,9 +585,9 @@ Public Class frmGaleriaImagenes
             FS = Nothing
 
             ImageLinea = Redimensionar(ImageLinea, k, k)
-            Dim strId As Long = objFunciones.Contador("Ima", "A")
-            ImageLinea.Save("C:\Temp\ImagenLinea" & strId & ".jpg")
-            picImage4.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & strId & ".jpg")
+            Dim nNumImagen As Long = objFunciones.Contador("Ima", "A")
+            ImageLinea.Save("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
+            picImage4.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
             cmdImage4mas.Visible = True
             cmdImage4menos.Visible = True
             cmdImage4Eliminar.Visible = True
@@ -614,9 +614,9 @@ Public Class frmGaleriaImagenes
         FS = Nothing
 
         ImageLinea = Redimensionar(ImageLinea, k, k)
-        Dim strId As Long = objFunciones.Contador("Ima", "A")
-        ImageLinea.Save("C:\Temp\ImagenLinea" & strId & ".jpg")
-        picImage4.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & strId & ".jpg")
+        Dim nNumImagen As Long = objFunciones.Contador("Ima", "A")
+        ImageLinea.Save("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
+        picImage4.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
     End Sub
 
     Private Sub cmdImage4mas_Click(sender As Object, e As EventArgs) Handles cmdImage4mas.Click
@@ -638,9 +638,9 @@ Public Class frmGaleriaImagenes
         FS = Nothing
 
         ImageLinea = Redimensionar(ImageLinea, k, k)
-        Dim strId As Long = objFunciones.Contador("Ima", "A")
-        ImageLinea.Save("C:\Temp\ImagenLinea" & strId & ".jpg")
-        picImage4.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & strId & ".jpg")
+        Dim nNumImagen As Long = objFunciones.Contador("Ima", "A")
+        ImageLinea.Save("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
+        picImage4.Image = System.Drawing.Image.FromFile("C:\Temp\ImagenLinea" & nNumImagen & ".jpg")
     End Sub
 
     ''' <summary>
