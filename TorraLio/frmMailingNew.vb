@@ -564,7 +564,7 @@ Public Class frmMailingNew
     Private Sub EnviaEmail(Optional ByVal sEmail As String = "")
 
         Dim sAsunto As String = txtAsunto.Text
-        Dim sRow As Integer
+        Dim nRow As Integer
         Dim rowHandles As Integer
         Dim bolValid As Boolean
         Dim bolPrimerNum As Boolean
@@ -576,25 +576,25 @@ Public Class frmMailingNew
 
         If chkSolo.Checked = False Then
             rowHandles = grdBuscarView.RowCount
-            For sRow = 0 To rowHandles
+            For nRow = 0 To rowHandles
                 ' Only rows whose bolSelected cell is True are considered. The address and name
                 ' are read from the strEmail and strNombre columns, so every list loaded into the
                 ' grid must expose those two names.
-                If grdBuscarView.GetRowCellValue(sRow, "bolSelected") = True Then
-                    bolValid = objFunciones.validar_Mail(grdBuscarView.GetRowCellValue(sRow, "strEmail"))
+                If grdBuscarView.GetRowCellValue(nRow, "bolSelected") = True Then
+                    bolValid = objFunciones.validar_Mail(grdBuscarView.GetRowCellValue(nRow, "strEmail"))
                     If bolValid = True Then
                         ' bolPrimerNum starts False, so only the first valid ticked row fills
                         ' sEmail. Rows that fail validation never take that place.
                         If bolPrimerNum = False Then
-                            sEmail = grdBuscarView.GetRowCellValue(sRow, "strEmail")
+                            sEmail = grdBuscarView.GetRowCellValue(nRow, "strEmail")
                             bolPrimerNum = True
                         Else
-                            lstBCC.Items.Add(grdBuscarView.GetRowCellValue(sRow, "strEmail"))
+                            lstBCC.Items.Add(grdBuscarView.GetRowCellValue(nRow, "strEmail"))
                             ' Lets the form repaint while long recipient lists are being built.
                             Application.DoEvents()
                         End If
                     Else
-                        memNovalidos.Text = memNovalidos.Text & grdBuscarView.GetRowCellValue(sRow, "strEmail") & " - " & grdBuscarView.GetRowCellValue(sRow, "strNombre") & vbNewLine
+                        memNovalidos.Text = memNovalidos.Text & grdBuscarView.GetRowCellValue(nRow, "strEmail") & " - " & grdBuscarView.GetRowCellValue(nRow, "strNombre") & vbNewLine
 
                     End If
                 End If
@@ -602,14 +602,14 @@ Public Class frmMailingNew
         End If
         ' Every collected blind-copy address is checked before lstBCC itself is handed to
         ' EnvioEmails.
-        For sRow = 0 To lstBCC.ItemCount - 1
-            lstBCC.Items(sRow).CheckState = CheckState.Checked
+        For nRow = 0 To lstBCC.ItemCount - 1
+            lstBCC.Items(nRow).CheckState = CheckState.Checked
         Next
         Application.DoEvents()
         ' Selecting each item makes ListBoxControl1.Text return that item's path. Attachments are
         ' therefore registered in list order, one call per entry.
-        For sRow = 0 To ListBoxControl1.ItemCount - 1
-            ListBoxControl1.SelectedIndex = sRow
+        For nRow = 0 To ListBoxControl1.ItemCount - 1
+            ListBoxControl1.SelectedIndex = nRow
             objEnviarEmails.AdjuntarArchivo(ListBoxControl1.Text)
         Next
         objEnviarEmails.UtilizarClaseExport = True
