@@ -96,13 +96,13 @@ Partial Public Class frmOperarios
 
         Dim sQuery As String = "SELECT memArchivo FROM Operarios_Revisiones WHERE numID=" & grdRevMedicaView.GetFocusedDataRow()("numID")
 
-        Dim sTabla As DataTable
-        sTabla = objFunciones.LlenarDataTable(sQuery, False, Nothing)
+        Dim dtRevision As DataTable
+        dtRevision = objFunciones.LlenarDataTable(sQuery, False, Nothing)
         Dim row As DataRow
 
-        If sTabla.Rows.Count > 0 Then
+        If dtRevision.Rows.Count > 0 Then
 
-            row = sTabla.Rows(0)
+            row = dtRevision.Rows(0)
             memArchivo = DirectCast(row("memArchivo"), Byte())
 
         End If

@@ -410,9 +410,9 @@ Partial Public Class frmOperarios
         dtlDatos = objFunciones.LlenarDataTable(sSql)
 
         If dtlDatos.Rows.Count > 0 Then
-            Dim sRow As DataRow = dtlDatos.Rows(0)
-            If IsDBNull(sRow("memFichero")) Then Exit Sub
-            imginBytes = DirectCast(sRow("memFichero"), Byte())
+            Dim drLlamamiento As DataRow = dtlDatos.Rows(0)
+            If IsDBNull(drLlamamiento("memFichero")) Then Exit Sub
+            imginBytes = DirectCast(drLlamamiento("memFichero"), Byte())
         End If
 
         nId = grdLlamamientosView.GetFocusedDataRow()("numID")
@@ -497,7 +497,7 @@ Partial Public Class frmOperarios
 
 
     Private Sub grdCitasView_KeyDown(sender As Object, e As KeyEventArgs) Handles grdCitasView.KeyDown
-        Dim Teclas As Byte
+        Dim nRespuesta As Byte
 
         ' With no rows there is no focused record to delete.
         If grdCitasView.RowCount = 0 Then Exit Sub
@@ -509,8 +509,8 @@ Partial Public Class frmOperarios
                 objMsgBoxVoz.Show("No se Permite Eliminar Citas que Vengan de una Hoja de Ruta", False)
                 Exit Sub
             End If
-            Teclas = objMsgBoxVoz.Show("¿Desea Eliminar el Registro?", False, True)
-            If Teclas = MsgBoxResult.Yes Then
+            nRespuesta = objMsgBoxVoz.Show("¿Desea Eliminar el Registro?", False, True)
+            If nRespuesta = MsgBoxResult.Yes Then
                 ' The record is deleted in the database first, and then the row is removed from
                 ' the grid without a reload.
                 objFunciones.ExecuteSql("DELETE FROM CalendarioGeneral WHERE numId=" & grdCitasView.GetFocusedRowCellValue("numId"))
