@@ -10,7 +10,7 @@ Partial Public Class frmOrdenCargaEANEntrada
         Dim bMismoCantidad As Boolean
         Dim bRevision As Boolean
         Dim sConsulta As String
-        Dim drArticulos As DataTable
+        Dim dtArticulos As DataTable
         Dim drAlquilados As DataRow
         Dim sDes As String
 
@@ -41,9 +41,9 @@ Partial Public Class frmOrdenCargaEANEntrada
         'Inicio Nuevo Árticulo Entrada
         If objConfiguracion.struConfiGeneral.bMultiAlmacen Then
             sConsulta = String.Format("SELECT strReferencia, strDescripcion, strEan, numCdAlmacen FROM Articulos_Ean WHERE strEan='{0}'", TextoSql(txtCodBarras.Text))
-            drArticulos = objFunciones.LlenarDataTable(sConsulta)
-            If drArticulos.Rows.Count > 0 Then
-                With drArticulos.Rows(0)
+            dtArticulos = objFunciones.LlenarDataTable(sConsulta)
+            If dtArticulos.Rows.Count > 0 Then
+                With dtArticulos.Rows(0)
                     ' Only the first EAN row is compared. When its warehouse differs from the
                     ' selected one, the item is first transferred here automatically.
                     If .Item("numCdAlmacen") <> slueAlmaDelegacion.EditValue Then
@@ -100,9 +100,9 @@ Partial Public Class frmOrdenCargaEANEntrada
         End If
 
         sConsulta = "SELECT strReferencia, strDescripcion, strEan FROM Articulos_Ean WHERE strEan='" & TextoSql(txtCodBarras.Text) & "' AND numCdAlmacen=" & slueAlmaDelegacion.EditValue
-        drArticulos = objFunciones.LlenarDataTable(sConsulta)
-        If drArticulos.Rows.Count > 0 Then
-            With drArticulos.Rows(0)
+        dtArticulos = objFunciones.LlenarDataTable(sConsulta)
+        If dtArticulos.Rows.Count > 0 Then
+            With dtArticulos.Rows(0)
                 ' Booking requires the EAN to resolve to a reference; otherwise nothing is listed
                 ' or booked.
                 If sRef <> "" Then
@@ -124,10 +124,10 @@ Partial Public Class frmOrdenCargaEANEntrada
                     ' One pending line is booked in a single step with the full quantity. Several
                     ' pending lines are booked unit by unit. None means the item is not out.
                     sConsulta = "SELECT * FROM OrdenesCargaEAN WHERE strEan='" & TextoSql(sEan) & "' AND numSalidas>0 " & sComplemento
-                    drArticulos = objFunciones.LlenarDataTable(sConsulta)
-                    Select Case drArticulos.Rows.Count
+                    dtArticulos = objFunciones.LlenarDataTable(sConsulta)
+                    Select Case dtArticulos.Rows.Count
                         Case 1
-                            With drArticulos.Rows(0)
+                            With dtArticulos.Rows(0)
                                 nCantidad = CInt(txtCantidad.EditValue)
                                 If nCantidad = 0 Then nCantidad = 1
 
@@ -320,7 +320,7 @@ Partial Public Class frmOrdenCargaEANEntrada
         ' Stored as day/month/year text against the possibly replaced barcode.
         objFunciones.ExecuteSql("UPDATE Articulos_Ean SET fFechaUltLeida='" & Format(Now, "dd/MM/yyyy") & "' WHERE strEan='" & TextoSql(txtCodBarras.Text) & "'")
         ' Only the last table assigned here is disposed.
-        If Not drArticulos Is Nothing Then drArticulos.Dispose()
+        If Not dtArticulos Is Nothing Then dtArticulos.Dispose()
         txtCodBarras.Text = ""
         txtCodBarras.Focus()
 
@@ -381,16 +381,16 @@ Partial Public Class frmOrdenCargaEANEntrada
     ''' </summary>
     Private Sub ActualizarControlDisponibilidad(sRef As String, nCantidad As Integer)
         Dim sConsulta As String
-        Dim drConAlb As DataTable
+        Dim dtConAlb As DataTable
         Dim drControlDisp As DataRow
         Dim nCantAlquilada As Single
 
         If sNumPedido <> "" Then
             sConsulta = "SELECT nIdConAlbCliente FROM ConAlbClientes WHERE strNumAlbaran='" & TextoSql(lblNumAlbaran.Text) & "' AND strReferencia = '" & TextoSql(sRef) & "' ORDER BY numCantidad "
-            drConAlb = objFunciones.LlenarDataTable(sConsulta)
-            If drConAlb.Rows.Count > 0 Then
-                drControlDisp = drConAlb.Rows(0)
-                For Each drControlDisp In drConAlb.Rows
+            dtConAlb = objFunciones.LlenarDataTable(sConsulta)
+            If dtConAlb.Rows.Count > 0 Then
+                drControlDisp = dtConAlb.Rows(0)
+                For Each drControlDisp In dtConAlb.Rows
                     nCantAlquilada = objFunciones.Vinculo("ControlDisponibles", "numAlquiladas", "strReferencia", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico,
                                                   " AND strNumAlbaran='" & TextoSql(lblNumAlbaran.Text) & "' AND nIdLinAlbaran=" & drControlDisp.Item("nIdConAlbCliente"), False)
 

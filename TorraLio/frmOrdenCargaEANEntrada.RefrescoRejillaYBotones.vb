@@ -267,7 +267,7 @@ Partial Public Class frmOrdenCargaEANEntrada
 
     End Sub
     Private Sub LlenarFormatos()
-        Dim dr As DataTable
+        Dim dtFormatos As DataTable
         Dim strSent As String
         Dim struct As Funciones.DiseñoGrid
 
@@ -285,8 +285,8 @@ Partial Public Class frmOrdenCargaEANEntrada
 
         ' Buscamos Prioridad Formato Factura
         If slueFormatos.Properties.DataSource IsNot Nothing Then
-            dr = slueFormatos.Properties.DataSource
-            If dr.Rows.Count > 0 Then slueFormatos.EditValue = dr.Rows(0).Item("sNombreReport")
+            dtFormatos = slueFormatos.Properties.DataSource
+            If dtFormatos.Rows.Count > 0 Then slueFormatos.EditValue = dtFormatos.Rows(0).Item("sNombreReport")
         End If
 
     End Sub
