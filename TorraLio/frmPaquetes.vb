@@ -46,10 +46,10 @@ Public Class frmPaquetes
 
         If drwX IsNot Nothing Then
             Dim Sql As String = "SELECT numCdTecnico, numPrecioDia, numDietas, strNombre, strApellidos FROM Operarios WHERE numCodigo=" & drwX.Row.ItemArray(0)
-            Dim dtRow As DataTable = objFunciones.LlenarDataTable(Sql, False, Nothing)
+            Dim dtOperario As DataTable = objFunciones.LlenarDataTable(Sql, False, Nothing)
 
-            If dtRow.Rows.Count > 0 Then
-                With dtRow.Rows(0)
+            If dtOperario.Rows.Count > 0 Then
+                With dtOperario.Rows(0)
                     numCdTecnico = objFunciones.QuitarNuloN(.Item("numCdTecnico"))
                     Dim strCargo As String = objFunciones.Vinculo("Tecnicos", "strDescripcion", "numCdTecnico", .Item("numCdTecnico"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
                     txtDescripcion.Text = .Item("strNombre") & " " & .Item("strApellidos") & " - " & strCargo
@@ -211,8 +211,8 @@ Public Class frmPaquetes
     Private Sub grdPaquetesView_KeyDown(sender As Object, e As KeyEventArgs) Handles grdPaquetesView.KeyDown
         If e.KeyCode = Keys.Delete Then
             If grdPaquetesView.IsGroupRow(grdPaquetesView.FocusedRowHandle) Then Exit Sub
-            Dim Registro As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Eliminar el Registro?", False, True, False, "", "")
-            If Registro = vbNo Then
+            Dim Respuesta As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Eliminar el Registro?", False, True, False, "", "")
+            If Respuesta = vbNo Then
                 Exit Sub
             Else
                 objFunciones.ExecuteSql("DELETE FROM Paquetes_Contenido WHERE numId=" & grdPaquetesView.GetFocusedRowCellValue("numId"), False, Nothing)
