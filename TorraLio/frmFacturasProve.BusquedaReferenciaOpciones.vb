@@ -189,17 +189,17 @@ Partial Public Class frmFacturasProve
             Return
         End If
 
-        Dim nSql As String
-        Dim nNumeroDoc As String
+        Dim sSql As String
+        Dim sNumeroDoc As String
         Dim frm As New frmImportarLineas
         Dim ResultadoMsgBox As MsgBoxResult
 
-        ' Repricing runs on the lines stored under nNumeroDoc, which falls back to UsuarioNum when
+        ' Repricing runs on the lines stored under sNumeroDoc, which falls back to UsuarioNum when
         ' the invoice has no number yet.
         If txtNumeroDoc <> "" Then
-            nNumeroDoc = txtNumeroDoc
+            sNumeroDoc = txtNumeroDoc
         Else
-            nNumeroDoc = objFunciones.UsuarioNum
+            sNumeroDoc = objFunciones.UsuarioNum
         End If
 
         ResultadoMsgBox = objMsgBoxVoz.Show("¿Desea Utilizar las Fechas de la Factura Actual?",, True)
@@ -230,8 +230,8 @@ Partial Public Class frmFacturasProve
 
         ' After the import dialog closes, the invoice lines are repriced with numCoste as the
         ' price column.
-        nSql = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, numCoste, numDto, numCoeficiente, numDiasAlq FROM ConFacProveedores WHERE strNumFactura='" & Replace(nNumeroDoc, "'", "''") & "'"
-        RecalcularPrecios(nSql, "strNumFactura", "nIdConFacProve", nNumeroDoc, "ConFacProveedores", chkAlquiler.Checked, "numCoste", False)
+        sSql = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, numCoste, numDto, numCoeficiente, numDiasAlq FROM ConFacProveedores WHERE strNumFactura='" & Replace(sNumeroDoc, "'", "''") & "'"
+        RecalcularPrecios(sSql, "strNumFactura", "nIdConFacProve", sNumeroDoc, "ConFacProveedores", chkAlquiler.Checked, "numCoste", False)
 
         MostrarDetalles()
         MostrarTotales()

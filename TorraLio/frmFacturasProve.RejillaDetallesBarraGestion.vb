@@ -91,7 +91,7 @@ Partial Public Class frmFacturasProve
         Dim dFechaFin As Date, dFechaInicio As Date
         Dim nTienda As Integer, nCantidad As Single
         Dim nServidas As Single, nPrecioCoste As Double
-        Dim nCantidadNueva As String
+        Dim sIncidencia As String
         Dim sNumPedido As String
         Dim nIdConAlbCliente As Long
         Dim nIdConFacProve As Long
@@ -296,10 +296,10 @@ Partial Public Class frmFacturasProve
 
         ' The old value is the display text taken before the edit, so the log shows what the user
         ' saw, not the stored value.
-        nCantidadNueva = "Referencia Modificada: " & vbCrLf & sReferencia & " " & sDescripcion & vbCrLf & "Cambio de " & e.Column.Caption & " " & sAntiguoValor & " por " & e.Value
+        sIncidencia = "Referencia Modificada: " & vbCrLf & sReferencia & " " & sDescripcion & vbCrLf & "Cambio de " & e.Column.Caption & " " & sAntiguoValor & " por " & e.Value
 
 
-        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "FACTURAS COMPRAS", vNumeroDoc, nCantidadNueva)
+        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "FACTURAS COMPRAS", vNumeroDoc, sIncidencia)
 
         NotificacionesBarra()
 

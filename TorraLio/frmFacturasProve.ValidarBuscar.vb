@@ -106,7 +106,7 @@ Partial Public Class frmFacturasProve
             Case "ALTAS"
                 bNoCerrar = True
 
-                Dim iFilaNombre As DataRow
+                Dim drFactura As DataRow
                 Dim RowNombre = slueNombre.Properties.GetRowByKeyValue(slueNombre.EditValue)
                 If slueNombre.Text <> "" Then
                     If txtSuDocumento.Text <> "" Then
@@ -119,11 +119,11 @@ Partial Public Class frmFacturasProve
                         ' cannot break the SQL.
                         Dim dtNumSuDoc As DataTable = objFunciones.LlenarDataTable("SELECT strNumFactura, strSuDocumento FROM FacProveedores WHERE strSuDocumento='" & Replace(txtSuDocumento.Text, "'", "''") & "' AND numCdProvedor=" & IdProve & " AND SUBSTRING(strNumFactura, 2, 4) = '" & CInt(txtAño.EditValue) & "'")
                         If dtNumSuDoc.Rows.Count > 0 Then
-                            iFilaNombre = dtNumSuDoc.Rows(0)
+                            drFactura = dtNumSuDoc.Rows(0)
                             ' Only the first matching row is checked. A match on this invoice's
                             ' own number is not treated as a duplicate.
-                            If iFilaNombre.Item("strNumFactura") <> txtNumeroDoc Then
-                                If iFilaNombre.Item("strSuDocumento") = txtSuDocumento.Text Then
+                            If drFactura.Item("strNumFactura") <> txtNumeroDoc Then
+                                If drFactura.Item("strSuDocumento") = txtSuDocumento.Text Then
                                     objMsgBoxVoz.Show("El Número de la Factura ya existe")
                                     TabCabecera.SelectedPageIndex = 0
                                     txtSuDocumento.Focus()
