@@ -48,8 +48,7 @@ Partial Public Class frmRemesasCli
         nbModoBarra.Appearance.BackColor = Color.Red
 
         iResp = objMsgBoxVoz.Show("Este Proceso de Eliminación es irreversible, ¿Desea Continuar?", , True)
-        ' 6 is the Yes answer.
-        If iResp = 6 Then
+        If iResp = vbYes Then
             ' The lock is checked before anything is changed. If another user holds the
             ' remittance, nothing is deleted.
             Dim bloqueado As Boolean = objBloqueos.BloqueoDeRegistro("RemesasCli", txtNumeroDoc.EditValue)
@@ -404,7 +403,7 @@ Partial Public Class frmRemesasCli
 
         ' If the user declines to write the file again, the form closes without writing anything.
         If bolEscritaCSB = True Then
-            If objMsgBoxVoz.Show("La Remesa Nº " & txtNumeroDoc.Text & " está escrita en disco. ¿Desea escribirla de nuevo?", , True) <> 6 Then
+            If objMsgBoxVoz.Show("La Remesa Nº " & txtNumeroDoc.Text & " está escrita en disco. ¿Desea escribirla de nuevo?", , True) <> vbYes Then
                 Me.Close()
                 Exit Sub
             End If
