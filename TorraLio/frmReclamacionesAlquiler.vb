@@ -49,8 +49,8 @@ Public Class frmReclamacionesAlquiler
     End If
 
     Enviar = objMsgBoxVoz.Show("¿Desea Enviar un E-mail a los Clientes Seleccionados?", False, True, False, "", "")
-    ' Only a return of 6 sends anything; any other answer leaves without sending.
-    If Enviar = 6 Then
+    ' Only a Yes sends anything; any other answer leaves without sending.
+    If Enviar = vbYes Then
       For i As Integer = 0 To grdDocumentosView.RowCount
         If (grdDocumentosView.GetRowCellValue(i, "bolSelected") = True) Then
 
