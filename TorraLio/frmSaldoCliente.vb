@@ -110,7 +110,7 @@ Public Class frmSaldoCliente
             Dim Result As Integer
             Result = objMsgBoxVoz.Show("¿Desea Eliminar el Apunte?", False, True, False, "", "")
             Select Case Result
-                Case 6
+                Case vbYes
                     Dim Sql As String
                     If IsNothing(grdApuntesView.GetFocusedRowCellValue("numId")) OrElse IsDBNull(grdApuntesView.GetFocusedRowCellValue("numId")) Then Exit Sub
                     Sql = "DELETE FROM SaldoClientes WHERE numId=" & grdApuntesView.GetFocusedRowCellValue("numId")
