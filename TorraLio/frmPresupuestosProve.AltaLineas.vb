@@ -28,7 +28,7 @@ Partial Public Class frmPresupuestosProve
         sSeriePresupuesto = If(txtNumeroDoc <> "", txtNumeroDoc, CStr(objFunciones.UsuarioNum))
         If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
             sSeriePresupuesto = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-            bDatoExiste = objFunciones.ExisteRegistro("PreClientes", "strNumPresupuesto", sSeriePresupuesto, 1)
+            bDatoExiste = objFunciones.ExisteRegistro("PreClientes", "strNumPresupuesto", sSeriePresupuesto, NumTipoDato.Texto)
             If bDatoExiste Then
                 objMsgBoxVoz.Show("El Número para Crear este Presupuesto ya existe, Introduzca otro Número", False, False, False, "", "")
                 txtNumero.Enabled = True
@@ -44,14 +44,14 @@ Partial Public Class frmPresupuestosProve
         Select Case cboRegiIva.Text
             Case "General", "Recargo"
                 If chkMonoIva.Checked = False Then
-                    nTasaIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, 1, 0, "", False, Nothing)
+                    nTasaIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
                 Else
-                    nTasaIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, 0, 0, "", False, Nothing)
+                    nTasaIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 End If
 
-                nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTasaIva, 0, 0, "", False, Nothing)
+                nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTasaIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 If cboRegiIva.Text = "Recargo" Then
-                    nPorRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTasaIva, 0, 0, "", False, Nothing)
+                    nPorRE = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTasaIva, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 Else
                     nPorRE = 0
                 End If
@@ -78,7 +78,7 @@ Partial Public Class frmPresupuestosProve
         sSqlInsert = sSqlInsert + ",strReferencia"
         sSqlValores = sSqlValores + ",'" + txtReferencia.Text.Replace("'", "''") + "'"
         sSqlInsert = sSqlInsert + ",strRefFabricante"
-        sRefFabricante = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, 1, 1, "", False, Nothing)
+        sRefFabricante = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         sSqlValores = sSqlValores + ",'" + objFunciones.QuitarNulo(sRefFabricante).Replace("'", "''") + "'"
         sSqlInsert = sSqlInsert + ",strDescripcion"
         sSqlValores = sSqlValores + ",'" + objFunciones.CaracterNoValido(txtDescripcion.Text) + "'"
@@ -100,7 +100,7 @@ Partial Public Class frmPresupuestosProve
         sSqlInsert = sSqlInsert + ",numTotal"
         sSqlValores = sSqlValores + "," + objFunciones.PuntosXComas(txtCantidad.EditValue * txtPrecio.EditValue, False)
 
-        sCtaIva = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", sCtaIva, 0, 1, "", False, Nothing)
+        sCtaIva = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", sCtaIva, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
         sSqlInsert = sSqlInsert + ",numTipoIVA"
         sSqlValores = sSqlValores + "," + objFunciones.PuntosXComas(nPorIva, False)
@@ -240,7 +240,7 @@ Partial Public Class frmPresupuestosProve
             If txtPorDto.EditValue > 0 And txtPrecio.EditValue = 0 Then
                 txtPorDto.EditValue = 0
             End If
-            strNumeroDocumento = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1, "", False, Nothing)
+            strNumeroDocumento = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
             If strNumeroDocumento = "" Then
                 objMsgBoxVoz.Show("La Referencia no Existe, Introduzca una Referencia Válida", False, False, False, "", "")
                 txtReferencia.Focus()

@@ -190,16 +190,16 @@ Partial Public Class frmPresupuestosProve
                 If chkMonoIva.Checked = False Then
                     ' "." is the reference used for note lines, so its article supplies the VAT
                     ' type when the quote is not single-VAT.
-                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", 1)
+                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto)
                 Else
                     nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue)
                 End If
                 nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva)
             Case "Recargo"
                 If chkMonoIva.Checked = False Then
-                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", 1)
+                    nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", ".", NumTipoDato.Texto)
                 Else
-                    nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, 1)  'Para traernos el de RE si lo tiene
+                    nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", txtCodigo.EditValue, NumTipoDato.Texto)  'Para traernos el de RE si lo tiene
                 End If
                 nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva)
                 nTpcRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva)

@@ -243,7 +243,7 @@ Partial Class frmPresupuestosProve
                             objFunciones.ExecuteSql("INSERT INTO ArticulosImagen (strReferencia) VALUES ('" & Replace(txtReferencia.Text, "'", "''") & "')", False, Nothing)
                             objFunciones.ExecuteSql("UPDATE Articulos SET strRutaImagen='' WHERE strReferencia='" & Replace(txtReferencia.Text, "'", "''") & "'", False, Nothing)
                             If picImage.Image IsNot Nothing Then
-                                objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", 1, picImage.Image, txtReferencia.Text, "")
+                                objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMini", Funciones.NumTipoDato.Texto, picImage.Image, txtReferencia.Text, "")
                             End If
                         End If
                     Else

@@ -105,7 +105,7 @@ Partial Public Class frmPresupuestosProve
 
                         ' A number typed by the user may already be in use, so the composed number
                         ' is checked against the header table before anything is written.
-                        Bdpt = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, 1)
+                        Bdpt = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
                         If Bdpt = True Then
                             objMsgBoxVoz.Show("El Número para Crear este Presupuesto ya existe, Introduzca otro Número", False, False, False, "", "")
                             txtNumero.Enabled = True
@@ -143,7 +143,7 @@ Partial Public Class frmPresupuestosProve
 
                         txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
-                        Bdpt = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, 1)
+                        Bdpt = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
                         If Bdpt = True Then
                             objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", False, False, False, "", "")
                             txtNumero.Focus()
@@ -190,7 +190,7 @@ Partial Public Class frmPresupuestosProve
 
                         txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
-                        Bdpt = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, 1)
+                        Bdpt = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
                         If Bdpt = True Then
                             objMsgBoxVoz.Show("El Número para Cambiar de Serie ya existe", False, False, False, "", "")
                             txtNumeroDoc = numDoc
