@@ -112,7 +112,7 @@ Partial Public Class frmProveedores
     ''' stays on screen, but the mode is not switched to EDITAR.
     ''' </summary>
     Private Sub Editar()
-        obRegistros = objFunciones.ConsultarRegistroNew("Proveedores", "numCdProveedor", txtCodigo.EditValue, 1)
+        obRegistros = objFunciones.ConsultarRegistroNew("Proveedores", "numCdProveedor", txtCodigo.EditValue, NumTipoDato.Texto)
         If Not obRegistros.dsDatos Is Nothing Then
             ' iPos is the row's position inside the loaded table. Validar passes it to
             ' ControlCambios together with dsDatos.
@@ -164,7 +164,7 @@ Partial Public Class frmProveedores
             Case "ALTAS", "DUPLICAR"
                 ' A non-empty result means another supplier already has this CIF. New and
                 ' duplicated suppliers must carry a unique CIF.
-                sValor = objFunciones.Vinculo("Proveedores", "strNif", "strNif", txtCif.Text, 1, 1, "", False, Nothing)
+                sValor = objFunciones.Vinculo("Proveedores", "strNif", "strNif", txtCif.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
                 If sValor <> "" Then
                     objMsgBoxVoz.Show("El Cif ya existe, Introduzca otro", False, False, False, "", "")
                     txtCif.Focus()
@@ -175,7 +175,7 @@ Partial Public Class frmProveedores
                 If CInt(txtCodigo.EditValue) = 0 Then
                     txtCodigo.EditValue = objFunciones.ContadorPorMaximo("Proveedores", "numCdProveedor")
                 End If
-                bRegistroEncontrado = objFunciones.ExisteRegistro("Proveedores", CType(txtCodigo.Tag, String), txtCodigo.EditValue, 0)
+                bRegistroEncontrado = objFunciones.ExisteRegistro("Proveedores", CType(txtCodigo.Tag, String), txtCodigo.EditValue, NumTipoDato.Numerico)
                 If bRegistroEncontrado Then
                     objMsgBoxVoz.Show("El Código ya existe, Introduzca otro", False, False, False, "", "")
                     txtCodigo.Focus()
@@ -203,7 +203,7 @@ Partial Public Class frmProveedores
         Call ComprobarControlesObligados(True)
         ' Releases the lock for this code, so the supplier can be edited again from elsewhere.
         objBloqueos.EliminaBloqueo("Proveedores", txtCodigo.EditValue, objFunciones.UsuarioNum)
-        obRegistros = objFunciones.ConsultarRegistroNew("Proveedores", txtCodigo.Tag, txtCodigo.EditValue, 0)
+        obRegistros = objFunciones.ConsultarRegistroNew("Proveedores", txtCodigo.Tag, txtCodigo.EditValue, NumTipoDato.Numerico)
         Call CargarDatosVinculados()
     End Sub
 

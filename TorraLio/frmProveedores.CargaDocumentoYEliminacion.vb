@@ -206,7 +206,7 @@ Partial Public Class frmProveedores
                 objSlueGrid.CargarBanco(slueViewIdBanco, slueIdBanco, CLng(txtCodigo.EditValue), "Proveedor", "BancosProveedores")
                 objSlueGrid.CargarDomicilioCli(slueViewDomicilio, slueDomiEnvio, CLng(txtCodigo.EditValue), "DomRecoProv",
                                                "Proveedor", "numIdDomReco", "numIdProve")
-                obRegistros = objFunciones.ConsultarRegistroNew("Proveedores", CStr(txtCodigo.Tag), CLng(txtCodigo.EditValue), 0)
+                obRegistros = objFunciones.ConsultarRegistroNew("Proveedores", CStr(txtCodigo.Tag), CLng(txtCodigo.EditValue), NumTipoDato.Numerico)
                 If Not obRegistros.dsDatos Is Nothing Then
                     iPos = obRegistros.dsDatos.Tables("Proveedores").Rows.IndexOf(obRegistros.drFila)
                     objFunciones.CargarDatosNew(Me, "Proveedores", obRegistros.dsDatos, iPos)
