@@ -221,7 +221,7 @@ Partial Public Class frmRemPagare
             Exit Sub
         End If
 
-        Dim Existe = objFunciones.ConsultarRegistroNew("RemCliPagare", "strNumRemesa", txtNumeroDoc.Text, 1)
+        Dim Existe = objFunciones.ConsultarRegistroNew("RemCliPagare", "strNumRemesa", txtNumeroDoc.Text, NumTipoDato.Texto)
 
         If Existe.dsDatos Is Nothing Then
             objMsgBoxVoz.Show("La Remesa de Pagarés Nº " & txtNumeroDoc.Text & " no existe, seleccione otra")
@@ -402,7 +402,7 @@ Partial Public Class frmRemPagare
             If CtlBarraMto.ModoBarra = "CONSULTAS" Then
 
                 ' A search key only loads a remittance when the screen is in CONSULTAS mode.
-                obRegistros = objFunciones.ConsultarRegistroNew("RemCliPagare", "strNumRemesa", clsFunciones.sItemBuscarKeyDown, 1)
+                obRegistros = objFunciones.ConsultarRegistroNew("RemCliPagare", "strNumRemesa", clsFunciones.sItemBuscarKeyDown, NumTipoDato.Texto)
 
                 If obRegistros.dsDatos IsNot Nothing Then
 
