@@ -33,7 +33,7 @@ Partial Public Class frmRemesasCli
         End If
 
         Dim dsFichero As DataSet
-        dsFichero = objFunciones.ConsultarRegistroNew("RemesasCli", "strNumRemesa", txtNumeroDoc.Text, 1).dsDatos
+        dsFichero = objFunciones.ConsultarRegistroNew("RemesasCli", "strNumRemesa", txtNumeroDoc.Text, NumTipoDato.Texto).dsDatos
         If dsFichero Is Nothing Then
             objMsgBoxVoz.Show("La Remesa Nº " & txtNumeroDoc.Text & " no existe, seleccione otra")
             Exit Sub
@@ -229,7 +229,7 @@ Partial Public Class frmRemesasCli
             ' A remittance is loaded only in CONSULTAS mode. In any other mode the screen is left
             ' as it is.
             If CtlBarraMto.ModoBarra = "CONSULTAS" Then
-                obRegistros = objFunciones.ConsultarRegistroNew("RemesasCli", "strNumRemesa", clsFunciones.sItemBuscarKeyDown, 1)
+                obRegistros = objFunciones.ConsultarRegistroNew("RemesasCli", "strNumRemesa", clsFunciones.sItemBuscarKeyDown, NumTipoDato.Texto)
                 If Not obRegistros.dsDatos Is Nothing Then
                     iPos = obRegistros.dsDatos.Tables("RemesasCli").Rows.IndexOf(obRegistros.drFila)
                     objFunciones.CargarDatosNew(Me, "RemesasCli", obRegistros.dsDatos, iPos)
