@@ -33,7 +33,7 @@ Partial Public Class frmRepresentantes
     End Sub
 
     Private Sub Editar()
-        obRegistros = objFunciones.ConsultarRegistroNew("Representantes", "numCdRepresentante", txtCodigo.EditValue, 1)
+        obRegistros = objFunciones.ConsultarRegistroNew("Representantes", "numCdRepresentante", txtCodigo.EditValue, NumTipoDato.Texto)
         If obRegistros.dsDatos IsNot Nothing Then
             ' iPos is kept for Validar, which passes it to ControlCambios together with
             ' obRegistros.
@@ -169,7 +169,7 @@ Partial Public Class frmRepresentantes
         End Select
         ' This runs after both branches, so a new record's image is stored under the code assigned
         ' above.
-        objFunciones.GuardarImagen("Representantes", "numCdRepresentante", "imgFoto", 0, picFoto.Image, txtCodigo.EditValue)
+        objFunciones.GuardarImagen("Representantes", "numCdRepresentante", "imgFoto", NumTipoDato.Numerico, picFoto.Image, txtCodigo.EditValue)
 
         ' The lock is released only after the write succeeded. An early Exit Sub above leaves it
         ' in place.
@@ -182,7 +182,7 @@ Partial Public Class frmRepresentantes
         EnciendeBotones(False)
         txtCodigo.Enabled = True
         ComprobarControlesObligados(True)
-        obRegistros = objFunciones.ConsultarRegistroNew("Representantes", txtCodigo.Tag, txtCodigo.EditValue, 0)
+        obRegistros = objFunciones.ConsultarRegistroNew("Representantes", txtCodigo.Tag, txtCodigo.EditValue, NumTipoDato.Numerico)
         CargarDatosVinculados()
     End Sub
 
