@@ -289,7 +289,7 @@ Partial Public Class frmSAT
     End Sub
 
     Private Sub Editar()
-        obRegistros = objFunciones.ConsultarRegistroNew(sTabla, sNombreCampoDoc, txtNumeroDoc.Text, 1)
+        obRegistros = objFunciones.ConsultarRegistroNew(sTabla, sNombreCampoDoc, txtNumeroDoc.Text, Funciones.NumTipoDato.Texto)
         ' The check uses the status currently on screen, not the record fetched above.
         If cboEstado.Text = "Realizado" Then
             objMsgBoxVoz.Show("Esta Orden de Reparación está realizada y no se puede Modificar", False, False, False, "", "")
