@@ -172,7 +172,7 @@ Partial Public Class frmSATclientes
 
     Private Sub Editar()
         Dim bBloqueo As Boolean
-        obRegistros = objFunciones.ConsultarRegistroNew("SAT_Clientes", "strNumOrdenCli", txtNumeroDoc.Text, 1)
+        obRegistros = objFunciones.ConsultarRegistroNew("SAT_Clientes", "strNumOrdenCli", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto)
         cboEstado.Enabled = True
         If obRegistros.dsDatos IsNot Nothing Then
             iPos = obRegistros.dsDatos.Tables("SAT_Clientes").Rows.IndexOf(obRegistros.drFila)
@@ -311,7 +311,7 @@ Partial Public Class frmSATclientes
                 txtNumeroDoc.Text = objFunciones.ComponerNumeroDoc(CStr(slueSerie.EditValue), CInt(txtAño.EditValue), CStr(txtNumero.EditValue))
                 ' The composed number is checked before Crear_Registro. On a clash the number
                 ' field is enabled so another number can be typed in.
-                bExiste = objFunciones.ExisteRegistro("SAT_Clientes", "strNumOrdenCli", txtNumeroDoc.Text, 1)
+                bExiste = objFunciones.ExisteRegistro("SAT_Clientes", "strNumOrdenCli", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto)
                 If bExiste = True Then
                     objMsgBoxVoz.Show("El Número para Crear este Documento ya existe, Introduzca otro Número", False, False, False, "", "")
                     txtNumero.Enabled = True
@@ -345,7 +345,7 @@ Partial Public Class frmSATclientes
         NotificacionesBarra()
 
         ' The saved record is reloaded so obRegistros matches what was written.
-        obRegistros = objFunciones.ConsultarRegistroNew("SAT_Clientes", "strNumOrdenCli", txtNumeroDoc.Text, 1)
+        obRegistros = objFunciones.ConsultarRegistroNew("SAT_Clientes", "strNumOrdenCli", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto)
         objBloqueos.EliminaBloqueo("SAT_Clientes", txtNumeroDoc.Text, objFunciones.UsuarioNum)
         modifiedCells.Clear()
         ' After saving, the fields are enabled again but the serial number and state, which stay

@@ -20,7 +20,7 @@ Partial Public Class frmSATclientes
             If CtlBarraMto.ModoBarra = "CONSULTAS" Then
                 ' Records load only in CONSULTAS mode. In other modes the page changes but nothing
                 ' is read.
-                obRegistros = modInicio.objFunciones.ConsultarRegistroNew("SAT_Clientes", "strNumOrdenCli", txtNumeroDoc.Text, 1)
+                obRegistros = modInicio.objFunciones.ConsultarRegistroNew("SAT_Clientes", "strNumOrdenCli", txtNumeroDoc.Text, NumTipoDato.Texto)
                 If obRegistros.dsDatos IsNot Nothing Then
                     iPos = obRegistros.dsDatos.Tables("SAT_Clientes").Rows.IndexOf(obRegistros.drFila)
                     modInicio.objFunciones.CargarDatosNew(Me, "SAT_Clientes", obRegistros.dsDatos, iPos)
@@ -210,19 +210,19 @@ Partial Public Class frmSATclientes
 
                 ' The customer's tax type code selects both the VAT rate and the surcharge rate
                 ' from TiposIva.
-                Dim nIVA As Integer = modInicio.objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, 0, 1, "", False, Nothing)
+                Dim nIVA As Integer = modInicio.objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
                 ' TipoIVA
-                Dim nIvaGeneral As Single = modInicio.objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nIVA, 0, 0, "", False, Nothing)
+                Dim nIvaGeneral As Single = modInicio.objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nIVA, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 sInsert = sInsert & ",numTipoIVA"
                 sValues = sValues & "," & modInicio.objFunciones.PuntosXComas(nIvaGeneral, False)
 
                 ' RECARGO SI EXISTE
-                Dim nReGeneral As Single = modInicio.objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nIVA, 0, 0, "", False, Nothing)
+                Dim nReGeneral As Single = modInicio.objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nIVA, NumTipoDato.Numerico, NumTipoDato.Numerico, "", False, Nothing)
                 sInsert = sInsert & ",numTipoRE"
                 sValues = sValues & "," & modInicio.objFunciones.PuntosXComas(nReGeneral, False)
 
-                Dim sClave As String = modInicio.objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nCdCliente, 0, 1, "", False, Nothing)
+                Dim sClave As String = modInicio.objFunciones.Vinculo("Clientes", "strRegiIva", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
 
                 Dim nIvaLinea As Single
                 Dim nReLinea As Single
