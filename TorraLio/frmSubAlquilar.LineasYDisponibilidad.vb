@@ -7,10 +7,10 @@ Partial Public Class frmSubAlquilar
                                   ByVal fFin As Date)
         Dim strSQL As String
 
-        Dim nIdArticulo As Integer = objFunciones.Vinculo("Articulos", "numCdAlmacen", "strReferencia", sRef, 1, 0)
+        Dim nIdArticulo As Integer = objFunciones.Vinculo("Articulos", "numCdAlmacen", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Numerico)
 
-        Dim iva As Integer = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sRef, 1, 0)
-        Dim numIVa As Single = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", iva, 0, 0)
+        Dim iva As Integer = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Numerico)
+        Dim numIVa As Single = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", iva, NumTipoDato.Numerico, NumTipoDato.Numerico)
 
         Dim nContador As Long
         ' One counter value serves as both the line id and its line number.
@@ -30,7 +30,7 @@ Partial Public Class frmSubAlquilar
         sValores = sValores & ",'" & Replace(sRef, "'", "''") & "'"
 
         sCampos = sCampos & ",strRefFabricante"
-        Dim strReferfabri As String = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", sRef, 1, 1)
+        Dim strReferfabri As String = objFunciones.Vinculo("Articulos", "strRefProve", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Texto)
         sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(strReferfabri), "'", "''") & "'"
 
         sCampos = sCampos & ",strDescripcion"
@@ -183,7 +183,7 @@ Partial Public Class frmSubAlquilar
         Dim nMaxDisponibles As Integer
 
         Dim bNocontrolarDispo As Boolean
-        bNocontrolarDispo = objFunciones.Vinculo("Articulos", "bNoControlDispo", "strReferencia", sRef, 1, 3)
+        bNocontrolarDispo = objFunciones.Vinculo("Articulos", "bNoControlDispo", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Booleano)
         ' Articles flagged bNoControlDispo return 0 and add no rows to dtDispo.
         If bNocontrolarDispo = True Then Return 0
 
@@ -251,9 +251,9 @@ Partial Public Class frmSubAlquilar
 
                 ' Stock figures come from a per-warehouse table named Almacen followed by the
                 ' warehouse id.
-                nEnstock = objFunciones.Vinculo("Almacen" & rowDisponible!nIdAlmacen, "numStock", "IdArticulo", sRef, 1, 0)
-                nReparaciones = objFunciones.Vinculo("Almacen" & rowDisponible!nIdAlmacen, "nReparaciones", "IdArticulo", sRef, 1, 0)
-                nAgendaPend = objFunciones.Vinculo("Almacen" & rowDisponible!nIdAlmacen, "nAgendaPend", "IdArticulo", sRef, 1, 0)
+                nEnstock = objFunciones.Vinculo("Almacen" & rowDisponible!nIdAlmacen, "numStock", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico)
+                nReparaciones = objFunciones.Vinculo("Almacen" & rowDisponible!nIdAlmacen, "nReparaciones", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico)
+                nAgendaPend = objFunciones.Vinculo("Almacen" & rowDisponible!nIdAlmacen, "nAgendaPend", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico)
 
                 If bNoCalcuPresuDispoActual = False Then
                     ' Free units for the day are stock minus repairs, pending agenda, quoted,
@@ -290,9 +290,9 @@ Partial Public Class frmSubAlquilar
 
                 ' With no movements that day, only the warehouse figures count, and the row shows
                 ' zero in every movement column.
-                nEnstock = objFunciones.Vinculo("Almacen" & nAlma, "numStock", "IdArticulo", sRef, 1, 0)
-                nReparaciones = objFunciones.Vinculo("Almacen" & nAlma, "nReparaciones", "IdArticulo", sRef, 1, 0)
-                nAgendaPend = objFunciones.Vinculo("Almacen" & nAlma, "nAgendaPend", "IdArticulo", sRef, 1, 0)
+                nEnstock = objFunciones.Vinculo("Almacen" & nAlma, "numStock", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico)
+                nReparaciones = objFunciones.Vinculo("Almacen" & nAlma, "nReparaciones", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico)
+                nAgendaPend = objFunciones.Vinculo("Almacen" & nAlma, "nAgendaPend", "IdArticulo", sRef, NumTipoDato.Texto, NumTipoDato.Numerico)
                 nDisponibles = nEnstock - nReparaciones - nAgendaPend - nCanti
                 dtDispo.Rows.Add(sRef, sDescri, dDiaOpcio, nEnstock, If(nDisponibles < 0, My.Resources.Resources.NoDisponibles, My.Resources.Resources.Completado), nDisponibles, 0, 0, 0, 0, 0, nAlma)
                 If nDisponibles < 0 Then
