@@ -117,7 +117,7 @@ Partial Public Class frmTransportistas
 
     Private Sub Editar()
 
-        obRegistros = objFunciones.ConsultarRegistroNew("Transportistas", "numCdTransportista", txtCodigo.EditValue, 1)
+        obRegistros = objFunciones.ConsultarRegistroNew("Transportistas", "numCdTransportista", txtCodigo.EditValue, Funciones.NumTipoDato.Texto)
         If Not obRegistros.dsDatos Is Nothing Then
             ' iPos and obRegistros are kept from this load until Validar, which passes both to
             ' ControlCambios; reloading between edit and save would change what the log compares
@@ -254,7 +254,7 @@ Partial Public Class frmTransportistas
                     txtCodigo.EditValue = objFunciones.ContadorPorMaximo("Transportistas", "numCdTransportista")
                 End If
                 ' comprobamos que no existe el código
-                bRes = objFunciones.ExisteRegistro("Transportistas", txtCodigo.Tag, txtCodigo.EditValue, 0)
+                bRes = objFunciones.ExisteRegistro("Transportistas", txtCodigo.Tag, txtCodigo.EditValue, Funciones.NumTipoDato.Numerico)
                 If bRes = True Then
                     objMsgBoxVoz.Show("El Código para Duplicar ya existe, Introduzca otro", False, False, False, "", "")
                     Call txtCodigo.Focus()
@@ -280,7 +280,7 @@ Partial Public Class frmTransportistas
         ComprobarControlesObligados(True)
 
         ' leemos el último registro creado/modificado
-        obRegistros = objFunciones.ConsultarRegistroNew("Transportistas", txtCodigo.Tag, txtCodigo.EditValue, 0)
+        obRegistros = objFunciones.ConsultarRegistroNew("Transportistas", txtCodigo.Tag, txtCodigo.EditValue, Funciones.NumTipoDato.Numerico)
         CargarDatosVinculados()
     End Sub
 
