@@ -105,7 +105,7 @@ Public Class frmTraspasoAlmacenes
         With grdReferenciasView
             ' Confirm-quantity references are refused here. They go through the scanner page,
             ' which asks for a quantity.
-            If objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", slueViewReferencia.GetFocusedRowCellValue("strReferencia"), 1, 3, "") Then
+            If objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", slueViewReferencia.GetFocusedRowCellValue("strReferencia"), NumTipoDato.Texto, NumTipoDato.Booleano, "") Then
                 objMsgBoxVoz.Show("Los artículos de confirmar Cantidad no se pueden Traspasar con esta Opción" & vbCrLf & "Utilice la Opción: " & vbCrLf & "TRASPASO MEDIANTE LECTOR DE CODIGOS DE BARRAS", False, False, False, "", "")
                 Exit Sub
             End If
@@ -145,13 +145,13 @@ Public Class frmTraspasoAlmacenes
                 If .GetRowCellValue(I, "bolSelected") = True Then
                     ' Reset per row so a blocked code does not block the codes after it.
                     bAviso = False
-                    strAlmacen = objFunciones.Vinculo("OrdenReparacion", "strEan", "strEan", .GetRowCellValue(I, "strEan"), 1, 1, " AND strEstado='Pendiente'")
+                    strAlmacen = objFunciones.Vinculo("OrdenReparacion", "strEan", "strEan", .GetRowCellValue(I, "strEan"), NumTipoDato.Texto, NumTipoDato.Texto, " AND strEstado='Pendiente'")
                     If strAlmacen <> "" Then
                         sMensaje = "No se puede traspasar el Código Ean " & .GetRowCellValue(I, "strEan") & ", está en el S.A.T."
                         bAviso = True
                     End If
 
-                    strAlmacen = objFunciones.Vinculo("AgendaPendienteDev", "strEan", "strEan", .GetRowCellValue(I, "strEan"), 1, 1, "")
+                    strAlmacen = objFunciones.Vinculo("AgendaPendienteDev", "strEan", "strEan", .GetRowCellValue(I, "strEan"), NumTipoDato.Texto, NumTipoDato.Texto, "")
                     If strAlmacen <> "" Then
                         sMensaje = "No se puede traspasar el Código Ean " & .GetRowCellValue(I, "strEan") & ", está en la AGENDA DE PERDIDAS"
                         bAviso = True
@@ -354,7 +354,7 @@ Public Class frmTraspasoAlmacenes
 
             ' The origin name is read only for the log text, since there is no origin lookup on
             ' this page.
-            Dim stToma As String = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", AlmacenOrigen, 0, 1, "")
+            Dim stToma As String = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", AlmacenOrigen, NumTipoDato.Numerico, NumTipoDato.Texto, "")
 
             objFunciones.AltaAlmacen(slueDestino.EditValue, sReferencia)
 
