@@ -246,7 +246,7 @@ Public Class frmWeddingPlanner
         ' Runs after the row is written in both ALTAS and EDITAR, keyed by txtCodigo. In ALTAS it
         ' therefore uses the code assigned above.
         If CtlBarraMto.ModoBarra = "EDITAR" OrElse CtlBarraMto.ModoBarra = "ALTAS" Then
-            objFunciones.GuardarImagen("WeddingPlanners", "numIdWPlanner", "imgFoto", 0, picFoto.Image, txtCodigo.EditValue)
+            objFunciones.GuardarImagen("WeddingPlanners", "numIdWPlanner", "imgFoto", NumTipoDato.Numerico, picFoto.Image, txtCodigo.EditValue)
         End If
 
         CtlBarraMto.ControlModo("CONSULTAS")
