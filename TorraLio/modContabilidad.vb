@@ -72,7 +72,7 @@ Module modContabilidad
             Else
 
                 If TablaRec <> "VtosProveedores" Then
-                    nCdCtaBanco = objFunciones.Vinculo("Clientes", "numCdCtaBancaria", "numCdCliente", CdCliePro, NumTipoDato.Numerico, 0)
+                    nCdCtaBanco = objFunciones.Vinculo("Clientes", "numCdCtaBancaria", "numCdCliente", CdCliePro, NumTipoDato.Numerico, NumTipoDato.Numerico)
                     If nCdCtaBanco <> 0 Then
                         sSql = "UPDATE FacClientes SET numCdCtaBancaria=" & nCdCtaBanco & " WHERE strNumFactura='" & TextoSql(sNumFactura) & "'"
                         objFunciones.ExecuteSql(sSql)
@@ -80,7 +80,7 @@ Module modContabilidad
                     sDatos = sDatos & ",'" & objFunciones.QuitarNuloN(nCdCtaBanco) & "'"
                 Else
 
-                    nCdCtaBanco = objFunciones.Vinculo("Proveedores", "numCdCtaBancaria", "numCdProveedor", CdCliePro, NumTipoDato.Numerico, 0)
+                    nCdCtaBanco = objFunciones.Vinculo("Proveedores", "numCdCtaBancaria", "numCdProveedor", CdCliePro, NumTipoDato.Numerico, NumTipoDato.Numerico)
                     If nCdCtaBanco <> 0 Then
                         sSql = "UPDATE FacProveedores SET numCdCtaBancaria=" & nCdCtaBanco & " WHERE strNumFactura='" & TextoSql(sNumFactura) & "'"
                         objFunciones.ExecuteSql(sSql)
@@ -133,9 +133,9 @@ Module modContabilidad
                 sCampos = sCampos & ",strTitulo" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(sNomCliPro) & "'"
                 sCampos = sCampos & ",strDescripcion"
                 If TablaRec = "VtosProveedores" Then
-                    Id = objFunciones.Vinculo("FacProveedores", "strObserva", "strNumFactura", sNumFactura, NumTipoDato.Texto, 1)
+                    Id = objFunciones.Vinculo("FacProveedores", "strObserva", "strNumFactura", sNumFactura, NumTipoDato.Texto, NumTipoDato.Texto)
                 Else
-                    Id = objFunciones.Vinculo("FacClientes", "strObserva", "strNumFactura", sNumFactura, NumTipoDato.Texto, 1)
+                    Id = objFunciones.Vinculo("FacClientes", "strObserva", "strNumFactura", sNumFactura, NumTipoDato.Texto, NumTipoDato.Texto)
                 End If
                 sDatos = sDatos & ",'IMPORTE: " & ImporteVtos(nVto) & "€ (Recibo Nº " & TextoSql(sNumFactura) & "·" & (nVto + 1) & "/" & numVto & vbCrLf & "Evento:" & vbCrLf & Replace(Id, "'", "''") & " '"
                 sCampos = sCampos & ",bTodoDiaCalendario" : sDatos = sDatos & ",1"
@@ -322,8 +322,8 @@ Module modContabilidad
             nImporte = ReganivaFra("TotalBase1") + ReganivaFra("TotalBase2") + ReganivaFra("TotalBase3") + ReganivaFra("TotalBase4") + ReganivaFra("TotalBase5") + nImpRecFin - nImpRectencion
             If nImporte = 0 Then Exit Sub
             If Not nImporte = 0 Then
-                CtaCliente = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", nCodigo, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaCliente, NumTipoDato.Texto, 1)
+                CtaCliente = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, CtaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                 nImpBase = 0
                 nImporte = 0
@@ -335,9 +335,9 @@ Module modContabilidad
             If objConfiguracion.struConfiGeneral.bDesgloAsien = False Then
                 nIva = ReganivaFra("Base1") + ReganivaFra("Base2") + ReganivaFra("Base3") + ReganivaFra("Base4")
                 If nIva <> 0 Then
-                    If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCodigo, NumTipoDato.Numerico, 0)
-                    Cuenta = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
-                    sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, 1)
+                    If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Numerico)
+                    Cuenta = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+                    sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, NumTipoDato.Texto)
                     InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, Cuenta, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                     nImpBase = 0
                     nImporte = 0
@@ -356,10 +356,10 @@ Module modContabilidad
                             Cuenta = objFunciones.QuitarNulo(RegSubCtaFra("strCtaVentas"))
                             nTipoIva = RegSubCtaFra("numCdTipoIva")
                         Else
-                            Cuenta = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
+                            Cuenta = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
                         End If
 
-                        sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, 1)
+                        sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, NumTipoDato.Texto)
                         If sTit = "" Then sTit = RegSubCtaFra("strDescripcion")
                         ' 3º Comprobar si la base imponible tiene un valor => insert.
                         InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, Cuenta, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
@@ -371,15 +371,15 @@ Module modContabilidad
                     End If
                 Next
             End If
-            CtaCliente = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", nCodigo, NumTipoDato.Numerico, 1)
+            CtaCliente = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
             ' La base 5 de reganivafra está dedicada a portes, descuento p.p, etc.
             nImpBase = ReganivaFra("Base1") + ReganivaFra("Base5")
             nIva = ReganivaFra("ImpoIva1") + ReganivaFra("ImpoIva5")
             nPorIva = ReganivaFra("Iva1")
             If ReganivaFra("Base1") <> 0 Then
                 nRe = ReganivaFra("Re1")
-                sivaCliente = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nPorIva, "Id", 1, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+                sivaCliente = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nPorIva, "Id", 1, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                 nImpBase = 0
                 nImporte = 0
@@ -390,9 +390,9 @@ Module modContabilidad
 
             nIva = ReganivaFra("ImpoRe1")
             If ReganivaFra("Base1") <> 0 And ReganivaFra("Re1") <> 0 Then
-                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re1")), NumTipoDato.Numerico, 0)
-                sivaCliente = objFunciones.Vinculo("TiposIva", "strCtaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re1")), NumTipoDato.Numerico, NumTipoDato.Numerico)
+                sivaCliente = objFunciones.Vinculo("TiposIva", "strCtaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                 nImpBase = 0
                 nImporte = 0
@@ -408,8 +408,8 @@ Module modContabilidad
             nPorIva = ReganivaFra("Iva2")
             If ReganivaFra("Base2") <> 0 Then
                 nRe = ReganivaFra("Re2")
-                sivaCliente = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nPorIva, "Id", 1, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+                sivaCliente = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nPorIva, "Id", 1, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                 nImpBase = 0
                 nImporte = 0
@@ -421,14 +421,14 @@ Module modContabilidad
 
             nIva = ReganivaFra("ImpoRe2")
             If ReganivaFra("Base2") <> 0 And ReganivaFra("Re2") <> 0 Then
-                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re2")), NumTipoDato.Numerico, 0)
-                sivaCliente = objFunciones.Vinculo("TiposIva", "strCtaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
-                CtaCliente = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", nCodigo, NumTipoDato.Numerico, 1)
+                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re2")), NumTipoDato.Numerico, NumTipoDato.Numerico)
+                sivaCliente = objFunciones.Vinculo("TiposIva", "strCtaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
+                CtaCliente = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
                 If ReganivaFra("ImpoRe1") <> 0 Then
-                    Cuenta = objFunciones.Vinculo("TiposIva", "strCtaIvaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
+                    Cuenta = objFunciones.Vinculo("TiposIva", "strCtaIvaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
                 Else
-                    Cuenta = objFunciones.Vinculo("TiposIva", sTipoIva, "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
+                    Cuenta = objFunciones.Vinculo("TiposIva", sTipoIva, "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
                 End If
 
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
@@ -444,8 +444,8 @@ Module modContabilidad
             nPorIva = ReganivaFra("Iva3")
             If ReganivaFra("Base3") <> 0 Then
                 nRe = ReganivaFra("Re3")
-                sivaCliente = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nPorIva, "Id", 1, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+                sivaCliente = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nPorIva, "Id", 1, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                 nImpBase = 0
                 nImporte = 0
@@ -457,9 +457,9 @@ Module modContabilidad
 
             nIva = ReganivaFra("ImpoRe3")
             If ReganivaFra("Base3") <> 0 And ReganivaFra("Re3") <> 0 Then
-                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re3")), NumTipoDato.Numerico, 0)
-                sivaCliente = objFunciones.Vinculo("TiposIva", "strCtaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re3")), NumTipoDato.Numerico, NumTipoDato.Numerico)
+                sivaCliente = objFunciones.Vinculo("TiposIva", "strCtaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                 nImpBase = 0
                 nImporte = 0
@@ -473,8 +473,8 @@ Module modContabilidad
             nPorIva = ReganivaFra("Iva4")
             If ReganivaFra("Base4") <> 0 Then
                 nRe = ReganivaFra("Re4")
-                sivaCliente = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nPorIva, "Id", 1, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+                sivaCliente = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nPorIva, "Id", 1, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                 nImpBase = 0
                 nImporte = 0
@@ -485,9 +485,9 @@ Module modContabilidad
 
             nIva = ReganivaFra("ImpoRe4")
             If (ReganivaFra("Base4") <> 0 And ReganivaFra("Re4") <> 0) Then
-                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re4")), NumTipoDato.Numerico, 0)
-                sivaCliente = objFunciones.Vinculo("TiposIva", "strCtaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re4")), NumTipoDato.Numerico, NumTipoDato.Numerico)
+                sivaCliente = objFunciones.Vinculo("TiposIva", "strCtaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                 nImpBase = 0
                 nImporte = 0
@@ -502,7 +502,7 @@ Module modContabilidad
             '
             If nIva <> 0 Then
                 sivaCliente = objFunciones.QuitarNulo(objConfiguracion.struConfiGeneral.sCtaVentaPortes)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                 nImpBase = 0
                 nImporte = 0
@@ -515,7 +515,7 @@ Module modContabilidad
             ' Inserta la cuenta Contable de Recargo financiero
             If nIva <> 0 Then
                 sivaCliente = objFunciones.QuitarNulo(objConfiguracion.struConfiGeneral.sCtaRecFinan)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                 nImpBase = 0
                 nImporte = 0
@@ -528,7 +528,7 @@ Module modContabilidad
             ' Inserta la cuenta Contable de Retencion
             If nImporte <> 0 Then
                 sivaCliente = objFunciones.QuitarNulo(objConfiguracion.struConfiGeneral.sCtaRectencion)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                 nImpBase = 0
                 nImporte = 0
@@ -541,7 +541,7 @@ Module modContabilidad
                 ' Inserta la cuenta Contable de Descuento por Pronto Pago
                 If nImporte <> 0 Then
                     sivaCliente = objFunciones.QuitarNulo(objConfiguracion.struConfiGeneral.sCtaProntoPago)
-                    sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+                    sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
                     InsertarLineaAsiento(nAsiento, fFechaFactura, sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", nCodigo, sNumDoc & " - " & sNombre)
                     nImpBase = 0
                     nImporte = 0
@@ -569,7 +569,7 @@ Module modContabilidad
         sSql = "DELETE FROM XSubCta WHERE sDOCUMENTO='" & TextoSql(sNumDoc) & "' AND CLAVE='" & TextoSql(Left(sNumDoc, 1)) & "'"
         objFunciones.ExecuteSql(sSql)
 
-        nImporteIrpf = objFunciones.Vinculo("FacProveedores", "numImporteIrpf", "strNumFactura", sNumDoc, NumTipoDato.Texto, 0)
+        nImporteIrpf = objFunciones.Vinculo("FacProveedores", "numImporteIrpf", "strNumFactura", sNumDoc, NumTipoDato.Texto, NumTipoDato.Numerico)
 
         nAsiento = objFunciones.ContadorPorMaximo("XDiario", "ASIEN")
 
@@ -578,7 +578,7 @@ Module modContabilidad
         Else
             sTipoIva = "strCtaIvaCompras"
         End If
-        sNumDocPro = objFunciones.Vinculo("FacProveedores", "strSuDocumento", "strNumFactura", sNumDoc, NumTipoDato.Texto, 1)
+        sNumDocPro = objFunciones.Vinculo("FacProveedores", "strSuDocumento", "strNumFactura", sNumDoc, NumTipoDato.Texto, NumTipoDato.Texto)
         sSql = "SELECT * FROM ResumenIva WHERE strNumDocumento='" & TextoSql(sNumDoc) & "' AND strTipoDocumento='Fac Com'"
         Rs2 = objFunciones.LlenarDataTable(sSql)
         If Rs2.Rows.Count > 0 Then
@@ -586,8 +586,8 @@ Module modContabilidad
             nImporte = ReganivaFra("TotalBase1") + ReganivaFra("TotalBase2") + ReganivaFra("TotalBase3") + ReganivaFra("TotalBase4") + ReganivaFra("TotalBase5") + nImpRecFin - nImporteIrpf
             If nImporte = 0 Then Exit Sub
             If Not nImporte = 0 Then
-                CtaProve = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", nCodigo, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaProve, NumTipoDato.Texto, 1)
+                CtaProve = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaProve, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, CtaProve, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
                 nIva = 0
@@ -599,9 +599,9 @@ Module modContabilidad
             If objConfiguracion.struConfiGeneral.bDesgloAsien = False Then
                 nIva = ReganivaFra("Base1") + ReganivaFra("Base2") + ReganivaFra("Base3") + ReganivaFra("Base4")
                 If nIva <> 0 Then
-                    If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", nCodigo, NumTipoDato.Numerico, 0)
-                    Cuenta = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
-                    sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, 1)
+                    If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Numerico)
+                    Cuenta = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+                    sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, NumTipoDato.Texto)
                     InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta, CtaProve, sNumDocPro & " " & sNombre, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                     nImpBase = 0
                     nIva = 0
@@ -620,10 +620,10 @@ Module modContabilidad
                             Cuenta = objFunciones.QuitarNulo(RegSubCtaFra("strCtaCompras"))
                             nTipoIva = RegSubCtaFra("numCdTipoIva")
                         Else
-                            Cuenta = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
+                            Cuenta = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
                         End If
 
-                        sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, 1)
+                        sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, NumTipoDato.Texto)
                         If sTit = "" Then sTit = objFunciones.QuitarNulo(RegSubCtaFra("strDescripcion"))
                         ' 3º Comprobar si la base imponible tiene un valor => insert.
                         InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
@@ -636,14 +636,14 @@ Module modContabilidad
                 Next
             End If
 
-            CtaProve = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", nCodigo, NumTipoDato.Numerico, 1)
+            CtaProve = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
             nImpBase = ReganivaFra("Base1") + ReganivaFra("Base5")
             nIva = ReganivaFra("ImpoIva1") + ReganivaFra("ImpoIva5")
             nPorIva = ReganivaFra("Iva1")
             If ReganivaFra("Base1") <> 0 Then
                 nRe = ReganivaFra("Re1")
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numTpcIva", nPorIva, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, 1)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numTpcIva", nPorIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, NumTipoDato.Texto)
 
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
@@ -654,9 +654,9 @@ Module modContabilidad
             End If
             nIva = ReganivaFra("ImpoRe1")
             If ReganivaFra("Base1") <> 0 And ReganivaFra("Re1") <> 0 Then
-                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re1")), NumTipoDato.Numerico, 0)
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re1")), NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, 1)
+                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re1")), NumTipoDato.Numerico, NumTipoDato.Numerico)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re1")), NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
                 nIva = 0
@@ -670,8 +670,8 @@ Module modContabilidad
             nPorIva = ReganivaFra("Iva2")
             If ReganivaFra("Base2") <> 0 Then
                 nRe = ReganivaFra("Re2")
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numTpcIva", nPorIva, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, 1)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numTpcIva", nPorIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
                 nIva = 0
@@ -681,9 +681,9 @@ Module modContabilidad
             End If
             nIva = ReganivaFra("ImpoRe2")
             If ReganivaFra("Base2") <> 0 And ReganivaFra("Re2") <> 0 Then
-                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re2")), NumTipoDato.Numerico, 0)
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re2")), NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, 1)
+                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re2")), NumTipoDato.Numerico, NumTipoDato.Numerico)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re2")), NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
                 nIva = 0
@@ -696,8 +696,8 @@ Module modContabilidad
             nPorIva = ReganivaFra("Iva3")
             If ReganivaFra("Base3") <> 0 Then
                 nRe = ReganivaFra("Re3")
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numTpcIva", nPorIva, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, 1)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numTpcIva", nPorIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
                 nIva = 0
@@ -707,9 +707,9 @@ Module modContabilidad
             End If
             nIva = ReganivaFra("ImpoRe3")
             If ReganivaFra("Base3") <> 0 And ReganivaFra("Re3") <> 0 Then
-                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re3")), NumTipoDato.Numerico, 0)
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re3")), NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, 1)
+                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re3")), NumTipoDato.Numerico, NumTipoDato.Numerico)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re3")), NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
                 nIva = 0
@@ -723,8 +723,8 @@ Module modContabilidad
             nPorIva = ReganivaFra("Iva4")
             If ReganivaFra("Base4") <> 0 Then
                 nRe = ReganivaFra("Re4")
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numTpcIva", nPorIva, NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, 1)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numTpcIva", nPorIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
                 nIva = 0
@@ -735,9 +735,9 @@ Module modContabilidad
 
             nIva = ReganivaFra("ImpoRe4")
             If ReganivaFra("Base4") <> 0 And ReganivaFra("Re4") <> 0 Then
-                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re4")), NumTipoDato.Numerico, 0)
-                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re4")), NumTipoDato.Numerico, 1)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, 1)
+                If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re4")), NumTipoDato.Numerico, NumTipoDato.Numerico)
+                Cuenta2 = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", objFunciones.PuntosXComas(ReganivaFra("Re4")), NumTipoDato.Numerico, NumTipoDato.Texto)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
                 nIva = 0
@@ -751,7 +751,7 @@ Module modContabilidad
             nIva = nPortes
             If nIva <> 0 Then
                 Cuenta2 = objFunciones.QuitarNulo(objConfiguracion.struConfiGeneral.sCtaCompraPortes)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, 1)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
                 nIva = 0
@@ -763,7 +763,7 @@ Module modContabilidad
             nIva = nImpRecFin
             If nIva <> 0 Then
                 Cuenta2 = objFunciones.QuitarNulo(objConfiguracion.struConfiGeneral.sCtaRecFinan)
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, 1)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
                 nIva = 0
@@ -774,11 +774,11 @@ Module modContabilidad
             ' Inserta la cuenta Contable de Retencion
             nImporte = nImporteIrpf
             If nImporte <> 0 Then
-                Cuenta2 = objFunciones.Vinculo("Proveedores", "strCtaIrpf", "numCdProveedor", nCodigo, NumTipoDato.Numerico, 1)
+                Cuenta2 = objFunciones.Vinculo("Proveedores", "strCtaIrpf", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
                 If Cuenta2 = "" Then
                     Cuenta2 = objFunciones.QuitarNulo(objConfiguracion.struConfiGeneral.sCtaRectencion)
                 End If
-                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, 1)
+                sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta2, NumTipoDato.Texto, NumTipoDato.Texto)
                 InsertarLineaAsientoPro(nAsiento, fFechaFactura, sNumDoc, Cuenta2, CtaProve, sTit, nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", nCodigo, sNumDocPro & " - " & sNombre)
                 nImpBase = 0
                 nIva = 0
@@ -821,12 +821,12 @@ Module modContabilidad
 
         nImporte = ReganivaFra("numIMPTOTALesp")
         If nImporte = 0 Then Exit Sub
-        nTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", ReganivaFra("numCdCliente"), NumTipoDato.Numerico, 1)
+        nTipoIva = objFunciones.Vinculo("Clientes", "numTipoIva", "numCdCliente", ReganivaFra("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Texto)
 
         nImporte = ReganivaFra("numIMPTOTALesp")
         If Not nImporte = 0 Then
-            CtaCliente = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", ReganivaFra("numCdCliente"), NumTipoDato.Numerico, 1)
-            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaCliente, NumTipoDato.Texto, 1)
+            CtaCliente = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", ReganivaFra("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Texto)
+            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
             InsertarLineaAsiento(nAsiento, ReganivaFra("fecFecha"), sNumDoc, CtaCliente, CtaCliente, ReganivaFra("strNomCliente"), nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", ReganivaFra("numCdCliente"), ReganivaFra("strNomCliente"))
             nImpBase = 0
             nImporte = 0
@@ -838,11 +838,11 @@ Module modContabilidad
         ' Ahora los ingresos
         nIva = ReganivaFra("numBIesp")
         If nIva <> 0 Then
-            Cuenta = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaPreEspV", "Id", 1, NumTipoDato.Numerico, 1)
+            Cuenta = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaPreEspV", "Id", 1, NumTipoDato.Numerico, NumTipoDato.Texto)
             If Cuenta = "" Then
-                Cuenta = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
+                Cuenta = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
             End If
-            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, 1)
+            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, NumTipoDato.Texto)
             InsertarLineaAsiento(nAsiento, ReganivaFra("fecFecha"), sNumDoc, Cuenta, CtaCliente, ReganivaFra("strNomCliente"), nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", ReganivaFra("numCdCliente"), ReganivaFra("strNomCliente"))
             nImpBase = 0
             nImporte = 0
@@ -856,9 +856,9 @@ Module modContabilidad
 
         If ReganivaFra("numBIesp") <> 0 Then
             nRe = ReganivaFra("numPorReP")
-            nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, NumTipoDato.Numerico, 0)
-            sivaCliente = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nPorIva, "Id", 1, NumTipoDato.Numerico, 1)
-            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+            nPorIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico)
+            sivaCliente = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nPorIva, "Id", 1, NumTipoDato.Numerico, NumTipoDato.Texto)
+            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
             InsertarLineaAsiento(nAsiento, ReganivaFra("fecFecha"), sNumDoc, sivaCliente, CtaCliente, sTit, nImporte, nIva, 21, nRe, nImpBase, "FacClientes", ReganivaFra("numCdCliente"), sTit)
             nImpBase = 0
             nImporte = 0
@@ -869,8 +869,8 @@ Module modContabilidad
 
         nIva = ReganivaFra("numREesp")
         If ReganivaFra("numBIesp") <> 0 And ReganivaFra("numREesp") <> 0 Then
-            sivaCliente = objFunciones.Vinculo("TiposIva", "strCtaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
-            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, 1)
+            sivaCliente = objFunciones.Vinculo("TiposIva", "strCtaReVentas", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaCliente, NumTipoDato.Texto, NumTipoDato.Texto)
             InsertarLineaAsiento(nAsiento, ReganivaFra("fecFecha"), sNumDoc, sivaCliente, CtaCliente, ReganivaFra("strNomCliente"), nImporte, nIva, nPorIva, nRe, nImpBase, "FacClientes", ReganivaFra("numCdCliente"), ReganivaFra("strNomCliente"))
             nImpBase = 0
             nImporte = 0
@@ -918,14 +918,14 @@ Module modContabilidad
             End If
         End If
 
-        nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", Regfrapro("numCdProvedor"), NumTipoDato.Numerico, 1)
+        nTipoIva = objFunciones.Vinculo("Proveedores", "numTipoIva", "numCdProveedor", Regfrapro("numCdProvedor"), NumTipoDato.Numerico, NumTipoDato.Texto)
         nImporte = Regfrapro("numIMPTOTALesp")
         If nImporte = 0 Then Exit Sub
 
         nImporte = Regfrapro("numIMPTOTALesp")
         If Not nImporte = 0 Then
-            CtaProve = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", Regfrapro("numCdProvedor"), NumTipoDato.Numerico, 1)
-            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaProve, NumTipoDato.Texto, 1)
+            CtaProve = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", Regfrapro("numCdProvedor"), NumTipoDato.Numerico, NumTipoDato.Texto)
+            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaProve, NumTipoDato.Texto, NumTipoDato.Texto)
             InsertarLineaAsientoPro(nAsiento, Regfrapro("fecFecha"), sNumDoc, CtaProve, CtaProve, Regfrapro("strNomProve"), nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), Regfrapro("strNomProve"))
             nImpBase = 0
             nIva = 0
@@ -937,8 +937,8 @@ Module modContabilidad
         ' Ahora los ingresos
         nIva = Regfrapro("numBIesp")
         If Not nIva = 0 Then
-            Cuenta = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
-            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, 1)
+            Cuenta = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", Cuenta, NumTipoDato.Texto, NumTipoDato.Texto)
             InsertarLineaAsientoPro(nAsiento, Regfrapro("fecFecha"), sNumDoc, Cuenta, CtaProve, Regfrapro("strNomProve"), nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), Regfrapro("strNomProve"))
             nImpBase = 0
             nIva = 0
@@ -952,8 +952,8 @@ Module modContabilidad
 
         If Regfrapro("numBIesp") <> 0 Then
             nRe = Regfrapro("numPorReP")
-            sivaProve = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
-            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaProve, NumTipoDato.Texto, 1)
+            sivaProve = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaProve, NumTipoDato.Texto, NumTipoDato.Texto)
             InsertarLineaAsientoPro(nAsiento, Regfrapro("fecFecha"), sNumDoc, sivaProve, CtaProve, sTit, nIva, nImporte, 21, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), sTit)
             nImpBase = 0
             nIva = 0
@@ -964,8 +964,8 @@ Module modContabilidad
 
         nIva = Regfrapro("numREesp")
         If Regfrapro("numBIesp") <> 0 And Regfrapro("numREesp") <> 0 Then
-            sivaProve = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numCodigo", nTipoIva, NumTipoDato.Numerico, 1)
-            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaProve, NumTipoDato.Texto, 1)
+            sivaProve = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numCodigo", nTipoIva, NumTipoDato.Numerico, NumTipoDato.Texto)
+            sTit = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sivaProve, NumTipoDato.Texto, NumTipoDato.Texto)
             InsertarLineaAsientoPro(nAsiento, Regfrapro("fecFecha"), sNumDoc, sivaProve, CtaProve, Regfrapro("strNomProve"), nIva, nImporte, nPorIva, nRe, nImpBase, "FacProveedores", Regfrapro("numCdProvedor"), Regfrapro("strNomProve"))
             nImpBase = 0
             nIva = 0
@@ -1004,12 +1004,12 @@ Module modContabilidad
         sCampos = "COD" : sDatos = "'" & TextoSql(Cuenta) & "'"
         sCampos = sCampos & ",TITULO" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(Titulo, 138)) & "'"
 
-        nNif = objFunciones.Vinculo("Clientes", "strNif", "numCdCliente", nCodigo, NumTipoDato.Numerico, 1)
+        nNif = objFunciones.Vinculo("Clientes", "strNif", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
 
-        nDomicilio = objFunciones.Vinculo("Clientes", "strDomici", "numCdCliente", nCodigo, NumTipoDato.Numerico, 1)
-        nPoblacion = objFunciones.Vinculo("Clientes", "strPoblaci", "numCdCliente", nCodigo, NumTipoDato.Numerico, 1)
-        sProvincia = objFunciones.Vinculo("Clientes", "strProvinc", "numCdCliente", nCodigo, NumTipoDato.Numerico, 1)
-        nCodPos = objFunciones.Vinculo("Clientes", "strCodPos", "numCdCliente", nCodigo, NumTipoDato.Numerico, 1)
+        nDomicilio = objFunciones.Vinculo("Clientes", "strDomici", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        nPoblacion = objFunciones.Vinculo("Clientes", "strPoblaci", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        sProvincia = objFunciones.Vinculo("Clientes", "strProvinc", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        nCodPos = objFunciones.Vinculo("Clientes", "strCodPos", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
         nCodPos = Replace(nCodPos, " ", "")
 
         sCampos = sCampos & ",NIF" : sDatos = sDatos & ",'" & TextoSql(objFunciones.QuitarNulo(nNif)) & "'"
@@ -1057,11 +1057,11 @@ Module modContabilidad
         ' Fin del movimiento Diario
         ' Movimientos en XSubCta
 
-        nNif = objFunciones.Vinculo("Proveedores", "strNif", "numCdProveedor", nCodigo, NumTipoDato.Numerico, 1)
-        nDomicilio = objFunciones.Vinculo("Proveedores", "strDomici", "numCdProveedor", nCodigo, NumTipoDato.Numerico, 1)
-        nPoblacion = objFunciones.Vinculo("Proveedores", "strPoblaci", "numCdProveedor", nCodigo, NumTipoDato.Numerico, 1)
-        sProvincia = objFunciones.Vinculo("Proveedores", "strProvinc", "numCdProveedor", nCodigo, NumTipoDato.Numerico, 1)
-        nCodPos = objFunciones.Vinculo("Proveedores", "strCodPos", "numCdProveedor", nCodigo, NumTipoDato.Numerico, 1)
+        nNif = objFunciones.Vinculo("Proveedores", "strNif", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        nDomicilio = objFunciones.Vinculo("Proveedores", "strDomici", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        nPoblacion = objFunciones.Vinculo("Proveedores", "strPoblaci", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        sProvincia = objFunciones.Vinculo("Proveedores", "strProvinc", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        nCodPos = objFunciones.Vinculo("Proveedores", "strCodPos", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
         nCodPos = Replace(nCodPos, " ", "")
 
         sCampos = sCampos & ",NIF" : sDatos = sDatos & ",'" & TextoSql(objFunciones.QuitarNulo(nNif)) & "'"
