@@ -149,8 +149,8 @@ Partial Public Class frmSubAlquilar
     '' Distinguir el Tipo de fila
     Private Sub grdDisponibilidadView_CustomDrawCell(sender As Object, e As RowCellCustomDrawEventArgs) Handles grdDisponibilidadView.CustomDrawCell
         Dim row As Integer = e.RowHandle
-        ' Rows with handle -2147483647 are drawn as usual, without the icon.
-        If row <> -2147483647 AndAlso e.Column.FieldName = "fecFechaDia" Then
+        ' The new-item row is drawn as usual, without the icon.
+        If row <> DevExpress.XtraGrid.GridControl.NewItemRowHandle AndAlso e.Column.FieldName = "fecFechaDia" Then
             ' The cell is drawn first so the icon lands on top of its content instead of being
             ' painted over.
             e.DefaultDraw()
