@@ -39,7 +39,7 @@ Module modDiscoRemesa
             strLinea = strLinea & "02"  'Tipo de Registro
             strLinea = strLinea & sVersion ' Versión de Formato
             strLinea = strLinea & "002" 'Clave de Normalización
-            strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena(CStr(Strings.Left(sIban, 2) & sIdenti & strSufijo & modInicio.objFunciones.EliminaCadena(strNif, "-")), 35)
+            strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena(Strings.Left(sIban, 2) & sIdenti & strSufijo & modInicio.objFunciones.EliminaCadena(strNif, "-"), 35)
             strLinea = strLinea & Format(fecFecha, "yyyyMMdd")
             strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena(strNombre, 70)
             strLinea = strLinea & Space(50)
@@ -95,7 +95,7 @@ Module modDiscoRemesa
         strLinea = strLinea & "03"  'Tipo de Registro
         strLinea = strLinea & sVersion ' Versión de Formato
         strLinea = strLinea & "003" 'Clave de Normalización
-        strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena(CStr(Format(Now, "yyyyMMdd") & sNumId), 35)
+        strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena(Format(Now, "yyyyMMdd") & sNumId, 35)
         strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena(strReferencia, 35)
 
         'Tipo de operación Código fijo = RCUR Recibo entidades distintas a administraciones públicas y Recurrente.
@@ -193,7 +193,7 @@ Module modDiscoRemesa
         strLinea = ""
         strLinea = strLinea & "04"  'Tipo de Registro
         ' This prefix is always "ES", whatever country the IBAN in the header records starts with.
-        strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena(CStr("ES" & sIdenti & strSufijo & modInicio.objFunciones.EliminaCadena(strNif, "-")), 35)
+        strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena("ES" & sIdenti & strSufijo & modInicio.objFunciones.EliminaCadena(strNif, "-"), 35)
         strLinea = strLinea & Format(fecFecha, "yyyyMMdd")
         sNumSuma = Str(numSuma)
         ' Same cents conversion as in the individual record, so 1234.5 becomes " 123450".
@@ -224,7 +224,7 @@ Module modDiscoRemesa
 
         strLinea = ""
         strLinea = strLinea & "05"  'Tipo de Registro
-        strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena(CStr("ES" & sIdenti & strSufijo & modInicio.objFunciones.EliminaCadena(strNif, "-")), 35)
+        strLinea = strLinea & modInicio.objFunciones.ForzarLongitudCadena("ES" & sIdenti & strSufijo & modInicio.objFunciones.EliminaCadena(strNif, "-"), 35)
         sSuma = Str(numSuma)
         ' Same cents conversion as in the individual record.
         If (Left(Right(sSuma, 2), 1) = ".") Then
