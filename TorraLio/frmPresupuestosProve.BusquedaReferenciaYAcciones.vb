@@ -272,7 +272,7 @@ Partial Public Class frmPresupuestosProve
             objFunciones.ExecuteSql("UPDATE ConPreProveedores" & " SET strFormulaDto='" & Replace(frm.txtFormula.Text, "'", "''") & "'" & " WHERE nIdConPreProve=" & nIdLinea, False, Nothing)
 
             gridDetallesView.SetRowCellValue(gridDetallesView.FocusedRowHandle, "numDto", frm.txtDtoReal.EditValue)
-            gridDetallesView.SetRowCellValue(gridDetallesView.FocusedRowHandle, "strFormulaDto", CStr(frm.txtFormula.Text))
+            gridDetallesView.SetRowCellValue(gridDetallesView.FocusedRowHandle, "strFormulaDto", frm.txtFormula.Text)
 
             gridDetallesView.FocusedRowHandle = fila
         End If
