@@ -206,8 +206,8 @@ Partial Public Class frmRepresentantes
                 Exit Sub
             End If
 
-            Dim sColor As String = objFunciones.Vinculo("Representantes", "strCtaContable", "numCdRepresentante", txtCodigo.EditValue)
-            CargarBancos("BancosRepresentantes", "numId", slueIdBanco.EditValue, "BANCOSRepresentanteS", "Bancos del Representante", "El", txtCodigo.EditValue, txtNombre.Text, " WHERE numCPRTA=" & txtCodigo.EditValue, Me, sColor)
+            Dim sCtaContable As String = objFunciones.Vinculo("Representantes", "strCtaContable", "numCdRepresentante", txtCodigo.EditValue)
+            CargarBancos("BancosRepresentantes", "numId", slueIdBanco.EditValue, "BANCOSRepresentanteS", "Bancos del Representante", "El", txtCodigo.EditValue, txtNombre.Text, " WHERE numCPRTA=" & txtCodigo.EditValue, Me, sCtaContable)
             ' The list is reloaded with this representative's code so banks changed in the dialog
             ' appear in it.
             objSlueGrid.CargarBanco(slueViewIdBanco, slueIdBanco, txtCodigo.EditValue, "Representante", "BancosRepresentantes")
