@@ -29,9 +29,9 @@ Partial Public Class frmPresupuestosProve
 
         strsql1 &= "strEstadoContrato, memExtraordiarias, memEspeciales, memAdicionales, memGenerales, memRepreLegal, bolEnviado "
         strsql1 &= "FROM PreProveedores WHERE strNumPresupuesto='" & txtNumeroDoc & "'"
-        Dim KontrolDTCabe As DataTable = objFunciones.LlenarDataTable(strsql1, False, Nothing)
-        If KontrolDTCabe.Rows.Count > 0 Then
-            Dim dr As DataRow = KontrolDTCabe.Rows(0)
+        Dim dtCabecera As DataTable = objFunciones.LlenarDataTable(strsql1, False, Nothing)
+        If dtCabecera.Rows.Count > 0 Then
+            Dim dr As DataRow = dtCabecera.Rows(0)
             Dim strCadenaVa As String = "strSerie='" & slueSerie.Text & "'"
             If objFunciones.QuitarNulo(dr("strSerie")) <> slueSerie.Text Then strCadena = strCadena & "      Cambio de la Serie: " & dr("strSerie") & " por " & slueSerie.Text & vbCrLf
             strCadenaVa = strCadenaVa & ",numCdProvedor=" & txtCodigo.EditValue

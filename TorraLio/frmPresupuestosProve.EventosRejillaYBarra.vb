@@ -264,8 +264,8 @@ Partial Public Class frmPresupuestosProve
     Private Function BloquearCelda(view As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView, row As Integer) As Boolean
         If chkAlquiler.Checked Then
             Try
-                Dim nalbaranes As String = Convert.ToString(view.GetRowCellValue(row, "numServidas"))
-                Return CDbl(nalbaranes) > 0
+                Dim sServidas As String = Convert.ToString(view.GetRowCellValue(row, "numServidas"))
+                Return CDbl(sServidas) > 0
             Catch ex As Exception
                 Return False
             End Try

@@ -21,7 +21,7 @@ Partial Public Class frmPresupuestosProve
 #Region "VALIDAR"
     Private Sub Validar(bContinuar As Boolean)
 
-        Dim Bdpt As Boolean
+        Dim bExistePresupuesto As Boolean
         Dim descrip As String
 
         ' A quote cannot be validated without at least one detail line.
@@ -105,8 +105,8 @@ Partial Public Class frmPresupuestosProve
 
                         ' A number typed by the user may already be in use, so the composed number
                         ' is checked against the header table before anything is written.
-                        Bdpt = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
-                        If Bdpt = True Then
+                        bExistePresupuesto = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
+                        If bExistePresupuesto = True Then
                             objMsgBoxVoz.Show("El Número para Crear este Presupuesto ya existe, Introduzca otro Número", False, False, False, "", "")
                             txtNumero.Enabled = True
                             txtNumero.Focus()
@@ -143,8 +143,8 @@ Partial Public Class frmPresupuestosProve
 
                         txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
-                        Bdpt = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
-                        If Bdpt = True Then
+                        bExistePresupuesto = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
+                        If bExistePresupuesto = True Then
                             objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", False, False, False, "", "")
                             txtNumero.Focus()
                             bNoCerrar = False
@@ -190,8 +190,8 @@ Partial Public Class frmPresupuestosProve
 
                         txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
-                        Bdpt = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
-                        If Bdpt = True Then
+                        bExistePresupuesto = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
+                        If bExistePresupuesto = True Then
                             objMsgBoxVoz.Show("El Número para Cambiar de Serie ya existe", False, False, False, "", "")
                             txtNumeroDoc = numDoc
                             bNoCerrar = False
