@@ -123,9 +123,9 @@ Partial Public Class frmRemesasCli
                 frmDevolRecibo.lblConcepto.Text = grdRemesaView.GetFocusedRowCellValue("strConcepto")
 
                 Dim cta As String = objFunciones.Vinculo("Clientes", "strCtaContable", "numCdCliente", grdRemesaView.GetFocusedRowCellValue("numCdCliente"), NumTipoDato.Numerico, NumTipoDato.Texto, )
-                Dim ctar As String = objFunciones.Vinculo("BancosRemesas", "strCtaContaReme", "numID", grdRemesaView.GetFocusedRowCellValue("numCdCtaBancaria"), NumTipoDato.Numerico, NumTipoDato.Texto, )
+                Dim sCtaRemesa As String = objFunciones.Vinculo("BancosRemesas", "strCtaContaReme", "numID", grdRemesaView.GetFocusedRowCellValue("numCdCtaBancaria"), NumTipoDato.Numerico, NumTipoDato.Texto, )
                 frmDevolRecibo.lblCtaContableCliente.Text = cta
-                frmDevolRecibo.lblCtaContableRemesa.Text = ctar
+                frmDevolRecibo.lblCtaContableRemesa.Text = sCtaRemesa
 
                 frmDevolRecibo.txtImporteVto.EditValue = grdRemesaView.GetFocusedRowCellValue("numImporteVto")
 
@@ -141,8 +141,8 @@ Partial Public Class frmRemesasCli
 
     Private Sub grdRemesaView_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles grdRemesaView.KeyDown
 
-        Dim ValorImporte As DataTable
-        Dim Colm As DataRow
+        Dim dtImporteRemesa As DataTable
+        Dim drImporteRemesa As DataRow
         Dim SqlRemesas As String
 
         If e.KeyCode = Keys.Delete Then
@@ -187,11 +187,11 @@ Partial Public Class frmRemesasCli
                             ' removing the 50 leaves 125, which is written to every remaining row
                             ' of the batch. An aggregate query always returns one row, but SUM
                             ' over no rows is NULL, so the value passes through QuitarNuloN.
-                            ValorImporte = objFunciones.LlenarDataTable(SqlRemesas)
-                            If ValorImporte.Rows.Count > 0 Then
-                                Colm = ValorImporte.Rows(0)
-                                txtTotalRemesa.EditValue = objFunciones.QuitarNuloN(Colm("ImporteRemesa"))
-                                SqlRemesas = "UPDATE RemesasCli SET numImporteRemesa=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(Colm("ImporteRemesa"))) & " WHERE strNumRemesa='" & Replace(txtNumeroDoc.Text, "'", "''") & "'"
+                            dtImporteRemesa = objFunciones.LlenarDataTable(SqlRemesas)
+                            If dtImporteRemesa.Rows.Count > 0 Then
+                                drImporteRemesa = dtImporteRemesa.Rows(0)
+                                txtTotalRemesa.EditValue = objFunciones.QuitarNuloN(drImporteRemesa("ImporteRemesa"))
+                                SqlRemesas = "UPDATE RemesasCli SET numImporteRemesa=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(drImporteRemesa("ImporteRemesa"))) & " WHERE strNumRemesa='" & Replace(txtNumeroDoc.Text, "'", "''") & "'"
                                 objFunciones.ExecuteSql(SqlRemesas, False)
                             End If
                         End If

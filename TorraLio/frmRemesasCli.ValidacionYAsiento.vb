@@ -32,9 +32,9 @@ Partial Public Class frmRemesasCli
             Exit Sub
         End If
 
-        Dim dsFichero As DataSet
-        dsFichero = objFunciones.ConsultarRegistroNew("RemesasCli", "strNumRemesa", txtNumeroDoc.Text, NumTipoDato.Texto).dsDatos
-        If dsFichero Is Nothing Then
+        Dim dsRemesa As DataSet
+        dsRemesa = objFunciones.ConsultarRegistroNew("RemesasCli", "strNumRemesa", txtNumeroDoc.Text, NumTipoDato.Texto).dsDatos
+        If dsRemesa Is Nothing Then
             objMsgBoxVoz.Show("La Remesa Nº " & txtNumeroDoc.Text & " no existe, seleccione otra")
             Exit Sub
         End If
