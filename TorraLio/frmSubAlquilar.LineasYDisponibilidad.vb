@@ -9,8 +9,8 @@ Partial Public Class frmSubAlquilar
 
         Dim nIdArticulo As Integer = objFunciones.Vinculo("Articulos", "numCdAlmacen", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Numerico)
 
-        Dim iva As Integer = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Numerico)
-        Dim numIVa As Single = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", iva, NumTipoDato.Numerico, NumTipoDato.Numerico)
+        Dim nCdTipoIva As Integer = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Numerico)
+        Dim numIVa As Single = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nCdTipoIva, NumTipoDato.Numerico, NumTipoDato.Numerico)
 
         Dim nContador As Long
         ' One counter value serves as both the line id and its line number.
