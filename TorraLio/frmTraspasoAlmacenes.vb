@@ -80,8 +80,8 @@ Public Class frmTraspasoAlmacenes
 
         grdReferencias.DataSource = objDesignerGridBand.CrearColumnasGrid(grdReferencias, grdReferenciasView, "Referencias", sDatos.sDatosGridView, "CODIGOS DE BARRAS PARA TRASPASAR", "Articulos_Ean", stSql, False, False, False, False, False, Nothing)
 
-        Dim cls4 As GridCheckMarksSelection
-        cls4 = New GridCheckMarksSelection(grdReferenciasView)
+        Dim objSeleccion As GridCheckMarksSelection
+        objSeleccion = New GridCheckMarksSelection(grdReferenciasView)
 
         bPrimera = True
 
@@ -354,7 +354,7 @@ Public Class frmTraspasoAlmacenes
 
             ' The origin name is read only for the log text, since there is no origin lookup on
             ' this page.
-            Dim stToma As String = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", AlmacenOrigen, NumTipoDato.Numerico, NumTipoDato.Texto, "")
+            Dim sNomAlmacenOrigen As String = objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", AlmacenOrigen, NumTipoDato.Numerico, NumTipoDato.Texto, "")
 
             objFunciones.AltaAlmacen(slueDestino.EditValue, sReferencia)
 
@@ -395,9 +395,9 @@ Public Class frmTraspasoAlmacenes
 
             Dim stAviso As String
             If bPorCantidad Then
-                stAviso = "Traspaso del Código de Barras " & txtCodBarras.Text & " del Almacén: " & stToma & " al Almacén: " & slueDestino.Text & " (" & sReferencia & " " & sDescripcion & ") " & nCanti & " Unidades"
+                stAviso = "Traspaso del Código de Barras " & txtCodBarras.Text & " del Almacén: " & sNomAlmacenOrigen & " al Almacén: " & slueDestino.Text & " (" & sReferencia & " " & sDescripcion & ") " & nCanti & " Unidades"
             Else
-                stAviso = "Traspaso del Código de Barras " & txtCodBarras.Text & " del Almacén: " & stToma & " al Almacén: " & slueDestino.Text & " (" & sReferencia & " " & sDescripcion & ") "
+                stAviso = "Traspaso del Código de Barras " & txtCodBarras.Text & " del Almacén: " & sNomAlmacenOrigen & " al Almacén: " & slueDestino.Text & " (" & sReferencia & " " & sDescripcion & ") "
             End If
 
             objControlcambios.IncidenciaDirecta(objFunciones.Usuario, UCase("TRASPASO EANS"), sReferencia, stAviso)
