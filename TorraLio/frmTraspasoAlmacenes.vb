@@ -182,7 +182,7 @@ Public Class frmTraspasoAlmacenes
 
                         ' Logged under "TRASPASO EANS", the same key the incidence buttons read
                         ' back.
-                        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, UCase("TRASPASO EANS"), .GetRowCellValue(I, "strReferencia"), .GetRowCellValue(I, "strEan") & "   " & .GetRowCellValue(I, "strDescripcion") & "    " & slueAlmacenOrigen.Text & " - " & slueAlmacenDestino.Text)
+                        objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "TRASPASO EANS", .GetRowCellValue(I, "strReferencia"), .GetRowCellValue(I, "strEan") & "   " & .GetRowCellValue(I, "strDescripcion") & "    " & slueAlmacenOrigen.Text & " - " & slueAlmacenDestino.Text)
                         ' The origin warehouse is part of the filter, so a code no longer in the
                         ' origin is left untouched.
                         sSql = "UPDATE Articulos_Ean SET numCdAlmacen=" & slueAlmacenDestino.EditValue & "  WHERE strEan='" & TextoSql(.GetRowCellValue(I, "strEan")) & "' AND numCdAlmacen=" & slueAlmacenOrigen.EditValue
@@ -400,7 +400,7 @@ Public Class frmTraspasoAlmacenes
                 stAviso = "Traspaso del Código de Barras " & txtCodBarras.Text & " del Almacén: " & sNomAlmacenOrigen & " al Almacén: " & slueDestino.Text & " (" & sReferencia & " " & sDescripcion & ") "
             End If
 
-            objControlcambios.IncidenciaDirecta(objFunciones.Usuario, UCase("TRASPASO EANS"), sReferencia, stAviso)
+            objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "TRASPASO EANS", sReferencia, stAviso)
             lstAvisosAuto.Items.Add(stAviso)
             lstAvisosAuto.SelectedIndex = lstAvisosAuto.Items.Count - 1
 
