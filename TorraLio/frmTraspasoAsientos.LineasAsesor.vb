@@ -22,7 +22,7 @@ Partial Public Class frmTraspasoAsientos
         Dim sNif As String
         Dim sNombre As String
         Dim sSigla As String
-        Dim s1 As String
+        Dim sConcepto As String
         Dim s1to As String
         Dim dtTemporal As DataTable
 
@@ -85,8 +85,8 @@ Partial Public Class frmTraspasoAsientos
             strOperator = "I"
             sCodigo = sCodigo & strOperator
 
-            s1 = objFunciones.AsignarLongitudCadena(topolinea1.Item("Concepto"), 30, False, False)
-            sCodigo = sCodigo & s1
+            sConcepto = objFunciones.AsignarLongitudCadena(topolinea1.Item("Concepto"), 30, False, False)
+            sCodigo = sCodigo & sConcepto
 
             ' The amount is written only when SUBCTA starts with "4". For any other account, the
             ' field is left out and every later field moves left.
@@ -142,7 +142,7 @@ Partial Public Class frmTraspasoAsientos
         Dim strFactura As String
         Dim strOperator As String
         Dim sImporte As String
-        Dim s1 As String
+        Dim sConcepto As String
         Dim s1to As String
 
         Dim sIVA As String
@@ -198,8 +198,8 @@ Partial Public Class frmTraspasoAsientos
             strOperator = "U"
             sCodigo = sCodigo & strOperator
 
-            s1 = objFunciones.AsignarLongitudCadena(topolinea1.Item("Concepto"), 30, False, False)
-            sCodigo = sCodigo & s1
+            sConcepto = objFunciones.AsignarLongitudCadena(topolinea1.Item("Concepto"), 30, False, False)
+            sCodigo = sCodigo & sConcepto
 
             If Strings.Left(topolinea1.Item("SUBCTA"), 1) = "4" Then 'RESTO DE CLIENTES
                 ' The base is written with four more leading characters than the plain amount, for
@@ -283,7 +283,7 @@ Partial Public Class frmTraspasoAsientos
         Dim sImporte As String
         Dim sNif As String
         Dim sNombre As String
-        Dim s1 As String
+        Dim sConcepto As String
         Dim s1to As String
         Dim dtTemporal As DataTable
 
@@ -334,8 +334,8 @@ Partial Public Class frmTraspasoAsientos
             strOperator = " "
             sCodigo = sCodigo & strOperator
 
-            s1 = objFunciones.AsignarLongitudCadena(topolinea1.Item("Concepto"), 30, False, False)
-            sCodigo = sCodigo & s1
+            sConcepto = objFunciones.AsignarLongitudCadena(topolinea1.Item("Concepto"), 30, False, False)
+            sCodigo = sCodigo & sConcepto
 
             If Strings.Left(topolinea1.Item("SUBCTA"), 1) = "4" Then 'RESTO DE CLIENTES
                 If bFacVenta Then
