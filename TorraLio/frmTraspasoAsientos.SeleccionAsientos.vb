@@ -137,11 +137,11 @@ Partial Public Class frmTraspasoAsientos
         End If
 
 
-        Dim bRes As Microsoft.VisualBasic.MsgBoxResult
+        Dim nRespuesta As Microsoft.VisualBasic.MsgBoxResult
 
-        bRes = objMsgBoxVoz.Show("Ha seleccionado la opción CONTA PLUS, ¿Desea continuar?", False, True, False, "", "")
+        nRespuesta = objMsgBoxVoz.Show("Ha seleccionado la opción CONTA PLUS, ¿Desea continuar?", False, True, False, "", "")
 
-        If bRes <> Microsoft.VisualBasic.MsgBoxResult.Yes Then
+        If nRespuesta <> Microsoft.VisualBasic.MsgBoxResult.Yes Then
             Exit Sub
         End If
 
@@ -239,9 +239,9 @@ Partial Public Class frmTraspasoAsientos
     Private Sub grdAsientosView_KeyDown(sender As Object, e As KeyEventArgs) Handles grdAsientosView.KeyDown
 
         If e.KeyCode = Keys.Delete Then
-            Dim bRes As Integer
-            bRes = objMsgBoxVoz.Show("¡ATENCION! ¿Está seguro que desea Eliminar el Asiento Nº " & grdAsientosView.GetFocusedRowCellValue("ASIEN") & " de la Selección?", False, True, False, "", "")
-            If bRes = vbYes Then
+            Dim nRespuesta As Integer
+            nRespuesta = objMsgBoxVoz.Show("¡ATENCION! ¿Está seguro que desea Eliminar el Asiento Nº " & grdAsientosView.GetFocusedRowCellValue("ASIEN") & " de la Selección?", False, True, False, "", "")
+            If nRespuesta = vbYes Then
                 Dim sSQL As String
                 ' This only takes the entry out of the selection. The XDiario rows themselves are
                 ' not deleted, and every row with that entry number is cleared.
@@ -263,16 +263,16 @@ Partial Public Class frmTraspasoAsientos
             Exit Sub
         End If
 
-        Dim bRes As Microsoft.VisualBasic.MsgBoxResult
-        bRes = objMsgBoxVoz.Show("Ha seleccionado la opción A3 ASESOR, ¿Desea continuar?", False, True, False, "", "")
+        Dim nRespuesta As Microsoft.VisualBasic.MsgBoxResult
+        nRespuesta = objMsgBoxVoz.Show("Ha seleccionado la opción A3 ASESOR, ¿Desea continuar?", False, True, False, "", "")
 
-        If bRes <> Microsoft.VisualBasic.MsgBoxResult.Yes Then
+        If nRespuesta <> Microsoft.VisualBasic.MsgBoxResult.Yes Then
             Exit Sub
         End If
 
         Dim strSQL As String
         Dim dtTabla As DataTable
-        Dim dsFichero As System.IO.Stream = Nothing
+        Dim fsFichero As System.IO.Stream = Nothing
         Dim swFichero As System.IO.StreamWriter = Nothing
         Dim drFila As DataRow
 
@@ -280,9 +280,9 @@ Partial Public Class frmTraspasoAsientos
         ' An existing bridge file is deleted only after the user confirms. Declining aborts the
         ' transfer and leaves the previous file untouched.
         If Dir(objConfiguracion.struConfiGeneral.RutaContabilidad & "\SUENLACE.DAT") <> "" Then
-            bRes = objMsgBoxVoz.Show("Se Eliminarán los Archivos de Asientos del Último Traspaso de contabilidad: (SUENLACE.DAT). ¿Desea Continuar?", False, True, False, "", "")
+            nRespuesta = objMsgBoxVoz.Show("Se Eliminarán los Archivos de Asientos del Último Traspaso de contabilidad: (SUENLACE.DAT). ¿Desea Continuar?", False, True, False, "", "")
 
-            If bRes = Microsoft.VisualBasic.MsgBoxResult.Yes Then
+            If nRespuesta = Microsoft.VisualBasic.MsgBoxResult.Yes Then
                 If Dir(objConfiguracion.struConfiGeneral.RutaContabilidad & "\SUENLACE.DAT") <> "" Then Kill(objConfiguracion.struConfiGeneral.RutaContabilidad & "\SUENLACE.DAT")
             Else
                 Exit Sub
@@ -301,9 +301,9 @@ Partial Public Class frmTraspasoAsientos
         ' DISTINCT gives one row per entry number and source table, so each entry's lines are
         ' written once, in entry-number order.
         strSQL = "SELECT DISTINCT ASIEN, TABLA FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 ORDER BY ASIEN ASC"
-        dsFichero = File.Create(objConfiguracion.struConfiGeneral.RutaContabilidad & "\SUENLACE.DAT")
+        fsFichero = File.Create(objConfiguracion.struConfiGeneral.RutaContabilidad & "\SUENLACE.DAT")
         ' Encoding.Default writes the file in the system ANSI code page.
-        swFichero = New System.IO.StreamWriter(dsFichero, System.Text.Encoding.Default)
+        swFichero = New System.IO.StreamWriter(fsFichero, System.Text.Encoding.Default)
 
         dtTabla = objFunciones.LlenarDataTable(strSQL, False, Nothing)
 

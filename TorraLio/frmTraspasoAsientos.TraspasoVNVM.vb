@@ -9,14 +9,14 @@ Partial Public Class frmTraspasoAsientos
             Exit Sub
         End If
 
-        Dim bRespuesta As MsgBoxResult = objMsgBoxVoz.Show("Ha seleccionado la opción VNVM" + ", ¿Desea continuar?", , True)
-        If bRespuesta <> MsgBoxResult.Yes Then Exit Sub
+        Dim nRespuesta As MsgBoxResult = objMsgBoxVoz.Show("Ha seleccionado la opción VNVM" + ", ¿Desea continuar?", , True)
+        If nRespuesta <> MsgBoxResult.Yes Then Exit Sub
 
         If Dir(objConfiguracion.struConfiGeneral.RutaContabilidad + "\EnlaceEntrada.txt") <> "" Then
 
-            bRespuesta = objMsgBoxVoz.Show("Se Eliminarán los Archivos de Asientos del Último Traspaso de contabilidad: " + "(EnlaceEntrada.txt" + "). ¿Desea Continuar?", , True)
+            nRespuesta = objMsgBoxVoz.Show("Se Eliminarán los Archivos de Asientos del Último Traspaso de contabilidad: " + "(EnlaceEntrada.txt" + "). ¿Desea Continuar?", , True)
 
-            If bRespuesta = MsgBoxResult.Yes Then
+            If nRespuesta = MsgBoxResult.Yes Then
                 If Dir(objConfiguracion.struConfiGeneral.RutaContabilidad + "\EnlaceEntrada.txt") <> "" Then
                     Kill(objConfiguracion.struConfiGeneral.RutaContabilidad + "\EnlaceEntrada.txt")
                 End If
