@@ -9,7 +9,7 @@ Partial Public Class frmTraspasoAsientos
     ''' not-yet-transferred row of sSubCta, and it writes nothing when no such row exists. This is
     ''' the only record of the three that carries the party's NIF and name.
     ''' </summary>
-    Private Sub A3AsientosFACTURAS1LINEA(ByVal sAsiento As Long, ByVal sw As StreamWriter, ByVal bFacVenta As Boolean, ByVal sSubCta As String)
+    Private Sub A3AsientosFACTURAS1LINEA(ByVal nAsiento As Long, ByVal sw As StreamWriter, ByVal bFacVenta As Boolean, ByVal sSubCta As String)
 
         Dim sSql As String
         Dim sFecha As String
@@ -27,7 +27,7 @@ Partial Public Class frmTraspasoAsientos
         Dim dtTemporal As DataTable
 
         ' Quotes in the account are doubled before it goes into the SQL text.
-        sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " AND SUBCTA='" & Replace(sSubCta, "'", "''") & "' ORDER BY SUBCTA ASC"
+        sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & nAsiento & " AND SUBCTA='" & Replace(sSubCta, "'", "''") & "' ORDER BY SUBCTA ASC"
         dtTemporal = objFunciones.LlenarDataTable(sSql, False, Nothing)
         If dtTemporal.Rows.Count > 0 Then
             Dim topolinea1 As DataRow = dtTemporal.Rows(0)
@@ -132,7 +132,7 @@ Partial Public Class frmTraspasoAsientos
     ''' Writes the second invoice record, with the base, VAT and withholding figures, using the
     ''' first matching row of sSubCta.
     ''' </summary>
-    Private Sub A3AsientosFACTURAS2LINEA(ByVal sAsiento As Long, ByVal sw As StreamWriter, ByVal bFacVenta As Boolean, ByVal sSubCta As String)
+    Private Sub A3AsientosFACTURAS2LINEA(ByVal nAsiento As Long, ByVal sw As StreamWriter, ByVal bFacVenta As Boolean, ByVal sSubCta As String)
 
         Dim sSql As String
         Dim sFecha As String
@@ -150,7 +150,7 @@ Partial Public Class frmTraspasoAsientos
 
         Dim dtTemporal As DataTable
 
-        sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " AND SUBCTA='" & Replace(sSubCta, "'", "''") & "' ORDER BY SUBCTA ASC"
+        sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & nAsiento & " AND SUBCTA='" & Replace(sSubCta, "'", "''") & "' ORDER BY SUBCTA ASC"
         dtTemporal = objFunciones.LlenarDataTable(sSql, False, Nothing)
         If dtTemporal.Rows.Count > 0 Then
             Dim topolinea1 As DataRow = dtTemporal.Rows(0)
@@ -168,9 +168,9 @@ Partial Public Class frmTraspasoAsientos
             ' purchase from the first account starting with "6". If there is none, both fields are
             ' left out.
             If bFacVenta Then
-                sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " AND LEFT(SUBCTA, 3) = '700' ORDER BY SUBCTA ASC"
+                sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & nAsiento & " AND LEFT(SUBCTA, 3) = '700' ORDER BY SUBCTA ASC"
             Else
-                sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " AND LEFT(SUBCTA, 1) = '6' ORDER BY SUBCTA ASC"
+                sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & nAsiento & " AND LEFT(SUBCTA, 1) = '6' ORDER BY SUBCTA ASC"
             End If
 
             Dim dtTemporal3 As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
@@ -211,7 +211,7 @@ Partial Public Class frmTraspasoAsientos
 
             ' Only the first row with a nonzero IVA supplies the rate. If there is none, no rate
             ' is written.
-            sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " AND IVA <> 0  ORDER BY SUBCTA ASC"
+            sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & nAsiento & " AND IVA <> 0  ORDER BY SUBCTA ASC"
             dtTemporal3 = objFunciones.LlenarDataTable(sSql, False, Nothing)
             If dtTemporal3.Rows.Count > 0 Then
                 topolinea2 = dtTemporal3.Rows(0)
@@ -271,7 +271,7 @@ Partial Public Class frmTraspasoAsientos
     ''' Writes the due-date record for the same account. It carries no party data, and its filler is
     ''' wider to make up for that.
     ''' </summary>
-    Private Sub A3AsientosFACTURAS3LINEA(ByVal sAsiento As Long, ByVal sw As StreamWriter, ByVal bFacVenta As Boolean, ByVal sSubCta As String)
+    Private Sub A3AsientosFACTURAS3LINEA(ByVal nAsiento As Long, ByVal sw As StreamWriter, ByVal bFacVenta As Boolean, ByVal sSubCta As String)
 
         Dim sSql As String
         Dim sFecha As String
@@ -287,7 +287,7 @@ Partial Public Class frmTraspasoAsientos
         Dim s1to As String
         Dim dtTemporal As DataTable
 
-        sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " AND SUBCTA='" & Replace(sSubCta, "'", "''") & "' ORDER BY SUBCTA ASC"
+        sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & nAsiento & " AND SUBCTA='" & Replace(sSubCta, "'", "''") & "' ORDER BY SUBCTA ASC"
         dtTemporal = objFunciones.LlenarDataTable(sSql, False, Nothing)
         If dtTemporal.Rows.Count > 0 Then
             Dim topolinea1 As DataRow = dtTemporal.Rows(0)
@@ -366,7 +366,7 @@ Partial Public Class frmTraspasoAsientos
     ''' are written, and further rows are read but dropped. With no rows at all, the party call
     ''' still runs as Proveedores with sctaBase unset.
     ''' </summary>
-    Private Sub CobroVtoA3SOFTWARE(ByVal sAsiento As Long, ByVal sw As StreamWriter)
+    Private Sub CobroVtoA3SOFTWARE(ByVal nAsiento As Long, ByVal sw As StreamWriter)
 
         Dim sSql As String
         Dim sFecha As String
@@ -383,7 +383,7 @@ Partial Public Class frmTraspasoAsientos
         Dim sImporteEuro As String
         Dim sctaBase As String
 
-        sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " ORDER BY SUBCTA ASC"
+        sSql = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & nAsiento & " ORDER BY SUBCTA ASC"
         dtTemporal = objFunciones.LlenarDataTable(sSql, False, Nothing)
         ' The ORDER BY SUBCTA decides which row counts as k = 1. That row sets bHaberCliente, the
         ' operator order and sctaBase.

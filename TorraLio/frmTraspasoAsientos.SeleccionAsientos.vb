@@ -342,12 +342,12 @@ Partial Public Class frmTraspasoAsientos
 
     End Sub
 
-    Private Sub A3AsesorAsientosFACTURAS(ByVal sAsiento As Long, sw As System.IO.StreamWriter, Optional bFacVenta As Boolean = True)
+    Private Sub A3AsesorAsientosFACTURAS(ByVal nAsiento As Long, sw As System.IO.StreamWriter, Optional bFacVenta As Boolean = True)
 
         Dim sSQL As String
         ' Only rows still selected and not transferred are read, so an entry removed from the
         ' selection writes nothing here.
-        sSQL = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " ORDER BY SUBCTA ASC"
+        sSQL = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & nAsiento & " ORDER BY SUBCTA ASC"
 
         Dim dtTablaAsientos As DataTable
         Dim drFila As DataRow

@@ -65,11 +65,11 @@ Partial Class frmTraspasoAsientos
     ''' Writes one remittance line for each row of the entry, using the same account padding as the
     ''' customer and supplier records.
     ''' </summary>
-    Private Sub RemesaCliente(sAsiento As Long, sw As StreamWriter)
+    Private Sub RemesaCliente(nAsiento As Long, sw As StreamWriter)
 
         ' SUBCTA descending decides which row comes first. That first row is the debit line and
         ' the rest are credit lines.
-        Dim sql As String = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " ORDER BY SUBCTA DESC"
+        Dim sql As String = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & nAsiento & " ORDER BY SUBCTA DESC"
         Dim nFila As Integer
         Dim sMarca, sFecha, sCodCliente, sTitulo, sOperacion, sConcepto, sErrorHa, sError, sNumero, sLinea As String
         Dim tDatos As DataTable = objFunciones.LlenarDataTable(sql, False, Nothing)

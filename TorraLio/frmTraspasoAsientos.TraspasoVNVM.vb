@@ -75,7 +75,7 @@ Partial Public Class frmTraspasoAsientos
         Dim drAsiento As DataRow
         Dim strLinea As String
         Dim nNumApuntes As Integer
-        Dim sIva As Single
+        Dim nTpcIva As Single
 
         ' Uses the same selection filters as the outer query. Ordering by SUBCTA fixes the order
         ' of the postings.
@@ -113,22 +113,22 @@ Partial Public Class frmTraspasoAsientos
                     ' Accounts starting with "47" are looked up in the TiposIva VAT account
                     ' columns. All other accounts are looked up in the sales or purchase columns.
                     If Strings.Left(CStr(drAsiento.Item("SUBCTA")), 2) = "47" Then
-                        sIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaIvaVentas", drAsiento.Item("SUBCTA"))
+                        nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaIvaVentas", drAsiento.Item("SUBCTA"))
                     Else
-                        sIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaVentas", drAsiento.Item("SUBCTA"))
+                        nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaVentas", drAsiento.Item("SUBCTA"))
                     End If
                 Else
                     If Strings.Left(CStr(drAsiento.Item("SUBCTA")), 2) = "47" Then
-                        sIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaIvaCompras", drAsiento.Item("SUBCTA"))
+                        nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaIvaCompras", drAsiento.Item("SUBCTA"))
                     Else
-                        sIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaCompras", drAsiento.Item("SUBCTA"))
+                        nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "strCtaCompras", drAsiento.Item("SUBCTA"))
                     End If
                 End If
                 ' On accounts starting with "47", a 0% rate becomes "." and on other accounts it
                 ' becomes "1", the same code as 21%. Any other rate adds no character, which
                 ' shifts the trailing fields one place left.
                 If Strings.Left(CStr(drAsiento.Item("SUBCTA")), 2) = "47" Then
-                    Select Case sIva
+                    Select Case nTpcIva
                         Case 21
                             strLinea += "1"
                         Case 10
@@ -139,7 +139,7 @@ Partial Public Class frmTraspasoAsientos
                             strLinea += "."
                     End Select
                 Else
-                    Select Case sIva
+                    Select Case nTpcIva
                         Case 21
                             strLinea += "1"
                         Case 10
