@@ -9,13 +9,13 @@ Partial Module modActuBD
     ''' </summary>
     Private Sub CrearCierreGastosMensuales_Grupos()
         Dim Sql As String
-        Dim tabla As Boolean
+        Dim bExisteTabla As Boolean
 
         ' Only the table name is checked. A table that already exists with an older layout is left
         ' untouched, so a column added to the CREATE below never reaches existing databases and
         ' needs its own ALTER step.
-        tabla = objFunciones.existeTabla("CierreGastosMensuales_Grupos")
-        If tabla = False Then
+        bExisteTabla = objFunciones.existeTabla("CierreGastosMensuales_Grupos")
+        If bExisteTabla = False Then
             ' The statement below creates the table the later ALTER steps depend on, so it must
             ' run first.
             Sql = "CREATE TABLE [dbo].[CierreGastosMensuales_Grupos](
@@ -39,11 +39,11 @@ Partial Module modActuBD
     ''' </summary>
     Private Sub CrearCierreGastosMensuales()
         Dim Sql As String
-        Dim tabla As Boolean
+        Dim bExisteTabla As Boolean
 
 
-        tabla = objFunciones.existeTabla("CierreGastosMensuales")
-        If tabla = False Then
+        bExisteTabla = objFunciones.existeTabla("CierreGastosMensuales")
+        If bExisteTabla = False Then
             ' numID has no default and no identity, so every insert must supply it.
             Sql = "CREATE TABLE [dbo].[CierreGastosMensuales](
 	[numID] [int] NOT NULL,
@@ -99,10 +99,10 @@ Partial Module modActuBD
     ''' </summary>
     Private Sub CrearAvisosAlquiler()
         Dim Sql As String
-        Dim tabla As Boolean
+        Dim bExisteTabla As Boolean
 
-        tabla = objFunciones.existeTabla("AvisosAlquiler")
-        If tabla = False Then
+        bExisteTabla = objFunciones.existeTabla("AvisosAlquiler")
+        If bExisteTabla = False Then
             ' TEXTIMAGE_ON places the ntext columns on the PRIMARY filegroup. SQL Server accepts
             ' it only because the table has such columns.
             Sql = "CREATE TABLE [dbo].[AvisosAlquiler](
@@ -170,10 +170,10 @@ Partial Module modActuBD
     ''' </summary>
     Private Sub CrearConfiguracion_ColsGrid()
         Dim Sql As String
-        Dim tabla As Boolean
+        Dim bExisteTabla As Boolean
 
-        tabla = objFunciones.existeTabla("Configuracion_ColsGrid")
-        If tabla = False Then
+        bExisteTabla = objFunciones.existeTabla("Configuracion_ColsGrid")
+        If bExisteTabla = False Then
             Sql = "CREATE TABLE [dbo].[Configuracion_ColsGrid](
 	[numID] [int] NOT NULL,
 	[sNombreVentana] [nvarchar](100) NULL,
@@ -201,10 +201,10 @@ Partial Module modActuBD
     ''' </summary>
     Private Sub CrearHojaRutaActuacion()
         Dim Sql As String
-        Dim tabla As Boolean
+        Dim bExisteTabla As Boolean
 
-        tabla = objFunciones.existeTabla("HojaRutaActuacion")
-        If tabla = False Then
+        bExisteTabla = objFunciones.existeTabla("HojaRutaActuacion")
+        If bExisteTabla = False Then
             Sql = "CREATE TABLE [dbo].[HojaRutaActuacion](
 	[numID] [int] NOT NULL,
 	[nIdConPreCliente] [int] NULL,
@@ -259,10 +259,10 @@ Partial Module modActuBD
     ''' </summary>
     Private Sub CrearArtiBloqueoAlmacen()
         Dim Sql As String
-        Dim tabla As Boolean
+        Dim bExisteTabla As Boolean
 
-        tabla = objFunciones.existeTabla("ArtiBloqueoAlmacen")
-        If tabla = False Then
+        bExisteTabla = objFunciones.existeTabla("ArtiBloqueoAlmacen")
+        If bExisteTabla = False Then
             ' This table has no primary key and numID is nullable, so duplicate rows and rows
             ' without an id are accepted. Readers must not assume one row per numID.
             Sql = "CREATE TABLE [dbo].[ArtiBloqueoAlmacen](
@@ -289,10 +289,10 @@ Partial Module modActuBD
     ''' </summary>
     Private Sub CrearPaquetes_Contenido()
         Dim Sql As String
-        Dim tabla As Boolean
+        Dim bExisteTabla As Boolean
 
-        tabla = objFunciones.existeTabla("Paquetes_Contenido")
-        If tabla = False Then
+        bExisteTabla = objFunciones.existeTabla("Paquetes_Contenido")
+        If bExisteTabla = False Then
             Sql = "CREATE TABLE [dbo].[Paquetes_Contenido](
 	[numId] [int] NOT NULL,
 	[numCdPaquete] [int] NULL,
@@ -328,10 +328,10 @@ Partial Module modActuBD
     ''' </summary>
     Private Sub CrearPaquetesGrupos()
         Dim Sql As String
-        Dim tabla As Boolean
+        Dim bExisteTabla As Boolean
 
-        tabla = objFunciones.existeTabla("Paquetes_Grupos")
-        If tabla = False Then
+        bExisteTabla = objFunciones.existeTabla("Paquetes_Grupos")
+        If bExisteTabla = False Then
             Sql = "CREATE TABLE [dbo].[Paquetes_Grupos](
 	[numCdGrupoPaquete] [int] NOT NULL,
 	[strDescripcion] [nvarchar](150) NULL,
@@ -351,10 +351,10 @@ Partial Module modActuBD
     ''' </summary>
     Private Sub CrearPaquetes()
         Dim Sql As String
-        Dim tabla As Boolean
+        Dim bExisteTabla As Boolean
 
-        tabla = objFunciones.existeTabla("Paquetes_Cab")
-        If tabla = False Then
+        bExisteTabla = objFunciones.existeTabla("Paquetes_Cab")
+        If bExisteTabla = False Then
             Sql = "CREATE TABLE [dbo].[Paquetes_Cab](
 	[numCdPaquete] [int] NOT NULL,
 	[strDescripcion] [nvarchar](150) NULL,
@@ -372,12 +372,12 @@ Partial Module modActuBD
 	''' notes, so it also uses TEXTIMAGE_ON.
 	''' </summary>
 	Private Sub CrearSAT_Clientes_MatUtil()
-		Dim tabla As Boolean
+		Dim bExisteTabla As Boolean
 		Dim Sql As String
 
-		tabla = objFunciones.existeTabla("[SAT_Clientes_MatUtil]")
+		bExisteTabla = objFunciones.existeTabla("[SAT_Clientes_MatUtil]")
 
-		If tabla = False Then
+		If bExisteTabla = False Then
 			' numId and numCantidad are real, not int. Whole numbers are exact only up to
 			' 16,777,216; above that, neighbouring values round to the same stored number.
 			Sql = "CREATE TABLE [dbo].[SAT_Clientes_MatUtil](

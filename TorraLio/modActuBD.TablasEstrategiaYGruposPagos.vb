@@ -9,14 +9,14 @@ Partial Module modActuBD
     ''' omitted.
     ''' </summary>
     Private Sub CreaAnalisis_Alquiler()
-        Dim miTabla As Boolean
+        Dim bExisteTabla As Boolean
         Dim strSql As String
 
         ' Everything below runs only when the check reports no table. Reruns therefore leave
         ' existing tables and their rows untouched. Later edits to this schema never reach a
         ' database where the table already exists.
-        miTabla = objFunciones.existeTabla("Analisis_Alquiler")
-        If Not miTabla Then
+        bExisteTabla = objFunciones.existeTabla("Analisis_Alquiler")
+        If Not bExisteTabla Then
 
             'Creamos la tabla
             strSql = "CREATE TABLE [dbo].[Analisis_Alquiler](" & vbCrLf _
@@ -86,11 +86,11 @@ Partial Module modActuBD
     ''' The other columns are money and default to 0.
     ''' </summary>
     Private Sub CrearEstrategiaComercial_Resumen()
-        Dim miTabla As Boolean
+        Dim bExisteTabla As Boolean
         Dim strSql As String
 
-        miTabla = objFunciones.existeTabla("EstrategiaComercial_Resumen")
-        If Not miTabla Then
+        bExisteTabla = objFunciones.existeTabla("EstrategiaComercial_Resumen")
+        If Not bExisteTabla Then
             'Creamos la tabla
             strSql = "CREATE TABLE [dbo].[EstrategiaComercial_Resumen](" & vbCrLf _
                                 & "	                                [numID] [int] NOT NULL," & vbCrLf _
@@ -119,11 +119,11 @@ Partial Module modActuBD
     ''' numCdOperario and nHorasTotalDia get a default of 0.
     ''' </summary>
     Private Sub CrearControlHorario()
-        Dim miTabla As Boolean
+        Dim bExisteTabla As Boolean
         Dim strSql As String
 
-        miTabla = objFunciones.existeTabla("ControlHorario")
-        If Not miTabla Then
+        bExisteTabla = objFunciones.existeTabla("ControlHorario")
+        If Not bExisteTabla Then
             'Creamos la tabla
             strSql = "CREATE TABLE [dbo].[ControlHorario](" & vbCrLf _
              & "	[numID] [int] NOT NULL," & vbCrLf _
@@ -182,11 +182,11 @@ Partial Module modActuBD
     ''' up to 250 characters and strLocalizacion up to 150; longer text is rejected.
     ''' </summary>
     Private Sub CrearEstrategia_Activos()
-        Dim miTabla As Boolean
+        Dim bExisteTabla As Boolean
         Dim strSql As String
 
-        miTabla = objFunciones.existeTabla("Estrategia_Activos")
-        If Not miTabla Then
+        bExisteTabla = objFunciones.existeTabla("Estrategia_Activos")
+        If Not bExisteTabla Then
             'Creamos la tabla
             strSql = "CREATE TABLE [dbo].[Estrategia_Activos](" & vbCrLf _
                      & "	[numID] [int] NOT NULL," & vbCrLf _
@@ -217,11 +217,11 @@ Partial Module modActuBD
     ''' of storing 0.
     ''' </summary>
     Private Sub CrearEstrategia_Principal()
-        Dim miTabla As Boolean
+        Dim bExisteTabla As Boolean
         Dim strSql As String
 
-        miTabla = objFunciones.existeTabla("Estrategia_Principal")
-        If Not miTabla Then
+        bExisteTabla = objFunciones.existeTabla("Estrategia_Principal")
+        If Not bExisteTabla Then
             'Creamos la tabla
             strSql = "CREATE TABLE [dbo].[Estrategia_Principal](" & vbCrLf _
                                 & "	                                [numID] [int] NOT NULL," & vbCrLf _
@@ -272,11 +272,11 @@ Partial Module modActuBD
     ''' numImpGarantia default to 0.
     ''' </summary>
     Private Sub CrearEstrategia_Garantias()
-        Dim miTabla As Boolean
+        Dim bExisteTabla As Boolean
         Dim strSql As String
 
-        miTabla = objFunciones.existeTabla("Estrategia_Garantias")
-        If Not miTabla Then
+        bExisteTabla = objFunciones.existeTabla("Estrategia_Garantias")
+        If Not bExisteTabla Then
             'Creamos la tabla
             strSql = "CREATE TABLE [dbo].[Estrategia_Garantias](" & vbCrLf _
                      & "	[numID] [int] NOT NULL," & vbCrLf _
@@ -300,11 +300,11 @@ Partial Module modActuBD
     ''' and numImpTasas. numID must be supplied on every insert.
     ''' </summary>
     Private Sub CrearEstrategia_Tasas()
-        Dim miTabla As Boolean
+        Dim bExisteTabla As Boolean
         Dim strSql As String
 
-        miTabla = objFunciones.existeTabla("Estrategia_Tasas")
-        If Not miTabla Then
+        bExisteTabla = objFunciones.existeTabla("Estrategia_Tasas")
+        If Not bExisteTabla Then
             'Creamos la tabla
             strSql = "CREATE TABLE [dbo].[Estrategia_Tasas](" & vbCrLf _
                      & "	[numID] [int] NOT NULL," & vbCrLf _
@@ -328,11 +328,11 @@ Partial Module modActuBD
     ''' rejected with a truncation error. numID has no default and must be supplied on every insert.
     ''' </summary>
     Private Sub CrearCRM_GrupoPagos_Operarios()
-        Dim miTabla As Boolean
+        Dim bExisteTabla As Boolean
         Dim strSql As String
 
-        miTabla = objFunciones.existeTabla("CRM_GrupoPagos_Operarios")
-        If Not miTabla Then
+        bExisteTabla = objFunciones.existeTabla("CRM_GrupoPagos_Operarios")
+        If Not bExisteTabla Then
             'Creamos la tabla
             strSql = "CREATE TABLE [dbo].[CRM_GrupoPagos_Operarios](" & vbCrLf _
                      & "	[numID] [int] NOT NULL," & vbCrLf _
@@ -374,11 +374,11 @@ Partial Module modActuBD
     ''' Creates GruposPagosHR, keyed by numCdGrupo. strDescripcion holds at most 50 characters.
     ''' </summary>
     Private Sub CrearGruposPagosHR()
-        Dim miTabla As Boolean
+        Dim bExisteTabla As Boolean
         Dim strSql As String
 
-        miTabla = objFunciones.existeTabla("GruposPagosHR")
-        If Not miTabla Then
+        bExisteTabla = objFunciones.existeTabla("GruposPagosHR")
+        If Not bExisteTabla Then
             'Creamos la tabla
             strSql = "CREATE TABLE [dbo].[GruposPagosHR](" & vbCrLf _
                      & "	[numCdGrupo] [int] NOT NULL," & vbCrLf _
@@ -403,11 +403,11 @@ Partial Module modActuBD
     ''' always be supplied.
     ''' </summary>
     Private Sub CrearCierreGastosMensuales_Notas()
-        Dim miTabla As Boolean
+        Dim bExisteTabla As Boolean
         Dim strSql As String
 
-        miTabla = objFunciones.existeTabla("CierreGastosMensuales_Notas")
-        If Not miTabla Then
+        bExisteTabla = objFunciones.existeTabla("CierreGastosMensuales_Notas")
+        If Not bExisteTabla Then
             'Creamos la tabla
             strSql = "CREATE TABLE [dbo].[CierreGastosMensuales_Notas](" & vbCrLf _
                       & "	[numId] [int] NOT NULL," & vbCrLf _

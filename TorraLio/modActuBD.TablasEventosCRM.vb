@@ -7,11 +7,11 @@ Partial Module modActuBD
 	''' </summary>
 	Private Sub CreaCRM_Eventos_EmpresasExt()
 		Dim strCom As String
-		Dim e As Boolean = objFunciones.existeTabla("CRM_Eventos_EmpresasExt")
+		Dim bExisteTabla As Boolean = objFunciones.existeTabla("CRM_Eventos_EmpresasExt")
 		' Defaults are added only in this branch, right after creation. Constraint names must be
 		' unique within the schema, so running these ALTERs against an existing table would fail
 		' on the duplicate names.
-		If e = False Then
+		If bExisteTabla = False Then
 			strCom = "CREATE TABLE [dbo].[CRM_Eventos_EmpresasExt](" & vbNewLine &
 				"	[numID] [int] NOT NULL," & vbNewLine &
 				"	[numIdEvento] [int] NOT NULL," & vbNewLine &
@@ -40,8 +40,8 @@ Partial Module modActuBD
 	''' </summary>
 	Private Sub CreaCRM_Eventos_Vehiculos()
 		Dim strCom As String
-		Dim e As Boolean = objFunciones.existeTabla("CRM_Eventos_Vehiculos")
-		If e = False Then
+		Dim bExisteTabla As Boolean = objFunciones.existeTabla("CRM_Eventos_Vehiculos")
+		If bExisteTabla = False Then
 			strCom = "CREATE TABLE [dbo].[CRM_Eventos_Vehiculos](" & vbNewLine &
 				"	[numID] [int] NOT NULL," & vbNewLine &
 				"	[numIdEvento] [int] NULL," & vbNewLine &
@@ -77,8 +77,8 @@ Partial Module modActuBD
 	''' </summary>
 	Private Sub CreaCRM_Eventos_Info()
 		Dim strCom As String
-		Dim e As Boolean = objFunciones.existeTabla("CRM_Eventos_Info")
-		If e = False Then
+		Dim bExisteTabla As Boolean = objFunciones.existeTabla("CRM_Eventos_Info")
+		If bExisteTabla = False Then
 			' TEXTIMAGE_ON is accepted only because the table has ntext columns. If all of them
 			' are removed, SQL Server rejects the clause and the CREATE fails.
 			strCom = "CREATE TABLE [dbo].[CRM_Eventos_Info](" & vbNewLine &
@@ -128,8 +128,8 @@ Partial Module modActuBD
 	''' </summary>
 	Private Sub CreaCRM_Eventos_Hospitalidad()
 		Dim strCom As String
-		Dim e As Boolean = objFunciones.existeTabla("CRM_Eventos_Hospitalidad")
-		If e = False Then
+		Dim bExisteTabla As Boolean = objFunciones.existeTabla("CRM_Eventos_Hospitalidad")
+		If bExisteTabla = False Then
 			strCom = "CREATE TABLE [dbo].[CRM_Eventos_Hospitalidad](" & vbNewLine &
 				"	[numID] [int] NOT NULL," & vbNewLine &
 				"	[numIdEvento] [int] NOT NULL," & vbNewLine &
@@ -152,8 +152,8 @@ Partial Module modActuBD
 	''' </summary>
 	Private Sub CreaCRM_Eventos_Horarios()
 		Dim strCom As String
-		Dim e As Boolean = objFunciones.existeTabla("CRM_Eventos_Horarios")
-		If e = False Then
+		Dim bExisteTabla As Boolean = objFunciones.existeTabla("CRM_Eventos_Horarios")
+		If bExisteTabla = False Then
 			' HoraIni, HoraFin and Duracion are smalldatetime, so values are rounded to the
 			' minute: 10:30:29 is stored as 10:30 and 10:30:30 as 10:31. Dates outside 1900-01-01
 			' to 2079-06-06 are rejected.
@@ -183,8 +183,8 @@ Partial Module modActuBD
 	''' </summary>
 	Private Sub CreaCRM_Eventos_Escenarios()
 		Dim strCom As String
-		Dim e As Boolean = objFunciones.existeTabla("CRM_Eventos_Escenarios")
-		If e = False Then
+		Dim bExisteTabla As Boolean = objFunciones.existeTabla("CRM_Eventos_Escenarios")
+		If bExisteTabla = False Then
 			strCom = "CREATE TABLE [dbo].[CRM_Eventos_Escenarios](" & vbNewLine &
 				"	[numID] [int] NOT NULL," & vbNewLine &
 				"	[numIdEvento] [int] NOT NULL," & vbNewLine &
@@ -219,8 +219,8 @@ Partial Module modActuBD
 	''' </summary>
 	Private Sub CreaCRM_Eventos_Contactos()
 		Dim strCom As String
-		Dim e As Boolean = objFunciones.existeTabla("CRM_Eventos_Contactos")
-		If e = False Then
+		Dim bExisteTabla As Boolean = objFunciones.existeTabla("CRM_Eventos_Contactos")
+		If bExisteTabla = False Then
 			strCom = "CREATE TABLE [dbo].[CRM_Eventos_Contactos](" & vbNewLine &
 				"	[numID] [int] NOT NULL," & vbNewLine &
 				"	[numIdEvento] [int] NOT NULL," & vbNewLine &
@@ -243,8 +243,8 @@ Partial Module modActuBD
 	''' </summary>
 	Private Sub CreaCRM_Eventos_Aparcamientos()
 		Dim strCom As String
-		Dim e As Boolean = objFunciones.existeTabla("CRM_Eventos_Aparcamientos")
-		If e = False Then
+		Dim bExisteTabla As Boolean = objFunciones.existeTabla("CRM_Eventos_Aparcamientos")
+		If bExisteTabla = False Then
 			strCom = "CREATE TABLE [dbo].[CRM_Eventos_Aparcamientos](" & vbNewLine &
 				"	[numID] [int] NOT NULL," & vbNewLine &
 				"	[numIdEvento] [int] NOT NULL," & vbNewLine &
@@ -268,8 +268,8 @@ Partial Module modActuBD
 	''' </summary>
 	Private Sub CreaCRM_Eventos_Alojamiento()
 		Dim strCom As String
-		Dim e As Boolean = objFunciones.existeTabla("CRM_Eventos_Alojamiento")
-		If e = False Then
+		Dim bExisteTabla As Boolean = objFunciones.existeTabla("CRM_Eventos_Alojamiento")
+		If bExisteTabla = False Then
 			' strHoraEntrada holds a smalldatetime, not text, so it takes date and time values
 			' rounded to the minute.
 			strCom = "CREATE TABLE [dbo].[CRM_Eventos_Alojamiento](" & vbNewLine &
@@ -303,8 +303,8 @@ Partial Module modActuBD
 	''' </summary>
 	Private Sub CreaCalendarioGeneral()
 		Dim strCom As String
-		Dim e As Boolean = objFunciones.existeTabla("CalendarioGeneral")
-		If e = False Then
+		Dim bExisteTabla As Boolean = objFunciones.existeTabla("CalendarioGeneral")
+		If bExisteTabla = False Then
 			' Start and end are datetime rather than smalldatetime, so calendar entries keep
 			' seconds. TEXTIMAGE_ON is valid because strDescripcion is ntext. The leading spaces
 			' inside the strings are only whitespace to SQL Server.
