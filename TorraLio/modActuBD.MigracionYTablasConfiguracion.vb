@@ -35,7 +35,7 @@ Partial Module modActuBD
 
         Dim strOrden As String
         Dim dtbDatos As DataTable
-        Dim bRec As DataRow
+        Dim drVto As DataRow
         Dim iRep As Long
         Dim strNumRec As String
 
@@ -43,9 +43,9 @@ Partial Module modActuBD
         strOrden = "Select numCdCliente, strNumRecibo FROM VtosClientes "
         dtbDatos = objFunciones.LlenarDataTable(strOrden, False, Nothing)
         If dtbDatos.Rows.Count > 0 Then
-            For Each bRec In dtbDatos.Rows
-                iRep = objFunciones.Vinculo("Clientes", "numCdRepresentante", "numCdCliente", bRec("numCdCliente"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
-                strOrden = "UPDATE VtosClientes Set numCdRepresentante=" & iRep & " WHERE strNumRecibo='" & bRec("strNumRecibo") & "'"
+            For Each drVto In dtbDatos.Rows
+                iRep = objFunciones.Vinculo("Clientes", "numCdRepresentante", "numCdCliente", drVto("numCdCliente"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                strOrden = "UPDATE VtosClientes Set numCdRepresentante=" & iRep & " WHERE strNumRecibo='" & drVto("strNumRecibo") & "'"
                 objFunciones.ExecuteSql(strOrden, False, Nothing)
             Next
         End If
@@ -67,10 +67,10 @@ Partial Module modActuBD
         dtbDatos = objFunciones.LlenarDataTable(strOrden, False, Nothing)
 
         If dtbDatos.Rows.Count > 0 Then
-            For Each bRec In dtbDatos.Rows
-                strNumRec = objFunciones.Vinculo("VtosClientes", "strNumFactura", "strNumFactura", bRec("strNumFactura"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            For Each drVto In dtbDatos.Rows
+                strNumRec = objFunciones.Vinculo("VtosClientes", "strNumFactura", "strNumFactura", drVto("strNumFactura"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 If strNumRec <> "" Then
-                    strOrden = "UPDATE FacClientes SET bolRecibos=1 WHERE strNumFactura='" & bRec("strNumFactura") & "'"
+                    strOrden = "UPDATE FacClientes SET bolRecibos=1 WHERE strNumFactura='" & drVto("strNumFactura") & "'"
                     objFunciones.ExecuteSql(strOrden, False, Nothing)
                 Else
 
@@ -82,10 +82,10 @@ Partial Module modActuBD
         dtbDatos = objFunciones.LlenarDataTable(strOrden, False, Nothing)
 
         If dtbDatos.Rows.Count > 0 Then
-            For Each bRec In dtbDatos.Rows
-                strNumRec = objFunciones.Vinculo("VtosProveedores", "strNumFactura", "strNumFactura", bRec("strNumFactura"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            For Each drVto In dtbDatos.Rows
+                strNumRec = objFunciones.Vinculo("VtosProveedores", "strNumFactura", "strNumFactura", drVto("strNumFactura"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "", False, Nothing)
                 If strNumRec <> "" Then
-                    strOrden = "UPDATE FacProveedores SET bolRecibos=1 WHERE strNumFactura='" & bRec("strNumFactura") & "'"
+                    strOrden = "UPDATE FacProveedores SET bolRecibos=1 WHERE strNumFactura='" & drVto("strNumFactura") & "'"
                     objFunciones.ExecuteSql(strOrden, False, Nothing)
                 Else
 
