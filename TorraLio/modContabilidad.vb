@@ -979,7 +979,7 @@ Module modContabilidad
     Private Sub InsertarLineaAsiento(ByVal nAsiento As Long, ByVal fFecha As Date, ByVal sNumDoc As String, ByVal Cuenta As String, ByVal CtaCliente As String, ByVal Titulo As String, ByVal nImporteD As Single, ByVal nImporteH As Single, ByVal PorIva As Single, ByVal PorRe As Single, ByVal Bi As Single, ByVal sTablaFac As String, ByVal nCodigo As Long, ByVal Concepto As String)
         Dim Sql As String
         Dim sCampos As String, sDatos As String
-        Dim nNif As String, nDomicilio As String, nPoblacion As String, sProvincia As String, nCodPos As String
+        Dim sNif As String, sDomicilio As String, sPoblacion As String, sProvincia As String, sCodPos As String
 
         sCampos = "ASIEN" : sDatos = nAsiento
         sCampos = sCampos & ",FECHA" : sDatos = sDatos & ",'" & Format(fFecha, "dd/MM/yyyy") & "'"
@@ -1004,19 +1004,19 @@ Module modContabilidad
         sCampos = "COD" : sDatos = "'" & TextoSql(Cuenta) & "'"
         sCampos = sCampos & ",TITULO" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(Titulo, 138)) & "'"
 
-        nNif = objFunciones.Vinculo("Clientes", "strNif", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        sNif = objFunciones.Vinculo("Clientes", "strNif", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
 
-        nDomicilio = objFunciones.Vinculo("Clientes", "strDomici", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
-        nPoblacion = objFunciones.Vinculo("Clientes", "strPoblaci", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        sDomicilio = objFunciones.Vinculo("Clientes", "strDomici", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        sPoblacion = objFunciones.Vinculo("Clientes", "strPoblaci", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
         sProvincia = objFunciones.Vinculo("Clientes", "strProvinc", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
-        nCodPos = objFunciones.Vinculo("Clientes", "strCodPos", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
-        nCodPos = Replace(nCodPos, " ", "")
+        sCodPos = objFunciones.Vinculo("Clientes", "strCodPos", "numCdCliente", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        sCodPos = Replace(sCodPos, " ", "")
 
-        sCampos = sCampos & ",NIF" : sDatos = sDatos & ",'" & TextoSql(objFunciones.QuitarNulo(nNif)) & "'"
-        sCampos = sCampos & ",DOMICILIO" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(nDomicilio, 50)) & "'"
-        sCampos = sCampos & ",POBLACION" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(nPoblacion, 50)) & "'"
+        sCampos = sCampos & ",NIF" : sDatos = sDatos & ",'" & TextoSql(objFunciones.QuitarNulo(sNif)) & "'"
+        sCampos = sCampos & ",DOMICILIO" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(sDomicilio, 50)) & "'"
+        sCampos = sCampos & ",POBLACION" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(sPoblacion, 50)) & "'"
         sCampos = sCampos & ",PROVINCIA" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(sProvincia, 50)) & "'"
-        sCampos = sCampos & ",CODPOSTAL" : sDatos = sDatos & ",'" & TextoSql(objFunciones.QuitarNulo(nCodPos)) & "'"
+        sCampos = sCampos & ",CODPOSTAL" : sDatos = sDatos & ",'" & TextoSql(objFunciones.QuitarNulo(sCodPos)) & "'"
         sCampos = sCampos & ",sDOCUMENTO" : sDatos = sDatos & ",'" & TextoSql(sNumDoc) & "'"
         sCampos = sCampos & ",CLAVE" : sDatos = sDatos & ",'" & TextoSql(Left(sNumDoc, 1)) & "'"
         sCampos = sCampos & ",ASIEN" : sDatos = sDatos & "," & nAsiento
@@ -1030,7 +1030,7 @@ Module modContabilidad
     Private Sub InsertarLineaAsientoPro(ByVal nAsiento As Long, ByVal fFecha As Date, ByVal sNumDoc As String, ByVal Cuenta As String, ByVal CtaProve As String, ByVal Titulo As String, ByVal nImporteD As Single, ByVal nImporteH As Single, ByVal PorIva As Single, ByVal PorRe As Single, ByVal Bi As Single, ByVal sTablaFac As String, ByVal nCodigo As Long, ByVal Concepto As String)
         Dim Sql As String
         Dim sCampos As String, sDatos As String
-        Dim nNif As String, nDomicilio As String, nPoblacion As String, sProvincia As String, nCodPos As String
+        Dim sNif As String, sDomicilio As String, sPoblacion As String, sProvincia As String, sCodPos As String
 
         sCampos = "ASIEN" : sDatos = nAsiento
         sCampos = sCampos & ",FECHA" : sDatos = sDatos & ",'" & Format(fFecha, "dd/MM/yyyy") & "'"
@@ -1057,18 +1057,18 @@ Module modContabilidad
         ' Fin del movimiento Diario
         ' Movimientos en XSubCta
 
-        nNif = objFunciones.Vinculo("Proveedores", "strNif", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
-        nDomicilio = objFunciones.Vinculo("Proveedores", "strDomici", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
-        nPoblacion = objFunciones.Vinculo("Proveedores", "strPoblaci", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        sNif = objFunciones.Vinculo("Proveedores", "strNif", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        sDomicilio = objFunciones.Vinculo("Proveedores", "strDomici", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        sPoblacion = objFunciones.Vinculo("Proveedores", "strPoblaci", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
         sProvincia = objFunciones.Vinculo("Proveedores", "strProvinc", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
-        nCodPos = objFunciones.Vinculo("Proveedores", "strCodPos", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
-        nCodPos = Replace(nCodPos, " ", "")
+        sCodPos = objFunciones.Vinculo("Proveedores", "strCodPos", "numCdProveedor", nCodigo, NumTipoDato.Numerico, NumTipoDato.Texto)
+        sCodPos = Replace(sCodPos, " ", "")
 
-        sCampos = sCampos & ",NIF" : sDatos = sDatos & ",'" & TextoSql(objFunciones.QuitarNulo(nNif)) & "'"
-        sCampos = sCampos & ",DOMICILIO" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(nDomicilio, 50)) & "'"
-        sCampos = sCampos & ",POBLACION" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(nPoblacion, 50)) & "'"
+        sCampos = sCampos & ",NIF" : sDatos = sDatos & ",'" & TextoSql(objFunciones.QuitarNulo(sNif)) & "'"
+        sCampos = sCampos & ",DOMICILIO" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(sDomicilio, 50)) & "'"
+        sCampos = sCampos & ",POBLACION" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(sPoblacion, 50)) & "'"
         sCampos = sCampos & ",PROVINCIA" : sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(Left(sProvincia, 50)) & "'"
-        sCampos = sCampos & ",CODPOSTAL" : sDatos = sDatos & ",'" & TextoSql(objFunciones.QuitarNulo(nCodPos)) & "'"
+        sCampos = sCampos & ",CODPOSTAL" : sDatos = sDatos & ",'" & TextoSql(objFunciones.QuitarNulo(sCodPos)) & "'"
         sCampos = sCampos & ",sDOCUMENTO" : sDatos = sDatos & ",'" & TextoSql(sNumDoc) & "'"
         sCampos = sCampos & ",CLAVE" : sDatos = sDatos & ",'" & TextoSql(Left(sNumDoc, 1)) & "'"
         sCampos = sCampos & ",ASIEN" : sDatos = sDatos & "," & nAsiento
