@@ -40,7 +40,7 @@ Partial Public Class frmRemPagare
                                  " RemCliPagare.strNombre, RemCliPagare.fecFechaRemesa" & _
                                 " FROM (RemCliPagare INNER JOIN Clientes ON RemCliPagare.numCdCliente = Clientes.numCdCliente)" & _
                                     " WHERE RemCliPagare.strNumRemesa='" & sNumDocSql & "' ORDER BY RemCliPagare.strNumRecibo ASC"
-        Dim sctabancaria, senombre As String
+        Dim sctabancaria, sNomBanco As String
         Dim dTabla As DataTable
         Dim drRemesa As DataRow
         Dim dfechaRemesa As Date
@@ -53,7 +53,7 @@ Partial Public Class frmRemPagare
         ' The total is read from the first row only, since the header fields repeat on every row.
         Total = objFunciones.QuitarNuloN(drRemesa("numImporteRemesa"))
         sctabancaria = objFunciones.Vinculo("BancosRemesas", "strCtaContaReme", "numID", drRemesa("numCdCtaBancaria"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
-        senombre = objFunciones.Vinculo("BancosRemesas", "strNomBan", "numID", drRemesa("numCdCtaBancaria"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+        sNomBanco = objFunciones.Vinculo("BancosRemesas", "strNomBan", "numID", drRemesa("numCdCtaBancaria"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
         dfechaRemesa = drRemesa("fecFechaRemesa")
 
         ' The query is run again to walk every note, so lines are written in receipt-number order.
@@ -77,7 +77,7 @@ Partial Public Class frmRemPagare
         Asiento = 0
         nImporte = Total
         sCuenta = sctabancaria
-        sCuentaContable = senombre
+        sCuentaContable = sNomBanco
         sDescripcion = "Remesa Nº " & sNumDoc
         objFunciones.insertaLineaAsi(nImporte, Asiento, dtpFechaRemesa.EditValue, numAsiento, sNumDoc, sCuenta, sDescripcion, sCuentaContable, "RemCliPagare", Microsoft.VisualBasic.Left(sNumDoc, 1))
 

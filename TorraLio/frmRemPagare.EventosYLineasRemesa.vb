@@ -189,10 +189,10 @@ Partial Public Class frmRemPagare
 
     Private Sub CtlBarraMto_ClickSeguimiento() Handles CtlBarraMto.ClickSeguimiento
 
-        Dim x As New frmSeguimiento
-        x.Text = "Remesa Nº: " & Me.txtNumeroDoc.Text & "            Fecha: " & Me.dtpFechaRemesa.EditValue
-        x.MostrarSeguimiento(Me.txtNumeroDoc.Text, "RemesaPagareCli")
-        x.ShowDialog()
+        Dim frmSeg As New frmSeguimiento
+        frmSeg.Text = "Remesa Nº: " & Me.txtNumeroDoc.Text & "            Fecha: " & Me.dtpFechaRemesa.EditValue
+        frmSeg.MostrarSeguimiento(Me.txtNumeroDoc.Text, "RemesaPagareCli")
+        frmSeg.ShowDialog()
 
     End Sub
 
