@@ -355,10 +355,10 @@ Partial Public Class frmTransportistas
     End Sub
 
     Private Sub CtlBarraMto_ClickSeguimiento() Handles CtlBarraMto.ClickSeguimiento
-        Dim f As New frmSeguimiento
-        f.Text = "Transportista: " & txtCodigo.EditValue & " - " & txtNombre.Text
-        f.MostrarSeguimiento(txtCodigo.EditValue, "Transportista")
-        f.ShowDialog()
+        Dim frmSeg As New frmSeguimiento
+        frmSeg.Text = "Transportista: " & txtCodigo.EditValue & " - " & txtNombre.Text
+        frmSeg.MostrarSeguimiento(txtCodigo.EditValue, "Transportista")
+        frmSeg.ShowDialog()
         ' Notifications are refreshed after the follow-up dialog closes, because ShowDialog blocks
         ' until then.
         Call NotificacionesBarra()
