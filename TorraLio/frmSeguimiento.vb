@@ -44,7 +44,7 @@ Public Class frmSeguimiento
 
     Private Sub Validar()
 
-        Dim sSql As String, X As String, Y As String, lMax As Long
+        Dim sSql As String, sCampos As String, sValores As String, lMax As Long
 
         If txtConversacion.Text = "" Then
             objMsgBoxVoz.Show("Introduzca una Conversación.", False, False, False, "", "")
@@ -52,15 +52,15 @@ Public Class frmSeguimiento
             Exit Sub
         End If
 
-        X = "numID" : lMax = objFunciones.ContadorPorMaximo("Documentos_Seg", "numId") : Y = lMax
-        X = X & ",Hora" : Y = Y & ",'" & Format(Now, "HH:mm") & "'"
-        X = X & ",fecFechaSeg" : Y = Y & ",'" & Format(Now, "dd/MM/yyyy") & "'"
-        X = X & ",strComentariosSeg" : Y = Y & ",'" & objFunciones.CaracterNoValido(txtConversacion.Text) & "'"
-        X = X & ",strNumDocumento" : Y = Y & ",'" & Replace(sNumDoc, "'", "''") & "'"
-        X = X & ",strTipoDoc" : Y = Y & ",'" & Replace(sTipo, "'", "''") & "'"
-        X = X & ",strUsuario" : Y = Y & ",'" & Replace(objFunciones.Usuario, "'", "''") & "'"
+        sCampos = "numID" : lMax = objFunciones.ContadorPorMaximo("Documentos_Seg", "numId") : sValores = lMax
+        sCampos = sCampos & ",Hora" : sValores = sValores & ",'" & Format(Now, "HH:mm") & "'"
+        sCampos = sCampos & ",fecFechaSeg" : sValores = sValores & ",'" & Format(Now, "dd/MM/yyyy") & "'"
+        sCampos = sCampos & ",strComentariosSeg" : sValores = sValores & ",'" & objFunciones.CaracterNoValido(txtConversacion.Text) & "'"
+        sCampos = sCampos & ",strNumDocumento" : sValores = sValores & ",'" & Replace(sNumDoc, "'", "''") & "'"
+        sCampos = sCampos & ",strTipoDoc" : sValores = sValores & ",'" & Replace(sTipo, "'", "''") & "'"
+        sCampos = sCampos & ",strUsuario" : sValores = sValores & ",'" & Replace(objFunciones.Usuario, "'", "''") & "'"
 
-        sSql = "INSERT INTO Documentos_Seg (" & X & ") VALUES (" & Y & ")"
+        sSql = "INSERT INTO Documentos_Seg (" & sCampos & ") VALUES (" & sValores & ")"
         objFunciones.ExecuteSql(sSql, False, Nothing)
 
         ' For CRM, sNumDoc holds the numeric event id; Val gives 0 for non-numeric text.
