@@ -5,14 +5,14 @@ Imports DevExpress.XtraReports.UI
 
 Module modGoogleDrive
     Public Sub EliminarDocumentoGoogleDrive(ByVal sNumDoc As String, ByVal sIdCarpeta As String)
-        Dim X2 As String
+        Dim sNombreFichero As String
         Dim objGoogleCalendario As New ctlGoogleDrive
         objGoogleCalendario.EnterFolder(sIdCarpeta)
 
-        X2 = sNumDoc & " - Presupuesto Cliente.pdf"
+        sNombreFichero = sNumDoc & " - Presupuesto Cliente.pdf"
         For i As Integer = 0 To objGoogleCalendario.FilesListBox.Items.Count - 1
             ' Every file with exactly this name is deleted, including duplicates.
-            If X2 = objGoogleCalendario.FilesListBox.Items(i) Then
+            If sNombreFichero = objGoogleCalendario.FilesListBox.Items(i) Then
                 ' The position in FilesListBox is used as the index into FileListID, so both lists
                 ' must stay in the same order.
                 objGoogleDrive.service.Files.Delete(objGoogleDrive.FileListID(i)).ExecuteAsync()
@@ -20,16 +20,16 @@ Module modGoogleDrive
         Next
     End Sub
     Public Sub ActualizarDocumentoGoogleDrive(ByVal nIdEvento As Long, ByVal sNumDoc As String, ByVal sIdCarpeta As String, ByVal nCodigo As Long, ByVal sTipoDoc As String, ByVal sTabla As String)
-        Dim X2 As String
-        Dim X3 As String
+        Dim sFichero As String
+        Dim sFormatoPresu As String
         Dim objReporte As New DevExpress.XtraReports.UI.XtraReport
         Dim objGoogleCalendario As New ctlGoogleDrive
         objGoogleCalendario.EnterFolder(sIdCarpeta)
 
-        X2 = sNumDoc & " - " & sTipoDoc & ".pdf"
+        sFichero = sNumDoc & " - " & sTipoDoc & ".pdf"
         Try
             For i As Integer = 0 To objGoogleCalendario.FilesListBox.Items.Count - 1
-                If X2 = objGoogleCalendario.FilesListBox.Items(i) Then
+                If sFichero = objGoogleCalendario.FilesListBox.Items(i) Then
                     objGoogleDrive.service.Files.Delete(objGoogleDrive.FileListID(i)).Execute()
                 End If
             Next
@@ -38,21 +38,21 @@ Module modGoogleDrive
             objMsgBoxVoz.Show("Problemas al convertir el Documento Nº: " & sNumDoc)
             Exit Sub
         End Try
-        X2 = objConfiguracion.struConfiUsuarios.RutaPDF & "\" & sNumDoc & " - " & sTipoDoc & ".pdf"
-        X3 = objFunciones.Vinculo("Clientes", "strFormatoPresu", "numCdCliente", nCodigo)
+        sFichero = objConfiguracion.struConfiUsuarios.RutaPDF & "\" & sNumDoc & " - " & sTipoDoc & ".pdf"
+        sFormatoPresu = objFunciones.Vinculo("Clientes", "strFormatoPresu", "numCdCliente", nCodigo)
 
         ' Single quotes in the number are doubled. sTabla is inserted as it is and must name a
         ' table with strNumPresupuesto.
-        objReporte = objInformes.DameRpt(X3, "Presupuesto de Ventas", " WHERE " & sTabla & ".strNumPresupuesto='" & Replace(sNumDoc, "'", "''") & "'")
+        objReporte = objInformes.DameRpt(sFormatoPresu, "Presupuesto de Ventas", " WHERE " & sTabla & ".strNumPresupuesto='" & Replace(sNumDoc, "'", "''") & "'")
         Try
             ' FileMode.Create overwrites an existing PDF of the same name.
-            Using piFile As New FileStream(X2, FileMode.Create)
+            Using piFile As New FileStream(sFichero, FileMode.Create)
                 objReporte.ExportToPdf(piFile)
                 piFile.Close()
             End Using
             ' The dialog is never shown. It only turns the path into the FileNames array.
             Dim ofdUpload As New OpenFileDialog()
-            ofdUpload.FileName = X2
+            ofdUpload.FileName = sFichero
             objGoogleCalendario.UploadsListBox.Items.AddRange(ofdUpload.FileNames)
             ' Folders are paired with uploads by position, one folder per file.
             objGoogleCalendario.FolderToUploadFileList.Add(objGoogleDrive.currentFolder)
@@ -64,8 +64,8 @@ Module modGoogleDrive
         End Try
     End Sub
     Public Sub ActualizarEventoCalendarioGoogle(ByVal sNombre As String, ByVal nIdEvento As Long)
-        Dim X2 As String
-        Dim X4 As String
+        Dim sDescripcion As String
+        Dim sLineaEspacio As String
         Dim sSQL As String
         Dim sEspacio As String
 
@@ -83,12 +83,12 @@ Module modGoogleDrive
         Dim drMaterial As DataRow
 
         If dtOperarios.Rows.Count > 0 Then
-            X2 = "Personal: " & vbNewLine
+            sDescripcion = "Personal: " & vbNewLine
             drOperarios = dtOperarios.Rows(0)
             ' This loop rebinds drOperarios, so the row taken just above is not used. Days without
             ' a date are skipped.
             For Each drOperarios In dtOperarios.Rows
-                If Not IsDBNull(drOperarios("fecFechaDia")) Then X2 = X2 & "Día: " & Format(drOperarios("fecFechaDia"), "dd/MM/yyyy") & " " & drOperarios("strNomOperario") & vbNewLine
+                If Not IsDBNull(drOperarios("fecFechaDia")) Then sDescripcion = sDescripcion & "Día: " & Format(drOperarios("fecFechaDia"), "dd/MM/yyyy") & " " & drOperarios("strNomOperario") & vbNewLine
             Next
         End If
 
@@ -98,12 +98,12 @@ Module modGoogleDrive
             For Each drOperarios In dtOperarios.Rows
                 ' Each quote puts a line break before the whole text so far, so two quotes add two
                 ' leading blank lines.
-                X2 = vbNewLine & X2 & vbNewLine & "Material Presupueto Nº " & drOperarios("strNumPresupuesto") & "  (" & UCase(drOperarios("strEstado")) & ")" & vbNewLine
+                sDescripcion = vbNewLine & sDescripcion & vbNewLine & "Material Presupueto Nº " & drOperarios("strNumPresupuesto") & "  (" & UCase(drOperarios("strEstado")) & ")" & vbNewLine
                 sSQL = "SELECT numCantidad, strDescripcion FROM ConPreClientes WHERE strNumPresupuesto='" & Replace(objFunciones.QuitarNulo(drOperarios("strNumPresupuesto")), "'", "''") & "'"
                 dtPresupuesto = objFunciones.LlenarDataTable(sSQL)
                 If dtPresupuesto.Rows.Count > 0 Then
                     For Each drMaterial In dtPresupuesto.Rows
-                        X2 = X2 & "Cantidad: " & drMaterial("numCantidad") & " " & objFunciones.QuitarNulo(drMaterial("strDescripcion")) & vbNewLine
+                        sDescripcion = sDescripcion & "Cantidad: " & drMaterial("numCantidad") & " " & objFunciones.QuitarNulo(drMaterial("strDescripcion")) & vbNewLine
                     Next
                 End If
             Next
@@ -142,16 +142,16 @@ Module modGoogleDrive
                 objGoogleCalendario.apt.End = CDate(Format(drOperarios("fFechaEventoFin"), "dd/MM/yyyy") & " " & Format(drOperarios("HoraCalendarioFin"), "HH:mm:ss"))
             End If
             objGoogleCalendario.apt.Subject = drOperarios("strNombreCliente")
-            ' A space id of 0 means no space. sEspacio and X4 then stay empty, and no space line
+            ' A space id of 0 means no space. sEspacio and sLineaEspacio then stay empty, and no space line
             ' is written.
             If drOperarios("numIdEspacio") <> 0 Then
                 sEspacio = objFunciones.Vinculo("CRM_Espacios", "strEspacio", "numIdEspacio", drOperarios("numIdEspacio"))
-                X4 = " -Espacio: " & sEspacio & vbNewLine
+                sLineaEspacio = " -Espacio: " & sEspacio & vbNewLine
             End If
             sSQL = objFunciones.Vinculo("ConfiguracionUsuarios", "strUsuario", "numIdUsuario", drOperarios("numIdUsuario"))
-            X2 = X2 & vbNewLine & "Cliente: " & sNombre & vbNewLine & " -Evento: " & drOperarios("strNombreCliente") & vbNewLine &
-                " -Lugar: " & objFunciones.QuitarNulo(drOperarios("sLugar")) & vbNewLine & X4 & " -Usuario: " & sSQL & vbNewLine & " -Solicitado por: " & drOperarios("sContacto") & vbNewLine & " -Observaciones: " & drOperarios("strObserva")
-            objGoogleCalendario.apt.Description = X2
+            sDescripcion = sDescripcion & vbNewLine & "Cliente: " & sNombre & vbNewLine & " -Evento: " & drOperarios("strNombreCliente") & vbNewLine &
+                " -Lugar: " & objFunciones.QuitarNulo(drOperarios("sLugar")) & vbNewLine & sLineaEspacio & " -Usuario: " & sSQL & vbNewLine & " -Solicitado por: " & drOperarios("sContacto") & vbNewLine & " -Observaciones: " & drOperarios("strObserva")
+            objGoogleCalendario.apt.Description = sDescripcion
             sSQL = objFunciones.Vinculo("CRM_Eventos", "strIdCarpetaDrive", "numID", nIdEvento)
             ' The current folder changes only when the event has a Drive folder.
             If sSQL <> "" Then objGoogleDrive.currentFolder = sSQL
