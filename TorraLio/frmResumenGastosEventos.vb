@@ -124,7 +124,7 @@ Public Class frmResumenGastosEventos
         Dim drPresupuesto As DataRow
 
         Dim strCampos As String, strDatos As String, strDocumento As String
-        Dim nIdResumen As Long, Ibenef As Single, I As Single
+        Dim nIdResumen As Long, nBeneficio As Single, nPorBeneficio As Single
 
         If Not IsDate(dtDeFecha.EditValue) Then
             objMsgBoxVoz.Show("Seleccione una Fecha", False, False, False, "", "")
@@ -199,17 +199,17 @@ Public Class frmResumenGastosEventos
                 ' Profit is income minus purchases, other expenses and staff costs. For example,
                 ' 10000 - 4000 - 500 - 1500 = 4000.
                 strDatos = strDatos & "," & objFunciones.PuntosXComas(nImporteCobrado - nImporteCompras - nImporteGastoVarios - nImporteGastoOperarios, False)
-                Ibenef = (nImporteCobrado - nImporteCompras - nImporteGastoVarios - nImporteGastoOperarios)
-                I = 0
+                nBeneficio = (nImporteCobrado - nImporteCompras - nImporteGastoVarios - nImporteGastoOperarios)
+                nPorBeneficio = 0
                 ' The percentage stays 0 when there is no profit or no income, so a zero income
                 ' never divides. For example, 4000 / 10000 * 100 = 40.
-                If Ibenef <> 0 Then
+                If nBeneficio <> 0 Then
                     If nImporteCobrado <> 0 Then
-                        I = ((Ibenef / nImporteCobrado) * 100)
+                        nPorBeneficio = ((nBeneficio / nImporteCobrado) * 100)
                     End If
                 End If
                 strCampos += ",numPorBene"
-                strDatos = strDatos & "," & objFunciones.PuntosXComas(I, False)
+                strDatos = strDatos & "," & objFunciones.PuntosXComas(nPorBeneficio, False)
                 strCampos += ",nPendPago"
                 ' This column stores income minus the CRM_PagosEvento base. For example, 10000 -
                 ' 6000 = 4000. It is not the raw sum.
