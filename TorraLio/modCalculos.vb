@@ -206,7 +206,7 @@ Module modCalculos
                              ByVal nCodTipoIva As Integer, ByVal sTablaCliPro As String, ByVal sNombreCampoTablaCliPro As String, ByVal sNombreCampoPrecio As String)
 
         Dim lSql As String
-        Dim sTipoIva As Integer
+        Dim nTipoIva As Integer
         Dim nTpcIva, nTpcRe As Single
         Dim dt As DataTable
         Dim drFila As DataRow
@@ -221,22 +221,22 @@ Module modCalculos
                 Case "General"
 
                     If bMonoIva = False Then
-                        sTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drFila("strReferencia"), NumTipoDato.Texto)
+                        nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drFila("strReferencia"), NumTipoDato.Texto)
                     Else
-                        sTipoIva = objFunciones.Vinculo(sTablaCliPro, "numTipoIva", sNombreCampoTablaCliPro, nCodigo)
+                        nTipoIva = objFunciones.Vinculo(sTablaCliPro, "numTipoIva", sNombreCampoTablaCliPro, nCodigo)
                     End If
-                    nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", sTipoIva)
+                    nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva)
 
                 Case "Recargo"
 
                     If bMonoIva = False Then
-                        sTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drFila("strReferencia"), NumTipoDato.Texto)
+                        nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drFila("strReferencia"), NumTipoDato.Texto)
                     Else
-                        sTipoIva = nCodTipoIva
+                        nTipoIva = nCodTipoIva
                     End If
 
-                    nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", sTipoIva)
-                    nTpcRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", sTipoIva)
+                    nTpcIva = objFunciones.Vinculo("TiposIva", "numTpcIva", "numCodigo", nTipoIva)
+                    nTpcRe = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", nTipoIva)
 
                 Case "Exento"
                     nTpcIva = 0
