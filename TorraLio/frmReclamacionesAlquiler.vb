@@ -31,7 +31,7 @@ Public Class frmReclamacionesAlquiler
 #Region " Buscadores "
 
   Private Sub nbEnviar_ElementClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbEnviar.ElementClick
-    Dim Enviar As Integer
+    Dim nRespuesta As Integer
     Dim Imprimir As XtraReport = New XtraReport
     Dim strEmail As String
     Dim bOK As Boolean
@@ -48,9 +48,9 @@ Public Class frmReclamacionesAlquiler
       Exit Sub
     End If
 
-    Enviar = objMsgBoxVoz.Show("¿Desea Enviar un E-mail a los Clientes Seleccionados?", False, True, False, "", "")
+    nRespuesta = objMsgBoxVoz.Show("¿Desea Enviar un E-mail a los Clientes Seleccionados?", False, True, False, "", "")
     ' Only a Yes sends anything; any other answer leaves without sending.
-    If Enviar = vbYes Then
+    If nRespuesta = vbYes Then
       For i As Integer = 0 To grdDocumentosView.RowCount
         If (grdDocumentosView.GetRowCellValue(i, "bolSelected") = True) Then
 
