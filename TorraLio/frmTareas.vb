@@ -240,7 +240,7 @@ Public Class frmTareas
 
     Private Sub GridTareasView_KeyDown(sender As Object, e As KeyEventArgs) Handles GridTareasView.KeyDown
 
-        Dim gView As DevExpress.XtraGrid.Views.Grid.GridView, sresp As MsgBoxResult
+        Dim gView As DevExpress.XtraGrid.Views.Grid.GridView, nRespuesta As MsgBoxResult
 
         gView = TryCast(sender, DevExpress.XtraGrid.Views.Grid.GridView)
 
@@ -250,9 +250,9 @@ Public Class frmTareas
                 Return
             End If
 
-            sresp = objMsgBoxVoz.Show("¿Desea Marcar la Tarea como Realizada?", False, True, False, "", "")
+            nRespuesta = objMsgBoxVoz.Show("¿Desea Marcar la Tarea como Realizada?", False, True, False, "", "")
 
-            If sresp = vbYes Then
+            If nRespuesta = vbYes Then
 
                 objFunciones.ExecuteSql("UPDATE TareasUsuarios SET bolRealizada=1 WHERE numID=" & gView.GetFocusedRowCellValue("numID"), False, Nothing)
                 If nbTareasEnviadas.Appearance.BackColor = Color.LimeGreen Then
