@@ -33,23 +33,23 @@ Public Class frmSaldoProveedor
 
         Else
             Dim sSql As String
-            Dim sPDatos As String, sVDatos As String
+            Dim sCampos As String, sValores As String
             Dim nId As Long
             nId = CLng(objFunciones.Contador("SaldoProveedores", "A"))
-            sPDatos = "numId"
-            sVDatos = nId
+            sCampos = "numId"
+            sValores = nId
 
-            sPDatos &= ",numCdProve"
-            sVDatos &= "," & nCdProve
-            sPDatos &= ",fecFecha"
-            sVDatos &= ",'" & Format(dtFecha.EditValue, "dd/MM/yyyy") & "'"
-            sPDatos &= ",numImporte"
-            sVDatos &= "," & objFunciones.PuntosXComas(txtImporte.EditValue, False)
-            sPDatos &= ",strFactura"
-            sVDatos &= ",'" & objFunciones.CaracterNoValido(txtNumFactura.Text) & "'"
-            sPDatos &= ",strNotas"
-            sVDatos &= ",'" & objFunciones.CaracterNoValido(txtNotas.Text) & "'"
-            sSql = "INSERT INTO SaldoProveedores (" & sPDatos & ") VALUES (" & sVDatos & ")"
+            sCampos &= ",numCdProve"
+            sValores &= "," & nCdProve
+            sCampos &= ",fecFecha"
+            sValores &= ",'" & Format(dtFecha.EditValue, "dd/MM/yyyy") & "'"
+            sCampos &= ",numImporte"
+            sValores &= "," & objFunciones.PuntosXComas(txtImporte.EditValue, False)
+            sCampos &= ",strFactura"
+            sValores &= ",'" & objFunciones.CaracterNoValido(txtNumFactura.Text) & "'"
+            sCampos &= ",strNotas"
+            sValores &= ",'" & objFunciones.CaracterNoValido(txtNotas.Text) & "'"
+            sSql = "INSERT INTO SaldoProveedores (" & sCampos & ") VALUES (" & sValores & ")"
             objFunciones.ExecuteSql(sSql, False, Nothing)
 
             Call CargarSaldosProve()
