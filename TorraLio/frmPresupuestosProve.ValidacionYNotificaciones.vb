@@ -173,10 +173,10 @@ Partial Public Class frmPresupuestosProve
                         AltaCabecera()
                         CerrarFrmEspere()
                     Case "CAMBIO SERIE"
-                        Dim numDoc As String
+                        Dim sNumDocAnterior As String
                         ' The old number is needed after the rename to release the lock taken
                         ' under it and to update the rental notices for it.
-                        numDoc = txtNumeroDoc
+                        sNumDocAnterior = txtNumeroDoc
                         iPos = 0 'inicializamos ipos para que empiece la codificación desde el principio.
 
                         ' A series change always takes a fresh counter number, so any number typed
@@ -193,20 +193,20 @@ Partial Public Class frmPresupuestosProve
                         bExistePresupuesto = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
                         If bExistePresupuesto = True Then
                             objMsgBoxVoz.Show("El Número para Cambiar de Serie ya existe", False, False, False, "", "")
-                            txtNumeroDoc = numDoc
+                            txtNumeroDoc = sNumDocAnterior
                             bNoCerrar = False
                             Exit Sub
                         End If
                         'Cambiamos el Nº del documento en todas las tablas que se guarda su nº de documento.
-                        CambiarSerie(numDoc, txtNumeroDoc, "PreProveedores", "ConPreProveedores", "strNumPresupuesto", "Pre Com")
+                        CambiarSerie(sNumDocAnterior, txtNumeroDoc, "PreProveedores", "ConPreProveedores", "strNumPresupuesto", "Pre Com")
 
-                        descrip = "CAMBIO SERIE" + vbNewLine + "Presupuesto Compra Nº: " + numDoc + " por: " + txtNumeroDoc
+                        descrip = "CAMBIO SERIE" + vbNewLine + "Presupuesto Compra Nº: " + sNumDocAnterior + " por: " + txtNumeroDoc
                         objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "PRESUPUESTOS COMPRAS", txtNumeroDoc, descrip)
-                        objBloqueos.EliminaBloqueo("PreProveedores", numDoc, objFunciones.UsuarioNum)
+                        objBloqueos.EliminaBloqueo("PreProveedores", sNumDocAnterior, objFunciones.UsuarioNum)
 
                         ' The notices are recalculated for both the old and the new number so they
                         ' follow the renamed document.
-                        objAvisosAlquiler.PresupuestosConfirmados(numDoc, True)
+                        objAvisosAlquiler.PresupuestosConfirmados(sNumDocAnterior, True)
                         objAvisosAlquiler.PresupuestosConfirmados(txtNumeroDoc, False)
 
                         CargarSeries("")
