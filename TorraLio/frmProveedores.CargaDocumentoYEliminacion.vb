@@ -197,7 +197,7 @@ Partial Public Class frmProveedores
     End Sub
 
     Public Sub CargarDocumento()
-        Dim cadena As Object
+        Dim rowView As Object
 
         NavigationMAIN.SelectedPageIndex = 1
         If txtCodigo.EditValue <> 0 Then
@@ -214,23 +214,23 @@ Partial Public Class frmProveedores
 
                     nbModoBarra.Caption = "CONSULTAS"
                     nbModoBarra.AppearanceDisabled.BackColor = Color.LimeGreen
-                    cadena = slueIdBanco.Properties.GetRowByKeyValue(slueIdBanco.EditValue)
-                    If cadena Is Nothing Then
+                    rowView = slueIdBanco.Properties.GetRowByKeyValue(slueIdBanco.EditValue)
+                    If rowView Is Nothing Then
                         txtInfoBanco.Text = ""
                     Else
-                        txtInfoBanco.Text = CType(cadena, DataRowView).Row.ItemArray(1)
-                        txtInfoBanco.Text = txtInfoBanco.Text & "   " & CType(cadena, DataRowView).Row.ItemArray(2)
+                        txtInfoBanco.Text = CType(rowView, DataRowView).Row.ItemArray(1)
+                        txtInfoBanco.Text = txtInfoBanco.Text & "   " & CType(rowView, DataRowView).Row.ItemArray(2)
                     End If
 
-                    cadena = slueDomiEnvio.Properties.GetRowByKeyValue(slueDomiEnvio.EditValue)
-                    If cadena Is Nothing Then
+                    rowView = slueDomiEnvio.Properties.GetRowByKeyValue(slueDomiEnvio.EditValue)
+                    If rowView Is Nothing Then
                         txtInfoDomicilio.Text = ""
                     Else
-                        txtInfoDomicilio.Text = CType(cadena, DataRowView).Row.ItemArray(1)
-                        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(cadena, DataRowView).Row.ItemArray(3)
-                        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(cadena, DataRowView).Row.ItemArray(4)
-                        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(cadena, DataRowView).Row.ItemArray(5)
-                        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(cadena, DataRowView).Row.ItemArray(6)
+                        txtInfoDomicilio.Text = CType(rowView, DataRowView).Row.ItemArray(1)
+                        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(rowView, DataRowView).Row.ItemArray(3)
+                        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(rowView, DataRowView).Row.ItemArray(4)
+                        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(rowView, DataRowView).Row.ItemArray(5)
+                        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(rowView, DataRowView).Row.ItemArray(6)
                     End If
 
                     EnciendeBotonesBarra(True)
