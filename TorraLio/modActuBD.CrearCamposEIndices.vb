@@ -43,7 +43,7 @@ Partial Module modActuBD
     End Sub
 
 
-    Private Sub AñadirCampoNumero(sTabla As String, sNombreCampo As String, sUpdate As Boolean, sValor As String, sTipoCampo As String, Optional ByVal bAutoIncremento As Boolean = False) 'añade un campo numerico a la tabla que se le pase como parámetro
+    Private Sub AñadirCampoNumero(sTabla As String, sNombreCampo As String, bActualizar As Boolean, sValor As String, sTipoCampo As String, Optional ByVal bAutoIncremento As Boolean = False) 'añade un campo numerico a la tabla que se le pase como parámetro
         If objFunciones.existeCampo(sTabla, sNombreCampo) = True Then Exit Sub
         Try
             Dim sSQL As String
@@ -52,7 +52,7 @@ Partial Module modActuBD
                 objFunciones.ExecuteSql(sSQL, False, Nothing)
 
                 ' The default only applies to rows inserted later; rows already in the table keep
-                ' NULL in the new column unless sUpdate fills them below.
+                ' NULL in the new column unless bActualizar fills them below.
                 sSQL = "ALTER TABLE " & sTabla & " WITH NOCHECK ADD CONSTRAINT [DF_" & sTabla & "_" & sNombreCampo & "] DEFAULT (0) FOR [" & sNombreCampo & "]"
             Else
                 sSQL = "ALTER TABLE " & sTabla & " ADD " & sNombreCampo & " " & sTipoCampo & " IDENTITY(1, 1)"
@@ -62,7 +62,7 @@ Partial Module modActuBD
             objFunciones.ExecuteSql(sSQL, False, Nothing)
             ' sValor is put into the statement without quotes, so it must already be a valid
             ' numeric SQL value, and every row in the table is set to it.
-            If sUpdate = True Then
+            If bActualizar = True Then
                 sSQL = "UPDATE " & sTabla & " SET " & sNombreCampo & "=" & sValor
                 objFunciones.ExecuteSql(sSQL, False, Nothing)
             End If
@@ -71,7 +71,7 @@ Partial Module modActuBD
         End Try
     End Sub
 
-    Private Sub AñadirCampoTexto(sTabla As String, sNombreCampo As String, sTamaño As String, Optional sUpdate As Boolean = False, Optional sValor As String = "", Optional sTipoCampo As String = Nothing, Optional ByVal bNONulo As Boolean = False) 'añade un campo texto a la tabla que se le pase como parámetro
+    Private Sub AñadirCampoTexto(sTabla As String, sNombreCampo As String, sTamaño As String, Optional bActualizar As Boolean = False, Optional sValor As String = "", Optional sTipoCampo As String = Nothing, Optional ByVal bNONulo As Boolean = False) 'añade un campo texto a la tabla que se le pase como parámetro
         If objFunciones.existeCampo(sTabla, sNombreCampo) = True Then Exit Sub
         Try
             Dim sSQL As String
@@ -88,7 +88,7 @@ Partial Module modActuBD
                 sSQL = "ALTER TABLE " & sTabla & " ADD " & sNombreCampo & " " & sTipoCampo & " " & strnoNulo & " NULL"
                 objFunciones.ExecuteSql(sSQL, False, Nothing)
             End If
-            If sUpdate = True Then
+            If bActualizar = True Then
                 ' Single quotes are doubled so the value stays one SQL string literal. Every row
                 ' in the table gets this value.
                 sSQL = "UPDATE " & sTabla & " SET " & sNombreCampo & "='" & Replace(sValor, "'", "''") & "'"
