@@ -14,14 +14,14 @@ Partial Public Class frmSubAlquilar
     ''' sDia that books a quantity (numPedidas &gt; 0), grouped by warehouse. The tab is hidden when
     ''' nothing matches.
     ''' </summary>
-    Private Sub Pedidos(ByVal sDia As Date, ByVal sRef As String)
+    Private Sub Pedidos(ByVal dDia As Date, ByVal sRef As String)
         Dim stSQL1 As String
         Dim VistaDisenoPred As New Funciones.DiseñoGrid
         ' The LEFT OUTER JOINs keep a row even when no order or event matches it; the event, place
         ' and customer cells are then empty. The date is appended using the default Date-to-String
         ' conversion, so its text follows the current culture. Doubling single quotes keeps a
         ' reference like AB'C inside the literal as AB''C.
-        stSQL1 = "SELECT PedClientes.fecFechaSolicitud, PedClientes.fecFechaEntrega, ControlDisponibles.sDispo, ControlDisponibles.nIdAlmacen, ControlDisponibles.strReferencia, ControlDisponibles.strDescripcion, ControlDisponibles.strNumPedido, ControlDisponibles.numPedidas, ControlDisponibles.fecFecha, CRM_Eventos.sLugar, CRM_Eventos.strNombreCliente,  PedClientes.strIdOperario, PedClientes.strNomCliente FROM ControlDisponibles LEFT OUTER JOIN PedClientes ON ControlDisponibles.strNumPedido = PedClientes.strNumPedido LEFT OUTER JOIN CRM_Eventos ON PedClientes.numIdEvento = CRM_Eventos.numID WHERE ControlDisponibles.fecFecha = '" & sDia & "'  AND ControlDisponibles.numPedidas > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' ORDER BY ControlDisponibles.fecFecha"
+        stSQL1 = "SELECT PedClientes.fecFechaSolicitud, PedClientes.fecFechaEntrega, ControlDisponibles.sDispo, ControlDisponibles.nIdAlmacen, ControlDisponibles.strReferencia, ControlDisponibles.strDescripcion, ControlDisponibles.strNumPedido, ControlDisponibles.numPedidas, ControlDisponibles.fecFecha, CRM_Eventos.sLugar, CRM_Eventos.strNombreCliente,  PedClientes.strIdOperario, PedClientes.strNomCliente FROM ControlDisponibles LEFT OUTER JOIN PedClientes ON ControlDisponibles.strNumPedido = PedClientes.strNumPedido LEFT OUTER JOIN CRM_Eventos ON PedClientes.numIdEvento = CRM_Eventos.numID WHERE ControlDisponibles.fecFecha = '" & dDia & "'  AND ControlDisponibles.numPedidas > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' ORDER BY ControlDisponibles.fecFecha"
         ' Each row is {caption, field, width, type}. imgNoDisponibles is not in the query, so it
         ' is an unbound column filled by the CustomUnboundColumnData handler. The field names must
         ' match the query columns, and Columns("numPedidas") and the other lookups below need
@@ -100,10 +100,10 @@ Partial Public Class frmSubAlquilar
     ''' Same as Pedidos, for customer delivery notes: the rows where numAlquiladas &gt; 0, joined to
     ''' AlbClientes through strNumAlbaran.
     ''' </summary>
-    Private Sub Albaranes(ByVal sDia As Date, ByVal sRef As String)
+    Private Sub Albaranes(ByVal dDia As Date, ByVal sRef As String)
         Dim stSQL1 As String
         Dim VistaDisenoPred As New Funciones.DiseñoGrid
-        stSQL1 = "SELECT AlbClientes.fecFechaSolicitud, AlbClientes.fecFechaEntrega, ControlDisponibles.sDispo, ControlDisponibles.nIdAlmacen, ControlDisponibles.strReferencia, ControlDisponibles.strDescripcion, ControlDisponibles.strNumAlbaran, ControlDisponibles.numAlquiladas, ControlDisponibles.numDevoluciones, ControlDisponibles.fecFecha, CRM_Eventos.sLugar, CRM_Eventos.strNombreCliente,  AlbClientes.strIdOperario, AlbClientes.strNomCliente FROM ControlDisponibles LEFT OUTER JOIN AlbClientes ON ControlDisponibles.strNumAlbaran = AlbClientes.strNumAlbaran LEFT OUTER JOIN CRM_Eventos ON AlbClientes.numIdEvento = CRM_Eventos.numID WHERE ControlDisponibles.fecFecha = '" & sDia & "'  AND ControlDisponibles.numAlquiladas > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' ORDER BY ControlDisponibles.fecFecha"
+        stSQL1 = "SELECT AlbClientes.fecFechaSolicitud, AlbClientes.fecFechaEntrega, ControlDisponibles.sDispo, ControlDisponibles.nIdAlmacen, ControlDisponibles.strReferencia, ControlDisponibles.strDescripcion, ControlDisponibles.strNumAlbaran, ControlDisponibles.numAlquiladas, ControlDisponibles.numDevoluciones, ControlDisponibles.fecFecha, CRM_Eventos.sLugar, CRM_Eventos.strNombreCliente,  AlbClientes.strIdOperario, AlbClientes.strNomCliente FROM ControlDisponibles LEFT OUTER JOIN AlbClientes ON ControlDisponibles.strNumAlbaran = AlbClientes.strNumAlbaran LEFT OUTER JOIN CRM_Eventos ON AlbClientes.numIdEvento = CRM_Eventos.numID WHERE ControlDisponibles.fecFecha = '" & dDia & "'  AND ControlDisponibles.numAlquiladas > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' ORDER BY ControlDisponibles.fecFecha"
         VistaDisenoPred.sDatosGridView = New String(,) {
         {" ", "imgNoDisponibles", "25", "Object"},
         {"Disponibles", "sDispo", "80", "Texto"},
@@ -166,10 +166,10 @@ Partial Public Class frmSubAlquilar
     ''' Same as Pedidos, for supplier orders: the rows where numPedidasProve &gt; 0. The join pairs
     ''' ControlDisponibles.strNumPedidoProve with PedProveedores.strNumPedido, and the names differ.
     ''' </summary>
-    Private Sub PedidosProve(ByVal sDia As Date, ByVal sRef As String)
+    Private Sub PedidosProve(ByVal dDia As Date, ByVal sRef As String)
         Dim stSQL1 As String
         Dim VistaDisenoPred As New Funciones.DiseñoGrid
-        stSQL1 = "SELECT PedProveedores.fecFechaSolicitud, PedProveedores.fecFechaEntrega, ControlDisponibles.sDispo, ControlDisponibles.nIdAlmacen, ControlDisponibles.strReferencia, ControlDisponibles.strDescripcion, ControlDisponibles.strNumPedidoProve, ControlDisponibles.numPedidasProve, ControlDisponibles.fecFecha, CRM_Eventos.sLugar, CRM_Eventos.strNombreCliente,  PedProveedores.strIdOperario, PedProveedores.strNomProve FROM ControlDisponibles LEFT OUTER JOIN PedProveedores ON ControlDisponibles.strNumPedidoProve = PedProveedores.strNumPedido LEFT OUTER JOIN CRM_Eventos ON PedProveedores.numIdEvento = CRM_Eventos.numID WHERE ControlDisponibles.fecFecha = '" & sDia & "'  AND ControlDisponibles.numPedidasProve > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' ORDER BY ControlDisponibles.fecFecha"
+        stSQL1 = "SELECT PedProveedores.fecFechaSolicitud, PedProveedores.fecFechaEntrega, ControlDisponibles.sDispo, ControlDisponibles.nIdAlmacen, ControlDisponibles.strReferencia, ControlDisponibles.strDescripcion, ControlDisponibles.strNumPedidoProve, ControlDisponibles.numPedidasProve, ControlDisponibles.fecFecha, CRM_Eventos.sLugar, CRM_Eventos.strNombreCliente,  PedProveedores.strIdOperario, PedProveedores.strNomProve FROM ControlDisponibles LEFT OUTER JOIN PedProveedores ON ControlDisponibles.strNumPedidoProve = PedProveedores.strNumPedido LEFT OUTER JOIN CRM_Eventos ON PedProveedores.numIdEvento = CRM_Eventos.numID WHERE ControlDisponibles.fecFecha = '" & dDia & "'  AND ControlDisponibles.numPedidasProve > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' ORDER BY ControlDisponibles.fecFecha"
         VistaDisenoPred.sDatosGridView = New String(,) {
         {" ", "imgNoDisponibles", "25", "Object"},
         {"Disponibles", "sDispo", "80", "Texto"},
@@ -232,10 +232,10 @@ Partial Public Class frmSubAlquilar
     ''' Same as Pedidos, for supplier delivery notes: the rows where numAlquiladasProve &gt; 0,
     ''' joined through strNumAlbaranProve = AlbProveedores.strNumAlbaran.
     ''' </summary>
-    Private Sub AlbaranesProve(ByVal sDia As Date, ByVal sRef As String)
+    Private Sub AlbaranesProve(ByVal dDia As Date, ByVal sRef As String)
         Dim stSQL1 As String
         Dim VistaDisenoPred As New Funciones.DiseñoGrid
-        stSQL1 = "SELECT AlbProveedores.fecFechaSolicitud, AlbProveedores.fecFechaEntrega, ControlDisponibles.sDispo, ControlDisponibles.nIdAlmacen, ControlDisponibles.strReferencia, ControlDisponibles.strDescripcion, ControlDisponibles.strNumAlbaranProve, ControlDisponibles.numAlquiladasProve, ControlDisponibles.fecFecha, CRM_Eventos.sLugar, CRM_Eventos.strNombreCliente,  AlbProveedores.strIdOperario, AlbProveedores.strNomProve FROM ControlDisponibles LEFT OUTER JOIN AlbProveedores ON ControlDisponibles.strNumAlbaranProve = AlbProveedores.strNumAlbaran LEFT OUTER JOIN CRM_Eventos ON AlbProveedores.numIdEvento = CRM_Eventos.numID WHERE ControlDisponibles.fecFecha = '" & sDia & "'  AND ControlDisponibles.numAlquiladasProve > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' ORDER BY ControlDisponibles.fecFecha"
+        stSQL1 = "SELECT AlbProveedores.fecFechaSolicitud, AlbProveedores.fecFechaEntrega, ControlDisponibles.sDispo, ControlDisponibles.nIdAlmacen, ControlDisponibles.strReferencia, ControlDisponibles.strDescripcion, ControlDisponibles.strNumAlbaranProve, ControlDisponibles.numAlquiladasProve, ControlDisponibles.fecFecha, CRM_Eventos.sLugar, CRM_Eventos.strNombreCliente,  AlbProveedores.strIdOperario, AlbProveedores.strNomProve FROM ControlDisponibles LEFT OUTER JOIN AlbProveedores ON ControlDisponibles.strNumAlbaranProve = AlbProveedores.strNumAlbaran LEFT OUTER JOIN CRM_Eventos ON AlbProveedores.numIdEvento = CRM_Eventos.numID WHERE ControlDisponibles.fecFecha = '" & dDia & "'  AND ControlDisponibles.numAlquiladasProve > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' ORDER BY ControlDisponibles.fecFecha"
         VistaDisenoPred.sDatosGridView = New String(,) {
         {" ", "imgNoDisponibles", "25", "Object"},
         {"Disponibles", "sDispo", "80", "Texto"},

@@ -170,7 +170,7 @@ Partial Public Class frmSubAlquilar
 
     End Sub
 
-    Private Function AnalizarDisponibilidadReferencia(ByVal sRef As String, ByVal sDescri As String, ByVal sFechaInicio As Date, ByVal sFechaFin As Date, ByVal nCanti As Single,
+    Private Function AnalizarDisponibilidadReferencia(ByVal sRef As String, ByVal sDescri As String, ByVal dFechaInicio As Date, ByVal dFechaFin As Date, ByVal nCanti As Single,
                                                       ByVal nAlma As Integer, ByVal bUtilizarRejilla As Boolean) As Integer
         Dim sSQL As String
         Dim dtDisp As DataTable
@@ -189,8 +189,8 @@ Partial Public Class frmSubAlquilar
 
         ' The round trip through dd/MM/yyyy text drops the time of day, so the loop steps through
         ' midnights and each day matches the single-date filter.
-        sFechaInicio = Format(sFechaInicio, "dd/MM/yyyy")
-        sFechaFin = Format(sFechaFin, "dd/MM/yyyy")
+        dFechaInicio = Format(dFechaInicio, "dd/MM/yyyy")
+        dFechaFin = Format(dFechaFin, "dd/MM/yyyy")
 
         nIdAlmacen = nAlma
 
@@ -198,8 +198,8 @@ Partial Public Class frmSubAlquilar
         Dim dDiaOpcio As Date
         ' This is one day in ticks. The loop visits each calendar day from start to end inclusive,
         ' and runs once when both dates are equal.
-        Dim nDiasAbono = sFechaInicio.AddDays(1).Ticks - sFechaInicio.Ticks
-        For nJ = sFechaInicio.Ticks To sFechaFin.Ticks Step nDiasAbono
+        Dim nDiasAbono = dFechaInicio.AddDays(1).Ticks - dFechaInicio.Ticks
+        For nJ = dFechaInicio.Ticks To dFechaFin.Ticks Step nDiasAbono
             dDiaOpcio = New Date(nJ)
 
 
@@ -316,19 +316,19 @@ Partial Public Class frmSubAlquilar
 
     End Function
 
-    Private Sub Presupuestos(ByVal sDia As Date, ByVal sRef As String)
+    Private Sub Presupuestos(ByVal dDia As Date, ByVal sRef As String)
         Dim sSQL As String
         Dim Pestana As Funciones.DiseñoGrid
         Pestana = New Funciones.DiseñoGrid
 
         ' The query lists every quote with units on that date for the reference, across all
-        ' warehouses. sDia is put into the SQL as text in the current culture's date format.
+        ' warehouses. dDia is put into the SQL as text in the current culture's date format.
         sSQL = "SELECT PreClientes.fecFechaSolicitud, PreClientes.fecFechaEntrega, ControlDisponibles.sDispo, ControlDisponibles.nIdAlmacen, ControlDisponibles.strReferencia," &
             " ControlDisponibles.strDescripcion, ControlDisponibles.strNumPresupuesto, ControlDisponibles.numPresupuestadas, ControlDisponibles.fecFecha," &
             " CRM_Eventos.sLugar, CRM_Eventos.strNombreCliente, " &
             " PreClientes.strIdOperario, PreClientes.strNomCliente" &
             " FROM ControlDisponibles LEFT OUTER JOIN PreClientes ON ControlDisponibles.strNumPresupuesto = PreClientes.strNumPresupuesto LEFT OUTER JOIN CRM_Eventos ON PreClientes.numIdEvento = CRM_Eventos.numID" &
-            " WHERE ControlDisponibles.fecFecha = '" & sDia & "' AND ControlDisponibles.numPresupuestadas > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "'" &
+            " WHERE ControlDisponibles.fecFecha = '" & dDia & "' AND ControlDisponibles.numPresupuestadas > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "'" &
             " ORDER BY ControlDisponibles.fecFecha"
 
         Pestana.sDatosGridView = {{" ", "imgNoDisponibles", "25", "Object"}, {"Disponibles", "sDispo", "80", "Texto"}, {"Cantidad", "numPresupuestadas", "90", "Entero"},
