@@ -92,10 +92,10 @@ Partial Public Class frmSubAlquilar
         Dim dtLineas As DataTable = objFunciones.LlenarDataTable(sSQL)
         Dim sCampos As String
         Dim sValores As String
-        Dim sVatios As Single
-        Dim sPeso As Single
-        Dim sVolumen As Single
-        Dim sPallets As Single
+        Dim nVatios As Single
+        Dim nPeso As Single
+        Dim nVolumen As Single
+        Dim nPallets As Single
 
         ' An empty result leaves PartEstad_Total and PedClientes with their previous values.
         If dtLineas.Rows.Count > 0 Then
@@ -114,20 +114,20 @@ Partial Public Class frmSubAlquilar
                     sSQL = "INSERT INTO PartEstad_Docu (" & sCampos & ") VALUES (" & sValores & ")"
                 End If
                 objFunciones.ExecuteSql(sSQL)
-                sVatios = sVatios + objFunciones.QuitarNuloN(row.Item("Vatios"))
-                sPeso = sPeso + objFunciones.QuitarNuloN(row.Item("Peso"))
-                sVolumen = sVolumen + objFunciones.QuitarNuloN(row.Item("Volumen"))
-                sPallets = sPallets + objFunciones.QuitarNuloN(row.Item("Pallets"))
+                nVatios = nVatios + objFunciones.QuitarNuloN(row.Item("Vatios"))
+                nPeso = nPeso + objFunciones.QuitarNuloN(row.Item("Peso"))
+                nVolumen = nVolumen + objFunciones.QuitarNuloN(row.Item("Volumen"))
+                nPallets = nPallets + objFunciones.QuitarNuloN(row.Item("Pallets"))
             Next
             ' Totals are summed from the already rounded category values and then rounded again to
             ' 2 decimals.
-            sPeso = objFunciones.Redondear(sPeso, 2)
-            sVatios = objFunciones.Redondear(sVatios, 2)
-            sVolumen = objFunciones.Redondear(sVolumen, 2)
-            sPallets = objFunciones.Redondear(sPallets, 2)
-            sSQL = "UPDATE PartEstad_Total SET Peso = " & objFunciones.PuntosXComas(sPeso) & ", Volumen = " & objFunciones.PuntosXComas(sVolumen) & ", Pallets = " & objFunciones.PuntosXComas(sPallets) & ", Vatios = " & objFunciones.PuntosXComas(sVatios) & " WHERE strNumDocumento='" & Replace(sNumero, "'", "''") & "' AND sTipoDoc='Ped Ven'"
+            nPeso = objFunciones.Redondear(nPeso, 2)
+            nVatios = objFunciones.Redondear(nVatios, 2)
+            nVolumen = objFunciones.Redondear(nVolumen, 2)
+            nPallets = objFunciones.Redondear(nPallets, 2)
+            sSQL = "UPDATE PartEstad_Total SET Peso = " & objFunciones.PuntosXComas(nPeso) & ", Volumen = " & objFunciones.PuntosXComas(nVolumen) & ", Pallets = " & objFunciones.PuntosXComas(nPallets) & ", Vatios = " & objFunciones.PuntosXComas(nVatios) & " WHERE strNumDocumento='" & Replace(sNumero, "'", "''") & "' AND sTipoDoc='Ped Ven'"
             objFunciones.ExecuteSql(sSQL)
-            sSQL = "UPDATE PedClientes SET numVatios=" & objFunciones.PuntosXComas(sVatios) & ", numPeso=" & objFunciones.PuntosXComas(sPeso) & ", numBultos=" & objFunciones.PuntosXComas(sPallets) & " WHERE strNumPedido='" & Replace(sNumero, "'", "''") & "'"
+            sSQL = "UPDATE PedClientes SET numVatios=" & objFunciones.PuntosXComas(nVatios) & ", numPeso=" & objFunciones.PuntosXComas(nPeso) & ", numBultos=" & objFunciones.PuntosXComas(nPallets) & " WHERE strNumPedido='" & Replace(sNumero, "'", "''") & "'"
             objFunciones.ExecuteSql(sSQL)
         End If
     End Sub
