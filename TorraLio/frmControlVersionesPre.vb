@@ -102,8 +102,8 @@ Public Class frmControlVersionesPre
 
         If e.KeyCode = Keys.Delete Then
             Dim resp As Int32 = objMsgBoxVoz.Show("¿Desea Eliminar Esta Versión del Presupuesto?", False, True, False, "", "")
-            ' Only 7 cancels; any other answer goes on to delete.
-            If resp = 7 Then
+            ' Only No cancels; any other answer goes on to delete.
+            If resp = MsgBoxResult.No Then
                 Exit Sub
             End If
 
@@ -124,7 +124,7 @@ Public Class frmControlVersionesPre
         End If
 
         Dim resp As Int32 = objMsgBoxVoz.Show("¿Desea Reemplazar la Versión del Presupuesto?", False, True, False, "", "")
-        If resp = 7 Then
+        If resp = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -140,7 +140,7 @@ Public Class frmControlVersionesPre
         Dim viewer As GridView = TryCast(sender, GridView)
 
         Dim resp As Int32 = objMsgBoxVoz.Show("¿Desea Eliminar Todas las Versiones del Presupuesto?", False, True, False, "", "")
-        If resp = 7 Then
+        If resp = MsgBoxResult.No Then
             Exit Sub
         End If
 
