@@ -28,8 +28,8 @@ Public Class frmBloqueoAlmacen
 
     Private Sub txtCodBarras_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCodBarras.KeyDown
 
-        ' Key code 13 is Enter, which the scanner or the user sends at the end of a code.
-        If e.KeyCode = 13 Then
+        ' Enter is what the scanner or the user sends at the end of a code.
+        If e.KeyCode = Keys.Enter Then
             If Me.txtCodBarras.Text = "" Then
                 Me.txtCodBarras.Focus()
                 Exit Sub
@@ -106,7 +106,7 @@ Public Class frmBloqueoAlmacen
     End Sub
 
     Private Sub txtCantidad_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCantidad.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             ' This relies on txtCodBarras still holding the code from the scan that showed the
             ' quantity field.
             Dim dCanti As Double
@@ -181,7 +181,7 @@ Public Class frmBloqueoAlmacen
 
     Private Sub txtDesbloqueo_KeyDown(sender As Object, e As KeyEventArgs) Handles txtDesbloqueo.KeyDown
 
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             Dim sClaveBlocSalidasAlma As String = objFunciones.Vinculo("ConfiguracionUsuarios", "sClaveBlocSalidasAlma", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
             If sClaveBlocSalidasAlma = Me.txtDesbloqueo.Text Then
                 ' This must be set before Close(), or the Closing handler cancels the close.
