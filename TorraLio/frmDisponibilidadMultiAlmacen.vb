@@ -592,7 +592,7 @@ Public Class frmDisponibilidadMultiAlmacen
         ' The document icon is drawn over the date cell only for the local database, after the
         ' default drawing, so it sits on top of the text.
         If CtlConexionBDs1.bOtraBD Then Exit Sub
-        If e.RowHandle <> -2147483647 Then
+        If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
             If e.Column.FieldName = "fecFechaDia" Then
                 e.DefaultDraw()
                 e.Cache.DrawImage(My.Resources.Presupuesto, e.Bounds.X + 1, e.Bounds.Y + 1)
