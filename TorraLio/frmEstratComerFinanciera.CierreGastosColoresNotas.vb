@@ -161,7 +161,7 @@ Partial Public Class frmEstratComerFinanciera
         Try
             ' Cells of the row with this handle get neither the default draw call nor the notes
             ' icon from this handler.
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numEnero" Then
                     ' Draw the normal cell first so the icon is painted over the value, 1 px in
                     ' from the left and 5 px down from the top.
@@ -175,7 +175,7 @@ Partial Public Class frmEstratComerFinanciera
                 End If
             End If
 
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numFebrero" Then
                     e.DefaultDraw()
 
@@ -185,7 +185,7 @@ Partial Public Class frmEstratComerFinanciera
                 End If
             End If
 
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numMarzo" Then
                     e.DefaultDraw()
 
@@ -195,7 +195,7 @@ Partial Public Class frmEstratComerFinanciera
                 End If
             End If
 
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numAbril" Then
                     e.DefaultDraw()
 
@@ -205,7 +205,7 @@ Partial Public Class frmEstratComerFinanciera
                 End If
             End If
 
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numMayo" Then
                     e.DefaultDraw()
 
@@ -215,7 +215,7 @@ Partial Public Class frmEstratComerFinanciera
                 End If
             End If
 
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numJunio" Then
                     e.DefaultDraw()
 
@@ -225,7 +225,7 @@ Partial Public Class frmEstratComerFinanciera
                 End If
             End If
 
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numJulio" Then
                     e.DefaultDraw()
 
@@ -235,7 +235,7 @@ Partial Public Class frmEstratComerFinanciera
                 End If
             End If
 
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numAgosto" Then
                     e.DefaultDraw()
 
@@ -247,7 +247,7 @@ Partial Public Class frmEstratComerFinanciera
             End If
 
 
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numSeptiembre" Then
                     e.DefaultDraw()
 
@@ -258,7 +258,7 @@ Partial Public Class frmEstratComerFinanciera
                 End If
             End If
 
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numOctubre" Then
                     e.DefaultDraw()
 
@@ -269,7 +269,7 @@ Partial Public Class frmEstratComerFinanciera
                 End If
             End If
 
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numNoviembre" Then
                     e.DefaultDraw()
 
@@ -280,7 +280,7 @@ Partial Public Class frmEstratComerFinanciera
                 End If
             End If
 
-            If e.RowHandle <> -2147483647 Then
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
                 If e.Column.FieldName = "numDiciembre" Then
                     e.DefaultDraw()
 
