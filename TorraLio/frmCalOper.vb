@@ -948,17 +948,17 @@ Public Class frmCalOper
         ' Every column is made visible first, so a previous fill's hidden columns do not carry
         ' over.
         For nMostrados = 0 To 38
-            GridView1.Columns(nMostrados).Visible = 1
+            GridView1.Columns(nMostrados).Visible = True
         Next
 
         ' Worker k sits in column k + 5; with at most 4 workers in any sheet, columns 0 to 9 stay
         ' and 10 to 38 are hidden.
         For nMostrados = nTotal + 6 To 38
-            GridView1.Columns(nMostrados).Visible = 0
+            GridView1.Columns(nMostrados).Visible = False
         Next
 
-        GridView1.Columns(4).Visible = 0 'ocultamos el Día
-        GridView1.Columns(5).Visible = 0 'ocultamos el ID del evento
+        GridView1.Columns(4).Visible = False 'ocultamos el Día
+        GridView1.Columns(5).Visible = False 'ocultamos el ID del evento
 
         ' Bound only after the rows and column visibility are final.
         Me.gridControl1.DataSource = _Tbl
