@@ -132,13 +132,13 @@ Partial Public Class frmConfiguracionGeneral
             Exit Sub
         End If
 
-        'L.#1: Carga los Grupos de Proyectos para el Cambio de Grupo. 17/02/2022.
-        'L.#1 Inicio: Carga los Grupos de Proyectos para el Cambio de Grupo. 17/02/2022.
+        'Carga los Grupos de Proyectos para el Cambio de Grupo. 17/02/2022.
+        'Inicio: Carga los Grupos de Proyectos para el Cambio de Grupo. 17/02/2022.
         objSlueGrid.CargarGruposCRM(slueCambioEtapaCobradoView, slueCambioEtapaCobrado)
         ' The same group list is loaded into several lookups, each through its own grid view.
         objSlueGrid.CargarGruposCRM(slueEtapaCalenNotasView, slueEtapaCalenNotas)
         objSlueGrid.CargarGruposCRM(slueGruposView, slueCambioGrupos)
-        'L.#1 Fin: Carga los Grupos de Proyectos para el Cambio de Grupo.
+        'Fin: Carga los Grupos de Proyectos para el Cambio de Grupo.
 
         objSlueGrid.CargarEventos(slueEventoCalenNotasView, slueEventoCalenNotas)
         objSlueGrid.CargarGruposCRM(slueEtapaDiaTrabajoView, slueEtapaDiaTrabajo)
@@ -146,12 +146,12 @@ Partial Public Class frmConfiguracionGeneral
 
         ' Both series lookups read the same "SeriesCli" source.
         objSlueGrid.CargarSeries("SeriesCli", slueSerieSatView, slueSerieSat, "")
-        'L.#9: Carga de Series de Cliente y Configuración en Tickets
+        'Carga de Series de Cliente y Configuración en Tickets
         objSlueGrid.CargarSeries("SeriesCli", slueSerieSatCliView, slueSerieSatCli, "")
 
 
-        ' L.#63: Se cargan los tipos de estado para Control Presupuesto Dispo.
-        ' L.#86: Se añade en estado "Finalizado" para Control Presupuesto Dispo.
+        ' Se cargan los tipos de estado para Control Presupuesto Dispo.
+        ' Se añade en estado "Finalizado" para Control Presupuesto Dispo.
         cboEstadoPrePed.Properties.Items.Add("Confirmado")
         ' Both status combos list the same four states in the same order, so keep them in step
         ' when adding a state.
@@ -159,15 +159,15 @@ Partial Public Class frmConfiguracionGeneral
         cboEstadoPrePed.Properties.Items.Add("Rechazado")
         cboEstadoPrePed.Properties.Items.Add("Finalizado")
 
-        ' L.#63: Se cargan los tipos de estado para Control Presupuesto Dispo.
-        ' L.#86: Se añade en estado "Finalizado" para Control Presupuesto Dispo.
+        ' Se cargan los tipos de estado para Control Presupuesto Dispo.
+        ' Se añade en estado "Finalizado" para Control Presupuesto Dispo.
         cboEstadoPreFac.Properties.Items.Add("Confirmado")
         cboEstadoPreFac.Properties.Items.Add("Pendiente")
         cboEstadoPreFac.Properties.Items.Add("Rechazado")
         cboEstadoPreFac.Properties.Items.Add("Finalizado")
 
         '-------------------------------------------------------
-        'L.#76: Se carga la configuracion General 12/12/2024.
+        'Se carga la configuracion General 12/12/2024.
         '-------------------------------------------------------
         CargarControlesConfiGen()
 
