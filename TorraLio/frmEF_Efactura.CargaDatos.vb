@@ -96,7 +96,6 @@ Partial Public Class frmEF_Efactura
         ' The lookup's list has to be loaded before EditValue is set, or the value has no row to
         ' show.
         objSlueGrid.CargarBanco(slueViewIdBanco, slueIdBanco, 0, "Remesas", "BancosRemesas")
-        '#86764
         Me.slueIdBanco.EditValue = 1
         slueIdBanco.Refresh()
         ' Everything except the lote box is filled from here. If no delivery address row matches
