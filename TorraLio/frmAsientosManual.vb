@@ -382,7 +382,7 @@ Public Class frmAsientosManual
 
         ' When the Vinculo lookup of BOLTRAS in XDIARIO is true for this entry number, the entry
         ' is treated as posted and is left untouched.
-        If objFunciones.Vinculo("XDIARIO", "BOLTRAS", "ASIEN", BandedGridView2.GetFocusedRowCellValue("numAsiento"), 0, 3, "", False, Nothing) Then
+        If objFunciones.Vinculo("XDIARIO", "BOLTRAS", "ASIEN", BandedGridView2.GetFocusedRowCellValue("numAsiento"), NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing) Then
             objMsgBoxVoz.Show("Asiento contabilizado, No se puede Editar", False, False, False, "", "")
             Exit Sub
         End If
@@ -407,7 +407,7 @@ Public Class frmAsientosManual
         End If
 
         ' Si el asiento está pasado al Diario de la Empresa no lo podremos editar, Sólo borrar y volver a introducir
-        If e.KeyCode = Keys.Delete AndAlso objFunciones.Vinculo("XDIARIO", "BOLTRAS", "ASIEN", BandedGridView2.GetFocusedRowCellValue("numAsiento"), 0, 3, "", False, Nothing) Then
+        If e.KeyCode = Keys.Delete AndAlso objFunciones.Vinculo("XDIARIO", "BOLTRAS", "ASIEN", BandedGridView2.GetFocusedRowCellValue("numAsiento"), NumTipoDato.Numerico, NumTipoDato.Booleano, "", False, Nothing) Then
             objMsgBoxVoz.Show("Asiento contabilizado, No se puede eliminar", False, False, False, "", "")
             Exit Sub
         End If
@@ -435,7 +435,7 @@ Public Class frmAsientosManual
     Private Sub slueCuenta_LostFocus(sender As Object, e As EventArgs) Handles slueCuenta.LostFocus
         ' txtTitulo is a label, so this lookup on leaving the account field is its only source.
         ' The required-title check in cmdAceptar depends on it.
-        txtTitulo.Text = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", slueCuenta.Text, 1, 1, "", False, Nothing)
+        txtTitulo.Text = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", slueCuenta.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
     End Sub
 
     Private Sub slueCuenta_KeyDown(sender As Object, e As KeyEventArgs) Handles slueCuenta.KeyDown
