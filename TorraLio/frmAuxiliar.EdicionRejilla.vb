@@ -151,7 +151,7 @@ Partial Public Class frmAuxiliar
 
                         Catch ex As Exception
                         End Try
-                        objFunciones.GuardarImagen("CRM", "ID", e.Column.FieldName, 1, ImagenDefault, CStr(BandedGridView1.GetRowCellValue(e.RowHandle, "ID")), "")
+                        objFunciones.GuardarImagen("CRM", "ID", e.Column.FieldName, NumTipoDato.Texto, ImagenDefault, CStr(BandedGridView1.GetRowCellValue(e.RowHandle, "ID")), "")
                         Exit Sub
                     End If
 
