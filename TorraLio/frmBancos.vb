@@ -268,7 +268,7 @@ Public Class frmBancos
                 If txtnId.EditValue = 0 Then
                     txtnId.EditValue = objFunciones.ContadorPorMaximo(sNomTabla, nIdTabla)
                 End If
-                bResul = objFunciones.ExisteRegistro(sNomTabla, txtnId.Tag, txtnId.EditValue, 0)
+                bResul = objFunciones.ExisteRegistro(sNomTabla, txtnId.Tag, txtnId.EditValue, NumTipoDato.Numerico)
                 If bResul = True Then
                     objMsgBoxVoz.Show("El Código para Duplicar ya existe, Introduzca otro", False, False, False, "", "")
                     Me.txtnId.Focus()
@@ -292,7 +292,7 @@ Public Class frmBancos
         txtnId.Enabled = True
         ComprobarControlesObligados(True)
         ' Reloads the stored row so the next edit compares against what was just saved.
-        obRegistros = objFunciones.ConsultarRegistroNew(sNomTabla, txtnId.Tag, txtnId.EditValue, 0)
+        obRegistros = objFunciones.ConsultarRegistroNew(sNomTabla, txtnId.Tag, txtnId.EditValue, NumTipoDato.Numerico)
 
         grdAuxiliar.Enabled = True
     End Sub
@@ -454,7 +454,7 @@ Public Class frmBancos
             txtnId.EditValue = Funciones.clsFunciones.sItemBuscarKeyDown
 
             If Me.CtlBarraMto.ModoBarra = "CONSULTAS" Then
-                obRegistros = objFunciones.ConsultarRegistroNew(sNomTabla, txtnId.Tag, txtnId.EditValue, 0)
+                obRegistros = objFunciones.ConsultarRegistroNew(sNomTabla, txtnId.Tag, txtnId.EditValue, NumTipoDato.Numerico)
 
                 If obRegistros.dsDatos IsNot Nothing Then
                     ' Position of the found row inside its table, which ControlCambios needs when
