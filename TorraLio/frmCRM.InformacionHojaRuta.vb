@@ -281,8 +281,8 @@ Partial Public Class frmCRM
         strSql = "INSERT INTO CRM_Eventos_Info (" & Campos & ") VALUES (" & Valores & ")"
         objFunciones.ExecuteSql(strSql, False, Nothing)
 
-        objFunciones.GuardarImagen("CRM_Eventos_Info", "numIdEvento", "PicFirmaOper", 0, ctlPicFirmaOper.PicFirma.Image, CStr(nIdEvento), " AND numIdProyecto=" & txtIdProyecto)
-        objFunciones.GuardarImagen("CRM_Eventos_Info", "numIdEvento", "PicFirmaCliente", 0, ctlPicFirmaCliente.PicFirma.Image, CStr(nIdEvento), " AND numIdProyecto=" & txtIdProyecto)
+        objFunciones.GuardarImagen("CRM_Eventos_Info", "numIdEvento", "PicFirmaOper", Funciones.NumTipoDato.Numerico, ctlPicFirmaOper.PicFirma.Image, CStr(nIdEvento), " AND numIdProyecto=" & txtIdProyecto)
+        objFunciones.GuardarImagen("CRM_Eventos_Info", "numIdEvento", "PicFirmaCliente", Funciones.NumTipoDato.Numerico, ctlPicFirmaCliente.PicFirma.Image, CStr(nIdEvento), " AND numIdProyecto=" & txtIdProyecto)
 
     End Sub
 
@@ -330,8 +330,8 @@ Partial Public Class frmCRM
         StrSql = "UPDATE CRM_Eventos_Info SET " & SqlSet & " WHERE numIdEvento=" & nIdEvento & " AND numIdProyecto=" & txtIdProyecto
         objFunciones.ExecuteSql(StrSql, False, Nothing)
 
-        objFunciones.GuardarImagen("CRM_Eventos_Info", "numIdEvento", "PicFirmaOper", 0, ctlPicFirmaOper.PicFirma.Image, CStr(nIdEvento), " AND numIdProyecto=" & txtIdProyecto)
-        objFunciones.GuardarImagen("CRM_Eventos_Info", "numIdEvento", "PicFirmaCliente", 0, ctlPicFirmaCliente.PicFirma.Image, CStr(nIdEvento), " AND numIdProyecto=" & txtIdProyecto)
+        objFunciones.GuardarImagen("CRM_Eventos_Info", "numIdEvento", "PicFirmaOper", Funciones.NumTipoDato.Numerico, ctlPicFirmaOper.PicFirma.Image, CStr(nIdEvento), " AND numIdProyecto=" & txtIdProyecto)
+        objFunciones.GuardarImagen("CRM_Eventos_Info", "numIdEvento", "PicFirmaCliente", Funciones.NumTipoDato.Numerico, ctlPicFirmaCliente.PicFirma.Image, CStr(nIdEvento), " AND numIdProyecto=" & txtIdProyecto)
 
     End Sub
 
