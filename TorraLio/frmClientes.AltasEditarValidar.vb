@@ -238,7 +238,7 @@ Partial Public Class frmClientes
     ''' a locked customer is still shown but stays out of edit mode.
     ''' </summary>
     Private Sub Editar()
-        obRegistros = objFunciones.ConsultarRegistroNew("Clientes", "numCdCliente", txtCodigo.EditValue, 1)
+        obRegistros = objFunciones.ConsultarRegistroNew("Clientes", "numCdCliente", txtCodigo.EditValue, Funciones.NumTipoDato.Texto)
         If obRegistros.dsDatos IsNot Nothing Then
             iPos = obRegistros.dsDatos.Tables("Clientes").Rows.IndexOf(obRegistros.drFila)
             objFunciones.CargarDatosNew(Me, "Clientes", obRegistros.dsDatos, iPos)
@@ -304,7 +304,7 @@ Partial Public Class frmClientes
 
                 ' txtCodigo.Tag must hold the key column name, because it is used as the column
                 ' both here and in the reload below.
-                btExiste = objFunciones.ExisteRegistro("Clientes", txtCodigo.Tag, txtCodigo.EditValue, 0)
+                btExiste = objFunciones.ExisteRegistro("Clientes", txtCodigo.Tag, txtCodigo.EditValue, Funciones.NumTipoDato.Numerico)
                 If btExiste = True Then
                     objMsgBoxVoz.Show("El Código ya existe, Introduzca otro", False, False, False, "", "")
                     txtCodigo.Focus()
@@ -337,7 +337,7 @@ Partial Public Class frmClientes
         objBloqueos.EliminaBloqueo("Clientes", txtCodigo.EditValue, objFunciones.UsuarioNum)
         ' Reloads the saved customer so later edits and change logging start from the stored
         ' values.
-        obRegistros = objFunciones.ConsultarRegistroNew("Clientes", txtCodigo.Tag, txtCodigo.EditValue, 0)
+        obRegistros = objFunciones.ConsultarRegistroNew("Clientes", txtCodigo.Tag, txtCodigo.EditValue, Funciones.NumTipoDato.Numerico)
         CargarDatosVinculados()
     End Sub
 
