@@ -143,8 +143,8 @@ Partial Public Class frmConfiUsuarios
         End If
 
         'Imagenes de la tabla ConfiguracionUsuarios
-        PicFirmaPDF.Image = objFunciones.Vinculo("ConfiguracionUsuarios", "imgFirmaPDF", "numIdUsuario", objFunciones.UsuarioNum, 0, 4, "", False, Nothing)
-        picFoto.Image = objFunciones.Vinculo("ConfiguracionUsuarios", "imgFoto", "numIdUsuario", objFunciones.UsuarioNum, 0, 4, "", False, Nothing)
+        PicFirmaPDF.Image = objFunciones.Vinculo("ConfiguracionUsuarios", "imgFirmaPDF", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Imagen, "", False, Nothing)
+        picFoto.Image = objFunciones.Vinculo("ConfiguracionUsuarios", "imgFoto", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Imagen, "", False, Nothing)
 
         'Firma email
         Dim strNombreFirmaHTML As String = String.Format("\---FirmaEmail" & objFunciones.UsuarioNum & "-" & objFunciones.Usuario & ".fir")

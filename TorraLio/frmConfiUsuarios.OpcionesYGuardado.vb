@@ -220,8 +220,8 @@ Partial Public Class frmConfiUsuarios
             strSQL = "UPDATE ConfiguracionUsuarios SET " & strCampos & " WHERE numIdUsuario=" & objFunciones.UsuarioNum
             objFunciones.ExecuteSql(strSQL, False, Nothing)
 
-            objFunciones.GuardarImagen("ConfiguracionUsuarios", "numIdUsuario", "imgFoto", 0, picFoto.Image, objFunciones.UsuarioNum, "")
-            objFunciones.GuardarImagen("ConfiguracionUsuarios", "numIdUsuario", "imgFirmaPDF", 0, PicFirmaPDF.Image, objFunciones.UsuarioNum, "")
+            objFunciones.GuardarImagen("ConfiguracionUsuarios", "numIdUsuario", "imgFoto", NumTipoDato.Numerico, picFoto.Image, objFunciones.UsuarioNum, "")
+            objFunciones.GuardarImagen("ConfiguracionUsuarios", "numIdUsuario", "imgFirmaPDF", NumTipoDato.Numerico, PicFirmaPDF.Image, objFunciones.UsuarioNum, "")
 
             objFunciones.GuardarConfiguracionUsuario()
             Me.form.Close()
