@@ -79,7 +79,7 @@ Partial Public Class frmConfiguracionGeneral
         objFunciones.GuardarConfiguracionGeneral()
 
         ' The logo is stored in the imgFoto column of the row whose Id is 1.
-        objFunciones.GuardarImagen("ConfiguracionGeneral", "Id", "imgFoto", 1, picImgEmpresa.Image, "1", "")
+        objFunciones.GuardarImagen("ConfiguracionGeneral", "Id", "imgFoto", NumTipoDato.Texto, picImgEmpresa.Image, "1", "")
 
         ' The main window shows the new logo straight away, without waiting for a reload.
         frmPrincipal.BackgroundImage = picImgEmpresa.Image
