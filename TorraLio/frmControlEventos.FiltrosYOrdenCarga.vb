@@ -20,14 +20,14 @@ Partial Public Class frmControlEventos
         ' copied only when the source holds a value, so blanks don't wipe what the user already
         ' typed.
         If nIdEvento = 0 Then
-            Dim sUsuAliasCreador As String = objFunciones.Vinculo("Eventos", "sUsuario", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), 0, 1)
+            Dim sUsuAliasCreador As String = objFunciones.Vinculo("Eventos", "sUsuario", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto)
             ' The creator is stored as a user alias, so this reverse lookup turns it into the user
             ' id the user lookup expects.
-            Dim sUsuario As String = objFunciones.Vinculo("ConfiguracionUsuarios", "numIdUsuario", "strUsuario", sUsuAliasCreador, 1, 0)
-            Dim sNombre As String = objFunciones.Vinculo("Eventos", "sNombre", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), 0, 1)
-            Dim sLugar As String = objFunciones.Vinculo("Eventos", "sLugar", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), 0, 1)
-            Dim iIdEtapa As Integer = objFunciones.Vinculo("Eventos", "IdEtapa", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), 0, 0)
-            Dim nCdCliente As Long = objFunciones.Vinculo("Eventos", "nCdCliente", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), 0, 0)
+            Dim sUsuario As String = objFunciones.Vinculo("ConfiguracionUsuarios", "numIdUsuario", "strUsuario", sUsuAliasCreador, NumTipoDato.Texto, NumTipoDato.Numerico)
+            Dim sNombre As String = objFunciones.Vinculo("Eventos", "sNombre", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto)
+            Dim sLugar As String = objFunciones.Vinculo("Eventos", "sLugar", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), NumTipoDato.Numerico, NumTipoDato.Texto)
+            Dim iIdEtapa As Integer = objFunciones.Vinculo("Eventos", "IdEtapa", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), NumTipoDato.Numerico, NumTipoDato.Numerico)
+            Dim nCdCliente As Long = objFunciones.Vinculo("Eventos", "nCdCliente", "nCdEvento", slueEventoView.GetFocusedRowCellValue("nCdEvento"), NumTipoDato.Numerico, NumTipoDato.Numerico)
 
             If Not sUsuario = "" Then
                 slueUsuario.EditValue = sUsuario
@@ -45,7 +45,7 @@ Partial Public Class frmControlEventos
                 slueNombre.EditValue = nCdCliente
                 ' Text is set after EditValue so the client's name shows without reloading the
                 ' lookup list.
-                slueNombre.Text = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", nCdCliente, 0, 1)
+                slueNombre.Text = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", nCdCliente, NumTipoDato.Numerico, NumTipoDato.Texto)
             End If
         End If
 
@@ -122,7 +122,7 @@ Partial Public Class frmControlEventos
     Private Sub slueEspacio_QueryCloseUp(sender As Object, e As CancelEventArgs) Handles slueEspacio.QueryCloseUp
         ' The photo of the focused venue is loaded as the lookup closes, before Closed copies the
         ' name into the place text.
-        picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", slueEspacioView.GetFocusedRowCellValue("numIdEspacio"), 0, 4)
+        picFoto.Image = objFunciones.Vinculo("CRM_Espacios", "imgFoto", "numIdEspacio", slueEspacioView.GetFocusedRowCellValue("numIdEspacio"), NumTipoDato.Numerico, NumTipoDato.Imagen)
 
         ' Only the Calmness and Sharpness palettes get a placeholder; under any other palette a
         ' venue without a photo leaves the picture empty.
@@ -510,7 +510,7 @@ Partial Public Class frmControlEventos
 
                     ' The laser-confirmation flag passed on is the article's setting in Articulos,
                     ' not the order line's own bolConfirCantLaser column.
-                    bolConfirCantLaser = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", strReferencia, 1, 3)
+                    bolConfirCantLaser = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", strReferencia, NumTipoDato.Texto, NumTipoDato.Booleano)
 
                     ' Warehouse and order number are passed per line, as read from that row.
                     EliminarLinea(bolConfirCantLaser, numID, numCantidad, numLeidos, strReferencia, GridDetallesView.GetRowCellValue(i, "numCdAlmacen"), GridDetallesView.GetRowCellValue(i, "strNumPedido"))
