@@ -50,7 +50,7 @@ Partial Public Class frmControlVehiculos
                 ' and is then checked for duplicates below.
                 If txtIdCV.EditValue = 0 Then txtIdCV.EditValue = objFunciones.ContadorPorMaximo("ControlVehiculos", "numId")
 
-                bExiste = objFunciones.ExisteRegistro("ControlVehiculos", txtIdCV.Tag, txtIdCV.EditValue, 0)
+                bExiste = objFunciones.ExisteRegistro("ControlVehiculos", txtIdCV.Tag, txtIdCV.EditValue, Funciones.NumTipoDato.Numerico)
                 If bExiste = True Then
                     objMsgBoxVoz.Show("El Código para Duplicar ya existe, Introduzca otro", False, False, False, "", "")
                     txtIdCV.Focus()
@@ -66,7 +66,7 @@ Partial Public Class frmControlVehiculos
 
         ' Runs after the Select for every mode that reaches this point. The image is keyed by
         ' numId, so in ALTAS it depends on the id assigned above.
-        objFunciones.GuardarImagen("ControlVehiculos", "numId", "imgFoto", 0, picFoto.Image, txtIdCV.EditValue, "")
+        objFunciones.GuardarImagen("ControlVehiculos", "numId", "imgFoto", Funciones.NumTipoDato.Numerico, picFoto.Image, txtIdCV.EditValue, "")
 
         CtlBarraMto.ControlModo("CONSULTAS")
         nbModoBarra.Caption = "CONSULTAS"
@@ -79,7 +79,7 @@ Partial Public Class frmControlVehiculos
         ComprobarControlesObligados(True)
         ' Reloads the saved row so later change tracking in EDITAR compares against what is now
         ' stored, not against the values loaded before this save.
-        obRegistros = objFunciones.ConsultarRegistroNew("ControlVehiculos", txtIdCV.Tag, txtIdCV.EditValue, 0)
+        obRegistros = objFunciones.ConsultarRegistroNew("ControlVehiculos", txtIdCV.Tag, txtIdCV.EditValue, Funciones.NumTipoDato.Numerico)
         CargarDatosVinculados()
         txtMatriculaCV.Enabled = True
     End Sub
@@ -328,7 +328,7 @@ Partial Public Class frmControlVehiculos
         ' CONSULTAS mode. In any other mode the page switches and nothing else happens.
         If txtIdCV.EditValue <> 0 Then
             If CtlBarraMto.ModoBarra = "CONSULTAS" Then
-                obRegistros = objFunciones.ConsultarRegistroNew("ControlVehiculos", txtIdCV.Tag, CLng(txtIdCV.EditValue), 0)
+                obRegistros = objFunciones.ConsultarRegistroNew("ControlVehiculos", txtIdCV.Tag, CLng(txtIdCV.EditValue), Funciones.NumTipoDato.Numerico)
                 If (obRegistros.dsDatos IsNot Nothing) Then
 
                     ' iPos is the loaded row's index in the table, and later change tracking
