@@ -189,7 +189,7 @@ Public Class frmDomicilios
                     Me.txtnId.EditValue = objFunciones.ContadorPorMaximo(sNomTabla, nIdTabla)
                 End If
                 Dim bExiste As Boolean
-                bExiste = objFunciones.ExisteRegistro(sNomTabla, txtnId.Tag, txtnId.EditValue, 0)
+                bExiste = objFunciones.ExisteRegistro(sNomTabla, txtnId.Tag, txtnId.EditValue, Funciones.NumTipoDato.Numerico)
                 ' On a duplicate key the method leaves while still in ALTAS, so the entered data
                 ' stays on screen for correction.
                 If bExiste Then
@@ -210,7 +210,7 @@ Public Class frmDomicilios
         Me.txtnId.Enabled = True
         Call ComprobarControlesObligados(True)
         ' The saved row is reread so that the next edit compares against what is now stored.
-        Me.obRegistros = objFunciones.ConsultarRegistroNew(sNomTabla, txtnId.Tag, txtnId.EditValue, 0)
+        Me.obRegistros = objFunciones.ConsultarRegistroNew(sNomTabla, txtnId.Tag, txtnId.EditValue, Funciones.NumTipoDato.Numerico)
         Me.grdAuxiliar.Enabled = True
     End Sub
     Private Sub ComprobarControlesObligados(ByVal bCancelar As Boolean)
@@ -285,7 +285,7 @@ Public Class frmDomicilios
             Me.txtnId.EditValue = Funciones.clsFunciones.sItemBuscarKeyDown
             ' Outside CONSULTAS only the id box is set and no row is loaded.
             If Me.CtlBarraMto.ModoBarra = "CONSULTAS" Then
-                Me.obRegistros = objFunciones.ConsultarRegistroNew(sNomTabla, txtnId.Tag, txtnId.EditValue, 0)
+                Me.obRegistros = objFunciones.ConsultarRegistroNew(sNomTabla, txtnId.Tag, txtnId.EditValue, Funciones.NumTipoDato.Numerico)
                 If Not obRegistros.dsDatos Is Nothing Then
                     ' iPos is the row's position in the returned table. CargarDatosNew uses it
                     ' here, and ControlCambios uses it again when an edit is saved.
