@@ -254,7 +254,7 @@ Public Class frmEspaciosCRM
                     txtCodigo.EditValue = objFunciones.ContadorPorMaximo("CRM_Espacios", "numIdEspacio")
                 End If
 
-                existe = objFunciones.ExisteRegistro("CRM_Espacios", txtCodigo.Tag, txtCodigo.EditValue, 0)
+                existe = objFunciones.ExisteRegistro("CRM_Espacios", txtCodigo.Tag, txtCodigo.EditValue, NumTipoDato.Numerico)
 
                 If existe = True Then
                     objMsgBoxVoz.Show("El Código para Duplicar ya existe, Introduzca otro", False, False, False, "", "")
@@ -273,7 +273,7 @@ Public Class frmEspaciosCRM
 
         ' The picture is written for the current code only after an edit or an addition.
         If CtlBarraMto.ModoBarra = "EDITAR" OrElse CtlBarraMto.ModoBarra = "ALTAS" Then
-            objFunciones.GuardarImagen("CRM_Espacios", "numIdEspacio", "imgFoto", 0, picFoto.Image, txtCodigo.EditValue, "")
+            objFunciones.GuardarImagen("CRM_Espacios", "numIdEspacio", "imgFoto", NumTipoDato.Numerico, picFoto.Image, txtCodigo.EditValue, "")
         End If
 
         Application.DoEvents()
@@ -291,7 +291,7 @@ Public Class frmEspaciosCRM
         cmdRegSiguiente.Visible = True
 
         ' Reloads the saved row so a following edit compares its changes against what was stored.
-        obRegistros = objFunciones.ConsultarRegistroNew("CRM_Espacios", txtCodigo.Tag, txtCodigo.EditValue, 0)
+        obRegistros = objFunciones.ConsultarRegistroNew("CRM_Espacios", txtCodigo.Tag, txtCodigo.EditValue, NumTipoDato.Numerico)
 
         NotificacionesBarra()
     End Sub
@@ -455,7 +455,7 @@ Public Class frmEspaciosCRM
         ' to the detail page.
         If txtCodigo.EditValue <> 0 Then
             If CtlBarraMto.ModoBarra = "CONSULTAS" Then
-                obRegistros = objFunciones.ConsultarRegistroNew("CRM_Espacios", txtCodigo.Tag, CLng(txtCodigo.EditValue), 0)
+                obRegistros = objFunciones.ConsultarRegistroNew("CRM_Espacios", txtCodigo.Tag, CLng(txtCodigo.EditValue), NumTipoDato.Numerico)
 
                 If Not obRegistros.dsDatos Is Nothing Then
                     ' iPos is kept for ControlCambios in Validar.
@@ -509,10 +509,10 @@ Public Class frmEspaciosCRM
 
         ' In add or edit mode this overwrites whatever town, province and country were typed
         ' whenever the postal code loses focus with text in it.
-        Me.txtPoblacion.Text = objFunciones.Vinculo("CodPos", "strPoblaci", "strCodigo", Me.txtCodPos.Text, 1, 1, "", False, Nothing)
-        Me.txtProvincia.Text = objFunciones.Vinculo("Codpos", "strProvinc", "strCodigo", Me.txtCodPos.Text, 1, 1, "", False, Nothing)
+        Me.txtPoblacion.Text = objFunciones.Vinculo("CodPos", "strPoblaci", "strCodigo", Me.txtCodPos.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
+        Me.txtProvincia.Text = objFunciones.Vinculo("Codpos", "strProvinc", "strCodigo", Me.txtCodPos.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
         ' The country column name is taken from txtPais.Tag.
-        Me.txtPais.Text = objFunciones.Vinculo("Codpos", txtPais.Tag, "strCodigo", Me.txtCodPos.Text, 1, 1, "", False, Nothing)
+        Me.txtPais.Text = objFunciones.Vinculo("Codpos", txtPais.Tag, "strCodigo", Me.txtCodPos.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
     End Sub
 
