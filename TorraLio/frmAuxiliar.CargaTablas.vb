@@ -529,7 +529,7 @@ Partial Public Class frmAuxiliar
                 ' lSql is reused for the lookup queries below. After this Case it holds the
                 ' Clientes query, not the grid query passed to CrearColumnasGrid. SubCuentas and
                 ' Familias leave it the same way.
-                Me.GridControl.DataSource = objDesignerGridBand.CrearColumnasGrid(Me.GridControl, Me.BandedGridView1, "Eventos", objDiseñoGrid.sDatosGridView, UCase("TIPOS DE EVENTO"), Me.sTabla, lSql, False, False, False, False, False, Nothing)
+                Me.GridControl.DataSource = objDesignerGridBand.CrearColumnasGrid(Me.GridControl, Me.BandedGridView1, "Eventos", objDiseñoGrid.sDatosGridView, "TIPOS DE EVENTO", Me.sTabla, lSql, False, False, False, False, False, Nothing)
 
                 'LLENAR SLUE DE INFORMES FORMATO PRESUPUESTOS Y FACTURAS
 
