@@ -99,7 +99,7 @@ Partial Public Class frmCRM
                         Dim imgData() As Byte = CType(drDocsOperExt.Item("memArchivo"), Byte())
                         ' The file name is the revision name plus strExt. If that path is already
                         ' taken by another row, numID is appended to keep both documents.
-                        Dim sRutaDoc As String = CStr("C:\Temp\" & txtNombreEvento.Text & "\" & sNombreCarpeta & "\" & drDocsOperExt("strRevision"))
+                        Dim sRutaDoc As String = "C:\Temp\" & txtNombreEvento.Text & "\" & sNombreCarpeta & "\" & drDocsOperExt("strRevision")
                         If File.Exists(clsFunciones.RutaLocal(CStr(sRutaDoc & drDocsOperExt("strExt")))) Then sRutaDoc = CStr(sRutaDoc & "_" & drDocsOperExt("numID"))
                         objFunciones.BytesAArchivo(imgData, CStr(sRutaDoc & drDocsOperExt("strExt")))
                         bOperTieneDoc = True

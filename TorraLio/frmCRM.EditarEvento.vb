@@ -156,7 +156,7 @@ Partial Public Class frmCRM
             If objFunciones.CaracterNoValido(memNotasProduccion.Text) <> objFunciones.QuitarNulo(DR0("strProduccion")) Then sCadena &= "    Cambio de Notas de Producción: " + CStr(objFunciones.QuitarNulo(DR0("strProduccion"))) + " a " & CStr(objFunciones.CaracterNoValido(memNotasProduccion.Text)) & vbNewLine
             If objFunciones.CaracterNoValido(txtNombreEvento.Text) <> DR0("strNombreCliente") Then sCadena &= "    Cambio de Nombre de Evento: " & DR0("strNombreCliente") & " a " & CStr(objFunciones.CaracterNoValido(txtNombreEvento.Text)) & vbNewLine
 
-            If cboAcciones.Text <> objFunciones.CaracterNoValido(DR0("strAccion")) Then sCadena &= "    Cambio de Acción: " & DR0("strAccion") & " a " & CStr(cboAcciones.Text) & vbNewLine
+            If cboAcciones.Text <> objFunciones.CaracterNoValido(DR0("strAccion")) Then sCadena &= "    Cambio de Acción: " & DR0("strAccion") & " a " & cboAcciones.Text & vbNewLine
 
             For i As Integer = 0 To sCamposBeneficio.Length - 1
                 Dim value As Integer = If(i = rgBeneficio.SelectedIndex, 1, 0)
@@ -167,7 +167,7 @@ Partial Public Class frmCRM
                 End If
             Next
 
-            If objFunciones.QuitarNulo(cboOpcionesDocCompras.Text) <> objFunciones.QuitarNulo(DR0("strDocumentoProveedor")) Then sCadena &= "    Cambio de Documento Proveedor: " + CStr(objFunciones.QuitarNulo(DR0("strDocumentoProveedor"))) + " a " & CStr(cboOpcionesDocCompras.Text) & vbNewLine
+            If objFunciones.QuitarNulo(cboOpcionesDocCompras.Text) <> objFunciones.QuitarNulo(DR0("strDocumentoProveedor")) Then sCadena &= "    Cambio de Documento Proveedor: " + CStr(objFunciones.QuitarNulo(DR0("strDocumentoProveedor"))) + " a " & cboOpcionesDocCompras.Text & vbNewLine
             If objFunciones.CaracterNoValido(txtCodServicio.Text) <> objFunciones.QuitarNulo(DR0("strCodServicio")) Then sCadena &= "    Cambio de Código de Servicio: " + CStr(objFunciones.QuitarNulo(DR0("strCodServicio"))) + " a " & CStr(objFunciones.CaracterNoValido(txtCodServicio.Text)) & vbNewLine
             If objFunciones.QuitarNuloN(slueWP.EditValue) <> objFunciones.QuitarNuloN(DR0("numIdWPlanner")) Then sCadena &= "    Cambio de WP: " + CStr(objFunciones.QuitarNuloN(DR0("numIdWPlanner"))) + " a " & CStr(objFunciones.QuitarNuloN(slueWP.EditValue)) & vbNewLine
             Dim valor1 As Boolean = Convert.ToBoolean(DR0("bolDia"))
@@ -211,7 +211,7 @@ Partial Public Class frmCRM
             End If
             '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
 
-            SQL0 = "UPDATE CRM_Eventos_Info SET strEvento='" & CStr(objFunciones.CaracterNoValido(txtNombreEvento.Text)) & "', fFechaInicio='" & CStr(Format(dtFechaInicio.EditValue, "dd/MM/yyyy")) & "', fFechaFin='" & CStr(Format(dtFechaFin.EditValue, "dd/MM/yyyy")) & "' WHERE CRM_Eventos_Info.numIdEvento=" & CStr(nIdEvento)
+            SQL0 = "UPDATE CRM_Eventos_Info SET strEvento='" & CStr(objFunciones.CaracterNoValido(txtNombreEvento.Text)) & "', fFechaInicio='" & Format(dtFechaInicio.EditValue, "dd/MM/yyyy") & "', fFechaFin='" & Format(dtFechaFin.EditValue, "dd/MM/yyyy") & "' WHERE CRM_Eventos_Info.numIdEvento=" & CStr(nIdEvento)
             objFunciones.ExecuteSql(SQL0, False, Nothing)
 
         Else
