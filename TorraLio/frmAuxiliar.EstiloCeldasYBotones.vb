@@ -39,10 +39,10 @@ Partial Public Class frmAuxiliar
     End Sub
 
     Private Sub cmdCheckListTipoEvento_Click(sender As Object, e As EventArgs) Handles cmdCheckListTipoEvento.Click
-        Dim frmSueoX As New frmSgtoEventos
-        frmSueoX.txtIdTipoEvento.EditValue = BandedGridView1.GetFocusedRowCellValue("nCdEvento")
-        frmSueoX.txtTipoEvento.Text = BandedGridView1.GetFocusedRowCellValue("sNombreEvento")
-        frmSueoX.ShowDialog()
+        Dim frmSgtoEvento As New frmSgtoEventos
+        frmSgtoEvento.txtIdTipoEvento.EditValue = BandedGridView1.GetFocusedRowCellValue("nCdEvento")
+        frmSgtoEvento.txtTipoEvento.Text = BandedGridView1.GetFocusedRowCellValue("sNombreEvento")
+        frmSgtoEvento.ShowDialog()
     End Sub
 
     ''' <summary>

@@ -18,62 +18,62 @@ Partial Public Class frmAuxiliar
 
         Select Case sTabla
             Case = "GruposUsuarios"
-                Dim Dr As Long
-                Dr = objFunciones.Contador("GruposUsuarios", "A")
+                Dim nNuevoId As Long
+                nNuevoId = objFunciones.Contador("GruposUsuarios", "A")
                 strValores = txtIdGrupoUsuario.EditValue & ",'" & ComillasSql(txtIdGrupoUsuarioDescri.Text) & "'"
                 lSql = "INSERT INTO " & sTabla & " (numIdGrupo, strDescripcion) VALUES (" & strValores & ")"
                 txtIdGrupoUsuarioDescri.Text = ""
             Case = "Paquetes_Grupos"
-                Dim Dr As Long
-                Dr = objFunciones.Contador("Paquetes_Grupos", "A")
-                strValores = Dr
+                Dim nNuevoId As Long
+                nNuevoId = objFunciones.Contador("Paquetes_Grupos", "A")
+                strValores = nNuevoId
 
                 strValores = strValores & ",'" & objFunciones.CaracterNoValido(txtPaqueteGrupo.Text) & "'"
                 strValores = strValores & ",'" & ComillasSql(cboTipoGrupo.Text) & "'"
 
                 lSql = "INSERT INTO " & sTabla & " (numCdGrupoPaquete, strDescripcion,sTipo) VALUES (" & strValores & ")"
             Case = "Paquetes_Cab"
-                Dim Dr As Long
-                Dr = objFunciones.Contador("Paquetes_Cab", "A")
-                strValores = Dr
+                Dim nNuevoId As Long
+                nNuevoId = objFunciones.Contador("Paquetes_Cab", "A")
+                strValores = nNuevoId
 
                 strValores = strValores & ",'" & objFunciones.CaracterNoValido(txtPaqueteCab.Text) & "'"
 
                 lSql = "INSERT INTO " & sTabla & " (numCdPaquete, strDescripcion) VALUES (" & strValores & ")"
             Case = "EstrategiaComercial_Grupos"
-                Dim Dr As Long
-                Dr = objFunciones.Contador("EstrategiaComercial_Grupos", "A")
-                strValores = Dr
+                Dim nNuevoId As Long
+                nNuevoId = objFunciones.Contador("EstrategiaComercial_Grupos", "A")
+                strValores = nNuevoId
 
                 strValores = strValores & ",'" & objFunciones.CaracterNoValido(txtGrupoEstratCom.Text) & "'"
 
                 lSql = "INSERT INTO " & sTabla & " (numCdGrupo, strDescripcion) VALUES (" & strValores & ")"
             Case = "CierreGastosMensuales_Grupos"
-                Dim Dr As Long
-                Dr = objFunciones.Contador("CierreGastosMensuales_Grupos", "A")
-                strValores = Dr
+                Dim nNuevoId As Long
+                nNuevoId = objFunciones.Contador("CierreGastosMensuales_Grupos", "A")
+                strValores = nNuevoId
 
                 strValores = strValores & ",'" & objFunciones.CaracterNoValido(txtGrupoCierreGatosMes.Text) & "'"
 
                 lSql = "INSERT INTO " & sTabla & " (numCdGrupo, strDescripcion) VALUES (" & strValores & ")"
             Case = "GruposPagosHR"
-                Dim Dr As Long
-                Dr = objFunciones.Contador("GruposPagosHR", "A")
-                strValores = Dr
+                Dim nNuevoId As Long
+                nNuevoId = objFunciones.Contador("GruposPagosHR", "A")
+                strValores = nNuevoId
 
                 strValores = strValores & ",'" & objFunciones.CaracterNoValido(txtGrupoPagosHR.Text) & "'"
 
                 lSql = "INSERT INTO " & sTabla & " (numCdGrupo, strDescripcion) VALUES (" & strValores & ")"
             Case = "Revisiones"
-                Dim Dr As Long
-                Dr = objFunciones.Contador("Revisiones", "A")
-                strValores = Dr & ",'" & objFunciones.CaracterNoValido(txtDescriRevision.Text) & "'"
+                Dim nNuevoId As Long
+                nNuevoId = objFunciones.Contador("Revisiones", "A")
+                strValores = nNuevoId & ",'" & objFunciones.CaracterNoValido(txtDescriRevision.Text) & "'"
 
                 lSql = "INSERT INTO " & sTabla & " (numId, strRevision) VALUES (" & strValores & ")"
             Case = "CategoriasAyto_Detall"
-                Dim Dr As Long
-                Dr = objFunciones.Contador("CategoriasAyto_Detall", "A")
-                strValores = Dr & ",'" & objFunciones.CaracterNoValido(txtCategoriaAyto.Text) & "'," & nCodigo
+                Dim nNuevoId As Long
+                nNuevoId = objFunciones.Contador("CategoriasAyto_Detall", "A")
+                strValores = nNuevoId & ",'" & objFunciones.CaracterNoValido(txtCategoriaAyto.Text) & "'," & nCodigo
 
                 lSql = "INSERT INTO " & sTabla & " (numId, strCategoria, numCdCliente) VALUES (" & strValores & ")"
             Case = "CRM"
@@ -108,10 +108,10 @@ Partial Public Class frmAuxiliar
 
                 sTipoAnyadido = "ALTA" & vbCrLf & "Etapa CRM: " & vbCrLf & txtNombreGrupoCRM.Text
             Case = "ArticulosAgrupacionEan"
-                Dim Dr As Long
-                Dr = objFunciones.Contador("ArticulosAgrupacionEan", "A")
+                Dim nNuevoId As Long
+                nNuevoId = objFunciones.Contador("ArticulosAgrupacionEan", "A")
 
-                strValores = "'" & Dr + 8300000000000 & "'"
+                strValores = "'" & nNuevoId + 8300000000000 & "'"
                 strValores = strValores & ",'" & objFunciones.CaracterNoValido(txtDescriAgrupaCodBarras.Text) & "'"
 
                 lSql = "INSERT INTO " & sTabla & " (strCodBarrasAgrupacion, strDescripcion) VALUES (" & strValores & ")"
@@ -340,8 +340,8 @@ Partial Public Class frmAuxiliar
                     Exit Sub
                 End If
 
-                Dim FRPro
-                FRPro = slueProveedorHisto.Properties.GetRowByKeyValue(slueProveedorHisto.EditValue)
+                Dim objFilaProveedor
+                objFilaProveedor = slueProveedorHisto.Properties.GetRowByKeyValue(slueProveedorHisto.EditValue)
 
                 strValores = txtIDAP.EditValue
 
@@ -349,7 +349,7 @@ Partial Public Class frmAuxiliar
 
                 strValores = strValores & ",'" & dtpFecEntrada.EditValue & "'"
 
-                strValores = strValores & "," & CType(FRPro, DataRowView).Row.ItemArray(0)
+                strValores = strValores & "," & CType(objFilaProveedor, DataRowView).Row.ItemArray(0)
                 strValores = strValores & ",'" & ComillasSql(slueProveedorHisto.Text) & "'"
                 strValores = strValores & "," & objFunciones.PuntosXComas(txtPrecioCoste.EditValue, False)
                 strValores = strValores & "," & objFunciones.PuntosXComas(txtPorDto.EditValue, False)
