@@ -59,9 +59,9 @@ Partial Public Class frmConfiguracionGeneral
     Private Sub SimpleButton2_Click(sender As System.Object, e As System.EventArgs) Handles SimpleButton2.Click
 
         'Borrar todas las agrupaciones
-        Dim objEvento As MsgBoxResult
-        objEvento = objMsgBoxVoz.Show("¿Si continua se eliminarán todas las agrupaciones?", , True)
-        If objEvento = MsgBoxResult.No Then
+        Dim respuesta As MsgBoxResult
+        respuesta = objMsgBoxVoz.Show("¿Si continua se eliminarán todas las agrupaciones?", , True)
+        If respuesta = MsgBoxResult.No Then
             Exit Sub
         End If
 
@@ -132,11 +132,11 @@ Partial Public Class frmConfiguracionGeneral
 
     Private Sub cmdIniHR_Click(sender As Object, e As EventArgs) Handles cmdIniHR.Click
         'Iniciamos todas las HR de los eventos
-        Dim objEvento As MsgBoxResult
-        objEvento = objMsgBoxVoz.Show("Este proceso iniciará todas las hojas de ruta de los eventos. NO CIERRE LA VENTANA HASTA QUE TERMINE EL PROCESO. ¿Desea continuar?", , True)
+        Dim respuesta As MsgBoxResult
+        respuesta = objMsgBoxVoz.Show("Este proceso iniciará todas las hojas de ruta de los eventos. NO CIERRE LA VENTANA HASTA QUE TERMINE EL PROCESO. ¿Desea continuar?", , True)
         ' Only an explicit Yes continues here, while the other confirmations in this form stop
         ' only on No.
-        If objEvento <> MsgBoxResult.Yes Then
+        If respuesta <> MsgBoxResult.Yes Then
             Exit Sub
         End If
         Dim sSql As String
@@ -231,10 +231,10 @@ Partial Public Class frmConfiguracionGeneral
     End Sub
 
     Private Sub cmdRefGoogleCalendar_Click(sender As Object, e As EventArgs) Handles cmdRefGoogleCalendar.Click
-        Dim objEvento As MsgBoxResult
-        objEvento = objMsgBoxVoz.Show("¿Desea Regenerar los Eventos del 'Google Calendar' ?", , True)
+        Dim respuesta As MsgBoxResult
+        respuesta = objMsgBoxVoz.Show("¿Desea Regenerar los Eventos del 'Google Calendar' ?", , True)
         ' Any answer other than No goes on to the regeneration.
-        If objEvento = MsgBoxResult.No Then
+        If respuesta = MsgBoxResult.No Then
             Exit Sub
         End If
 
