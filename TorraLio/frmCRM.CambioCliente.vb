@@ -39,15 +39,15 @@ Partial Public Class frmCRM
             ' The address copied to the documents is always the client's default delivery address
             ' (numCdDomiEnvio), not one picked in slueDomiEnvio.
             Dim strDomiEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strDomici", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
-            Dim nCodPosDomEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strCodPos", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
+            Dim strCodPosDomEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strCodPos", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             Dim strPoblacDomEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strPoblaci", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             Dim strProvincDomEnvioEvento As String = objFunciones.Vinculo("DomEnvioClien", "strProvinc", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             Dim strNombreDomEnvio As String = objFunciones.Vinculo("DomEnvioClien", "strNombre", "numIdDomEnvio", dr("numCdDomiEnvio"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Texto, "", False, Nothing)
             ' Fields are joined with four spaces after the name and three between the rest, e.g.
             ' "N    D   CP   P   PR". The text box below builds the same string, so change both
             ' together.
-            Dim strDomicilioEventoParaBD As String = strNombreDomEnvio & "    " & strDomiEnvioEvento & "   " & nCodPosDomEnvioEvento & "   " & strPoblacDomEnvioEvento & "   " & strProvincDomEnvioEvento
-            txtInfoDomicilio.Text = strNombreDomEnvio & "    " & strDomiEnvioEvento & "   " & nCodPosDomEnvioEvento & "   " & strPoblacDomEnvioEvento & "   " & strProvincDomEnvioEvento
+            Dim strDomicilioEventoParaBD As String = strNombreDomEnvio & "    " & strDomiEnvioEvento & "   " & strCodPosDomEnvioEvento & "   " & strPoblacDomEnvioEvento & "   " & strProvincDomEnvioEvento
+            txtInfoDomicilio.Text = strNombreDomEnvio & "    " & strDomiEnvioEvento & "   " & strCodPosDomEnvioEvento & "   " & strPoblacDomEnvioEvento & "   " & strProvincDomEnvioEvento
             ' Shows the client's default delivery address in the editor after its list has been
             ' reloaded for the new client.
             slueDomiEnvio.EditValue = dr("numCdDomiEnvio")

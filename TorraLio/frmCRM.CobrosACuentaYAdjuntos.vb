@@ -146,13 +146,13 @@ Partial Public Class frmCRM
         End If
         If e.Column.FieldName = "strConcepto" Then Exit Sub
         Dim cQuery As String
-        Dim xValor As Object
+        Dim vValorAnterior As Object
         cQuery = "SELECT " & e.Column.FieldName & " FROM CRM_PagosEvento WHERE numID=" & View.GetRowCellValue(e.RowHandle, "numID")
         Dim dtCambio As DataTable = objFunciones.LlenarDataTable(cQuery)
         If dtCambio.Rows.Count = 1 Then
             Dim drCambio As DataRow
             drCambio = dtCambio.Rows(0)
-            xValor = drCambio(e.Column.FieldName)
+            vValorAnterior = drCambio(e.Column.FieldName)
         End If
 
         Dim bCambio As Boolean

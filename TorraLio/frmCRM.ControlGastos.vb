@@ -311,12 +311,12 @@ Partial Public Class frmCRM
             Exit Sub
         End If
 
-        Dim objSueldo As Object
+        Dim vValorAnterior As Object
         Dim sSQLa As String = "SELECT " & e.Column.FieldName & " FROM CRM_GastosEvento WHERE numID=" & GridView.GetRowCellValue(e.RowHandle, "numID")
         Dim ObjDTs As DataTable = objFunciones.LlenarDataTable(sSQLa, False, Nothing)
         If ObjDTs.Rows.Count = 1 Then
             Dim row As DataRow = ObjDTs.Rows(0)
-            objSueldo = row.Item(e.Column.FieldName)
+            vValorAnterior = row.Item(e.Column.FieldName)
 
         End If
 

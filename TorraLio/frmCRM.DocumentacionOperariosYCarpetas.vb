@@ -244,13 +244,13 @@ Partial Public Class frmCRM
 
     Private Sub CargarCarpetas()
         Dim sql As String
-        Dim sCampos As Funciones.DiseñoGrid
+        Dim oDiseñoGrid As Funciones.DiseñoGrid
         sql = String.Format("SELECT numID, " &
                                   "numIdEvento, " &
                                   "strRutaCarpeta " &
                                   "FROM CRM_CarpetasVinculadas " &
                                   "WHERE numIdEvento = {0} ", nIdEvento)
-        sCampos.sDatosGridView = {
+        oDiseñoGrid.sDatosGridView = {
                                  {"ID", "numID", "40", "Entero"},
                                  {"ID Evento", "numIdEvento", "80", "Entero"},
                                  {"Ruta de la Carpeta", "strRutaCarpeta", "1000", "Texto"}
@@ -258,7 +258,7 @@ Partial Public Class frmCRM
         Using objFunciones.LlenarDataTable(sql, False, Nothing)
             grdCarpetas.DataSource =
                                 objDesignerGridBand.CrearColumnasGrid(grdCarpetas, grdCarpetasView, "Carpetas",
-                                                                      sCampos.sDatosGridView, "CARPETAS VINCULADAS",
+                                                                      oDiseñoGrid.sDatosGridView, "CARPETAS VINCULADAS",
                                                                       "CRM_CarpetasVinculadas", sql, False, bRejillasCarpetasHR, False, False, False, Nothing)
         End Using
 

@@ -252,18 +252,18 @@ Partial Public Class frmCRM
 
     Private Sub chkIncluirDetalles_CheckedChanged(sender As Object, e As EventArgs) Handles chkIncluirDetalles.CheckedChanged
 
-        Dim nTest As Integer
+        Dim nPagina As Integer
 
-        nTest = TabPaneDocumentos.SelectedPageIndex
+        nPagina = TabPaneDocumentos.SelectedPageIndex
         CargarDocumentosEvento()
 
         ' With no page selected, page 0 is forced, even if it is hidden.
-        If nTest = -1 Then
-            nTest = 0
+        If nPagina = -1 Then
+            nPagina = 0
         End If
 
-        If nTest >= 0 AndAlso nTest < TabPaneDocumentos.Pages.Count Then
-            TabPaneDocumentos.SelectedPage = TabPaneDocumentos.Pages(nTest)
+        If nPagina >= 0 AndAlso nPagina < TabPaneDocumentos.Pages.Count Then
+            TabPaneDocumentos.SelectedPage = TabPaneDocumentos.Pages(nPagina)
         End If
     End Sub
 

@@ -170,17 +170,17 @@ Partial Public Class frmCRM
             If objFunciones.QuitarNulo(cboOpcionesDocCompras.Text) <> objFunciones.QuitarNulo(DR0("strDocumentoProveedor")) Then sCadena &= "    Cambio de Documento Proveedor: " + CStr(objFunciones.QuitarNulo(DR0("strDocumentoProveedor"))) + " a " & cboOpcionesDocCompras.Text & vbNewLine
             If objFunciones.CaracterNoValido(txtCodServicio.Text) <> objFunciones.QuitarNulo(DR0("strCodServicio")) Then sCadena &= "    Cambio de Código de Servicio: " + CStr(objFunciones.QuitarNulo(DR0("strCodServicio"))) + " a " & CStr(objFunciones.CaracterNoValido(txtCodServicio.Text)) & vbNewLine
             If objFunciones.QuitarNuloN(slueWP.EditValue) <> objFunciones.QuitarNuloN(DR0("numIdWPlanner")) Then sCadena &= "    Cambio de WP: " + CStr(objFunciones.QuitarNuloN(DR0("numIdWPlanner"))) + " a " & CStr(objFunciones.QuitarNuloN(slueWP.EditValue)) & vbNewLine
-            Dim valor1 As Boolean = Convert.ToBoolean(DR0("bolDia"))
-            Dim valor2 As Boolean = chkDia.Checked
-            If valor1 <> valor2 Then sCadena &= $"    Cambio de Día: {If(valor1, "Sí", "No")} a {If(valor2, "Sí", "No")}{vbNewLine}"
-            Dim valor3 As Boolean = Convert.ToBoolean(DR0("bolNoche"))
-            Dim valor4 As Boolean = chkNoche.Checked
-            If valor3 <> valor4 Then sCadena &= $"    Cambio de Noche: {If(valor3, "Sí", "No")} a {If(valor4, "Sí", "No")}{vbNewLine}"
+            Dim bDiaAnterior As Boolean = Convert.ToBoolean(DR0("bolDia"))
+            Dim bDiaNuevo As Boolean = chkDia.Checked
+            If bDiaAnterior <> bDiaNuevo Then sCadena &= $"    Cambio de Día: {If(bDiaAnterior, "Sí", "No")} a {If(bDiaNuevo, "Sí", "No")}{vbNewLine}"
+            Dim bNocheAnterior As Boolean = Convert.ToBoolean(DR0("bolNoche"))
+            Dim bNocheNueva As Boolean = chkNoche.Checked
+            If bNocheAnterior <> bNocheNueva Then sCadena &= $"    Cambio de Noche: {If(bNocheAnterior, "Sí", "No")} a {If(bNocheNueva, "Sí", "No")}{vbNewLine}"
             If objFunciones.CaracterNoValido(txtDisckJokey.Text) <> objFunciones.QuitarNulo(DR0("strDJ")) Then sCadena &= "    Cambio de DJ Principal: " & DR0("strDJ") & " a " & CStr(objFunciones.CaracterNoValido(txtDisckJokey.Text)) & vbNewLine
             If objFunciones.CaracterNoValido(txtDJProvi.Text) <> objFunciones.QuitarNulo(DR0("strFotografo")) Then sCadena &= "    Cambio de DJ Provisional: " & DR0("strFotografo") & " a " & CStr(objFunciones.CaracterNoValido(txtDJProvi.Text)) & vbNewLine
-            Dim valorCer As Boolean = Convert.ToBoolean(DR0("bolCeremonia"))
-            Dim valorFot As Boolean = chkCeremonia.Checked
-            If valorCer <> valorFot Then sCadena &= $"    Cambio de Ceremonia: {If(valorCer, "Sí", "No")} a {If(valorFot, "Sí", "No")}{vbNewLine}"
+            Dim bCeremoniaAnterior As Boolean = Convert.ToBoolean(DR0("bolCeremonia"))
+            Dim bCeremoniaNueva As Boolean = chkCeremonia.Checked
+            If bCeremoniaAnterior <> bCeremoniaNueva Then sCadena &= $"    Cambio de Ceremonia: {If(bCeremoniaAnterior, "Sí", "No")} a {If(bCeremoniaNueva, "Sí", "No")}{vbNewLine}"
 
             If objFunciones.QuitarNuloN(txtPax.EditValue) <> objFunciones.QuitarNuloN(DR0("numPax")) Then sCadena &= "    Cambio de Pax: " & DR0("numPax") & " a " & CStr(objFunciones.QuitarNuloN(txtPax.EditValue)) & vbNewLine
             If Not IsDBNull(DR0("fUltContacto")) AndAlso Not IsDBNull(dtFechaUltAviso.EditValue) AndAlso dtFechaUltAviso.EditValue <> DR0("fUltContacto") Then

@@ -32,14 +32,14 @@ Partial Public Class frmCRM
         Dim HoraFinHora As Date
         Dim numID As Long
 
-        Dim dr As Integer
-        For dr = 0 To grdDiasEventoView.RowCount - 1
-            If grdDiasEventoView.GetRowCellValue(dr, "bolSelected") = True Then
+        Dim nFila As Integer
+        For nFila = 0 To grdDiasEventoView.RowCount - 1
+            If grdDiasEventoView.GetRowCellValue(nFila, "bolSelected") = True Then
 
 
                 sCampos = "numID, numIdEvento, numIdProyecto, strTitulo, fDiaEvento, HoraIni, HoraFin, Duracion"
                 numID = objFunciones.Contador("CRM_Eventos_Horarios", "A")
-                sDatos = numID & ", " & nIdEvento & ", " & txtIdProyecto & ", '" & objFunciones.CaracterNoValido(txtTituloHorario.Text) & "', '" & Format(grdDiasEventoView.GetRowCellValue(dr, "fecDiaEvento"), "dd/MM/yyyy") & "', " & "'" & Format(deHoraIniHorario.EditValue, "HH:mm") & "', "
+                sDatos = numID & ", " & nIdEvento & ", " & txtIdProyecto & ", '" & objFunciones.CaracterNoValido(txtTituloHorario.Text) & "', '" & Format(grdDiasEventoView.GetRowCellValue(nFila, "fecDiaEvento"), "dd/MM/yyyy") & "', " & "'" & Format(deHoraIniHorario.EditValue, "HH:mm") & "', "
 
                 HoraIniHora = CDate(deHoraIniHorario.EditValue)
                 If deHoraFinHorario.EditValue Is Nothing Then
@@ -98,14 +98,14 @@ Partial Public Class frmCRM
         grdHorariosView.Columns("HoraFin").OptionsColumn.AllowEdit = True
 
         If Not bRejillasHorariosHR Then
-            Dim Val As Boolean = grdHorariosView.OptionsCustomization.AllowFilter
+            Dim bFiltroActivo As Boolean = grdHorariosView.OptionsCustomization.AllowFilter
 
-            grdHorariosView.OptionsCustomization.AllowFilter = Not Val
+            grdHorariosView.OptionsCustomization.AllowFilter = Not bFiltroActivo
             For Each itemcolumn As GridColumn In grdHorariosView.Columns
-                itemcolumn.OptionsFilter.AllowFilter = Not Val
-                itemcolumn.OptionsFilter.AllowAutoFilter = Not Val
+                itemcolumn.OptionsFilter.AllowFilter = Not bFiltroActivo
+                itemcolumn.OptionsFilter.AllowAutoFilter = Not bFiltroActivo
             Next
-            grdHorariosView.OptionsCustomization.AllowSort = Not Val
+            grdHorariosView.OptionsCustomization.AllowSort = Not bFiltroActivo
             grdHorariosView.RefreshData()
         End If
         bRejillasHorariosHR = True

@@ -182,14 +182,14 @@ Partial Public Class frmCRM
     ''' event's dates, name and type.
     ''' </summary>
     Private Sub DetallesPreView_MouseDown(sender As Object, e As MouseEventArgs) Handles DetallesPreView.MouseDown
-        Dim dr As BandedGridView = TryCast(sender, BandedGridView)
+        Dim objVista As BandedGridView = TryCast(sender, BandedGridView)
 
         Select Case e.Button
             Case Windows.Forms.MouseButtons.Right
                 Dim rslt As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Crear un Presupuesto/Contrato de Compras de este Artículo?", False, True)
                 If rslt = MsgBoxResult.Yes Then
                     Using frmProveVincuArtiAdd As New frmProveVincuArti
-                        frmProveVincuArtiAdd.sRef = dr.GetFocusedRowCellValue("strReferencia")
+                        frmProveVincuArtiAdd.sRef = objVista.GetFocusedRowCellValue("strReferencia")
                         frmProveVincuArtiAdd.nIdEvento = nIdEvento
                         frmProveVincuArtiAdd.fInicio = dtFechaInicio.EditValue
                         frmProveVincuArtiAdd.fFin = dtFechaFin.EditValue
@@ -346,13 +346,13 @@ Partial Public Class frmCRM
     End Sub
 
     Private Sub GridViewPedV_KeyDown(sender As Object, e As KeyEventArgs) Handles GridViewPedV.KeyDown
-        Dim dr As BandedGridView = TryCast(sender, BandedGridView)
+        Dim objVista As BandedGridView = TryCast(sender, BandedGridView)
         Dim sSql As String
         Select Case e.KeyCode
             Case Keys.Delete
                 ' Delete unlinks the order from the event and deletes nothing. An empty grid does
                 ' nothing.
-                If dr.RowCount = 0 Then Exit Sub
+                If objVista.RowCount = 0 Then Exit Sub
                 Dim rslt As MsgBoxResult = objMsgBoxVoz.Show("¿Desea desvincular el pedido? NOTA: Se desvincularán los albaranes y facturas vinculados a este pedido.", False, True)
                 If rslt = MsgBoxResult.Yes Then
 
@@ -361,12 +361,12 @@ Partial Public Class frmCRM
                     ' The filter uses both the event id and the order number, so only this order's
                     ' link to this event is cleared. Quotes in the number are doubled to keep the
                     ' SQL literal valid.
-                    sSql = "UPDATE PedClientes SET numIdEvento=0 WHERE numIdEvento=" & dr.GetFocusedRowCellValue("numIdEvento") & " AND strNumPedido='" & Replace(Convert.ToString(dr.GetFocusedRowCellValue("strNumPedido")), "'", "''") & "'"
+                    sSql = "UPDATE PedClientes SET numIdEvento=0 WHERE numIdEvento=" & objVista.GetFocusedRowCellValue("numIdEvento") & " AND strNumPedido='" & Replace(Convert.ToString(objVista.GetFocusedRowCellValue("strNumPedido")), "'", "''") & "'"
                     objFunciones.ExecuteSql(sSql)
                     ' The row is removed only from the grid. The order record stays in PedClientes
                     ' with numIdEvento set to 0.
-                    dr.DeleteSelectedRows()
-                    dr.UpdateCurrentRow()
+                    objVista.DeleteSelectedRows()
+                    objVista.UpdateCurrentRow()
 
                     ' The pending list for the customer is reloaded so the unlinked order can be
                     ' linked again from there.

@@ -40,21 +40,21 @@ Partial Public Class frmCRM
         Dim sSql As String = String.Format("SELECT fFechaEvento, fFechaEventoFin FROM CRM_Eventos WHERE numID = {0}", nIdEvento)
         Dim Dia As Date
         Dim fFechaInicio, fFechaFin As Date
-        Dim TiInicio, TiFin, Resta, Fecha01 As Long
+        Dim TiInicio, TiFin, nTicksPorDia, nTicksDia As Long
 
-        Using Dr As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
-            If Dr.Rows.Count > 0 Then
-                Dim DrRowEvento As DataRow = Dr.Rows(0)
+        Using dtFechasEvento As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
+            If dtFechasEvento.Rows.Count > 0 Then
+                Dim DrRowEvento As DataRow = dtFechasEvento.Rows(0)
 
                 fFechaInicio = CDate(DrRowEvento("fFechaEvento"))
                 fFechaFin = CDate(DrRowEvento("fFechaEventoFin"))
 
                 TiInicio = fFechaInicio.Ticks
                 TiFin = fFechaInicio.AddDays(1).Ticks
-                Resta = TiFin - TiInicio
+                nTicksPorDia = TiFin - TiInicio
 
-                For Fecha01 = fFechaInicio.Ticks To fFechaFin.Ticks Step Resta
-                    Dia = New Date(Fecha01)
+                For nTicksDia = fFechaInicio.Ticks To fFechaFin.Ticks Step nTicksPorDia
+                    Dia = New Date(nTicksDia)
                     sSql = String.Format("SELECT strNumHojaRuta FROM CRM_HojasRuta WHERE nIdEvento = {0} AND fecDiaEvento = '{1}'",
                                       nIdEvento, Dia)
 
@@ -297,9 +297,9 @@ Partial Public Class frmCRM
 
         sSql = "SELECT max(numIdProyecto) AS nProyectos FROM CRM_Eventos_Info WHERE numIdEvento =" & nIdEvento
 
-        Dim Dr As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
-        If Dr.Rows.Count > 0 Then
-            Dim DrRowEvento As DataRow = Dr.Rows(0)
+        Dim dtMaxProyecto As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
+        If dtMaxProyecto.Rows.Count > 0 Then
+            Dim DrRowEvento As DataRow = dtMaxProyecto.Rows(0)
 
             txtIdProyecto = objFunciones.QuitarNuloN(DrRowEvento("nProyectos")) + 1
             txtProyectoSeleccionado = "Proyecto Nº " & txtIdProyecto
@@ -374,15 +374,15 @@ Partial Public Class frmCRM
     Private Function ControlSelecciondia() As Boolean
         Dim i As Integer
 
-        Dim nEstado As Boolean
+        Dim bDiaSeleccionado As Boolean
 
         For i = 0 To grdDiasEventoView.RowCount
             If grdDiasEventoView.GetRowCellValue(i, "bolSelected") = True Then
-                nEstado = True
+                bDiaSeleccionado = True
             End If
         Next
 
-        If Not nEstado Then
+        If Not bDiaSeleccionado Then
             objMsgBoxVoz.Show("Seleccione un Día", False, False, False, "", "")
             Return False
         Else
