@@ -535,29 +535,29 @@ Public Class frmCRM_II
     ''' is refreshed. A focused row without numID does nothing.
     ''' </summary>
     Private Sub Adjuntar(bAbrir As Boolean)
-        Dim strIDDoc As Long
+        Dim nIdEventoCRM As Long
         Dim strSql2 As String
 
-        strIDDoc = objFunciones.QuitarNuloN(grdGruposView.GetFocusedRowCellValue("numID"))
+        nIdEventoCRM = objFunciones.QuitarNuloN(grdGruposView.GetFocusedRowCellValue("numID"))
 
-        If strIDDoc = 0 Then Exit Sub
+        If nIdEventoCRM = 0 Then Exit Sub
 
         If bAbrir Then
-            objSuite.AdjuntarFicheros("Eventos_CRM", strIDDoc, False, False)
+            objSuite.AdjuntarFicheros("Eventos_CRM", nIdEventoCRM, False, False)
         End If
 
-        If objFunciones.QuitarNuloN(strIDDoc) = 0 Then Exit Sub
+        If objFunciones.QuitarNuloN(nIdEventoCRM) = 0 Then Exit Sub
 
-        strSql2 = "SELECT strNumDoc FROM Docu_Fotos WHERE strTipoDoc='Eventos_CRM' AND strNumDoc='" & strIDDoc & "'"
+        strSql2 = "SELECT strNumDoc FROM Docu_Fotos WHERE strTipoDoc='Eventos_CRM' AND strNumDoc='" & nIdEventoCRM & "'"
 
         Using tDt As DataTable = objFunciones.LlenarDataTable(strSql2)
 
             grdGruposView.Columns("bolAdjuntos").OptionsColumn.AllowEdit = True
 
             If tDt.Rows.Count = 0 Then
-                strSql2 = "UPDATE CRM_Eventos SET bolAdjuntos=0 WHERE CRM_Eventos.numID=" & strIDDoc
+                strSql2 = "UPDATE CRM_Eventos SET bolAdjuntos=0 WHERE CRM_Eventos.numID=" & nIdEventoCRM
             Else
-                strSql2 = "UPDATE CRM_Eventos SET bolAdjuntos=1 WHERE CRM_Eventos.numID=" & strIDDoc
+                strSql2 = "UPDATE CRM_Eventos SET bolAdjuntos=1 WHERE CRM_Eventos.numID=" & nIdEventoCRM
             End If
 
             objFunciones.ExecuteSql(strSql2)
