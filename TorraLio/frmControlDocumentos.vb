@@ -65,7 +65,7 @@ Public Class frmControlDocumentos
         Dim strQuery As String
         Dim strQueryTodos As String
         Dim dsDocumento As New DataSet
-        Dim dtCampo As String
+        Dim sCampoTotal As String
 
         'Validar Fechas
         If Not IsDate(dtpFechaDe.EditValue) Then
@@ -102,19 +102,19 @@ Public Class frmControlDocumentos
         ' the column order of the data loaded by CargarAlmacen.
         strQuery = " AND " & sTablaCon & ".numCdAlmacen = " & CType(objFila, DataRowView).Row.ItemArray(0)
 
-        ' dtCampo is set only for these six tables. Every caller of ControlPendientes sets one of
+        ' sCampoTotal is set only for these six tables. Every caller of ControlPendientes sets one of
         ' them in sTabla before calling.
         Select Case sTabla
             Case "PreClientes", "PreProveedores"
-                dtCampo = "numTotalPresupuesto"
+                sCampoTotal = "numTotalPresupuesto"
             Case "PedClientes", "PedProveedores"
-                dtCampo = "numTotalPedido"
+                sCampoTotal = "numTotalPedido"
             Case "AlbClientes", "AlbProveedores"
-                dtCampo = "numTotalAlbaran"
+                sCampoTotal = "numTotalAlbaran"
         End Select
 
         'Montamos la Consulta
-        strQueryTodos = "SELECT DISTINCT " & sTabla & "." & dtCampo & ", " & sTabla & ".fecFecha, " & sTabla & ".fecFechaSolicitud, " & sTabla & ".fecFechaEntrega, " & sTabla & "." & sNomCampo & ", " & sTabla & "." & sCampoCdCliPro & ", " & sTabla & "." & sCampoNombreCliPro & ", " & sTabla & ".numTotalImporte, " & sTabla & ".strObserva, " & sTabla & ".memNotas FROM " & sTabla & " INNER JOIN " & sTablaCon & " On " & sTabla & "." & sNomCampo & " = " & sTablaCon & "." & sNomCampo & " WHERE " & sTablaCon & ".numCantidad<>" & sTablaCon & ".numServidas " & strSql & strQuery
+        strQueryTodos = "SELECT DISTINCT " & sTabla & "." & sCampoTotal & ", " & sTabla & ".fecFecha, " & sTabla & ".fecFechaSolicitud, " & sTabla & ".fecFechaEntrega, " & sTabla & "." & sNomCampo & ", " & sTabla & "." & sCampoCdCliPro & ", " & sTabla & "." & sCampoNombreCliPro & ", " & sTabla & ".numTotalImporte, " & sTabla & ".strObserva, " & sTabla & ".memNotas FROM " & sTabla & " INNER JOIN " & sTablaCon & " On " & sTabla & "." & sNomCampo & " = " & sTablaCon & "." & sNomCampo & " WHERE " & sTablaCon & ".numCantidad<>" & sTablaCon & ".numServidas " & strSql & strQuery
         strQueryTodos = strQueryTodos & " ORDER BY " & sTabla & ".fecFechaSolicitud "
 
         'Montamos Rejilla
@@ -122,7 +122,7 @@ Public Class frmControlDocumentos
         Dim objGridex As DiseñoGrid = New DiseñoGrid
         ' Each entry gives caption, field, width and display type for one column passed to
         ' CrearColumnasGrid.
-        objGridex.sDatosGridView = {{"Nº " & strNumero, sNomCampo, "130", "Texto"}, {"Fecha", "fecFecha", "95", "Fecha"}, {"Inicio", "fecFechaSolicitud", "95", "Fecha"}, {"Fin", "fecFechaEntrega", "95", "Fecha"}, {"Base Imponible", "numTotalImporte", "130", "Importe"}, {"Importe Total", dtCampo, "130", "Importe"}, {"Evento", "strObserva", "400", "Memo"}, {"Nombre", sCampoNombreCliPro, "300", "Memo"}, {"Anotaciones", "memNotas", "380", "Memo"}}
+        objGridex.sDatosGridView = {{"Nº " & strNumero, sNomCampo, "130", "Texto"}, {"Fecha", "fecFecha", "95", "Fecha"}, {"Inicio", "fecFechaSolicitud", "95", "Fecha"}, {"Fin", "fecFechaEntrega", "95", "Fecha"}, {"Base Imponible", "numTotalImporte", "130", "Importe"}, {"Importe Total", sCampoTotal, "130", "Importe"}, {"Evento", "strObserva", "400", "Memo"}, {"Nombre", sCampoNombreCliPro, "300", "Memo"}, {"Anotaciones", "memNotas", "380", "Memo"}}
         Dim dtPre As DataTable = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, grdAuxiliarView, "Listado " & sTipoDoc & " Pendientes", objGridex.sDatosGridView, lblInfoDoc.Text, sTabla, strQueryTodos, False, False, False, False, False, Nothing)
         dsDocumento.Tables.Add(dtPre)
 
@@ -132,7 +132,7 @@ Public Class frmControlDocumentos
         ' the first column of the lookup row. Both must hold the same warehouse code. Lines whose
         ' reference has no row in that stock table are dropped by the inner join. nPend is the
         ' quantity still to serve, e.g. 10 ordered and 4 served gives 6.
-        strQueryTodos = "SELECT DISTINCT " & sTabla & "." & dtCampo & ", " & sTabla & ".fecFecha, " & sTabla & ".fecFechaSolicitud, " & sTabla & ".fecFechaEntrega, " & sTabla & "." & sNomCampo & ", " & sTabla & "." & sCampoCdCliPro & ", " & sTabla & "." & sCampoNombreCliPro & ", " & sTabla & ".numTotalImporte, " & sTabla & ".strObserva, " & sTabla & ".memNotas, " & sTablaCon & "." & sNomCampo & ", " & sTablaCon & ".nNumLineaDocumento, " & sTablaCon & ".strReferencia, " & sTablaCon & ".strDescripcion, " & sTablaCon & ".numCantidad, " & sTablaCon & ".numCdAlmacen, " & sTablaCon & ".numServidas, " & sTablaCon & "." & nIdlinea & ", " & sTablaCon & ".numCantidad - " & sTablaCon & ".numServidas AS nPend, " & sTablaCon & ".strLote, Almacen" & slueAlmacen.EditValue & ".numStock FROM " & sTabla & " INNER JOIN " & sTablaCon & " ON " & sTabla & "." & sNomCampo & " = " & sTablaCon & "." & sNomCampo & " INNER JOIN Almacen" & slueAlmacen.EditValue & " ON " & sTablaCon & ".strReferencia = Almacen" & slueAlmacen.EditValue & ".IdArticulo And " & sTablaCon & ".numCdAlmacen = Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & ".numIdAlmacen WHERE " & sTablaCon & ".numCantidad <> " & sTablaCon & ".numServidas " & strQuery & strSql & " ORDER BY " & sTablaCon & ".strReferencia"
+        strQueryTodos = "SELECT DISTINCT " & sTabla & "." & sCampoTotal & ", " & sTabla & ".fecFecha, " & sTabla & ".fecFechaSolicitud, " & sTabla & ".fecFechaEntrega, " & sTabla & "." & sNomCampo & ", " & sTabla & "." & sCampoCdCliPro & ", " & sTabla & "." & sCampoNombreCliPro & ", " & sTabla & ".numTotalImporte, " & sTabla & ".strObserva, " & sTabla & ".memNotas, " & sTablaCon & "." & sNomCampo & ", " & sTablaCon & ".nNumLineaDocumento, " & sTablaCon & ".strReferencia, " & sTablaCon & ".strDescripcion, " & sTablaCon & ".numCantidad, " & sTablaCon & ".numCdAlmacen, " & sTablaCon & ".numServidas, " & sTablaCon & "." & nIdlinea & ", " & sTablaCon & ".numCantidad - " & sTablaCon & ".numServidas AS nPend, " & sTablaCon & ".strLote, Almacen" & slueAlmacen.EditValue & ".numStock FROM " & sTabla & " INNER JOIN " & sTablaCon & " ON " & sTabla & "." & sNomCampo & " = " & sTablaCon & "." & sNomCampo & " INNER JOIN Almacen" & slueAlmacen.EditValue & " ON " & sTablaCon & ".strReferencia = Almacen" & slueAlmacen.EditValue & ".IdArticulo And " & sTablaCon & ".numCdAlmacen = Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & ".numIdAlmacen WHERE " & sTablaCon & ".numCantidad <> " & sTablaCon & ".numServidas " & strQuery & strSql & " ORDER BY " & sTablaCon & ".strReferencia"
         objGridex.sDatosGridView = {{" ", "imgEvolRefe", "25", "Object"}, {" ", "imgToolTip", "25", "Object"}, {"Referencia", "strReferencia", "100", "Texto"}, {"Descripción", "strDescripcion", "300", "Memo"}, {"Cantidad", "numCantidad", "90", "Cantidad"}, {"Servidas", "numServidas", "95", "Precio"}, {"Pendientes", "nPend", "95", "Precio"}, {"Stock Real", "numStock", "95", "Cantidad"}, {"nNumLineaDocumento", "nNumLineaDocumento", "95", "Entero"}, {"Almacén", "numCdAlmacen", "150", "Entero"}, {"Lote", "strLote", "95", "Texto"}, {"ID Línea", nIdlinea, "85", "Entero"}}
         Dim dtRefs As DataTable = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, grdDetallesView, "Listado Articulos Pendientes", objGridex.sDatosGridView, "Detalles", sTablaCon, strQueryTodos, False, False, False, False, False, Nothing)
         dsDocumento.Tables.Add(dtRefs)
