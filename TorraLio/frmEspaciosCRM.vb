@@ -83,10 +83,10 @@ Public Class frmEspaciosCRM
 
         nbModoBarra.AppearanceDisabled.ForeColor = Color.White
 
-        Dim objForm As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
-        For Each objForm In grdGrupos.ViewCollection
-            clsColorearRejilla = New clsEventosBANDEDGRID(objForm, True)
-        Next objForm
+        Dim objVista As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+        For Each objVista In grdGrupos.ViewCollection
+            clsColorearRejilla = New clsEventosBANDEDGRID(objVista, True)
+        Next objVista
 
         ' The print button is removed, and F9 still reaches Imprimir through KeyDown.
         CtlBarraMto.aceImprimir.Dispose()
