@@ -165,7 +165,7 @@ Public Class frmCalOper
 
         Dim dtTmp = objFunciones.LlenarDataTable(Sql, False, Nothing)
 
-        Dim dsFila As DataRow
+        Dim drFila As DataRow
 
         Dim nMostrados As Integer
 
@@ -219,23 +219,23 @@ Public Class frmCalOper
 
             ' Invariant: sNum, dFecha, sCliente, sLugar and lIdEvento describe the route sheet
             ' being accumulated, and sOpe1 to sOpe30 hold its workers so far.
-            For Each dsFila In dtTmp.Rows
+            For Each drFila In dtTmp.Rows
 
                 ' sNum starts as Nothing, which VB's = treats as equal to "", so the first row
                 ' seeds the header fields. Client and venue come from the LEFT JOINed CRM_Eventos
                 ' and may be DBNull, which QuitarNulo turns into "".
                 If sNum = "" Then
-                    sNum = dsFila("strNumHojaRuta")
-                    dFecha = dsFila("fecFechaDia")
-                    sCliente = objFunciones.QuitarNulo(dsFila("strNombreCliente"))
-                    sLugar = objFunciones.QuitarNulo(dsFila("sLugar"))
-                    lIdEvento = dsFila("numIdEvento")
+                    sNum = drFila("strNumHojaRuta")
+                    dFecha = drFila("fecFechaDia")
+                    sCliente = objFunciones.QuitarNulo(drFila("strNombreCliente"))
+                    sLugar = objFunciones.QuitarNulo(drFila("sLugar"))
+                    lIdEvento = drFila("numIdEvento")
                 End If
 
                 ' A change of route sheet number or of date flushes the finished sheet as one grid
                 ' row before the current row is counted; the date, client, venue and event ID shown
                 ' are those of the sheet's first row.
-                If sNum <> dsFila("strNumHojaRuta") Or dFecha.Date <> CDate(dsFila("fecFechaDia")).Date Then
+                If sNum <> drFila("strNumHojaRuta") Or dFecha.Date <> CDate(drFila("fecFechaDia")).Date Then
 
                     ' Weekday name in the current culture with its first letter capitalised.
                     sTituloDia = System.Globalization.CultureInfo.CurrentCulture.TextInfo.ToTitleCase(Format(dFecha, "dddd"))
@@ -289,11 +289,11 @@ Public Class frmCalOper
                 End If
 
                 If sNum = "" Then
-                    sNum = dsFila("strNumHojaRuta")
-                    dFecha = dsFila("fecFechaDia")
-                    sCliente = objFunciones.QuitarNulo(dsFila("strNombreCliente"))
-                    sLugar = objFunciones.QuitarNulo(dsFila("sLugar"))
-                    lIdEvento = dsFila("numIdEvento")
+                    sNum = drFila("strNumHojaRuta")
+                    dFecha = drFila("fecFechaDia")
+                    sCliente = objFunciones.QuitarNulo(drFila("strNombreCliente"))
+                    sLugar = objFunciones.QuitarNulo(drFila("sLugar"))
+                    lIdEvento = drFila("numIdEvento")
                 End If
 
 
@@ -309,25 +309,25 @@ Public Class frmCalOper
                         ' not see prices. CType to Integer rounds half to even, so 86.5 shows 86
                         ' and 87.5 shows 88.
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe1 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe1 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe1 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe1 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
                         ' Operarios is LEFT JOINed, so these two flags can be DBNull and go
                         ' through QuitarNuloN. "(Autónomo)" is appended after "(Freelance)", so a
                         ' worker with both ends in "(Autónomo)" and is coloured cyan.
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe1 = sOpe1 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe1 = sOpe1 & " (Autónomo)"
                         End If
 
                         ' Prefixed last so "*" is always the first character, which RowCellStyle
                         ' tests for the notified colour.
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe1 = "* " & sOpe1
                         End If
 
@@ -336,552 +336,552 @@ Public Class frmCalOper
                     ' GridView1_RowCellStyle.
                     Case 2
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe2 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe2 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe2 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe2 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe2 = sOpe2 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe2 = sOpe2 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe2 = "* " & sOpe2
                         End If
 
                     Case 3
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe3 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe3 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe3 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe3 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe3 = sOpe3 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe3 = sOpe3 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe3 = "* " & sOpe3
                         End If
 
                     Case 4
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe4 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe4 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe4 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe4 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe4 = sOpe4 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe4 = sOpe4 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe4 = "* " & sOpe4
                         End If
 
                     Case 5
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe5 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe5 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe5 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe5 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe5 = sOpe5 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe5 = sOpe5 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe5 = "* " & sOpe5
                         End If
 
                     Case 6
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe6 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe6 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe6 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe6 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe6 = sOpe6 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe6 = sOpe6 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe6 = "* " & sOpe6
                         End If
 
                     Case 7
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe7 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe7 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe7 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe7 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe7 = sOpe7 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe7 = sOpe7 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe7 = "* " & sOpe7
                         End If
 
                     Case 8
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe8 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe8 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe8 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe8 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe8 = sOpe8 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe8 = sOpe8 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe8 = "* " & sOpe8
                         End If
 
                     Case 9
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe9 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe9 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe9 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe9 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe9 = sOpe9 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe9 = sOpe9 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe9 = "* " & sOpe9
                         End If
 
                     Case 10
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe10 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe10 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe10 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe10 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe10 = sOpe10 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe10 = sOpe10 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe10 = "* " & sOpe10
                         End If
 
                     Case 11
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe11 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe11 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe11 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe11 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe11 = sOpe11 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe11 = sOpe11 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe11 = "* " & sOpe11
                         End If
 
                     Case 12
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe12 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe12 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe12 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe12 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe12 = sOpe12 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe12 = sOpe12 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe12 = "* " & sOpe12
                         End If
 
                     Case 13
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe13 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe13 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe13 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe13 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe13 = sOpe13 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe13 = sOpe13 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe13 = "* " & sOpe13
                         End If
 
                     Case 14
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe14 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe14 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe14 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe14 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe14 = sOpe14 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe14 = sOpe14 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe14 = "* " & sOpe14
                         End If
 
                     Case 15
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe15 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe15 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe15 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe15 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe15 = sOpe15 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe15 = sOpe15 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe15 = "* " & sOpe15
                         End If
 
                     Case 16
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe16 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe16 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe16 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe16 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe16 = sOpe16 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe16 = sOpe16 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe16 = "* " & sOpe16
                         End If
 
                     Case 17
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe17 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe17 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe17 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe17 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe17 = sOpe17 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe17 = sOpe17 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe17 = "* " & sOpe17
                         End If
 
                     Case 18
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe18 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe18 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe18 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe18 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe18 = sOpe18 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe18 = sOpe18 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe18 = "* " & sOpe18
                         End If
 
                     Case 19
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe19 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe19 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe19 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe19 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe19 = sOpe19 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe19 = sOpe19 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe19 = "* " & sOpe19
                         End If
 
                     Case 20
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe20 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe20 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe20 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe20 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe20 = sOpe20 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe20 = sOpe20 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe20 = "* " & sOpe20
                         End If
 
                     Case 21
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe21 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe21 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe21 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe21 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe21 = sOpe21 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe21 = sOpe21 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe21 = "* " & sOpe21
                         End If
 
                     Case 22
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe22 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe22 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe22 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe22 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe22 = sOpe22 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe22 = sOpe22 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe22 = "* " & sOpe22
                         End If
 
                     Case 23
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe23 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe23 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe23 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe23 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe23 = sOpe23 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe23 = sOpe23 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe23 = "* " & sOpe23
                         End If
 
                     Case 24
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe24 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe24 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe24 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe24 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe24 = sOpe24 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe24 = sOpe24 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe24 = "* " & sOpe24
                         End If
 
                     Case 25
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe25 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe25 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe25 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe25 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe25 = sOpe25 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe25 = sOpe25 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe25 = "* " & sOpe25
                         End If
 
                     Case 26
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe26 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe26 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe26 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe26 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe26 = sOpe26 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe26 = sOpe26 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe26 = "* " & sOpe26
                         End If
 
                     Case 27
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe27 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe27 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe27 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe27 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe27 = sOpe27 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe27 = sOpe27 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe27 = "* " & sOpe27
                         End If
 
                     Case 28
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe28 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe28 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe28 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe28 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe28 = sOpe28 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe28 = sOpe28 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe28 = "* " & sOpe28
                         End If
 
                     Case 29
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe29 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe29 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe29 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe29 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe29 = sOpe29 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe29 = sOpe29 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe29 = "* " & sOpe29
                         End If
 
                     Case 30
                         If objConfiguracion.struConfiUsuarios.bNoVerPrecios = False Then
-                            sOpe30 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion") & " · " & CType(dsFila("numImporteDia"), Integer) & " €"
+                            sOpe30 = drFila("strNomOperario") & " · " & drFila("strDescripcion") & " · " & CType(drFila("numImporteDia"), Integer) & " €"
                         Else
-                            sOpe30 = dsFila("strNomOperario") & " · " & dsFila("strDescripcion")
+                            sOpe30 = drFila("strNomOperario") & " · " & drFila("strDescripcion")
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolFreelance")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolFreelance")) = True Then
                             sOpe30 = sOpe30 & " (Freelance)"
                         End If
 
-                        If objFunciones.QuitarNuloN(dsFila("bolAutonomo")) = True Then
+                        If objFunciones.QuitarNuloN(drFila("bolAutonomo")) = True Then
                             sOpe30 = sOpe30 & " (Autónomo)"
                         End If
 
-                        If dsFila("bAvisado") = True Then
+                        If drFila("bAvisado") = True Then
                             sOpe30 = "* " & sOpe30
                         End If
                 End Select
@@ -1046,7 +1046,7 @@ Public Class frmCalOper
 
         GridView1.Columns.Clear()
 
-        Dim dsColumn As DevExpress.XtraGrid.Columns.GridColumn
+        Dim colColumna As DevExpress.XtraGrid.Columns.GridColumn
         Dim nColumn As Integer
 
         For nColumn = 0 To 38
@@ -1084,23 +1084,23 @@ Public Class frmCalOper
 
         Next
 
-        dsColumn = New DevExpress.XtraGrid.Columns.GridColumn
+        colColumna = New DevExpress.XtraGrid.Columns.GridColumn
 
         ' Widths are chosen by caption; the worker columns fall to the Case Else width.
-        For Each dsColumn In GridView1.Columns
+        For Each colColumna In GridView1.Columns
 
-            Select Case dsColumn.Caption
+            Select Case colColumna.Caption
 
                 Case "Día"
-                    dsColumn.Width = 90
+                    colColumna.Width = 90
                 Case "Evento"
-                    dsColumn.Width = 200
+                    colColumna.Width = 200
                 Case "Lugar"
-                    dsColumn.Width = 200
+                    colColumna.Width = 200
                 Case "sDia"
-                    dsColumn.Width = 90
+                    colColumna.Width = 90
                 Case Else
-                    dsColumn.Width = 180
+                    colColumna.Width = 180
 
             End Select
 
