@@ -257,8 +257,8 @@ Public Class frmConexionesBD
 
         If Me.txtIDcon.Text = "(Auto)" And Len(Me.cboEmpresas.Text) > 4 Then
 
-            Dim mGlos As String = GenerateID(Me.cboEmpresas.Text, 2)
-            Me.txtIDcon.Text = UCase(Microsoft.VisualBasic.Left(mGlos, 7))
+            Dim sIdGenerado As String = GenerateID(Me.cboEmpresas.Text, 2)
+            Me.txtIDcon.Text = UCase(Microsoft.VisualBasic.Left(sIdGenerado, 7))
 
         End If
     End Sub
@@ -532,7 +532,7 @@ Public Class frmConexionesBD
 
         sqlConn.ConnectionString = sqlDb.ConnectionString
 
-        Dim nRow As DataRow
+        Dim drConexion As DataRow
 
         Try
 
@@ -560,15 +560,15 @@ Public Class frmConexionesBD
             Exit Sub
         End If
 
-        nRow = dsCust.Tables(0).NewRow
+        drConexion = dsCust.Tables(0).NewRow
 
-        nRow.Item(0) = IIf(Me.txtIDcon.Text = "(Auto)", Microsoft.VisualBasic.Left(GenerateID(Me.cboEmpresas.Text, 2), 7), Me.txtIDcon.Text)
-        nRow.Item(1) = Me.cboEmpresas.Text
-        nRow.Item(2) = Me.cboServer.Text
-        nRow.Item(3) = Me.rgSqlConnect.EditValue
-        nRow.Item(4) = Me.teLogin.Text
-        nRow.Item(5) = Me.tePassword.Text
-        nRow.Item(6) = Me.cboBDName.Text
+        drConexion.Item(0) = IIf(Me.txtIDcon.Text = "(Auto)", Microsoft.VisualBasic.Left(GenerateID(Me.cboEmpresas.Text, 2), 7), Me.txtIDcon.Text)
+        drConexion.Item(1) = Me.cboEmpresas.Text
+        drConexion.Item(2) = Me.cboServer.Text
+        drConexion.Item(3) = Me.rgSqlConnect.EditValue
+        drConexion.Item(4) = Me.teLogin.Text
+        drConexion.Item(5) = Me.tePassword.Text
+        drConexion.Item(6) = Me.cboBDName.Text
  
 
         Dim doc As New XmlDocument()
@@ -582,7 +582,7 @@ Public Class frmConexionesBD
 
         Dim str As String
 
-        str = "<Conexion><ConexionID>" & System.Security.SecurityElement.Escape(nRow(0).ToString) & "</ConexionID><Empresa>" & System.Security.SecurityElement.Escape(nRow(1).ToString) & "</Empresa><Server>" & System.Security.SecurityElement.Escape(nRow(2).ToString) & "</Server><UseWinAuth>" & System.Security.SecurityElement.Escape(nRow(3).ToString) & "</UseWinAuth><Login>" & System.Security.SecurityElement.Escape(nRow(4).ToString) & "</Login><Password>" & System.Security.SecurityElement.Escape(nRow(5).ToString) & "</Password><DbName>" & System.Security.SecurityElement.Escape(nRow(6).ToString) & "</DbName></Conexion>"
+        str = "<Conexion><ConexionID>" & System.Security.SecurityElement.Escape(drConexion(0).ToString) & "</ConexionID><Empresa>" & System.Security.SecurityElement.Escape(drConexion(1).ToString) & "</Empresa><Server>" & System.Security.SecurityElement.Escape(drConexion(2).ToString) & "</Server><UseWinAuth>" & System.Security.SecurityElement.Escape(drConexion(3).ToString) & "</UseWinAuth><Login>" & System.Security.SecurityElement.Escape(drConexion(4).ToString) & "</Login><Password>" & System.Security.SecurityElement.Escape(drConexion(5).ToString) & "</Password><DbName>" & System.Security.SecurityElement.Escape(drConexion(6).ToString) & "</DbName></Conexion>"
 
         Dim NewData As XmlDocumentFragment = doc.CreateDocumentFragment()
 
