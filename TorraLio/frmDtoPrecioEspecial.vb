@@ -250,15 +250,15 @@ Public Class frmDtoPrecioEspecial
 
     End Sub
     Private Sub GridDetallesView_CellValueChanging(sender As Object, e As CellValueChangedEventArgs) Handles GridDetallesView.CellValueChanging
-        Dim sTdoTarea As DevExpress.XtraEditors.Repository.RepositoryItem
+        Dim objEditor As DevExpress.XtraEditors.Repository.RepositoryItem
 
 
         sAntiguoValor = GridDetallesView.GetFocusedDisplayText
         If Not GridDetallesView.OptionsView.ShowAutoFilterRow Then
             Try
-                sTdoTarea = GridDetallesView.Columns(e.Column.FieldName).ColumnEdit
-                If sTdoTarea IsNot Nothing Then
-                    If sTdoTarea.EditorTypeName = "LookUpEdit" Then
+                objEditor = GridDetallesView.Columns(e.Column.FieldName).ColumnEdit
+                If objEditor IsNot Nothing Then
+                    If objEditor.EditorTypeName = "LookUpEdit" Then
                         SendKeys.Send("{ENTER}")
                     End If
                 End If
