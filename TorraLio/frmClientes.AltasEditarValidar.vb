@@ -244,8 +244,8 @@ Partial Public Class frmClientes
             objFunciones.CargarDatosNew(Me, "Clientes", obRegistros.dsDatos, iPos)
             ' A True result means the record is locked; the form then stays in its current mode
             ' and no lock is released here.
-            Dim blok As Boolean = objBloqueos.BloqueoDeRegistro("Clientes", txtCodigo.EditValue)
-            If blok = True Then
+            Dim bBloqueado As Boolean = objBloqueos.BloqueoDeRegistro("Clientes", txtCodigo.EditValue)
+            If bBloqueado = True Then
                 objMsgBoxVoz.Show("Cliente Bloqueado por otro Usuario", False, False, False, "", "")
             Else
 

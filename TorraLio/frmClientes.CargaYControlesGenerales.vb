@@ -244,10 +244,10 @@ Partial Public Class frmClientes
         ' The previous record is the highest code below the current one. With codes 5, 8 and 12
         ' and the current code 8, this returns 5, and the next-record query returns 12.
         Dim sSQL As String = "SELECT TOP 1 * FROM Clientes WHERE numCdCliente<" & txtCodigo.EditValue & " ORDER BY numCdCliente DESC"
-        Dim clsDatos As DataTable = objFunciones.LlenarDataTable(sSQL, False, Nothing)
-        If clsDatos.Rows.Count = 1 Then
-            Dim clsDatosRow As DataRow = clsDatos.Rows(0)
-            txtCodigo.EditValue = clsDatosRow("numCdCliente")
+        Dim dtCliente As DataTable = objFunciones.LlenarDataTable(sSQL, False, Nothing)
+        If dtCliente.Rows.Count = 1 Then
+            Dim drCliente As DataRow = dtCliente.Rows(0)
+            txtCodigo.EditValue = drCliente("numCdCliente")
             CargarDocumento()
         Else
             ' With no lower code, the current record is the first one, so only the forward arrow
@@ -262,10 +262,10 @@ Partial Public Class frmClientes
         cmdRegSiguiente.Visible = True
 
         Dim sSQL As String = "SELECT TOP 1 * FROM Clientes WHERE numCdCliente>" & txtCodigo.EditValue & " ORDER BY numCdCliente ASC"
-        Dim clsDatos As DataTable = objFunciones.LlenarDataTable(sSQL, False, Nothing)
-        If clsDatos.Rows.Count = 1 Then
-            Dim clsDatosRow As DataRow = clsDatos.Rows(0)
-            txtCodigo.EditValue = clsDatosRow("numCdCliente")
+        Dim dtCliente As DataTable = objFunciones.LlenarDataTable(sSQL, False, Nothing)
+        If dtCliente.Rows.Count = 1 Then
+            Dim drCliente As DataRow = dtCliente.Rows(0)
+            txtCodigo.EditValue = drCliente("numCdCliente")
             CargarDocumento()
         Else
             cmdRegSiguiente.Visible = False

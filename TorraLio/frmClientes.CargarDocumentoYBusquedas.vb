@@ -187,12 +187,12 @@ Partial Public Class frmClientes
       CtlBusquedas1.sCampoCodigo = "numCdCliente"
 
       Dim cadena As String
-      Dim nAux As String
+      Dim sFiltroGrupo As String
 
       ' Users in a group only see clients whose representative is one of the group's salespeople;
       ' group 0 means no restriction.
       If objConfiguracion.struConfiUsuarios.nIdGrupoUsuario <> 0 Then
-         nAux = ""
+         sFiltroGrupo = ""
 
          Dim sSQLGru As String
          sSQLGru = String.Format("SELECT numIdComercial FROM GruposUsuarios_Usuarios WHERE numIdGrupo = {0}", objConfiguracion.struConfiUsuarios.nIdGrupoUsuario)
@@ -212,13 +212,13 @@ Partial Public Class frmClientes
          ' (3,7)". An empty group falls back to representative 0, so the list is never left
          ' unfiltered.
          If laisGrupo.Count > 0 Then
-            nAux = String.Format(" WHERE Clientes.numCdRepresentante IN ({0})", String.Join(",", laisGrupo))
+            sFiltroGrupo = String.Format(" WHERE Clientes.numCdRepresentante IN ({0})", String.Join(",", laisGrupo))
          Else
-            nAux = " WHERE Clientes.numCdRepresentante = 0"
+            sFiltroGrupo = " WHERE Clientes.numCdRepresentante = 0"
          End If
 
          cadena = String.Format("SELECT numCdCliente, strNombre, strNomComercial, strContacto, strNif, strDomici, strCodPos, strPoblaci, strProvinc, strTelefo, strMovil, strEmail, " &
-                                    " numCdFormaPago, numCdRepresentante FROM Clientes {0} ORDER BY strNombre", nAux)
+                                    " numCdFormaPago, numCdRepresentante FROM Clientes {0} ORDER BY strNombre", sFiltroGrupo)
       Else
          cadena = "SELECT numCdCliente, strNombre, strNomComercial, strContacto, strNif, strDomici, strCodPos, strPoblaci, strProvinc, strTelefo, strMovil, strEmail, " &
                                   " numCdFormaPago, numCdRepresentante FROM Clientes ORDER BY strNombre"
