@@ -214,9 +214,9 @@ Public Class frmDomicilios
         Me.grdAuxiliar.Enabled = True
     End Sub
     Private Sub ComprobarControlesObligados(ByVal bCancelar As Boolean)
-        Dim args As New ConditionValidationRule()
+        Dim objReglaNoVacio As New ConditionValidationRule()
         If Not bCancelar Then
-            With args
+            With objReglaNoVacio
                 .ConditionOperator = ConditionOperator.IsNotBlank
                 .ErrorText = "Este campo no puede estar vacío"
                 .ErrorType = DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical
@@ -224,12 +224,12 @@ Public Class frmDomicilios
             ' In Manual mode the rules are only checked when Validate or ControlForm is called.
             ' The cancel branch goes back to Auto.
             DxValidationProvider1.ValidationMode = DevExpress.XtraEditors.DXErrorProvider.ValidationMode.Manual
-            DxValidationProvider1.SetValidationRule(txtNombre, args)
-            DxValidationProvider1.SetValidationRule(txtDomicilio, args)
-            DxValidationProvider1.SetValidationRule(txtCodPos, args)
-            DxValidationProvider1.SetValidationRule(txtPoblacion, args)
-            DxValidationProvider1.SetValidationRule(txtProvincia, args)
-            DxValidationProvider1.SetValidationRule(txtPais, args)
+            DxValidationProvider1.SetValidationRule(txtNombre, objReglaNoVacio)
+            DxValidationProvider1.SetValidationRule(txtDomicilio, objReglaNoVacio)
+            DxValidationProvider1.SetValidationRule(txtCodPos, objReglaNoVacio)
+            DxValidationProvider1.SetValidationRule(txtPoblacion, objReglaNoVacio)
+            DxValidationProvider1.SetValidationRule(txtProvincia, objReglaNoVacio)
+            DxValidationProvider1.SetValidationRule(txtPais, objReglaNoVacio)
         Else
             DxValidationProvider1.ValidationMode = DevExpress.XtraEditors.DXErrorProvider.ValidationMode.Auto
             DxValidationProvider1.RemoveControlError(txtNombre)
@@ -247,10 +247,10 @@ Public Class frmDomicilios
 
     '----------------------------------------------------------------
     Private Sub CargarTabla()
-        Dim sDatos As New Funciones.DiseñoGrid
+        Dim oDiseñoGrid As New Funciones.DiseñoGrid
         Dim StrSQL As String
         ' Each entry holds caption, field name, width and data type.
-        sDatos.sDatosGridView = {{"ID", nIdTabla, "90", "Entero"},
+        oDiseñoGrid.sDatosGridView = {{"ID", nIdTabla, "90", "Entero"},
                             {"Nombre", "strNombre", "250", "Texto"},
                             {"Domicilio", "strDomici", "150", "Texto"},
                             {"Población", "strPoblaci", "95", "Texto"},
@@ -267,7 +267,7 @@ Public Class frmDomicilios
         ' sFiltro is appended as it stands, so it must be empty or begin with a space, for example
         ' " WHERE numCdCliente=12".
         StrSQL = "SELECT " & nIdTabla & ",  strNombre, strNif, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strMovil, strFax, strEmail, strContacto FROM " & sNomTabla & sFiltro
-        Me.grdAuxiliar.DataSource = objDesignerGridBand.CrearColumnasGrid(Me.grdAuxiliar, Me.grdAuxiliarView, " ", sDatos.sDatosGridView, "Listado de " & sNombreDelRegistro & "  (" & Me.txtNombre.Text & ")", sNomTabla, StrSQL, False, False, False, False, False, Nothing)
+        Me.grdAuxiliar.DataSource = objDesignerGridBand.CrearColumnasGrid(Me.grdAuxiliar, Me.grdAuxiliarView, " ", oDiseñoGrid.sDatosGridView, "Listado de " & sNombreDelRegistro & "  (" & Me.txtNombre.Text & ")", sNomTabla, StrSQL, False, False, False, False, False, Nothing)
         ' The id column stays in the data so a double-clicked row can be loaded by id. It is only
         ' hidden.
         Me.grdAuxiliarView.Columns(nIdTabla).Visible = False
