@@ -231,11 +231,11 @@ Public Class frmConexion
         End If
 
         If e.ElementId = "status" Then
-            Dim dato As Boolean
-            dato = objFunciones.Vinculo("ConfiguracionUsuarios", "bolConectado", "numIdUsuario", users.Item(e.Index).idUsuario, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False)
+            Dim bUsuarioConectado As Boolean
+            bUsuarioConectado = objFunciones.Vinculo("ConfiguracionUsuarios", "bolConectado", "numIdUsuario", users.Item(e.Index).idUsuario, NumTipoDato.Numerico, NumTipoDato.Booleano, "", False)
             Dim sClave As String
             sClave = objFunciones.Vinculo("ConfiguracionUsuarios", "strClave", "numIdUsuario", users.Item(e.Index).idUsuario, NumTipoDato.Numerico, NumTipoDato.Texto, "", False)
-            If dato = True Then
+            If bUsuarioConectado = True Then
                 Dim resp As MsgBoxResult
                 resp = objMsgBoxVoz.Show("¿Desea Liberar el Usuario?", False, True, False, "", "")
                 If resp = MsgBoxResult.No Then
