@@ -5,7 +5,7 @@ Partial Public Class frmControlEventos
 
     Private Sub CtlEnviarMaterialAlquilado1_ClickAceptar() Handles CtlEnviarMaterialAlquilado1.ClickAceptar
         Dim bMaterial As Boolean
-        Dim nValor As MsgBoxResult
+        Dim respuesta As MsgBoxResult
         Dim i As Integer
 
         i = CtlEnviarMaterialAlquilado1.GridAlquiladoView.RowCount
@@ -86,8 +86,8 @@ Partial Public Class frmControlEventos
 
             ' The user confirms before any data is written, so answering No leaves nothing
             ' half-sent.
-            nValor = objMsgBoxVoz.Show("¿Desea Continuar?", False, True, False, "", "")
-            If nValor = vbNo Then Exit Sub
+            respuesta = objMsgBoxVoz.Show("¿Desea Continuar?", False, True, False, "", "")
+            If respuesta = vbNo Then Exit Sub
 
             EnviarMaterialNUEVO()
 
@@ -101,8 +101,8 @@ Partial Public Class frmControlEventos
                 Exit Sub
             End If
 
-            nValor = objMsgBoxVoz.Show("¿Desea Continuar?", False, True, False, "", "")
-            If nValor = vbNo Then Exit Sub
+            respuesta = objMsgBoxVoz.Show("¿Desea Continuar?", False, True, False, "", "")
+            If respuesta = vbNo Then Exit Sub
 
             EnviarMaterialEXISTENTE()
 

@@ -367,8 +367,8 @@ Partial Public Class frmControlEventos
     End Sub
 
     Private Sub cmdCliPro_Click(sender As Object, e As EventArgs) Handles cmdCliPro.Click
-        Dim sForm As New frmDarAltaCliente
-        sForm.ShowDialog()
+        Dim frmAltaCliente As New frmDarAltaCliente
+        frmAltaCliente.ShowDialog()
         objSlueGrid.CargarCliPro(slueViewNombre, slueNombre, "Clientes", "numCdCliente")
         slueNombre.ShowPopup()
 

@@ -139,9 +139,9 @@ Partial Public Class frmControlEventos
         SinOrdenCarga("")
     End Sub
     Private Sub cmdMasivos_Click(sender As Object, e As EventArgs) Handles cmdMasivos.Click
-        Dim frmL As New frmOrdenCargaEANEntrada
+        Dim frmEntradaEAN As New frmOrdenCargaEANEntrada
 
-        frmL.ShowDialog()
+        frmEntradaEAN.ShowDialog()
 
     End Sub
     Private Sub frmControlEventos_Closed(sender As Object, e As EventArgs) Handles Me.Closed
