@@ -7,8 +7,8 @@ Partial Public Class frmClientes
 
 #Region "Controles Menu"
     Private Sub btnCondiEspPre_KeyDown(sender As Object, e As KeyEventArgs) Handles chkCondiEspPre.KeyDown
-        ' Key code 13 is Enter; it moves focus from the checkbox to the notes memo.
-        If e.KeyCode = 13 Then
+        ' Enter moves focus from the checkbox to the notes memo.
+        If e.KeyCode = Keys.Enter Then
             memNotas.Focus()
         End If
     End Sub
