@@ -549,7 +549,7 @@ Public Class frmConexion
     End Sub
 
     Private Sub txtClave_KeyDown(sender As Object, e As KeyEventArgs) Handles txtClave.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             Conectar()
         End If
     End Sub
