@@ -301,8 +301,8 @@ Partial Public Class frmEstratComerFinanciera
 
     Private Sub txtAnual_KeyDown(sender As Object, e As KeyEventArgs) Handles txtAnual.KeyDown
 
-        ' Key code 13 is Enter. It moves focus to the OK button but does not press it.
-        If e.KeyCode = 13 Then
+        ' Enter moves focus to the OK button but does not press it.
+        If e.KeyCode = Keys.Enter Then
             Call cmdOKConcepto.Focus()
         End If
 
