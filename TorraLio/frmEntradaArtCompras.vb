@@ -61,18 +61,18 @@ Public Class frmEntradaArtCompras
                      & " WHERE strReferencia='" & Me.lblRef.Text & "'" _
                      & " AND numCdAlmacen=" & Me.slueAlmacen.EditValue
                 dt = objFunciones.LlenarDataTable(sSql)
-                Dim sc As String
+                Dim sEan As String
                 Dim dr2 As DataRow
                 If dt.Rows.Count = 1 Then
                     dr2 = dt.Rows(0)
-                    sc = dr2("strEan")
+                    sEan = dr2("strEan")
                     sSql = "UPDATE Almacen" & Me.slueAlmacen.EditValue _
                             & " SET numStock=numStock+(" & objFunciones.PuntosXComas(Me.txtCantidad.EditValue) & ")," _
                             & " nDisponibleEans=nDisponibleEans+(" & objFunciones.PuntosXComas(Me.txtCantidad.EditValue) & ")" _
                             & " WHERE IdArticulo='" & Me.lblRef.Text & "'"
                     objFunciones.ExecuteSql(sSql)
                     sSql = "UPDATE Articulos_Ean SET numStock=numStock+(" & objFunciones.PuntosXComas(Me.txtCantidad.EditValue) & ")" _
-                         & " WHERE strEan='" & sc & "'  "
+                         & " WHERE strEan='" & sEan & "'  "
                     objFunciones.ExecuteSql(sSql)
                 End If
                 Me.Close()
