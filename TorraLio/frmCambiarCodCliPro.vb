@@ -84,8 +84,8 @@ Public Class frmCambiarCodCliPro
         ' and is converted back to Long by the assignment.
         lNumCliPrevalece = CStr(CType(obj, DataRowView).Row.ItemArray(0))
 
-        Dim backObj As Object = slueNombreEliminar.Properties.GetRowByKeyValue(slueNombreEliminar.EditValue)
-        lNumCliEliminar = CStr(CType(backObj, DataRowView).Row.ItemArray(0))
+        Dim objFilaEliminar As Object = slueNombreEliminar.Properties.GetRowByKeyValue(slueNombreEliminar.EditValue)
+        lNumCliEliminar = CStr(CType(objFilaEliminar, DataRowView).Row.ItemArray(0))
 
         ' These reads must stay ahead of the DELETE statements below, which remove the rows they
         ' read from.
@@ -158,8 +158,8 @@ Public Class frmCambiarCodCliPro
         Dim obj As Object = slueNombre.Properties.GetRowByKeyValue(slueNombre.EditValue)
         lNumProvePrevalece = CStr(CType(obj, DataRowView).Row.ItemArray(0))
 
-        Dim backObj As Object = slueNombreEliminar.Properties.GetRowByKeyValue(slueNombreEliminar.EditValue)
-        lNumProveEliminar = CStr(CType(backObj, DataRowView).Row.ItemArray(0))
+        Dim objFilaEliminar As Object = slueNombreEliminar.Properties.GetRowByKeyValue(slueNombreEliminar.EditValue)
+        lNumProveEliminar = CStr(CType(objFilaEliminar, DataRowView).Row.ItemArray(0))
 
         sCuentaConta = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", lNumProvePrevalece, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
         sCuentaContaElimi = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor", lNumProveEliminar, NumTipoDato.Numerico, NumTipoDato.Texto, "", False, Nothing)
