@@ -370,7 +370,7 @@ Public Class frmConexionesBD
 
     Private Sub UpdateCSB()
         Try
-            _csb.DataSource = CStr(Me.cboServer.Text)
+            _csb.DataSource = Me.cboServer.Text
             _csb.IntegratedSecurity = CBool(rgSqlConnect.EditValue)
             If rgSqlConnect.EditValue = False Then
                 _csb.UserID = Me.teLogin.Text
@@ -379,7 +379,7 @@ Public Class frmConexionesBD
                 If _csb.ContainsKey("User ID") Then _csb.Remove("User ID")
                 If _csb.ContainsKey("Password") Then _csb.Remove("Password")
             End If
-            _csb.InitialCatalog = CStr(Me.cboBDName.Text)
+            _csb.InitialCatalog = Me.cboBDName.Text
         Catch ex As Exception
         End Try
     End Sub
