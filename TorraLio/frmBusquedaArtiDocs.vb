@@ -392,13 +392,11 @@ Public Class frmBusquedaArtiDocs
     Private Function FindSubStringStartPosition(ByVal dispalyText As String, ByVal findText As String) As Integer
         Dim stringWithoutQuotes As String = GetStringWithoutQuotes(findText)
         ' Both sides are lowercased. For display "Cable RJ45" and find text "RJ", the index is 6.
-        Dim index As Integer = dispalyText.ToLower().IndexOf(stringWithoutQuotes)
-        Return index
+        Return dispalyText.ToLower().IndexOf(stringWithoutQuotes)
     End Function
 
     Private Function GetStringWithoutQuotes(ByVal findText As String) As String
-        Dim stringWithoutQuotes As String = findText.ToLower().Replace("""", String.Empty)
-        Return stringWithoutQuotes
+        Return findText.ToLower().Replace("""", String.Empty)
     End Function
 
     ''' <summary>
