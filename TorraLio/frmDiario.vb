@@ -169,9 +169,9 @@ Public Class frmDiario
     End Sub
 
 #End Region
-    Private Sub CreaResulset(ByVal Ver As Byte)
+    Private Sub CreaResulset(ByVal nConsulta As Byte)
         Dim lSql As String
-        Select Case Ver
+        Select Case nConsulta
             Case 1 : lSql = "SELECT * FROM Xdiario ORDER BY ASIEN, PTAHABER, PTADEBE ASC"
             Case 2 : lSql = "SELECT * FROM Xdiario WHERE BOLTRAS=0 ORDER BY ASIEN, PTAHABER, PTADEBE ASC"
             Case 3 : lSql = "SELECT * FROM Xdiario WHERE BOLTRAS=1 ORDER BY ASIEN, PTAHABER, PTADEBE ASC"
