@@ -307,7 +307,7 @@ Public Class frmCalendarioGeneral
         Dim endTicksForNextDay As Long
         Dim increment As Long
         Dim fFechaIndice As Date
-        Dim dTotalDias As Integer
+        Dim nTotalDias As Integer
 
         grdCitas.DataSource = Nothing 'Borra Rejilla
 
@@ -324,9 +324,9 @@ Public Class frmCalendarioGeneral
                 fFechaIni = dtRow("fFechaIni")
                 fFechaFin = dtRow("fFechaFin")
 
-                dTotalDias = DateDiff(DateInterval.Day, fFechaIni, fFechaFin)
+                nTotalDias = DateDiff(DateInterval.Day, fFechaIni, fFechaFin)
 
-                If dTotalDias > 1 OrElse (dTotalDias = 1 AndAlso fFechaFin.TimeOfDay = TimeSpan.Zero) Then
+                If nTotalDias > 1 OrElse (nTotalDias = 1 AndAlso fFechaFin.TimeOfDay = TimeSpan.Zero) Then
                     fFechaFin = fFechaFin.AddDays(-1)
                 End If
 
@@ -359,7 +359,7 @@ Public Class frmCalendarioGeneral
 
     Private Sub grdCitasTileView_ItemCustomize(sender As Object, e As DevExpress.XtraGrid.Views.Tile.TileViewItemCustomizeEventArgs) Handles grdCitasTileView.ItemCustomize
         Dim view As DevExpress.XtraGrid.Views.Tile.TileView = TryCast(sender, DevExpress.XtraGrid.Views.Tile.TileView)
-        Dim dtRow As cCitas = TryCast(view.GetRow(e.RowHandle), cCitas)
+        Dim objCita As cCitas = TryCast(view.GetRow(e.RowHandle), cCitas)
 
         Dim Div As DevExpress.Utils.Html.DxHtmlElement
         Div = e.HtmlElement?.FindElementById("stripe")
@@ -367,20 +367,20 @@ Public Class frmCalendarioGeneral
         Dim DivDocu As DevExpress.Utils.Html.DxHtmlElement
         DivDocu = e.HtmlElement?.FindElementById("nIdDocu")
 
-        Select Case dtRow.sTipoCita
+        Select Case objCita.sTipoCita
             Case "CITAS"
                 Div.Style.SetBackgroundColor("@Gold")
             Case "COBRO PENDIENTE"
                 Div.Style.SetBackgroundColor("@Red")
-                If dtRow.nIdDocumento <> "" Then DivDocu.Style.SetVisibility(0) 'visible
+                If objCita.nIdDocumento <> "" Then DivDocu.Style.SetVisibility(0) 'visible
             Case "PAGO PENDIENTE"
                 Div.Style.SetBackgroundColor("@Purple")
-                If dtRow.nIdDocumento <> "" Then DivDocu.Style.SetVisibility(0) 'visible
+                If objCita.nIdDocumento <> "" Then DivDocu.Style.SetVisibility(0) 'visible
             Case "VEHICULOS"
                 Div.Style.SetBackgroundColor("@DeepSkyBlue")
             Case "OPERARIO EVENTO"
                 Div.Style.SetBackgroundColor("@Green")
-                If dtRow.nIdDocumento <> "" Then DivDocu.Style.SetVisibility(0) 'visible
+                If objCita.nIdDocumento <> "" Then DivDocu.Style.SetVisibility(0) 'visible
         End Select
     End Sub
 
@@ -857,17 +857,17 @@ Public Class frmCalendarioGeneral
     End Sub
 
     Private Sub OnDocu(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Tile.TileViewHtmlElementMouseEventArgs)
-        Dim dtRow As cCitas = TryCast(e.Row, cCitas)
+        Dim objCita As cCitas = TryCast(e.Row, cCitas)
         Dim nCdId As Long
 
-        Select Case dtRow.sTipoCita
+        Select Case objCita.sTipoCita
             Case "COBRO PENDIENTE"
-                AbrirFacturaVenta(Strings.Left(dtRow.nIdDocumento, 11))
+                AbrirFacturaVenta(Strings.Left(objCita.nIdDocumento, 11))
             Case "PAGO PENDIENTE"
-                AbrirFacturaCompra(Strings.Left(dtRow.nIdDocumento, 11))
+                AbrirFacturaCompra(Strings.Left(objCita.nIdDocumento, 11))
                 frmFacturasProve.Focus()
             Case "OPERARIO EVENTO"
-                nCdId = objFunciones.Vinculo("CRM_HojasRuta_Operarios", "numIdEvento", "numId", dtRow.nIdDocumento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
+                nCdId = objFunciones.Vinculo("CRM_HojasRuta_Operarios", "numIdEvento", "numId", objCita.nIdDocumento, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "", False, Nothing)
                 If objConfiguracion.struConfiUsuarios.bNoVerPrecios Then
                     objMsgBoxVoz.Show("No tiene Permisos para utilizar esta Opción", False, False, False, "", "")
                     Exit Sub
