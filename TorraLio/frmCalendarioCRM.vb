@@ -111,8 +111,8 @@ Public Class frmCalendarioCRM
         Dim i As Integer = 0
         ' Every stage starts checked, so all stages show on opening. Event types keep the bMostrar
         ' value read from the database.
-        Dim nRow As Integer = grdEtapasView.RowCount
-        While i <= nRow
+        Dim nFilas As Integer = grdEtapasView.RowCount
+        While i <= nFilas
             grdEtapasView.SetRowCellValue(i, "bMostrar", True)
             i += 1
         End While
