@@ -101,17 +101,17 @@ Partial Public Class frmAvisosAlquilerNEW
         ' nothing.
         If bcPanelArti.Checked = False Then Exit Sub
 
-        Dim nNumDoc As String = objFunciones.QuitarNulo(grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "strNumDocumento"))
+        Dim strNumDoc As String = objFunciones.QuitarNulo(grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "strNumDocumento"))
 
         ' Each flag is tested on its own, so a tile with several flags set loads the grid once per
         ' flag, and the last load shown wins (supplier delivery over pickup over return, and so
         ' on). Quotes pass an empty link column because their lines have no earlier line to link
         ' to.
-        If grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "bPresuConfirmados") = True Then LlenaGridDetalles("strNumPresupuesto", "PreClientes", "ConPreClientes", "strNomCliente", "numCdCliente", "numPrecio", "Presupuesto", "Referencias del Presupuesto Nº: " & nNumDoc, "nIdConPreCliente", "", nNumDoc)
-        If grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "bSalidasPend") = True Then LlenaGridDetalles("strNumPedido", "PedClientes", "ConPedClientes", "strNomCliente", "numCdCliente", "numPrecio", "Pedido", "Referencias del Pedido Nº: " & nNumDoc, "nIdConPedCliente", "ConPedClientes.nIdConPreCliente, ", nNumDoc)
-        If grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "bDevolPend") = True Then LlenaGridDetalles("strNumAlbaran", "AlbClientes", "ConAlbClientes", "strNomCliente", "numCdCliente", "numPrecio", "Albarán", "Referencias del Albarán Nº: " & nNumDoc, "nIdConAlbCliente", "ConAlbClientes.nIdConPedCliente, ", nNumDoc)
-        If grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "bRecogidasPend") = True Then LlenaGridDetalles("strNumPedido", "PedProveedores", "ConPedProveedores", "strNomProve", "numCdProvedor", "numCoste", "Pedido", "Referencias del Pedido Nº: " & nNumDoc, "nIdConPedProve", "ConPedProveedores.nIdConPreProve, ", nNumDoc)
-        If grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "bEntregasPend") = True Then LlenaGridDetalles("strNumAlbaran", "AlbProveedores", "ConAlbProveedores", "strNomProve", "numCdProvedor", "numCoste", "Albarán", "Referencias del Albarán Nº: " & nNumDoc, "nIdConAlbProve", "ConAlbProveedores.nIdConPedProve, ", nNumDoc)
+        If grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "bPresuConfirmados") = True Then LlenaGridDetalles("strNumPresupuesto", "PreClientes", "ConPreClientes", "strNomCliente", "numCdCliente", "numPrecio", "Presupuesto", "Referencias del Presupuesto Nº: " & strNumDoc, "nIdConPreCliente", "", strNumDoc)
+        If grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "bSalidasPend") = True Then LlenaGridDetalles("strNumPedido", "PedClientes", "ConPedClientes", "strNomCliente", "numCdCliente", "numPrecio", "Pedido", "Referencias del Pedido Nº: " & strNumDoc, "nIdConPedCliente", "ConPedClientes.nIdConPreCliente, ", strNumDoc)
+        If grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "bDevolPend") = True Then LlenaGridDetalles("strNumAlbaran", "AlbClientes", "ConAlbClientes", "strNomCliente", "numCdCliente", "numPrecio", "Albarán", "Referencias del Albarán Nº: " & strNumDoc, "nIdConAlbCliente", "ConAlbClientes.nIdConPedCliente, ", strNumDoc)
+        If grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "bRecogidasPend") = True Then LlenaGridDetalles("strNumPedido", "PedProveedores", "ConPedProveedores", "strNomProve", "numCdProvedor", "numCoste", "Pedido", "Referencias del Pedido Nº: " & strNumDoc, "nIdConPedProve", "ConPedProveedores.nIdConPreProve, ", strNumDoc)
+        If grdEventosView.GetRowCellValue(grdEventosView.FocusedRowHandle, "bEntregasPend") = True Then LlenaGridDetalles("strNumAlbaran", "AlbProveedores", "ConAlbProveedores", "strNomProve", "numCdProvedor", "numCoste", "Albarán", "Referencias del Albarán Nº: " & strNumDoc, "nIdConAlbProve", "ConAlbProveedores.nIdConPedProve, ", strNumDoc)
 
     End Sub
     Private Function MovimientosGrid(sTituloCampoDoc As String, sNombreCampo As String, sNombreCampoCdCliPro As String, sNombreCampoCliPro As String, sNombrePrecio As String) As Funciones.DiseñoGrid
@@ -334,11 +334,11 @@ Partial Public Class frmAvisosAlquilerNEW
 
                 If oTablaImprimir.Rows.Count > 0 Then
                     ' Only the first print request is printed on each poll.
-                    Dim DtImprimir As DataRow = oTablaImprimir.Rows(0)
+                    Dim drImprimir As DataRow = oTablaImprimir.Rows(0)
 
-                    ImprimirAlbaran(DtImprimir.Item("sNumDocumento"))
+                    ImprimirAlbaran(drImprimir.Item("sNumDocumento"))
 
-                    objFunciones.EjecutarSqlParam("DELETE FROM ControlAlquiler WHERE numId=@p0", DtImprimir.Item("numId"))
+                    objFunciones.EjecutarSqlParam("DELETE FROM ControlAlquiler WHERE numId=@p0", drImprimir.Item("numId"))
 
                 End If
 

@@ -51,10 +51,10 @@ Partial Public Class frmAvisosAlquilerNEW
             hccPresupuestos.Visible = False
         End If
 
-        Dim drAvi As DataTable = modInicio.objFunciones.LlenarDataTable("SELECT numID FROM AvisosAlquiler", False, Nothing)
+        Dim dtAvisos As DataTable = modInicio.objFunciones.LlenarDataTable("SELECT numID FROM AvisosAlquiler", False, Nothing)
         ' An empty AvisosAlquiler table means the alerts have never been set up, so the setup
         ' dialog runs and the alerts are loaded a second time afterwards.
-        If drAvi.Rows.Count = 0 Then
+        If dtAvisos.Rows.Count = 0 Then
             Dim frmIniciarAvisosAlquiler As New frmIniciarAvisosAlquiler
             frmIniciarAvisosAlquiler.ShowDialog()
             CargarAvisos("")
