@@ -10,7 +10,7 @@ Public Class RenumerarProveedores
             objMsgBoxVoz.Show("El Código Inicial Debe ser Mayor que el Código Más Alto", False)
             txtCodigo.Focus()
         Else
-            bi()
+            RenumerarDesdeCodigoInicial()
         End If
 
     End Sub
@@ -18,7 +18,7 @@ Public Class RenumerarProveedores
     ''' Renumbers every supplier in order from the start code and rewrites its account in documents,
     ''' payments, discounts, due dates and the journal.
     ''' </summary>
-    Private Sub bi()
+    Private Sub RenumerarDesdeCodigoInicial()
         Dim Cuenta As String
         Dim Codigo As Long
         Dim CodigoViejo As Long
