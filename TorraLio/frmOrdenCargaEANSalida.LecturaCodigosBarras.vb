@@ -411,10 +411,10 @@ Partial Public Class frmOrdenCargaEANSalida
         ' An empty result means this order has no delivery note yet.
         If sNumAlb = "" Then
             'Proceso 1 : Generamos Traspaso y liberamos eans y tambien generamos las lineas interpedidos
-            Proceso1()
+            SalidaCreandoAlbaran()
         Else
             'Proceso 2 : Solo liberamos Eans, y generamos traspasos con 1 albaran
-            Proceso2()
+            SalidaConAlbaranExistente()
         End If
     End Sub
 End Class

@@ -4,7 +4,7 @@ Partial Public Class frmOrdenCargaEANSalida
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Generar Proceso Salida"
-    Private Sub Proceso2()
+    Private Sub SalidaConAlbaranExistente()
         'PRocesamos la salida, haciendo los cálculos oportunos sobre las existencias de género, conpedcliete, conalbclientes, articulos...
         Dim res As MsgBoxResult
         Dim sSQL As String

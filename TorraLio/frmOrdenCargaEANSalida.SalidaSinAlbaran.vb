@@ -19,7 +19,7 @@ Imports Funciones
 Partial Public Class frmOrdenCargaEANSalida
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub Proceso1()
+    Private Sub SalidaCreandoAlbaran()
         Dim objResultado As MsgBoxResult
         ' Nothing is changed unless the user confirms.
         objResultado = objMsgBoxVoz.Show("¿Desea Realizar la Salida de Material?", False, True, False, "", "")
