@@ -287,7 +287,7 @@ Public Class frmFactuSinVtos
 
     Private Sub cmdComprobar_Click(sender As Object, e As EventArgs) Handles cmdComprobar.Click
 
-        Control()
+        MarcarFacturasConVtos()
 
     End Sub
 
@@ -295,7 +295,7 @@ Public Class frmFactuSinVtos
     ''' Marks as processed each pending invoice whose number already appears in the due-date table.
     ''' It then loads what remains and hides the check button if anything is left to process.
     ''' </summary>
-    Private Sub Control()
+    Private Sub MarcarFacturasConVtos()
         Dim Recordset2 As DataTable
 
         AbrirFrmEspere()
