@@ -18,7 +18,7 @@ Public Class frmControlDocumentos
     ''' <summary>
     ''' Despite its prefix, this holds the name of the line-id column.
     ''' </summary>
-    Private nIdlinea As String
+    Private sNomCampoIdLinea As String
     Private dtDocumentos As New DataTable
     Private dtDetallesPre As New DataTable
     Private clsControlscBuscar As New clsBuscarGridSearchControl
@@ -132,8 +132,8 @@ Public Class frmControlDocumentos
         ' the first column of the lookup row. Both must hold the same warehouse code. Lines whose
         ' reference has no row in that stock table are dropped by the inner join. nPend is the
         ' quantity still to serve, e.g. 10 ordered and 4 served gives 6.
-        strQueryTodos = "SELECT DISTINCT " & sTabla & "." & sCampoTotal & ", " & sTabla & ".fecFecha, " & sTabla & ".fecFechaSolicitud, " & sTabla & ".fecFechaEntrega, " & sTabla & "." & sNomCampo & ", " & sTabla & "." & sCampoCdCliPro & ", " & sTabla & "." & sCampoNombreCliPro & ", " & sTabla & ".numTotalImporte, " & sTabla & ".strObserva, " & sTabla & ".memNotas, " & sTablaCon & "." & sNomCampo & ", " & sTablaCon & ".nNumLineaDocumento, " & sTablaCon & ".strReferencia, " & sTablaCon & ".strDescripcion, " & sTablaCon & ".numCantidad, " & sTablaCon & ".numCdAlmacen, " & sTablaCon & ".numServidas, " & sTablaCon & "." & nIdlinea & ", " & sTablaCon & ".numCantidad - " & sTablaCon & ".numServidas AS nPend, " & sTablaCon & ".strLote, Almacen" & slueAlmacen.EditValue & ".numStock FROM " & sTabla & " INNER JOIN " & sTablaCon & " ON " & sTabla & "." & sNomCampo & " = " & sTablaCon & "." & sNomCampo & " INNER JOIN Almacen" & slueAlmacen.EditValue & " ON " & sTablaCon & ".strReferencia = Almacen" & slueAlmacen.EditValue & ".IdArticulo And " & sTablaCon & ".numCdAlmacen = Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & ".numIdAlmacen WHERE " & sTablaCon & ".numCantidad <> " & sTablaCon & ".numServidas " & strQuery & strSql & " ORDER BY " & sTablaCon & ".strReferencia"
-        objGridex.sDatosGridView = {{" ", "imgEvolRefe", "25", "Object"}, {" ", "imgToolTip", "25", "Object"}, {"Referencia", "strReferencia", "100", "Texto"}, {"Descripción", "strDescripcion", "300", "Memo"}, {"Cantidad", "numCantidad", "90", "Cantidad"}, {"Servidas", "numServidas", "95", "Precio"}, {"Pendientes", "nPend", "95", "Precio"}, {"Stock Real", "numStock", "95", "Cantidad"}, {"nNumLineaDocumento", "nNumLineaDocumento", "95", "Entero"}, {"Almacén", "numCdAlmacen", "150", "Entero"}, {"Lote", "strLote", "95", "Texto"}, {"ID Línea", nIdlinea, "85", "Entero"}}
+        strQueryTodos = "SELECT DISTINCT " & sTabla & "." & sCampoTotal & ", " & sTabla & ".fecFecha, " & sTabla & ".fecFechaSolicitud, " & sTabla & ".fecFechaEntrega, " & sTabla & "." & sNomCampo & ", " & sTabla & "." & sCampoCdCliPro & ", " & sTabla & "." & sCampoNombreCliPro & ", " & sTabla & ".numTotalImporte, " & sTabla & ".strObserva, " & sTabla & ".memNotas, " & sTablaCon & "." & sNomCampo & ", " & sTablaCon & ".nNumLineaDocumento, " & sTablaCon & ".strReferencia, " & sTablaCon & ".strDescripcion, " & sTablaCon & ".numCantidad, " & sTablaCon & ".numCdAlmacen, " & sTablaCon & ".numServidas, " & sTablaCon & "." & sNomCampoIdLinea & ", " & sTablaCon & ".numCantidad - " & sTablaCon & ".numServidas AS nPend, " & sTablaCon & ".strLote, Almacen" & slueAlmacen.EditValue & ".numStock FROM " & sTabla & " INNER JOIN " & sTablaCon & " ON " & sTabla & "." & sNomCampo & " = " & sTablaCon & "." & sNomCampo & " INNER JOIN Almacen" & slueAlmacen.EditValue & " ON " & sTablaCon & ".strReferencia = Almacen" & slueAlmacen.EditValue & ".IdArticulo And " & sTablaCon & ".numCdAlmacen = Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & ".numIdAlmacen WHERE " & sTablaCon & ".numCantidad <> " & sTablaCon & ".numServidas " & strQuery & strSql & " ORDER BY " & sTablaCon & ".strReferencia"
+        objGridex.sDatosGridView = {{" ", "imgEvolRefe", "25", "Object"}, {" ", "imgToolTip", "25", "Object"}, {"Referencia", "strReferencia", "100", "Texto"}, {"Descripción", "strDescripcion", "300", "Memo"}, {"Cantidad", "numCantidad", "90", "Cantidad"}, {"Servidas", "numServidas", "95", "Precio"}, {"Pendientes", "nPend", "95", "Precio"}, {"Stock Real", "numStock", "95", "Cantidad"}, {"nNumLineaDocumento", "nNumLineaDocumento", "95", "Entero"}, {"Almacén", "numCdAlmacen", "150", "Entero"}, {"Lote", "strLote", "95", "Texto"}, {"ID Línea", sNomCampoIdLinea, "85", "Entero"}}
         Dim dtRefs As DataTable = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, grdDetallesView, "Listado Articulos Pendientes", objGridex.sDatosGridView, "Detalles", sTablaCon, strQueryTodos, False, False, False, False, False, Nothing)
         dsDocumento.Tables.Add(dtRefs)
 
@@ -149,7 +149,7 @@ Public Class frmControlDocumentos
             objDesignerGridBand.LlenarSlueEnGrid(strSql, grdDetallesView, "numCdAlmacen", "Código", 80, "strNomAlmacen", "Almacén", 150, "numCdAlmacen", False, False, False, "", "", 0, False, Nothing)
 
             grdDetallesView.Columns("nNumLineaDocumento").Visible = False
-            grdDetallesView.Columns(nIdlinea).Visible = False
+            grdDetallesView.Columns(sNomCampoIdLinea).Visible = False
             grdDetallesView.OptionsView.ShowViewCaption = False
         End If
 
@@ -223,10 +223,10 @@ Public Class frmControlDocumentos
         grdAuxiliarView.OptionsView.ShowViewCaption = True
 
         'Montamos la Segunda Rejilla
-        strQueryTodos = "SELECT " & sTablaCon & "." & sNomCampo & ", " & sTablaCon & ".nNumLineaDocumento, " & sTablaCon & ".strReferencia, " & sTablaCon & ".strDescripcion, " & sTablaCon & ".numCantidad, " & sTablaCon & ".numDevAlq, " & sTablaCon & ".numCdAlmacen, " & sTablaCon & ".numServidas, " & sTablaCon & "." & nIdlinea & ", " & sTablaCon & ".numCantidad - " & sTablaCon & ".numServidas As nPend, " & sTablaCon & ".strLote, Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & ".numStock FROM " & sTablaCon & " INNER JOIN Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & " ON " & sTablaCon & ".strReferencia = Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & ".IdArticulo AND " & sTablaCon & ".numCdAlmacen = Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & ".numIdAlmacen WHERE " & sTablaCon & ".numDevAlq <>0 AND " & sTablaCon & ".numCantidad <> " & sTablaCon & ".numServidas " & strQuery & "  ORDER BY " & sTablaCon & ".strReferencia"
+        strQueryTodos = "SELECT " & sTablaCon & "." & sNomCampo & ", " & sTablaCon & ".nNumLineaDocumento, " & sTablaCon & ".strReferencia, " & sTablaCon & ".strDescripcion, " & sTablaCon & ".numCantidad, " & sTablaCon & ".numDevAlq, " & sTablaCon & ".numCdAlmacen, " & sTablaCon & ".numServidas, " & sTablaCon & "." & sNomCampoIdLinea & ", " & sTablaCon & ".numCantidad - " & sTablaCon & ".numServidas As nPend, " & sTablaCon & ".strLote, Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & ".numStock FROM " & sTablaCon & " INNER JOIN Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & " ON " & sTablaCon & ".strReferencia = Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & ".IdArticulo AND " & sTablaCon & ".numCdAlmacen = Almacen" & CType(objFila, DataRowView).Row.ItemArray(0) & ".numIdAlmacen WHERE " & sTablaCon & ".numDevAlq <>0 AND " & sTablaCon & ".numCantidad <> " & sTablaCon & ".numServidas " & strQuery & "  ORDER BY " & sTablaCon & ".strReferencia"
 
         'Montamos Rejilla
-        objGrid.sDatosGridView = {{" ", "imgEvolRefe", "25", "Object"}, {" ", "imgToolTip", "25", "Object"}, {"Referencia", "strReferencia", "100", "Texto"}, {"Descripción", "strDescripcion", "200", "Memo"}, {"Cantidad", "numCantidad", "80", "Cantidad"}, {"Servidas", "numServidas", "80", "Precio"}, {"Pendientes", "nPend", "80", "Precio"}, {"Devueltas", "numDevAlq", "80", "Precio"}, {" ", "imgDevAlq", "25", "Object"}, {"Stock Real", "numStock", "80", "Cantidad"}, {"nNumLineaDocumento", "nNumLineaDocumento", "95", "Entero"}, {"Almacén", "numCdAlmacen", "150", "Entero"}, {"Lote", "strLote", "95", "Texto"}, {"ID Línea", nIdlinea, "85", "Entero"}}
+        objGrid.sDatosGridView = {{" ", "imgEvolRefe", "25", "Object"}, {" ", "imgToolTip", "25", "Object"}, {"Referencia", "strReferencia", "100", "Texto"}, {"Descripción", "strDescripcion", "200", "Memo"}, {"Cantidad", "numCantidad", "80", "Cantidad"}, {"Servidas", "numServidas", "80", "Precio"}, {"Pendientes", "nPend", "80", "Precio"}, {"Devueltas", "numDevAlq", "80", "Precio"}, {" ", "imgDevAlq", "25", "Object"}, {"Stock Real", "numStock", "80", "Cantidad"}, {"nNumLineaDocumento", "nNumLineaDocumento", "95", "Entero"}, {"Almacén", "numCdAlmacen", "150", "Entero"}, {"Lote", "strLote", "95", "Texto"}, {"ID Línea", sNomCampoIdLinea, "85", "Entero"}}
         dtDetallesPre = objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, grdDetallesView, "Listado Articulos Devueltos Pendientes de Facturar", objGrid.sDatosGridView, "Detalles", sTablaCon, strQueryTodos, False, False, False, False, False, Nothing)
         dsDocumento.Tables.Add(dtDetallesPre)
 
@@ -238,7 +238,7 @@ Public Class frmControlDocumentos
             objDesignerGridBand.LlenarSlueEnGrid(strSql, grdDetallesView, "numCdAlmacen", "Código", 80, "strNomAlmacen", "Almacén", 150, "numCdAlmacen", False, False, False, "", "", 0, False, Nothing)
 
             grdDetallesView.Columns("nNumLineaDocumento").Visible = False
-            grdDetallesView.Columns(nIdlinea).Visible = False
+            grdDetallesView.Columns(sNomCampoIdLinea).Visible = False
             grdDetallesView.OptionsView.ShowViewCaption = False
         End If
 
@@ -250,7 +250,7 @@ Public Class frmControlDocumentos
     ''' <summary>
     ''' Builds a flat list of rental delivery-note lines not fully returned, grouped by customer or
     ''' supplier name. Unlike the other lists it does not validate the dates or use sTipoDoc,
-    ''' sNomCampo or nIdlinea.
+    ''' sNomCampo or sNomCampoIdLinea.
     ''' </summary>
     Private Sub ControlPendientesAlq()
         Dim dtDevoluciones As DataTable
@@ -441,7 +441,7 @@ Public Class frmControlDocumentos
         sTabla = "PreClientes"
         sTablaCon = "ConPreClientes"
         sTipoDoc = "Presupuestos de Ventas"
-        nIdlinea = "nIdConPreCliente"
+        sNomCampoIdLinea = "nIdConPreCliente"
         sCampoNombreCliPro = "strNomCliente"
         sCampoCdCliPro = "numCdCliente"
         lblInfoDoc.Text = objFunciones.TraducirTexto("PRESUPUESTOS PENDIENTES DE CREAR PEDIDO (CLIENTES)", False)
@@ -454,7 +454,7 @@ Public Class frmControlDocumentos
         sTabla = "PedClientes"
         sTablaCon = "ConPedClientes"
         sTipoDoc = "Pedidos de Ventas"
-        nIdlinea = "nIdConPedCliente"
+        sNomCampoIdLinea = "nIdConPedCliente"
         sCampoNombreCliPro = "strNomCliente"
         sCampoCdCliPro = "numCdCliente"
         lblInfoDoc.Text = objFunciones.TraducirTexto("PEDIDOS PENDIENTES DE CREAR ALBARÁN (CLIENTES)", False)
@@ -467,7 +467,7 @@ Public Class frmControlDocumentos
         sTabla = "AlbClientes"
         sTablaCon = "ConAlbClientes"
         sTipoDoc = "Albaranes de Ventas"
-        nIdlinea = "nIdConAlbCliente"
+        sNomCampoIdLinea = "nIdConAlbCliente"
         sCampoNombreCliPro = "strNomCliente"
         sCampoCdCliPro = "numCdCliente"
         lblInfoDoc.Text = objFunciones.TraducirTexto("ALBARANES PENDIENTES DE FACTURAR (CLIENTES)", False)
@@ -480,7 +480,7 @@ Public Class frmControlDocumentos
         sTabla = "PreProveedores"
         sTablaCon = "ConPreProveedores"
         sTipoDoc = "Presupuestos de Compras"
-        nIdlinea = "nIdConPreProve"
+        sNomCampoIdLinea = "nIdConPreProve"
         sCampoNombreCliPro = "strNomProve"
         sCampoCdCliPro = "numCdProvedor"
         lblInfoDoc.Text = objFunciones.TraducirTexto("PRESUPUESTOS PENDIENTES DE CREAR PEDIDO (PROVEEDORES)", False)
@@ -493,7 +493,7 @@ Public Class frmControlDocumentos
         sTabla = "PedProveedores"
         sTablaCon = "ConPedProveedores"
         sTipoDoc = "Pedidos de Compras"
-        nIdlinea = "nIdConPedProve"
+        sNomCampoIdLinea = "nIdConPedProve"
         sCampoNombreCliPro = "strNomProve"
         sCampoCdCliPro = "numCdProvedor"
         lblInfoDoc.Text = objFunciones.TraducirTexto("PEDIDOS PENDIENTES DE CREAR ALBARÁN (PROVEEDORES)", False)
@@ -506,7 +506,7 @@ Public Class frmControlDocumentos
         sTabla = "AlbProveedores"
         sTablaCon = "ConAlbProveedores"
         sTipoDoc = "Albaranes de Compras"
-        nIdlinea = "nIdConAlbProve"
+        sNomCampoIdLinea = "nIdConAlbProve"
         sCampoNombreCliPro = "strNomProve"
         sCampoCdCliPro = "numCdProvedor"
         lblInfoDoc.Text = objFunciones.TraducirTexto("ALBARANES PENDIENTES DE FACTURAR (PROVEEDORES)", False)
@@ -519,7 +519,7 @@ Public Class frmControlDocumentos
         sNomCampo = "strNumAlbaran"
         sTabla = "AlbClientes"
         sTablaCon = "ConAlbClientes"
-        nIdlinea = "nIdConAlbCliente"
+        sNomCampoIdLinea = "nIdConAlbCliente"
         sCampoNombreCliPro = "strNomCliente"
         sCampoCdCliPro = "numCdCliente"
         lblInfoDoc.Text = objFunciones.TraducirTexto("ALQUILERES PENDIENTES DE FACTURAR (CLIENTES)", False)
@@ -533,7 +533,7 @@ Public Class frmControlDocumentos
         sNomCampo = "strNumAlbaran"
         sTabla = "AlbProveedores"
         sTablaCon = "ConAlbProveedores"
-        nIdlinea = "nIdConAlbProve"
+        sNomCampoIdLinea = "nIdConAlbProve"
         sCampoNombreCliPro = "strNomProve"
         sCampoCdCliPro = "numCdProvedor"
         lblInfoDoc.Text = objFunciones.TraducirTexto("ALQUILERES PENDIENTES DE FACTURAR (PROVEEDORES)", False)
@@ -545,7 +545,7 @@ Public Class frmControlDocumentos
         sNomCampo = "strNumAlbaran"
         sTabla = "AlbClientes"
         sTablaCon = "ConAlbClientes"
-        nIdlinea = "nIdConAlbCliente"
+        sNomCampoIdLinea = "nIdConAlbCliente"
         sCampoNombreCliPro = "strNomCliente"
         sCampoCdCliPro = "numCdCliente"
         lblInfoDoc.Text = objFunciones.TraducirTexto("ALQUILERES PENDIENTES DE DEVOLUCIÓN (CLIENTES)", False)
@@ -559,7 +559,7 @@ Public Class frmControlDocumentos
         sNomCampo = "strNumAlbaran"
         sTabla = "AlbProveedores"
         sTablaCon = "ConAlbProveedores"
-        nIdlinea = "nIdConAlbProve"
+        sNomCampoIdLinea = "nIdConAlbProve"
         sCampoNombreCliPro = "strNomProve"
         sCampoCdCliPro = "numCdProvedor"
 
@@ -659,7 +659,7 @@ Public Class frmControlDocumentos
         sNomCampo = "strNumAlbaran"
         sTabla = "AlbClientes"
         sTablaCon = "ConAlbClientes"
-        nIdlinea = "nIdConAlbCliente"
+        sNomCampoIdLinea = "nIdConAlbCliente"
         sCampoNombreCliPro = "strNomCliente"
         sCampoCdCliPro = "numCdCliente"
         lblInfoDoc.Text = objFunciones.TraducirTexto("ALQUILERES PENDIENTES DE FACTURAR (CLIENTES)", False)
