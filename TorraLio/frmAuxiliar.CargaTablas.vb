@@ -961,7 +961,7 @@ Partial Public Class frmAuxiliar
         Me.Text = Me.BandedGridView1.Bands.Item(0).Caption
 
         ' ColClavePrincipal gives the key column of sTabla. When it returns Nothing the loop below
-        ' is skipped, so no column is locked and sValorColumnaDos keeps whatever value it held
+        ' is skipped, so no column is locked and sCampoColumnaDos keeps whatever value it held
         ' before this call.
         Dim Columna As DataColumn = objFunciones.ColClavePrincipal(sTabla)
         Dim ipos As Integer
@@ -980,7 +980,7 @@ Partial Public Class frmAuxiliar
                     ' the result is "strDescripcion". For Revisiones with key numId, it is
                     ' "strRevision", because that list starts with it. Reordering a column list
                     ' can therefore change this value.
-                    If ipos = 1 Then sValorColumnaDos = column.FieldName
+                    If ipos = 1 Then sCampoColumnaDos = column.FieldName
                 Else
                     column.OptionsColumn.AllowEdit = False
                 End If

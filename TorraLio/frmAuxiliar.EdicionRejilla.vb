@@ -167,7 +167,7 @@ Partial Public Class frmAuxiliar
         Dim sInformacionCambios As String
 
         sInformacionCambios = "Registro Modificado: " & vbNewLine & _
-        BandedGridView1.GetRowCellValue(e.RowHandle, sNombreClave) & " " & BandedGridView1.GetRowCellValue(e.RowHandle, sValorColumnaDos) & vbNewLine & _
+        BandedGridView1.GetRowCellValue(e.RowHandle, sNombreClave) & " " & BandedGridView1.GetRowCellValue(e.RowHandle, sCampoColumnaDos) & vbNewLine & _
         " Cambio de " & e.Column.Caption & " " & sAntiguoValor & " por " & BandedGridView1.GetFocusedDisplayText
 
         objControlcambios.IncidenciaDirecta(objFunciones.Usuario, lblNombreVentana.Text, sNombreClave, sInformacionCambios)
@@ -222,7 +222,7 @@ Partial Public Class frmAuxiliar
                 'Grabo el movimiento para que salga en el Log
                 Dim sInformacionCambios As String
                 sInformacionCambios = "Registro Eliminado: " & vbNewLine & _
-                BandedGridView1.GetRowCellValue(iRowHandle, sClavePrimaria) & " " & BandedGridView1.GetRowCellValue(iRowHandle, sValorColumnaDos)
+                BandedGridView1.GetRowCellValue(iRowHandle, sClavePrimaria) & " " & BandedGridView1.GetRowCellValue(iRowHandle, sCampoColumnaDos)
 
                 objControlcambios.IncidenciaDirecta(objFunciones.Usuario, Me.lblNombreVentana.Text, sClavePrimaria, sInformacionCambios)
 

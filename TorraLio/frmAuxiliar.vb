@@ -30,7 +30,7 @@ Partial Public Class frmAuxiliar
 
     Private sAntiguoValor As String 'svalorAnterior
 
-    Private sValorColumnaDos As String
+    Private sCampoColumnaDos As String
 
     'Técnicos
     Public bTodosCentrosAdmin As Boolean
