@@ -12,7 +12,7 @@ Imports Funciones
 ''' </summary>
 Public Class frmAgrupaciones
 
-    Dim lblInfoAgrupacion As String
+    Dim sTituloEanLibres As String
     Dim clsControlscBuscar As New clsBuscarGridSearchControl
     Dim clsControlscBuscarEan As New clsBuscarGridSearchControl
     Dim clsControlscscBuscar1 As New clsBuscarGridSearchControl
@@ -117,7 +117,7 @@ Public Class frmAgrupaciones
         sCol = e.Column.Name
 
         ' This caption becomes the header of the free barcodes grid on the "Agrupar" tab.
-        lblInfoAgrupacion = "CODIGOS DE BARRAS LIBRES QUE PUEDEN SER AÑADIDOS A LA AGRUPACION:    " & GridAgrupacionesView.GetFocusedRowCellValue("strDescripcion") & "    (" & GridAgrupacionesView.GetFocusedRowCellValue("strCodBarrasAgrupacion") & ")"
+        sTituloEanLibres = "CODIGOS DE BARRAS LIBRES QUE PUEDEN SER AÑADIDOS A LA AGRUPACION:    " & GridAgrupacionesView.GetFocusedRowCellValue("strDescripcion") & "    (" & GridAgrupacionesView.GetFocusedRowCellValue("strCodBarrasAgrupacion") & ")"
         TabAgrupar.PageVisible = True
     End Sub
     Dim bPrimeraVe As Boolean = True
@@ -191,7 +191,7 @@ Public Class frmAgrupaciones
         If dtCarga.Rows.Count > 0 Then
             sDatosGridView.sDatosGridView = New String(,) {{"EAN", "strEan", "120", "Texto"}, {"Confirm. Cant.", "bolConfirCantLaser", "120", "CheckBox"},
                 {"Nº de Serie Interno", "strNumSerie", "160", "Texto"}, {"Nº de Serie Fabricante", "strNumSerieFabrica", "160", "Texto"}, {"Observaciones", "strObservaciones", "1100", "Memo"}}
-            tableAgrupaciones = objDesignerGridBand.CrearColumnasGridView(grdEanLibres, grdEanLibresView, sDatosGridView.sDatosGridView, lblInfoAgrupacion, "Articulos", bPrimeraVe, True, False)
+            tableAgrupaciones = objDesignerGridBand.CrearColumnasGridView(grdEanLibres, grdEanLibresView, sDatosGridView.sDatosGridView, sTituloEanLibres, "Articulos", bPrimeraVe, True, False)
             ' The first build passes True and every later one passes False.
             bPrimeraVe = False
             Dim drCarga As DataRow = dtCarga.Rows(0)
@@ -328,7 +328,7 @@ Public Class frmAgrupaciones
         If dtCarga.Rows.Count > 0 Then
             sDatosGridView.sDatosGridView = New String(,) {{"EAN", "strEan", "120", "Texto"}, {"Confirm. Cant.", "bolConfirCantLaser", "120", "CheckBox"},
                 {"Nº de Serie Interno", "strNumSerie", "160", "Texto"}, {"Nº de Serie Fabricante", "strNumSerieFabrica", "160", "Texto"}, {"Observaciones", "strObservaciones", "1100", "Memo"}}
-            tableAgrupaciones = objDesignerGridBand.CrearColumnasGridView(grdEanLibres, grdEanLibresView, sDatosGridView.sDatosGridView, lblInfoAgrupacion, "Articulos", bPrimeraVe, True, False)
+            tableAgrupaciones = objDesignerGridBand.CrearColumnasGridView(grdEanLibres, grdEanLibresView, sDatosGridView.sDatosGridView, sTituloEanLibres, "Articulos", bPrimeraVe, True, False)
             bPrimeraVe = False
             Dim drCarga As DataRow = dtCarga.Rows(0)
             For Each drCarga In dtCarga.Rows
