@@ -22,7 +22,7 @@ Partial Public Class frmAlmacen
     Dim nAlma As Integer = 1
     Dim sTablaAlma As String = "Almacen" & nAlma
     Dim clsControlscBuscar As New clsBuscarGridSearchControl
-    Dim sFrase As String = ""
+    Dim sWhereAlmacen As String = ""
     Dim nAntiguoValor As Single
     Dim dt As DataTable
     Dim bNoRefrescarGrid As Boolean
@@ -54,17 +54,17 @@ Partial Public Class frmAlmacen
 
 
         If chkNoStock.Checked Then
-            ' References equal to "." are always excluded. sFrase is kept at class level because
+            ' References equal to "." are always excluded. sWhereAlmacen is kept at class level because
             ' RefrescaGrid reuses it.
-            sFrase = " WHERE " & sTablaAlma & ".numStock<>0 AND " & sTablaAlma & ".IdArticulo<>'.'"
+            sWhereAlmacen = " WHERE " & sTablaAlma & ".numStock<>0 AND " & sTablaAlma & ".IdArticulo<>'.'"
         Else
-            sFrase = " WHERE  " & sTablaAlma & ".IdArticulo<>'.'"
+            sWhereAlmacen = " WHERE  " & sTablaAlma & ".IdArticulo<>'.'"
         End If
 
         ' nDisponibles is stock less rented, in repair and lost units. For example, stock 10,
         ' rented 4, repair 1, lost 2 gives 3. It can go negative, and RowCellStyle paints that
         ' case red. nTotal is stock times unit cost, for example 10 × 12.50 = 125.00.
-        sSql = "SELECT " & sTablaAlma & ".numAlquiladasVen, " & sTablaAlma & ".numStock, Articulos.strCodFamilia, Articulos.strCodSubFamilia, Articulos.strReferencia, Articulos.strDescripcion, " & sTablaAlma & ".nReparaciones, " & sTablaAlma & ".nAgendaPend, " & sTablaAlma & ".numStock - " & sTablaAlma & ".numAlquiladasVen - " & sTablaAlma & ".nReparaciones - " & sTablaAlma & ".nAgendaPend AS nDisponibles, Articulos.numCoste, " & sTablaAlma & ".numStock * Articulos.numCoste AS nTotal FROM " & sTablaAlma & " INNER JOIN Articulos ON " & sTablaAlma & ".IdArticulo = Articulos.strReferencia " & sFrase & " ORDER BY " & sTablaAlma & ".IdArticulo"
+        sSql = "SELECT " & sTablaAlma & ".numAlquiladasVen, " & sTablaAlma & ".numStock, Articulos.strCodFamilia, Articulos.strCodSubFamilia, Articulos.strReferencia, Articulos.strDescripcion, " & sTablaAlma & ".nReparaciones, " & sTablaAlma & ".nAgendaPend, " & sTablaAlma & ".numStock - " & sTablaAlma & ".numAlquiladasVen - " & sTablaAlma & ".nReparaciones - " & sTablaAlma & ".nAgendaPend AS nDisponibles, Articulos.numCoste, " & sTablaAlma & ".numStock * Articulos.numCoste AS nTotal FROM " & sTablaAlma & " INNER JOIN Articulos ON " & sTablaAlma & ".IdArticulo = Articulos.strReferencia " & sWhereAlmacen & " ORDER BY " & sTablaAlma & ".IdArticulo"
         ' Each entry gives the caption, field, width and format kind. "Perdidas" shows nAgendaPend
         ' and "S.A.T." shows nReparaciones.
         objDesignerGrid.sDatosGridView = {{"Referencia", "strReferencia", "110", "Texto"}, {"Descripción", "strDescripcion", "400", "Memo"}, {"Stock", "numStock", "110", "Entero"}, {"Alquiladas", "numAlquiladasVen", "110", "Entero"}, {"Disponibles", "nDisponibles", "110", "Entero"}, {"Perdidas", "nAgendaPend", "110", "Entero"}, {"S.A.T.", "nReparaciones", "110", "Entero"}, {"Familia", "strCodFamilia", "150", "Texto"}, {"Sub Familia", "strCodSubFamilia", "150", "Texto"}, {"P. Coste", "numCoste", "100", "Precio"}, {"Total Coste", "nTotal", "100", "Importe"}}
@@ -394,13 +394,13 @@ Partial Public Class frmAlmacen
         grdArticulos.BeginUpdate()
         CrearDependencia()
 
-        ' sFrase is only overwritten when the toggle is on. Otherwise it keeps the filter last
+        ' sWhereAlmacen is only overwritten when the toggle is on. Otherwise it keeps the filter last
         ' built by CargarArticulos.
         If chkNoStock.Checked Then
-            sFrase = " WHERE " & sTablaAlma & ".numStock<>0 AND " & sTablaAlma & ".IdArticulo<>'.'"
+            sWhereAlmacen = " WHERE " & sTablaAlma & ".numStock<>0 AND " & sTablaAlma & ".IdArticulo<>'.'"
         End If
 
-        Dim sSql As String = "SELECT " & sTablaAlma & ".numAlquiladasVen, " & sTablaAlma & ".numStock, Articulos.strCodFamilia, Articulos.strCodSubFamilia, Articulos.strReferencia, Articulos.strDescripcion, " & sTablaAlma & ".nReparaciones, " & sTablaAlma & ".nAgendaPend, " & sTablaAlma & ".numStock - " & sTablaAlma & ".numAlquiladasVen - " & sTablaAlma & ".nReparaciones - " & sTablaAlma & ".nAgendaPend AS nDisponibles, Articulos.numCoste, " & sTablaAlma & ".numStock * Articulos.numCoste AS nTotal FROM " & sTablaAlma & " INNER JOIN Articulos ON " & sTablaAlma & ".IdArticulo = Articulos.strReferencia " & sFrase & " ORDER BY " & sTablaAlma & ".IdArticulo"
+        Dim sSql As String = "SELECT " & sTablaAlma & ".numAlquiladasVen, " & sTablaAlma & ".numStock, Articulos.strCodFamilia, Articulos.strCodSubFamilia, Articulos.strReferencia, Articulos.strDescripcion, " & sTablaAlma & ".nReparaciones, " & sTablaAlma & ".nAgendaPend, " & sTablaAlma & ".numStock - " & sTablaAlma & ".numAlquiladasVen - " & sTablaAlma & ".nReparaciones - " & sTablaAlma & ".nAgendaPend AS nDisponibles, Articulos.numCoste, " & sTablaAlma & ".numStock * Articulos.numCoste AS nTotal FROM " & sTablaAlma & " INNER JOIN Articulos ON " & sTablaAlma & ".IdArticulo = Articulos.strReferencia " & sWhereAlmacen & " ORDER BY " & sTablaAlma & ".IdArticulo"
 
         If dt IsNot Nothing Then
             dt.Dispose()
