@@ -26,7 +26,7 @@ Public Class ctlGoogleDrive
 
     Dim starttime As DateTime
     Dim timespent As TimeSpan
-    Dim GetFile As String = ""
+    Dim sRutaSubida As String = ""
     Dim UploadFailed As Boolean = False
     Public Event ActualizarCalendario()
     Public Event CargarDocumentosEvento()
@@ -924,15 +924,15 @@ Public Class ctlGoogleDrive
             UploadFailed = False
 
             Try
-                GetFile = UploadsListBox.Items(0).ToString
+                sRutaSubida = UploadsListBox.Items(0).ToString
                 FolderIDTextBox = FolderToUploadFileList(0)
                 objGoogleDrive.GetFolderName(FolderToUploadFileList(0))
 
-                If System.IO.File.Exists(GetFile) = True Then
+                If System.IO.File.Exists(sRutaSubida) = True Then
 
                     'Create the file to upload
                     Dim metaData As New Data.File With {
-                    .Name = My.Computer.FileSystem.GetName(GetFile)
+                    .Name = My.Computer.FileSystem.GetName(sRutaSubida)
                     }
                     Dim Parents As New List(Of String)
 
@@ -942,7 +942,7 @@ Public Class ctlGoogleDrive
                         Parents.Add(FolderIDTextBox)
                     Else
                         Dim nombre As String = ""
-                        nombre = System.IO.Path.GetDirectoryName(GetFile)
+                        nombre = System.IO.Path.GetDirectoryName(sRutaSubida)
                         For Each item In Lista
                             If nombre = item Then
                                 Parents.Add(Lista2(Lista.IndexOf(item)))
@@ -956,7 +956,7 @@ Public Class ctlGoogleDrive
                     End If
                     metaData.Parents = Parents
 
-                    Dim stream As New FileStream(GetFile, FileMode.Open, FileAccess.Read)
+                    Dim stream As New FileStream(sRutaSubida, FileMode.Open, FileAccess.Read)
                     Try
                     Dim insertRequiest As FilesResource.CreateMediaUpload = Nothing
                     Dim UploadFailed As Boolean = False
@@ -1021,7 +1021,7 @@ Public Class ctlGoogleDrive
                 Else
 
 
-                    If System.IO.Directory.Exists(GetFile) = True Then
+                    If System.IO.Directory.Exists(sRutaSubida) = True Then
 
                         'Create New Folder
 
@@ -1029,7 +1029,7 @@ Public Class ctlGoogleDrive
 
                         If bEncontrado = True Then
                             Dim nombre As String = ""
-                            nombre = System.IO.Path.GetDirectoryName(GetFile)
+                            nombre = System.IO.Path.GetDirectoryName(sRutaSubida)
                             For Each item In Lista
                                 If nombre = item Then
                                     Parents.Add(Lista2(Lista.IndexOf(item)))
@@ -1044,7 +1044,7 @@ Public Class ctlGoogleDrive
                         End If
 
                         Dim metaData1 As New Data.File With {
-                            .Name = My.Computer.FileSystem.GetName(GetFile),
+                            .Name = My.Computer.FileSystem.GetName(sRutaSubida),
                             .Parents = Parents,
                             .MimeType = "application/vnd.google-apps.folder"
                             }
@@ -1054,7 +1054,7 @@ Public Class ctlGoogleDrive
                         ' Runs synchronously so the new ID is in Lista2 before the next queue
                         ' item, a child of this folder, looks it up.
                         Dim NewFolder = IDcarpetaGoogle.Execute()
-                        Lista.Add(GetFile)
+                        Lista.Add(sRutaSubida)
                         Lista2.Add(NewFolder.Id)
                         bEncontrado = True
                     End If
