@@ -19,7 +19,7 @@ Public Class rptBaseReport
 
 
     Private srpt() As XRSubreport
-    Private ccr As XRControl
+    Private crUltimoSubreport As XRControl
     Private i As Integer
 
 
@@ -35,7 +35,7 @@ Public Class rptBaseReport
                 If cr.GetType.ToString = "DevExpress.XtraReports.UI.XRSubreport" Then
                     ReDim Preserve srpt(iIndice)
                     srpt(iIndice) = cr
-                    ccr = cr
+                    crUltimoSubreport = cr
                     iIndice = iIndice + 1
                     bSw = True
                 End If
