@@ -6,7 +6,6 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.Bands
 Imports DevExpress.XtraGrid.Views.BandedGrid
 Imports DevExpress.Utils.Menu
 Imports DevExpress.Office.Utils

@@ -1,7 +1,7 @@
 Imports Funciones
 Imports System.Math
 Imports System.Data.SqlClient
-Imports DevExpress.XtraGrid.Blending
+Imports DevExpress.XtraGrid.Views.BandedGrid
 Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraEditors.DXErrorProvider
 Imports DevExpress.XtraBars.Controls

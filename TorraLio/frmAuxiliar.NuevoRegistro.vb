@@ -34,7 +34,7 @@ Imports DevExpress.XtraGauges.Core.Drawing
 Imports DevExpress.XtraSpreadsheet
 
 Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Videos
+Imports DevExpress.XtraGrid.Views
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.Utils.Menu
 Imports DevExpress.Data.TreeList

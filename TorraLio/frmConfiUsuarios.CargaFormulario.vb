@@ -2,7 +2,6 @@ Imports Funciones
 Imports Funciones.TextBoxEpsilon.Globals.Funciones
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraGrid.Banding
 Imports DevExpress.XtraGrid.Views.Base
 Imports System.Data.SqlClient
 Imports DevExpress.XtraEditors.Repository

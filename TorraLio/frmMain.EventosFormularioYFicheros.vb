@@ -6,7 +6,6 @@ Imports System.IO
 Imports System.Runtime.InteropServices
 Imports System.Threading
 Imports DevExpress.LookAndFeel
-Imports DevExpress.SkinForm
 Imports DevExpress.Skins
 Imports DevExpress.XtraBars.Controls
 Imports DevExpress.XtraBars.Ribbon
