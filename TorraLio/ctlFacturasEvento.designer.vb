@@ -1,0 +1,739 @@
+Partial Class ctlFacturasEvento
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ctlFacturasEvento))
+        Me.PanelControl5 = New DevExpress.XtraEditors.PanelControl()
+        Me.LabelControl25 = New DevExpress.XtraEditors.LabelControl()
+        Me.TileNavPane2 = New DevExpress.XtraBars.Navigation.TileNavPane()
+        Me.cmdRegAnterior = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.nbInfo = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.cmdRegSiguiente = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.nbCerrar = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.tnpBotonera = New DevExpress.XtraBars.Navigation.TileNavPane()
+        Me.aceBuscar = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.NavButton3 = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.nbModoBarra = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.nbAdjuntos = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.nbConversa = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.nbIncidencias = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.nbCrm = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.PanelCabecera = New DevExpress.XtraEditors.PanelControl()
+        Me.TabCabecera = New DevExpress.XtraBars.Navigation.TabPane()
+        Me.TabDocumento = New DevExpress.XtraBars.Navigation.TabNavigationPage()
+        Me.PanelControl2 = New DevExpress.XtraEditors.PanelControl()
+        Me.HtmlContentControl6 = New DevExpress.XtraEditors.HtmlContentControl()
+        Me.PanelReferencia = New DevExpress.XtraEditors.PanelControl()
+        Me.ddOpciones = New DevExpress.XtraEditors.DropDownButton()
+        Me.PopupMenu1 = New DevExpress.XtraBars.PopupMenu(Me.components)
+        Me.cmdFicha = New DevExpress.XtraBars.BarButtonItem()
+        Me.nbCambioEmpresa = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnCambiarSerie = New DevExpress.XtraBars.BarButtonItem()
+        Me.nbDuplicarDoc = New DevExpress.XtraBars.BarButtonItem()
+        Me.nbActuNomCliente = New DevExpress.XtraBars.BarButtonItem()
+        Me.nbInformes = New DevExpress.XtraBars.BarButtonItem()
+        Me.nbVinculos = New DevExpress.XtraBars.BarButtonItem()
+        Me.cmdActuCondiciones = New DevExpress.XtraBars.BarButtonItem()
+        Me.bbDocDeDoc = New DevExpress.XtraBars.BarButtonItem()
+        Me.bbCrearFacDePre = New DevExpress.XtraBars.BarButtonItem()
+        Me.bbFacElectronica = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarManager1 = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.BarDockControl1 = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl15 = New DevExpress.XtraEditors.LabelControl()
+        Me.btnActuFechas = New DevExpress.XtraEditors.SimpleButton()
+        Me.lblColorTipoEvento = New DevExpress.XtraEditors.LabelControl()
+        Me.dtFechaInicio = New DevExpress.XtraEditors.DateEdit()
+        Me.txtNumero = New DevExpress.XtraEditors.TextEdit()
+        Me.tnpAlquiler = New DevExpress.XtraBars.Navigation.TileNavPane()
+        Me.lblAlquiler = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.chkAsistenciaTecnica = New DevExpress.XtraEditors.CheckEdit()
+        Me.deFRecogida = New DevExpress.XtraEditors.DateEdit()
+        Me.picVerFirma = New DevExpress.XtraEditors.PictureEdit()
+        Me.dtFechaDesmontaje = New DevExpress.XtraEditors.DateEdit()
+        Me.txtAño = New DevExpress.XtraEditors.TextEdit()
+        Me.chkImpreso = New DevExpress.XtraEditors.CheckEdit()
+        Me.slueSerie = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewSerie = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.memNotasInfo = New DevExpress.XtraEditors.MemoEdit()
+        Me.dtFechaDevol = New DevExpress.XtraEditors.DateEdit()
+        Me.dtFechaMontaje = New DevExpress.XtraEditors.DateEdit()
+        Me.chkEnviado = New DevExpress.XtraEditors.CheckEdit()
+        Me.nbInfoPendientes = New DevExpress.XtraEditors.SimpleButton()
+        Me.slueEvento = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueEventoView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.dtFecha = New DevExpress.XtraEditors.DateEdit()
+        Me.slueNombre = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewNombre = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.memNotas = New DevExpress.XtraEditors.MemoEdit()
+        Me.deFDevolucion = New DevExpress.XtraEditors.DateEdit()
+        Me.dtFechaAux = New DevExpress.XtraEditors.DateEdit()
+        Me.txtIdEvento = New DevExpress.XtraEditors.TextEdit()
+        Me.memObservaciones = New DevExpress.XtraEditors.MemoEdit()
+        Me.LabelControl13 = New DevExpress.XtraEditors.LabelControl()
+        Me.chkContabilizada = New DevExpress.XtraEditors.CheckEdit()
+        Me.LabelControl7 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl4 = New DevExpress.XtraEditors.LabelControl()
+        Me.TabDatos = New DevExpress.XtraBars.Navigation.TabNavigationPage()
+        Me.PanelDoc = New DevExpress.XtraEditors.PanelControl()
+        Me.HtmlContentControl1 = New DevExpress.XtraEditors.HtmlContentControl()
+        Me.PanelDatos = New DevExpress.XtraEditors.PanelControl()
+        Me.cmdActuSuNumDoc = New DevExpress.XtraEditors.SimpleButton()
+        Me.slueContrato = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueContratoView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.sluePartida = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.sluePartidaView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.chkGastosGenerales = New DevExpress.XtraEditors.CheckEdit()
+        Me.cboMesNcobro = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.txtDiasCobro2 = New DevExpress.XtraEditors.TextEdit()
+        Me.txtComiRepre = New DevExpress.XtraEditors.TextEdit()
+        Me.txtDiasCobro1 = New DevExpress.XtraEditors.TextEdit()
+        Me.slueFormaPago = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewFormaPago = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.txtOrdenRep = New DevExpress.XtraEditors.TextEdit()
+        Me.txtSuDocumento = New DevExpress.XtraEditors.TextEdit()
+        Me.txtRecogida = New DevExpress.XtraEditors.MemoEdit()
+        Me.cmdIrPresu = New DevExpress.XtraEditors.SimpleButton()
+        Me.txtRealizadoPor = New DevExpress.XtraEditors.TextEdit()
+        Me.slueTransportistaRec = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewTransportistaRec = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.txtEnvio = New DevExpress.XtraEditors.MemoEdit()
+        Me.cboGrupoDoc = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.txtHora = New DevExpress.XtraEditors.TextEdit()
+        Me.txtSolicitadoPor = New DevExpress.XtraEditors.TextEdit()
+        Me.slueRepresentante = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewRepresentante = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.slueBancoCobro = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueBancoCobroView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.slueTransportista = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewTransportista = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.chkAlquiler = New DevExpress.XtraEditors.CheckEdit()
+        Me.txtCodigo = New DevExpress.XtraEditors.TextEdit()
+        Me.txtInfoBanco = New DevExpress.XtraEditors.TextEdit()
+        Me.txtInfoDomicilio = New DevExpress.XtraEditors.TextEdit()
+        Me.slueDomiEnvio = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewDomicilio = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.slueIdBanco = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewIdBanco = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.LabelControl9 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtCif = New DevExpress.XtraEditors.TextEdit()
+        Me.txtNumeroAux = New DevExpress.XtraEditors.TextEdit()
+        Me.txtNumPresu = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl16 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl5 = New DevExpress.XtraEditors.LabelControl()
+        Me.TabArticulos = New DevExpress.XtraBars.Navigation.TabNavigationPage()
+        Me.PanelControl4 = New DevExpress.XtraEditors.PanelControl()
+        Me.HtmlContentControl2 = New DevExpress.XtraEditors.HtmlContentControl()
+        Me.PanelAltaRef = New DevExpress.XtraEditors.PanelControl()
+        Me.PanelControl8 = New DevExpress.XtraEditors.PanelControl()
+        Me.slueAlmacen = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewAlmacen = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.txtPorDto = New DevExpress.XtraEditors.TextEdit()
+        Me.txtImporte = New DevExpress.XtraEditors.TextEdit()
+        Me.chkLote = New DevExpress.XtraEditors.CheckEdit()
+        Me.seTarifa = New DevExpress.XtraEditors.SpinEdit()
+        Me.txtReferencia = New DevExpress.XtraEditors.TextEdit()
+        Me.txtDescripcion = New DevExpress.XtraEditors.TextEdit()
+        Me.txtCantidad = New DevExpress.XtraEditors.TextEdit()
+        Me.txtPrecio = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl12 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmdCancelAlta = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnOK = New DevExpress.XtraEditors.SimpleButton()
+        Me.LabelControl19 = New DevExpress.XtraEditors.LabelControl()
+        Me.TabPaneInfo = New DevExpress.XtraBars.Navigation.TabPane()
+        Me.TabPrecios = New DevExpress.XtraBars.Navigation.TabNavigationPage()
+        Me.GridHisto = New DevExpress.XtraGrid.GridControl()
+        Me.GridHistoView = New DevExpress.XtraGrid.Views.BandedGrid.BandedGridView()
+        Me.GridHistoBand = New DevExpress.XtraGrid.Views.BandedGrid.GridBand()
+        Me.tnpAñadir = New DevExpress.XtraBars.Navigation.TileNavPane()
+        Me.cmdF7Ref = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.cmdAnotacion = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.cmdAddPack = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.nbTecnicos = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.nbAddTransporte = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.GrupoDiasAlq = New DevExpress.XtraEditors.PanelControl()
+        Me.chkAplicarCoef = New DevExpress.XtraEditors.CheckEdit()
+        Me.dtInicio = New DevExpress.XtraEditors.DateEdit()
+        Me.txtDiasAlq = New DevExpress.XtraEditors.TextEdit()
+        Me.dtFin = New DevExpress.XtraEditors.DateEdit()
+        Me.slueCoeficientes = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueCoeficientesView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.PanelGrupos = New DevExpress.XtraEditors.PanelControl()
+        Me.txtGrupoRef = New DevExpress.XtraEditors.TextEdit()
+        Me.chkMantener = New DevExpress.XtraEditors.CheckEdit()
+        Me.txtSubGrupoRef = New DevExpress.XtraEditors.TextEdit()
+        Me.slueGrupoRef = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewGrupoRef = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.slueSubGrupoRef = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewSubGrupoRef = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.cmdGruposDoc = New DevExpress.XtraEditors.SimpleButton()
+        Me.lblInfoDtos = New DevExpress.XtraEditors.LabelControl()
+        Me.picImage = New DevExpress.XtraEditors.PictureEdit()
+        Me.LabelControl20 = New DevExpress.XtraEditors.LabelControl()
+        Me.TabVeriFactu = New DevExpress.XtraBars.Navigation.TabNavigationPage()
+        Me.HtmlContentControl3 = New DevExpress.XtraEditors.HtmlContentControl()
+        Me.PanelVeriFactu = New DevExpress.XtraEditors.PanelControl()
+        Me.TileNavPane1 = New DevExpress.XtraBars.Navigation.TileNavPane()
+        Me.nbEstadoFacturaVF = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.txtUuid = New DevExpress.XtraEditors.TextEdit()
+        Me.btnEnviarVeriFactu = New DevExpress.XtraEditors.SimpleButton()
+        Me.PanelControl6 = New DevExpress.XtraEditors.PanelControl()
+        Me.CtlBarraMtoGestion1 = New ctlBarraMtoGestion()
+        Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
+        Me.BehaviorManager1 = New DevExpress.Utils.Behaviors.BehaviorManager(Me.components)
+        Me.gridDetallesView = New DevExpress.XtraGrid.Views.BandedGrid.BandedGridView()
+        Me.gridDetallesBand = New DevExpress.XtraGrid.Views.BandedGrid.GridBand()
+        Me.gridDetalles = New DevExpress.XtraGrid.GridControl()
+        Me.DDGridDetallesView = New DevExpress.Utils.DragDrop.DragDropEvents(Me.components)
+        Me.TabPaneMedio = New DevExpress.XtraBars.Navigation.TabPane()
+        Me.TabDetalles = New DevExpress.XtraBars.Navigation.TabNavigationPage()
+        Me.PanelBuscar = New DevExpress.XtraEditors.PanelControl()
+        Me.scBuscarDetalles = New DevExpress.XtraEditors.SearchControl()
+        Me.aceDetalles = New DevExpress.XtraBars.Navigation.TileNavPane()
+        Me.cmdCancelOrganizarLin = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.cmdOrganizarlineas = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.nbDuplicarLineas = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.cmdImportarLineas = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.cmdDescuentos = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.acePreciosEspeciales = New DevExpress.XtraBars.Navigation.NavButton()
+        Me.TabResumenIva = New DevExpress.XtraBars.Navigation.TabNavigationPage()
+        Me.txtTotalRe = New DevExpress.XtraEditors.TextEdit()
+        Me.btnRecalcularIva = New DevExpress.XtraEditors.SimpleButton()
+        Me.chkMonoIva = New DevExpress.XtraEditors.CheckEdit()
+        Me.slueTipoIva = New DevExpress.XtraEditors.SearchLookUpEdit()
+        Me.slueViewTipoIva = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.cboRegiIva = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.CtlResumenIva1 = New ctlResumenIva()
+        Me.TabVtos = New DevExpress.XtraBars.Navigation.TabNavigationPage()
+        Me.CtlVencimientosII1 = New ctlVencimientosII()
+        Me.NavigationFramePie = New DevExpress.XtraBars.Navigation.NavigationFrame()
+        Me.NavigationPage3 = New DevExpress.XtraBars.Navigation.NavigationPage()
+        Me.PanelPie = New DevExpress.XtraEditors.PanelControl()
+        Me.chkFianzaDev = New DevExpress.XtraEditors.CheckEdit()
+        Me.txtFianza = New DevExpress.XtraEditors.TextEdit()
+        Me.txtImporteTotal = New DevExpress.XtraEditors.TextEdit()
+        Me.chkDtoPorImp = New DevExpress.XtraEditors.CheckEdit()
+        Me.txtPeso = New DevExpress.XtraEditors.TextEdit()
+        Me.txtImpBruto = New DevExpress.XtraEditors.TextEdit()
+        Me.txtTotalIva = New DevExpress.XtraEditors.TextEdit()
+        Me.txtPortes = New DevExpress.XtraEditors.TextEdit()
+        Me.txtBultos = New DevExpress.XtraEditors.TextEdit()
+        Me.txtPorDtoComerial = New DevExpress.XtraEditors.TextEdit()
+        Me.txtTotVatios = New DevExpress.XtraEditors.TextEdit()
+        Me.txtBaseImponible = New DevExpress.XtraEditors.TextEdit()
+        Me.txtDtoMaterial = New DevExpress.XtraEditors.TextEdit()
+        Me.txtImpDtoComercial = New DevExpress.XtraEditors.TextEdit()
+        Me.lblInfoRet = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl8 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl21 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl22 = New DevExpress.XtraEditors.LabelControl()
+        Me.NavigationPage4 = New DevExpress.XtraBars.Navigation.NavigationPage()
+        Me.txtIVAesp = New DevExpress.XtraEditors.TextEdit()
+        Me.txtREesp = New DevExpress.XtraEditors.TextEdit()
+        Me.txtBIesp = New DevExpress.XtraEditors.TextEdit()
+        Me.txtImpoTRANSesp = New DevExpress.XtraEditors.TextEdit()
+        Me.txtImpoPEResp = New DevExpress.XtraEditors.TextEdit()
+        Me.txtImpoMATesp = New DevExpress.XtraEditors.TextEdit()
+        Me.chkUtilPREesp = New DevExpress.XtraEditors.CheckEdit()
+        Me.LabelControl63 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl11 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtImpTotalesp = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl14 = New DevExpress.XtraEditors.LabelControl()
+        Me.NavigationPage17 = New DevExpress.XtraBars.Navigation.NavigationPage()
+        Me.LabelControl17 = New DevExpress.XtraEditors.LabelControl()
+        Me.chkNegrita = New DevExpress.XtraEditors.CheckEdit()
+        Me.ColorFondo = New DevExpress.XtraEditors.ColorEdit()
+        Me.cmdGuardarFuente = New DevExpress.XtraEditors.SimpleButton()
+        Me.ColorFuente = New DevExpress.XtraEditors.ColorEdit()
+        Me.feFuenteLinea = New DevExpress.XtraEditors.FontEdit()
+        Me.seTamaño = New DevExpress.XtraEditors.SpinEdit()
+        Me.LabelControl18 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl23 = New DevExpress.XtraEditors.LabelControl()
+        Me.chkTachado = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkSubrayado = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkItalica = New DevExpress.XtraEditors.CheckEdit()
+        Me.CtlBusquedasDoc1 = New ctlBusquedasDoc()
+        Me.NavigationMAIN = New DevExpress.XtraBars.Navigation.NavigationFrame()
+        Me.NavigationPage2 = New DevExpress.XtraBars.Navigation.NavigationPage()
+        Me.NavigationPage5 = New DevExpress.XtraBars.Navigation.NavigationPage()
+        Me.NavButton1 = New DevExpress.XtraBars.Navigation.NavButton()
+        CType(Me.PanelControl5, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl5.SuspendLayout()
+        CType(Me.TileNavPane2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.tnpBotonera, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PanelCabecera, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelCabecera.SuspendLayout()
+        CType(Me.TabCabecera, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabCabecera.SuspendLayout()
+        Me.TabDocumento.SuspendLayout()
+        CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl2.SuspendLayout()
+        CType(Me.HtmlContentControl6, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.HtmlContentControl6.SuspendLayout()
+        CType(Me.PanelReferencia, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelReferencia.SuspendLayout()
+        CType(Me.PopupMenu1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFechaInicio.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFechaInicio.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtNumero.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.tnpAlquiler, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkAsistenciaTecnica.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.deFRecogida.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.deFRecogida.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picVerFirma.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFechaDesmontaje.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFechaDesmontaje.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtAño.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkImpreso.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueSerie.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewSerie, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.memNotasInfo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFechaDevol.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFechaDevol.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFechaMontaje.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFechaMontaje.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkEnviado.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueEvento.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueEventoView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFecha.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFecha.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueNombre.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewNombre, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.memNotas.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.deFDevolucion.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.deFDevolucion.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFechaAux.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFechaAux.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtIdEvento.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.memObservaciones.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkContabilizada.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabDatos.SuspendLayout()
+        CType(Me.PanelDoc, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelDoc.SuspendLayout()
+        CType(Me.HtmlContentControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.HtmlContentControl1.SuspendLayout()
+        CType(Me.PanelDatos, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelDatos.SuspendLayout()
+        CType(Me.slueContrato.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueContratoView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.sluePartida.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.sluePartidaView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkGastosGenerales.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboMesNcobro.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDiasCobro2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtComiRepre.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDiasCobro1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueFormaPago.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewFormaPago, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtOrdenRep.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtSuDocumento.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtRecogida.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtRealizadoPor.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueTransportistaRec.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewTransportistaRec, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtEnvio.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboGrupoDoc.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtHora.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtSolicitadoPor.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueRepresentante.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewRepresentante, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueBancoCobro.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueBancoCobroView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueTransportista.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewTransportista, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkAlquiler.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCodigo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtInfoBanco.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtInfoDomicilio.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueDomiEnvio.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewDomicilio, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueIdBanco.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewIdBanco, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCif.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtNumeroAux.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtNumPresu.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabArticulos.SuspendLayout()
+        CType(Me.PanelControl4, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl4.SuspendLayout()
+        CType(Me.HtmlContentControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.HtmlContentControl2.SuspendLayout()
+        CType(Me.PanelAltaRef, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelAltaRef.SuspendLayout()
+        CType(Me.PanelControl8, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl8.SuspendLayout()
+        CType(Me.slueAlmacen.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewAlmacen, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPorDto.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtImporte.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkLote.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seTarifa.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtReferencia.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDescripcion.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCantidad.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPrecio.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TabPaneInfo, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabPaneInfo.SuspendLayout()
+        Me.TabPrecios.SuspendLayout()
+        CType(Me.GridHisto, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridHistoView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.tnpAñadir, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GrupoDiasAlq, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GrupoDiasAlq.SuspendLayout()
+        CType(Me.chkAplicarCoef.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtInicio.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtInicio.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDiasAlq.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFin.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtFin.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueCoeficientes.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueCoeficientesView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PanelGrupos, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelGrupos.SuspendLayout()
+        CType(Me.txtGrupoRef.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkMantener.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtSubGrupoRef.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueGrupoRef.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewGrupoRef, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueSubGrupoRef.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewSubGrupoRef, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picImage.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabVeriFactu.SuspendLayout()
+        CType(Me.HtmlContentControl3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.HtmlContentControl3.SuspendLayout()
+        CType(Me.PanelVeriFactu, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelVeriFactu.SuspendLayout()
+        CType(Me.TileNavPane1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtUuid.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PanelControl6, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl6.SuspendLayout()
+        CType(Me.BehaviorManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gridDetallesView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gridDetalles, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TabPaneMedio, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabPaneMedio.SuspendLayout()
+        Me.TabDetalles.SuspendLayout()
+        CType(Me.PanelBuscar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelBuscar.SuspendLayout()
+        CType(Me.scBuscarDetalles.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.aceDetalles, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabResumenIva.SuspendLayout()
+        CType(Me.txtTotalRe.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkMonoIva.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueTipoIva.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.slueViewTipoIva, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboRegiIva.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabVtos.SuspendLayout()
+        CType(Me.NavigationFramePie, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.NavigationFramePie.SuspendLayout()
+        Me.NavigationPage3.SuspendLayout()
+        CType(Me.PanelPie, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelPie.SuspendLayout()
+        CType(Me.chkFianzaDev.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtFianza.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtImporteTotal.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkDtoPorImp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPeso.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtImpBruto.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtTotalIva.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPortes.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtBultos.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPorDtoComerial.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtTotVatios.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtBaseImponible.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDtoMaterial.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtImpDtoComercial.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.NavigationPage4.SuspendLayout()
+        CType(Me.txtIVAesp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtREesp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtBIesp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtImpoTRANSesp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtImpoPEResp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtImpoMATesp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkUtilPREesp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtImpTotalesp.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.NavigationPage17.SuspendLayout()
+        CType(Me.chkNegrita.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ColorFondo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ColorFuente.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.feFuenteLinea.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seTamaño.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkTachado.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkSubrayado.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkItalica.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NavigationMAIN, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.NavigationMAIN.SuspendLayout()
+        Me.NavigationPage2.SuspendLayout()
+        Me.NavigationPage5.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'PanelControl5
+        '
+        Me.PanelControl5.Appearance.BackColor = System.Drawing.Color.White
+        Me.PanelControl5.Appearance.Options.UseBackColor = True
+        Me.PanelControl5.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.PanelControl5.Controls.Add(Me.LabelControl25)
+        Me.PanelControl5.Controls.Add(Me.TileNavPane2)
+        Me.PanelControl5.Controls.Add(Me.tnpBotonera)
+        Me.PanelControl5.Dock = System.Windows.Forms.DockStyle.Top
+        Me.PanelControl5.Location = New System.Drawing.Point(0, 0)
+        Me.PanelControl5.Name = "PanelControl5"
+        Me.PanelControl5.Size = New System.Drawing.Size(1985, 48)
+        Me.PanelControl5.TabIndex = 2515
+        '
+        'LabelControl25
+        '
+        Me.LabelControl25.AccessibleName = "NOCAMBIAR"
+        Me.LabelControl25.Appearance.BackColor = System.Drawing.Color.LightBlue
+        Me.LabelControl25.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.LabelControl25.Appearance.Options.UseBackColor = True
+        Me.LabelControl25.Appearance.Options.UseFont = True
+        Me.LabelControl25.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl25.Dock = System.Windows.Forms.DockStyle.Top
+        Me.LabelControl25.Location = New System.Drawing.Point(0, 0)
+        Me.LabelControl25.Name = "LabelControl25"
+        Me.LabelControl25.Size = New System.Drawing.Size(1985, 4)
+        Me.LabelControl25.TabIndex = 2523
+        '
+        'TileNavPane2
+        '
+        Me.TileNavPane2.AccessibleName = "TRANSPARENTE"
+        Me.TileNavPane2.BackColor = System.Drawing.Color.Transparent
+        Me.TileNavPane2.Buttons.Add(Me.cmdRegAnterior)
+        Me.TileNavPane2.Buttons.Add(Me.nbInfo)
+        Me.TileNavPane2.Buttons.Add(Me.cmdRegSiguiente)
+        Me.TileNavPane2.Buttons.Add(Me.nbCerrar)
+        Me.TileNavPane2.DefaultCategory.Name = "TileNavCategory1"
+        Me.TileNavPane2.DefaultCategory.Tile.DropDownOptions.BeakColor = System.Drawing.Color.Empty
+        Me.TileNavPane2.Location = New System.Drawing.Point(1230, 10)
+        Me.TileNavPane2.Name = "TileNavPane2"
+        Me.TileNavPane2.Size = New System.Drawing.Size(645, 36)
+        Me.TileNavPane2.TabIndex = 1703
+        Me.TileNavPane2.Text = "1"
+        '
+        'cmdRegAnterior
+        '
+        Me.cmdRegAnterior.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
+        Me.cmdRegAnterior.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdRegAnterior.Appearance.Options.UseFont = True
+        Me.cmdRegAnterior.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdRegAnterior.AppearanceDisabled.Options.UseFont = True
+        Me.cmdRegAnterior.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.cmdRegAnterior.AppearanceHovered.Options.UseFont = True
+        Me.cmdRegAnterior.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.cmdRegAnterior.AppearanceSelected.Options.UseFont = True
+        Me.cmdRegAnterior.Caption = Nothing
+        Me.cmdRegAnterior.ImageOptions.SvgImage = CType(resources.GetObject("cmdRegAnterior.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.cmdRegAnterior.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.cmdRegAnterior.Name = "cmdRegAnterior"
+        '
+        'nbInfo
+        '
+        Me.nbInfo.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
+        Me.nbInfo.Appearance.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.nbInfo.Appearance.Options.UseFont = True
+        Me.nbInfo.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.nbInfo.AppearanceDisabled.Options.UseFont = True
+        Me.nbInfo.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.nbInfo.AppearanceHovered.Options.UseFont = True
+        Me.nbInfo.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.nbInfo.AppearanceSelected.Options.UseFont = True
+        Me.nbInfo.Caption = "FACTURAS CLIENTES"
+        Me.nbInfo.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbInfo.Name = "nbInfo"
+        '
+        'cmdRegSiguiente
+        '
+        Me.cmdRegSiguiente.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
+        Me.cmdRegSiguiente.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdRegSiguiente.Appearance.Options.UseFont = True
+        Me.cmdRegSiguiente.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdRegSiguiente.AppearanceDisabled.Options.UseFont = True
+        Me.cmdRegSiguiente.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.cmdRegSiguiente.AppearanceHovered.Options.UseFont = True
+        Me.cmdRegSiguiente.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.cmdRegSiguiente.AppearanceSelected.Options.UseFont = True
+        Me.cmdRegSiguiente.Caption = Nothing
+        Me.cmdRegSiguiente.ImageOptions.SvgImage = CType(resources.GetObject("cmdRegSiguiente.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.cmdRegSiguiente.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.cmdRegSiguiente.Name = "cmdRegSiguiente"
+        '
+        'nbCerrar
+        '
+        Me.nbCerrar.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
+        Me.nbCerrar.Appearance.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.nbCerrar.Appearance.Options.UseFont = True
+        Me.nbCerrar.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.nbCerrar.AppearanceDisabled.Options.UseFont = True
+        Me.nbCerrar.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.nbCerrar.AppearanceHovered.Options.UseFont = True
+        Me.nbCerrar.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.nbCerrar.AppearanceSelected.Options.UseFont = True
+        Me.nbCerrar.Caption = "Salir"
+        Me.nbCerrar.ImageOptions.SvgImage = CType(resources.GetObject("nbCerrar.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbCerrar.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbCerrar.Name = "nbCerrar"
+        '
+        'tnpBotonera
+        '
+        Me.tnpBotonera.AccessibleName = "TRANSPARENTE"
+        Me.tnpBotonera.BackColor = System.Drawing.Color.Transparent
+        Me.tnpBotonera.Buttons.Add(Me.aceBuscar)
+        Me.tnpBotonera.Buttons.Add(Me.NavButton3)
+        Me.tnpBotonera.Buttons.Add(Me.nbModoBarra)
+        Me.tnpBotonera.Buttons.Add(Me.nbAdjuntos)
+        Me.tnpBotonera.Buttons.Add(Me.nbConversa)
+        Me.tnpBotonera.Buttons.Add(Me.nbIncidencias)
+        Me.tnpBotonera.Buttons.Add(Me.nbCrm)
+        Me.tnpBotonera.DefaultCategory.Name = "TileNavCategory2"
+        Me.tnpBotonera.DefaultCategory.Tile.DropDownOptions.BeakColor = System.Drawing.Color.Empty
+        Me.tnpBotonera.Location = New System.Drawing.Point(0, 10)
+        Me.tnpBotonera.Name = "tnpBotonera"
+        Me.tnpBotonera.Size = New System.Drawing.Size(1230, 36)
+        Me.tnpBotonera.TabIndex = 1702
+        Me.tnpBotonera.Text = "1"
+        '
+        'aceBuscar
+        '
+        Me.aceBuscar.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.aceBuscar.AppearanceDisabled.Options.UseFont = True
+        Me.aceBuscar.Caption = "BUSCAR"
+        Me.aceBuscar.ImageOptions.SvgImage = CType(resources.GetObject("aceBuscar.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.aceBuscar.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.aceBuscar.Name = "aceBuscar"
+        '
+        'NavButton3
+        '
+        Me.NavButton3.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
+        Me.NavButton3.Caption = Nothing
+        Me.NavButton3.Enabled = False
+        Me.NavButton3.Name = "NavButton3"
+        Me.NavButton3.Padding = New System.Windows.Forms.Padding(48, -1, -1, -1)
+        '
+        'nbModoBarra
+        '
+        Me.nbModoBarra.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
+        Me.nbModoBarra.Appearance.BackColor = System.Drawing.Color.Gold
+        Me.nbModoBarra.Appearance.ForeColor = System.Drawing.Color.Black
+        Me.nbModoBarra.Appearance.Options.UseBackColor = True
+        Me.nbModoBarra.Appearance.Options.UseForeColor = True
+        Me.nbModoBarra.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.nbModoBarra.AppearanceDisabled.Options.UseFont = True
+        Me.nbModoBarra.Caption = "CONSULTAS"
+        Me.nbModoBarra.Name = "nbModoBarra"
+        '
+        'nbAdjuntos
+        '
+        Me.nbAdjuntos.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbAdjuntos.AppearanceDisabled.Options.UseFont = True
+        Me.nbAdjuntos.Caption = "Adjuntos"
+        Me.nbAdjuntos.ImageOptions.SvgImage = CType(resources.GetObject("nbAdjuntos.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbAdjuntos.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbAdjuntos.Name = "nbAdjuntos"
+        '
+        'nbConversa
+        '
+        Me.nbConversa.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
+        Me.nbConversa.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbConversa.AppearanceDisabled.Options.UseFont = True
+        Me.nbConversa.Caption = "Conversaciones"
+        Me.nbConversa.ImageOptions.SvgImage = CType(resources.GetObject("nbConversa.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbConversa.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbConversa.Name = "nbConversa"
+        '
+        'nbIncidencias
+        '
+        Me.nbIncidencias.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbIncidencias.AppearanceDisabled.Options.UseFont = True
+        Me.nbIncidencias.Caption = "Incidencias"
+        Me.nbIncidencias.ImageOptions.SvgImage = CType(resources.GetObject("nbIncidencias.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbIncidencias.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbIncidencias.Name = "nbIncidencias"
+        '
+        'nbCrm
+        '
+        Me.nbCrm.Caption = "CRM"
+        Me.nbCrm.ImageOptions.SvgImage = CType(resources.GetObject("nbCrm.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbCrm.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbCrm.Name = "nbCrm"
+        '
+        'PanelCabecera
+        '
+        Me.PanelCabecera.AccessibleName = "COLORSKIN"
+        Me.PanelCabecera.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.PanelCabecera.Controls.Add(Me.TabCabecera)
+        Me.PanelCabecera.Controls.Add(Me.PanelControl6)
+        Me.PanelCabecera.Controls.Add(Me.PanelControl5)
+        Me.PanelCabecera.Dock = System.Windows.Forms.DockStyle.Top
+        Me.PanelCabecera.Location = New System.Drawing.Point(0, 0)
+        Me.PanelCabecera.Name = "PanelCabecera"
+        Me.PanelCabecera.Size = New System.Drawing.Size(1985, 272)
+        Me.PanelCabecera.TabIndex = 2555
+        '
+        'TabCabecera
+        '
+        Me.TabCabecera.Controls.Add(Me.TabDocumento)
+        Me.TabCabecera.Controls.Add(Me.TabDatos)
+        Me.TabCabecera.Controls.Add(Me.TabArticulos)
+        Me.TabCabecera.Controls.Add(Me.TabVeriFactu)
+        Me.TabCabecera.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabCabecera.Location = New System.Drawing.Point(144, 48)
+        Me.TabCabecera.Name = "TabCabecera"
+        Me.TabCabecera.PageProperties.ShowMode = DevExpress.XtraBars.Navigation.ItemShowMode.ImageAndText
+        Me.TabCabecera.Pages.AddRange(New DevExpress.XtraBars.Navigation.NavigationPageBase() {Me.TabDocumento, Me.TabDatos, Me.TabArticulos, Me.TabVeriFactu})
+        Me.TabCabecera.RegularSize = New System.Drawing.Size(1841, 224)
+        Me.TabCabecera.SelectedPage = Me.TabDocumento
+        Me.TabCabecera.Size = New System.Drawing.Size(1841, 224)
+        Me.TabCabecera.TabIndex = 2521
+        Me.TabCabecera.Text = "TabPane2"
+        '
+        'TabDocumento
+        '
+        Me.TabDocumento.Caption = "Factura"
+        Me.TabDocumento.Controls.Add(Me.PanelControl2)
+        Me.TabDocumento.ImageOptions.SvgImage = CType(resources.GetObject("TabDocumento.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.TabDocumento.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.TabDocumento.Name = "TabDocumento"
+        Me.TabDocumento.Size = New System.Drawing.Size(1841, 183)
+        '
+        'PanelControl2
+        '
+        Me.PanelControl2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.PanelControl2.Controls.Add(Me.HtmlContentControl6)
+        Me.PanelControl2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelControl2.Location = New System.Drawing.Point(0, 0)
+        Me.PanelControl2.Name = "PanelControl2"
+        Me.PanelControl2.Size = New System.Drawing.Size(1841, 183)
+        Me.PanelControl2.TabIndex = 0
+        '
+        'HtmlContentControl6
+        '
+        Me.HtmlContentControl6.Controls.Add(Me.PanelReferencia)
+        Me.HtmlContentControl6.Cursor = System.Windows.Forms.Cursors.Default
+        Me.PopupMenu1.ItemLinks.Add(Me.nbDuplicarDoc)
+        Me.PopupMenu1.ItemLinks.Add(Me.nbActuNomCliente)
+        Me.PopupMenu1.ItemLinks.Add(Me.nbInformes)
+        Me.PopupMenu1.ItemLinks.Add(Me.nbVinculos)
+        Me.PopupMenu1.ItemLinks.Add(Me.cmdActuCondiciones)
+        Me.PopupMenu1.ItemLinks.Add(Me.bbDocDeDoc)
+        Me.PopupMenu1.ItemLinks.Add(Me.bbCrearFacDePre)
+        Me.PopupMenu1.ItemLinks.Add(Me.bbFacElectronica)
+        Me.InitializeComponentPart2()
+        Me.InitializeComponentPart3()
+        Me.InitializeComponentPart4()
+        Me.InitializeComponentPart5()
+        Me.InitializeComponentPart6()
+        Me.InitializeComponentPart7()
+        Me.InitializeComponentPart8()
+    End Sub
+
+End Class
