@@ -409,6 +409,51 @@ Public Class clsFunciones
 
 #End Region
 
+#Region "Claves de usuario"
+
+    ' Las claves de los usuarios (ConfiguracionUsuarios.strClave, nvarchar(30)) se guardan cifradas: "sal$hash", 9 bytes de sal al
+    ' azar y los 12 primeros del PBKDF2 (HMAC-SHA256, 100000 vueltas) de la clave con esa sal, en Base64 (29 caracteres).
+    Private Const nVueltasClave As Integer = 100000
+
+    Public Function CifrarClave(ByVal sClave As String) As String
+        Dim aSal(8) As Byte
+        Using rng As New Security.Cryptography.RNGCryptoServiceProvider()
+            rng.GetBytes(aSal)
+        End Using
+        Return Convert.ToBase64String(aSal) & "$" & HashClave(sClave, aSal)
+    End Function
+
+    ' Si sClave es la clave guardada (cifrada) sGuardada.
+    Public Function ClaveCorrecta(ByVal sClave As String, ByVal sGuardada As String) As Boolean
+        If Not ClaveCifrada(sGuardada) Then Return False
+        Return HashClave(sClave, Convert.FromBase64String(sGuardada.Substring(0, 12))) = sGuardada.Substring(13)
+    End Function
+
+    ' Si el valor guardado es una clave cifrada (las versiones anteriores las guardaban tal cual).
+    Public Function ClaveCifrada(ByVal sGuardada As String) As Boolean
+        Return Text.RegularExpressions.Regex.IsMatch(If(sGuardada, ""), "^[A-Za-z0-9+/]{12}\$[A-Za-z0-9+/]{16}$")
+    End Function
+
+    Private Shared Function HashClave(ByVal sClave As String, ByVal aSal As Byte()) As String
+        Using kdf As New Security.Cryptography.Rfc2898DeriveBytes(If(sClave, ""), aSal, nVueltasClave, Security.Cryptography.HashAlgorithmName.SHA256)
+            Return Convert.ToBase64String(kdf.GetBytes(12))
+        End Using
+    End Function
+
+    ' Si sClave es la de algún usuario ADMINISTRADOR.
+    Public Function ClaveAdministrador(ByVal sClave As String) As Boolean
+        Return ConsultarSql("SELECT strClave FROM ConfiguracionUsuarios WHERE strCategoria='ADMINISTRADOR'").Rows.Cast(Of DataRow)().Any(Function(dr) ClaveCorrecta(sClave, QuitarNulo(dr(0))))
+    End Function
+
+    ' Cifra las claves de usuario que aún se guardan tal cual.
+    Public Sub CifrarClavesUsuarios()
+        For Each dr As DataRow In ConsultarSql("SELECT numIdUsuario, strClave FROM ConfiguracionUsuarios WHERE strClave IS NOT NULL").Rows
+            If Not ClaveCifrada(CStr(dr(1))) Then EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET strClave=@p2 WHERE numIdUsuario=@p0 AND strClave=@p1", dr(0), dr(1), CifrarClave(CStr(dr(1))))
+        Next
+    End Sub
+
+#End Region
+
 #Region "Imágenes y archivos"
 
     ' Guarda la imagen en sCampoImagen de la fila de sTabla cuya clave es vClave (sWhere añade condiciones).
