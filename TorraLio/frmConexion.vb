@@ -168,6 +168,9 @@ Public Class frmConexion
             Exit Sub
         End If
 
+        ' Las claves que una versión anterior guardó tal cual se guardan cifradas; la lista lleva las cifradas.
+        objFunciones.CifrarClavesUsuarios()
+
         strSql = "SELECT numIdUsuario, strUsuario, strDepartamento, strCategoria, strOrdenador, bolConectado, strClave, strEmail, strIdioma FROM ConfiguracionUsuarios " &
             "ORDER BY numIdUsuario "
         dt = objFunciones.LlenarDataTable(strSql)
@@ -243,11 +246,11 @@ Public Class frmConexion
                 End If
                 Dim sNewClave As String
                 sNewClave = InputBox("Introduzca su Contraseña", "Proceso de Desbloqueo")
-                If sNewClave = sClave Then
+                If objFunciones.ClaveCorrecta(sNewClave, sClave) Then
                     ' Desbloqueamos sistema
                     objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios Set bolConectado=0, strOrdenador ='' WHERE numIdUsuario=" & users.Item(e.Index).idUsuario)
                     users.Item(e.Index).bConectado = False
-                    txtClave.Text = sClave
+                    txtClave.Text = sNewClave
                     Conectar()
                 Else
                     objMsgBoxVoz.Show("Contraseña Incorrecta")
@@ -312,7 +315,7 @@ Public Class frmConexion
         Dim sDelegacion As String
 
 
-        If sqlIni.sClave = txtClave.Text Then
+        If objFunciones.ClaveCorrecta(txtClave.Text, sqlIni.sClave) Then
             objFunciones.Usuario = sqlIni.NombreUsuario
             objFunciones.UsuarioNum = sqlIni.IdUsuario
             objFunciones.NombreEmpresa = sqlIni.NombreEmpresa

@@ -170,6 +170,15 @@ Public Class SesionTests
         Assert.True(CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
     End Sub
 
+    ' La clave que una versión anterior dejó tal cual en la base: al abrir el acceso se guarda cifrada, y con ella se entra.
+    <Fact>
+    Public Sub AccesoGuardaCifradaLaClaveQueEstabaTalCualYEntraConElla()
+        programa.Funciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET bolConectado=0, strClave='1' WHERE numIdUsuario=1")
+        Acceso(Sub(frmP) Call New frmConexion().DoShow2(), Sub(f) Entrar(f, "1"))
+        Assert.NotEqual("1", CStr(Valor("SELECT strClave FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
+        Assert.True(CBool(Valor("SELECT bolConectado FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
+    End Sub
+
     ' Con el aviso de copias activado y una copia sin ver, el acceso (frmConexion.Conectar) enseña el aviso; su botón Cerrar
     ' lo da por visto y lo apunta, y en el siguiente acceso ya no hay copia sin ver.
     <Fact>
