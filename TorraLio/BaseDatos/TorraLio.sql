@@ -6389,7 +6389,7 @@ INSERT INTO [dbo].[ConfiguracionGeneral] ([Id], [sNombreEmpresa], [sCifEmp], [sD
 VALUES (1, N'EMPRESA DE PRUEBAS', N'B00000000', N'CALLE MAYOR 1', N'28001', N'MADRID', N'MADRID', N'910000000', N'empresa@localhost', N'0.0.9.4', 1, 2, 2, 2, 2, 8, 30, N'A', N'A', N'P.V.P.', N'TARIFA 1', N'TARIFA 2', N'TARIFA 3', N'TARIFA 4')
 GO
 INSERT INTO [dbo].[ConfiguracionUsuarios] ([numIdUsuario], [strUsuario], [strClave], [strDepartamento], [strCategoria], [strEmail], [strOrdenador], [bolConectado], [numAlmaPredetV], [strSerieVentas], [sSkinGPM], [sRutaPDF], [bolTabFicheros], [bolTabAlmacen], [bolTabFacturacion], [bolTabContabilidad], [bolTabUtilidades], [bolTabCalendarios], [bolTabCRM], [bolTabInformes], [strPresuVentas], [strPediVentas], [strAlbaVentas], [strFactuVentas], [strPresuCompras], [strPedidoCompras], [strAlbaCompra], [strFactuCompra], [strEtiqueta], [strRestoDocu], [sCtaEmailPred], [sSMTP], [nPuerto], [bSSL], [sCuentaEmailUsuario], [bGoogleCalendario], [bGoogleDrive])
-VALUES (1, N'Administrador', N'1', N'ADMINISTRACION', N'ADMINISTRADOR', N'admin@localhost', N'', 0, 1, N'A', N'Calmness', N'/tmp', 1, 1, 1, 1, 1, 1, 1, 1, N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'OUTLOOK', N'127.0.0.1', 2525, 0, N'admin@localhost', 1, 1)
+VALUES (1, N'Administrador', N'vYr3TpqqE14C$LQD2FErjVism+ap6', N'ADMINISTRACION', N'ADMINISTRADOR', N'admin@localhost', N'', 0, 1, N'A', N'Calmness', N'/tmp', 1, 1, 1, 1, 1, 1, 1, 1, N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'PDF', N'OUTLOOK', N'127.0.0.1', 2525, 0, N'admin@localhost', 1, 1)
 GO
 INSERT INTO [dbo].[Almacenes] ([numCdAlmacen], [strNomAlmacen]) VALUES (1, N'ALMACEN CENTRAL')
 GO
