@@ -93,7 +93,8 @@ Partial Public Class frmConfiUsuarios
         Else
             objConfiguracion.struConfiUsuarios.sDepartamento = cboDepartamento.Text
             objConfiguracion.struConfiUsuarios.sCategoria = cboCategoria.Text
-            objConfiguracion.struConfiUsuarios.sContraUsu = txtContraUsu.Text
+            ' La clave guardada se muestra (cifrada) en la casilla: solo una clave escrita en ella se cifra y se guarda.
+            If txtContraUsu.Text <> objConfiguracion.struConfiUsuarios.sContraUsu Then objConfiguracion.struConfiUsuarios.sContraUsu = objFunciones.CifrarClave(txtContraUsu.Text)
             objConfiguracion.struConfiUsuarios.bNoVerPrecios = chkNoVerPrecios.EditValue
             objConfiguracion.struConfiUsuarios.strPresuVentas = cboPresuVentas.Text
             objConfiguracion.struConfiUsuarios.strPediVentas = cboPediVentas.Text
