@@ -204,10 +204,7 @@ Partial Public Class frmConfiUsuarios
 
     Private Sub txtClaveAdmin_KeyDown(sender As Object, e As KeyEventArgs) Handles txtClaveAdmin.KeyDown
         If e.KeyCode = Keys.Enter AndAlso txtClaveAdmin.Text <> "" Then
-            Dim strSQL As String = "SELECT strClave FROM ConfiguracionUsuarios WHERE strCategoria='ADMINISTRADOR' AND strClave='" & Replace(txtClaveAdmin.Text, "'", "''") & "'"
-            Dim DT As DataTable
-            DT = objFunciones.LlenarDataTable(strSQL, False, Nothing)
-            If DT.Rows.Count > 0 Then
+            If objFunciones.ClaveAdministrador(txtClaveAdmin.Text) Then
                 DesbloquearTodo()
                 txtClaveAdmin.Visible = False
             Else
@@ -238,7 +235,7 @@ Partial Public Class frmConfiUsuarios
         strCampos = strCampos & ",strCategoria"
         strValores = strValores & ",'" & Replace(objFunciones.QuitarNulo(cboCategoria.Text), "'", "''") & "'"
         strCampos = strCampos & ",strClave"
-        strValores = strValores & ",'" & Replace(objFunciones.QuitarNulo(txtContraUsu.Text), "'", "''") & "'"
+        strValores = strValores & ",'" & objFunciones.CifrarClave(objFunciones.QuitarNulo(txtContraUsu.Text)) & "'"
         strCampos = strCampos & ",bNoVerPrecios"
         strValores = strValores & "," & CInt(chkNoVerPrecios.Checked)
         strCampos = strCampos & ",strPresuVentas"

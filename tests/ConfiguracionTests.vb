@@ -61,6 +61,35 @@ Public Class ConfiguracionTests
         Assert.Equal("jefe@empresa.test", Valor("SELECT strEmail FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
     End Sub
 
+    ' La clave de un usuario que se crea y la que se cambia en el perfil se guardan cifradas: en la base no está la clave
+    ' escrita, y es la que acepta la comprobación del acceso.
+    <Fact>
+    Public Sub ClavesDeUsuarioNuevoYDelPerfilSeGuardanCifradas()
+        Dim f = programa.Funciones
+        Dim frm = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmConfiUsuarios"))
+        Dialogo(frm, Sub()
+                         Ctl(frm, "txtUsuario").Text = "USUARIO NUEVO"
+                         Ctl(frm, "txtContraUsu").Text = "secreta"
+                         Llamar(frm, "CrearUsuario")
+                     End Sub)
+        Dim sNuevo = CStr(Valor("SELECT strClave FROM ConfiguracionUsuarios WHERE strUsuario='USUARIO NUEVO'"))
+        Assert.NotEqual("secreta", sNuevo)
+        Assert.True(f.ClaveCorrecta("secreta", sNuevo))
+        Dim frmPerfil = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmConfiUsuarios"))
+        Try
+            Dialogo(frmPerfil, Sub()
+                                   Ctl(frmPerfil, "txtContraUsu").Text = "nueva"
+                                   Llamar(frmPerfil, "nbGuardar_ElementClick", Nothing, Nothing)
+                               End Sub)
+            Dim sPerfil = CStr(Valor("SELECT strClave FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+            Assert.NotEqual("nueva", sPerfil)
+            Assert.True(f.ClaveCorrecta("nueva", sPerfil))
+        Finally
+            f.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET strClave=@p0 WHERE numIdUsuario=1", f.CifrarClave("1"))
+            ProgramaPrueba.Invocar("modInicio", "CargarUsuario")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ConfiguracionGeneralPideLaClaveDeAdministradorYGuardaLaEmpresa()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
