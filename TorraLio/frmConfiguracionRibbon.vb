@@ -18,9 +18,7 @@ Partial Public Class frmConfiguracionRibbon
         If e.KeyCode = Keys.Enter Then
             'Evaluamos la contraseña
             If txtClaveAdmin.Text <> "" Then
-                Dim strSql As String = "SELECT strClave FROM ConfiguracionUsuarios WHERE strCategoria='ADMINISTRADOR' AND strClave='" & Replace(txtClaveAdmin.Text, "'", "''") & "'"
-                Dim TablaConfiguracionUsuarios As DataTable = objFunciones.LlenarDataTable(strSql, False, Nothing)
-                If TablaConfiguracionUsuarios.Rows.Count > 0 Then
+                If objFunciones.ClaveAdministrador(txtClaveAdmin.Text) Then
                     'Contraseña correcta, desbloqueamos
                     DesbloquearTodo()
                     txtClaveAdmin.Visible = False

@@ -183,6 +183,29 @@ Public Class ConfiguracionTests
         Assert.Equal(Color.Red, colMarcado)
     End Sub
 
+    ' Configuración Barra de Menús se desbloquea con la clave del administrador y no con otra.
+    <Fact>
+    Public Sub BarraDeMenusSeDesbloqueaConLaClaveDeAdministrador()
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim bConOtra = True, bConLaSuya = False
+        Modal("frmConfiguracionRibbon", Sub(f)
+                                              Ctl(f, "txtClaveAdmin").Text = "9"
+                                              Llamar(f, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                                              bConOtra = Ctl(f, "chkTabCRM").Enabled
+                                              Ctl(f, "txtClaveAdmin").Text = "1"
+                                              Llamar(f, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                                              bConLaSuya = Ctl(f, "chkTabCRM").Enabled
+                                          End Sub)
+        Using frm As New frmConfiguracionRibbon
+            frm.ShowDialog()
+        End Using
+        tmr.Stop()
+        ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        Assert.False(bConOtra)
+        Assert.True(bConLaSuya)
+    End Sub
+
     <Fact>
     Public Sub ValoresPorDefectoSeGuardanYSeVuelvenACargar()
         Modal("frmValoresDefecto", Sub(f)
