@@ -129,14 +129,7 @@ Partial Public Class frmConfiguracionGeneral
 
     Public Function ControlClaveAdmin() As Boolean
         If txtClaveAdmin.Text <> "" Then
-            Dim sSQL As String = "SELECT " & _
-                                 "strClave " & _
-                                 "FROM ConfiguracionUsuarios " & _
-                                 "WHERE strCategoria='ADMINISTRADOR' " & _
-                                 "AND strClave='" & Replace(txtClaveAdmin.Text, "'", "''") & "'"
-
-            Dim dt As DataTable = objFunciones.LlenarDataTable(sSQL, False, Nothing)
-            If dt.Rows.Count > 0 Then
+            If objFunciones.ClaveAdministrador(txtClaveAdmin.Text) Then
                 Return True
             Else
                 objMsgBoxVoz.Show("Clave Incorrecta.", False, False, False, "", "")
@@ -160,14 +153,7 @@ Partial Public Class frmConfiguracionGeneral
     Private Sub txtClaveAdmin_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtClaveAdmin.KeyDown
         If e.KeyCode = Keys.Enter Then
             If txtClaveAdmin.Text <> "" Then
-                Dim sSQL As String = "SELECT " & _
-                                     "strClave " & _
-                                     "FROM ConfiguracionUsuarios " & _
-                                     "WHERE strCategoria='ADMINISTRADOR' " & _
-                                     "AND strClave='" & Replace(txtClaveAdmin.Text, "'", "''") & "'"
-
-                Dim dt As DataTable = objFunciones.LlenarDataTable(sSQL, False, Nothing)
-                If dt.Rows.Count > 0 Then
+                If objFunciones.ClaveAdministrador(txtClaveAdmin.Text) Then
                     txtClaveAdmin.Visible = False
                     TabPane.Enabled = True
                     nbGuardar.Visible = True
@@ -176,7 +162,6 @@ Partial Public Class frmConfiguracionGeneral
                     txtClaveAdmin.Text = ""
                     txtClaveAdmin.Focus()
                 End If
-                dt.Dispose()
             End If
         End If
     End Sub
