@@ -237,15 +237,9 @@ Public Class frmContadores
     End Sub
 
     Function ControlClaveAdmin() As Boolean
-        Dim datDatos As DataTable
-        Dim sSQL As String
-
         If Me.txtClaveAdmin.Text <> "" Then
 
-            sSQL = "SELECT strClave FROM ConfiguracionUsuarios WHERE strCategoria='ADMINISTRADOR' AND strClave='" & Replace(Me.txtClaveAdmin.Text, "'", "''") & "'"
-            datDatos = objFunciones.LlenarDataTable(sSQL, False, Nothing)
-
-            If datDatos.Rows.Count > 0 Then
+            If objFunciones.ClaveAdministrador(Me.txtClaveAdmin.Text) Then
                 ControlClaveAdmin = True
             Else
                 Call objMsgBoxVoz.Show("Esta contraseña no Pertenece a ningún Administrador", False, False, False, "", "")
