@@ -66,13 +66,8 @@ Public Class frmCopiaSeguridad
     End Sub
 
     Public Function ControlClaveAdmin() As Boolean
-        Dim sSql As String
-        Dim dtContrasena As DataTable
         If txtClaveAdmin.Text <> "" Then
-            sSql = "SELECT strClave FROM ConfiguracionUsuarios WHERE strCategoria='ADMINISTRADOR' AND " & _
-            "strClave='" & txtClaveAdmin.Text.Replace("'", "''") & "'"
-            dtContrasena = objFunciones.LlenarDataTable(sSql, False, Nothing)
-            If dtContrasena.Rows.Count > 0 Then
+            If objFunciones.ClaveAdministrador(txtClaveAdmin.Text) Then
                 Return True
             Else
                 objMsgBoxVoz.Show("Esta contraseña no Pertenece a ningún Administrador", False, False, False, "", "")
