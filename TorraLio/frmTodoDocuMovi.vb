@@ -111,9 +111,7 @@ Public Class frmTodoDocuMovi
 
     Public Function ControlClaveAdmin() As Boolean
         If txtClaveAdmin.Text <> "" Then
-            Dim strSQL As String = "SELECT strClave FROM ConfiguracionUsuarios WHERE strCategoria='ADMINISTRADOR' AND strClave='" + txtClaveAdmin.Text.Replace("'", "''") + "'"
-            Dim dt As DataTable = objFunciones.LlenarDataTable(strSQL, False, Nothing)
-            If dt.Rows.Count > 0 Then
+            If objFunciones.ClaveAdministrador(txtClaveAdmin.Text) Then
                 Return True
             Else
                 objMsgBoxVoz.Show("Esta contraseña no Pertenece a ningún Administrador", False, False, False, "", "")
