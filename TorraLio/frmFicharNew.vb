@@ -117,10 +117,7 @@ Public Class frmFicharNew
     Function ControlClaveAdmin() As Boolean
         If txtClaveAdmin.Text <> "" Then
 
-            Dim sqlAdmin As String = "SELECT strClave FROM ConfiguracionUsuarios WHERE strCategoria='ADMINISTRADOR' AND strClave='" & Replace(txtClaveAdmin.Text, "'", "''") & "'"
-            Dim dtAdmin As DataTable = objFunciones.LlenarDataTable(sqlAdmin, False, Nothing)
-
-            If dtAdmin.Rows.Count > 0 Then
+            If objFunciones.ClaveAdministrador(txtClaveAdmin.Text) Then
                 Return True
             Else 'Error de clave
 
