@@ -276,32 +276,16 @@ Partial Public Class frmOperarios
     End Sub
 
     ''' <summary>
-    ''' Returns True only when the typed text equals the strClave of some ADMINISTRADOR user. Empty
+    ''' Returns True only when the typed text is the key of some ADMINISTRADOR user. Empty
     ''' text returns False with no message, because the function exits before any query.
     ''' </summary>
     Public Function ControlClaveAdmin() As Boolean
-
-        Dim sSQLCod As String
-        Dim tRowsCod As DataTable
-
 
         If txtClaveAdmin.Text = "" Then
             Exit Function
         End If
 
-        sSQLCod = "SELECT strClave FROM ConfiguracionUsuarios WHERE strCategoria='ADMINISTRADOR' AND strClave=@strClave"
-
-        tRowsCod = New DataTable
-        Using vCn As New SqlConnection(sConexionString)
-            Using vCmd As New SqlCommand(sSQLCod, vCn)
-                vCmd.Parameters.AddWithValue("@strClave", txtClaveAdmin.Text)
-                Using vDa As New SqlDataAdapter(vCmd)
-                    vDa.Fill(tRowsCod)
-                End Using
-            End Using
-        End Using
-
-        If tRowsCod.Rows.Count > 0 Then
+        If objFunciones.ClaveAdministrador(txtClaveAdmin.Text) Then
             Return True
         Else
 
