@@ -158,14 +158,7 @@ Partial Public Class ctlConfiguracionGeneral
 
     Public Function ControlClaveAdmin() As Boolean
         If txtClaveAdmin.Text <> "" Then
-            Dim strSql As String
-            strSql = "SELECT strClave " &
-                     "FROM ConfiguracionUsuarios " &
-                     "WHERE strCategoria='ADMINISTRADOR' AND " &
-                     "strClave='" & txtClaveAdmin.Text.Replace("'", "''") & "'"
-            Dim tabla = objFunciones.LlenarDataTable(strSql)
-
-            If tabla.Rows.Count >= 1 Then
+            If objFunciones.ClaveAdministrador(txtClaveAdmin.Text) Then
                 ControlClaveAdmin = True
             Else
                 objMsgBoxVoz.Show("Clave Incorrecta.", False, False, False, "", "")
