@@ -23,8 +23,9 @@ cd TorraLio/bin/Debug/net48
 # program goes on to the login (TORRALIO_VERSION_FTP=another version shows the update panel instead).
 FTP=$(dirname "$DATOS")/ftp
 mkdir -p "$FTP/ActualizacionGP4"
-# C:\Temp, where the updates and the release notes land, is this machine's temporary folder: the user's sRutaPDF
-# (/tmp in the shipped user), where "Novedades" looks for them. The code also writes to C:\temp, c:\temp and c:\Temp (Unir PDFs,
+# C:\Temp, where the version file and the release notes land, is this machine's temporary folder: the user's sRutaPDF
+# (/tmp in the shipped user), where "Novedades" looks for them; the update itself lands in the user's temporary folder,
+# /tmp too. The code also writes to C:\temp, c:\temp and c:\Temp (Unir PDFs,
 # reports, the image gallery, e-invoices): under Mono each spelling is another folder, each the same /tmp.
 for T in C:/Temp C:/temp c:/Temp c:/temp; do [ -L $T ] || { rm -rf $T; mkdir -p ${T%/*}; ln -s /tmp $T; }; done
 # The database backups go to \\<server>\Temp\CopiaGPS, the SQL server's shared C:\Temp: the same folder, which the program (Mono,

@@ -236,7 +236,8 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        Shell("C:\Temp\ActualizacionGP4.exe", AppWinStyle.MinimizedFocus, False)
+        ' La actualización que modFTP.DescargarActualizacion dejó en la carpeta temporal del usuario.
+        Shell("""" & IO.Path.Combine(IO.Path.GetTempPath(), "ActualizacionGP4.exe") & """", AppWinStyle.MinimizedFocus, False)
     End Sub
 
     Private Sub BtnEventosRef_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnEventosRef.ItemClick

@@ -51,7 +51,9 @@ Module modFTP
         Dim request As FtpWebRequest
 
         If Not bTodo Then
-            strFicheroload = "C:\Temp\ActualizacionGP4.exe"
+            ' La actualización, que luego se ejecuta (frmMain.cmdActuualizar_Click), va a la carpeta temporal del usuario, donde
+            ' otros usuarios del ordenador no escriben.
+            strFicheroload = Path.Combine(Path.GetTempPath(), "ActualizacionGP4.exe")
             strNombreFic = "ActualizacionGP4.exe"
         Else
             strFicheroload = "C:\Temp\InstalableGP4.exe"

@@ -158,8 +158,8 @@ Public Class HostsTests
         Ajuste("ServidorFTPActualizaciones", "127.0.0.1:" & Arrancar("/usr/bin/python3", sGuion & " {0} " & Path.Combine(sCarpeta, "ftp")))
     End Sub
 
-    ' Buscar Actualizaciones y Novedades: confirmada la búsqueda, frmDescargarActu baja del FTP la actualización y
-    ' sus novedades a C:\Temp (bajo Mono, en la carpeta actual) y deja la ventana principal lista para enseñarlas; Novedades
+    ' Buscar Actualizaciones y Novedades: confirmada la búsqueda, frmDescargarActu baja del FTP la actualización a la carpeta
+    ' temporal del usuario y sus novedades a C:\Temp (bajo Mono, en la carpeta actual) y deja la ventana principal lista para enseñarlas; Novedades
     ' las abre (el .docx, con su texto) en el procesador de textos desde la carpeta del usuario, que en esta máquina es la misma.
     <Fact>
     Public Sub BuscarActualizacionesLasDescargaYNovedadesLasEnseña()
@@ -173,7 +173,8 @@ Public Class HostsTests
         Try
             Environment.CurrentDirectory = sCarpeta
             Llamar(frmP, "bbActualizarAhora_ItemClick", Nothing, Nothing)
-            Assert.Equal("TorraLio 9.9.9.9", File.ReadAllText(Path.Combine(sTemp, "ActualizacionGP4.exe")))
+            Assert.Equal("TorraLio 9.9.9.9", File.ReadAllText(Path.Combine(Path.GetTempPath(), "ActualizacionGP4.exe")))
+            Assert.False(File.Exists(Path.Combine(sTemp, "ActualizacionGP4.exe")))
             Assert.True(File.Exists(Path.Combine(sTemp, "NovedadesGP4.docx")))
             Assert.True(CBool(campoCerrar.GetValue(Nothing)))
             Assert.True(CBool(Ctl(frmP, "bRibonNoVisible")))
