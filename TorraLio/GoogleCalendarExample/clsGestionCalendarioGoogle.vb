@@ -190,7 +190,8 @@ Public Class clsGestionCalendarioGoogle
         End Try
       End If
       objrichext.LoadFile("secret\client_secret.json", RichTextBoxStreamType.PlainText)
-      objrichext.Text = objrichext.Text & "}"
+      ' Solo se cierra el JSON al que le falta la llave final; el fichero bueno se guarda igual, sin otra llave en cada entrada.
+      If Not objrichext.Text.TrimEnd().EndsWith("}") Then objrichext.Text = objrichext.Text & "}"
       'uso este xq me lo interpreta con UTF-8
       objrichext.SaveFile("secret\client_secret.json", RichTextBoxStreamType.PlainText)
       Using stream As New System.IO.FileStream("secret\client_secret.json", System.IO.FileMode.Open, System.IO.FileAccess.Read)
