@@ -377,6 +377,12 @@ Public Class HostsTests
         Assert.Equal(sAntes, File.ReadAllText(sSecreto))
     End Sub
 
+    ' El calendario de Google se desecha (Dispose) y vuelve.
+    <Fact>
+    Public Sub CalendarioDeGoogleSeDesecha()
+        Llamar(Activator.CreateInstance(ProgramaPrueba.Programa.GetType("clsGestionCalendarioGoogle")), "Dispose", True)
+    End Sub
+
     ' Al cambiar de etapa en la ficha de alta del evento (Guardar), su entrada pasa del calendario de la etapa
     ' anterior al de la nueva; al borrarlo en el selector (Supr), desaparece.
     <Fact>

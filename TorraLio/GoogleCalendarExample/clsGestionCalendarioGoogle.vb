@@ -87,8 +87,6 @@ Public Class clsGestionCalendarioGoogle
     If disposing AndAlso components IsNot Nothing Then
       components.Dispose()
     End If
-
-    Dispose(disposing)
   End Sub
 
   Private isConnected As Boolean = False
