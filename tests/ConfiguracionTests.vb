@@ -61,6 +61,35 @@ Public Class ConfiguracionTests
         Assert.Equal("jefe@empresa.test", Valor("SELECT strEmail FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
     End Sub
 
+    ' La clave de un usuario que se crea y la que se cambia en el perfil se guardan cifradas: en la base no está la clave
+    ' escrita, y es la que acepta la comprobación del acceso.
+    <Fact>
+    Public Sub ClavesDeUsuarioNuevoYDelPerfilSeGuardanCifradas()
+        Dim f = programa.Funciones
+        Dim frm = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmConfiUsuarios"))
+        Dialogo(frm, Sub()
+                         Ctl(frm, "txtUsuario").Text = "USUARIO NUEVO"
+                         Ctl(frm, "txtContraUsu").Text = "secreta"
+                         Llamar(frm, "CrearUsuario")
+                     End Sub)
+        Dim sNuevo = CStr(Valor("SELECT strClave FROM ConfiguracionUsuarios WHERE strUsuario='USUARIO NUEVO'"))
+        Assert.NotEqual("secreta", sNuevo)
+        Assert.True(f.ClaveCorrecta("secreta", sNuevo))
+        Dim frmPerfil = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmConfiUsuarios"))
+        Try
+            Dialogo(frmPerfil, Sub()
+                                   Ctl(frmPerfil, "txtContraUsu").Text = "nueva"
+                                   Llamar(frmPerfil, "nbGuardar_ElementClick", Nothing, Nothing)
+                               End Sub)
+            Dim sPerfil = CStr(Valor("SELECT strClave FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+            Assert.NotEqual("nueva", sPerfil)
+            Assert.True(f.ClaveCorrecta("nueva", sPerfil))
+        Finally
+            f.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET strClave=@p0 WHERE numIdUsuario=1", f.CifrarClave("1"))
+            ProgramaPrueba.Invocar("modInicio", "CargarUsuario")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ConfiguracionGeneralPideLaClaveDeAdministradorYGuardaLaEmpresa()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -152,6 +181,29 @@ Public Class ConfiguracionTests
         End Using
         ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
         Assert.Equal(Color.Red, colMarcado)
+    End Sub
+
+    ' Configuración Barra de Menús se desbloquea con la clave del administrador y no con otra.
+    <Fact>
+    Public Sub BarraDeMenusSeDesbloqueaConLaClaveDeAdministrador()
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim bConOtra = True, bConLaSuya = False
+        Modal("frmConfiguracionRibbon", Sub(f)
+                                              Ctl(f, "txtClaveAdmin").Text = "9"
+                                              Llamar(f, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                                              bConOtra = Ctl(f, "chkTabCRM").Enabled
+                                              Ctl(f, "txtClaveAdmin").Text = "1"
+                                              Llamar(f, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                                              bConLaSuya = Ctl(f, "chkTabCRM").Enabled
+                                          End Sub)
+        Using frm As New frmConfiguracionRibbon
+            frm.ShowDialog()
+        End Using
+        tmr.Stop()
+        ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        Assert.False(bConOtra)
+        Assert.True(bConLaSuya)
     End Sub
 
     <Fact>
