@@ -37,14 +37,14 @@ Partial Public Class frmControlEventos
                 Exit Sub
             End If
 
-            If IsDate(CtlEnviarMaterialAlquilado1.ccDeFecha.EditValue) = False Then
+            If IsDate(CtlEnviarMaterialAlquilado1.ccAFecha.EditValue) = False Then
                 objMsgBoxVoz.Show("Introduzca la Fecha Final del Evento", False, False, False, "", "")
-                Me.CtlEnviarMaterialAlquilado1.ccDeFecha.Focus()
+                Me.CtlEnviarMaterialAlquilado1.ccAFecha.Focus()
                 Exit Sub
             End If
 
             Dim datDesde As Date = Format(CtlEnviarMaterialAlquilado1.ccDeFecha.EditValue, "dd/MM/yyyy")
-            Dim datHasta As Date = Format(CtlEnviarMaterialAlquilado1.ccDeFecha.EditValue, "dd/MM/yyyy")
+            Dim datHasta As Date = Format(CtlEnviarMaterialAlquilado1.ccAFecha.EditValue, "dd/MM/yyyy")
 
             'Comparar que la Fecha Desde no sea mayor a la Fecha Hasta
             If datDesde > datHasta Then

@@ -56,7 +56,7 @@ Partial Public Class frmControlEventos
         sqlCol = sqlCol & ",fFechaEvento"
         sqlValores = sqlValores & ",'" & Format(CtlEnviarMaterialAlquilado1.ccDeFecha.EditValue, "dd/MM/yyyy") & "'"
         sqlCol = sqlCol & ",fFechaEventoFin"
-        sqlValores = sqlValores & ",'" & Format(CtlEnviarMaterialAlquilado1.ccDeFecha.EditValue, "dd/MM/yyyy") & "'"
+        sqlValores = sqlValores & ",'" & Format(CtlEnviarMaterialAlquilado1.ccAFecha.EditValue, "dd/MM/yyyy") & "'"
         sqlCol = sqlCol & ",sTelefono1"
         sqlValores = sqlValores & ",'" & Replace(CtlEnviarMaterialAlquilado1.txtTelfono1.Text, "'", "''") & "'"
         sqlCol = sqlCol & ",sContacto"
@@ -120,7 +120,7 @@ Partial Public Class frmControlEventos
                 objFunciones.ExecuteSql(sSql, False, Nothing)
 
                 Dim nIdOcEAN As Long
-                nIdOcEAN = objOrdenCarga.AddRefOrdenCargaDesdeControlEventos(objFunciones.QuitarNulo(CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "strReferencia")), objFunciones.QuitarNuloN(CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "numSalidas")), objFunciones.QuitarNulo(CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "strDescripcion")), objFunciones.QuitarNulo(sNumPedido), objFunciones.QuitarNuloN(CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "numCdAlmacen")), Strings.Left(CtlEnviarMaterialAlquilado1.ccDeFecha.EditValue, 10), Strings.Left(CtlEnviarMaterialAlquilado1.ccDeFecha.EditValue, 10), objFunciones.QuitarNulo(CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "strLote")), CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "strEan"), Format(Now, "dd/MM/yyyy"), Format(Now, "HH:mm"), CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "bolConfirCantLaser"))
+                nIdOcEAN = objOrdenCarga.AddRefOrdenCargaDesdeControlEventos(objFunciones.QuitarNulo(CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "strReferencia")), objFunciones.QuitarNuloN(CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "numSalidas")), objFunciones.QuitarNulo(CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "strDescripcion")), objFunciones.QuitarNulo(sNumPedido), objFunciones.QuitarNuloN(CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "numCdAlmacen")), Strings.Left(CtlEnviarMaterialAlquilado1.ccDeFecha.EditValue, 10), Strings.Left(CtlEnviarMaterialAlquilado1.ccAFecha.EditValue, 10), objFunciones.QuitarNulo(CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "strLote")), CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "strEan"), Format(Now, "dd/MM/yyyy"), Format(Now, "HH:mm"), CtlEnviarMaterialAlquilado1.GridAlquiladoView.GetRowCellValue(nFila, "bolConfirCantLaser"))
 
             End If
         Next

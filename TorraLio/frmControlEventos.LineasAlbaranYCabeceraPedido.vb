@@ -245,7 +245,8 @@ Partial Public Class frmControlEventos
         sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(orow("strSeriePed")), "'", "''") & "'"
 
         ' From the event screen the order takes the start, end, pickup and return dates; from the
-        ' material-sending control one date fills all three main dates.
+        ' material-sending control the start date fills the order and request dates and the end
+        ' date the delivery date.
         If bDesdeEnviarMaterial = False Then
 
             sCampos = sCampos & ",fecFecha"
@@ -277,7 +278,7 @@ Partial Public Class frmControlEventos
             sValores = sValores & ",'" & CtlEnviarMaterialAlquilado1.ccDeFecha.EditValue & "'"
 
             sCampos = sCampos & ",fecFechaEntrega"
-            sValores = sValores & ",'" & CtlEnviarMaterialAlquilado1.ccDeFecha.EditValue & "'"
+            sValores = sValores & ",'" & CtlEnviarMaterialAlquilado1.ccAFecha.EditValue & "'"
 
         End If
 

@@ -640,6 +640,60 @@ Public Class AlquilerTests
                                                                   "WHERE c.numIdEvento=@p0 AND c.strObserva='BODA GARCIA'", dr(0)(0)).Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1) & "|" & r(2)))
     End Sub
 
+    ' 'Control de Eventos' > Envíos > Nuevo Evento: el material alquilado pasa a un evento nuevo; un fin anterior al inicio se
+    ' avisa, y el fin elegido queda en el evento y en la entrega de su pedido.
+    <Fact>
+    Public Sub EnviarMaterialAUnEventoNuevoGuardaSuFechaFin()
+        Dim f = programa.Funciones
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main: fechas dd/MM/yyyy en el SQL
+        f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre, strSeriePed, strRegiIva, numTipoIva) VALUES (906, 'FERIAS PEREZ', 'A', 'General', 1)")
+        f.EjecutarSqlParam("INSERT INTO Eventos (nCdEvento, sNombreEvento) VALUES (8, 'FERIA')")
+        f.EjecutarSqlParam("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion) VALUES (4, 4, 'EN CURSO', 2)")
+        Dim objGoogle = ProgramaPrueba.ObjetoGlobal("objGoogleCalendario")
+        If objGoogle.cboCalendarioSeleccionado Is Nothing Then objGoogle.cboCalendarioSeleccionado = New ComboBox
+        CrearPedidoAlquiler("AV-ENV", "SILLA", 1)
+        f.EjecutarSqlParam("INSERT INTO OrdenesCargaEAN (numID, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numLeidos, numSalidas, numDevueltas, strEan) " &
+                           "VALUES (@p0, 'AV-ENV', 'SILLA', 'SILLA', 1, 1, 0, 1, 0, '1000001')", f.ContadorPorMaximo("OrdenesCargaEAN", "numID"))
+        Dim lstMensajes As New List(Of String)
+        MostrarPrincipal()
+        Dim frmP = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        Llamar(frmP, "btnEventosActivos_ItemClick", Nothing, Nothing)
+        Dim frm = frmP.MdiChildren.OfType(Of frmControlEventos)().Single()
+        Llamar(frm, "lbl4_Click", frm, EventArgs.Empty)
+        Dim vEventos = CType(Miembro(frm, "grdEventosView"), DevExpress.XtraGrid.Views.Base.ColumnView)
+        vEventos.FocusedRowHandle = vEventos.LocateByValue("strNumPedido", "AV-ENV")
+        Llamar(frm, "grdEventosView_ItemClick", Nothing, Nothing)
+        Dim ctlEnvio = Miembro(frm, "CtlEnviarMaterialAlquilado1")
+        CType(Miembro(ctlEnvio, "GridAlquiladoView"), DevExpress.XtraGrid.Views.Base.ColumnView).SetRowCellValue(0, "bolSelected", True)
+        Miembro(ctlEnvio, "NavigationFrame1").SelectedPageIndex = 1
+        ctlEnvio.slueEvento.EditValue = 8
+        ctlEnvio.slueGrupos.EditValue = 4
+        ctlEnvio.slueCliente.ShowPopup()
+        Dim vCli = CType(Miembro(ctlEnvio, "slueViewNombre"), DevExpress.XtraGrid.Views.Grid.GridView)
+        vCli.FocusedRowHandle = vCli.LocateByValue("numCdCliente", 906)
+        ctlEnvio.slueCliente.ClosePopup()
+        ctlEnvio.slueUsuario.EditValue = 1
+        CType(Miembro(ctlEnvio, "txtNombre"), Control).Text = "FERIA DEL LIBRO"
+        CType(Miembro(ctlEnvio, "txtEspacio"), Control).Text = "PARQUE"
+        Miembro(ctlEnvio, "ccDeFecha").EditValue = New Date(2027, 6, 20)
+        Miembro(ctlEnvio, "ccAFecha").EditValue = New Date(2027, 6, 18)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.No, lstMensajes)
+        Llamar(frm, "CtlEnviarMaterialAlquilado1_ClickAceptar")
+        tmr.Stop()
+        Assert.Contains("La Fecha de Inicio no puede ser Mayor", lstMensajes)
+        Miembro(ctlEnvio, "ccAFecha").EditValue = New Date(2027, 6, 22)
+        tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Llamar(frm, "CtlEnviarMaterialAlquilado1_ClickAceptar")
+        tmr.Stop()
+        frm.Close()
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        frmP.MdiChildren.OfType(Of frmCRM)().Single().Close()
+        ProgramaPrueba.Programa.GetType("modInicio").GetField("bNoActivatedForm").SetValue(Nothing, False)
+        Dim dr = f.ConsultarSql("SELECT e.fFechaEvento, e.fFechaEventoFin, p.fecFechaEntrega FROM CRM_Eventos e INNER JOIN PedClientes p ON p.numIdEvento=e.numID WHERE e.strNombreCliente='FERIA DEL LIBRO'").Rows
+        Assert.Equal({New Date(2027, 6, 20), New Date(2027, 6, 22), New Date(2027, 6, 22)}, {CDate(dr(0)(0)), CDate(dr(0)(1)), CDate(dr(0)(2))})
+    End Sub
+
     ' Recalcular el almacén cuenta la orden de reparación pendiente que 'Enviar al S.A.T.' crea sin código EAN.
     <Fact>
     Public Sub RecalcularCuentaLaOrdenDeReparacionSinEan()
