@@ -326,8 +326,8 @@ Partial Public Class frmAuxiliar
                 strValores = strValores & ",'" & ComillasSql(txtNombreFPNo.Text) & "'"
                 strValores = strValores & "," & txtCodigoFPNo.EditValue
                 strValores = strValores & ",'" & ComillasSql(txtTipoFPNo.Text) & "'"
-                strValores = strValores & "," & objFunciones.PuntosXComas(txtAImporte.EditValue, False)
                 strValores = strValores & "," & objFunciones.PuntosXComas(txtDeImporte.EditValue, False)
+                strValores = strValores & "," & objFunciones.PuntosXComas(txtAImporte.EditValue, False)
 
                 lSql = "INSERT INTO " & sTabla & " (numId, numCdFormaPago, strNombre, numCodigo, strTipo, numDeImporte, numAImporte) VALUES (" & strValores & ")"
 

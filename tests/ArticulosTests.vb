@@ -133,6 +133,14 @@ Public Class ArticulosTests
         Assert.Equal(0, Filas("FormasPago WHERE strNombre='RECIBO 60'"))
         frm.Close()
     End Sub
+
+    ' Formas de pago no aceptadas por importe: el alta guarda 'De Importe' como desde y 'A Importe' como hasta.
+    <Fact>
+    Public Sub FormaDePagoNoAceptadaGuardaSuTramoDeImportes()
+        AltaAuxiliar("FP_NoAceptadas", "txtFormaPagoNo=1;txtNombreFPNo=RECIBO TRAMO;txtCodigoFPNo=7;txtTipoFPNo=Cliente;txtDeImporte=100;txtAImporte=500")
+        Dim dt = programa.Funciones.ConsultarSql("SELECT numDeImporte, numAImporte FROM FP_NoAceptadas WHERE strNombre='RECIBO TRAMO'")
+        Assert.Equal({100.0, 500.0}, {CDbl(dt.Rows(0)("numDeImporte")), CDbl(dt.Rows(0)("numAImporte"))})
+    End Sub
 End Class
 
 Partial Class ArticulosTests
