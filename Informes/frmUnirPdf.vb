@@ -236,6 +236,7 @@ Public Class frmUnirPdf
         Return s
     End Function
     Private Sub lbcListapdfRuta_KeyDown(sender As Object, e As KeyEventArgs) Handles lbcListapdfRuta.KeyDown
+        If e.KeyCode <> Keys.Delete Then Exit Sub
         If lbcListapdfRuta.SelectedIndex < 0 Then Exit Sub
         lbcListapdfRuta.Items.RemoveAt(lbcListapdfRuta.SelectedIndex)
         ' Rebuilds only when entries remain, since iTextSharp fails to close a document with no

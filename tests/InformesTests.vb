@@ -920,6 +920,33 @@ Public Class InformesTests
             Environment.CurrentDirectory = sDirAnterior
         End Try
     End Sub
+    ' En la lista de Unir PDFs las flechas solo mueven la selección; Supr quita el PDF elegido.
+    <Fact>
+    Public Sub UnirPdfsQuitaElPdfSoloConSupr()
+        Dim sCarpeta = IO.Path.Combine(IO.Path.GetTempPath(), "h8-supr-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(sCarpeta, "C:", "temp"))
+        Dim sDirAnterior = Environment.CurrentDirectory
+        Environment.CurrentDirectory = sCarpeta
+        Try
+            Dim sUno = IO.Path.Combine(sCarpeta, "uno.pdf"), sDos = IO.Path.Combine(sCarpeta, "dos.pdf")
+            CrearPdf(sUno, "PAGINA UNO")
+            CrearPdf(sDos, "PAGINA DOS")
+            Dim frm = Cinta("btnUnirPdf").MdiChildren.OfType(Of Informes.frmUnirPdf)().Single()
+            For Each sPdf In {sUno, sDos}
+                Dim tmr = ElegirEnDialogo(sPdf)
+                Pulsar(frm, "cmdArchivoPdf")
+                tmr.Stop()
+            Next
+            Dim lista = CType(Ctl(frm, "lbcListapdfRuta"), ListBox)
+            Usuario(Puntero(lista, 20, lista.GetItemRectangle(0).Top + lista.ItemHeight \ 2) & " click 1", "key Down")
+            Assert.Equal({sUno, sDos}, lista.Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToArray())
+            Usuario("key Delete")
+            Assert.Equal({sUno}, lista.Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToArray())
+            frm.Close()
+        Finally
+            Environment.CurrentDirectory = sDirAnterior
+        End Try
+    End Sub
     ' Pulsa un botón de la barra de una ventana de herramientas de oficina (objSuite).
     Private Sub BotonVentana(frm As Form, sTexto As String, Optional sRutaDialogo As String = Nothing)
         Dim tmr = If(sRutaDialogo Is Nothing, Nothing, ElegirEnDialogo(sRutaDialogo))
