@@ -235,14 +235,14 @@ Public Class ctlImportarExelCRM
         ValorS = ValorS & ",'" & objFunciones.CaracterNoValido(worksheet.Cells(nRow, 0).DisplayText) & "'"
 
         CampoS += ",bolDia"
-        If worksheet.Cells(nRow, 5).DisplayText = "N" Then
+        If worksheet.Cells(nRow, 5).DisplayText = "D" Then
             ValorS += ",1"
         Else
             ValorS += ",0"
         End If
 
         CampoS += ",bolNoche"
-        If worksheet.Cells(nRow, 5).DisplayText = "D" Then
+        If worksheet.Cells(nRow, 5).DisplayText = "N" Then
             ValorS += ",1"
         Else
             ValorS += ",0"

@@ -763,6 +763,27 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
+    ' Importar Eventos Excel: la columna D/N marca el evento de día (D) o de noche (N).
+    <Fact>
+    Public Sub EventosImportadosDeDiaODeNoche()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm = AbrirPantalla("frmImportarCRM_II", "btnImportarCRM")
+        Dim ctlImp = Ctl(frm, "CtlImportarExelCRM1")
+        Dim hoja = Ctl(ctlImp, "SpreadsheetControl1").ActiveWorksheet
+        Dim aFilas = {({"COMIDA DIA", "", "BODA", "SALON DN", "", "D"}),
+                      ({"CENA NOCHE", "", "BODA", "SALON DN", "", "N"})}
+        For f = 0 To aFilas.Length - 1
+            For c = 0 To 5
+                If aFilas(f)(c) <> "" Then hoja.Cells(f + 1, c).Value = aFilas(f)(c)
+            Next
+        Next
+        CType(Ctl(ctlImp, "cmdImportar"), Button).PerformClick()
+        Dim dt = Filas("SELECT strNombreCliente, bolDia, bolNoche FROM CRM_Eventos WHERE sLugar='SALON DN' ORDER BY strNombreCliente")
+        Assert.Equal({"CENA NOCHE 0 1", "COMIDA DIA 1 0"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & If(CBool(r(1)), 1, 0) & " " & If(CBool(r(2)), 1, 0)))
+        frm.Close()
+        tmr.Stop()
+    End Sub
+
     ' Material Presupuestado por Eventos: cada día de cada línea de presupuesto confirmado de un evento dentro de las fechas.
     <Fact>
     Public Sub MaterialPresupuestadoSeListaPorDiaYEvento()
