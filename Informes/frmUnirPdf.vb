@@ -18,10 +18,10 @@ Public Class frmUnirPdf
     Private Sub btnArriba_Click(sender As Object, e As EventArgs) Handles btnArriba.Click
         If lbcListapdfRuta.SelectedIndex > 0 Then
             Dim index As Integer = lbcListapdfRuta.SelectedIndex - 1
-            ' For the removal to hit the original entry, SelectedIndex must now point to it at
-            ' index + 1.
+            ' The copy inserted at index pushes the original entry down to index + 2, whatever
+            ' the list then does with its selection.
             lbcListapdfRuta.Items.Insert(index, lbcListapdfRuta.SelectedItem)
-            lbcListapdfRuta.Items.RemoveAt(lbcListapdfRuta.SelectedIndex)
+            lbcListapdfRuta.Items.RemoveAt(index + 2)
             Call Recomponerdoc()
             lbcListapdfRuta.SelectedIndex = index
         End If
