@@ -154,6 +154,16 @@ Partial Public Class frmFacturasProve
 
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), txtNumero.EditValue)
                 b = objFunciones.ExisteRegistro("FacProveedores", "strNumFactura", txtNumeroDoc)
+                ' A number typed by hand may already be in use. The save stops and the form goes
+                ' back to the user's number, under which its lines still are.
+                If b Then
+                    objMsgBoxVoz.Show("El Número para Crear esta Factura ya existe, Introduzca otro Número", False, False, False, "", "")
+                    txtNumeroDoc = objFunciones.UsuarioNum
+                    txtNumero.Enabled = True
+                    txtNumero.Focus()
+                    bNoCerrar = False
+                    Exit Sub
+                End If
                 ' Detail lines keyed by the current user's number are moved to the final invoice
                 ' number. This has to run after txtNumeroDoc is composed.
                 objFunciones.ExecuteSql("UPDATE ConFacProveedores SET strNumFactura='" & Replace(txtNumeroDoc, "'", "''") & "' WHERE strNumFactura='" & objFunciones.UsuarioNum & "'")
@@ -197,7 +207,7 @@ Partial Public Class frmFacturasProve
 
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), txtNumero.EditValue)
                 b = objFunciones.ExisteRegistro("FacProveedores", "strNumFactura", txtNumeroDoc)
-                ' A copied invoice must get a number that is not in use. Unlike ALTAS, an existing
+                ' A copied invoice must get a number that is not in use. As in ALTAS, an existing
                 ' number aborts the save.
                 If b Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro")

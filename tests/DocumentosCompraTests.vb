@@ -299,6 +299,39 @@ Public Class DocumentosCompraTests
         Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
     End Sub
 
+    ' Factura nueva con un número tecleado que otro puesto guarda mientras se añaden las líneas: al validar no se guarda (sigue
+    ' en altas) y la otra factura conserva su cabecera y sus líneas, también al cancelar la nueva.
+    <Fact>
+    Public Sub FacturaConNumeroYaGuardadoNoSeValida()
+        AlertasDeError().ForEach(Sub(f) f.Close())
+        Dim frm As Object = FormDefecto("frmFacturasProve")
+        frm.GetType().GetField("bCargarFicheros").SetValue(frm, True)
+        frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        frm.Show()
+        Application.DoEvents()
+        Pulsar(Ctl(frm, "CtlBusquedasDoc1"), "nbNuevo")
+        Ctl(frm, "TabCabecera").SelectedPageIndex = 0
+        If Not Ctl(frm, "slueNombre").IsPopupOpen Then Ctl(frm, "slueNombre").ShowPopup()
+        Ctl(frm, "slueViewNombre").FocusedRowHandle = 0
+        Ctl(frm, "slueNombre").ClosePopup()
+        Ctl(frm, "txtNumero").EditValue = 977
+        Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
+        Application.DoEvents()
+        Ctl(frm, "txtReferencia").Text = "MESA"
+        frm.InformacionRef("MESA")
+        Ctl(frm, "txtCantidad").EditValue = 1D
+        Pulsar(frm, "btnOK")
+        Dim sNum As String = programa.Funciones.ComponerNumeroDoc(Ctl(frm, "slueSerie").EditValue, CInt(Ctl(frm, "txtAño").EditValue), 977)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO FacProveedores (strNumFactura, numCdProvedor, numTotalImporte, numTotalFactura) VALUES (@p0, 1, 4, 4.84)", sNum)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO ConFacProveedores (nIdConFacProve, strNumFactura, strReferencia, numCantidad, numCoste, numImporte) VALUES (97701, @p0, 'SILLA', 1, 4, 4)", sNum)
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("ALTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+        Assert.Single(programa.Funciones.ConsultarSql("SELECT strNumFactura FROM FacProveedores WHERE strNumFactura=@p0", sNum).Rows)
+        Assert.Equal({"SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacProveedores WHERE strNumFactura=@p0", sNum).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
+        Assert.Equal({"SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacProveedores WHERE strNumFactura=@p0", sNum).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+
     Private Function StockSilla() As Decimal
         Return CDec(If(Fila("SELECT numStock FROM Almacen1 WHERE IdArticulo='SILLA'")?(0), 0))
     End Function
