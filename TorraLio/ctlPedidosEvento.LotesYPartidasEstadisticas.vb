@@ -69,7 +69,7 @@ Partial Public Class ctlPedidosEvento
                 If dtPreCli.Rows.Count = 1 Then
                     With dtPreCli.Rows(0)
                         If (.Item("numCantidad") - .Item("numServidas")) <> 0 Then
-                            objDisponibilidad.CrearDisponibilidad("Presupuesto", .Item("strNumPresupuesto"), .Item("strReferencia"), .Item("nIdConPreCliente"), .Item("numCdAlmacen"), .Item("fecFechaInicio"), .Item("fecFechaFin"), nCantiNueva - .Item("numServidas"), "CREAR", "")
+                            objDisponibilidad.CrearDisponibilidad("Presupuesto", .Item("strNumPresupuesto"), .Item("strReferencia"), .Item("nIdConPreCliente"), .Item("numCdAlmacen"), .Item("fecFechaInicio"), .Item("fecFechaFin"), .Item("numCantidad") - .Item("numServidas"), "ELIMINAR", "")
                         End If
                     End With
                 End If
@@ -80,7 +80,7 @@ Partial Public Class ctlPedidosEvento
                 If dtPreCli.Rows.Count = 1 Then
                     With dtPreCli.Rows(0)
                         If (.Item("numCantidad") - .Item("numServidas")) <> 0 Then
-                            objDisponibilidad.CrearDisponibilidad("Presupuesto", .Item("strNumPresupuesto"), .Item("strReferencia"), .Item("nIdConPreCliente"), .Item("numCdAlmacen"), .Item("fecFechaInicio"), .Item("fecFechaFin"), nCantiNueva - .Item("numServidas"), "CREAR", "")
+                            objDisponibilidad.CrearDisponibilidad("Presupuesto", .Item("strNumPresupuesto"), .Item("strReferencia"), .Item("nIdConPreCliente"), .Item("numCdAlmacen"), .Item("fecFechaInicio"), .Item("fecFechaFin"), .Item("numCantidad") - .Item("numServidas"), "CREAR", "")
                         End If
                     End With
                 End If

@@ -796,3 +796,42 @@ Public Class DocumentosVentaTests
         Assert.Equal({"TEATRO REAL", "MADRID", "TEATRO REAL", "20:00"}, dr.ItemArray.Select(Function(v) CStr(v)))
     End Sub
 End Class
+
+Partial Class DocumentosVentaTests
+    ' Pedido de alquiler con control de disponibilidad: cambiar en la rejilla la cantidad de un lote cuya línea de sillas viene
+    ' de una línea de presupuesto deja esta reservada por lo que tiene pendiente, sin sumarle otra reserva en cada paso.
+    <Fact>
+    Public Sub LaCantidadDeUnLoteNoDuplicaLaReservaDeSuPresupuesto()
+        Dim objConfi = CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones)
+        Dim bDispo = objConfi.struConfiGeneral.ControlDisponibilidad
+        objConfi.struConfiGeneral.ControlDisponibilidad = True
+        Try
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion, numPVP, numCdTipoIva, numCoste, bolLote) VALUES ('LOTEV', @p0, 100, 1, 0, 1)", "Lote boda")
+            programa.Funciones.EjecutarSqlParam("INSERT INTO Lotes (nIdLote, strLote, strDescriLote, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numPrecio, numImporte, nNumLineaDocumento) VALUES (97703, 'LOTEV', @p0, 'SILLA', 'Silla', 1, 10, 10, 100, 1)", "Lote boda")
+            ' Una ventana de pedidos nueva, que se abre con el control de disponibilidad ya puesto (como al entrar al programa).
+            Dim frmPed As New frmPedidosClientes()
+            Dim ctlPed = AbrirNuevo(frmPed, "CtlPedidosEvento1")
+            Ctl(ctlPed, "TabCabecera").SelectedPageIndex = 0
+            Elegir(ctlPed, "slueSerie", "slueViewSerie", "sIdSerie", "L")
+            AñadirLinea(ctlPed, "1xLOTEV")
+            Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceValidar")
+            Dim sPedido As String = Ctl(ctlPed, "txtNumeroDoc")
+            ' La línea de sillas del lote viene de la línea de un presupuesto de 10 sillas, que las reserva (como al guardarla).
+            Dim drSilla = Fila("SELECT nIdConPedCliente, fecFechaInicio, fecFechaFin FROM ConPedClientes WHERE strNumPedido=@p0 AND strLote='LOTEV'", sPedido)
+            Dim nIdPre = 97702
+            programa.Funciones.EjecutarSqlParam("INSERT INTO ConPreClientes (nIdConPreCliente, strNumPresupuesto, strReferencia, strDescripcion, numCantidad, numServidas, numCdAlmacen, fecFechaInicio, fecFechaFin) VALUES (@p0, 'PRE-LOTEV', 'SILLA', 'Silla', 10, 0, 1, @p1, @p2)",
+                                                nIdPre, drSilla(1), drSilla(2))
+            CType(ProgramaPrueba.ObjetoGlobal("objDisponibilidad"), Funciones.clsDisponibilidad).CrearDisponibilidad("Presupuesto", "PRE-LOTEV", "SILLA", nIdPre, 1, CDate(drSilla(1)), CDate(drSilla(2)), 10, "CREAR", "")
+            programa.Funciones.EjecutarSqlParam("UPDATE ConPedClientes SET sNumPresupuesto='PRE-LOTEV', nIdConPreCliente=@p1 WHERE nIdConPedCliente=@p0", drSilla(0), nIdPre)
+            Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceEditar")
+            Dim vista = Ctl(ctlPed, "gridDetallesView")
+            vista.FocusedRowHandle = vista.LocateByValue("strReferencia", "LOTEV")
+            vista.SetRowCellValue(vista.FocusedRowHandle, "numCantidad", 2D)
+            Assert.Equal(10D, CDec(Fila("SELECT MAX(numPresupuestadas) FROM ControlDisponibles WHERE strNumPresupuesto='PRE-LOTEV' AND nIdLinPresupuesto=@p0", nIdPre)(0)))
+            Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceValidar")
+            frmPed.Close()
+        Finally
+            objConfi.struConfiGeneral.ControlDisponibilidad = bDispo
+        End Try
+    End Sub
+End Class
