@@ -31,7 +31,7 @@ Partial Public Class frmAlbaranesProve
         ' number are doubled so it stays one SQL literal.
         sqlDetalles = "SELECT numDevAlq, strFormulaDto, sDispo, nIdConAlbProve, numCdAlmacen, strNumAlbaran, strReferencia, strRefFabricante, strDescripcion, " & _
             "numCantidad, numServidas, numCoste, numDto, numImporte, numDiasAlq, numCoeficiente, fecFechaInicio, fecFechaFin, strGrupoRef, " & _
-            " strSubGrupoRef, strGrupoRef AS GrupoRef, strSubGrupoRef AS SubGrupoRef, sNumPedido, nIdConPedProve " & _
+            " strSubGrupoRef, strGrupoRef AS GrupoRef, strSubGrupoRef AS SubGrupoRef, sNumPedido, nIdConPedProve, bolLote, nIdLoteCon " & _
             "FROM ConAlbProveedores " & _
             "WHERE strNumAlbaran='" & Replace(txtNumeroDoc, "'", "''") & "'  " & _
             " ORDER BY nNumLineaDocumento, nIdConAlbProve"

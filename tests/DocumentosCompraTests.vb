@@ -299,6 +299,28 @@ Public Class DocumentosCompraTests
         Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
     End Sub
 
+    ' Borrar del albarán la línea de un lote que vino de un pedido (Editar, clic en su indicador, Supr, Sí) deja pendientes en el
+    ' pedido el lote y los artículos que lo componen.
+    <Fact>
+    Public Sub BorrarLaLineaDeUnLoteDejaPendientesSusLineasDelPedido()
+        Dim frmPed = NuevoDocumento("frmPedidosProve", "1xMESA", "4xSILLA")
+        Dim sPedido As String = Ctl(frmPed, "txtNumeroDoc")
+        ' La mesa como lote de sillas, como traen al pedido sus líneas de lote (Importar Líneas).
+        Dim nIdLote = CInt(Fila("SELECT nIdConPedProve FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia='MESA'", sPedido)(0))
+        programa.Funciones.EjecutarSqlParam("UPDATE ConPedProveedores SET bolLote=1, nIdLoteCon=@p1 WHERE strNumPedido=@p0 AND strReferencia='MESA'", sPedido, nIdLote)
+        programa.Funciones.EjecutarSqlParam("UPDATE ConPedProveedores SET strLote='MESA', nIdLoteCon=@p1 WHERE strNumPedido=@p0 AND strReferencia='SILLA'", sPedido, nIdLote)
+        Pulsar(frmPed, "cmdFacturarDoc")
+        Dim frm As Object = FormDefecto("frmAlbaranesProve")
+        Assert.Equal({4D, 1D}, programa.Funciones.ConsultarSql("SELECT numServidas FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia<>'.' ORDER BY strReferencia DESC", sPedido).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceEditar")
+        Dim vista = Ctl(frm, "gridDetallesView")
+        Dim rFila = Rejilla(Ctl(frm, "gridDetalles")).GetRowDisplayRectangle(vista.LocateByValue("strReferencia", "MESA"), False)
+        Usuario(Puntero(Rejilla(Ctl(frm, "gridDetalles")), 5, rFila.Y + rFila.Height \ 2) & " click 1", "key Delete")
+        Assert.Equal(DevExpress.XtraGrid.GridControl.InvalidRowHandle, vista.LocateByValue("strReferencia", "MESA"))
+        Assert.Equal({0D, 0D}, programa.Funciones.ConsultarSql("SELECT numServidas FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia<>'.' ORDER BY strReferencia DESC", sPedido).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+    End Sub
+
     ' Factura nueva con un número tecleado que otro puesto guarda mientras se añaden las líneas: al validar no se guarda (sigue
     ' en altas) y la otra factura conserva su cabecera y sus líneas, también al cancelar la nueva.
     <Fact>
