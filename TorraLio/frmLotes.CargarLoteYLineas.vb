@@ -91,7 +91,7 @@ Partial Public Class frmLotes
         txtDescriLote.Text = objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sLote, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
         'Cargamos el Codigo de Barras
-        txtEan.Text = objFunciones.Vinculo("Articulos_Ean", "strEan", "strReferencia", txtLote.Text, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
+        txtEan.Text = objFunciones.Vinculo("Articulos_Ean", "strEan", "strReferencia", sLote, NumTipoDato.Texto, NumTipoDato.Texto, "", False, Nothing)
 
         txtLote.Text = sLote
         ' Cost is quantity times unit cost per line, but sale value sums numImporte, which is

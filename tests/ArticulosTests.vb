@@ -641,3 +641,25 @@ Partial Class ArticulosTests
         Assert.Equal({"DEC5 5,50", "DEC25 28,05", "DEC45 49,50"}, dt.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & CDec(r(1)).ToString("0.00", New Globalization.CultureInfo("es-ES"))))
     End Sub
 End Class
+
+Partial Class ArticulosTests
+    ' Lotes / Packs: el clic en un lote de la lista carga su composición con el código de barras de ese lote, no el del cargado antes.
+    <Fact>
+    Public Sub ElLotePulsadoMuestraSuCodigoDeBarras()
+        AltaArticulos("LE1", "LE2").Close()
+        programa.Funciones.EjecutarSqlParam("UPDATE Articulos SET bolLote=1 WHERE strReferencia IN ('LE1', 'LE2')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, bolConfirCantLaser) VALUES (931, '2000000000031', 'LE1', 'LOTE LE1', 0), (932, '2000000000048', 'LE2', 'LOTE LE2', 0)")
+        Dim frm As New frmLotes()
+        frm.Show()
+        Application.DoEvents()
+        Dim vista = Miembro(frm, "GridLotesView")
+        ' La lista de lotes (la rejilla que se ve; la de su detalle sigue oculta).
+        Dim dgv = CType(vista.GridControl, Control).Controls.OfType(Of DataGridView)().First(Function(d) d.Visible)
+        For Each sLote In {"LE1:2000000000031", "LE2:2000000000048"}
+            Dim rFila = dgv.GetRowDisplayRectangle(CInt(vista.LocateByValue("strReferencia", sLote.Split(":"c)(0))), False)
+            Usuario(Puntero(dgv, dgv.RowHeadersWidth + 20, rFila.Y + rFila.Height \ 2) & " click 1")
+            Assert.Equal(sLote.Split(":"c)(1), CType(Miembro(frm, "txtEan"), Control).Text)
+        Next
+        frm.Close()
+    End Sub
+End Class
