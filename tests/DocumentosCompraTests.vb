@@ -299,6 +299,61 @@ Public Class DocumentosCompraTests
         Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
     End Sub
 
+    ' Borrar del albarán la línea de un lote que vino de un pedido (Editar, clic en su indicador, Supr, Sí) deja pendientes en el
+    ' pedido el lote y los artículos que lo componen.
+    <Fact>
+    Public Sub BorrarLaLineaDeUnLoteDejaPendientesSusLineasDelPedido()
+        Dim frmPed = NuevoDocumento("frmPedidosProve", "1xMESA", "4xSILLA")
+        Dim sPedido As String = Ctl(frmPed, "txtNumeroDoc")
+        ' La mesa como lote de sillas, como traen al pedido sus líneas de lote (Importar Líneas).
+        Dim nIdLote = CInt(Fila("SELECT nIdConPedProve FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia='MESA'", sPedido)(0))
+        programa.Funciones.EjecutarSqlParam("UPDATE ConPedProveedores SET bolLote=1, nIdLoteCon=@p1 WHERE strNumPedido=@p0 AND strReferencia='MESA'", sPedido, nIdLote)
+        programa.Funciones.EjecutarSqlParam("UPDATE ConPedProveedores SET strLote='MESA', nIdLoteCon=@p1 WHERE strNumPedido=@p0 AND strReferencia='SILLA'", sPedido, nIdLote)
+        Pulsar(frmPed, "cmdFacturarDoc")
+        Dim frm As Object = FormDefecto("frmAlbaranesProve")
+        Assert.Equal({4D, 1D}, programa.Funciones.ConsultarSql("SELECT numServidas FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia<>'.' ORDER BY strReferencia DESC", sPedido).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceEditar")
+        Dim vista = Ctl(frm, "gridDetallesView")
+        Dim rFila = Rejilla(Ctl(frm, "gridDetalles")).GetRowDisplayRectangle(vista.LocateByValue("strReferencia", "MESA"), False)
+        Usuario(Puntero(Rejilla(Ctl(frm, "gridDetalles")), 5, rFila.Y + rFila.Height \ 2) & " click 1", "key Delete")
+        Assert.Equal(DevExpress.XtraGrid.GridControl.InvalidRowHandle, vista.LocateByValue("strReferencia", "MESA"))
+        Assert.Equal({0D, 0D}, programa.Funciones.ConsultarSql("SELECT numServidas FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia<>'.' ORDER BY strReferencia DESC", sPedido).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+    End Sub
+
+    ' Factura nueva con un número tecleado que otro puesto guarda mientras se añaden las líneas: al validar no se guarda (sigue
+    ' en altas) y la otra factura conserva su cabecera y sus líneas, también al cancelar la nueva.
+    <Fact>
+    Public Sub FacturaConNumeroYaGuardadoNoSeValida()
+        AlertasDeError().ForEach(Sub(f) f.Close())
+        Dim frm As Object = FormDefecto("frmFacturasProve")
+        frm.GetType().GetField("bCargarFicheros").SetValue(frm, True)
+        frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        frm.Show()
+        Application.DoEvents()
+        Pulsar(Ctl(frm, "CtlBusquedasDoc1"), "nbNuevo")
+        Ctl(frm, "TabCabecera").SelectedPageIndex = 0
+        If Not Ctl(frm, "slueNombre").IsPopupOpen Then Ctl(frm, "slueNombre").ShowPopup()
+        Ctl(frm, "slueViewNombre").FocusedRowHandle = 0
+        Ctl(frm, "slueNombre").ClosePopup()
+        Ctl(frm, "txtNumero").EditValue = 977
+        Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
+        Application.DoEvents()
+        Ctl(frm, "txtReferencia").Text = "MESA"
+        frm.InformacionRef("MESA")
+        Ctl(frm, "txtCantidad").EditValue = 1D
+        Pulsar(frm, "btnOK")
+        Dim sNum As String = programa.Funciones.ComponerNumeroDoc(Ctl(frm, "slueSerie").EditValue, CInt(Ctl(frm, "txtAño").EditValue), 977)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO FacProveedores (strNumFactura, numCdProvedor, numTotalImporte, numTotalFactura) VALUES (@p0, 1, 4, 4.84)", sNum)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO ConFacProveedores (nIdConFacProve, strNumFactura, strReferencia, numCantidad, numCoste, numImporte) VALUES (97701, @p0, 'SILLA', 1, 4, 4)", sNum)
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("ALTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+        Assert.Single(programa.Funciones.ConsultarSql("SELECT strNumFactura FROM FacProveedores WHERE strNumFactura=@p0", sNum).Rows)
+        Assert.Equal({"SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacProveedores WHERE strNumFactura=@p0", sNum).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
+        Assert.Equal({"SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacProveedores WHERE strNumFactura=@p0", sNum).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+
     Private Function StockSilla() As Decimal
         Return CDec(If(Fila("SELECT numStock FROM Almacen1 WHERE IdArticulo='SILLA'")?(0), 0))
     End Function
