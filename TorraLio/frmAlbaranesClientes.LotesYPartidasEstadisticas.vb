@@ -35,10 +35,10 @@ Partial Public Class frmAlbaranesClientes
                 dtLinea = objFunciones.LlenarDataTable(sSql)
                 If dtLinea.Rows.Count = 1 Then
                     drPed = dtLinea.Rows(0)
-                    ' The order line's availability is recreated for its pending quantity, ordered
-                    ' minus served.
+                    ' The order line's booking of its pending quantity, ordered minus served, is
+                    ' taken off here and made again below.
                     objDisponibilidad.CrearDisponibilidad("Pedido", drPed.Item("strNumPedido"), drPed.Item("strReferencia"), drPed.Item("nIdConPedCliente"),
-                    drPed.Item("numCdAlmacen"), drPed.Item("fecFechaInicio"), drPed.Item("fecFechaFin"), drPed.Item("numCantidad") - drPed.Item("numServidas"), "CREAR")
+                    drPed.Item("numCdAlmacen"), drPed.Item("fecFechaInicio"), drPed.Item("fecFechaFin"), drPed.Item("numCantidad") - drPed.Item("numServidas"), "ELIMINAR")
                 End If
                 ' The served quantity comes from the row read before the UPDATE above.
                 objDisponibilidad.CrearDisponibilidad("Albarán", txtNumeroDoc, dr.Item("strReferencia"), dr.Item("nIdConAlbCliente"),
