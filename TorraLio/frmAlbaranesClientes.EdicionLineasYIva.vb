@@ -200,7 +200,7 @@ Partial Public Class frmAlbaranesClientes
                 Dim dt As DataTable = objFunciones.LlenarDataTable(sSql, False, Nothing)
                 If dt.Rows.Count = 1 Then
                     Dim dr As DataRow = dt.Rows(0)
-                    objDisponibilidad.CrearDisponibilidad("Pedido", dr.Item("strNumPedido"), dr.Item("strReferencia"), dr.Item("nIdConPedCliente"), dr.Item("numCdAlmacen"), dr.Item("fecFechaInicio"), dr.Item("fecFechaFin"), dr.Item("numCantidad") - dr.Item("numServidas"), "CREAR", "")
+                    objDisponibilidad.CrearDisponibilidad("Pedido", dr.Item("strNumPedido"), dr.Item("strReferencia"), dr.Item("nIdConPedCliente"), dr.Item("numCdAlmacen"), dr.Item("fecFechaInicio"), dr.Item("fecFechaFin"), dr.Item("numCantidad") - dr.Item("numServidas"), "ELIMINAR", "")
                 End If
                 objDisponibilidad.CrearDisponibilidad("Albarán", txtNumeroDoc, sReferencia, lIdConAlbCliente, nAlmacen, dFechaInicio, dFechaFin, fCantidad - fServidas, "MODIFICAR", "")
                 sSql = "SELECT  strReferencia, numCantidad, numServidas, numCdAlmacen, fecFechaInicio, fecFechaFin, strNumPedido, nIdConPedCliente FROM ConPedClientes WHERE strNumPedido = '" & Replace(sNumPedido, "'", "''") & "' AND nIdConPedCliente=" & lIdConPedCliente
