@@ -162,7 +162,7 @@ Partial Class frmAlbaranesProve
                 Dim dtPedidos As DataTable = objFunciones.LlenarDataTable(strSql, False, Nothing)
                 If dtPedidos.Rows.Count = 1 Then
                     Dim drPedidos As DataRow = dtPedidos.Rows(0)
-                    objDisponibilidad.CrearDisponibilidad("PedidoCompra", drPedidos("strNumPedido"), drPedidos("strReferencia"), drPedidos("nIdConPedProve"), drPedidos("numCdAlmacen"), drPedidos("fecFechaInicio"), drPedidos("fecFechaFin"), drPedidos("numCantidad") - drPedidos("numServidas"), "CREAR", "")
+                    objDisponibilidad.CrearDisponibilidad("PedidoCompra", drPedidos("strNumPedido"), drPedidos("strReferencia"), drPedidos("nIdConPedProve"), drPedidos("numCdAlmacen"), drPedidos("fecFechaInicio"), drPedidos("fecFechaFin"), drPedidos("numCantidad") - drPedidos("numServidas"), "ELIMINAR", "")
                 End If
 
                 objDisponibilidad.CrearDisponibilidad("AlbaránCompra", txtNumeroDoc, strRef, nIdConAlbProve, nIdAlmacen, fecFij1, fecFij2, nCantidad - nServida, "MODIFICAR", "")
