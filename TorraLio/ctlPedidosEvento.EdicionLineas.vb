@@ -288,7 +288,7 @@ Partial Public Class ctlPedidosEvento
                         ' quantity is numCantidad - numServidas, and zero is skipped.
                         If dt.Rows.Count = 1 Then
                             Dim dr As DataRow = dt.Rows(0)
-                            If dr("numCantidad") - dr("numServidas") <> 0 Then objDisponibilidad.CrearDisponibilidad("Presupuesto", dr("strNumPresupuesto"), dr("strReferencia"), dr("nIdConPreCliente"), dr("numCdAlmacen"), dr("fecFechaInicio"), dr("fecFechaFin"), dr("numCantidad") - dr("numServidas"), "CREAR")
+                            If dr("numCantidad") - dr("numServidas") <> 0 Then objDisponibilidad.CrearDisponibilidad("Presupuesto", dr("strNumPresupuesto"), dr("strReferencia"), dr("nIdConPreCliente"), dr("numCdAlmacen"), dr("fecFechaInicio"), dr("fecFechaFin"), dr("numCantidad") - dr("numServidas"), "ELIMINAR")
                         End If
 
                         '////////// 2. Se pone la linea del pedido 
