@@ -5,10 +5,11 @@ Partial Public Class frmValoresDefecto
 
     ''' <summary>
     ''' Replaces the whole set of defaults. It empties the table, then inserts one row with id 1.
-    ''' The delete and the insert are two separate calls.
+    ''' The delete and the insert run in one transaction, so a failed insert keeps the old row.
     ''' </summary>
     Private Sub btnCrearDoc_Click(sender As Object, e As EventArgs) Handles btnCrearDoc.Click
         'Borramos los valores por defecto
+        objFunciones.ExecuteSql("BEGIN TRANSACTION", False, Nothing)
         objFunciones.ExecuteSql("DELETE FROM ValoresPorDefecto", False, Nothing)
         ' Column names and values are built side by side. Each column added to strSqlDef must be
         ' followed by its value in the same position in strValoresDef, or the INSERT assigns
@@ -136,7 +137,12 @@ Partial Public Class frmValoresDefecto
         ' The result has the form INSERT INTO ValoresPorDefecto (strRegiIvaC,strFormatoPre,...,id)
         ' VALUES ('x','y',...,1).
         strSql = "INSERT INTO ValoresPorDefecto (" & strSqlDef & ") VALUES (" & strValoresDef & ")"
-        objFunciones.ExecuteSql(strSql, False, Nothing)
+        ' A failed insert has already shown its error; the delete is undone and the form stays open.
+        If Not objFunciones.ExecuteSql(strSql, False, Nothing) Then
+            objFunciones.ExecuteSql("ROLLBACK TRANSACTION", False, Nothing)
+            Exit Sub
+        End If
+        objFunciones.ExecuteSql("COMMIT TRANSACTION", False, Nothing)
         ' The form closes right after the insert and shows no confirmation.
         Me.Close()
     End Sub

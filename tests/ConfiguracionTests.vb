@@ -174,6 +174,37 @@ Public Class ConfiguracionTests
         Assert.Equal("Recargo", sLeido)
     End Sub
 
+    ' Si el alta no entra (la tarifa 1,5 pone un valor de más), siguen los valores que había y la ventana queda abierta.
+    <Fact>
+    Public Sub ValoresPorDefectoSiguenSiNoSePuedenGuardar()
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
+        Modal("frmValoresDefecto", Sub(f)
+                                         Ctl(f, "cboRegiIvaC").EditValue = "Recargo"
+                                         CType(Ctl(f, "btnCrearDoc"), Button).PerformClick()
+                                     End Sub)
+        Using frm As New frmValoresDefecto
+            frm.ShowDialog()
+        End Using
+        Dim bAbierta = False
+        Modal("frmValoresDefecto", Sub(f)
+                                         Ctl(f, "cboRegiIvaC").EditValue = "General"
+                                         Ctl(f, "txtTarifa").EditValue = "1,5"
+                                         CType(Ctl(f, "btnCrearDoc"), Button).PerformClick()
+                                         bAbierta = Not f.IsDisposed AndAlso f.Visible
+                                     End Sub)
+        Using frm As New frmValoresDefecto
+            frm.ShowDialog()
+        End Using
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        ' El error de la base sale como aviso (objMsgBoxVoz.Alerta); se cierra para que no lo lea otra prueba.
+        Dim lstAvisos = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("Error de Base de Datos"))).ToList()
+        lstAvisos.ForEach(Sub(f) f.Close())
+        Assert.Single(lstAvisos)
+        Assert.True(bAbierta)
+        Assert.Equal("Recargo", Valor("SELECT strRegiIvaC FROM ValoresPorDefecto WHERE id=1"))
+    End Sub
+
     <Fact>
     Public Sub ContadoresMuestranHuecosYSeActualizan()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
