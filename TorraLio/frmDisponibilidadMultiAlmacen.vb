@@ -45,9 +45,10 @@ Public Class frmDisponibilidadMultiAlmacen
         For n = 0 To lstAlmacenes.ItemCount - 1
             lstAlmacenes.Items(n).CheckState = CheckState.Checked
         Next
-        ' The count is capped at 12 because the grid design defines exactly 12 warehouse column
-        ' groups. Any warehouses beyond 12 get no band.
-        nCantAlma = dt.Rows.Count
+        ' The column groups are numbered by warehouse code, so this is the highest code, capped at
+        ' 12 because the grid design defines exactly 12 warehouse column groups. Any warehouse with
+        ' a code beyond 12 gets no band.
+        nCantAlma = objFunciones.QuitarNuloN(dt.Compute("MAX(numCdAlmacen)", ""))
         If nCantAlma > 12 Then nCantAlma = 12
     End Sub
 
@@ -100,8 +101,8 @@ Public Class frmDisponibilidadMultiAlmacen
         grdDisponibilidadView.Columns("fecFechaDia").Width = 120
 
 
-        ' Bands are built only on the first call. Later calls keep the existing bands, whose
-        ' captions AnalizarDisponibilidad refreshes on every run.
+        ' Bands are built only on the first call and after a database switch. Later calls keep the
+        ' existing bands, whose captions AnalizarDisponibilidad refreshes on every run.
         If bPrimeraVez = False Then
             grdDisponibilidadView.Bands.Clear()
             grdDisponibilidadView.OptionsView.ShowBands = True
@@ -120,7 +121,8 @@ Public Class frmDisponibilidadMultiAlmacen
 
             ' VB sizes this array to nCantAlma+1 elements, but only indexes 0 to nCantAlma-1 are
             ' filled. Band names "Almacen1".."AlmacenN" must match the lookups in
-            ' AnalizarDisponibilidad and the column suffixes written by InsertarInfoDispoAlma.
+            ' AnalizarDisponibilidad and the column suffixes written by InsertarInfoDispoAlma. A
+            ' band whose code no warehouse has is hidden.
             Dim gridBand(nCantAlma) As DevExpress.XtraGrid.Views.BandedGrid.GridBand
             For n = 0 To nCantAlma - 1
                 gridBand(n) = New DevExpress.XtraGrid.Views.BandedGrid.GridBand
@@ -137,6 +139,7 @@ Public Class frmDisponibilidadMultiAlmacen
                 gridBand(n).Columns.Add(grdDisponibilidadView.Columns("nPerdidas" & n + 1))
                 gridBand(n).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
                 gridBand(n).AppearanceHeader.Options.UseTextOptions = True
+                gridBand(n).Visible = objFunciones.Vinculo("Almacenes", "numCdAlmacen", "numCdAlmacen", n + 1, NumTipoDato.Numerico, NumTipoDato.Numerico, , CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD) <> 0
                 grdDisponibilidadView.Bands.Add(gridBand(n))
             Next
         End If
@@ -202,7 +205,7 @@ Public Class frmDisponibilidadMultiAlmacen
         End If
         ' In the cell colouring, zero availability already turns red. This differs from the image
         ' column, where only negatives are flagged.
-        For n = 1 To lstAlmacenes.ItemCount
+        For n = 1 To nCantAlma
             If e.Column.FieldName = "nCtdDisAlma" & n Then
                 If gvwAdap.GetRowCellValue(e.RowHandle, "nCtdDisAlma" & n) <= 0 Then
                     e.Appearance.BackColor = Color.Red
@@ -214,7 +217,7 @@ Public Class frmDisponibilidadMultiAlmacen
             End If
         Next
 
-        For n = 1 To lstAlmacenes.ItemCount
+        For n = 1 To nCantAlma
             If e.Column.FieldName = "nStockAlma" & n Then
                 If gvwAdap.GetRowCellValue(e.RowHandle, "nStockAlma" & n) <= 0 Then
                     e.Appearance.BackColor = Color.Red
@@ -268,8 +271,9 @@ Public Class frmDisponibilidadMultiAlmacen
             For Each dr In dt.Rows
                 Dim nCodigoAlmacen As Integer = dr("numCdAlmacen")
                 ' The band is looked up by "Almacen" plus the warehouse code. Bands exist only for
-                ' Almacen1 to AlmacenN, where N is nCantAlma, so warehouse codes must fall between
-                ' 1 and N.
+                ' Almacen1 to AlmacenN, where N is nCantAlma, so a warehouse with a code beyond 12
+                ' has no band nor columns and is left out.
+                If grdDisponibilidadView.Bands("Almacen" & nCodigoAlmacen) Is Nothing Then Continue For
                 grdDisponibilidadView.Bands("Almacen" & nCodigoAlmacen).Caption = dr("strNomAlmacen")
                 nIdAlmacen = nCodigoAlmacen
                 ' An empty reference hides the grid and returns False before any row is written
@@ -603,8 +607,8 @@ Public Class frmDisponibilidadMultiAlmacen
 
     ''' <summary>
     ''' After switching database, this clears the user's temporary rows there, reloads references,
-    ''' configuration and the warehouse list, and forgets the current reference. Because bPrimeraVez
-    ''' is already True, the bands built on the first load are kept.
+    ''' configuration and the warehouse list, and forgets the current reference. The bands are then
+    ''' built again for the warehouses of that database.
     ''' </summary>
     Private Sub CtlConexionBDs1_CambioConexion() Handles CtlConexionBDs1.CambioConexion
         objSlueGrid.CargarReferencias(slueRefView, slueRef, CtlConexionBDs1.bOtraBD, CtlConexionBDs1.cnOtraBD)
@@ -630,8 +634,10 @@ Public Class frmDisponibilidadMultiAlmacen
         For n = 0 To lstAlmacenes.ItemCount - 1
             lstAlmacenes.Items(n).CheckState = CheckState.Checked
         Next
-        nCantAlma = dt.Rows.Count
+        nCantAlma = objFunciones.QuitarNuloN(dt.Compute("MAX(numCdAlmacen)", ""))
         If nCantAlma > 12 Then nCantAlma = 12
+        bPrimeraVez = False
+        CrearColumnnasDisponibilidadReferencia()
         ' The reference popup opens so the user picks a reference that exists in the newly
         ' selected database.
         slueRef.ShowPopup()

@@ -145,6 +145,33 @@ Public Class DisponibilidadTests
         frm.Close()
     End Sub
 
+    ' Con los almacenes 1, 3 y 13 (el 2 se borró; el 13 pasa de los 12 grupos de columnas), elegida la referencia cada
+    ' almacén sale en la banda de su código: el 3 con su nombre y su stock; la del 2, que no existe, no se ve.
+    <Fact>
+    Public Sub LaDisponibilidadPoneCadaAlmacenEnLaBandaDeSuCodigo()
+        objF.EjecutarSqlParam("INSERT INTO Almacenes (numCdAlmacen, strNomAlmacen) VALUES (3, 'NAVE SUR'), (13, 'NAVE TRECE')")
+        objF.EjecutarSqlParam("CREATE TABLE Almacen3 (IdArticulo nvarchar(50) NOT NULL PRIMARY KEY, numStock money NULL, nReparaciones real NULL, nAgendaPend real NULL)")
+        objF.EjecutarSqlParam("INSERT INTO Almacen3 (IdArticulo, numStock) VALUES ('BIOMBO', 4)")
+        Try
+            Dim frm = CType(FaltaEnPedidos("BIOMBO", "btnDisponibilidad_ItemClick"), frmDisponibilidadMultiAlmacen)
+            frm.dtFin.EditValue = fec4
+            frm.dtInicio.EditValue = fec1
+            frm.slueRef.ShowPopup()
+            Dim vRef = frm.slueRefView
+            vRef.FocusedRowHandle = Enumerable.Range(0, vRef.RowCount).First(Function(i) CStr(vRef.GetRowCellValue(i, "strReferencia")) = "BIOMBO")
+            frm.slueRef.ClosePopup()
+            Dim vista = Ctl(frm, "grdDisponibilidadView")
+            Assert.Equal(4, CInt(vista.RowCount))
+            Assert.Equal("NAVE SUR", CStr(vista.Bands("Almacen3").Caption))
+            Assert.False(CBool(vista.Bands("Almacen2").Visible))
+            Assert.All(Enumerable.Range(0, 4), Sub(i) Assert.Equal(4.0, CDbl(vista.GetRowCellValue(i, "nStockAlma3"))))
+            frm.Close()
+        Finally
+            objF.EjecutarSqlParam("DELETE FROM Almacenes WHERE numCdAlmacen IN (3, 13)")
+            objF.EjecutarSqlParam("DROP TABLE Almacen3")
+        End Try
+    End Sub
+
     ' 'Faltas de Material en Eventos': de pedidos, las líneas del día que falta agrupadas por evento; pulsada una, sus pedidos del día.
     <Fact>
     Public Sub LasFaltasEnEventosListanLosPedidosDelDiaQueFalta()
