@@ -132,11 +132,10 @@ Public Class frmRenumerarClientes
         Dim NumAck As New DevExpress.XtraEditors.TextEdit()
         NumAck.Text = ""
 
-        NumAck.Text = "43" & NumAck.Text.PadRight(objConfiguracion.struConfiGeneral.DigitosConta - 1 - Len(Str(txtCodigoNuevo.EditValue)), "0") & txtCodigoNuevo.EditValue
+        NumAck.Text = "43" & NumAck.Text.PadRight(objConfiguracion.struConfiGeneral.DigitosConta - 2, "0")
         Dim nCtaNueva As Long = NumAck.Text
-        ' Codigo is added as a number, not appended. While txtCodigoNuevo holds 0, its default,
-        ' and DigitosConta is 10, the base is 4300000000, so 501 gives 4300000501, the same
-        ' account the bulk path builds.
+        ' Codigo is added as a number, not appended. With DigitosConta 10 the base is 4300000000,
+        ' so 501 gives 4300000501, the same account the bulk path builds.
         nCtaNueva = nCtaNueva + Codigo
 
         Dim strSQL As String

@@ -384,6 +384,11 @@ Public Class MaestrosTests
         Assert.Equal(750, CInt(Filas("SELECT numIdCliente FROM DomEnvioClien WHERE numIdDomEnvio=701").Rows(0)(0)))
 
         EnDialogo("frmRenumerarClientes", Sub(f)
+                                              ' "Renumerar un Cliente" sin cliente elegido avisa y deja escrito su código nuevo.
+                                              Ctl(f, "TabPane").SelectedPageIndex = 1
+                                              Ctl(f, "txtCodigoNuevo").EditValue = 77
+                                              Pulsar(f, "nbRenumerar")
+                                              Ctl(f, "TabPane").SelectedPageIndex = 0
                                               Ctl(f, "txtCodigo").EditValue = 1
                                               Pulsar(f, "nbRenumerar")
                                               Ctl(f, "txtCodigo").EditValue = 1000
@@ -392,7 +397,7 @@ Public Class MaestrosTests
         Pulsar(frm, "btnRenumerarCli")
         tmr.Stop()
         frm.Close()
-        Assert.Equal({"El Código Inicial Debe ser Mayor que el Código Más Alto", "Proceso realizado con éxito"}, lstMensajes.Skip(lstMensajes.Count - 2))
+        Assert.Equal({"Seleccione un Cliente", "El Código Inicial Debe ser Mayor que el Código Más Alto", "Proceso realizado con éxito"}, lstMensajes.Skip(lstMensajes.Count - 3))
         Assert.Equal(0, Filas("SELECT numCdCliente FROM Clientes WHERE numCdCliente<=1000").Rows.Count)
         Assert.Equal(1000 + Filas("SELECT numCdCliente FROM Clientes").Rows.Count, CInt(Filas("SELECT MAX(numCdCliente) FROM Clientes").Rows(0)(0)))
         Assert.Equal(1, Filas("SELECT strCodigo FROM SubCuentas INNER JOIN Clientes ON strCodigo=strCtaContable WHERE strTitulo='RENUM B' AND strNombre='RENUM B' AND numCdCliente>1000").Rows.Count)
