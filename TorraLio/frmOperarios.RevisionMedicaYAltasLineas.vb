@@ -192,9 +192,15 @@ Partial Public Class frmOperarios
         strVals = strVals & ",'" & Replace(objFunciones.QuitarNulo(txtDescripcion.Text), "'", "''") & "'"
         strCmps = strCmps & ",numCantidad"
         strVals = strVals & "," & objFunciones.PuntosXComas(txtCantidad.EditValue, False)
+        ' A database not yet brought up to date by ActualizaBD lacks this column; there the
+        ' sample is saved without its date.
+        If objFunciones.existeCampo("Operarios_Material", "fecFechaEnt") Then
+            strCmps = strCmps & ",fecFechaEnt"
+            strVals = strVals & ",@p0"
+        End If
 
         strSql = "INSERT INTO Operarios_Material (" & strCmps & ") VALUES (" & strVals & ")"
-        objFunciones.ExecuteSql(strSql, False, Nothing)
+        objFunciones.EjecutarSqlParam(strSql, CDate(dtFechaMuestra.EditValue).Date)
 
         ' The grid is refreshed before the entry is cleared, so the new sample shows up while the
         ' reference list reopens.

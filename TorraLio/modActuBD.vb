@@ -85,6 +85,9 @@ Partial Module modActuBD
         ' characters would not.
         AñadirCampoTexto("ConfiguracionGeneral", "strIdioma", "6", True, "es-ES", "nvarchar", False)
 
+        ' Delivery date of the samples handed to an operator.
+        AñadirCampoFecha("Operarios_Material", "fecFechaEnt", "smalldatetime")
+
 
         ' Messages are enabled again only here, after the last schema step.
         objFunciones.bNoMensaje = False

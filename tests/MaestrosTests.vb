@@ -208,6 +208,34 @@ Public Class MaestrosTests
         Assert.Equal(1, Filas("SELECT numId FROM CRM_HojasRuta_Operarios WHERE numId=77").Rows.Count)
     End Sub
 
+    ' Artículos Entregados de la ficha del operario: la muestra aceptada queda con la fecha de entrega elegida.
+    <Fact>
+    Public Sub MuestraEntregadaAlOperarioGuardaSuFecha()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre) VALUES (952, 'OPERARIO MUESTRAS')")
+        If Filas("SELECT strReferencia FROM Articulos WHERE strReferencia='FOCO952'").Rows.Count = 0 Then programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('FOCO952', 'FOCO LED')")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm = AbrirFicha("frmOperarios")
+        Llamar(Ctl(frm, "CtlBusquedas1"), "nbRecargarRejilla_ElementClick", Nothing, Nothing)
+        AbrirDesdeBusqueda(frm, "numCodigo", 952)
+        Dim tab = CType(Ctl(frm, "TabMAIN"), Control)
+        tab.Controls.OfType(Of ToolStrip)().First().Items.Cast(Of ToolStripItem)().First(Function(b) b.Text = "Artículos Entregados").PerformClick()
+        ' Elegida la referencia en su lista salen Aceptar y Cancelar.
+        Ctl(frm, "slueRef").ShowPopup()
+        Dim vRef = Ctl(frm, "slueRefView")
+        vRef.FocusedRowHandle = vRef.LocateByValue("strReferencia", "FOCO952")
+        Ctl(frm, "slueRef").ClosePopup()
+        Ctl(frm, "slueAlmacen").EditValue = 1
+        Ctl(frm, "txtCantidad").EditValue = 2
+        Ctl(frm, "dtFechaMuestra").EditValue = New Date(2026, 3, 10)
+        Pulsar(frm, "cmdAceptarMuestra")
+        tmr.Stop()
+        frm.Close()
+        Dim dt = Filas("SELECT numCantidad, fecFechaEnt FROM Operarios_Material WHERE numCdOperario=952")
+        Assert.Empty(lstMensajes)
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(New Date(2026, 3, 10), CDate(dt.Rows(0)("fecFechaEnt")))
+    End Sub
+
     <Fact>
     Public Sub ComercialSeCreaEditaBuscaYElimina()
         FichaCompleta("frmRepresentantes", "Representantes", "numCdRepresentante", "strNombre", "txtNombre", "COMERCIAL UNO", "txtCif", "12345678Z", "txtDomicilio", "C/ DOS", "txtCodPos", "28003", "txtPoblacion", "MADRID", "txtProvincia", "MADRID", "txtTarifa", "1")

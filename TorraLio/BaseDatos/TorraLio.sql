@@ -4788,6 +4788,7 @@ CREATE TABLE [dbo].[Operarios_Llamamientos] (
 )
 GO
 CREATE TABLE [dbo].[Operarios_Material] (
+	[fecFechaEnt] [smalldatetime] NULL,
 	[numCantidad] [real] NULL CONSTRAINT [DF_Operarios_Material_numCantidad] DEFAULT ((0)),
 	[numCdAlmacen] [int] NULL CONSTRAINT [DF_Operarios_Material_numCdAlmacen] DEFAULT ((0)),
 	[numCdOperario] [int] NULL CONSTRAINT [DF_Operarios_Material_numCdOperario] DEFAULT ((0)),
