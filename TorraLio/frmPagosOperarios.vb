@@ -133,7 +133,7 @@ Public Class frmPagosOperarios
 
                     dtComprobarPagado = objFunciones.LlenarDataTable(sSql)
 
-                    If dtComprobarPagado.Rows.Count = 1 Then
+                    If dtComprobarPagado.Rows.Count > 0 Then
                         drComprobarPagado = dtComprobarPagado.Rows(0)
                         grdNominaView.SetRowCellValue(grdNominaView.FocusedRowHandle, nombreColumnaCheck, "parcial")
                     Else
@@ -791,7 +791,7 @@ Public Class frmPagosOperarios
 
                     dtComprobarPagado = objFunciones.LlenarDataTable(sSql)
 
-                    If dtComprobarPagado.Rows.Count = 1 Then
+                    If dtComprobarPagado.Rows.Count > 0 Then
                         drComprobarPagado = dtComprobarPagado.Rows(0)
                         grdNominaView.SetRowCellValue(grdNominaView.FocusedRowHandle, nombreColumnaCheck, "parcial")
                     Else

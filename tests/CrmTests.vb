@@ -840,6 +840,29 @@ Public Class CrmTests
         frm.Close()
     End Sub
 
+    ' Pagos Operarios Eventos: con tres gastos del operario en el día, pagar uno deja el día en parcial, al pagarlo y al actualizar.
+    <Fact>
+    Public Sub PagarUnoDeTresGastosDelDiaLoDejaParcial()
+        EventoConOperarios(927, "FERIA927", New Date(2026, 7, 9))
+        For Each nId In {9273, 9274}
+            programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_GastosEvento (numID, numIdEvento, numIdHROperario, numCdOperario, strNumHojaRuta, fDiaEvento, strConcepto, numGastos, numDietas, numImporteIRPF, numImporteTC1, numTotalNomina, numTotIrpfTc1, bolPagado) VALUES (@p0, 927, 9272, 2, 'HR927', @p1, 'MONTADOR', 50, 0, 0, 0, 50, 0, 0)", nId, New Date(2026, 7, 9))
+        Next
+        Dim frm = AbrirPantalla("frmPagosOperarios", "btnNominaServAlqCRM")
+        Ctl(frm, "seAño").EditValue = 2026
+        Ctl(frm, "cboMes").SelectedIndex = 6
+        Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
+        Dim vista = Ctl(frm, "grdNominaView")
+        Dim h As Integer = vista.LocateByValue("numCdOperario", 2)
+        vista.ExpandMasterRow(h, 0)
+        Dim detalle = vista.GetDetailView(h, 0)
+        detalle.FocusedRowHandle = detalle.LocateByValue("numID", 9272)
+        detalle.SetFocusedRowCellValue("bolPagado", True)
+        Assert.Equal("parcial", CStr(vista.GetRowCellValue(vista.LocateByValue("numCdOperario", 2), "bolPagado9")))
+        Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
+        Assert.Equal("parcial", CStr(vista.GetRowCellValue(vista.LocateByValue("numCdOperario", 2), "bolPagado9")))
+        frm.Close()
+    End Sub
+
     ' Días Trabajados por Operario con el ratón: Filtrar agrupa por el operario oculto; cada uno tiene su fila de grupo
     ' (con su nombre) encima de sus días.
     <Fact>
