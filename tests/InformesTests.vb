@@ -938,8 +938,11 @@ Public Class InformesTests
                 tmr.Stop()
             Next
             Dim lista = CType(Ctl(frm, "lbcListapdfRuta"), ListBox)
-            Usuario(Puntero(lista, 20, lista.GetItemRectangle(0).Top + lista.ItemHeight \ 2) & " click 1", "key Down")
+            Usuario(Puntero(lista, 20, lista.GetItemRectangle(0).Top + lista.ItemHeight \ 2) & " click 1")
+            lista.Focus()
+            Usuario("key Down")
             Assert.Equal({sUno, sDos}, lista.Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToArray())
+            Assert.Equal(1, lista.SelectedIndex)
             Usuario("key Delete")
             Assert.Equal({sUno}, lista.Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToArray())
             frm.Close()
