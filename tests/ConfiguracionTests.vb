@@ -61,6 +61,35 @@ Public Class ConfiguracionTests
         Assert.Equal("jefe@empresa.test", Valor("SELECT strEmail FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
     End Sub
 
+    ' La clave de un usuario que se crea y la que se cambia en el perfil se guardan cifradas: en la base no está la clave
+    ' escrita, y es la que acepta la comprobación del acceso.
+    <Fact>
+    Public Sub ClavesDeUsuarioNuevoYDelPerfilSeGuardanCifradas()
+        Dim f = programa.Funciones
+        Dim frm = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmConfiUsuarios"))
+        Dialogo(frm, Sub()
+                         Ctl(frm, "txtUsuario").Text = "USUARIO NUEVO"
+                         Ctl(frm, "txtContraUsu").Text = "secreta"
+                         Llamar(frm, "CrearUsuario")
+                     End Sub)
+        Dim sNuevo = CStr(Valor("SELECT strClave FROM ConfiguracionUsuarios WHERE strUsuario='USUARIO NUEVO'"))
+        Assert.NotEqual("secreta", sNuevo)
+        Assert.True(f.ClaveCorrecta("secreta", sNuevo))
+        Dim frmPerfil = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmConfiUsuarios"))
+        Try
+            Dialogo(frmPerfil, Sub()
+                                   Ctl(frmPerfil, "txtContraUsu").Text = "nueva"
+                                   Llamar(frmPerfil, "nbGuardar_ElementClick", Nothing, Nothing)
+                               End Sub)
+            Dim sPerfil = CStr(Valor("SELECT strClave FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+            Assert.NotEqual("nueva", sPerfil)
+            Assert.True(f.ClaveCorrecta("nueva", sPerfil))
+        Finally
+            f.EjecutarSqlParam("UPDATE ConfiguracionUsuarios SET strClave=@p0 WHERE numIdUsuario=1", f.CifrarClave("1"))
+            ProgramaPrueba.Invocar("modInicio", "CargarUsuario")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ConfiguracionGeneralPideLaClaveDeAdministradorYGuardaLaEmpresa()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
@@ -154,6 +183,29 @@ Public Class ConfiguracionTests
         Assert.Equal(Color.Red, colMarcado)
     End Sub
 
+    ' Configuración Barra de Menús se desbloquea con la clave del administrador y no con otra.
+    <Fact>
+    Public Sub BarraDeMenusSeDesbloqueaConLaClaveDeAdministrador()
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim bConOtra = True, bConLaSuya = False
+        Modal("frmConfiguracionRibbon", Sub(f)
+                                              Ctl(f, "txtClaveAdmin").Text = "9"
+                                              Llamar(f, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                                              bConOtra = Ctl(f, "chkTabCRM").Enabled
+                                              Ctl(f, "txtClaveAdmin").Text = "1"
+                                              Llamar(f, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                                              bConLaSuya = Ctl(f, "chkTabCRM").Enabled
+                                          End Sub)
+        Using frm As New frmConfiguracionRibbon
+            frm.ShowDialog()
+        End Using
+        tmr.Stop()
+        ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        Assert.False(bConOtra)
+        Assert.True(bConLaSuya)
+    End Sub
+
     <Fact>
     Public Sub ValoresPorDefectoSeGuardanYSeVuelvenACargar()
         Modal("frmValoresDefecto", Sub(f)
@@ -172,6 +224,37 @@ Public Class ConfiguracionTests
             frm.ShowDialog()
         End Using
         Assert.Equal("Recargo", sLeido)
+    End Sub
+
+    ' Si el alta no entra (la tarifa 1,5 pone un valor de más), siguen los valores que había y la ventana queda abierta.
+    <Fact>
+    Public Sub ValoresPorDefectoSiguenSiNoSePuedenGuardar()
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
+        Modal("frmValoresDefecto", Sub(f)
+                                         Ctl(f, "cboRegiIvaC").EditValue = "Recargo"
+                                         CType(Ctl(f, "btnCrearDoc"), Button).PerformClick()
+                                     End Sub)
+        Using frm As New frmValoresDefecto
+            frm.ShowDialog()
+        End Using
+        Dim bAbierta = False
+        Modal("frmValoresDefecto", Sub(f)
+                                         Ctl(f, "cboRegiIvaC").EditValue = "General"
+                                         Ctl(f, "txtTarifa").EditValue = "1,5"
+                                         CType(Ctl(f, "btnCrearDoc"), Button).PerformClick()
+                                         bAbierta = Not f.IsDisposed AndAlso f.Visible
+                                     End Sub)
+        Using frm As New frmValoresDefecto
+            frm.ShowDialog()
+        End Using
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        ' El error de la base sale como aviso (objMsgBoxVoz.Alerta); se cierra para que no lo lea otra prueba.
+        Dim lstAvisos = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("Error de Base de Datos"))).ToList()
+        lstAvisos.ForEach(Sub(f) f.Close())
+        Assert.Single(lstAvisos)
+        Assert.True(bAbierta)
+        Assert.Equal("Recargo", Valor("SELECT strRegiIvaC FROM ValoresPorDefecto WHERE id=1"))
     End Sub
 
     <Fact>

@@ -763,6 +763,27 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
+    ' Importar Eventos Excel: la columna D/N marca el evento de día (D) o de noche (N).
+    <Fact>
+    Public Sub EventosImportadosDeDiaODeNoche()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm = AbrirPantalla("frmImportarCRM_II", "btnImportarCRM")
+        Dim ctlImp = Ctl(frm, "CtlImportarExelCRM1")
+        Dim hoja = Ctl(ctlImp, "SpreadsheetControl1").ActiveWorksheet
+        Dim aFilas = {({"COMIDA DIA", "", "BODA", "SALON DN", "", "D"}),
+                      ({"CENA NOCHE", "", "BODA", "SALON DN", "", "N"})}
+        For f = 0 To aFilas.Length - 1
+            For c = 0 To 5
+                If aFilas(f)(c) <> "" Then hoja.Cells(f + 1, c).Value = aFilas(f)(c)
+            Next
+        Next
+        CType(Ctl(ctlImp, "cmdImportar"), Button).PerformClick()
+        Dim dt = Filas("SELECT strNombreCliente, bolDia, bolNoche FROM CRM_Eventos WHERE sLugar='SALON DN' ORDER BY strNombreCliente")
+        Assert.Equal({"CENA NOCHE 0 1", "COMIDA DIA 1 0"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & If(CBool(r(1)), 1, 0) & " " & If(CBool(r(2)), 1, 0)))
+        frm.Close()
+        tmr.Stop()
+    End Sub
+
     ' Material Presupuestado por Eventos: cada día de cada línea de presupuesto confirmado de un evento dentro de las fechas.
     <Fact>
     Public Sub MaterialPresupuestadoSeListaPorDiaYEvento()
@@ -837,6 +858,29 @@ Public Class CrmTests
         Assert.Equal({True, False}, Filas("SELECT bolPagado FROM CRM_GastosEvento WHERE numID IN (9241, 9242) ORDER BY numID DESC").Rows.Cast(Of DataRow).Select(Function(r) CBool(r(0))))
         Assert.Equal(Today, CDate(Filas("SELECT fecFechaPago FROM CRM_GastosEvento WHERE numID=9242").Rows(0)(0)).Date)
         Assert.Equal("pagado", CStr(vista.GetRowCellValue(vista.LocateByValue("numCdOperario", 2), "bolPagado8")))
+        frm.Close()
+    End Sub
+
+    ' Pagos Operarios Eventos: con tres gastos del operario en el día, pagar uno deja el día en parcial, al pagarlo y al actualizar.
+    <Fact>
+    Public Sub PagarUnoDeTresGastosDelDiaLoDejaParcial()
+        EventoConOperarios(927, "FERIA927", New Date(2026, 7, 9))
+        For Each nId In {9273, 9274}
+            programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_GastosEvento (numID, numIdEvento, numIdHROperario, numCdOperario, strNumHojaRuta, fDiaEvento, strConcepto, numGastos, numDietas, numImporteIRPF, numImporteTC1, numTotalNomina, numTotIrpfTc1, bolPagado) VALUES (@p0, 927, 9272, 2, 'HR927', @p1, 'MONTADOR', 50, 0, 0, 0, 50, 0, 0)", nId, New Date(2026, 7, 9))
+        Next
+        Dim frm = AbrirPantalla("frmPagosOperarios", "btnNominaServAlqCRM")
+        Ctl(frm, "seAño").EditValue = 2026
+        Ctl(frm, "cboMes").SelectedIndex = 6
+        Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
+        Dim vista = Ctl(frm, "grdNominaView")
+        Dim h As Integer = vista.LocateByValue("numCdOperario", 2)
+        vista.ExpandMasterRow(h, 0)
+        Dim detalle = vista.GetDetailView(h, 0)
+        detalle.FocusedRowHandle = detalle.LocateByValue("numID", 9272)
+        detalle.SetFocusedRowCellValue("bolPagado", True)
+        Assert.Equal("parcial", CStr(vista.GetRowCellValue(vista.LocateByValue("numCdOperario", 2), "bolPagado9")))
+        Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
+        Assert.Equal("parcial", CStr(vista.GetRowCellValue(vista.LocateByValue("numCdOperario", 2), "bolPagado9")))
         frm.Close()
     End Sub
 

@@ -158,8 +158,8 @@ Public Class HostsTests
         Ajuste("ServidorFTPActualizaciones", "127.0.0.1:" & Arrancar("/usr/bin/python3", sGuion & " {0} " & Path.Combine(sCarpeta, "ftp")))
     End Sub
 
-    ' Buscar Actualizaciones y Novedades: confirmada la búsqueda, frmDescargarActu baja del FTP la actualización y
-    ' sus novedades a C:\Temp (bajo Mono, en la carpeta actual) y deja la ventana principal lista para enseñarlas; Novedades
+    ' Buscar Actualizaciones y Novedades: confirmada la búsqueda, frmDescargarActu baja del FTP la actualización a la carpeta
+    ' temporal del usuario y sus novedades a C:\Temp (bajo Mono, en la carpeta actual) y deja la ventana principal lista para enseñarlas; Novedades
     ' las abre (el .docx, con su texto) en el procesador de textos desde la carpeta del usuario, que en esta máquina es la misma.
     <Fact>
     Public Sub BuscarActualizacionesLasDescargaYNovedadesLasEnseña()
@@ -173,7 +173,8 @@ Public Class HostsTests
         Try
             Environment.CurrentDirectory = sCarpeta
             Llamar(frmP, "bbActualizarAhora_ItemClick", Nothing, Nothing)
-            Assert.Equal("TorraLio 9.9.9.9", File.ReadAllText(Path.Combine(sTemp, "ActualizacionGP4.exe")))
+            Assert.Equal("TorraLio 9.9.9.9", File.ReadAllText(Path.Combine(Path.GetTempPath(), "ActualizacionGP4.exe")))
+            Assert.False(File.Exists(Path.Combine(sTemp, "ActualizacionGP4.exe")))
             Assert.True(File.Exists(Path.Combine(sTemp, "NovedadesGP4.docx")))
             Assert.True(CBool(campoCerrar.GetValue(Nothing)))
             Assert.True(CBool(Ctl(frmP, "bRibonNoVisible")))
@@ -347,6 +348,39 @@ Public Class HostsTests
         Assert.NotEqual(sIdEvento, sIdNuevo)
         Assert.False(File.Exists(Path.Combine(sCalendarios, "BODAS", "events", sIdEvento & ".json")))
         Assert.Contains("Cantidad: 40 SILLA TIFFANY", File.ReadAllText(Path.Combine(sCalendarios, "BODAS", "events", sIdNuevo & ".json")))
+    End Sub
+
+    ' Cada entrada (frmConexion.Conectar) conecta el calendario de Google con el secreto de la aplicación guardado, que queda
+    ' como estaba.
+    <Fact>
+    Public Sub CalendarioDeGoogleDejaSuSecretoComoEstabaEnCadaEntrada()
+        Using p = Process.Start(New ProcessStartInfo("dotnet", Stub("GoogleDrive") & "credenciales """ & sCarpeta & """") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+        Dim sSecreto = Path.Combine(sCarpeta, "secret", "client_secret.json")
+        Dim sAntes = File.ReadAllText(sSecreto)
+        Dim sCalendarios = Path.Combine(sCarpeta, "calendario")
+        Directory.CreateDirectory(Path.Combine(sCalendarios, "BODAS"))
+        Ajuste("UrlApiGoogleCalendar", New Uri(sCalendarios & "/").AbsoluteUri)
+        Dim objCalendario = ProgramaPrueba.ObjetoGlobal("objGoogleCalendario")
+        Dim sAnterior = Environment.CurrentDirectory
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Try
+            objCalendario.cboCalendarioSeleccionado = Ctl(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), "cboSelCalendarios")
+            Environment.CurrentDirectory = sCarpeta
+            objCalendario.ConectarGoogleCalendario()
+            objCalendario.ConectarGoogleCalendario()
+        Finally
+            Environment.CurrentDirectory = sAnterior
+            ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        End Try
+        Assert.Equal(sAntes, File.ReadAllText(sSecreto))
+    End Sub
+
+    ' El calendario de Google se desecha (Dispose) y vuelve.
+    <Fact>
+    Public Sub CalendarioDeGoogleSeDesecha()
+        Llamar(Activator.CreateInstance(ProgramaPrueba.Programa.GetType("clsGestionCalendarioGoogle")), "Dispose", True)
     End Sub
 
     ' Al cambiar de etapa en la ficha de alta del evento (Guardar), su entrada pasa del calendario de la etapa
