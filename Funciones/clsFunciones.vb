@@ -430,7 +430,7 @@ Public Class clsFunciones
     End Function
 
     ' Si el valor guardado es una clave cifrada (las versiones anteriores las guardaban tal cual).
-    Public Function ClaveCifrada(ByVal sGuardada As String) As Boolean
+    Private Function ClaveCifrada(ByVal sGuardada As String) As Boolean
         Return Text.RegularExpressions.Regex.IsMatch(If(sGuardada, ""), "^[A-Za-z0-9+/]{12}\$[A-Za-z0-9+/]{16}$")
     End Function
 

@@ -845,16 +845,8 @@ Public Class CrmTests
     <Fact>
     Public Sub PagarUnaLineaDesdeElDetalleDelOperario()
         EventoConOperarios(924, "FERIA924", New Date(2026, 10, 8))
-        Dim frm = AbrirPantalla("frmPagosOperarios", "btnNominaServAlqCRM")
-        Ctl(frm, "seAño").EditValue = 2026
-        Ctl(frm, "cboMes").SelectedIndex = 9
-        Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
+        Dim frm = PagarEnElDetalle(9, 9242)
         Dim vista = Ctl(frm, "grdNominaView")
-        Dim h As Integer = vista.LocateByValue("numCdOperario", 2)
-        vista.ExpandMasterRow(h, 0)
-        Dim detalle = vista.GetDetailView(h, 0)
-        detalle.FocusedRowHandle = detalle.LocateByValue("numID", 9242)
-        detalle.SetFocusedRowCellValue("bolPagado", True)
         Assert.Equal({True, False}, Filas("SELECT bolPagado FROM CRM_GastosEvento WHERE numID IN (9241, 9242) ORDER BY numID DESC").Rows.Cast(Of DataRow).Select(Function(r) CBool(r(0))))
         Assert.Equal(Today, CDate(Filas("SELECT fecFechaPago FROM CRM_GastosEvento WHERE numID=9242").Rows(0)(0)).Date)
         Assert.Equal("pagado", CStr(vista.GetRowCellValue(vista.LocateByValue("numCdOperario", 2), "bolPagado8")))
@@ -868,21 +860,28 @@ Public Class CrmTests
         For Each nId In {9273, 9274}
             programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_GastosEvento (numID, numIdEvento, numIdHROperario, numCdOperario, strNumHojaRuta, fDiaEvento, strConcepto, numGastos, numDietas, numImporteIRPF, numImporteTC1, numTotalNomina, numTotIrpfTc1, bolPagado) VALUES (@p0, 927, 9272, 2, 'HR927', @p1, 'MONTADOR', 50, 0, 0, 0, 50, 0, 0)", nId, New Date(2026, 7, 9))
         Next
-        Dim frm = AbrirPantalla("frmPagosOperarios", "btnNominaServAlqCRM")
-        Ctl(frm, "seAño").EditValue = 2026
-        Ctl(frm, "cboMes").SelectedIndex = 6
-        Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
+        Dim frm = PagarEnElDetalle(6, 9272)
         Dim vista = Ctl(frm, "grdNominaView")
-        Dim h As Integer = vista.LocateByValue("numCdOperario", 2)
-        vista.ExpandMasterRow(h, 0)
-        Dim detalle = vista.GetDetailView(h, 0)
-        detalle.FocusedRowHandle = detalle.LocateByValue("numID", 9272)
-        detalle.SetFocusedRowCellValue("bolPagado", True)
         Assert.Equal("parcial", CStr(vista.GetRowCellValue(vista.LocateByValue("numCdOperario", 2), "bolPagado9")))
         Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
         Assert.Equal("parcial", CStr(vista.GetRowCellValue(vista.LocateByValue("numCdOperario", 2), "bolPagado9")))
         frm.Close()
     End Sub
+
+    ' Pagos Operarios Eventos del mes (índice de cboMes) de 2026: en el detalle del operario 2, marca pagado el gasto nIdGasto.
+    Private Function PagarEnElDetalle(nMes As Integer, nIdGasto As Integer) As Object
+        Dim frm = AbrirPantalla("frmPagosOperarios", "btnNominaServAlqCRM")
+        Ctl(frm, "seAño").EditValue = 2026
+        Ctl(frm, "cboMes").SelectedIndex = nMes
+        Llamar(Ctl(frm, "nbActualizar"), "Pulsar")
+        Dim vista = Ctl(frm, "grdNominaView")
+        Dim h As Integer = vista.LocateByValue("numCdOperario", 2)
+        vista.ExpandMasterRow(h, 0)
+        Dim detalle = vista.GetDetailView(h, 0)
+        detalle.FocusedRowHandle = detalle.LocateByValue("numID", nIdGasto)
+        detalle.SetFocusedRowCellValue("bolPagado", True)
+        Return frm
+    End Function
 
     ' Días Trabajados por Operario con el ratón: Filtrar agrupa por el operario oculto; cada uno tiene su fila de grupo
     ' (con su nombre) encima de sus días.

@@ -51,17 +51,7 @@ Public Class DocumentosCompraTests
 
     ' Cinta Facturación > Documentos de Proveedores: Nuevo, proveedor, pestaña de artículos con sus líneas ("3xSILLA") y Validar (o Cancelar).
     Private Function NuevoDocumento(sForm As String, ParamArray aLineas() As String) As Object
-        AlertasDeError().ForEach(Sub(f) f.Close())
-        Dim frm As Object = FormDefecto(sForm)
-        frm.GetType().GetField("bCargarFicheros").SetValue(frm, True)
-        frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
-        frm.Show()
-        Application.DoEvents()
-        Pulsar(Ctl(frm, "CtlBusquedasDoc1"), "nbNuevo")
-        Ctl(frm, "TabCabecera").SelectedPageIndex = 0
-        If Not Ctl(frm, "slueNombre").IsPopupOpen Then Ctl(frm, "slueNombre").ShowPopup()
-        Ctl(frm, "slueViewNombre").FocusedRowHandle = 0
-        Ctl(frm, "slueNombre").ClosePopup()
+        Dim frm As Object = AbrirNuevo(sForm)
         Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
         Application.DoEvents()
         For Each sLinea In aLineas.Where(Function(l) l <> "Incluir" AndAlso l <> "Cancelar")
@@ -73,6 +63,22 @@ Public Class DocumentosCompraTests
         If aLineas.Contains("Incluir") Then Pulsar(frm, "bbDocDeDoc")
         Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), If(aLineas.Contains("Cancelar"), "aceCancelar", "aceValidar"))
         Assert.Empty(AlertasDeError())
+        Return frm
+    End Function
+
+    ' El documento nuevo abierto desde la cinta, con el primer proveedor elegido en su cabecera.
+    Private Function AbrirNuevo(sForm As String) As Object
+        AlertasDeError().ForEach(Sub(f) f.Close())
+        Dim frm As Object = FormDefecto(sForm)
+        frm.GetType().GetField("bCargarFicheros").SetValue(frm, True)
+        frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
+        frm.Show()
+        Application.DoEvents()
+        Pulsar(Ctl(frm, "CtlBusquedasDoc1"), "nbNuevo")
+        Ctl(frm, "TabCabecera").SelectedPageIndex = 0
+        If Not Ctl(frm, "slueNombre").IsPopupOpen Then Ctl(frm, "slueNombre").ShowPopup()
+        Ctl(frm, "slueViewNombre").FocusedRowHandle = 0
+        Ctl(frm, "slueNombre").ClosePopup()
         Return frm
     End Function
 
@@ -325,17 +331,7 @@ Public Class DocumentosCompraTests
     ' en altas) y la otra factura conserva su cabecera y sus líneas, también al cancelar la nueva.
     <Fact>
     Public Sub FacturaConNumeroYaGuardadoNoSeValida()
-        AlertasDeError().ForEach(Sub(f) f.Close())
-        Dim frm As Object = FormDefecto("frmFacturasProve")
-        frm.GetType().GetField("bCargarFicheros").SetValue(frm, True)
-        frm.MdiParent = CType(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), Form)
-        frm.Show()
-        Application.DoEvents()
-        Pulsar(Ctl(frm, "CtlBusquedasDoc1"), "nbNuevo")
-        Ctl(frm, "TabCabecera").SelectedPageIndex = 0
-        If Not Ctl(frm, "slueNombre").IsPopupOpen Then Ctl(frm, "slueNombre").ShowPopup()
-        Ctl(frm, "slueViewNombre").FocusedRowHandle = 0
-        Ctl(frm, "slueNombre").ClosePopup()
+        Dim frm As Object = AbrirNuevo("frmFacturasProve")
         Ctl(frm, "txtNumero").EditValue = 977
         Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
         Application.DoEvents()

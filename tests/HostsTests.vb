@@ -350,33 +350,6 @@ Public Class HostsTests
         Assert.Contains("Cantidad: 40 SILLA TIFFANY", File.ReadAllText(Path.Combine(sCalendarios, "BODAS", "events", sIdNuevo & ".json")))
     End Sub
 
-    ' Cada entrada (frmConexion.Conectar) conecta el calendario de Google con el secreto de la aplicación guardado, que queda
-    ' como estaba.
-    <Fact>
-    Public Sub CalendarioDeGoogleDejaSuSecretoComoEstabaEnCadaEntrada()
-        Using p = Process.Start(New ProcessStartInfo("dotnet", Stub("GoogleDrive") & "credenciales """ & sCarpeta & """") With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
-        Dim sSecreto = Path.Combine(sCarpeta, "secret", "client_secret.json")
-        Dim sAntes = File.ReadAllText(sSecreto)
-        Dim sCalendarios = Path.Combine(sCarpeta, "calendario")
-        Directory.CreateDirectory(Path.Combine(sCalendarios, "BODAS"))
-        Ajuste("UrlApiGoogleCalendar", New Uri(sCalendarios & "/").AbsoluteUri)
-        Dim objCalendario = ProgramaPrueba.ObjetoGlobal("objGoogleCalendario")
-        Dim sAnterior = Environment.CurrentDirectory
-        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
-        Try
-            objCalendario.cboCalendarioSeleccionado = Ctl(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), "cboSelCalendarios")
-            Environment.CurrentDirectory = sCarpeta
-            objCalendario.ConectarGoogleCalendario()
-            objCalendario.ConectarGoogleCalendario()
-        Finally
-            Environment.CurrentDirectory = sAnterior
-            ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
-        End Try
-        Assert.Equal(sAntes, File.ReadAllText(sSecreto))
-    End Sub
-
     ' El calendario de Google se desecha (Dispose) y vuelve.
     <Fact>
     Public Sub CalendarioDeGoogleSeDesecha()
@@ -384,13 +357,15 @@ Public Class HostsTests
     End Sub
 
     ' Al cambiar de etapa en la ficha de alta del evento (Guardar), su entrada pasa del calendario de la etapa
-    ' anterior al de la nueva; al borrarlo en el selector (Supr), desaparece.
+    ' anterior al de la nueva; al borrarlo en el selector (Supr), desaparece. La conexión deja el secreto como estaba.
     <Fact>
     Public Sub EventoCambiaDeCalendarioConLaEtapaYSeBorraDeGoogle()
         Dim f = programa.Funciones
         Using p = Process.Start(New ProcessStartInfo("dotnet", Stub("GoogleDrive") & "credenciales """ & sCarpeta & """") With {.UseShellExecute = False})
             p.WaitForExit()
         End Using
+        Dim sSecreto = Path.Combine(sCarpeta, "secret", "client_secret.json")
+        Dim sAntes = File.ReadAllText(sSecreto)
         Dim sCalendarios = Path.Combine(sCarpeta, "calendario")
         Directory.CreateDirectory(Path.Combine(sCalendarios, "CONTACTOS"))
         Directory.CreateDirectory(Path.Combine(sCalendarios, "CONFIRMADOS"))
@@ -406,6 +381,7 @@ Public Class HostsTests
             Environment.CurrentDirectory = sAnterior
             ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
         End Try
+        Assert.Equal(sAntes, File.ReadAllText(sSecreto))
         f.EjecutarSqlParam("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9411, 'NOVIOS LOPEZ')")
         f.EjecutarSqlParam("INSERT INTO Eventos (nCdEvento, sNombreEvento) VALUES (9411, 'BODA CIVIL')")
         f.EjecutarSqlParam("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, strCalendarioAsociado) VALUES (9411, 9411, 'CONTACTO 9411', 9411, 'CONTACTOS'), (9412, 9412, 'CONFIRMADO 9412', 9412, 'CONFIRMADOS')")
