@@ -97,7 +97,7 @@ Public Class ctlImportarExelCRM
         Try
             SpreadsheetControl1.SaveDocument(sFile)
         Catch ex As Exception
-
+            objMsgBoxVoz.Show("No se puede guardar en el archivo el estado de la importación. Error original: " & ex.Message, False, False, False, "", "")
         End Try
         CerrarFrmEspere()
         bGuardo = False
@@ -165,7 +165,11 @@ Public Class ctlImportarExelCRM
         Dim result As MsgBoxResult
         result = objMsgBoxVoz.Show("¿Desea guardar los cambios hechos?", False, True, False, "", "")
         If result = vbYes Then
-            SpreadsheetControl1.SaveDocument(sFile)
+            Try
+                SpreadsheetControl1.SaveDocument(sFile)
+            Catch ex As Exception
+                objMsgBoxVoz.Show("No se puede guardar el archivo en el disco. Error original: " & ex.Message, False, False, False, "", "")
+            End Try
         End If
     End Sub
     Private Sub ImportarEventos(nRow As Integer, worksheet As DevExpress.Spreadsheet.Worksheet)

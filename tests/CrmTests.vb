@@ -784,6 +784,29 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
+    ' Importar Eventos Excel: la hoja en blanco, sin archivo abierto, no se puede guardar; tras importar y al pulsar Guardar
+    ' el usuario lo sabe por un aviso.
+    <Fact>
+    Public Sub HojaSinArchivoAvisaDeQueNoSeGuarda()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm = AbrirPantalla("frmImportarCRM_II", "btnImportarCRM")
+        Dim ctlImp = Ctl(frm, "CtlImportarExelCRM1")
+        Dim hoja = Ctl(ctlImp, "SpreadsheetControl1").ActiveWorksheet
+        hoja.Cells(1, 0).Value = "CENA SIN ARCHIVO"
+        hoja.Cells(1, 2).Value = "BODA"
+        Try
+            CType(Ctl(ctlImp, "cmdImportar"), Button).PerformClick()
+            Assert.Contains(lstMensajes, Function(m) m.StartsWith("No se puede guardar"))
+            lstMensajes.Clear()
+            CType(Ctl(ctlImp, "AccordionControl1"), Control).Controls.OfType(Of Button)().First(Function(b) b.Text = "GUARDAR EXCEL").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(lstMensajes, Function(m) m.StartsWith("No se puede guardar"))
+        Finally
+            frm.Close()
+            tmr.Stop()
+        End Try
+    End Sub
+
     ' Material Presupuestado por Eventos: cada día de cada línea de presupuesto confirmado de un evento dentro de las fechas.
     <Fact>
     Public Sub MaterialPresupuestadoSeListaPorDiaYEvento()
