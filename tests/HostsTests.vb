@@ -356,6 +356,30 @@ Public Class HostsTests
         Llamar(Activator.CreateInstance(ProgramaPrueba.Programa.GetType("clsGestionCalendarioGoogle")), "Dispose", True)
     End Sub
 
+    ' Google: si el calendario no responde al entrar, el usuario lo sabe por un aviso y el calendario no queda conectado.
+    <Fact>
+    Public Sub CalendarioDeGoogleQueNoRespondeSeAvisa()
+        Using p = Process.Start(New ProcessStartInfo("dotnet", Stub("GoogleDrive") & "credenciales """ & sCarpeta & """") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+        Ajuste("UrlApiGoogleCalendar", "http://127.0.0.1:1/calendar/v3/")
+        Dim objCalendario = ProgramaPrueba.ObjetoGlobal("objGoogleCalendario")
+        Dim sAnterior = Environment.CurrentDirectory
+        Dim frmAnterior = ProgramaPrueba.PonerPrincipal()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Try
+            objCalendario.cboCalendarioSeleccionado = Ctl(ProgramaPrueba.ObjetoGlobal("frmPrincipal"), "cboSelCalendarios")
+            Environment.CurrentDirectory = sCarpeta
+            objCalendario.ConectarGoogleCalendario()
+        Finally
+            tmr.Stop()
+            Environment.CurrentDirectory = sAnterior
+            ProgramaPrueba.Programa.GetType("modInicio").GetField("frmPrincipal").SetValue(Nothing, frmAnterior)
+        End Try
+        Assert.Contains(lstMensajes, Function(m) m.StartsWith("No se ha podido conectar con el calendario de Google"))
+        Assert.False(CBool(Ctl(objCalendario, "isConnected")))
+    End Sub
+
     ' Al cambiar de etapa en la ficha de alta del evento (Guardar), su entrada pasa del calendario de la etapa
     ' anterior al de la nueva; al borrarlo en el selector (Supr), desaparece. La conexión deja el secreto como estaba.
     <Fact>

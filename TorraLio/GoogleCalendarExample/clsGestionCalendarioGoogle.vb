@@ -202,8 +202,8 @@ Public Class clsGestionCalendarioGoogle
           ' browser sign-in.
           credential = Google.Apis.Auth.OAuth2.GoogleWebAuthorizationBroker.AuthorizeAsync(Google.Apis.Auth.OAuth2.GoogleClientSecrets.Load(stream).Secrets, Scopes, "user", System.Threading.CancellationToken.None, New Google.Apis.Util.Store.FileDataStore(credPath, True), Nothing).Result
           credential1 = credential
-          ' This is set before the service is built and the calendars are listed, so it stays True
-          ' if listing fails.
+          ' This is set before the service is built and the calendars are listed; a failure sets it
+          ' back to False and is told to the user.
           isConnected = True
           'Crear servicio calendario
           CalendarService = New Google.Apis.Calendar.v3.CalendarService(New Google.Apis.Services.BaseClientService.Initializer() With {.HttpClientInitializer = credential, .ApplicationName = ApplicationName, .BaseUri = My.Settings.UrlApiGoogleCalendar})
@@ -214,7 +214,8 @@ Public Class clsGestionCalendarioGoogle
           cboCalendarioSeleccionado.DisplayMember = "Summary"
           cboCalendarioSeleccionado.DataSource = SCL.Items
         Catch ex As Exception
-
+          isConnected = False
+          objMsgBoxVoz.Show("No se ha podido conectar con el calendario de Google. Error original: " & ex.Message, False, False, False, "", "")
         End Try
       End Using
     End If
