@@ -12,7 +12,9 @@ Partial Public Class ctlConfiguracionGeneral
     Dim strSql As String
 
     ' The table is emptied and refilled with one row whose id is always 1, so after this runs it
-    ' holds exactly one row of defaults.
+    ' holds exactly one row of defaults. The delete and the insert run in one transaction, so a
+    ' failed insert keeps the old row.
+    objFunciones.ExecuteSql("BEGIN TRANSACTION")
     objFunciones.ExecuteSql("DELETE FROM ValoresPorDefecto")
 
     ' strCampos and strDatos are built in lockstep: each column name pairs with the value appended
@@ -49,7 +51,7 @@ Partial Public Class ctlConfiguracionGeneral
 
 
     ' Numeric values go in unquoted, so whatever QuitarNuloN returns is placed in the SQL as is
-    ' and must read as a number there.
+    ' and must read as a number there. The typed rate may carry decimals, so it goes in as @p0.
     strCampos = strCampos & ",numFormaPagoC"
     strDatos = strDatos & "," & objFunciones.QuitarNuloN(slueFormaPagoC.EditValue)
     strCampos = strCampos & ",numRepresentanteC"
@@ -77,7 +79,7 @@ Partial Public Class ctlConfiguracionGeneral
     strDatos = strDatos & "," & objFunciones.QuitarNuloN(slueBancoC.EditValue)
 
     strCampos = strCampos & ",numTarifa"
-    strDatos = strDatos & "," & objFunciones.QuitarNuloN(txtTarifa.EditValue)
+    strDatos = strDatos & ",@p0"
 
     strCampos = strCampos & ",strRegiIvaP"
     strDatos = strDatos & ",'" & Replace(cboRegiIvaP.Text, "'", "''") & "'"
@@ -167,7 +169,12 @@ Partial Public Class ctlConfiguracionGeneral
     strDatos = strDatos & ",1"
 
     strSql = "INSERT INTO ValoresPorDefecto (" & strCampos & ") VALUES (" & strDatos & ")"
-    objFunciones.ExecuteSql(strSql)
+    ' A failed insert has already shown its error; the delete is undone.
+    If Not objFunciones.EjecutarSqlParam(strSql, objFunciones.QuitarNuloN(txtTarifa.EditValue)) Then
+      objFunciones.ExecuteSql("ROLLBACK TRANSACTION")
+      Exit Sub
+    End If
+    objFunciones.ExecuteSql("COMMIT TRANSACTION")
 
   End Sub
 

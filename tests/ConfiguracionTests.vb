@@ -257,6 +257,21 @@ Public Class ConfiguracionTests
         Assert.Equal("Recargo", Valor("SELECT strRegiIvaC FROM ValoresPorDefecto WHERE id=1"))
     End Sub
 
+    ' El panel de configuración (Controles) guarda los valores por defecto con una tarifa con decimales escrita como en
+    ' es-ES; la fila no se pierde.
+    <Fact>
+    Public Sub PanelDeConfiguracionGuardaLosValoresPorDefectoConTarifaConDecimales()
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
+        Dim ctlConfi As New Controles.ctlConfiguracionGeneral
+        Ctl(ctlConfi, "cboRegiIvaC").EditValue = "Recargo"
+        Ctl(ctlConfi, "txtTarifa").EditValue = "1,5"
+        Llamar(ctlConfi, "GuardarValoresDefecto")
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("Error de Base de Datos"))).ToList().ForEach(Sub(f) f.Close())
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM ValoresPorDefecto WHERE strRegiIvaC='Recargo'")))
+    End Sub
+
     <Fact>
     Public Sub ContadoresMuestranHuecosYSeActualizan()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
