@@ -65,8 +65,8 @@ Partial Public Class frmValoresDefecto
         strValoresDef = strValoresDef & "," & objFunciones.QuitarNuloN(slueBancoC.EditValue)
         strSqlDef = strSqlDef & ",numTarifa"
         ' The rate comes from a plain TextEdit, so whatever EditValue it holds is written with no
-        ' lookup behind it.
-        strValoresDef = strValoresDef & "," & objFunciones.QuitarNuloN(txtTarifa.EditValue)
+        ' lookup behind it. It may carry decimals, so it goes in as @p0.
+        strValoresDef = strValoresDef & ",@p0"
 
         'PROVEEDORES
         strSqlDef = strSqlDef & ",strRegiIvaP"
@@ -138,7 +138,7 @@ Partial Public Class frmValoresDefecto
         ' VALUES ('x','y',...,1).
         strSql = "INSERT INTO ValoresPorDefecto (" & strSqlDef & ") VALUES (" & strValoresDef & ")"
         ' A failed insert has already shown its error; the delete is undone and the form stays open.
-        If Not objFunciones.ExecuteSql(strSql, False, Nothing) Then
+        If Not objFunciones.EjecutarSqlParam(strSql, objFunciones.QuitarNuloN(txtTarifa.EditValue)) Then
             objFunciones.ExecuteSql("ROLLBACK TRANSACTION", False, Nothing)
             Exit Sub
         End If

@@ -226,9 +226,10 @@ Public Class ConfiguracionTests
         Assert.Equal("Recargo", sLeido)
     End Sub
 
-    ' Si el alta no entra (la tarifa 1,5 pone un valor de más), siguen los valores que había y la ventana queda abierta.
+    ' Una tarifa con decimales escrita como en es-ES (1,5) no rompe el alta: los valores nuevos reemplazan a los que había,
+    ' sin error de la base, y la ventana se cierra.
     <Fact>
-    Public Sub ValoresPorDefectoSiguenSiNoSePuedenGuardar()
+    Public Sub ValoresPorDefectoSeGuardanConTarifaConDecimales()
         Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
         Modal("frmValoresDefecto", Sub(f)
@@ -252,9 +253,9 @@ Public Class ConfiguracionTests
         ' El error de la base sale como aviso (objMsgBoxVoz.Alerta); se cierra para que no lo lea otra prueba.
         Dim lstAvisos = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("Error de Base de Datos"))).ToList()
         lstAvisos.ForEach(Sub(f) f.Close())
-        Assert.Single(lstAvisos)
-        Assert.True(bAbierta)
-        Assert.Equal("Recargo", Valor("SELECT strRegiIvaC FROM ValoresPorDefecto WHERE id=1"))
+        Assert.Empty(lstAvisos)
+        Assert.False(bAbierta)
+        Assert.Equal("General", Valor("SELECT strRegiIvaC FROM ValoresPorDefecto WHERE id=1"))
     End Sub
 
     ' El panel de configuración (Controles) guarda los valores por defecto con una tarifa con decimales escrita como en
