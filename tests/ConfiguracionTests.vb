@@ -112,6 +112,25 @@ Public Class ConfiguracionTests
         Assert.Equal(True, CBool(Valor("SELECT bolUsarRendalinWEB FROM ConfiguracionGeneral WHERE Id=1")))
     End Sub
 
+    ' Un % de IVA con decimales escrito como en es-ES (5,5) se guarda, sin error de la base.
+    <Fact>
+    Public Sub ConfiguracionGeneralGuardaUnIvaConDecimales()
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmConfiguracionGeneral"))
+        Dialogo(frm, Sub()
+                         Ctl(frm, "txtClaveAdmin").Text = "1"
+                         Llamar(frm, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                         Ctl(frm, "txtPor4").EditValue = "5,5"
+                         Llamar(frm, "nbGuardar_ElementClick", Nothing, Nothing)
+                     End Sub)
+        tmr.Stop()
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("Error de Base de Datos"))).ToList().ForEach(Sub(f) f.Close())
+        Assert.Equal(5.5, CDbl(Valor("SELECT numPor4 FROM ConfiguracionGeneral WHERE Id=1")), 3)
+    End Sub
+
     ' Un diálogo modal (ShowDialog) del tipo dado: hace en él lo indicado y lo cierra si sigue abierto.
     Private Shared Sub Modal(sTipo As String, accion As Action(Of Form))
         Dim tmr As New Timer With {.Interval = 100}
