@@ -95,18 +95,15 @@ Partial Public Class ctlConfiguracionGeneral
 
         ' Every text value is put between single quotes, so each one goes through CaracterNoValido
         ' or has its quotes doubled with Replace("'", "''") to keep it inside its SQL literal.
-        ' Numbers go through QuitarNuloN. Flags are written as CLng(Checked), which in VB gives -1
+        ' Numbers go through QuitarNuloN; the VAT percentages may carry decimals, so they go in as
+        ' @p0 to @p3. Flags are written as CLng(Checked), which in VB gives -1
         ' for True and 0 for False. chkPreNoCalculaDispo feeds both bPreNoCalculaDispo and
         ' bNoCalcuPresuDispoActual.
         SQL = "UPDATE ConfiguracionGeneral SET strDescriT0='" & objFunciones.CaracterNoValido(txtDescripcionT0.Text) &
             "', strDescriT1='" & objFunciones.CaracterNoValido(txtDescripcionT1.Text) &
             "', strDescriT2='" & objFunciones.CaracterNoValido(txtDescripcionT2.Text) &
             "', strDescriT3='" & objFunciones.CaracterNoValido(txtDescripcionT3.Text) &
-            "', strDescriT4='" & objFunciones.CaracterNoValido(txtDescripcionT4.Text) & "', numPor0 = " &
-            objFunciones.QuitarNuloN(txtPor0.EditValue) &
-            ", numPor4 =" & objFunciones.QuitarNuloN(txtPor4.EditValue) &
-            ", numPor10 =" & objFunciones.QuitarNuloN(txtPor10.EditValue) &
-            ", numPor21 =" & objFunciones.QuitarNuloN(txtPor21.EditValue) &
+            "', strDescriT4='" & objFunciones.CaracterNoValido(txtDescripcionT4.Text) & "', numPor0 = @p0, numPor4 = @p1, numPor10 = @p2, numPor21 = @p3" &
             ", sCuentaIvaCompras0 ='" & txtCtaIvaCompras0.Text.Replace("'", "''") & "', sCuentaIvaCompras4 ='" & txtCtaIvaCompras4.Text.Replace("'", "''") & "', sCuentaIvaCompras10 ='" & txtCtaIvaCompras10.Text.Replace("'", "''") & "', sCuentaIvaCompras21 ='" & txtCtaIvaCompras21.Text.Replace("'", "''") &
             "', sCuentaIvaVentas0 ='" & txtCtaIvaVentas0.Text.Replace("'", "''") & "', sCuentaIvaVentas4 ='" & txtCtaIvaVentas4.Text.Replace("'", "''") & "', sCuentaIvaVentas10 ='" & txtCtaIvaVentas10.Text.Replace("'", "''") & "', sCuentaIvaVentas21 ='" & txtCtaIvaVentas21.Text.Replace("'", "''") &
             "', sCuentaPreEspV='" & CStr(objFunciones.QuitarNulo(CtaPreciosEspe.EditValue)).Replace("'", "''") & "', sCtaProntoPago='" & CStr(objFunciones.QuitarNulo(CtaProntoPago.EditValue)).Replace("'", "''") &
@@ -122,7 +119,7 @@ Partial Public Class ctlConfiguracionGeneral
 
         'Con sql
 
-        objFunciones.ExecuteSql(SQL)
+        objFunciones.EjecutarSqlParam(SQL, objFunciones.QuitarNuloN(txtPor0.EditValue), objFunciones.QuitarNuloN(txtPor4.EditValue), objFunciones.QuitarNuloN(txtPor10.EditValue), objFunciones.QuitarNuloN(txtPor21.EditValue))
         ' The range check runs here too, as the box may still have the focus and so not have been
         ' validated. Zero is replaced with 8 before the value is copied into the configuration.
         txtDigitosConta_TextChanged(txtDigitosConta, EventArgs.Empty)

@@ -131,6 +131,21 @@ Public Class ConfiguracionTests
         Assert.Equal(5.5, CDbl(Valor("SELECT numPor4 FROM ConfiguracionGeneral WHERE Id=1")), 3)
     End Sub
 
+    ' Lo mismo en el panel de configuración (Controles), cargado con la configuración y con una ventana principal para su logo.
+    <Fact>
+    Public Sub PanelDeConfiguracionGuardaUnIvaConDecimales()
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
+        CallByName(ProgramaPrueba.ObjetoGlobal("objControles"), "IgualaObj", CallType.Method, ProgramaPrueba.ObjetoGlobal("objConfiguracion"), programa.Funciones, New Form, ProgramaPrueba.ObjetoGlobal("Conexion"))
+        Dim ctlConfi As New Controles.ctlConfiguracionGeneral
+        ctlConfi.CargarControlesConfiGen()
+        Ctl(ctlConfi, "txtPor4").EditValue = "5,5"
+        Llamar(ctlConfi, "nbGuardar_ElementClick", Nothing, Nothing)
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("Error de Base de Datos"))).ToList().ForEach(Sub(f) f.Close())
+        Assert.Equal(5.5, CDbl(Valor("SELECT numPor4 FROM ConfiguracionGeneral WHERE Id=1")), 3)
+    End Sub
+
     ' Un diálogo modal (ShowDialog) del tipo dado: hace en él lo indicado y lo cierra si sigue abierto.
     Private Shared Sub Modal(sTipo As String, accion As Action(Of Form))
         Dim tmr As New Timer With {.Interval = 100}
