@@ -504,8 +504,9 @@ Partial Public Class frmOperarios
 
         If e.KeyCode = Keys.Delete Then
 
-            ' Appointments linked to a route sheet can only be removed from that route sheet.
-            If objFunciones.QuitarNulo(grdCitasView.GetFocusedRowCellValue("strNumHojaRuta")) <> "" Then
+            ' Appointments linked to a route sheet, which keep its line in nIdDocumento, can only be
+            ' removed from that route sheet.
+            If objFunciones.QuitarNulo(grdCitasView.GetFocusedRowCellValue("nIdDocumento")) <> "" Then
                 objMsgBoxVoz.Show("No se Permite Eliminar Citas que Vengan de una Hoja de Ruta", False)
                 Exit Sub
             End If

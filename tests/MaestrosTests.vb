@@ -208,6 +208,30 @@ Public Class MaestrosTests
         Assert.Equal(1, Filas("SELECT numId FROM CRM_HojasRuta_Operarios WHERE numId=77").Rows.Count)
     End Sub
 
+    ' La cita que viene de una hoja de ruta (su línea en nIdDocumento) no se borra con Supr: se avisa y sigue.
+    <Fact>
+    Public Sub CitaDeHojaDeRutaNoSeBorraConSupr()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre) VALUES (953, 'OPERARIO RUTA')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CalendarioGeneral (numId, numCdOperario, fFechaIni, fFechaFin, strTitulo, sTipoCita, nIdDocumento) VALUES (78, 953, @p0, @p0, 'MONTAJE', 'OPERARIO EVENTO', '78')", Today)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm = AbrirFicha("frmOperarios")
+        Llamar(Ctl(frm, "CtlBusquedas1"), "nbRecargarRejilla_ElementClick", Nothing, Nothing)
+        AbrirDesdeBusqueda(frm, "numCodigo", 953)
+        Dim tab = CType(Ctl(frm, "TabMAIN"), Control)
+        Dim sTitulo As String = CObj(tab).Pages(5).Caption
+        tab.Controls.OfType(Of ToolStrip)().First().Items.Cast(Of ToolStripItem)().First(Function(b) b.Text = sTitulo).PerformClick()
+        Esperar()
+        Dim dgv = Rejilla(Ctl(frm, "grdCitas"))
+        Dim rCelda = dgv.GetCellDisplayRectangle(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index, 0, False)
+        Clic(dgv, rCelda.X + 5, rCelda.Y + rCelda.Height \ 2)
+        Teclas(dgv, "Delete")
+        Esperar()
+        tmr.Stop()
+        frm.Close()
+        Assert.Equal(1, Filas("SELECT numId FROM CalendarioGeneral WHERE numId=78").Rows.Count)
+        Assert.Contains(lstMensajes, Function(m) m.Contains("No se Permite Eliminar Citas que Vengan de una Hoja de Ruta"))
+    End Sub
+
     ' Artículos Entregados de la ficha del operario: la muestra aceptada queda con la fecha de entrega elegida.
     <Fact>
     Public Sub MuestraEntregadaAlOperarioGuardaSuFecha()
