@@ -3,7 +3,9 @@ Public Class frmRenumerarClientes
     Private Sub Cambiar()
 
         ' Refuse a start below the highest code. New codes run from start+1 upward, so with start
-        ' at or above the highest they never land on a code still waiting to be moved.
+        ' at or above the highest they never land on a code still waiting to be moved. The highest
+        ' is read again here, as an earlier renumbering in this session may have raised it.
+        txtCodigoMasAlto.EditValue = objFunciones.VinculoSuma("numCdCliente", "Clientes", "", "MAX")
         If txtCodigo.EditValue < txtCodigoMasAlto.EditValue Then
             objMsgBoxVoz.Show("El Código Inicial Debe ser Mayor que el Código Más Alto")
             txtCodigo.Focus()

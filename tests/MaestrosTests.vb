@@ -431,6 +431,29 @@ Public Class MaestrosTests
         Assert.Equal(1, Filas("SELECT strCodigo FROM SubCuentas INNER JOIN Clientes ON strCodigo=strCtaContable WHERE strTitulo='RENUM B' AND strNombre='RENUM B' AND numCdCliente>1000").Rows.Count)
     End Sub
 
+    ' Tras subir un cliente por encima del código más alto, "Renumerar Todos" en la misma sesión no acepta como inicial el más alto leído al abrir.
+    <Fact>
+    Public Sub RenumerarTodosTrasUnoRechazaElCodigoMasAltoAnterior()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim nMax = CInt(Filas("SELECT COALESCE(MAX(numCdCliente), 0) FROM Clientes").Rows(0)(0))
+        CrearCliente(nMax + 1, "RENUM ALTO")
+        Dim frm = AbrirFicha("frmClientes")
+        EnDialogo("frmRenumerarClientes", Sub(f)
+                                              Ctl(f, "TabPane").SelectedPageIndex = 1
+                                              Ctl(f, "slueDeCliente").EditValue = "RENUM ALTO"
+                                              Ctl(f, "txtCodigoNuevo").EditValue = nMax + 2
+                                              Pulsar(f, "nbRenumerar")
+                                              Ctl(f, "TabPane").SelectedPageIndex = 0
+                                              Ctl(f, "txtCodigo").EditValue = nMax + 1
+                                              Pulsar(f, "nbRenumerar")
+                                          End Sub)
+        Pulsar(frm, "btnRenumerarCli")
+        tmr.Stop()
+        frm.Close()
+        Assert.Equal("El Código Inicial Debe ser Mayor que el Código Más Alto", lstMensajes.Last())
+        Assert.Equal({"RENUM ALTO"}, Filas("SELECT strNombre FROM Clientes WHERE numCdCliente=@p0", nMax + 2).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+    End Sub
+
     <Fact>
     Public Sub EliminarClientesMarcadosBorraSusBancosDomiciliosYContactos()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
