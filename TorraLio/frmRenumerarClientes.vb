@@ -252,7 +252,9 @@ Public Class frmRenumerarClientes
             objFunciones.ExecuteSql("UPDATE Anulaciones_Docu SET numCodCliPro=" & NuevoCod & " WHERE numCodCliPro=" & nCdViejo &
                                     " AND (strTipoDocu='Ped_Venta' OR strTipoDocu='Pre_Venta')")
 
-            objFunciones.ExecuteSql("UPDATE BancosClientes SET numCPRTA=" & NuevoCod & " WHERE numCPRTA=" & nCdViejo & " AND strTipo='Cliente'")
+            ' The bank screen saves its rows with an empty strTipo, so those move along with the
+            ' 'Cliente' ones.
+            objFunciones.ExecuteSql("UPDATE BancosClientes SET numCPRTA=" & NuevoCod & " WHERE numCPRTA=" & nCdViejo & " AND (strTipo='Cliente' OR ISNULL(strTipo,'')='')")
 
             objFunciones.ExecuteSql("UPDATE Caja_Docu SET numCodigo=" & NuevoCod & " WHERE numCodigo=" & nCdViejo & " AND strTipo='Cobro'")
 

@@ -399,6 +399,7 @@ Public Class MaestrosTests
         CrearCliente(701, "RENUM A")
         CrearCliente(702, "RENUM B")
         programa.Funciones.EjecutarSqlParam("INSERT INTO DomEnvioClien (numIdDomEnvio, numIdCliente, strDomici) VALUES (701, 701, 'X')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO BancosClientes (numID, numCPRTA, strNomBan, strTipo) VALUES (701, 701, 'BANCO DE LA FICHA', '')")
         Dim frm = AbrirFicha("frmClientes")
         EnDialogo("frmRenumerarClientes", Sub(f)
                                               Ctl(f, "TabPane").SelectedPageIndex = 1
@@ -410,6 +411,7 @@ Public Class MaestrosTests
         Dim nDigitos = CInt(CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones).struConfiGeneral.DigitosConta)
         Assert.Equal("43" & "750".PadLeft(nDigitos - 2, "0"c), Filas("SELECT strCtaContable FROM Clientes WHERE numCdCliente=750").Rows(0)(0))
         Assert.Equal(750, CInt(Filas("SELECT numIdCliente FROM DomEnvioClien WHERE numIdDomEnvio=701").Rows(0)(0)))
+        Assert.Equal(750, CInt(Filas("SELECT numCPRTA FROM BancosClientes WHERE numID=701").Rows(0)(0)))
 
         EnDialogo("frmRenumerarClientes", Sub(f)
                                               ' "Renumerar un Cliente" sin cliente elegido avisa y deja escrito su código nuevo.
