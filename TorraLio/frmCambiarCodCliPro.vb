@@ -116,7 +116,9 @@ Public Class frmCambiarCodCliPro
         ' This code column holds customer and supplier numbers alike, so only sales quote and
         ' order rows are moved; CambioPro moves the purchase ones.
         objFunciones.ExecuteSql("UPDATE Anulaciones_Docu SET numCodCliPro=" & lNumCliPrevalece & " WHERE numCodCliPro=" & lNumCliEliminar & " AND (strTipoDocu='Ped_Venta' OR strTipoDocu='Pre_Venta')", False, Nothing)
-        objFunciones.ExecuteSql("UPDATE BancosClientes SET numCPRTA=" & lNumCliPrevalece & " WHERE numCPRTA=" & lNumCliEliminar & " AND strTipo='Cliente'", False, Nothing)
+        ' The bank screen saves its rows with an empty strTipo, so those move along with the
+        ' 'Cliente' ones.
+        objFunciones.ExecuteSql("UPDATE BancosClientes SET numCPRTA=" & lNumCliPrevalece & " WHERE numCPRTA=" & lNumCliEliminar & " AND (strTipo='Cliente' OR ISNULL(strTipo,'')='')", False, Nothing)
         ' Caja_Docu holds both collections and payments; only 'Cobro' rows belong to a customer
         ' code, and 'Pago' rows are moved by CambioPro.
         objFunciones.ExecuteSql("UPDATE Caja_Docu SET numCodigo=" & lNumCliPrevalece & " WHERE numCodigo=" & lNumCliEliminar & " AND strTipo='Cobro'", False, Nothing)
@@ -178,7 +180,7 @@ Public Class frmCambiarCodCliPro
         ' manufacturer column is moved only where it names the removed supplier.
         objFunciones.ExecuteSql("UPDATE Articulos SET numCdProveedor=" & lNumProvePrevalece & " WHERE numCdProveedor=" & lNumProveEliminar, False, Nothing)
         objFunciones.ExecuteSql("UPDATE Articulos SET numCdFabricante=" & lNumProvePrevalece & " WHERE numCdFabricante=" & lNumProveEliminar, False, Nothing)
-        objFunciones.ExecuteSql("UPDATE BancosProveedores SET numCPRTA=" & lNumProvePrevalece & " WHERE numCPRTA=" & lNumProveEliminar & " AND strTipo='Proveedor'", False, Nothing)
+        objFunciones.ExecuteSql("UPDATE BancosProveedores SET numCPRTA=" & lNumProvePrevalece & " WHERE numCPRTA=" & lNumProveEliminar & " AND (strTipo='Proveedor' OR ISNULL(strTipo,'')='')", False, Nothing)
         objFunciones.ExecuteSql("UPDATE Caja_Docu SET numCodigo=" & lNumProvePrevalece & " WHERE numCodigo=" & lNumProveEliminar & " AND strTipo='Pago'", False, Nothing)
         objFunciones.ExecuteSql("UPDATE CajaMovi SET numCodigo=" & lNumProvePrevalece & ", strCuentaConta='" & sCuentaConta & "' WHERE numCodigo=" & lNumProveEliminar & " AND bolPago=1", False, Nothing)
         objFunciones.ExecuteSql("UPDATE ConProve SET numCdProve=" & lNumProvePrevalece & " WHERE numCdProve=" & lNumProveEliminar, False, Nothing)

@@ -568,6 +568,7 @@ Partial Class MaestrosTests
         CrearCliente(832, "FUSION SE VA")
         programa.Funciones.EjecutarSqlParam("INSERT INTO ConCliente (numIdContacto, numCdCliente, strNombre) VALUES (832, 832, 'PEPE')")
         programa.Funciones.EjecutarSqlParam("INSERT INTO FacClientes (numCdCliente, strNomCliente) VALUES (832, 'FUSION SE VA')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO BancosClientes (numID, numCPRTA, strNomBan, strTipo) VALUES (832, 832, 'BANCO DE LA FICHA', '')")
         Dim frm = AbrirFicha("frmClientes")
         EnDialogo("frmCambiarCodCliPro", Sub(f)
                                              Pulsar(f, "nbCliente")
@@ -586,6 +587,7 @@ Partial Class MaestrosTests
         Assert.Equal(0, Filas("SELECT numCdCliente FROM Clientes WHERE numCdCliente=832").Rows.Count)
         Assert.Equal("PEPE", Filas("SELECT strNombre FROM ConCliente WHERE numCdCliente=831").Rows(0)(0))
         Assert.Equal("FUSION QUEDA", Filas("SELECT strNomCliente FROM FacClientes WHERE numCdCliente=831").Rows(0)(0))
+        Assert.Equal(831, CInt(Filas("SELECT numCPRTA FROM BancosClientes WHERE numID=832").Rows(0)(0)))
     End Sub
 End Class
 
