@@ -64,12 +64,15 @@ Public Class frmRenomRef
     Private Sub RenombrarReferencia()
         ' Every WHERE below matches slueReferencia.Text, the old code, so the fields must keep
         ' their values until the last statement; they are cleared only at the end.
+        ' All the updates run in one transaction: after a failed one the rest are skipped and the
+        ' rename is undone, so no table is left on the old code while others have the new one.
+        Dim bCorrecto As Boolean = objFunciones.ExecuteSql("BEGIN TRANSACTION", False, Nothing)
         ' Articulos.strNotas is overwritten with a fixed note that names the old code.
         Dim strSQL As String = "UPDATE Articulos SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strNotas='Se Renombro la Referencia " & TextoSQL(objFunciones.QuitarNulo(slueReferencia.Text)) & " por la Referencia Actual',strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE AliasRef SET sReferencia='" & TextoSQL(txtNuevaRef.Text) & "' WHERE sReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         ' Stock is held in one table per warehouse, named "Almacen" plus numCdAlmacen, e.g.
         ' numCdAlmacen 3 gives Almacen3. With no rows in Almacenes no stock table is touched.
@@ -81,7 +84,7 @@ Public Class frmRenomRef
             For Each MyDrAlm In MyDTAlm.Rows
                 ' The stock tables key the article by idArticulo, not strReferencia.
                 strSQL = "UPDATE Almacen" & MyDrAlm("numCdAlmacen") & " SET idArticulo='" & TextoSQL(txtNuevaRef.Text) & "' WHERE idArticulo='" & TextoSQL(slueReferencia.Text) & "'"
-                objFunciones.ExecuteSql(strSQL, False, Nothing)
+                bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
             Next
 
         End If
@@ -89,101 +92,104 @@ Public Class frmRenomRef
         ' In the quote, order, delivery note and invoice lines, strRefFabricante receives the old
         ' code, so the previous reference stays on those documents.
         strSQL = "UPDATE ConPreProveedores SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSQL(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConPedProveedores SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSQL(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConAlbProveedores SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSQL(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConFacProveedores SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSQL(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConPedClientes SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSQL(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConAlbClientes SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSQL(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConFacClientes SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSQL(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConPreClientes SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSQL(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConPreClientes_Versiones SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSQL(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE DtosEspeciales SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "',strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         ' Lotes is updated twice. This statement renames lots that belong to the reference.
         strSQL = "UPDATE Lotes SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         ' This statement renames lots whose own lot code equals the old reference, along with
         ' their lot description.
         strSQL = "UPDATE Lotes SET strLote='" & TextoSQL(txtNuevaRef.Text) & "',strDescriLote='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strLote='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         ' Tables updated without strDescripcion keep their existing description text.
         strSQL = "UPDATE OrdenReparacion SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConAlbClientes_Dev SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE Alma_Regula SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE Articulos_Ean SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ControlDisponibles SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE Lotes_Eans_Relacion SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE MaterialPedido_tmp SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE MaterialPedidoDocs_tmp SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE Operarios_Material SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE Repre_Muestras SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE SAT_Clientes_MatUtil SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE Arti_Prove SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ArticulosImagen SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConAlbClientes_Seg SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConAlbProveedores_Dev SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE ConAlbProveedores_Seg SET strReferencia='" & TextoSQL(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE OrdenesCargaEAN SET strReferencia='" & TextoSQL(objFunciones.QuitarNulo(txtNuevaRef.Text)) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE CRM_Material SET strReferencia='" & TextoSQL(objFunciones.QuitarNulo(txtNuevaRef.Text)) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
 
         strSQL = "UPDATE Disponibilidad_Incid SET strReferencia='" & TextoSQL(objFunciones.QuitarNulo(txtNuevaRef.Text)) & "' ,strDescripcion='" & TextoSQL(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSQL(slueReferencia.Text) & "'"
-        objFunciones.ExecuteSql(strSQL, False, Nothing)
+        bCorrecto = bCorrecto AndAlso objFunciones.ExecuteSql(strSQL, False, Nothing)
+
+        objFunciones.ExecuteSql(If(bCorrecto, "COMMIT TRANSACTION", "ROLLBACK TRANSACTION"), False, Nothing)
+        If Not bCorrecto Then Exit Sub
 
         ' Clearing txtMensaje forces a new check before the next rename.
         txtNuevaRef.Text = ""

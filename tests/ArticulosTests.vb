@@ -170,6 +170,22 @@ Partial Class ArticulosTests
         frmFus.Close()
     End Sub
 
+    ' Renombrar a la referencia de un artículo borrado, cuyo stock sigue en el almacén (borrar un artículo no lo quita): el
+    ' stock no se puede pasar y el cambio se deshace entero, sin dejar el artículo con la nueva y su stock con la antigua.
+    <Fact>
+    Public Sub RenombrarQueFallaNoDejaElCambioAMedias()
+        AltaArticulos("RA", "RB").Close()
+        programa.Funciones.EjecutarSqlParam("DELETE FROM Articulos WHERE strReferencia='RB'")
+        Dim frmRen As New frmRenomRef()
+        frmRen.Show()
+        Poner(frmRen, "slueReferencia=RA;txtNuevaRef=RB")
+        Pulsar(frmRen, "cmdComprobarCod_Click")
+        Responder(DialogResult.OK, Sub() Pulsar(frmRen, "nbRenombrar_Click"))
+        Assert.Equal(1, Filas("Articulos WHERE strReferencia='RA'"))
+        Assert.Equal(1, Filas("Almacen1 WHERE IdArticulo='RA'"))
+        frmRen.Close()
+    End Sub
+
     ' La referencia que permanece, elegida después de ponerla en la lista de las que se eliminan: Fusionar no la borra.
     <Fact>
     Public Sub FusionarNoBorraLaReferenciaQuePermanece()
