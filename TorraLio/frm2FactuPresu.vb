@@ -17,8 +17,8 @@ Public Class frm2FactuPresu
         Dim nImporte As Single = txtImporteTotal.EditValue
 
         'Carga el slue de Nombre
-        Call objSlueGrid.CargarCliPro(slueNombre1View, slueNombre1, "Clientes", "numCdCliente", False)
-        Call objSlueGrid.CargarCliPro(slueNombre2View, slueNombre2, "Clientes", "numCdCliente", False)
+        Call objSlueGrid.CargarCliPro(slueNombre1View, slueNombre1, "Clientes", "numCdCliente", True)
+        Call objSlueGrid.CargarCliPro(slueNombre2View, slueNombre2, "Clientes", "numCdCliente", True)
 
         txtImporteTotal.EditValue = nImporte
 

@@ -191,6 +191,32 @@ Public Class DocumentosVentaTests
         Assert.Single(programa.Funciones.ConsultarSql("SELECT strNumFactura FROM FacClientes WHERE strNumPresupuesto=@p0", sPresu).Rows)
     End Sub
 
+    ' Dos Facturas de un Presupuesto (frm2FactuPresu): abierta con el cliente del presupuesto, como la deja quien la llama,
+    ' crea las dos facturas a ese cliente, cada una con su vencimiento.
+    <Fact>
+    Public Sub DosFacturasDeUnPresupuestoParaSuCliente()
+        Dim sPresu As String = Ctl(NuevoPresupuesto("2xSILLA"), "txtNumeroDoc")
+        Dim frm As Form = CType(Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frm2FactuPresu")), Form)
+        Ctl(frm, "txtNumPresu").Text = sPresu
+        Ctl(frm, "txtImporteTotal").EditValue = 20D
+        Ctl(frm, "lblCliente").Text = "CLIENTE UNO"
+        frm.GetType().GetField("nNumCdCli").SetValue(frm, 1L)
+        frm.Show()
+        Application.DoEvents()
+        For Each n In {1, 2}
+            Ctl(frm, "slueSerie" & n).EditValue = "L"
+            Ctl(frm, "dtFecha" & n).EditValue = Today
+            Ctl(frm, "txtLineaDetalle" & n).Text = "PARTE " & n
+        Next
+        lstMensajes.Clear()
+        Pulsar(frm, "cmdCrear")
+        Assert.DoesNotContain("Seleccione un Cliente", lstMensajes)
+        Dim dt = programa.Funciones.ConsultarSql("SELECT numCdCliente, numTotalImporte FROM FacClientes WHERE strNumPresupuesto=@p0", sPresu)
+        Assert.Equal({1D, 1D}, dt.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
+        Assert.Equal(20D, dt.Rows.Cast(Of DataRow).Sum(Function(r) CDec(r(1))))
+        Assert.Equal(2, CInt(Fila("SELECT COUNT(*) FROM VtosClientes v INNER JOIN FacClientes f ON v.strNumFactura=f.strNumFactura WHERE f.strNumPresupuesto=@p0", sPresu)(0)))
+    End Sub
+
     ' La factura directa de un presupuesto no se lleva las líneas de una factura nueva que se está haciendo sin validar.
     <Fact>
     Public Sub FacturaDirectaDeUnPresupuestoNoSeLlevaLasLineasDeOtraFacturaSinValidar()
