@@ -255,7 +255,7 @@ Public Class frmIvaCaja
         ' each invoice.
         sSql = "SELECT CajaMovi.numID,  CajaMovi.numIdCaja,  CajaMovi.strCdCaja,  CajaMovi.fecFechaCaja,  VtosProveedores.strNumRecibo,  FacProveedores.strNumFactura, " & vbCrLf &
             "                FacProveedores.fecFecha,  FacProveedores.numCdProvedor,  FacProveedores.strNomProve,  FacProveedores.numTotalImporte,  FacProveedores.numTotalIva,  FacProveedores.numTotalFactura, " & vbCrLf &
-            "                CajaMovi.numImporte,  CajaMovi.strFormaPago,  ResumenIva.Iva1,  FacProveedores.strSuDocumento,  FacProveedores.strNifCif,  Proveedores.bolPersonalEmp, FacProveedores.numPorIrpf, " & vbCrLf &
+            "                CajaMovi.numImporte,  CajaMovi.strFormaPago,  ResumenIva.Iva1,  ResumenIva.Base2,  FacProveedores.strSuDocumento,  FacProveedores.strNifCif,  Proveedores.bolPersonalEmp, FacProveedores.numPorIrpf, " & vbCrLf &
             "                FacProveedores.numImporteIrpf " &
             "FROM CajaMovi " &
             "INNER JOIN VtosProveedores ON  CajaMovi.strNumRecibo =  VtosProveedores.strNumRecibo " &
@@ -345,8 +345,16 @@ Public Class frmIvaCaja
             For Each rwrSuma In dtTotalCajaMovi.Rows
                 ' Without withholding, the VAT is the share contained in the amount paid. For
                 ' example, 110.00 paid at 10% gives 110 - 110/1.1 = 10.00. With withholding, the
-                ' full invoice VAT is taken instead of the paid share.
-                Select Case rwrSuma("Iva1")
+                ' full invoice VAT is taken instead of the paid share. An invoice with a second rate
+                ' (Base2) takes the share of its own VAT in its base, as the customers do: 231.00
+                ' paid on 100 at 21% and 100 at 10% gives 231 - 231/1.155 = 31.00.
+                Select Case If(objFunciones.QuitarNuloN(rwrSuma("Base2")) = 0, rwrSuma("Iva1"), -1)
+                    Case -1
+                        If rwrSuma("numImporteIrpf") = 0 Then
+                            numIva = rwrSuma("numImporte") - (rwrSuma("numImporte") / (1 + rwrSuma("numTotalIva") / rwrSuma("numTotalImporte")))
+                        Else
+                            numIva = rwrSuma("numTotalIva")
+                        End If
                     Case 4
                         If rwrSuma("numImporteIrpf") = 0 Then
                             numIva = rwrSuma("numImporte") - (rwrSuma("numImporte") / 1.04)

@@ -552,6 +552,23 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
+    ' IVA de caja, Proveedores: el pago en caja de una factura con dos tipos (100 al 21% y 100 al 10%) lleva el IVA de la factura, 31.
+    <Fact>
+    Public Sub IvaCajaDeUnPagoConDosTiposDeIva()
+        Dim f = programa.Funciones
+        f.EjecutarSqlParam("INSERT INTO Proveedores (numCdProveedor, strNombre, bolPersonalEmp) VALUES (9532, 'PAPELERA NORTE', 0)")
+        f.EjecutarSqlParam("INSERT INTO FacProveedores (strNumFactura, numCdProvedor, strNomProve, fecFecha, numTotalImporte, numTotalIva, numTotalFactura) VALUES ('F-9532', 9532, 'PAPELERA NORTE', @p0, 200, 31, 231)", New Date(2022, 5, 2))
+        f.EjecutarSqlParam("INSERT INTO VtosProveedores (strNumRecibo, strNumFactura, numImporteVto) VALUES ('F-9532/1', 'F-9532', 231)")
+        f.EjecutarSqlParam("INSERT INTO ResumenIva (strNumDocumento, strTipoDocumento, Base1, Iva1, ImpoIva1, Base2, Iva2, ImpoIva2) VALUES ('F-9532', 'Fac Com', 100, 21, 21, 100, 10, 10)")
+        f.EjecutarSqlParam("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, strNumRecibo, fecFechaCaja, fecFechaDoc, numImporte, bolPago, strFormaPago) VALUES (9532, 1, 1, 'F-9532/1', @p0, @p0, 231, 1, 'Efectivo')", New Date(2022, 5, 20))
+        Dim frm = AbrirIvaCaja(New Date(2022, 5, 1), New Date(2022, 5, 31))
+        Llamar(Ctl(frm, "nbCompras"), "Pulsar")
+        Dim vista = Ctl(frm, "grdComprasView")
+        Assert.Equal(1, CInt(vista.RowCount))
+        Assert.Equal(31.0, Math.Round(CDbl(vista.GetRowCellValue(0, "nIVA")), 2))
+        frm.Close()
+    End Sub
+
     ' Remesas Clientes (frmMain.btnRemesasClientes_ItemClick): alta, añadir recibos domiciliados, validar y escribir la norma 58.
     <Fact>
     Public Sub RemesaClientesSeValidaYEscribeNorma58()
