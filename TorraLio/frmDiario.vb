@@ -293,6 +293,11 @@ Public Class frmDiario
                             sQr = "UPDATE RemCliPagare SET bolContabilizada=0 " & _
                                   "WHERE strNumRemesa='" & TextoSql(grdAsientosView.GetFocusedRowCellValue("sDOCUMENTO")) & "'"
                             objFunciones.ExecuteSql(sQr, False, Nothing)
+                            CreaResulset(3)
+
+                        Case "CajaMovi"
+                            objFunciones.EjecutarSqlParam("UPDATE CajaMovi SET bolContabilizado=0 WHERE strNumRecibo=@p0", _
+                                                          Convert.ToString(grdAsientosView.GetFocusedRowCellValue("sDOCUMENTO")))
                             CreaResulset(15)
                     End Select
             End Select

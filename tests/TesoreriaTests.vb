@@ -658,6 +658,30 @@ Public Class TesoreriaTests
         frm.Close()
     End Sub
 
+    ' Diario contable, Cobros traspasados: Supr en el asiento de un cobro de caja lo descontabiliza (también el movimiento) y lo quita de la lista.
+    <Fact>
+    Public Sub DiarioDescontabilizaUnCobroDeCaja()
+        Dim f = programa.Funciones
+        Dim nAsiento = CLng(f.ContadorPorMaximo("XDiario", "ASIEN"))
+        f.insertaLineaAsi(121, 0, Today, nAsiento, "R-DIA-1", "570000001", "COBRO R-DIA-1", "CAJA TIENDA", "CajaMovi", "A")
+        f.EjecutarSqlParam("UPDATE XDiario SET BOLTRAS=1 WHERE ASIEN=@p0", nAsiento)
+        f.EjecutarSqlParam("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, strNumRecibo, numImporte, bolCobro, bolContabilizado) VALUES (9533, 1, 1, 'R-DIA-1', 121, 1, 1)")
+        Dim frm As Object = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmDiario"))
+        frm.Show()
+        Application.DoEvents()
+        Dim vista = Ctl(frm, "grdAsientosView")
+        Dim Documentos = Function() Enumerable.Range(0, CInt(vista.RowCount)).Select(Function(i) CStr(vista.GetRowCellValue(i, "sDOCUMENTO"))).ToList()
+        Ctl(frm, "rgOpciones").SelectedIndex = 1
+        Llamar(frm, "aceCobros_ElementClick", Nothing, Nothing)
+        vista.FocusedRowHandle = Documentos().IndexOf("R-DIA-1")
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Llamar(vista, "LanzarTecla", New KeyEventArgs(Keys.Delete))
+        tmr.Stop()
+        Assert.False(CBool(Filas("SELECT bolContabilizado FROM CajaMovi WHERE numID=9533").Rows(0)(0)))
+        Assert.DoesNotContain("R-DIA-1", Documentos())
+        frm.Close()
+    End Sub
+
     ' Facturas sin vencimientos (frmMain.btnFactuSinVtos_ItemClick): Comprobar marca las que ya tienen; Generar crea vencimientos y asiento de la elegida.
     <Fact>
     Public Sub FacturaSinVencimientosLosGenera()
