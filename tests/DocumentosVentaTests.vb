@@ -762,6 +762,22 @@ Public Class DocumentosVentaTests
         Assert.Equal("Pago por adelantado", Fila("SELECT memGenerales FROM ContratosPresupuestos WHERE strNombre=@p0", "CONTRATO BODA")(0))
     End Sub
 
+    ' Estado del contrato: la ventana de contratos cerrada sin elegir ninguno deja las cláusulas que tenía el presupuesto.
+    <Fact>
+    Public Sub ContratoSinElegirDejaLasClausulas()
+        Dim ctlP = NuevoPresupuesto("1xMESA")
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEditar")
+        Ctl(ctlP, "memGenerales").Text = "Fianza del 20%"
+        dicDialogos("frmContratosPresupuestos") = Sub(f)
+                                                      dicDialogos.Remove("frmContratosPresupuestos")
+                                                      f.Close()
+                                                  End Sub
+        Dim cbo = Ctl(ctlP, "cboEstadoContrato")
+        Llamar(ctlP, "cboEstadoContrato_ButtonClick", cbo, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(cbo.Properties.Buttons(1)))
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("Fianza del 20%", Fila("SELECT memGenerales FROM PreClientes WHERE strNumPresupuesto=@p0", CStr(Ctl(ctlP, "txtNumeroDoc")))(0))
+    End Sub
+
     ' El contrato recién creado se elimina con su botón Eliminar.
     <Fact>
     Public Sub ContratoNuevoSeElimina()
