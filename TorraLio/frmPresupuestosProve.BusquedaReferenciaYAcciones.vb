@@ -453,10 +453,13 @@ Partial Public Class frmPresupuestosProve
             Dim frm As New frmContratosPresupuestos
             frm.ShowDialog()
 
-            memExtraordiarias.Text = frm.memExtraordiarias.Text
-            memEspeciales.Text = frm.memEspeciales.Text
-            memAdicionales.Text = frm.memAdicionales.Text
-            memGenerales.Text = frm.memGenerales.Text
+            ' Closed with no contract chosen (its id is 0), the window is cancelled and the texts stay.
+            If objFunciones.QuitarNuloN(frm.txtId.EditValue) <> 0 Then
+                memExtraordiarias.Text = frm.memExtraordiarias.Text
+                memEspeciales.Text = frm.memEspeciales.Text
+                memAdicionales.Text = frm.memAdicionales.Text
+                memGenerales.Text = frm.memGenerales.Text
+            End If
         End If
     End Sub
 

@@ -171,6 +171,23 @@ Public Class DocumentosCompraTests
         Assert.Equal(72.6D, CDec(Fila("SELECT numTotalPedido FROM PedProveedores WHERE strNumPedido=@p0", sPedido)(0)))
     End Sub
 
+    ' Estado del contrato: la ventana de contratos cerrada sin elegir ninguno deja las cláusulas que tenía el presupuesto.
+    <Fact>
+    Public Sub ContratoSinElegirDejaLasClausulasDelPresupuesto()
+        Dim frm = NuevoDocumento("frmPresupuestosProve", "1xMESA")
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceEditar")
+        Ctl(frm, "memGenerales").Text = "Pago a 30 días"
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub() Application.OpenForms.OfType(Of frmContratosPresupuestos).ToList().ForEach(Sub(f) f.Close())
+        tmr.Start()
+        Dim cbo = Ctl(frm, "cboEstadoContrato")
+        Llamar(frm, "cboEstadoContrato_ButtonClick", cbo, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(cbo.Properties.Buttons(1)))
+        tmr.Stop()
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("Pago a 30 días", Fila("SELECT memGenerales FROM PreProveedores WHERE strNumPresupuesto=@p0", CStr(Ctl(frm, "txtNumeroDoc")))(0))
+        frm.Close()
+    End Sub
+
     ' Al validar una factura nueva se crean su vencimiento y su asiento, que cuadra.
     <Fact>
     Public Sub FacturaNuevaCreaVencimientoYAsientoCuadrado()
