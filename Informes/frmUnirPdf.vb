@@ -36,7 +36,7 @@ Public Class frmUnirPdf
         If sRuta = "" Then
             Dest = "C:\temp\ComposicionFinal.pdf"
         Else
-            Dest = sRuta & ".pdf"
+            Dest = If(sRuta.EndsWith(".pdf", StringComparison.OrdinalIgnoreCase), sRuta, sRuta & ".pdf")
         End If
 
         Dim Doc = New iTextSharp.text.Document()
@@ -110,7 +110,7 @@ Public Class frmUnirPdf
         If XtraOpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Dim index As Integer
             ' A match means the path is already listed, so it is not added twice.
-            index = lbcListapdfRuta.FindString(XtraOpenFileDialog1.FileName, 0)
+            index = lbcListapdfRuta.FindStringExact(XtraOpenFileDialog1.FileName, 0)
             If index = -1 Then
                 CtlVisorPDF1.PdfViewer1.CloseDocument()
                 lbcListapdfRuta.Items.Add(XtraOpenFileDialog1.FileName)
@@ -164,7 +164,7 @@ Public Class frmUnirPdf
                     ' Skips the preview file so it is never merged into itself when the folder is
                     ' C:\temp.
                     If UCase(listaficheros(i)) <> UCase(Dest) Then
-                        index = lbcListapdfRuta.FindString(listaficheros(i), 0)
+                        index = lbcListapdfRuta.FindStringExact(listaficheros(i), 0)
                         If index = -1 Then
                             CtlVisorPDF1.PdfViewer1.CloseDocument()
                             lbcListapdfRuta.Items.Add(listaficheros(i))

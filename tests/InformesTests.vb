@@ -894,6 +894,42 @@ Public Class InformesTests
             Environment.CurrentDirectory = sDirAnterior
         End Try
     End Sub
+    ' Unir PDFs: un PDF cuya ruta empieza como la de otro ya añadido entra también; guardado con contraseña como 'unido.pdf'
+    ' queda en unido.pdf.
+    <Fact>
+    Public Sub UnirPdfsAñadeElPdfDeRutaParecidaYGuardaConSuNombre()
+        Dim sCarpeta = IO.Path.Combine(IO.Path.GetTempPath(), "h8-parecida-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(sCarpeta, "C:", "temp"))
+        Dim sDirAnterior = Environment.CurrentDirectory
+        Environment.CurrentDirectory = sCarpeta
+        Try
+            Dim sCopia = IO.Path.Combine(sCarpeta, "acta.pdf.pdf"), sActa = IO.Path.Combine(sCarpeta, "acta.pdf")
+            CrearPdf(sCopia, "PAGINA COPIA")
+            CrearPdf(sActa, "PAGINA ACTA")
+            Dim tmrMsg = Contestar(DialogResult.OK)
+            Dim frm = Cinta("btnUnirPdf").MdiChildren.OfType(Of Informes.frmUnirPdf)().Single()
+            For Each sPdf In {sCopia, sActa}
+                Dim tmr = ElegirEnDialogo(sPdf)
+                Pulsar(frm, "cmdArchivoPdf")
+                tmr.Stop()
+            Next
+            Assert.Equal({sCopia, sActa}, CType(Ctl(frm, "lbcListapdfRuta"), ListBox).Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToArray())
+            Ctl(frm, "txtPassword").Text = "clave"
+            Dim sSalida = IO.Path.Combine(sCarpeta, "unido.pdf")
+            Dim tmrGuardar = ElegirEnDialogo(sSalida)
+            Pulsar(frm, "cmdPDFcontraseña")
+            tmrGuardar.Stop()
+            tmrMsg.Stop()
+            Assert.Empty(lstMensajes)
+            Assert.False(IO.File.Exists(sSalida & ".pdf"))
+            Dim lector = New iTextSharp.text.pdf.PdfReader(sSalida, Text.Encoding.ASCII.GetBytes("clave"))
+            Assert.Equal(2, lector.NumberOfPages)
+            lector.Close()
+            frm.Close()
+        Finally
+            Environment.CurrentDirectory = sDirAnterior
+        End Try
+    End Sub
     ' Los botones de arriba de Unir PDFs (de 17 de alto) enseñan su texto; el ratón pulsa 'Seleccionar Archivo PDF' y el PDF
     ' elegido entra en la lista.
     <Fact>
