@@ -384,7 +384,7 @@ Public Class frmInvenCodBar
 
         ' Stock may not be changed on added codes. Any nonzero value is reset to 0, and the 0
         ' check prevents this from looping.
-        If e.Column.FieldName = "numStock" And GridListadoView.GetRowCellValue(e.RowHandle, "bAñadido") = True Then
+        If e.Column.FieldName = "numStock" And True.Equals(GridListadoView.GetRowCellValue(e.RowHandle, "bAñadido")) Then
             If GridListadoView.GetRowCellValue(e.RowHandle, "numStock") = 0 Then
                 Exit Sub
             End If
@@ -392,7 +392,7 @@ Public Class frmInvenCodBar
             objMsgBoxVoz.Show("No se puede Modificar el Stock de un Código Añadido", False, False, False, "", "")
             GridListadoView.SetRowCellValue(e.RowHandle, "numStock", 0)
             Exit Sub
-        End If '  If e.Column.FieldName = "numStock" And GridListadoView.GetRowCellValue(e.RowHandle, "bAñadido") = True Then
+        End If '  If e.Column.FieldName = "numStock" And True.Equals(GridListadoView.GetRowCellValue(e.RowHandle, "bAñadido")) Then
 
         ' Setting numStock back to 0 below raises CellValueChanged again. For unit codes the early
         ' exit on 0 stops that second pass from showing the message; a quantity-counted code
@@ -490,10 +490,10 @@ Public Class frmInvenCodBar
                                                   NumTipoDato.Texto, NumTipoDato.Booleano, "", False, Nothing)
 
         If Not bolConfirCantLaser Then
-            If objFunciones.QuitarNuloN(Vista.GetRowCellValue(Vista.FocusedRowHandle, "numCantidad")) <> 0 Then
+            If objFunciones.QuitarNuloN(Vista.GetRowCellValue(Vista.FocusedRowHandle, "numSalidas")) <> 0 Then
                 objMsgBoxVoz.Show("Este código de barras está alquilado. No se puede enviar al S.A.T.", False, False, False, "", "")
                 Exit Sub
-            End If  'If objFunciones.QuitarNuloN(Vista.GetRowCellValue(Vista.FocusedRowHandle, "numCantidad")) <> 0 Then
+            End If  'If objFunciones.QuitarNuloN(Vista.GetRowCellValue(Vista.FocusedRowHandle, "numSalidas")) <> 0 Then
 
             If objFunciones.QuitarNuloN(Vista.GetRowCellValue(Vista.FocusedRowHandle, "nAgendaPend")) <> 0 Then
                 objMsgBoxVoz.Show("Este código de barras está registrado en la agenda de pérdidas. No se puede enviar al S.A.T.", False, False, False, "", "")
@@ -516,9 +516,9 @@ Public Class frmInvenCodBar
                 Exit Sub
             End If
         Else 'If bolConfirCantLaser = True Then
-            ' The available count is read from the warehouse table named after slueAlmacen's
-            ' value, for example Almacen2 when the value is 2.
-            nStockDispoBD = objFunciones.Vinculo("Almacen" & slueAlmacen.EditValue, "nDisponibleEans", "IdArticulo", Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
+            ' The available count is read from the warehouse table named after nAlma, for example
+            ' Almacen2 when it is 2.
+            nStockDispoBD = objFunciones.Vinculo("Almacen" & nAlma, "nDisponibleEans", "IdArticulo", Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"), NumTipoDato.Texto, NumTipoDato.Numerico, "", False, Nothing)
             ' Verificamos la Existencia con la Tienda
             If nStockDispoBD <= 0 Then
                 objMsgBoxVoz.Show("No se Encuentran Unidades Disponibles para Enviar al S.A.T.", False, False, False, "", "")
@@ -574,7 +574,7 @@ Public Class frmInvenCodBar
 
         objFunciones.ExecuteSql(strSql, False, Nothing)
 
-        objFunciones.ExecuteSql("UPDATE Almacen" & slueAlmacen.EditValue & " SET nReparaciones=nReparaciones+1 WHERE IdArticulo='" & EscaparSql(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia")) & "'", False, Nothing)
+        objFunciones.ExecuteSql("UPDATE Almacen" & nAlma & " SET nReparaciones=nReparaciones+1 WHERE IdArticulo='" & EscaparSql(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia")) & "'", False, Nothing)
 
         ' Stamping today's inventory date counts an item sent to repair as read.
         objFunciones.ExecuteSql("UPDATE Articulos_Ean SET nReparaciones=nReparaciones+1, fFechaInventario='" & Format(Now, "dd/MM/yyyy") & "' WHERE strReferencia='" & EscaparSql(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia")) & "' AND strEan='" & EscaparSql(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strEan")) & "' AND numCdAlmacen=" & Vista.GetRowCellValue(Vista.FocusedRowHandle, "numCdAlmacen"), False, Nothing)
@@ -583,7 +583,7 @@ Public Class frmInvenCodBar
         ' for a reload.
         Vista.SetRowCellValue(Vista.FocusedRowHandle, Vista.Columns("nReparaciones").FieldName, 1)
 
-        objFunciones.ExecuteSql("UPDATE Almacen" & slueAlmacen.EditValue & " SET nDisponibleEans = nDisponibleEans - 1 WHERE IdArticulo='" & EscaparSql(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia")) & "'", False, Nothing)
+        objFunciones.ExecuteSql("UPDATE Almacen" & nAlma & " SET nDisponibleEans = nDisponibleEans - 1 WHERE IdArticulo='" & EscaparSql(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia")) & "'", False, Nothing)
 
     End Sub
 
@@ -631,7 +631,7 @@ Public Class frmInvenCodBar
             End If
 
         Else 'If bolConfirCantLaser = False Then
-            nStockDispo = objFunciones.Vinculo("Almacen" & slueAlmacen.EditValue,
+            nStockDispo = objFunciones.Vinculo("Almacen" & nAlma,
                                                "nDisponibleEans",
                                                "IdArticulo",
                                                Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"),
@@ -686,7 +686,7 @@ Public Class frmInvenCodBar
         objFunciones.ExecuteSql(strSql, False, Nothing)
 
         ' One lost unit raises nAgendaPend and lowers nDisponibleEans by 1 together.
-        strSql = "UPDATE Almacen" & slueAlmacen.EditValue & " SET nAgendaPend=nAgendaPend+(1), nDisponibleEans=nDisponibleEans-(1) WHERE IdArticulo='" & EscaparSql(objFunciones.QuitarNulo(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"))) & "'"
+        strSql = "UPDATE Almacen" & nAlma & " SET nAgendaPend=nAgendaPend+(1), nDisponibleEans=nDisponibleEans-(1) WHERE IdArticulo='" & EscaparSql(objFunciones.QuitarNulo(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"))) & "'"
         objFunciones.ExecuteSql(strSql, False, Nothing)
 
         strSql = "UPDATE Articulos_Ean " & "SET nAgendaPend=nAgendaPend+(1), fFechaInventario='" & Format(Now, "dd/MM/yyyy") & "' WHERE strReferencia='" & EscaparSql(objFunciones.QuitarNulo(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strReferencia"))) & "' AND strEan='" & EscaparSql(objFunciones.QuitarNulo(Vista.GetRowCellValue(Vista.FocusedRowHandle, "strEan"))) & "' AND numCdAlmacen=" & Vista.GetRowCellValue(Vista.FocusedRowHandle, "numCdAlmacen")
@@ -801,6 +801,8 @@ Public Class frmInvenCodBar
     ''' <summary>
     ''' Lists the EANs of warehouse nAlma. The LEFT JOIN keeps EANs with no Articulos row, but those
     ''' have no nCdTipoEvento and drop out when an event filter is set.
+    ''' numSalidas (rented) and numEnRevision add up the code's load order lines of the warehouse, and
+    ''' bAñadido comes from its inventory row.
     ''' </summary>
     Private Function EjecutarConsulta(Optional strFiltro As String = "") As String
         Dim strSql, strFiltroEvento As String
@@ -816,9 +818,11 @@ Public Class frmInvenCodBar
         strSql = "SELECT Articulos_Ean.strNumSerie, Articulos_Ean.strNumSerieFabrica, Articulos_Ean.numID, Articulos_Ean.strReferencia, Articulos_Ean.strDescripcion, " &
                    "Articulos_Ean.strCodFamilia, Articulos_Ean.strCodSubFamilia, Articulos_Ean.bolConfirCantLaser, Articulos_Ean.numStock, Articulos_Ean.fFechaInventario, " &
                    "Articulos_Ean.fFechaUltLeida, Articulos_Ean.strEan, Articulos_Ean.numCdAlmacen, Articulos_Ean.nAgendaPend, Articulos_Ean.nReparaciones, " &
-                   "Articulos_Ean.strObservaciones, Articulos.nCdTipoEvento " &
+                   "Articulos_Ean.strObservaciones, Articulos.nCdTipoEvento, ISNULL(OC.numSalidas, 0) AS numSalidas, ISNULL(OC.numEnRevision, 0) AS numEnRevision, InventarioCodBar.bAñadido " &
             "FROM Articulos_Ean LEFT OUTER JOIN " &
                 "Articulos ON Articulos_Ean.strReferencia = Articulos.strReferencia " &
+            "LEFT OUTER JOIN (SELECT strEan, SUM(numSalidas) AS numSalidas, SUM(numEnRevision) AS numEnRevision FROM OrdenesCargaEAN WHERE numCdAlmacen=" & nAlma & " GROUP BY strEan) OC ON Articulos_Ean.strEan = OC.strEan " &
+            "LEFT OUTER JOIN InventarioCodBar ON Articulos_Ean.strEan = InventarioCodBar.strEan AND InventarioCodBar.numCdAlmacen=" & nAlma & " " &
             "WHERE " &
                 "Articulos_Ean.numCdAlmacen=" & nAlma & strFiltroEvento &
             " ORDER BY Articulos_Ean.fFechaInventario DESC"

@@ -307,6 +307,50 @@ Public Class AlquilerTests
         Assert.Equal(Today, CDate(f.ConsultarSql("SELECT fFechaInventario FROM Articulos_Ean WHERE strEan='1000002'").Rows(0)(0)))
     End Sub
 
+    ' 'Inventario Almacén': una unidad alquilada no va al S.A.T. ni a la agenda de pérdidas, una en revisión no va a la agenda, una
+    ' libre va al S.A.T. y cuenta en su almacén, y el stock de un código añadido al inventario no cambia.
+    <Fact>
+    Public Sub ElInventarioNoEnviaUnidadesFueraNiCambiaElStockDeUnCodigoAñadido()
+        Dim f = programa.Funciones
+        For Each o In {New Object() {"1000091", "SILLA", False}, New Object() {"1000092", "SILLA", False}, New Object() {"2000093", "CABLE", True}, New Object() {"1000094", "SILLA", False}}
+            f.EjecutarSqlParam("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, numStock, numCoste, numCdAlmacen, bolConfirCantLaser) VALUES (@p0, @p1, @p2, @p2, 5, 10, 1, @p3)",
+                               f.ContadorPorMaximo("Articulos_Ean", "numID"), o(0), o(1), o(2))
+        Next
+        For Each o In {New Object() {"1000091", 1, 0}, New Object() {"1000092", 0, 1}}
+            f.EjecutarSqlParam("INSERT INTO OrdenesCargaEAN (numID, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numLeidos, numSalidas, numDevueltas, numEnRevision, " &
+                               "numUltimasDev, strEan, bolConfirCantLaser, bolSubAlquiler, bolRevision, bolAvisoEnvioSat, bAñadido) VALUES (@p0, 'PA-9', 'SILLA', 'SILLA', 1, 1, 1, @p1, @p2, @p2, 0, @p3, 0, 0, @p2, 0, 0)",
+                               f.ContadorPorMaximo("OrdenesCargaEAN", "numID"), o(1), o(2), o(0))
+        Next
+        f.EjecutarSqlParam("INSERT INTO InventarioCodBar (numID, strEan, fFechaInventario, numCdAlmacen, bAñadido) VALUES (@p0, '2000093', @p1, 1, 1)", f.ContadorPorMaximo("InventarioCodBar", "numID"), Today)
+        Dim nReparaciones = CDbl(f.ConsultarSql("SELECT nReparaciones FROM Almacen1 WHERE IdArticulo='SILLA'").Rows(0)(0))
+        Dim lstMensajes As New List(Of String)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Try
+            Using frm As New frmInvenCodBar
+                frm.Show()
+                Dim vista = CType(Miembro(frm, "GridListadoView"), DevExpress.XtraGrid.Views.Grid.GridView)
+                For Each o In {New Object() {"1000091", "BarButtonItem2"}, New Object() {"1000091", "BarButtonItem3"}, New Object() {"1000092", "BarButtonItem3"}, New Object() {"1000094", "BarButtonItem2"}}
+                    vista.FocusedRowHandle = vista.LocateByValue("strEan", o(0))
+                    Llamar(Miembro(frm, CStr(o(1))), "Pulsar")
+                Next
+                vista.SetRowCellValue(vista.LocateByValue("strEan", "2000093"), vista.Columns("numStock"), 7)
+            End Using
+            tmr.Stop()
+            Assert.Equal({"Este código de barras está alquilado. No se puede enviar al S.A.T.", "No se puede Enviar una Referencia Alquilada al S.A.T.", "Este Código de Barras está en Revisión",
+                          "¿Desea Generar una Orden de Reparación?", "No se puede Modificar el Stock de un Código Añadido"}, lstMensajes.ToArray())
+            Assert.Equal(0, f.ConsultarSql("SELECT strNumOrden FROM OrdenReparacion WHERE strEan='1000091'").Rows.Count)
+            Assert.Equal(0, f.ConsultarSql("SELECT Id FROM AgendaPendienteDev WHERE strEan IN ('1000091', '1000092')").Rows.Count)
+            Assert.Equal(5.0, CDbl(f.ConsultarSql("SELECT numStock FROM Articulos_Ean WHERE strEan='2000093'").Rows(0)(0)))
+            Assert.Equal(nReparaciones + 1, CDbl(f.ConsultarSql("SELECT nReparaciones FROM Almacen1 WHERE IdArticulo='SILLA'").Rows(0)(0)))
+        Finally
+            tmr.Stop()
+            f.ExecuteSql("DELETE FROM OrdenesCargaEAN WHERE strNumPedido='PA-9'")
+            f.ExecuteSql("DELETE FROM InventarioCodBar WHERE strEan='2000093'")
+            f.ExecuteSql("DELETE FROM Articulos_Ean WHERE strEan IN ('1000091', '1000092', '2000093', '1000094')")
+            f.ExecuteSql("DELETE FROM OrdenReparacion WHERE strEan='1000094'")
+        End Try
+    End Sub
+
     ' 'Control Material Alquilado' desde la cinta: en su ventana de fechas (antes, con bSinFechas, Actualizar sin ellas) pone de
     ' ayer a dentro de una semana.
     Private Function AbrirControlMaterial(Optional bSinFechas As Boolean = False) As frmAvisosAlquilerNEW
