@@ -175,7 +175,7 @@ Partial Public Class frmAlmacenEAN2
         bConfirCantidad = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", varView.GetFocusedRowCellValue("strReferencia"))
 
         If bConfirCantidad = False Then
-            If objFunciones.QuitarNuloN(varView.GetRowCellValue(varView.FocusedRowHandle, "numCantidad")) <> 0 Then
+            If objFunciones.QuitarNuloN(varView.GetRowCellValue(varView.FocusedRowHandle, "numSalidas")) <> 0 Then
                 objMsgBoxVoz.Show("Este código de barras está alquilado. No se puede enviar al S.A.T.")
                 Exit Sub
             End If
