@@ -177,10 +177,12 @@ Partial Public Class frmAlbaranesProve
 
                 txtNumeroDoc = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
                 ' A number typed by hand may already be in use, so the number field is enabled
-                ' again for another one.
+                ' again for another one, and the form goes back to the user's number, under which
+                ' its lines still are.
                 bExiste = objFunciones.ExisteRegistro("AlbProveedores", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Crear este Albarán ya existe, Introduzca otro Número", False)
+                    txtNumeroDoc = objFunciones.UsuarioNum
                     txtNumero.Enabled = True
                     txtNumero.Focus()
                     bNoCerrar = False
@@ -259,6 +261,7 @@ Partial Public Class frmAlbaranesProve
                 bExiste = objFunciones.ExisteRegistro("AlbProveedores", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", False)
+                    txtNumeroDoc = sNumDocAntiguo
                     txtNumero.Focus()
                     bNoCerrar = False
                     Exit Sub

@@ -350,6 +350,28 @@ Public Class DocumentosCompraTests
         Assert.Equal({"SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacProveedores WHERE strNumFactura=@p0", sNum).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
     End Sub
 
+    ' Albarán nuevo con el número de otro ya guardado, que vino de un pedido: al validar no se guarda, y al cancelarlo después
+    ' el pedido del otro albarán sigue servido.
+    <Fact>
+    Public Sub AlbaranConNumeroYaGuardadoDejaServidoElPedidoDelOtro()
+        Dim frmPed = NuevoDocumento("frmPedidosProve", "2xMESA")
+        Dim sPedido As String = Ctl(frmPed, "txtNumeroDoc")
+        Pulsar(frmPed, "cmdFacturarDoc")
+        Dim sAlbaran As String = Ctl(FormDefecto("frmAlbaranesProve"), "txtNumeroDoc")
+        Dim frm As Object = AbrirNuevo("frmAlbaranesProve")
+        Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
+        Application.DoEvents()
+        Ctl(frm, "txtReferencia").Text = "SILLA"
+        frm.InformacionRef("SILLA")
+        Ctl(frm, "txtCantidad").EditValue = 1D
+        Pulsar(frm, "btnOK")
+        Ctl(frm, "txtNumero").EditValue = CInt(Right(sAlbaran, 6))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("ALTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
+        Assert.Equal(2D, CDec(Fila("SELECT numServidas FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia='MESA'", sPedido)(0)))
+    End Sub
+
     Private Function StockSilla() As Decimal
         Return CDec(If(Fila("SELECT numStock FROM Almacen1 WHERE IdArticulo='SILLA'")?(0), 0))
     End Function
