@@ -113,6 +113,7 @@ Partial Public Class frmPedidosProve
                 bExiste = objFunciones.ExisteRegistro("PedProveedores", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste = True Then
                     objMsgBoxVoz.Show("El Número para Crear este Pedido ya existe ", False, False, False, " Introduzca otro Número", "")
+                    txtNumeroDoc = objFunciones.UsuarioNum
                     txtNumero.Enabled = True
                     txtNumero.Focus()
                     bNoCerrar = False
@@ -158,6 +159,7 @@ Partial Public Class frmPedidosProve
                 bExiste = objFunciones.ExisteRegistro("PedProveedores", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste = True Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", False, False, False, "", "")
+                    txtNumeroDoc = strNumOrig
                     txtNumero.Focus()
                     bNoCerrar = False
                     Exit Sub

@@ -171,6 +171,28 @@ Public Class DocumentosCompraTests
         Assert.Equal(72.6D, CDec(Fila("SELECT numTotalPedido FROM PedProveedores WHERE strNumPedido=@p0", sPedido)(0)))
     End Sub
 
+    ' Pedido nuevo con el número de otro ya guardado, cuya línea vino de un presupuesto: al validar no se guarda, y al
+    ' cancelarlo después el presupuesto del otro pedido sigue servido.
+    <Fact>
+    Public Sub PedidoConNumeroYaGuardadoDejaServidoElPresupuestoDelOtro()
+        Dim sPedido As String = Ctl(NuevoDocumento("frmPedidosProve", "2xMESA"), "txtNumeroDoc")
+        ' La línea del pedido como la deja Crear Pedido desde el presupuesto P978, servido en 2.
+        programa.Funciones.EjecutarSqlParam("INSERT INTO ConPreProveedores (nIdConPreProve, strNumPresupuesto, strReferencia, numCantidad, numServidas) VALUES (97801, 'P978', 'MESA', 2, 2)")
+        programa.Funciones.EjecutarSqlParam("UPDATE ConPedProveedores SET nIdConPreProve=97801, sNumPresupuesto='P978' WHERE strNumPedido=@p0", sPedido)
+        Dim frm As Object = AbrirNuevo("frmPedidosProve")
+        Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
+        Application.DoEvents()
+        Ctl(frm, "txtReferencia").Text = "SILLA"
+        frm.InformacionRef("SILLA")
+        Ctl(frm, "txtCantidad").EditValue = 1D
+        Pulsar(frm, "btnOK")
+        Ctl(frm, "txtNumero").EditValue = CInt(Right(sPedido, 6))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("ALTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
+        Assert.Equal(2D, CDec(Fila("SELECT numServidas FROM ConPreProveedores WHERE nIdConPreProve=97801")(0)))
+    End Sub
+
     ' Al validar una factura nueva se crean su vencimiento y su asiento, que cuadra.
     <Fact>
     Public Sub FacturaNuevaCreaVencimientoYAsientoCuadrado()
