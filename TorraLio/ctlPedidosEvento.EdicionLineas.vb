@@ -218,10 +218,11 @@ Partial Public Class ctlPedidosEvento
                     End If
                 End If
 
-                If e.Column.FieldName = "numCantidad" Then
+                If e.Column.FieldName = "numCantidad" And objConfiguracion.struConfiUsuarios.IgualarPresu Then
 
                     ' The previous value is restored with bNoPasar set, so the restore itself is
-                    ' neither saved nor logged.
+                    ' neither saved nor logged. Without IgualarPresu the check runs once, under
+                    ' Control de Cantidades below.
                     If ControlModificarLineas(e.RowHandle) = False Then
                         bNoPasar = True
                         Vista.SetRowCellValue(e.RowHandle, "numCantidad", sAntiguoValor)

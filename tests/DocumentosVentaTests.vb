@@ -177,6 +177,23 @@ Public Class DocumentosVentaTests
         Assert.Equal({60D, 12.6D, 72.6D, 1D}, {dr(0), dr(1), dr(2), dr(3)}.Select(Function(v) CDec(v)))
         Assert.Equal({"MESA", "SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacClientes WHERE strNumFactura=@p0 AND sNumAlbaran=@p1 ORDER BY strReferencia", sFactura, sAlbaran).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
     End Sub
+
+    ' Bajar de 3 a 2 la cantidad de una línea del pedido que vino de un presupuesto (Editar, cantidad en la rejilla) deja
+    ' servidas 2 en la línea del presupuesto.
+    <Fact>
+    Public Sub CantidadBajadaEnElPedidoSeDescuentaUnaVezDelPresupuesto()
+        Dim ctlP = NuevoPresupuesto("3xSILLA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Pulsar(ctlP, "cmdFacturarDoc")
+        Dim ctlPed = Ctl(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1")
+        Assert.Equal(3D, CDec(Fila("SELECT numServidas FROM ConPreClientes WHERE strNumPresupuesto=@p0 AND strReferencia='SILLA'", sPresu)(0)))
+        Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceEditar")
+        Dim vista = Ctl(ctlPed, "gridDetallesView")
+        vista.FocusedRowHandle = vista.LocateByValue("strReferencia", "SILLA")
+        vista.SetRowCellValue(vista.FocusedRowHandle, "numCantidad", 2)
+        Assert.Equal(2D, CDec(Fila("SELECT numServidas FROM ConPreClientes WHERE strNumPresupuesto=@p0 AND strReferencia='SILLA'", sPresu)(0)))
+        Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceValidar")
+    End Sub
     <Fact>
     Public Sub FacturaDirectaDeUnPresupuestoSoloUnaVez()
         Dim ctlP = NuevoPresupuesto("2xSILLA", "1xMESA")
