@@ -136,7 +136,8 @@ Partial Public Class frmLotes
         If GridLotesView.RowCount > 0 Then
             GridLotes.Visible = True
             PanelBuscar.Visible = True
-            If txtEan.Text = "" Then
+            ' The bundle's barcode is copied onto its lines when they have none yet.
+            If objFunciones.QuitarNulo(grdDetallesView.GetRowCellValue(0, "strEan")) = "" Then
                 If txtEan.Text <> "" Then
                     sSql = "UPDATE Lotes SET strEan='" & Replace(txtEan.Text, "'", "''") & "' WHERE strLote='" & Replace(txtLote.Text, "'", "''") & "'"
                     objFunciones.ExecuteSql(sSql, False, Nothing)

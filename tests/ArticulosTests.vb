@@ -670,4 +670,22 @@ Partial Class ArticulosTests
         Next
         frm.Close()
     End Sub
+
+    ' Lotes / Packs: el clic en un lote con código de barras cuyas líneas aún no lo tienen se lo pone a sus líneas.
+    <Fact>
+    Public Sub ElLotePulsadoPoneSuCodigoDeBarrasASusLineas()
+        AltaArticulos("LE3").Close()
+        programa.Funciones.EjecutarSqlParam("UPDATE Articulos SET bolLote=1 WHERE strReferencia='LE3'")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, bolConfirCantLaser) VALUES (933, '2000000000055', 'LE3', 'LOTE LE3', 0)")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Lotes (nIdLote, strLote, strReferencia, strDescripcion, numCantidad, numCdAlmacen) VALUES (9331, 'LE3', 'LE3A', 'PIEZA', 2, 1)")
+        Dim frm As New frmLotes()
+        frm.Show()
+        Application.DoEvents()
+        Dim vista = Miembro(frm, "GridLotesView")
+        Dim dgv = CType(vista.GridControl, Control).Controls.OfType(Of DataGridView)().First(Function(d) d.Visible)
+        Dim rFila = dgv.GetRowDisplayRectangle(CInt(vista.LocateByValue("strReferencia", "LE3")), False)
+        Usuario(Puntero(dgv, dgv.RowHeadersWidth + 20, rFila.Y + rFila.Height \ 2) & " click 1")
+        Assert.Equal("2000000000055", programa.Funciones.ConsultarSql("SELECT strEan FROM Lotes WHERE nIdLote=9331").Rows(0)(0).ToString())
+        frm.Close()
+    End Sub
 End Class
