@@ -108,6 +108,7 @@ Partial Public Class frmPresupuestosProve
                         bExistePresupuesto = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
                         If bExistePresupuesto = True Then
                             objMsgBoxVoz.Show("El Número para Crear este Presupuesto ya existe, Introduzca otro Número", False, False, False, "", "")
+                            txtNumeroDoc = objFunciones.UsuarioNum
                             txtNumero.Enabled = True
                             txtNumero.Focus()
                             bNoCerrar = False
@@ -146,6 +147,7 @@ Partial Public Class frmPresupuestosProve
                         bExistePresupuesto = objFunciones.ExisteRegistro("PreProveedores", "strNumPresupuesto", txtNumeroDoc, Funciones.NumTipoDato.Texto)
                         If bExistePresupuesto = True Then
                             objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", False, False, False, "", "")
+                            txtNumeroDoc = sNumfacdupli
                             txtNumero.Focus()
                             bNoCerrar = False
                             Exit Sub

@@ -193,6 +193,32 @@ Public Class DocumentosCompraTests
         Assert.Equal(2D, CDec(Fila("SELECT numServidas FROM ConPreProveedores WHERE nIdConPreProve=97801")(0)))
     End Sub
 
+    ' Presupuesto nuevo con el número de otro ya guardado: al validar no se guarda, y con el número otra vez a 0 la línea que
+    ' se añade se ve junto a la primera, no entre las del otro presupuesto.
+    <Fact>
+    Public Sub PresupuestoConNumeroYaGuardadoSigueConSusLineas()
+        Dim sOtro As String = Ctl(NuevoDocumento("frmPresupuestosProve", "2xMESA"), "txtNumeroDoc")
+        Dim frm As Object = AbrirNuevo("frmPresupuestosProve")
+        Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
+        Application.DoEvents()
+        For Each nPaso In {1, 2}
+            If nPaso = 2 Then
+                Ctl(frm, "txtNumero").EditValue = CInt(Right(sOtro, 6))
+                Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+                Assert.Equal("ALTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+                Ctl(frm, "txtNumero").EditValue = 0
+                Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
+            End If
+            Ctl(frm, "txtReferencia").Text = "SILLA"
+            frm.InformacionRef("SILLA")
+            Ctl(frm, "txtCantidad").EditValue = CDbl(nPaso)
+            Pulsar(frm, "btnOK")
+        Next
+        Dim vista = Ctl(frm, "gridDetallesView")
+        Assert.Equal({"SILLA", "SILLA"}, Enumerable.Range(0, vista.RowCount).Select(Function(i) CStr(vista.GetRowCellValue(i, "strReferencia"))))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
+    End Sub
+
     ' Al validar una factura nueva se crean su vencimiento y su asiento, que cuadra.
     <Fact>
     Public Sub FacturaNuevaCreaVencimientoYAsientoCuadrado()
