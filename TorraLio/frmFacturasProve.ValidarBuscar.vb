@@ -211,6 +211,7 @@ Partial Public Class frmFacturasProve
                 ' number aborts the save.
                 If b Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro")
+                    txtNumeroDoc = sNumDocACopiar
                     txtNumero.Focus()
                     bNoCerrar = False
                     Exit Sub

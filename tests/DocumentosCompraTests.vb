@@ -398,6 +398,22 @@ Public Class DocumentosCompraTests
         Assert.Equal({"SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacProveedores WHERE strNumFactura=@p0", sNum).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
     End Sub
 
+    ' Duplicar una factura cuando el número que da el contador ya está guardado: no se guarda; con otro año, la copia se lleva
+    ' las líneas de la factura duplicada.
+    <Fact>
+    Public Sub FacturaDuplicadaTrasNumeroYaGuardadoCopiaSusLineas()
+        Dim frm As Object = NuevoDocumento("frmFacturasProve", "1xMESA")
+        Dim nAño = CInt(Mid(CStr(Ctl(frm, "txtNumeroDoc")), 2, 4))
+        Dim nSiguiente = CInt(Fila("SELECT A FROM Contadores WHERE NomTabla=@p0", "FACTURACOMPRAS" & nAño)(0)) + 1
+        programa.Funciones.EjecutarSqlParam("INSERT INTO FacProveedores (strNumFactura, numCdProvedor, numTotalImporte, numTotalFactura) VALUES (@p0, 1, 0, 0)", programa.Funciones.ComponerNumeroDoc(Ctl(frm, "slueSerie").EditValue, nAño, nSiguiente))
+        Pulsar(frm, "nbDuplicarDoc")
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("DUPLICAR", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+        Ctl(frm, "txtAño").EditValue = nAño + 5
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal({"MESA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacProveedores WHERE strNumFactura=@p0 AND strReferencia<>'.'", CStr(Ctl(frm, "txtNumeroDoc"))).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+
     ' Albarán nuevo con el número de otro ya guardado, que vino de un pedido: al validar no se guarda, y al cancelarlo después
     ' el pedido del otro albarán sigue servido.
     <Fact>
