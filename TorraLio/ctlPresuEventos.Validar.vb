@@ -165,6 +165,7 @@ Partial Public Class ctlPresuEventos
                 Dim bExiste As Boolean = objFunciones.ExisteRegistro("PreClientes", "strNumPresupuesto", txtNumeroDoc) ' 15/09/2022
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Crear este Presupuesto ya existe, Introduzca otro Número", False, False, False, "") ' 01/06/2021
+                    txtNumeroDoc = objFunciones.UsuarioNum
                     txtNumero.Enabled = True
                     txtNumero.Focus()
                     bNoCerrar = False
@@ -246,6 +247,7 @@ Partial Public Class ctlPresuEventos
                 Dim bExiste As Boolean = objFunciones.ExisteRegistro("PreClientes", "strNumPresupuesto", txtNumeroDoc) ' 15/09/2022
                 If bExiste = True Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", False, False, False, "") ' 01/06/2021
+                    txtNumeroDoc = sTemp
                     txtNumero.Focus()
                     bNoCerrar = False
                     Exit Sub

@@ -154,6 +154,27 @@ Public Class DocumentosVentaTests
         Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceCancelar")
     End Sub
 
+    ' Documento nuevo con el número de otro ya guardado: al validar no se guarda, y con el número otra vez a 0 la línea que se
+    ' añade se ve junto a la primera, no entre las del otro documento.
+    Private Sub NumeroYaGuardadoSigueConSusLineas(sForm As String, sControl As String)
+        Dim sOtro As String = Ctl(NuevoDocumento(FormDefecto(sForm), sControl, "2xMESA"), "txtNumeroDoc")
+        Dim ctlD = AbrirNuevo(FormDefecto(sForm), sControl)
+        AñadirLinea(ctlD, "1xSILLA")
+        Ctl(ctlD, "txtNumero").EditValue = CInt(Right(sOtro, 6))
+        Pulsar(Ctl(ctlD, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("ALTAS", Ctl(ctlD, "CtlBarraMtoGestion1").ModoBarra)
+        Ctl(ctlD, "txtNumero").EditValue = 0
+        AñadirLinea(ctlD, "2xSILLA")
+        Dim vista = Ctl(ctlD, "gridDetallesView")
+        Assert.Equal({"SILLA", "SILLA"}, Enumerable.Range(0, vista.RowCount).Select(Function(i) CStr(vista.GetRowCellValue(i, "strReferencia"))))
+        Pulsar(Ctl(ctlD, "CtlBarraMtoGestion1"), "aceCancelar")
+    End Sub
+
+    <Fact>
+    Public Sub PresupuestoConNumeroYaGuardadoSigueConSusLineas()
+        NumeroYaGuardadoSigueConSusLineas("frmPresupuestosClientes", "CtlPresuEventos1")
+    End Sub
+
     <Fact>
     Public Sub PresupuestoPasaAPedidoAlbaranYFacturaConSusLineasYTotales()
         Dim ctlP = NuevoPresupuesto("1xSILLA", "1xMESA")
