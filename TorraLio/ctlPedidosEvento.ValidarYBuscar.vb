@@ -126,6 +126,7 @@ Partial Public Class ctlPedidosEvento
                 bObtenido = objFunciones.ExisteRegistro("PedClientes", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
                 If bObtenido Then
                     objMsgBoxVoz.Show("El Número para Crear este Pedido ya existe, Introduzca otro Número", False, False, False, "", "")
+                    txtNumeroDoc = objFunciones.UsuarioNum
                     txtNumero.Enabled = True
                     txtNumero.Focus()
                     bNoCerrar = False
@@ -192,6 +193,7 @@ Partial Public Class ctlPedidosEvento
                 bObtenido = objFunciones.ExisteRegistro("PedClientes", "strNumPedido", txtNumeroDoc, NumTipoDato.Texto)
                 If bObtenido Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", False, False, False, "", "")
+                    txtNumeroDoc = sNumDocOriginal
                     txtNumero.Focus()
                     bNoCerrar = False
                     Exit Sub

@@ -249,6 +249,11 @@ Public Class DocumentosVentaTests
         Assert.Equal(4D, CDec(Fila("SELECT numCantidad FROM ConPedClientes WHERE strNumPedido=@p0", sNum)(0)))
     End Sub
 
+    <Fact>
+    Public Sub PedidoConNumeroYaGuardadoSigueConSusLineas()
+        NumeroYaGuardadoSigueConSusLineas("frmPedidosClientes", "CtlPedidosEvento1")
+    End Sub
+
     ' Pedido nuevo de la serie de alquiler con eventos de 3 días: la devolución pasa de la fecha del pedido a 3 días después, y volver a elegir la serie no la mueve más.
     <Fact>
     Public Sub PedidoDeAlquilerNoMueveLaDevolucionAlVolverAElegirLaSerie()
