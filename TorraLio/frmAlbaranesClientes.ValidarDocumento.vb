@@ -127,6 +127,7 @@ Partial Public Class frmAlbaranesClientes
                 bExiste = objFunciones.ExisteRegistro("AlbClientes", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Crear este Albarán ya existe, Introduzca otro Número", varMsgNoDisplay:=False, varMsgNoRepeat:=False, varPremium:=False, varResultVoz:="")
+                    txtNumeroDoc = objFunciones.UsuarioNum
                     txtNumero.Enabled = True
                     txtNumero.Focus()
                     bNoCerrar = False
@@ -194,6 +195,7 @@ Partial Public Class frmAlbaranesClientes
                 bExiste = objFunciones.ExisteRegistro("AlbClientes", "strNumAlbaran", txtNumeroDoc, NumTipoDato.Texto)
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", varMsgNoDisplay:=False, varMsgNoRepeat:=False, varPremium:=False, varResultVoz:="")
+                    txtNumeroDoc = sNumAlbaranOr
                     txtNumero.Focus()
 
                     bNoCerrar = False

@@ -301,6 +301,11 @@ Public Class DocumentosVentaTests
         Assert.Equal("MESA", Fila("SELECT strReferencia FROM ConAlbClientes WHERE strNumAlbaran=@p0", sNum)(0))
     End Sub
 
+    <Fact>
+    Public Sub AlbaranConNumeroYaGuardadoSigueConSusLineas()
+        NumeroYaGuardadoSigueConSusLineas("frmAlbaranesClientes", "")
+    End Sub
+
     ' Al validar una factura nueva se crean su vencimiento (forma de pago CONTADO) y su asiento, que cuadra.
     <Fact>
     Public Sub FacturaNuevaCreaVencimientoYAsientoCuadrado()
