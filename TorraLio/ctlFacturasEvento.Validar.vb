@@ -115,6 +115,7 @@ Partial Public Class ctlFacturasEvento
                 bExiste = objFunciones.ExisteRegistro("FacClientes", "strNumFactura", Me.txtNumeroDoc)
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Crear esta Factura ya existe, Introduzca otro Número", , , , "", "")
+                    Me.txtNumeroDoc = objFunciones.UsuarioNum
                     Me.txtNumero.Enabled = True
                     Me.txtNumero.Focus()
                     Me.bNoCerrar = False
@@ -174,6 +175,7 @@ Partial Public Class ctlFacturasEvento
                 bExiste = objFunciones.ExisteRegistro("FacClientes", "strNumFactura", Me.txtNumeroDoc)
                 If bExiste Then
                     objMsgBoxVoz.Show("El Número para Duplicar ya existe, Introduzca otro", , , , "", "")
+                    Me.txtNumeroDoc = strNCopia
                     Me.txtNumero.Focus()
                     Me.bNoCerrar = False
                     Exit Sub

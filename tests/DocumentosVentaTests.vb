@@ -346,6 +346,12 @@ Public Class DocumentosVentaTests
         drAsiento = Fila("SELECT SUM(EURODEBE), SUM(EUROHABER) FROM XDiario WHERE sDOCUMENTO=@p0 AND TABLA='FacClientes'", sNum)
         Assert.Equal({44D, 44D}, {Math.Round(CDec(drAsiento(0)), 2), Math.Round(CDec(drAsiento(1)), 2)})
     End Sub
+
+    <Fact>
+    Public Sub FacturaConNumeroYaGuardadoSigueConSusLineas()
+        NumeroYaGuardadoSigueConSusLineas("frmFacturasClientes", "CtlFacturasEvento1")
+    End Sub
+
     ' Relación de Facturas: una factura por parte de la base del presupuesto; lo pendiente baja y no se puede pasar.
     <Fact>
     Public Sub FacturaParcialDeUnPresupuestoDejaElRestoPendiente()
