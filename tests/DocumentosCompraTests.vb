@@ -188,6 +188,54 @@ Public Class DocumentosCompraTests
         frm.Close()
     End Sub
 
+    ' Pedido nuevo con el número de otro ya guardado, cuya línea vino de un presupuesto: al validar no se guarda, y al
+    ' cancelarlo después el presupuesto del otro pedido sigue servido.
+    <Fact>
+    Public Sub PedidoConNumeroYaGuardadoDejaServidoElPresupuestoDelOtro()
+        Dim sPedido As String = Ctl(NuevoDocumento("frmPedidosProve", "2xMESA"), "txtNumeroDoc")
+        ' La línea del pedido como la deja Crear Pedido desde el presupuesto P978, servido en 2.
+        programa.Funciones.EjecutarSqlParam("INSERT INTO ConPreProveedores (nIdConPreProve, strNumPresupuesto, strReferencia, numCantidad, numServidas) VALUES (97801, 'P978', 'MESA', 2, 2)")
+        programa.Funciones.EjecutarSqlParam("UPDATE ConPedProveedores SET nIdConPreProve=97801, sNumPresupuesto='P978' WHERE strNumPedido=@p0", sPedido)
+        Dim frm As Object = AbrirNuevo("frmPedidosProve")
+        Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
+        Application.DoEvents()
+        Ctl(frm, "txtReferencia").Text = "SILLA"
+        frm.InformacionRef("SILLA")
+        Ctl(frm, "txtCantidad").EditValue = 1D
+        Pulsar(frm, "btnOK")
+        Ctl(frm, "txtNumero").EditValue = CInt(Right(sPedido, 6))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("ALTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
+        Assert.Equal(2D, CDec(Fila("SELECT numServidas FROM ConPreProveedores WHERE nIdConPreProve=97801")(0)))
+    End Sub
+
+    ' Presupuesto nuevo con el número de otro ya guardado: al validar no se guarda, y con el número otra vez a 0 la línea que
+    ' se añade se ve junto a la primera, no entre las del otro presupuesto.
+    <Fact>
+    Public Sub PresupuestoConNumeroYaGuardadoSigueConSusLineas()
+        Dim sOtro As String = Ctl(NuevoDocumento("frmPresupuestosProve", "2xMESA"), "txtNumeroDoc")
+        Dim frm As Object = AbrirNuevo("frmPresupuestosProve")
+        Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
+        Application.DoEvents()
+        For Each nPaso In {1, 2}
+            If nPaso = 2 Then
+                Ctl(frm, "txtNumero").EditValue = CInt(Right(sOtro, 6))
+                Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+                Assert.Equal("ALTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+                Ctl(frm, "txtNumero").EditValue = 0
+                Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
+            End If
+            Ctl(frm, "txtReferencia").Text = "SILLA"
+            frm.InformacionRef("SILLA")
+            Ctl(frm, "txtCantidad").EditValue = CDbl(nPaso)
+            Pulsar(frm, "btnOK")
+        Next
+        Dim vista = Ctl(frm, "gridDetallesView")
+        Assert.Equal({"SILLA", "SILLA"}, Enumerable.Range(0, vista.RowCount).Select(Function(i) CStr(vista.GetRowCellValue(i, "strReferencia"))))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
+    End Sub
+
     ' Al validar una factura nueva se crean su vencimiento y su asiento, que cuadra.
     <Fact>
     Public Sub FacturaNuevaCreaVencimientoYAsientoCuadrado()
@@ -365,6 +413,44 @@ Public Class DocumentosCompraTests
         Assert.Equal({"SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacProveedores WHERE strNumFactura=@p0", sNum).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
         Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
         Assert.Equal({"SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacProveedores WHERE strNumFactura=@p0", sNum).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+
+    ' Duplicar una factura cuando el número que da el contador ya está guardado: no se guarda; con otro año, la copia se lleva
+    ' las líneas de la factura duplicada.
+    <Fact>
+    Public Sub FacturaDuplicadaTrasNumeroYaGuardadoCopiaSusLineas()
+        Dim frm As Object = NuevoDocumento("frmFacturasProve", "1xMESA")
+        Dim nAño = CInt(Mid(CStr(Ctl(frm, "txtNumeroDoc")), 2, 4))
+        Dim nSiguiente = CInt(Fila("SELECT A FROM Contadores WHERE NomTabla=@p0", "FACTURACOMPRAS" & nAño)(0)) + 1
+        programa.Funciones.EjecutarSqlParam("INSERT INTO FacProveedores (strNumFactura, numCdProvedor, numTotalImporte, numTotalFactura) VALUES (@p0, 1, 0, 0)", programa.Funciones.ComponerNumeroDoc(Ctl(frm, "slueSerie").EditValue, nAño, nSiguiente))
+        Pulsar(frm, "nbDuplicarDoc")
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("DUPLICAR", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+        Ctl(frm, "txtAño").EditValue = nAño + 5
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal({"MESA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacProveedores WHERE strNumFactura=@p0 AND strReferencia<>'.'", CStr(Ctl(frm, "txtNumeroDoc"))).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+
+    ' Albarán nuevo con el número de otro ya guardado, que vino de un pedido: al validar no se guarda, y al cancelarlo después
+    ' el pedido del otro albarán sigue servido.
+    <Fact>
+    Public Sub AlbaranConNumeroYaGuardadoDejaServidoElPedidoDelOtro()
+        Dim frmPed = NuevoDocumento("frmPedidosProve", "2xMESA")
+        Dim sPedido As String = Ctl(frmPed, "txtNumeroDoc")
+        Pulsar(frmPed, "cmdFacturarDoc")
+        Dim sAlbaran As String = Ctl(FormDefecto("frmAlbaranesProve"), "txtNumeroDoc")
+        Dim frm As Object = AbrirNuevo("frmAlbaranesProve")
+        Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
+        Application.DoEvents()
+        Ctl(frm, "txtReferencia").Text = "SILLA"
+        frm.InformacionRef("SILLA")
+        Ctl(frm, "txtCantidad").EditValue = 1D
+        Pulsar(frm, "btnOK")
+        Ctl(frm, "txtNumero").EditValue = CInt(Right(sAlbaran, 6))
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("ALTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
+        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
+        Assert.Equal(2D, CDec(Fila("SELECT numServidas FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia='MESA'", sPedido)(0)))
     End Sub
 
     Private Function StockSilla() As Decimal
