@@ -170,6 +170,22 @@ Partial Class ArticulosTests
         frmFus.Close()
     End Sub
 
+    ' Renombrar a la referencia de un artículo borrado, cuyo stock sigue en el almacén (borrar un artículo no lo quita): el
+    ' stock no se puede pasar y el cambio se deshace entero, sin dejar el artículo con la nueva y su stock con la antigua.
+    <Fact>
+    Public Sub RenombrarQueFallaNoDejaElCambioAMedias()
+        AltaArticulos("RA", "RB").Close()
+        programa.Funciones.EjecutarSqlParam("DELETE FROM Articulos WHERE strReferencia='RB'")
+        Dim frmRen As New frmRenomRef()
+        frmRen.Show()
+        Poner(frmRen, "slueReferencia=RA;txtNuevaRef=RB")
+        Pulsar(frmRen, "cmdComprobarCod_Click")
+        Responder(DialogResult.OK, Sub() Pulsar(frmRen, "nbRenombrar_Click"))
+        Assert.Equal(1, Filas("Articulos WHERE strReferencia='RA'"))
+        Assert.Equal(1, Filas("Almacen1 WHERE IdArticulo='RA'"))
+        frmRen.Close()
+    End Sub
+
     ' La referencia que permanece, elegida después de ponerla en la lista de las que se eliminan: Fusionar no la borra.
     <Fact>
     Public Sub FusionarNoBorraLaReferenciaQuePermanece()
@@ -668,6 +684,24 @@ Partial Class ArticulosTests
             Usuario(Puntero(dgv, dgv.RowHeadersWidth + 20, rFila.Y + rFila.Height \ 2) & " click 1")
             Assert.Equal(sLote.Split(":"c)(1), CType(Miembro(frm, "txtEan"), Control).Text)
         Next
+        frm.Close()
+    End Sub
+
+    ' Lotes / Packs: el clic en un lote con código de barras cuyas líneas aún no lo tienen se lo pone a sus líneas.
+    <Fact>
+    Public Sub ElLotePulsadoPoneSuCodigoDeBarrasASusLineas()
+        AltaArticulos("LE3").Close()
+        programa.Funciones.EjecutarSqlParam("UPDATE Articulos SET bolLote=1 WHERE strReferencia='LE3'")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, bolConfirCantLaser) VALUES (933, '2000000000055', 'LE3', 'LOTE LE3', 0)")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Lotes (nIdLote, strLote, strReferencia, strDescripcion, numCantidad, numCdAlmacen) VALUES (9331, 'LE3', 'LE3A', 'PIEZA', 2, 1)")
+        Dim frm As New frmLotes()
+        frm.Show()
+        Application.DoEvents()
+        Dim vista = Miembro(frm, "GridLotesView")
+        Dim dgv = CType(vista.GridControl, Control).Controls.OfType(Of DataGridView)().First(Function(d) d.Visible)
+        Dim rFila = dgv.GetRowDisplayRectangle(CInt(vista.LocateByValue("strReferencia", "LE3")), False)
+        Usuario(Puntero(dgv, dgv.RowHeadersWidth + 20, rFila.Y + rFila.Height \ 2) & " click 1")
+        Assert.Equal("2000000000055", programa.Funciones.ConsultarSql("SELECT strEan FROM Lotes WHERE nIdLote=9331").Rows(0)(0).ToString())
         frm.Close()
     End Sub
 End Class

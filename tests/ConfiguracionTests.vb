@@ -112,6 +112,40 @@ Public Class ConfiguracionTests
         Assert.Equal(True, CBool(Valor("SELECT bolUsarRendalinWEB FROM ConfiguracionGeneral WHERE Id=1")))
     End Sub
 
+    ' Un % de IVA con decimales escrito como en es-ES (5,5) se guarda, sin error de la base.
+    <Fact>
+    Public Sub ConfiguracionGeneralGuardaUnIvaConDecimales()
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim frm = Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frmConfiguracionGeneral"))
+        Dialogo(frm, Sub()
+                         Ctl(frm, "txtClaveAdmin").Text = "1"
+                         Llamar(frm, "txtClaveAdmin_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+                         Ctl(frm, "txtPor4").EditValue = "5,5"
+                         Llamar(frm, "nbGuardar_ElementClick", Nothing, Nothing)
+                     End Sub)
+        tmr.Stop()
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("Error de Base de Datos"))).ToList().ForEach(Sub(f) f.Close())
+        Assert.Equal(5.5, CDbl(Valor("SELECT numPor4 FROM ConfiguracionGeneral WHERE Id=1")), 3)
+    End Sub
+
+    ' Lo mismo en el panel de configuración (Controles), cargado con la configuración y con una ventana principal para su logo.
+    <Fact>
+    Public Sub PanelDeConfiguracionGuardaUnIvaConDecimales()
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
+        CallByName(ProgramaPrueba.ObjetoGlobal("objControles"), "IgualaObj", CallType.Method, ProgramaPrueba.ObjetoGlobal("objConfiguracion"), programa.Funciones, New Form, ProgramaPrueba.ObjetoGlobal("Conexion"))
+        Dim ctlConfi As New Controles.ctlConfiguracionGeneral
+        ctlConfi.CargarControlesConfiGen()
+        Ctl(ctlConfi, "txtPor4").EditValue = "5,5"
+        Llamar(ctlConfi, "nbGuardar_ElementClick", Nothing, Nothing)
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("Error de Base de Datos"))).ToList().ForEach(Sub(f) f.Close())
+        Assert.Equal(5.5, CDbl(Valor("SELECT numPor4 FROM ConfiguracionGeneral WHERE Id=1")), 3)
+    End Sub
+
     ' Un diálogo modal (ShowDialog) del tipo dado: hace en él lo indicado y lo cierra si sigue abierto.
     Private Shared Sub Modal(sTipo As String, accion As Action(Of Form))
         Dim tmr As New Timer With {.Interval = 100}
@@ -226,9 +260,10 @@ Public Class ConfiguracionTests
         Assert.Equal("Recargo", sLeido)
     End Sub
 
-    ' Si el alta no entra (la tarifa 1,5 pone un valor de más), siguen los valores que había y la ventana queda abierta.
+    ' Una tarifa con decimales escrita como en es-ES (1,5) no rompe el alta: los valores nuevos reemplazan a los que había,
+    ' sin error de la base, y la ventana se cierra.
     <Fact>
-    Public Sub ValoresPorDefectoSiguenSiNoSePuedenGuardar()
+    Public Sub ValoresPorDefectoSeGuardanConTarifaConDecimales()
         Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
         Modal("frmValoresDefecto", Sub(f)
@@ -252,9 +287,24 @@ Public Class ConfiguracionTests
         ' El error de la base sale como aviso (objMsgBoxVoz.Alerta); se cierra para que no lo lea otra prueba.
         Dim lstAvisos = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("Error de Base de Datos"))).ToList()
         lstAvisos.ForEach(Sub(f) f.Close())
-        Assert.Single(lstAvisos)
-        Assert.True(bAbierta)
-        Assert.Equal("Recargo", Valor("SELECT strRegiIvaC FROM ValoresPorDefecto WHERE id=1"))
+        Assert.Empty(lstAvisos)
+        Assert.False(bAbierta)
+        Assert.Equal("General", Valor("SELECT strRegiIvaC FROM ValoresPorDefecto WHERE id=1"))
+    End Sub
+
+    ' El panel de configuración (Controles) guarda los valores por defecto con una tarifa con decimales escrita como en
+    ' es-ES; la fila no se pierde.
+    <Fact>
+    Public Sub PanelDeConfiguracionGuardaLosValoresPorDefectoConTarifaConDecimales()
+        Dim culAnterior = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES") ' como Program.Main
+        Dim ctlConfi As New Controles.ctlConfiguracionGeneral
+        Ctl(ctlConfi, "cboRegiIvaC").EditValue = "Recargo"
+        Ctl(ctlConfi, "txtTarifa").EditValue = "1,5"
+        Llamar(ctlConfi, "GuardarValoresDefecto")
+        Threading.Thread.CurrentThread.CurrentCulture = culAnterior
+        Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("Error de Base de Datos"))).ToList().ForEach(Sub(f) f.Close())
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM ValoresPorDefecto WHERE strRegiIvaC='Recargo'")))
     End Sub
 
     <Fact>

@@ -154,6 +154,27 @@ Public Class DocumentosVentaTests
         Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceCancelar")
     End Sub
 
+    ' Documento nuevo con el número de otro ya guardado: al validar no se guarda, y con el número otra vez a 0 la línea que se
+    ' añade se ve junto a la primera, no entre las del otro documento.
+    Private Sub NumeroYaGuardadoSigueConSusLineas(sForm As String, sControl As String)
+        Dim sOtro As String = Ctl(NuevoDocumento(FormDefecto(sForm), sControl, "2xMESA"), "txtNumeroDoc")
+        Dim ctlD = AbrirNuevo(FormDefecto(sForm), sControl)
+        AñadirLinea(ctlD, "1xSILLA")
+        Ctl(ctlD, "txtNumero").EditValue = CInt(Right(sOtro, 6))
+        Pulsar(Ctl(ctlD, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("ALTAS", Ctl(ctlD, "CtlBarraMtoGestion1").ModoBarra)
+        Ctl(ctlD, "txtNumero").EditValue = 0
+        AñadirLinea(ctlD, "2xSILLA")
+        Dim vista = Ctl(ctlD, "gridDetallesView")
+        Assert.Equal({"SILLA", "SILLA"}, Enumerable.Range(0, vista.RowCount).Select(Function(i) CStr(vista.GetRowCellValue(i, "strReferencia"))))
+        Pulsar(Ctl(ctlD, "CtlBarraMtoGestion1"), "aceCancelar")
+    End Sub
+
+    <Fact>
+    Public Sub PresupuestoConNumeroYaGuardadoSigueConSusLineas()
+        NumeroYaGuardadoSigueConSusLineas("frmPresupuestosClientes", "CtlPresuEventos1")
+    End Sub
+
     <Fact>
     Public Sub PresupuestoPasaAPedidoAlbaranYFacturaConSusLineasYTotales()
         Dim ctlP = NuevoPresupuesto("1xSILLA", "1xMESA")
@@ -177,6 +198,23 @@ Public Class DocumentosVentaTests
         Assert.Equal({60D, 12.6D, 72.6D, 1D}, {dr(0), dr(1), dr(2), dr(3)}.Select(Function(v) CDec(v)))
         Assert.Equal({"MESA", "SILLA"}, programa.Funciones.ConsultarSql("SELECT strReferencia FROM ConFacClientes WHERE strNumFactura=@p0 AND sNumAlbaran=@p1 ORDER BY strReferencia", sFactura, sAlbaran).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
     End Sub
+
+    ' Bajar de 3 a 2 la cantidad de una línea del pedido que vino de un presupuesto (Editar, cantidad en la rejilla) deja
+    ' servidas 2 en la línea del presupuesto.
+    <Fact>
+    Public Sub CantidadBajadaEnElPedidoSeDescuentaUnaVezDelPresupuesto()
+        Dim ctlP = NuevoPresupuesto("3xSILLA")
+        Dim sPresu As String = Ctl(ctlP, "txtNumeroDoc")
+        Pulsar(ctlP, "cmdFacturarDoc")
+        Dim ctlPed = Ctl(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1")
+        Assert.Equal(3D, CDec(Fila("SELECT numServidas FROM ConPreClientes WHERE strNumPresupuesto=@p0 AND strReferencia='SILLA'", sPresu)(0)))
+        Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceEditar")
+        Dim vista = Ctl(ctlPed, "gridDetallesView")
+        vista.FocusedRowHandle = vista.LocateByValue("strReferencia", "SILLA")
+        vista.SetRowCellValue(vista.FocusedRowHandle, "numCantidad", 2)
+        Assert.Equal(2D, CDec(Fila("SELECT numServidas FROM ConPreClientes WHERE strNumPresupuesto=@p0 AND strReferencia='SILLA'", sPresu)(0)))
+        Pulsar(Ctl(ctlPed, "CtlBarraMtoGestion1"), "aceValidar")
+    End Sub
     <Fact>
     Public Sub FacturaDirectaDeUnPresupuestoSoloUnaVez()
         Dim ctlP = NuevoPresupuesto("2xSILLA", "1xMESA")
@@ -189,6 +227,32 @@ Public Class DocumentosVentaTests
         Pulsar(ctlP, "cmdCrearFacDePresu")
         Assert.Contains(lstMensajes, Function(s) s.StartsWith("Se ha Encontrado una Factura Asociada"))
         Assert.Single(programa.Funciones.ConsultarSql("SELECT strNumFactura FROM FacClientes WHERE strNumPresupuesto=@p0", sPresu).Rows)
+    End Sub
+
+    ' Dos Facturas de un Presupuesto (frm2FactuPresu): abierta con el cliente del presupuesto, como la deja quien la llama,
+    ' crea las dos facturas a ese cliente, cada una con su vencimiento.
+    <Fact>
+    Public Sub DosFacturasDeUnPresupuestoParaSuCliente()
+        Dim sPresu As String = Ctl(NuevoPresupuesto("2xSILLA"), "txtNumeroDoc")
+        Dim frm As Form = CType(Activator.CreateInstance(ProgramaPrueba.Programa.GetType("frm2FactuPresu")), Form)
+        Ctl(frm, "txtNumPresu").Text = sPresu
+        Ctl(frm, "txtImporteTotal").EditValue = 20D
+        Ctl(frm, "lblCliente").Text = "CLIENTE UNO"
+        frm.GetType().GetField("nNumCdCli").SetValue(frm, 1L)
+        frm.Show()
+        Application.DoEvents()
+        For Each n In {1, 2}
+            Ctl(frm, "slueSerie" & n).EditValue = "L"
+            Ctl(frm, "dtFecha" & n).EditValue = Today
+            Ctl(frm, "txtLineaDetalle" & n).Text = "PARTE " & n
+        Next
+        lstMensajes.Clear()
+        Pulsar(frm, "cmdCrear")
+        Assert.DoesNotContain("Seleccione un Cliente", lstMensajes)
+        Dim dt = programa.Funciones.ConsultarSql("SELECT numCdCliente, numTotalImporte FROM FacClientes WHERE strNumPresupuesto=@p0", sPresu)
+        Assert.Equal({1D, 1D}, dt.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
+        Assert.Equal(20D, dt.Rows.Cast(Of DataRow).Sum(Function(r) CDec(r(1))))
+        Assert.Equal(2, CInt(Fila("SELECT COUNT(*) FROM VtosClientes v INNER JOIN FacClientes f ON v.strNumFactura=f.strNumFactura WHERE f.strNumPresupuesto=@p0", sPresu)(0)))
     End Sub
 
     ' La factura directa de un presupuesto no se lleva las líneas de una factura nueva que se está haciendo sin validar.
@@ -209,6 +273,11 @@ Public Class DocumentosVentaTests
         Dim sNum As String = Ctl(NuevoDocumento(FormDefecto("frmPedidosClientes"), "CtlPedidosEvento1", "4xSILLA"), "txtNumeroDoc")
         Assert.Equal(48.4D, CDec(Fila("SELECT numTotalPedido FROM PedClientes WHERE strNumPedido=@p0", sNum)(0)))
         Assert.Equal(4D, CDec(Fila("SELECT numCantidad FROM ConPedClientes WHERE strNumPedido=@p0", sNum)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub PedidoConNumeroYaGuardadoSigueConSusLineas()
+        NumeroYaGuardadoSigueConSusLineas("frmPedidosClientes", "CtlPedidosEvento1")
     End Sub
 
     ' Pedido nuevo de la serie de alquiler con eventos de 3 días: la devolución pasa de la fecha del pedido a 3 días después, y volver a elegir la serie no la mueve más.
@@ -258,6 +327,11 @@ Public Class DocumentosVentaTests
         Assert.Equal("MESA", Fila("SELECT strReferencia FROM ConAlbClientes WHERE strNumAlbaran=@p0", sNum)(0))
     End Sub
 
+    <Fact>
+    Public Sub AlbaranConNumeroYaGuardadoSigueConSusLineas()
+        NumeroYaGuardadoSigueConSusLineas("frmAlbaranesClientes", "")
+    End Sub
+
     ' Al validar una factura nueva se crean su vencimiento (forma de pago CONTADO) y su asiento, que cuadra.
     <Fact>
     Public Sub FacturaNuevaCreaVencimientoYAsientoCuadrado()
@@ -298,6 +372,12 @@ Public Class DocumentosVentaTests
         drAsiento = Fila("SELECT SUM(EURODEBE), SUM(EUROHABER) FROM XDiario WHERE sDOCUMENTO=@p0 AND TABLA='FacClientes'", sNum)
         Assert.Equal({44D, 44D}, {Math.Round(CDec(drAsiento(0)), 2), Math.Round(CDec(drAsiento(1)), 2)})
     End Sub
+
+    <Fact>
+    Public Sub FacturaConNumeroYaGuardadoSigueConSusLineas()
+        NumeroYaGuardadoSigueConSusLineas("frmFacturasClientes", "CtlFacturasEvento1")
+    End Sub
+
     ' Relación de Facturas: una factura por parte de la base del presupuesto; lo pendiente baja y no se puede pasar.
     <Fact>
     Public Sub FacturaParcialDeUnPresupuestoDejaElRestoPendiente()
@@ -734,6 +814,22 @@ Public Class DocumentosVentaTests
         Dim dr = Fila("SELECT strEstadoContrato, memGenerales FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)
         Assert.Equal({"Firmado / Recibido", "Pago por adelantado"}, {CStr(dr(0)), CStr(dr(1))})
         Assert.Equal("Pago por adelantado", Fila("SELECT memGenerales FROM ContratosPresupuestos WHERE strNombre=@p0", "CONTRATO BODA")(0))
+    End Sub
+
+    ' Estado del contrato: la ventana de contratos cerrada sin elegir ninguno deja las cláusulas que tenía el presupuesto.
+    <Fact>
+    Public Sub ContratoSinElegirDejaLasClausulas()
+        Dim ctlP = NuevoPresupuesto("1xMESA")
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceEditar")
+        Ctl(ctlP, "memGenerales").Text = "Fianza del 20%"
+        dicDialogos("frmContratosPresupuestos") = Sub(f)
+                                                      dicDialogos.Remove("frmContratosPresupuestos")
+                                                      f.Close()
+                                                  End Sub
+        Dim cbo = Ctl(ctlP, "cboEstadoContrato")
+        Llamar(ctlP, "cboEstadoContrato_ButtonClick", cbo, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(cbo.Properties.Buttons(1)))
+        Pulsar(Ctl(ctlP, "CtlBarraMtoGestion1"), "aceValidar")
+        Assert.Equal("Fianza del 20%", Fila("SELECT memGenerales FROM PreClientes WHERE strNumPresupuesto=@p0", CStr(Ctl(ctlP, "txtNumeroDoc")))(0))
     End Sub
 
     ' El contrato recién creado se elimina con su botón Eliminar.

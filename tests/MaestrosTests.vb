@@ -208,6 +208,30 @@ Public Class MaestrosTests
         Assert.Equal(1, Filas("SELECT numId FROM CRM_HojasRuta_Operarios WHERE numId=77").Rows.Count)
     End Sub
 
+    ' La cita que viene de una hoja de ruta (su línea en nIdDocumento) no se borra con Supr: se avisa y sigue.
+    <Fact>
+    Public Sub CitaDeHojaDeRutaNoSeBorraConSupr()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre) VALUES (953, 'OPERARIO RUTA')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CalendarioGeneral (numId, numCdOperario, fFechaIni, fFechaFin, strTitulo, sTipoCita, nIdDocumento) VALUES (78, 953, @p0, @p0, 'MONTAJE', 'OPERARIO EVENTO', '78')", Today)
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
+        Dim frm = AbrirFicha("frmOperarios")
+        Llamar(Ctl(frm, "CtlBusquedas1"), "nbRecargarRejilla_ElementClick", Nothing, Nothing)
+        AbrirDesdeBusqueda(frm, "numCodigo", 953)
+        Dim tab = CType(Ctl(frm, "TabMAIN"), Control)
+        Dim sTitulo As String = CObj(tab).Pages(5).Caption
+        tab.Controls.OfType(Of ToolStrip)().First().Items.Cast(Of ToolStripItem)().First(Function(b) b.Text = sTitulo).PerformClick()
+        Esperar()
+        Dim dgv = Rejilla(Ctl(frm, "grdCitas"))
+        Dim rCelda = dgv.GetCellDisplayRectangle(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index, 0, False)
+        Clic(dgv, rCelda.X + 5, rCelda.Y + rCelda.Height \ 2)
+        Teclas(dgv, "Delete")
+        Esperar()
+        tmr.Stop()
+        frm.Close()
+        Assert.Equal(1, Filas("SELECT numId FROM CalendarioGeneral WHERE numId=78").Rows.Count)
+        Assert.Contains(lstMensajes, Function(m) m.Contains("No se Permite Eliminar Citas que Vengan de una Hoja de Ruta"))
+    End Sub
+
     ' Artículos Entregados de la ficha del operario: la muestra aceptada queda con la fecha de entrega elegida.
     <Fact>
     Public Sub MuestraEntregadaAlOperarioGuardaSuFecha()
@@ -399,6 +423,7 @@ Public Class MaestrosTests
         CrearCliente(701, "RENUM A")
         CrearCliente(702, "RENUM B")
         programa.Funciones.EjecutarSqlParam("INSERT INTO DomEnvioClien (numIdDomEnvio, numIdCliente, strDomici) VALUES (701, 701, 'X')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO BancosClientes (numID, numCPRTA, strNomBan, strTipo) VALUES (701, 701, 'BANCO DE LA FICHA', '')")
         Dim frm = AbrirFicha("frmClientes")
         EnDialogo("frmRenumerarClientes", Sub(f)
                                               Ctl(f, "TabPane").SelectedPageIndex = 1
@@ -410,6 +435,7 @@ Public Class MaestrosTests
         Dim nDigitos = CInt(CType(ProgramaPrueba.ObjetoGlobal("objConfiguracion"), Funciones.Configuraciones).struConfiGeneral.DigitosConta)
         Assert.Equal("43" & "750".PadLeft(nDigitos - 2, "0"c), Filas("SELECT strCtaContable FROM Clientes WHERE numCdCliente=750").Rows(0)(0))
         Assert.Equal(750, CInt(Filas("SELECT numIdCliente FROM DomEnvioClien WHERE numIdDomEnvio=701").Rows(0)(0)))
+        Assert.Equal(750, CInt(Filas("SELECT numCPRTA FROM BancosClientes WHERE numID=701").Rows(0)(0)))
 
         EnDialogo("frmRenumerarClientes", Sub(f)
                                               ' "Renumerar un Cliente" sin cliente elegido avisa y deja escrito su código nuevo.
@@ -429,6 +455,29 @@ Public Class MaestrosTests
         Assert.Equal(0, Filas("SELECT numCdCliente FROM Clientes WHERE numCdCliente<=1000").Rows.Count)
         Assert.Equal(1000 + Filas("SELECT numCdCliente FROM Clientes").Rows.Count, CInt(Filas("SELECT MAX(numCdCliente) FROM Clientes").Rows(0)(0)))
         Assert.Equal(1, Filas("SELECT strCodigo FROM SubCuentas INNER JOIN Clientes ON strCodigo=strCtaContable WHERE strTitulo='RENUM B' AND strNombre='RENUM B' AND numCdCliente>1000").Rows.Count)
+    End Sub
+
+    ' Tras subir un cliente por encima del código más alto, "Renumerar Todos" en la misma sesión no acepta como inicial el más alto leído al abrir.
+    <Fact>
+    Public Sub RenumerarTodosTrasUnoRechazaElCodigoMasAltoAnterior()
+        Dim tmr = ProgramaPrueba.Contestar(DialogResult.OK, lstMensajes)
+        Dim nMax = CInt(Filas("SELECT COALESCE(MAX(numCdCliente), 0) FROM Clientes").Rows(0)(0))
+        CrearCliente(nMax + 1, "RENUM ALTO")
+        Dim frm = AbrirFicha("frmClientes")
+        EnDialogo("frmRenumerarClientes", Sub(f)
+                                              Ctl(f, "TabPane").SelectedPageIndex = 1
+                                              Ctl(f, "slueDeCliente").EditValue = "RENUM ALTO"
+                                              Ctl(f, "txtCodigoNuevo").EditValue = nMax + 2
+                                              Pulsar(f, "nbRenumerar")
+                                              Ctl(f, "TabPane").SelectedPageIndex = 0
+                                              Ctl(f, "txtCodigo").EditValue = nMax + 1
+                                              Pulsar(f, "nbRenumerar")
+                                          End Sub)
+        Pulsar(frm, "btnRenumerarCli")
+        tmr.Stop()
+        frm.Close()
+        Assert.Equal("El Código Inicial Debe ser Mayor que el Código Más Alto", lstMensajes.Last())
+        Assert.Equal({"RENUM ALTO"}, Filas("SELECT strNombre FROM Clientes WHERE numCdCliente=@p0", nMax + 2).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
     End Sub
 
     <Fact>
@@ -543,6 +592,7 @@ Partial Class MaestrosTests
         CrearCliente(832, "FUSION SE VA")
         programa.Funciones.EjecutarSqlParam("INSERT INTO ConCliente (numIdContacto, numCdCliente, strNombre) VALUES (832, 832, 'PEPE')")
         programa.Funciones.EjecutarSqlParam("INSERT INTO FacClientes (numCdCliente, strNomCliente) VALUES (832, 'FUSION SE VA')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO BancosClientes (numID, numCPRTA, strNomBan, strTipo) VALUES (832, 832, 'BANCO DE LA FICHA', '')")
         Dim frm = AbrirFicha("frmClientes")
         EnDialogo("frmCambiarCodCliPro", Sub(f)
                                              Pulsar(f, "nbCliente")
@@ -561,6 +611,7 @@ Partial Class MaestrosTests
         Assert.Equal(0, Filas("SELECT numCdCliente FROM Clientes WHERE numCdCliente=832").Rows.Count)
         Assert.Equal("PEPE", Filas("SELECT strNombre FROM ConCliente WHERE numCdCliente=831").Rows(0)(0))
         Assert.Equal("FUSION QUEDA", Filas("SELECT strNomCliente FROM FacClientes WHERE numCdCliente=831").Rows(0)(0))
+        Assert.Equal(831, CInt(Filas("SELECT numCPRTA FROM BancosClientes WHERE numID=832").Rows(0)(0)))
     End Sub
 End Class
 
