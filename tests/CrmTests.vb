@@ -734,21 +734,27 @@ Public Class CrmTests
         tmr.Stop()
     End Sub
 
+    ' Abre Importar Eventos Excel y escribe las filas dadas en su hoja, debajo de la cabecera; las celdas vacías se dejan.
+    Private Function ImportarExcelConFilas(aFilas As String()()) As Object
+        Dim frm = AbrirPantalla("frmImportarCRM_II", "btnImportarCRM")
+        Dim hoja = Ctl(Ctl(frm, "CtlImportarExelCRM1"), "SpreadsheetControl1").ActiveWorksheet
+        For f = 0 To aFilas.Length - 1
+            For c = 0 To aFilas(f).Length - 1
+                If aFilas(f)(c) <> "" Then hoja.Cells(f + 1, c).Value = aFilas(f)(c)
+            Next
+        Next
+        Return frm
+    End Function
+
     ' Importar Eventos Excel: cada fila con tipo de evento pasa al CRM; la que no lo tiene queda marcada en la hoja.
     <Fact>
     Public Sub EventosSeImportanDesdeLaHojaExcel()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
-        Dim frm = AbrirPantalla("frmImportarCRM_II", "btnImportarCRM")
+        Dim frm = ImportarExcelConFilas({({"BODA MARTA", "1", "BODA", "FINCA ROSAS", "12/06/2027", "N", "SI", "600111222", "marta@localhost", "120", "MESA PRESIDENCIAL"}),
+                                         ({"CENA EMPRESA", "", "", "HOTEL SOL", "13/06/2027", "D", "NO", "", "", "", ""}),
+                                         ({"CONCIERTO PLAYA", "7", "CONCIERTO", "PLAYA", "14/06/2027", "N", "NO", "", "", "2000", ""})})
         Dim ctlImp = Ctl(frm, "CtlImportarExelCRM1")
         Dim hoja = Ctl(ctlImp, "SpreadsheetControl1").ActiveWorksheet
-        Dim aFilas = {({"BODA MARTA", "1", "BODA", "FINCA ROSAS", "12/06/2027", "N", "SI", "600111222", "marta@localhost", "120", "MESA PRESIDENCIAL"}),
-                      ({"CENA EMPRESA", "", "", "HOTEL SOL", "13/06/2027", "D", "NO", "", "", "", ""}),
-                      ({"CONCIERTO PLAYA", "7", "CONCIERTO", "PLAYA", "14/06/2027", "N", "NO", "", "", "2000", ""})}
-        For f = 0 To aFilas.Length - 1
-            For c = 0 To 10
-                If aFilas(f)(c) <> "" Then hoja.Cells(f + 1, c).Value = aFilas(f)(c)
-            Next
-        Next
         CType(Ctl(ctlImp, "cmdImportar"), Button).PerformClick()
         Dim dt = Filas("SELECT strNombreCliente, nCdEvento, numIdUsuario, numPax, bolCeremonia, fFechaEvento FROM CRM_Eventos WHERE sLugar IN ('FINCA ROSAS', 'HOTEL SOL', 'PLAYA') ORDER BY strNombreCliente")
         Assert.Equal({"BODA MARTA", "CONCIERTO PLAYA"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
@@ -767,16 +773,9 @@ Public Class CrmTests
     <Fact>
     Public Sub EventosImportadosDeDiaODeNoche()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
-        Dim frm = AbrirPantalla("frmImportarCRM_II", "btnImportarCRM")
+        Dim frm = ImportarExcelConFilas({({"COMIDA DIA", "", "BODA", "SALON DN", "", "D"}),
+                                         ({"CENA NOCHE", "", "BODA", "SALON DN", "", "N"})})
         Dim ctlImp = Ctl(frm, "CtlImportarExelCRM1")
-        Dim hoja = Ctl(ctlImp, "SpreadsheetControl1").ActiveWorksheet
-        Dim aFilas = {({"COMIDA DIA", "", "BODA", "SALON DN", "", "D"}),
-                      ({"CENA NOCHE", "", "BODA", "SALON DN", "", "N"})}
-        For f = 0 To aFilas.Length - 1
-            For c = 0 To 5
-                If aFilas(f)(c) <> "" Then hoja.Cells(f + 1, c).Value = aFilas(f)(c)
-            Next
-        Next
         CType(Ctl(ctlImp, "cmdImportar"), Button).PerformClick()
         Dim dt = Filas("SELECT strNombreCliente, bolDia, bolNoche FROM CRM_Eventos WHERE sLugar='SALON DN' ORDER BY strNombreCliente")
         Assert.Equal({"CENA NOCHE 0 1", "COMIDA DIA 1 0"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & If(CBool(r(1)), 1, 0) & " " & If(CBool(r(2)), 1, 0)))
@@ -789,11 +788,8 @@ Public Class CrmTests
     <Fact>
     Public Sub HojaSinArchivoAvisaDeQueNoSeGuarda()
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
-        Dim frm = AbrirPantalla("frmImportarCRM_II", "btnImportarCRM")
+        Dim frm = ImportarExcelConFilas({({"CENA SIN ARCHIVO", "", "BODA"})})
         Dim ctlImp = Ctl(frm, "CtlImportarExelCRM1")
-        Dim hoja = Ctl(ctlImp, "SpreadsheetControl1").ActiveWorksheet
-        hoja.Cells(1, 0).Value = "CENA SIN ARCHIVO"
-        hoja.Cells(1, 2).Value = "BODA"
         Try
             CType(Ctl(ctlImp, "cmdImportar"), Button).PerformClick()
             Assert.Contains(lstMensajes, Function(m) m.StartsWith("No se puede guardar"))

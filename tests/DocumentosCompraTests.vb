@@ -196,17 +196,7 @@ Public Class DocumentosCompraTests
         ' La línea del pedido como la deja Crear Pedido desde el presupuesto P978, servido en 2.
         programa.Funciones.EjecutarSqlParam("INSERT INTO ConPreProveedores (nIdConPreProve, strNumPresupuesto, strReferencia, numCantidad, numServidas) VALUES (97801, 'P978', 'MESA', 2, 2)")
         programa.Funciones.EjecutarSqlParam("UPDATE ConPedProveedores SET nIdConPreProve=97801, sNumPresupuesto='P978' WHERE strNumPedido=@p0", sPedido)
-        Dim frm As Object = AbrirNuevo("frmPedidosProve")
-        Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
-        Application.DoEvents()
-        Ctl(frm, "txtReferencia").Text = "SILLA"
-        frm.InformacionRef("SILLA")
-        Ctl(frm, "txtCantidad").EditValue = 1D
-        Pulsar(frm, "btnOK")
-        Ctl(frm, "txtNumero").EditValue = CInt(Right(sPedido, 6))
-        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
-        Assert.Equal("ALTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
-        Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
+        ValidarYCancelarConElNumeroDe("frmPedidosProve", sPedido)
         Assert.Equal(2D, CDec(Fila("SELECT numServidas FROM ConPreProveedores WHERE nIdConPreProve=97801")(0)))
     End Sub
 
@@ -439,18 +429,23 @@ Public Class DocumentosCompraTests
         Dim sPedido As String = Ctl(frmPed, "txtNumeroDoc")
         Pulsar(frmPed, "cmdFacturarDoc")
         Dim sAlbaran As String = Ctl(FormDefecto("frmAlbaranesProve"), "txtNumeroDoc")
-        Dim frm As Object = AbrirNuevo("frmAlbaranesProve")
+        ValidarYCancelarConElNumeroDe("frmAlbaranesProve", sAlbaran)
+        Assert.Equal(2D, CDec(Fila("SELECT numServidas FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia='MESA'", sPedido)(0)))
+    End Sub
+
+    ' Documento nuevo con una línea de SILLA y el número de otro ya guardado: al validar no se guarda (sigue en altas), y se cancela.
+    Private Sub ValidarYCancelarConElNumeroDe(sTipo As String, sOtro As String)
+        Dim frm As Object = AbrirNuevo(sTipo)
         Ctl(frm, "TabCabecera").SelectedPage = Ctl(frm, "TabArticulos")
         Application.DoEvents()
         Ctl(frm, "txtReferencia").Text = "SILLA"
         frm.InformacionRef("SILLA")
         Ctl(frm, "txtCantidad").EditValue = 1D
         Pulsar(frm, "btnOK")
-        Ctl(frm, "txtNumero").EditValue = CInt(Right(sAlbaran, 6))
+        Ctl(frm, "txtNumero").EditValue = CInt(Right(sOtro, 6))
         Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceValidar")
         Assert.Equal("ALTAS", Ctl(frm, "CtlBarraMtoGestion1").ModoBarra)
         Pulsar(Ctl(frm, "CtlBarraMtoGestion1"), "aceCancelar")
-        Assert.Equal(2D, CDec(Fila("SELECT numServidas FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia='MESA'", sPedido)(0)))
     End Sub
 
     Private Function StockSilla() As Decimal

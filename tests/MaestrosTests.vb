@@ -182,17 +182,12 @@ Public Class MaestrosTests
         FichaCompleta("frmOperarios", "Operarios", "numCodigo", "strNombre", "txtNombre", "OPERARIO UNO")
     End Sub
 
-    ' Ficha de operario, pestaña de sus citas: Supr y Sí sobre una cita la borran del calendario; la línea de hoja de ruta
-    ' que tiene el mismo número sigue.
-    <Fact>
-    Public Sub CitaDelOperarioSeBorraConSuprDelCalendario()
-        programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre) VALUES (951, 'OPERARIO CITAS')")
-        programa.Funciones.EjecutarSqlParam("INSERT INTO CalendarioGeneral (numId, numCdOperario, fFechaIni, fFechaFin, strTitulo) VALUES (77, 951, @p0, @p0, 'REVISION')", Today)
-        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_HojasRuta_Operarios (numId, numCdOperario, strNumHojaRuta) VALUES (77, 951, 'HR77')")
+    ' Abre la ficha del operario, va a la pestaña de sus citas y pulsa Supr sobre la primera, contestando Sí.
+    Private Sub SuprEnLaCitaDelOperario(nOperario As Integer)
         Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
         Dim frm = AbrirFicha("frmOperarios")
         Llamar(Ctl(frm, "CtlBusquedas1"), "nbRecargarRejilla_ElementClick", Nothing, Nothing)
-        AbrirDesdeBusqueda(frm, "numCodigo", 951)
+        AbrirDesdeBusqueda(frm, "numCodigo", nOperario)
         Dim tab = CType(Ctl(frm, "TabMAIN"), Control)
         Dim sTitulo As String = CObj(tab).Pages(5).Caption
         tab.Controls.OfType(Of ToolStrip)().First().Items.Cast(Of ToolStripItem)().First(Function(b) b.Text = sTitulo).PerformClick()
@@ -204,6 +199,16 @@ Public Class MaestrosTests
         Esperar()
         tmr.Stop()
         frm.Close()
+    End Sub
+
+    ' Ficha de operario, pestaña de sus citas: Supr y Sí sobre una cita la borran del calendario; la línea de hoja de ruta
+    ' que tiene el mismo número sigue.
+    <Fact>
+    Public Sub CitaDelOperarioSeBorraConSuprDelCalendario()
+        programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre) VALUES (951, 'OPERARIO CITAS')")
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CalendarioGeneral (numId, numCdOperario, fFechaIni, fFechaFin, strTitulo) VALUES (77, 951, @p0, @p0, 'REVISION')", Today)
+        programa.Funciones.EjecutarSqlParam("INSERT INTO CRM_HojasRuta_Operarios (numId, numCdOperario, strNumHojaRuta) VALUES (77, 951, 'HR77')")
+        SuprEnLaCitaDelOperario(951)
         Assert.Equal(0, Filas("SELECT numId FROM CalendarioGeneral WHERE numId=77").Rows.Count)
         Assert.Equal(1, Filas("SELECT numId FROM CRM_HojasRuta_Operarios WHERE numId=77").Rows.Count)
     End Sub
@@ -213,21 +218,7 @@ Public Class MaestrosTests
     Public Sub CitaDeHojaDeRutaNoSeBorraConSupr()
         programa.Funciones.EjecutarSqlParam("INSERT INTO Operarios (numCodigo, strNombre) VALUES (953, 'OPERARIO RUTA')")
         programa.Funciones.EjecutarSqlParam("INSERT INTO CalendarioGeneral (numId, numCdOperario, fFechaIni, fFechaFin, strTitulo, sTipoCita, nIdDocumento) VALUES (78, 953, @p0, @p0, 'MONTAJE', 'OPERARIO EVENTO', '78')", Today)
-        Dim tmr = ProgramaPrueba.Contestar(DialogResult.Yes, lstMensajes)
-        Dim frm = AbrirFicha("frmOperarios")
-        Llamar(Ctl(frm, "CtlBusquedas1"), "nbRecargarRejilla_ElementClick", Nothing, Nothing)
-        AbrirDesdeBusqueda(frm, "numCodigo", 953)
-        Dim tab = CType(Ctl(frm, "TabMAIN"), Control)
-        Dim sTitulo As String = CObj(tab).Pages(5).Caption
-        tab.Controls.OfType(Of ToolStrip)().First().Items.Cast(Of ToolStripItem)().First(Function(b) b.Text = sTitulo).PerformClick()
-        Esperar()
-        Dim dgv = Rejilla(Ctl(frm, "grdCitas"))
-        Dim rCelda = dgv.GetCellDisplayRectangle(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index, 0, False)
-        Clic(dgv, rCelda.X + 5, rCelda.Y + rCelda.Height \ 2)
-        Teclas(dgv, "Delete")
-        Esperar()
-        tmr.Stop()
-        frm.Close()
+        SuprEnLaCitaDelOperario(953)
         Assert.Equal(1, Filas("SELECT numId FROM CalendarioGeneral WHERE numId=78").Rows.Count)
         Assert.Contains(lstMensajes, Function(m) m.Contains("No se Permite Eliminar Citas que Vengan de una Hoja de Ruta"))
     End Sub
